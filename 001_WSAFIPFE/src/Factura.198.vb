@@ -1,0 +1,740 @@
+Partial Public Class Factura
+
+    ''' <summary>
+    ''' Returns the last order number as text. The result is "0" when the call fails, when the
+    ''' response is null, or when nroOrden is not specified. lauth is never returned here, so
+    ''' callers must read iUltimoNumeroError to tell a real zero from a failure.
+    ''' </summary>
+    Public Function lpgliquidacionUltimoNroOrdenConsultarS(ByVal strPtoEmision As String) As String
+
+        ' version liquidacion secundaria
+        If lpgVersion = 1 Then
+            ' Versions 1 and 2 return before the error fields and counters below are reset. After
+            ' those paths, strUltimoMensajeError and iUltimoNumeroError hold whatever the
+            ' delegated function left there.
+            lpgliquidacionUltimoNroOrdenConsultarS = lsgconsultaultimonroordenS(strPtoEmision)
+            Exit Function
+        End If
+        If lpgVersion = 2 Then
+            lpgliquidacionUltimoNroOrdenConsultarS = cgConsultarUltimoNroOrdenS(strPtoEmision)
+            Exit Function
+        End If
+
+        strUltimoMensajeError = ""
+        iUltimoNumeroError = 0
+        Dim lauth As Boolean = True
+
+        'AFIP - 20150626 - No traigo la lista por aplicar solo el último número de orden de liquidación
+        lpgListaItemCantidad = 0
+        lpgErrorItemCantidad = 0
+        Dim lt As Long = 0
+
+        ' Only modoFiscal.Test uses the test proxy and lpgDireccionServicioTestURL. Every other
+        ' mode takes the production branch.
+        If Modo = modoFiscal.Test Then
+            ' variable de authentificacion
+            Dim lauthentype As New lpgAFIPTest.LpgAuthType
+            Try
+                ' CLng throws on an empty or non-numeric cuit. That is the failure this block maps
+                ' to error 55, and it prevents the service call.
+                lauthentype.cuit = CLng(cuit)
+                lauthentype.token = lpgtoken
+                lauthentype.sign = lpgSign
+            Catch ex As Exception
+                iUltimoNumeroError = 55
+                strUltimoMensajeError = ex.Message
+                lauth = False
+            End Try
+            ' ejecutamos
+            If lauth = True Then
+                Try
+                    Dim lpgFE As New lpgAFIPTest.LpgService
+                    Dim lxx As lpgAFIPTest.LpgLiqUltNroOrdenReturnType
+                    lpgFE.Url = lpgDireccionServicioTestURL
+
+                    ' The proxy is assigned only when ProxyUserName is non-empty. Otherwise the
+                    ' service client keeps its default proxy settings.
+                    If ProxyUserName = "" Then
+                    Else
+                        lpgFE.Proxy = proxydatos()
+                    End If
+                    ' CLng(strPtoEmision) runs inside this Try, so a non-numeric point of issue is
+                    ' reported as error 6, like a service failure, and not as 55.
+                    lxx = lpgFE.liquidacionUltimoNroOrdenConsultar(lauthentype, CLng(strPtoEmision))
+
+                    ' A null response sets no error number, so the function returns "0" with
+                    ' iUltimoNumeroError still at 0.
+                    If lxx Is Nothing Then
+                        lauth = False
+                        Exit Try
+                    End If
+
+                    ' aplicamos el ultimo numero de liquidacion en la variable para devolver
+                    If lxx.nroOrdenSpecified = True Then
+                        lt = lxx.nroOrden
+                    End If
+
+                Catch ex As Exception
+                    strUltimoMensajeError = ex.Message
+                    iUltimoNumeroError = 6
+                    lauth = False
+                End Try
+            End If
+        Else
+            ' variable de authentificacion
+            Dim lauthentype As New lpgAFIP.LpgAuthType
+            Try
+                lauthentype.cuit = CLng(cuit)
+                lauthentype.token = lpgtoken
+                lauthentype.sign = lpgSign
+            Catch ex As Exception
+                iUltimoNumeroError = 55
+                strUltimoMensajeError = ex.Message
+                lauth = False
+            End Try
+            ' ejecutamos
+            If lauth = True Then
+                Try
+                    Dim lpgFE As New lpgAFIP.LpgService
+                    Dim lxx As lpgAFIP.LpgLiqUltNroOrdenReturnType
+                    lpgFE.Url = lpgDireccionServicioURL
+
+                    If ProxyUserName = "" Then
+                    Else
+                        lpgFE.Proxy = proxydatos()
+                    End If
+                    ' As in the test branch, a non-numeric strPtoEmision throws here and becomes
+                    ' error 6.
+                    lxx = lpgFE.liquidacionUltimoNroOrdenConsultar(lauthentype, CLng(strPtoEmision))
+
+                    If lxx Is Nothing Then
+                        lauth = False
+                        Exit Try
+                    End If
+
+                    ' aplicamos el ultimo numero de liquidacion en la variable para devolver
+                    If lxx.nroOrdenSpecified = True Then
+                        lt = lxx.nroOrden
+                    End If
+
+                Catch ex As Exception
+                    strUltimoMensajeError = ex.Message
+                    iUltimoNumeroError = 6
+                    lauth = False
+                End Try
+            End If
+        End If
+
+        ' lt stays 0 unless nroOrden is specified, so "0" is the result of every path below the
+        ' version checks that gets no number.
+        lpgliquidacionUltimoNroOrdenConsultarS = lt.ToString()
+
+    End Function
+
+    ''' <summary>
+    ''' Loads the campaign list into alpgLista (codigo and descripcion only) and any service errors
+    ''' into the error list.
+    ''' </summary>
+    Public Function lpgcampaniasConsultar() As Boolean
+
+        strUltimoMensajeError = ""
+        iUltimoNumeroError = 0
+        Dim lauth As Boolean = True
+
+        ' Both counters are cleared before any work, so a call that fails at any point reports
+        ' empty lists.
+        lpgListaItemCantidad = 0
+        lpgErrorItemCantidad = 0
+        Dim li As Integer
+        ' Test and production differ only in proxy namespace, URL field and error loader. The two
+        ' branches must be changed together.
+        If Modo = modoFiscal.Test Then
+            ' variable de authentificacion
+            Dim lauthentype As New lpgAFIPTest.LpgAuthType
+            Try
+                lauthentype.cuit = CLng(cuit)
+                lauthentype.token = lpgtoken
+                lauthentype.sign = lpgSign
+            Catch ex As Exception
+                iUltimoNumeroError = 55
+                strUltimoMensajeError = ex.Message
+                lauth = False
+            End Try
+            ' ejecutamos
+            If lauth = True Then
+                Try
+                    Dim lpgFE As New lpgAFIPTest.LpgService
+                    Dim lxx As lpgAFIPTest.LpgCampaniaReturnType
+                    lpgFE.Url = lpgDireccionServicioTestURL
+
+                    If ProxyUserName = "" Then
+                    Else
+                        lpgFE.Proxy = proxydatos()
+                    End If
+                    lxx = lpgFE.campaniasConsultar(lauthentype)
+
+                    If lxx Is Nothing Then
+                        lauth = False
+                        ' Exit Try skips loading both the list and the errors, so both counters
+                        ' stay at 0 and the function returns False.
+                        Exit Try
+                    End If
+
+                    ' cargamos la lista de campañas para devolver
+                    If lxx.campanias IsNot Nothing Then
+                        ' The count is set to the full response length before copying. alpgLista
+                        ' is written by index and never resized here, so it must already hold at
+                        ' least that many entries. Otherwise the copy throws and is reported as
+                        ' error 6.
+                        lpgListaItemCantidad = lxx.campanias.Length
+                        For li = 0 To lpgListaItemCantidad - 1
+                            alpgLista(li).codigo = lxx.campanias(li).codigo
+                            alpgLista(li).descripcion = lxx.campanias(li).descripcion
+                        Next
+                    End If
+
+                    ' aplicar los errores en la lista de errores
+                    If lxx.errores IsNot Nothing Then lpgCargarErrores(lxx.errores, 0)
+                    ' Errors returned inside a valid response, whether in errores or
+                    ' erroresFormato, go into the error list and do not make the function return
+                    ' False.
+                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErrores(lxx.erroresFormato, 0)
+
+                Catch ex As Exception
+                    strUltimoMensajeError = ex.Message
+                    iUltimoNumeroError = 6
+                    lauth = False
+                End Try
+            End If
+        Else
+            ' variable de authentificacion
+            Dim lauthentype As New lpgAFIP.LpgAuthType
+            Try
+                lauthentype.cuit = CLng(cuit)
+                lauthentype.token = lpgtoken
+                lauthentype.sign = lpgSign
+            Catch ex As Exception
+                iUltimoNumeroError = 55
+                strUltimoMensajeError = ex.Message
+                lauth = False
+            End Try
+            ' ejecutamos
+            If lauth = True Then
+                Try
+                    Dim lpgFE As New lpgAFIP.LpgService
+                    Dim lxx As lpgAFIP.LpgCampaniaReturnType
+                    lpgFE.Url = lpgDireccionServicioURL
+
+                    If ProxyUserName = "" Then
+                    Else
+                        lpgFE.Proxy = proxydatos()
+                    End If
+                    lxx = lpgFE.campaniasConsultar(lauthentype)
+
+                    If lxx Is Nothing Then
+                        lauth = False
+                        Exit Try
+                    End If
+
+                    ' cargamos la lista de campañas para devolver
+                    If lxx.campanias IsNot Nothing Then
+                        lpgListaItemCantidad = lxx.campanias.Length
+                        For li = 0 To lpgListaItemCantidad - 1
+                            alpgLista(li).codigo = lxx.campanias(li).codigo
+                            alpgLista(li).descripcion = lxx.campanias(li).descripcion
+                        Next
+                    End If
+
+                    ' aplicar los errores en la lista de errores
+                    If lxx.errores IsNot Nothing Then lpgCargarErroresReal(lxx.errores, 0)
+                    ' This branch holds lpgAFIP types, so its errors go through
+                    ' lpgCargarErroresReal. The test branch passes its lpgAFIPTest types to
+                    ' lpgCargarErrores.
+                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErroresReal(lxx.erroresFormato, 0)
+
+                Catch ex As Exception
+                    strUltimoMensajeError = ex.Message
+                    iUltimoNumeroError = 6
+                    lauth = False
+                End Try
+            End If
+        End If
+
+        ' True only means the service answered with a non-null response. Check the error list too,
+        ' because errors reported by the service leave this True.
+        lpgcampaniasConsultar = lauth
+    End Function
+
+
+    ''' <summary>
+    ''' Loads the grain types into alpgLista (codigo and descripcion only) and any service errors
+    ''' into the error list.
+    ''' </summary>
+    Public Function lpgtipoGranoConsultar() As Boolean
+
+        strUltimoMensajeError = ""
+        iUltimoNumeroError = 0
+        Dim lauth As Boolean = True
+
+        lpgListaItemCantidad = 0
+        lpgErrorItemCantidad = 0
+        Dim li As Integer
+        If Modo = modoFiscal.Test Then
+            ' variable de authentificacion
+            Dim lauthentype As New lpgAFIPTest.LpgAuthType
+            Try
+                lauthentype.cuit = CLng(cuit)
+                lauthentype.token = lpgtoken
+                lauthentype.sign = lpgSign
+            Catch ex As Exception
+                iUltimoNumeroError = 55
+                strUltimoMensajeError = ex.Message
+                lauth = False
+            End Try
+            ' ejecutamos
+            If lauth = True Then
+                Try
+                    Dim lpgFE As New lpgAFIPTest.LpgService
+                    Dim lxx As lpgAFIPTest.LpgTipoGranoReturnType
+                    lpgFE.Url = lpgDireccionServicioTestURL
+
+                    If ProxyUserName = "" Then
+                    Else
+                        lpgFE.Proxy = proxydatos()
+                    End If
+                    lxx = lpgFE.tipoGranoConsultar(lauthentype)
+
+                    If lxx Is Nothing Then
+                        lauth = False
+                        Exit Try
+                    End If
+
+                    ' cargamos la lista de granos para devolver
+                    If lxx.granos IsNot Nothing Then
+                        lpgListaItemCantidad = lxx.granos.Length
+                        For li = 0 To lpgListaItemCantidad - 1
+                            alpgLista(li).codigo = lxx.granos(li).codigo
+                            alpgLista(li).descripcion = lxx.granos(li).descripcion
+                        Next
+                    End If
+
+                    ' aplicar los errores en la lista de errores
+                    If lxx.errores IsNot Nothing Then lpgCargarErrores(lxx.errores, 0)
+                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErrores(lxx.erroresFormato, 0)
+
+                Catch ex As Exception
+                    strUltimoMensajeError = ex.Message
+                    iUltimoNumeroError = 6
+                    lauth = False
+                End Try
+            End If
+        Else
+            ' variable de authentificacion
+            Dim lauthentype As New lpgAFIP.LpgAuthType
+            Try
+                lauthentype.cuit = CLng(cuit)
+                lauthentype.token = lpgtoken
+                lauthentype.sign = lpgSign
+            Catch ex As Exception
+                iUltimoNumeroError = 55
+                strUltimoMensajeError = ex.Message
+                lauth = False
+            End Try
+            ' ejecutamos
+            If lauth = True Then
+                Try
+                    Dim lpgFE As New lpgAFIP.LpgService
+                    Dim lxx As lpgAFIP.LpgTipoGranoReturnType
+                    lpgFE.Url = lpgDireccionServicioURL
+
+                    If ProxyUserName = "" Then
+                    Else
+                        lpgFE.Proxy = proxydatos()
+                    End If
+                    lxx = lpgFE.tipoGranoConsultar(lauthentype)
+
+                    If lxx Is Nothing Then
+                        lauth = False
+                        Exit Try
+                    End If
+
+                    ' cargamos la lista de granos para devolver
+                    If lxx.granos IsNot Nothing Then
+                        lpgListaItemCantidad = lxx.granos.Length
+                        For li = 0 To lpgListaItemCantidad - 1
+                            alpgLista(li).codigo = lxx.granos(li).codigo
+                            alpgLista(li).descripcion = lxx.granos(li).descripcion
+                        Next
+                    End If
+
+                    ' aplicar los errores en la lista de errores
+                    If lxx.errores IsNot Nothing Then lpgCargarErroresReal(lxx.errores, 0)
+                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErroresReal(lxx.erroresFormato, 0)
+
+                Catch ex As Exception
+                    strUltimoMensajeError = ex.Message
+                    iUltimoNumeroError = 6
+                    lauth = False
+                End Try
+            End If
+        End If
+
+        lpgtipoGranoConsultar = lauth
+    End Function
+
+    ''' <summary>
+    ''' Loads the grade references into alpgLista (codigo and descripcion only) and any service
+    ''' errors into the error list.
+    ''' </summary>
+    Public Function lpgcodigoGradoReferenciaConsultar() As Boolean
+
+        strUltimoMensajeError = ""
+        iUltimoNumeroError = 0
+        Dim lauth As Boolean = True
+
+        lpgListaItemCantidad = 0
+        lpgErrorItemCantidad = 0
+        Dim li As Integer
+        If Modo = modoFiscal.Test Then
+            ' variable de authentificacion
+            Dim lauthentype As New lpgAFIPTest.LpgAuthType
+            Try
+                lauthentype.cuit = CLng(cuit)
+                lauthentype.token = lpgtoken
+                lauthentype.sign = lpgSign
+            Catch ex As Exception
+                iUltimoNumeroError = 55
+                strUltimoMensajeError = ex.Message
+                lauth = False
+            End Try
+            ' ejecutamos
+            If lauth = True Then
+                Try
+                    Dim lpgFE As New lpgAFIPTest.LpgService
+                    Dim lxx As lpgAFIPTest.LpgGradoRefReturnType
+                    lpgFE.Url = lpgDireccionServicioTestURL
+
+                    If ProxyUserName = "" Then
+                    Else
+                        lpgFE.Proxy = proxydatos()
+                    End If
+                    lxx = lpgFE.codigoGradoReferenciaConsultar(lauthentype)
+
+                    If lxx Is Nothing Then
+                        lauth = False
+                        Exit Try
+                    End If
+
+                    ' cargamos la lista de grados de referencia para devolver
+                    If lxx.gradosRef IsNot Nothing Then
+                        lpgListaItemCantidad = lxx.gradosRef.Length
+                        For li = 0 To lpgListaItemCantidad - 1
+                            alpgLista(li).codigo = lxx.gradosRef(li).codigo
+                            alpgLista(li).descripcion = lxx.gradosRef(li).descripcion
+                        Next
+                    End If
+
+                    ' aplicar los errores en la lista de errores
+                    If lxx.errores IsNot Nothing Then lpgCargarErrores(lxx.errores, 0)
+                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErrores(lxx.erroresFormato, 0)
+
+                Catch ex As Exception
+                    strUltimoMensajeError = ex.Message
+                    iUltimoNumeroError = 6
+                    lauth = False
+                End Try
+            End If
+        Else
+            ' variable de authentificacion
+            Dim lauthentype As New lpgAFIP.LpgAuthType
+            Try
+                lauthentype.cuit = CLng(cuit)
+                lauthentype.token = lpgtoken
+                lauthentype.sign = lpgSign
+            Catch ex As Exception
+                iUltimoNumeroError = 55
+                strUltimoMensajeError = ex.Message
+                lauth = False
+            End Try
+            ' ejecutamos
+            If lauth = True Then
+                Try
+                    Dim lpgFE As New lpgAFIP.LpgService
+                    Dim lxx As lpgAFIP.LpgGradoRefReturnType
+                    lpgFE.Url = lpgDireccionServicioURL
+
+                    If ProxyUserName = "" Then
+                    Else
+                        lpgFE.Proxy = proxydatos()
+                    End If
+                    lxx = lpgFE.codigoGradoReferenciaConsultar(lauthentype)
+
+                    If lxx Is Nothing Then
+                        lauth = False
+                        Exit Try
+                    End If
+
+                    ' cargamos la lista de grados de referencia para devolver
+                    If lxx.gradosRef IsNot Nothing Then
+                        lpgListaItemCantidad = lxx.gradosRef.Length
+                        For li = 0 To lpgListaItemCantidad - 1
+                            alpgLista(li).codigo = lxx.gradosRef(li).codigo
+                            alpgLista(li).descripcion = lxx.gradosRef(li).descripcion
+                        Next
+                    End If
+
+                    ' aplicar los errores en la lista de errores
+                    If lxx.errores IsNot Nothing Then lpgCargarErroresReal(lxx.errores, 0)
+                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErroresReal(lxx.erroresFormato, 0)
+
+                Catch ex As Exception
+                    strUltimoMensajeError = ex.Message
+                    iUltimoNumeroError = 6
+                    lauth = False
+                End Try
+            End If
+        End If
+
+        lpgcodigoGradoReferenciaConsultar = lauth
+    End Function
+
+    ''' <summary>
+    ''' Loads the delivered grades for one grain type, including valor. strcodGrano must be numeric
+    ''' because it is sent as a Long.
+    ''' </summary>
+    Public Function lpgcodigoGradoEntregadoXTipoGranoConsultar(ByVal strcodGrano As String) As Boolean
+
+        strUltimoMensajeError = ""
+        iUltimoNumeroError = 0
+        Dim lauth As Boolean = True
+
+        lpgListaItemCantidad = 0
+        lpgErrorItemCantidad = 0
+        Dim li As Integer
+        If Modo = modoFiscal.Test Then
+            ' variable de authentificacion
+            Dim lauthentype As New lpgAFIPTest.LpgAuthType
+            Try
+                lauthentype.cuit = CLng(cuit)
+                lauthentype.token = lpgtoken
+                lauthentype.sign = lpgSign
+            Catch ex As Exception
+                iUltimoNumeroError = 55
+                strUltimoMensajeError = ex.Message
+                lauth = False
+            End Try
+            ' ejecutamos
+            If lauth = True Then
+                Try
+                    Dim lpgFE As New lpgAFIPTest.LpgService
+                    Dim lxx As lpgAFIPTest.LpgGradoEntReturnType
+                    lpgFE.Url = lpgDireccionServicioTestURL
+
+                    If ProxyUserName = "" Then
+                    Else
+                        lpgFE.Proxy = proxydatos()
+                    End If
+                    ' strcodGrano is converted inside the Try, so a non-numeric grain code is
+                    ' reported as error 6, not 55.
+                    lxx = lpgFE.codigoGradoEntregadoXTipoGranoConsultar(lauthentype, CLng(strcodGrano))
+
+                    If lxx Is Nothing Then
+                        lauth = False
+                        Exit Try
+                    End If
+
+                    ' cargamos la lista de grados entregados para devolver
+                    If lxx.gradoEnt IsNot Nothing Then
+                        lpgListaItemCantidad = lxx.gradoEnt.Length
+                        For li = 0 To lpgListaItemCantidad - 1
+                            alpgLista(li).codigo = lxx.gradoEnt(li).codigoDescripcion.codigo
+                            alpgLista(li).descripcion = lxx.gradoEnt(li).codigoDescripcion.descripcion
+                            ' valor is only written by the delivered-grade query. The other lists
+                            ' leave valor untouched, so their entries can carry a valor from an
+                            ' earlier grade query.
+                            alpgLista(li).valor = lxx.gradoEnt(li).valor
+                        Next
+                    End If
+
+                    ' aplicar los errores en la lista de errores
+                    If lxx.errores IsNot Nothing Then lpgCargarErrores(lxx.errores, 0)
+                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErrores(lxx.erroresFormato, 0)
+
+                Catch ex As Exception
+                    strUltimoMensajeError = ex.Message
+                    iUltimoNumeroError = 6
+                    lauth = False
+                End Try
+            End If
+        Else
+            ' variable de authentificacion
+            Dim lauthentype As New lpgAFIP.LpgAuthType
+            Try
+                lauthentype.cuit = CLng(cuit)
+                lauthentype.token = lpgtoken
+                lauthentype.sign = lpgSign
+            Catch ex As Exception
+                iUltimoNumeroError = 55
+                strUltimoMensajeError = ex.Message
+                lauth = False
+            End Try
+            ' ejecutamos
+            If lauth = True Then
+                Try
+                    Dim lpgFE As New lpgAFIP.LpgService
+                    Dim lxx As lpgAFIP.LpgGradoEntReturnType
+                    lpgFE.Url = lpgDireccionServicioURL
+
+                    If ProxyUserName = "" Then
+                    Else
+                        lpgFE.Proxy = proxydatos()
+                    End If
+                    lxx = lpgFE.codigoGradoEntregadoXTipoGranoConsultar(lauthentype, CLng(strcodGrano))
+
+                    If lxx Is Nothing Then
+                        lauth = False
+                        Exit Try
+                    End If
+
+                    ' cargamos la lista de grados entregados para devolver
+                    If lxx.gradoEnt IsNot Nothing Then
+                        lpgListaItemCantidad = lxx.gradoEnt.Length
+                        For li = 0 To lpgListaItemCantidad - 1
+                            alpgLista(li).codigo = lxx.gradoEnt(li).codigoDescripcion.codigo
+                            alpgLista(li).descripcion = lxx.gradoEnt(li).codigoDescripcion.descripcion
+                            alpgLista(li).valor = lxx.gradoEnt(li).valor
+                        Next
+                    End If
+
+                    ' aplicar los errores en la lista de errores
+                    If lxx.errores IsNot Nothing Then lpgCargarErroresReal(lxx.errores, 0)
+                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErroresReal(lxx.erroresFormato, 0)
+
+                Catch ex As Exception
+                    strUltimoMensajeError = ex.Message
+                    iUltimoNumeroError = 6
+                    lauth = False
+                End Try
+            End If
+        End If
+
+        lpgcodigoGradoEntregadoXTipoGranoConsultar = lauth
+    End Function
+
+    ''' <summary>
+    ''' Loads the deposit certificate types into alpgLista (codigo and descripcion only) and any
+    ''' service errors into the error list.
+    ''' </summary>
+    Public Function lpgtipoCertificadoDepositoConsultar() As Boolean
+
+        strUltimoMensajeError = ""
+        iUltimoNumeroError = 0
+        Dim lauth As Boolean = True
+
+        lpgListaItemCantidad = 0
+        lpgErrorItemCantidad = 0
+        Dim li As Integer
+        If Modo = modoFiscal.Test Then
+            ' variable de authentificacion
+            Dim lauthentype As New lpgAFIPTest.LpgAuthType
+            Try
+                lauthentype.cuit = CLng(cuit)
+                lauthentype.token = lpgtoken
+                lauthentype.sign = lpgSign
+            Catch ex As Exception
+                iUltimoNumeroError = 55
+                strUltimoMensajeError = ex.Message
+                lauth = False
+            End Try
+            ' ejecutamos
+            If lauth = True Then
+                Try
+                    Dim lpgFE As New lpgAFIPTest.LpgService
+                    Dim lxx As lpgAFIPTest.LpgTipoCertDepReturnType
+                    lpgFE.Url = lpgDireccionServicioTestURL
+
+                    If ProxyUserName = "" Then
+                    Else
+                        lpgFE.Proxy = proxydatos()
+                    End If
+                    lxx = lpgFE.tipoCertificadoDepositoConsultar(lauthentype)
+
+                    If lxx Is Nothing Then
+                        lauth = False
+                        Exit Try
+                    End If
+
+                    ' cargamos la lista de tipos de certificado para devolver
+                    If lxx.tiposCertDep IsNot Nothing Then
+                        lpgListaItemCantidad = lxx.tiposCertDep.Length
+                        For li = 0 To lpgListaItemCantidad - 1
+                            alpgLista(li).codigo = lxx.tiposCertDep(li).codigo
+                            alpgLista(li).descripcion = lxx.tiposCertDep(li).descripcion
+                        Next
+                    End If
+
+                    ' aplicar los errores en la lista de errores
+                    If lxx.errores IsNot Nothing Then lpgCargarErrores(lxx.errores, 0)
+                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErrores(lxx.erroresFormato, 0)
+
+                Catch ex As Exception
+                    strUltimoMensajeError = ex.Message
+                    iUltimoNumeroError = 6
+                    lauth = False
+                End Try
+            End If
+        Else
+            ' variable de authentificacion
+            Dim lauthentype As New lpgAFIP.LpgAuthType
+            Try
+                lauthentype.cuit = CLng(cuit)
+                lauthentype.token = lpgtoken
+                lauthentype.sign = lpgSign
+            Catch ex As Exception
+                iUltimoNumeroError = 55
+                strUltimoMensajeError = ex.Message
+                lauth = False
+            End Try
+            ' ejecutamos
+            If lauth = True Then
+                Try
+                    Dim lpgFE As New lpgAFIP.LpgService
+                    Dim lxx As lpgAFIP.LpgTipoCertDepReturnType
+                    lpgFE.Url = lpgDireccionServicioURL
+
+                    If ProxyUserName = "" Then
+                    Else
+                        lpgFE.Proxy = proxydatos()
+                    End If
+                    lxx = lpgFE.tipoCertificadoDepositoConsultar(lauthentype)
+
+                    If lxx Is Nothing Then
+                        lauth = False
+                        Exit Try
+                    End If
+
+                    ' cargamos la lista de tipos de certificado para devolver
+                    If lxx.tiposCertDep IsNot Nothing Then
+                        lpgListaItemCantidad = lxx.tiposCertDep.Length
+                        For li = 0 To lpgListaItemCantidad - 1
+                            alpgLista(li).codigo = lxx.tiposCertDep(li).codigo
+                            alpgLista(li).descripcion = lxx.tiposCertDep(li).descripcion
+                        Next
+                    End If
+
+                    ' aplicar los errores en la lista de errores
+                    If lxx.errores IsNot Nothing Then lpgCargarErroresReal(lxx.errores, 0)
+                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErroresReal(lxx.erroresFormato, 0)
+
+                Catch ex As Exception
+                    strUltimoMensajeError = ex.Message
+                    iUltimoNumeroError = 6
+                    lauth = False
+                End Try
+            End If
+        End If
+
+        lpgtipoCertificadoDepositoConsultar = lauth
+    End Function
+
+End Class

@@ -1,0 +1,621 @@
+Imports System.Xml.XPath
+Imports System.Data.OleDb
+Imports System.Security.Cryptography.X509Certificates
+Imports System.Security.Cryptography.Pkcs
+Imports System.Security.Cryptography
+Imports MySql.Data
+Imports MySql.Data.MySqlClient
+
+Partial Public Class Factura
+#Region "Declaraciones generales"
+
+
+    'variables de lectura
+
+#End Region
+
+
+#Region "leer informacion para parametros"
+    ''' <summary>
+    ''' Loads the currency table into axMoneda through the version 1 proxies. Returns False when the
+    ''' ticket is invalid, when the auth request fails (55), when the service reports an error
+    ''' (ixerrcode) or when the call throws (516).
+    ''' </summary>
+    Friend Function xFEGetPARAM_MON1() As Boolean
+        Dim bsalir As Boolean = True 'ok si inicia
+        IndiceItem = 0 '
+        'setear linkeo al servidor
+        Dim yi, ytmCantidad, ytmCantidadPedida As Integer
+        ytmCantidadPedida = 0
+        yi = 0
+        ' Cleared before anything else, so after any failure readers see zero currencies, even
+        ' though axMoneda still holds the previous download.
+        ixMonedaItemCantidad = 0
+        ' Without a valid ticket no call is made and neither set of error fields is changed; the
+        ' caller only gets False.
+        If xTicketValido = True Then
+            If Modo = modoFiscal.Test Then
+                Dim yFR1R As New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                ' Any exception while filling the auth request is recorded as 55 and the web call
+                ' is skipped.
+                Try
+                    yFR1R.Cuit = cuit
+                    yFR1R.Token = xtoken ' ""
+                    yFR1R.Sign = xsign ' ""
+                Catch exi As Exception
+                    iUltimoNumeroError = 55
+                    strUltimoMensajeError = exi.Message
+                    bsalir = False
+                End Try
+                If bsalir = True Then
+
+                    Dim yFR1 As WSAFIPFEC.WSFEX1Test.FEXResponse_Mon
+                    Try
+                        ' In test mode the proxy keeps its built-in Url and Timeout; only the
+                        ' production branch sets them.
+                        Dim yws As New WSAFIPFEC.WSFEX1Test.Service
+                        'cliente
+                        If ProxyUserName = "" Then
+                            '  si usuario proxy vacio no se usa el proxy
+                        Else
+                            'con proxy
+                            yws.Proxy = proxydatos()
+                        End If
+                        ' If ErrCode is 0 but FEXResultGet is Nothing, .Length raises
+                        ' NullReferenceException, which is recorded as 516. The same happens for a
+                        ' Nothing entry in the list, because entries here are read without a
+                        ' check.
+                        yFR1 = yws.FEXGetPARAM_MON(yFR1R)
+                        ixerrcode = yFR1.FEXErr.ErrCode
+                        strxerrmsg = yFR1.FEXErr.ErrMsg
+                        If ixerrcode = 0 Then
+                            ixMonedaItemCantidad = yFR1.FEXResultGet.Length
+                            ytmCantidadPedida = xMonedaItemCantidad
+                            ReDim axMoneda(ytmCantidadPedida - 1)
+                            For yi = 0 To ixMonedaItemCantidad - 1
+                                axMoneda(yi).id = yFR1.FEXResultGet(yi).Mon_Id
+                                axMoneda(yi).ds = yFR1.FEXResultGet(yi).Mon_Ds
+                                axMoneda(yi).Vig_Desde = yFR1.FEXResultGet(yi).Mon_vig_desde
+                                axMoneda(yi).Vig_hasta = yFR1.FEXResultGet(yi).Mon_vig_hasta
+                            Next yi
+
+                        Else
+                            ' A service error leaves iUltimoNumeroError and strUltimoMensajeError
+                            ' as they were, so callers must read ixerrcode and strxerrmsg instead.
+                            bsalir = False
+                        End If
+                    Catch ex As Exception
+                        strUltimoMensajeError = ex.Message
+                        iUltimoNumeroError = 516
+                        bsalir = False
+                    End Try
+                End If
+            Else '//modo produccion
+                '//cargar parametros de la conexion /objeto principal de esta rutina
+                Dim yFR1R As New WSAFIPFE.xAFIP1.ClsFEXAuthRequest
+                Try
+                    yFR1R.Cuit = cuit
+                    yFR1R.Token = xtoken ' ""
+                    yFR1R.Sign = xsign ' ""
+                Catch exi As Exception
+                    iUltimoNumeroError = 55
+                    strUltimoMensajeError = exi.Message
+                    bsalir = False
+                End Try
+                If bsalir = True Then
+
+                    Dim yFR1 As WSAFIPFE.xAFIP1.FEXResponse_Mon
+                    Try
+                        Dim yws As New WSAFIPFE.xAFIP1.Service
+                        'cliente
+                        If ProxyUserName = "" Then
+                            '  si usuario proxy vacio no se usa el proxy
+                        Else
+                            'con proxy
+                            yws.Proxy = proxydatos()
+                        End If
+                        ' Version 1 production calls go to xDireccionServicioURL1, while the
+                        ' version 0 production loaders use xDireccionServicioURL.
+                        yws.Url = xDireccionServicioURL1
+                        ' A value of 0 keeps the client's default; any other value is passed on as
+                        ' the SOAP client timeout, in milliseconds.
+                        If TimeOut = 0 Then
+                        Else
+                            'tiempotimeout
+                            yws.Timeout = TimeOut
+                        End If
+                        yFR1 = yws.FEXGetPARAM_MON(yFR1R)
+                        ixerrcode = yFR1.FEXErr.ErrCode
+                        strxerrmsg = yFR1.FEXErr.ErrMsg
+                        If ixerrcode = 0 Then
+                            ixMonedaItemCantidad = yFR1.FEXResultGet.Length
+                            ytmCantidadPedida = xMonedaItemCantidad
+                            ReDim axMoneda(ytmCantidadPedida - 1)
+                            For yi = 0 To ixMonedaItemCantidad - 1
+                                axMoneda(yi).id = yFR1.FEXResultGet(yi).Mon_Id
+                                axMoneda(yi).ds = yFR1.FEXResultGet(yi).Mon_Ds
+                                axMoneda(yi).Vig_Desde = yFR1.FEXResultGet(yi).Mon_vig_desde
+                                axMoneda(yi).Vig_hasta = yFR1.FEXResultGet(yi).Mon_vig_hasta
+                            Next yi
+
+                        Else
+                            bsalir = False
+                        End If
+                    Catch ex As Exception
+                        strUltimoMensajeError = ex.Message
+                        iUltimoNumeroError = 516
+                        bsalir = False
+                    End Try
+                End If
+            End If
+        Else
+            bsalir = False
+        End If
+        Return bsalir
+    End Function
+
+    ''' <summary>
+    ''' Loads voucher types into axTipo_cbte. xVersion 1 is handed to xFEGetPARAM_tipo_cbte1. Any
+    ''' other value uses the xAFIPTest or xAFIP proxies and the service method
+    ''' FEXGetPARAM_Tipo_Cbte. The return value and error fields follow the same rules as in
+    ''' xFEGetPARAM_MON1.
+    ''' </summary>
+    Public Function xFEGetPARAM_tipo_cbte() As Boolean
+        If xVersion = 1 Then
+            Return xFEGetPARAM_tipo_cbte1()
+        End If
+        Dim bsalir As Boolean = True 'ok si inicia
+        IndiceItem = 0 '
+        'setear linkeo al servidor
+        Dim yi, ytmCantidad, ytmCantidadPedida As Integer
+        ytmCantidadPedida = 0
+        yi = 0
+        'obtener TIPOCBTE
+        ixTipo_CbteItemCantidad = 0
+        If xTicketValido = True Then
+            If Modo = modoFiscal.Test Then
+                Dim yFR2R As New WSAFIPFE.xAFIPTest.ClsFEXAuthRequest
+                Dim yFR1 As WSAFIPFE.xAFIPTest.FEXResponse_Tipo_Cbte
+                Try
+                    yFR2R.Cuit = cuit
+                    yFR2R.Token = xtoken ' ""
+                    yFR2R.Sign = xsign ' ""
+                Catch exi As Exception
+                    iUltimoNumeroError = 55
+                    strUltimoMensajeError = exi.Message
+                    bsalir = False
+                End Try
+                If bsalir = True Then
+                    Try
+                        Dim yws1 As New WSAFIPFE.xAFIPTest.Service
+                        'cliente
+                        If ProxyUserName = "" Then
+                            '  si usuario proxy vacio no se usa el proxy
+                        Else
+                            'con proxy
+                            yws1.Proxy = proxydatos()
+                        End If
+                        yFR1 = yws1.FEXGetPARAM_Tipo_Cbte(yFR2R)
+                        ixerrcode = yFR1.FEXErr.ErrCode
+                        strxerrmsg = yFR1.FEXErr.ErrMsg
+                        If ixerrcode = 0 Then
+                            ixTipo_CbteItemCantidad = yFR1.FEXResultGet.Length
+                            ytmCantidadPedida = xTipo_CbteItemCantidad
+                            ReDim axTipo_cbte(ytmCantidadPedida - 1)
+                            For yi = 0 To ixTipo_CbteItemCantidad - 1
+                                axTipo_cbte(yi).id = yFR1.FEXResultGet(yi).Cbte_Id
+                                axTipo_cbte(yi).ds = yFR1.FEXResultGet(yi).Cbte_Ds
+                                axTipo_cbte(yi).Vig_Desde = yFR1.FEXResultGet(yi).Cbte_vig_desde
+                                axTipo_cbte(yi).Vig_hasta = yFR1.FEXResultGet(yi).Cbte_vig_hasta
+                            Next yi
+
+                        Else
+                            bsalir = False
+                        End If
+                    Catch ex As Exception
+                        strUltimoMensajeError = ex.Message
+                        iUltimoNumeroError = 516
+                        bsalir = False
+                    End Try
+                End If
+            Else '//modo produccion
+                Dim yFR2R As New WSAFIPFE.xAFIP.ClsFEXAuthRequest
+                Dim yFR1 As WSAFIPFE.xAFIP.FEXResponse_Tipo_Cbte
+                Try
+                    yFR2R.Cuit = cuit
+                    yFR2R.Token = xtoken ' ""
+                    yFR2R.Sign = xsign ' ""
+                Catch exi As Exception
+                    iUltimoNumeroError = 55
+                    strUltimoMensajeError = exi.Message
+                    bsalir = False
+                End Try
+                If bsalir = True Then
+                    Try
+                        Dim yws1 As New WSAFIPFE.xAFIP.Service
+                        'cliente
+                        If ProxyUserName = "" Then
+                            '  si usuario proxy vacio no se usa el proxy
+                        Else
+                            'con proxy
+                            yws1.Proxy = proxydatos()
+                        End If
+                        ' This version 0 path uses xDireccionServicioURL, not the URL1 address
+                        ' used by the version 1 loaders.
+                        yws1.Url = xDireccionServicioURL
+                        If TimeOut = 0 Then
+                        Else
+                            'tiempotimeout
+                            yws1.Timeout = TimeOut
+                        End If
+                        yFR1 = yws1.FEXGetPARAM_Tipo_Cbte(yFR2R)
+                        ixerrcode = yFR1.FEXErr.ErrCode
+                        strxerrmsg = yFR1.FEXErr.ErrMsg
+                        If ixerrcode = 0 Then
+                            ixTipo_CbteItemCantidad = yFR1.FEXResultGet.Length
+                            ytmCantidadPedida = xTipo_CbteItemCantidad
+                            ReDim axTipo_cbte(ytmCantidadPedida - 1)
+                            For yi = 0 To ixTipo_CbteItemCantidad - 1
+                                axTipo_cbte(yi).id = yFR1.FEXResultGet(yi).Cbte_Id
+                                axTipo_cbte(yi).ds = yFR1.FEXResultGet(yi).Cbte_Ds
+                                axTipo_cbte(yi).Vig_Desde = yFR1.FEXResultGet(yi).Cbte_vig_desde
+                                axTipo_cbte(yi).Vig_hasta = yFR1.FEXResultGet(yi).Cbte_vig_hasta
+                            Next yi
+
+                        Else
+                            bsalir = False
+                        End If
+                    Catch ex As Exception
+                        strUltimoMensajeError = ex.Message
+                        iUltimoNumeroError = 516
+                        bsalir = False
+                    End Try
+                End If
+            End If
+        Else
+            bsalir = False
+        End If
+        Return bsalir 'end function xGetPARAM_tipo_cbte
+    End Function
+    ''' <summary>
+    ''' Version 1 loader for voucher types. It fills the same fields, but the service method is
+    ''' FEXGetPARAM_Cbte_Tipo and production goes to xDireccionServicioURL1.
+    ''' </summary>
+    Friend Function xFEGetPARAM_tipo_cbte1() As Boolean
+        Dim bsalir As Boolean = True 'ok si inicia
+        IndiceItem = 0
+        Dim yi, ytmCantidad, ytmCantidadPedida As Integer
+        ytmCantidadPedida = 0
+        yi = 0
+        'obtener TIPOCBTE
+        ixTipo_CbteItemCantidad = 0
+        If xTicketValido = True Then
+            If Modo = modoFiscal.Test Then
+                Dim yFR2R As New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                Try
+                    yFR2R.Cuit = cuit
+                    yFR2R.Token = xtoken ' ""
+                    yFR2R.Sign = xsign ' ""
+                Catch exi As Exception
+                    iUltimoNumeroError = 55
+                    strUltimoMensajeError = exi.Message
+                    bsalir = False
+                End Try
+                If bsalir = True Then
+                    Dim yFR1 As WSAFIPFEC.WSFEX1Test.FEXResponse_Cbte_Tipo
+                    Try
+                        Dim yws1 As New WSAFIPFEC.WSFEX1Test.Service
+                        If ProxyUserName = "" Then
+                            '  si usuario proxy vacio no se usa el proxy
+                        Else
+                            'con proxy
+                            yws1.Proxy = proxydatos()
+                        End If
+                        yFR1 = yws1.FEXGetPARAM_Cbte_Tipo(yFR2R)
+                        ixerrcode = yFR1.FEXErr.ErrCode
+                        strxerrmsg = yFR1.FEXErr.ErrMsg
+                        If ixerrcode = 0 Then
+                            ixTipo_CbteItemCantidad = yFR1.FEXResultGet.Length
+                            ytmCantidadPedida = xTipo_CbteItemCantidad
+                            ReDim axTipo_cbte(ytmCantidadPedida - 1)
+                            For yi = 0 To ixTipo_CbteItemCantidad - 1
+                                axTipo_cbte(yi).id = yFR1.FEXResultGet(yi).Cbte_Id
+                                axTipo_cbte(yi).ds = yFR1.FEXResultGet(yi).Cbte_Ds
+                                axTipo_cbte(yi).Vig_Desde = yFR1.FEXResultGet(yi).Cbte_vig_desde
+                                axTipo_cbte(yi).Vig_hasta = yFR1.FEXResultGet(yi).Cbte_vig_hasta
+                            Next yi
+
+                        Else
+                            bsalir = False
+                        End If
+                    Catch ex As Exception
+                        strUltimoMensajeError = ex.Message
+                        iUltimoNumeroError = 516
+                        bsalir = False
+                    End Try
+                End If
+            Else '//modo produccion
+                '//cargar parametros de la conexion /objeto principal de esta rutina
+                Dim yFR2R As New WSAFIPFE.xAFIP1.ClsFEXAuthRequest
+                Try
+                    yFR2R.Cuit = cuit
+                    yFR2R.Token = xtoken ' ""
+                    yFR2R.Sign = xsign ' ""
+                Catch exi As Exception
+                    iUltimoNumeroError = 55
+                    strUltimoMensajeError = exi.Message
+                    bsalir = False
+                End Try
+                If bsalir = True Then
+                    Dim yFR1 As WSAFIPFE.xAFIP1.FEXResponse_Cbte_Tipo
+                    Try
+                        Dim yws1 As New WSAFIPFE.xAFIP1.Service
+                        'cliente
+                        If ProxyUserName = "" Then
+                            '  si usuario proxy vacio no se usa el proxy
+                        Else
+                            'con proxy
+                            yws1.Proxy = proxydatos()
+                        End If
+                        yws1.Url = xDireccionServicioURL1
+                        If TimeOut = 0 Then
+                        Else
+                            'tiempotimeout
+                            yws1.Timeout = TimeOut
+                        End If
+                        yFR1 = yws1.FEXGetPARAM_Cbte_Tipo(yFR2R)
+                        ixerrcode = yFR1.FEXErr.ErrCode
+                        strxerrmsg = yFR1.FEXErr.ErrMsg
+                        If ixerrcode = 0 Then
+                            ixTipo_CbteItemCantidad = yFR1.FEXResultGet.Length
+                            ytmCantidadPedida = xTipo_CbteItemCantidad
+                            ReDim axTipo_cbte(ytmCantidadPedida - 1)
+                            For yi = 0 To ixTipo_CbteItemCantidad - 1
+                                axTipo_cbte(yi).id = yFR1.FEXResultGet(yi).Cbte_Id
+                                axTipo_cbte(yi).ds = yFR1.FEXResultGet(yi).Cbte_Ds
+                                axTipo_cbte(yi).Vig_Desde = yFR1.FEXResultGet(yi).Cbte_vig_desde
+                                axTipo_cbte(yi).Vig_hasta = yFR1.FEXResultGet(yi).Cbte_vig_hasta
+                            Next yi
+
+                        Else
+                            bsalir = False
+                        End If
+                    Catch ex As Exception
+                        strUltimoMensajeError = ex.Message
+                        iUltimoNumeroError = 516
+                        bsalir = False
+                    End Try
+                End If
+            End If
+        Else
+            bsalir = False
+        End If
+        Return bsalir 'end function xGetPARAM_tipo_cbte
+    End Function
+
+
+    ''' <summary>
+    ''' Loads economic activities. It works only when xVersion is not 0 and only in test mode.
+    ''' </summary>
+    Public Function xFEXGetPARAM_Actividades() As Boolean
+        ' This branch has no Return, so the function yields False, the default for Boolean. Only
+        ' the error fields tell the caller why.
+        If xVersion = 0 Then
+            iUltimoNumeroError = 5
+            strUltimoMensajeError = "Método no soportado por el servidor WSFEX0, usar xversion = 1"
+        Else
+            Dim bsalir As Boolean = True 'ok si inicia
+            IndiceItem = 0 '
+            'setear linkeo al servidor
+            Dim yi, ytmCantidad, ytmCantidadPedida As Integer
+            ytmCantidadPedida = 0
+            yi = 0
+            ' Activities share the count and array used for voucher types, so this call replaces
+            ' any voucher types loaded before.
+            ixTipo_CbteItemCantidad = 0
+            If xTicketValido = True Then
+                If Modo = modoFiscal.Test Then
+                    Dim yFR2R As New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                    Try
+                        yFR2R.Cuit = cuit
+                        yFR2R.Token = xtoken ' ""
+                        yFR2R.Sign = xsign ' ""
+                    Catch exi As Exception
+                        iUltimoNumeroError = 55
+                        strUltimoMensajeError = exi.Message
+                        bsalir = False
+                    End Try
+                    If bsalir = True Then
+                        Dim yFR1 As WSAFIPFEC.WSFEX1Test.FEXResponse_Actividades
+                        Try
+                            Dim yws1 As New WSAFIPFEC.WSFEX1Test.Service
+                            'cliente
+                            If ProxyUserName = "" Then
+                                '  si usuario proxy vacio no se usa el proxy
+                            Else
+                                'con proxy
+                                yws1.Proxy = proxydatos()
+                            End If
+                            yFR1 = yws1.FEXGetPARAM_Actividades(yFR2R)
+                            ixerrcode = yFR1.FEXErr.ErrCode
+                            strxerrmsg = yFR1.FEXErr.ErrMsg
+                            If ixerrcode = 0 Then
+                                ixTipo_CbteItemCantidad = yFR1.FEXResultGet.Length
+                                ytmCantidadPedida = xTipo_CbteItemCantidad
+                                ReDim axTipo_cbte(ytmCantidadPedida - 1)
+                                For yi = 0 To ixTipo_CbteItemCantidad - 1
+                                    axTipo_cbte(yi).id = yFR1.FEXResultGet(yi).Id
+                                    axTipo_cbte(yi).ds = yFR1.FEXResultGet(yi).Desc
+                                    ' Vig_Desde and Vig_hasta are not filled for activities and
+                                    ' keep the defaults left by ReDim.
+                                    axTipo_cbte(yi).orden = yFR1.FEXResultGet(yi).Orden
+                                Next yi
+
+                            Else
+                                bsalir = False
+                            End If
+                        Catch ex As Exception
+                            strUltimoMensajeError = ex.Message
+                            iUltimoNumeroError = 516
+                            bsalir = False
+                        End Try
+                    End If
+                Else '//modo produccion
+                    ' Production mode is always refused with error 5, even when the ticket is
+                    ' valid.
+                    iUltimoNumeroError = 5
+                    strUltimoMensajeError = "No soportado por el servidor al momento de publicar el instalador"
+                    bsalir = False
+                End If
+            Else
+                bsalir = False
+            End If
+            Return bsalir 'end function xGetPARAM_tipo_cbte
+        End If 'xversion
+    End Function
+
+    ''' <summary>
+    ''' Loads units of measure into axUMed. xVersion 1 is handed to xFEGetPARAM_uMed1. Unlike the
+    ''' other loaders, this one accepts Nothing entries in the result list.
+    ''' </summary>
+    Public Function xFEGetPARAM_uMed() As Boolean
+        If xVersion = 1 Then
+            Return xFEGetPARAM_uMed1()
+        End If
+        Dim bsalir As Boolean = True 'ok si inicia
+        IndiceItem = 0 '
+        'setear linkeo al servidor
+        Dim yi, ytmCantidad, ytmCantidadPedida As Integer
+        ytmCantidadPedida = 0
+        yi = 0
+        'obtener UMED
+        ixUMedItemCantidad = 0
+        If xTicketValido = True Then
+            If Modo = modoFiscal.Test Then
+                Dim yFR2R As New WSAFIPFE.xAFIPTest.ClsFEXAuthRequest
+                Try
+                    yFR2R.Cuit = cuit
+                    yFR2R.Token = xtoken ' ""
+                    yFR2R.Sign = xsign ' ""
+                Catch exi As Exception
+                    iUltimoNumeroError = 55
+                    strUltimoMensajeError = exi.Message
+                    bsalir = False
+                End Try
+                If bsalir = True Then
+                    Dim yFR1 As WSAFIPFE.xAFIPTest.FEXResponse_Umed
+                    Try
+                        Dim yws1 As New WSAFIPFE.xAFIPTest.Service
+                        'cliente
+
+                        If ProxyUserName = "" Then
+                            '  si usuario proxy vacio no se usa el proxy
+                        Else
+                            'con proxy
+                            yws1.Proxy = proxydatos()
+                        End If
+                        yFR1 = yws1.FEXGetPARAM_UMed(yFR2R)
+                        ixerrcode = yFR1.FEXErr.ErrCode
+                        strxerrmsg = yFR1.FEXErr.ErrMsg
+                        If ixerrcode = 0 Then
+                            ixUMedItemCantidad = yFR1.FEXResultGet.Length
+                            ytmCantidadPedida = xUMedItemCantidad
+                            ReDim axUMed(ytmCantidadPedida - 1)
+                            For yi = 0 To ixUMedItemCantidad - 1
+                                ' A Nothing entry becomes id 0 with empty strings. That keeps one
+                                ' slot per returned position, so ixUMedItemCantidad still matches
+                                ' the length of the reply.
+                                If yFR1.FEXResultGet(yi) Is Nothing Then
+                                    axUMed(yi).id = 0
+                                    axUMed(yi).ds = ""
+                                    axUMed(yi).Vig_Desde = ""
+                                    axUMed(yi).Vig_hasta = ""
+                                Else
+                                    axUMed(yi).id = yFR1.FEXResultGet(yi).Umed_Id
+                                    axUMed(yi).ds = yFR1.FEXResultGet(yi).Umed_Ds
+                                    axUMed(yi).Vig_Desde = yFR1.FEXResultGet(yi).Umed_vig_desde
+                                    axUMed(yi).Vig_hasta = yFR1.FEXResultGet(yi).Umed_vig_hasta
+                                End If
+                            Next yi
+
+                        Else
+                            bsalir = False
+                        End If
+                    Catch ex As Exception
+                        strUltimoMensajeError = ex.Message
+                        iUltimoNumeroError = 516
+                        bsalir = False
+                    End Try
+                End If
+            Else '//modo produccion
+                '//cargar parametros de la conexion /objeto principal de esta rutina
+                Dim yFR2R As New WSAFIPFE.xAFIP.ClsFEXAuthRequest
+                Try
+                    yFR2R.Cuit = cuit
+                    yFR2R.Token = xtoken ' ""
+                    yFR2R.Sign = xsign ' ""
+                Catch exi As Exception
+                    iUltimoNumeroError = 55
+                    strUltimoMensajeError = exi.Message
+                    bsalir = False
+                End Try
+                If bsalir = True Then
+                    Dim yFR1 As WSAFIPFE.xAFIP.FEXResponse_Umed
+                    Try
+                        Dim yws1 As New WSAFIPFE.xAFIP.Service
+                        'cliente
+                        If ProxyUserName = "" Then
+                            '  si usuario proxy vacio no se usa el proxy
+                        Else
+                            'con proxy
+                            yws1.Proxy = proxydatos()
+                        End If
+                        ' This production call uses xDireccionServicioURL, the same address as the
+                        ' version 0 voucher type loader.
+                        yws1.Url = xDireccionServicioURL
+                        If TimeOut = 0 Then
+                        Else
+                            'tiempotimeout
+                            yws1.Timeout = TimeOut
+                        End If
+                        yFR1 = yws1.FEXGetPARAM_UMed(yFR2R)
+                        ixerrcode = yFR1.FEXErr.ErrCode
+                        strxerrmsg = yFR1.FEXErr.ErrMsg
+                        If ixerrcode = 0 Then
+                            ixUMedItemCantidad = yFR1.FEXResultGet.Length
+                            ytmCantidadPedida = xUMedItemCantidad
+                            ReDim axUMed(ytmCantidadPedida - 1)
+                            For yi = 0 To ixUMedItemCantidad - 1
+                                If yFR1.FEXResultGet(yi) Is Nothing Then
+                                    axUMed(yi).id = 0
+                                    axUMed(yi).ds = ""
+                                    axUMed(yi).Vig_Desde = ""
+                                    axUMed(yi).Vig_hasta = ""
+                                Else
+                                    axUMed(yi).id = yFR1.FEXResultGet(yi).Umed_Id
+                                    axUMed(yi).ds = yFR1.FEXResultGet(yi).Umed_Ds
+                                    axUMed(yi).Vig_Desde = yFR1.FEXResultGet(yi).Umed_vig_desde
+                                    axUMed(yi).Vig_hasta = yFR1.FEXResultGet(yi).Umed_vig_hasta
+                                End If
+                            Next yi
+
+                        Else
+                            bsalir = False
+                        End If
+                    Catch ex As Exception
+                        strUltimoMensajeError = ex.Message
+                        iUltimoNumeroError = 516
+                        bsalir = False
+                    End Try
+                End If
+            End If
+        Else
+            bsalir = False
+        End If
+        Return bsalir 'end function xGetPARAM_tipo_cbte
+    End Function
+
+#End Region
+
+
+End Class

@@ -1,0 +1,360 @@
+Imports System.Net.Mail
+Imports WSAFIPFEC
+Imports System.Security.Cryptography.X509Certificates
+Imports System.Xml
+Imports System.IO
+Imports System.Security.Cryptography
+Imports System.Web
+Imports QRCoder
+Imports MySql.Data.MySqlClient
+Imports WSAFIPFE.Factura
+
+Partial Public Class Factura
+
+    'agregamos estas variables x todas las opciones
+
+    'global
+
+#Region "Public bFEGetcmp function"
+
+    ''' <summary>
+    ''' Queries one authorized invoice by point of sale, type and number. Returns True only when a
+    ''' result with an item list came back. On failure, iUltimoNumeroError and strUltimoMensajeError
+    ''' say why, except when the ticket is invalid.
+    ''' </summary>
+    Public Function bFEGetCMP1(ByVal nPuntoVenta As Integer, ByVal nTipoComprobante As Integer, ByVal nNumeroComprobante As Integer) As Boolean
+
+        ' Per-call state is cleared here. The response fields and item count are cleared only once
+        ' a response arrives.
+        iberrcode = 0
+        strberrmsg = ""
+        ' Starts True and is set to False by every failing branch. Its final value is the return
+        ' value.
+        Dim bloqueoError As Boolean = True
+        Dim mcategoria As Integer = 1
+        Dim bitem As Integer
+
+        iBEventCode = 0
+        strBEventMsg = ""
+
+        ' Test mode uses the bAFIPTest1 proxy. Any other mode uses bAFIP1 with an explicit URL.
+        If Modo = modoFiscal.Test Then
+            ' With no valid ticket nothing is sent and False is returned without setting an error
+            ' number.
+            If BTicketValido Then
+                'validaciones Fce batch
+                Dim varClsWSRequest As New bAFIPTest1.ClsBFEAuthRequest
+                Try
+                    ' CType throws if cuit is not numeric. The catch records error 520 and skips
+                    ' the request.
+                    varClsWSRequest.Cuit = CType(cuit, Long)
+                    varClsWSRequest.Token = btoken
+                    varClsWSRequest.Sign = bsign
+
+                Catch ex As Exception
+                    iUltimoNumeroError = 520
+                    strUltimoMensajeError = ex.Message
+
+                    bloqueoError = False
+                End Try
+                If bloqueoError Then
+                    Dim registrosServicio As New bAFIPTest1.Service
+                    ' A proxy is set only when ProxyUserName is not empty.
+                    If ProxyUserName = "" Then
+                    Else
+                        registrosServicio.Proxy = proxydatos()
+                    End If
+                    '-- preparar el paquete o item para informar ---------
+                    Dim varComprobanteItemT1 As New bAFIPTest1.ClsBFEGetCMP
+                    varComprobanteItemT1.Cbte_nro = nNumeroComprobante
+                    varComprobanteItemT1.Punto_vta = nPuntoVenta
+                    varComprobanteItemT1.Tipo_cbte = nTipoComprobante
+
+                    ' This proxy keeps its default Url, unlike the production branch, which
+                    ' assigns bDireccionServicioURL1.
+                    Dim varSolicitud As bAFIPTest1.BFEGetCMPResponse = registrosServicio.BFEGetCMP(varClsWSRequest, varComprobanteItemT1)
+
+                    ' A Nothing response is reported as error 519 and no XML file is written.
+                    If varSolicitud Is Nothing Then
+                        bloqueoError = False
+                        strUltimoMensajeError = "sin respuesta "
+                        iUltimoNumeroError = 519
+                    Else
+                        strUltimoMensajeError = varSolicitud.BFEErr.ErrMsg
+                        iberrcode = varSolicitud.BFEErr.ErrCode
+                        strberrmsg = varSolicitud.BFEErr.ErrMsg
+                        ' The event code and message overwrite the error code and message just
+                        ' read. After this call iberrcode and strberrmsg hold the event values.
+                        iberrcode = varSolicitud.BFEEvents.EventCode
+                        strberrmsg = varSolicitud.BFEEvents.EventMsg
+                        ' Set to 520 whenever a response arrives, even a successful one. Callers
+                        ' should rely on the return value.
+                        iUltimoNumeroError = 520
+                        ' Cleared before the result is read, so a missing result leaves zero items
+                        ' and an empty CAE instead of the previous call's values.
+                        bItemCantidad = 0
+                        strbRespuestaCAE = ""
+
+
+                        If Not varSolicitud.BFEResultGet Is Nothing Then
+
+                            bNro_doc = varSolicitud.BFEResultGet.Nro_doc.ToString()
+                            ' In test mode this is read without checking
+                            ' CondicionIVAReceptorIdSpecified.
+                            bCondicionIvaReceptor = varSolicitud.BFEResultGet.CondicionIVAReceptorId
+                            bFecha_cbte = varSolicitud.BFEResultGet.Fecha_cbte_orig
+                            bFecha_cae = varSolicitud.BFEResultGet.Fch_venc_Cae
+                            bFecha_cbte_orig = varSolicitud.BFEResultGet.Fecha_cbte_orig
+                            bFecha_cbte_cae = varSolicitud.BFEResultGet.Fecha_cbte_cae
+                            bImp_iibb = varSolicitud.BFEResultGet.Imp_iibb
+                            bImp_internos = varSolicitud.BFEResultGet.Imp_internos
+                            bImp_moneda_id = varSolicitud.BFEResultGet.Imp_moneda_Id
+                            bImp_moneda_ctz = varSolicitud.BFEResultGet.Imp_moneda_ctz
+                            bCanMisMonExt = varSolicitud.BFEResultGet.CanMisMonExt
+                            bImp_neto = varSolicitud.BFEResultGet.Imp_neto
+                            bimp_op_ex = varSolicitud.BFEResultGet.Imp_op_ex
+                            bImp_perc = varSolicitud.BFEResultGet.Imp_perc
+                            bImp_perc_mun = varSolicitud.BFEResultGet.Imp_perc_mun
+                            bImp_total = varSolicitud.BFEResultGet.Imp_total
+                            bImp_total_conc = varSolicitud.BFEResultGet.Imp_tot_conc
+                            bimpto_liq = varSolicitud.BFEResultGet.Impto_liq
+                            bimpto_liq_rni = varSolicitud.BFEResultGet.Impto_liq_rni
+                            bPunto_vta = varSolicitud.BFEResultGet.Punto_vta
+                            bTipo_Doc = varSolicitud.BFEResultGet.Tipo_doc
+                            bcbte_nro = CType(varSolicitud.BFEResultGet.Cbte_nro, Integer)
+
+                            strbRespuestaCUIT = varSolicitud.BFEResultGet.Cuit.ToString()
+                            strbRespuestaCAE = varSolicitud.BFEResultGet.Cae
+                            strbRespuestaFch_cbte = varSolicitud.BFEResultGet.Fecha_cbte_orig
+                            strbRespuestafch_venc_cae = varSolicitud.BFEResultGet.Fch_venc_Cae 'CAEVencimiento
+                            strbRespuestaObs = varSolicitud.BFEResultGet.Obs
+                            strbRespuestaResultado = varSolicitud.BFEResultGet.Resultado
+
+                            ibRespuestaCbte_numero = varSolicitud.BFEResultGet.Cbte_nro
+
+
+                            ' The QR is generated only when a target file is set. It runs after
+                            ' the header fields above are stored.
+                            If Not bQrArchivo = "" Then
+                                f1qrGenerar(100)
+                            End If
+
+                            ' A result without items still keeps the header fields stored above,
+                            ' but the call returns False.
+                            If (varSolicitud.BFEResultGet.Items Is Nothing) Then
+                                bItemCantidad = 0
+                                ReDim abProductoItem(0 To 0)
+                                bloqueoError = False
+
+                            Else
+                                ' bItemCantidad is the item count minus one. With 3 items it is 2,
+                                ' the array is sized 0 To 1 and the loop reads items 0 and 1. With
+                                ' 1 item the array is empty and the loop does not run.
+                                bItemCantidad = varSolicitud.BFEResultGet.Items.Length - 1
+                                bitem = bItemCantidad
+                                ReDim abProductoItem(0 To bitem - 1)
+                                For bitem = 0 To bItemCantidad - 1
+                                    ' IndiceItem is set before the item fields in each pass, so
+                                    ' the assignments that follow run with that index current.
+                                    IndiceItem = bitem
+                                    bITEMimp_bonif = varSolicitud.BFEResultGet.Items(bitem).Imp_bonif
+                                    bITEMimp_total = varSolicitud.BFEResultGet.Items(bitem).Imp_total
+                                    bITEMIva_id = varSolicitud.BFEResultGet.Items(bitem).Iva_id
+                                    bITEMpro_codigo_ncm = varSolicitud.BFEResultGet.Items(bitem).Pro_codigo_ncm
+                                    bITEMpro_codigo_sec = varSolicitud.BFEResultGet.Items(bitem).Pro_codigo_sec
+                                    bITEMpro_ds = varSolicitud.BFEResultGet.Items(bitem).Pro_ds
+                                    bITEMpro_precio_uni = varSolicitud.BFEResultGet.Items(bitem).Pro_precio_uni
+                                    bITEMpro_qty = varSolicitud.BFEResultGet.Items(bitem).Pro_qty
+                                    bITEMpro_umed = varSolicitud.BFEResultGet.Items(bitem).Pro_umed
+                                Next bitem
+                            End If
+
+                        Else
+                            bloqueoError = False
+                        End If
+
+                        'grabo el xml de respuesta en el pedido para futura verificacion sin necesidad de repetir la solicitud
+                        If ArchivoXMLRecibido <> "" Then
+                            Try
+                                Dim ser As New Xml.Serialization.XmlSerializer(GetType(bAFIPTest1.BFEGetCMPResponse))
+                                ' This StreamWriter constructor overwrites an existing file at
+                                ' ArchivoXMLRecibido.
+                                Dim tw As New IO.StreamWriter(ArchivoXMLRecibido)
+                                ' Written whenever a response exists, even when BFEResultGet is
+                                ' Nothing, so the raw reply can be checked later.
+                                ser.Serialize(tw, varSolicitud)
+                                tw.Close()
+                            Catch ex As Exception
+                                ' A failed save is recorded only in strArchivoXMLError and does
+                                ' not change the return value.
+                                strArchivoXMLError = ex.Message
+                            End Try
+
+                        End If
+
+                    End If
+                End If
+            Else
+                bloqueoError = False
+            End If
+        Else
+            'modo registro o producion
+            If BTicketValido = True Then
+                'validaciones Fce batch
+                Dim varClsWSRequest As New bAFIP1.ClsBFEAuthRequest
+                Try
+                    varClsWSRequest.Cuit = CType(cuit, Long)
+                    varClsWSRequest.Token = btoken
+                    varClsWSRequest.Sign = bsign
+
+                Catch ex As Exception
+                    iUltimoNumeroError = 520
+
+                    strUltimoMensajeError = ex.Message
+                    bloqueoError = False
+                End Try
+
+                If bloqueoError Then
+                    Dim registrosServicio As New bAFIP1.Service
+                    If ProxyUserName = "" Then
+                    Else
+                        registrosServicio.Proxy = proxydatos()
+                    End If
+                    ' Production and registration use the configured service URL, so
+                    ' bDireccionServicioURL1 must be set before this call.
+                    registrosServicio.Url = bDireccionServicioURL1
+                    '-- preparar el paquete o item para informar ---------
+                    Dim varComprobanteItemT1 As New bAFIP1.ClsBFEGetCMP
+                    varComprobanteItemT1.Cbte_nro = nNumeroComprobante
+                    varComprobanteItemT1.Punto_vta = nPuntoVenta
+                    varComprobanteItemT1.Tipo_cbte = nTipoComprobante
+
+                    ' Same request as the test branch, built on the bAFIP1 proxy types.
+                    Dim varSolicitud As bAFIP1.BFEGetCMPResponse = registrosServicio.BFEGetCMP(varClsWSRequest, varComprobanteItemT1)
+
+                    If varSolicitud Is Nothing Then
+                        bloqueoError = False
+                        strUltimoMensajeError = "sin respuesta "
+                        iUltimoNumeroError = 519
+                    Else
+                        strUltimoMensajeError = varSolicitud.BFEErr.ErrMsg
+                        iberrcode = varSolicitud.BFEErr.ErrCode
+                        strberrmsg = varSolicitud.BFEErr.ErrMsg
+                        iberrcode = varSolicitud.BFEEvents.EventCode
+                        strberrmsg = varSolicitud.BFEEvents.EventMsg
+                        iUltimoNumeroError = 520
+                        bItemCantidad = 0
+                        strbRespuestaCAE = ""
+
+
+                        If Not varSolicitud.BFEResultGet Is Nothing Then
+
+                            bNro_doc = varSolicitud.BFEResultGet.Nro_doc.ToString()
+                            bFecha_cae = varSolicitud.BFEResultGet.Fch_venc_Cae
+                            bFecha_cbte = varSolicitud.BFEResultGet.Fecha_cbte_orig
+                            bFecha_cbte_orig = varSolicitud.BFEResultGet.Fecha_cbte_orig
+                            bFecha_cbte_cae = varSolicitud.BFEResultGet.Fecha_cbte_cae
+                            bImp_iibb = varSolicitud.BFEResultGet.Imp_iibb
+                            bImp_internos = varSolicitud.BFEResultGet.Imp_internos
+                            bImp_moneda_id = varSolicitud.BFEResultGet.Imp_moneda_Id
+                            bImp_moneda_ctz = varSolicitud.BFEResultGet.Imp_moneda_ctz
+                            bImp_neto = varSolicitud.BFEResultGet.Imp_neto
+                            bimp_op_ex = varSolicitud.BFEResultGet.Imp_op_ex
+                            bImp_perc = varSolicitud.BFEResultGet.Imp_perc
+                            bImp_perc_mun = varSolicitud.BFEResultGet.Imp_perc_mun
+                            bImp_total = varSolicitud.BFEResultGet.Imp_total
+                            bImp_total_conc = varSolicitud.BFEResultGet.Imp_tot_conc
+                            bimpto_liq = varSolicitud.BFEResultGet.Impto_liq
+                            bimpto_liq_rni = varSolicitud.BFEResultGet.Impto_liq_rni
+                            bPunto_vta = varSolicitud.BFEResultGet.Punto_vta
+                            bTipo_Doc = varSolicitud.BFEResultGet.Tipo_doc
+                            bcbte_nro = CType(varSolicitud.BFEResultGet.Cbte_nro, Integer)
+                            strbRespuestaCUIT = varSolicitud.BFEResultGet.Cuit.ToString()
+
+                            ' CanMisMonExt depends on the CondicionIVAReceptorIdSpecified flag.
+                            ' When that flag is unset it becomes an empty string.
+                            If varSolicitud.BFEResultGet.CondicionIVAReceptorIdSpecified Then
+                                bCanMisMonExt = varSolicitud.BFEResultGet.CanMisMonExt
+                            Else
+                                bCanMisMonExt = ""
+                            End If
+                            ' When the receptor condition is not specified, 0 is stored.
+                            If varSolicitud.BFEResultGet.CondicionIVAReceptorIdSpecified Then
+                                bCondicionIvaReceptor = varSolicitud.BFEResultGet.CondicionIVAReceptorId
+                            Else
+                                bCondicionIvaReceptor = 0
+                            End If
+
+                            strbRespuestaCAE = varSolicitud.BFEResultGet.Cae
+                            strbRespuestaFch_cbte = varSolicitud.BFEResultGet.Fecha_cbte_orig
+                            ' Production takes this from Fecha_cbte_cae, while test mode takes it
+                            ' from Fch_venc_Cae.
+                            strbRespuestafch_venc_cae = varSolicitud.BFEResultGet.Fecha_cbte_cae 'CAEVencimiento
+                            strbRespuestaObs = varSolicitud.BFEResultGet.Obs
+                            strbRespuestaResultado = varSolicitud.BFEResultGet.Resultado
+
+                            ibRespuestaCbte_numero = varSolicitud.BFEResultGet.Cbte_nro
+
+
+                            If Not bQrArchivo = "" Then
+                                f1qrGenerar(100)
+                            End If
+
+                            If (varSolicitud.BFEResultGet.Items Is Nothing) Then
+                                bItemCantidad = 0
+                                ReDim abProductoItem(0 To 0)
+                                bloqueoError = False
+                            Else
+                                ' Same sizing as in test mode: the count minus one, with the loop
+                                ' stopping before that value.
+                                bItemCantidad = varSolicitud.BFEResultGet.Items.Length - 1
+                                bitem = bItemCantidad
+                                ReDim abProductoItem(0 To bitem - 1)
+                                For bitem = 0 To bItemCantidad - 1
+                                    IndiceItem = bitem
+                                    bITEMimp_bonif = varSolicitud.BFEResultGet.Items(bitem).Imp_bonif
+                                    bITEMimp_total = varSolicitud.BFEResultGet.Items(bitem).Imp_total
+                                    bITEMIva_id = varSolicitud.BFEResultGet.Items(bitem).Iva_id
+                                    bITEMpro_codigo_ncm = varSolicitud.BFEResultGet.Items(bitem).Pro_codigo_ncm
+                                    bITEMpro_codigo_sec = varSolicitud.BFEResultGet.Items(bitem).Pro_codigo_sec
+                                    bITEMpro_ds = varSolicitud.BFEResultGet.Items(bitem).Pro_ds
+                                    bITEMpro_precio_uni = varSolicitud.BFEResultGet.Items(bitem).Pro_precio_uni
+                                    bITEMpro_qty = varSolicitud.BFEResultGet.Items(bitem).Pro_qty
+                                    bITEMpro_umed = varSolicitud.BFEResultGet.Items(bitem).Pro_umed
+                                Next bitem
+                            End If
+
+                        Else
+                            bloqueoError = False
+                        End If
+
+                        'grabo el xml de respuesta en el pedido para futura verificacion sin necesidad de repetir la solicitud
+                        If ArchivoXMLRecibido <> "" Then
+                            Try
+                                ' Serialized with the production response type. A test-mode
+                                ' response cannot be read back with this serializer.
+                                Dim ser As New Xml.Serialization.XmlSerializer(GetType(bAFIP1.BFEGetCMPResponse))
+                                Dim tw As New IO.StreamWriter(ArchivoXMLRecibido)
+                                ser.Serialize(tw, varSolicitud)
+                                tw.Close()
+                            Catch ex As Exception
+                                strArchivoXMLError = ex.Message
+                            End Try
+
+                        End If
+
+                    End If
+                End If
+            Else
+                bloqueoError = False
+            End If
+        End If
+
+        ' True means a result with items was obtained. The error fields may still have been
+        ' overwritten.
+        Return bloqueoError
+    End Function
+
+#End Region
+
+End Class

@@ -1,0 +1,429 @@
+namespace WSAFIPFEC.CPETest {
+    using System.Xml.Serialization;
+    
+    
+    /// <remarks/>
+    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3062.0")]
+    [System.SerializableAttribute()]
+    [System.Diagnostics.DebuggerStepThroughAttribute()]
+    [System.ComponentModel.DesignerCategoryAttribute("code")]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="https://serviciosjava.afip.gob.ar/wscpe/")]
+    public class EditarActivaDGAutomotorSolicitud {
+        
+        private long nroCTGField;
+        
+        private long cuitTransportistaField;
+        
+        private bool cuitTransportistaFieldSpecified;
+        
+        private long cuitChoferField;
+        
+        private bool cuitChoferFieldSpecified;
+        
+        private short codGranoField;
+        
+        private bool codGranoFieldSpecified;
+        
+        private short codDerivadoGranarioField;
+        
+        private bool codDerivadoGranarioFieldSpecified;
+        
+        private short unidadMedidaField;
+        
+        private bool unidadMedidaFieldSpecified;
+        
+        private short tipoEmbalajeField;
+        
+        private bool tipoEmbalajeFieldSpecified;
+        
+        private string otroEmbalajeField;
+        
+        private long cantidadUnidadesField;
+        
+        private bool cantidadUnidadesFieldSpecified;
+        
+        private long kgLitroM3Field;
+        
+        private bool kgLitroM3FieldSpecified;
+        
+        private IntervinientesAutomotorDGSolicitud intervinientesField;
+        
+        private DestinoAutomotorDGSolicitud destinoField;
+        
+        private long cuitDestinatarioField;
+        
+        private bool cuitDestinatarioFieldSpecified;
+        
+        private decimal tarifaField;
+        
+        private bool tarifaFieldSpecified;
+        
+        private long cuitPagadorFleteField;
+        
+        private long cuitIntermediarioFleteField;
+        
+        private bool cuitIntermediarioFleteFieldSpecified;
+        
+        private int kmRecorrerField;
+        
+        private int pesoBrutoField;
+        
+        private bool pesoBrutoFieldSpecified;
+        
+        private string[] dominioField;
+        
+        private string observacionesField;
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long nroCTG {
+            get {
+                return this.nroCTGField;
+            }
+            set {
+                this.nroCTGField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long cuitTransportista {
+            get {
+                return this.cuitTransportistaField;
+            }
+            set {
+                this.cuitTransportistaField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool cuitTransportistaSpecified {
+            get {
+                return this.cuitTransportistaFieldSpecified;
+            }
+            set {
+                this.cuitTransportistaFieldSpecified = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long cuitChofer {
+            get {
+                return this.cuitChoferField;
+            }
+            set {
+                this.cuitChoferField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool cuitChoferSpecified {
+            get {
+                return this.cuitChoferFieldSpecified;
+            }
+            set {
+                this.cuitChoferFieldSpecified = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public short codGrano {
+            get {
+                return this.codGranoField;
+            }
+            set {
+                this.codGranoField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool codGranoSpecified {
+            get {
+                return this.codGranoFieldSpecified;
+            }
+            set {
+                this.codGranoFieldSpecified = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public short codDerivadoGranario {
+            get {
+                return this.codDerivadoGranarioField;
+            }
+            set {
+                this.codDerivadoGranarioField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool codDerivadoGranarioSpecified {
+            get {
+                return this.codDerivadoGranarioFieldSpecified;
+            }
+            set {
+                this.codDerivadoGranarioFieldSpecified = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public short unidadMedida {
+            get {
+                return this.unidadMedidaField;
+            }
+            set {
+                this.unidadMedidaField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool unidadMedidaSpecified {
+            get {
+                return this.unidadMedidaFieldSpecified;
+            }
+            set {
+                this.unidadMedidaFieldSpecified = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public short tipoEmbalaje {
+            get {
+                return this.tipoEmbalajeField;
+            }
+            set {
+                this.tipoEmbalajeField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool tipoEmbalajeSpecified {
+            get {
+                return this.tipoEmbalajeFieldSpecified;
+            }
+            set {
+                this.tipoEmbalajeFieldSpecified = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public string otroEmbalaje {
+            get {
+                return this.otroEmbalajeField;
+            }
+            set {
+                this.otroEmbalajeField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long cantidadUnidades {
+            get {
+                return this.cantidadUnidadesField;
+            }
+            set {
+                this.cantidadUnidadesField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool cantidadUnidadesSpecified {
+            get {
+                return this.cantidadUnidadesFieldSpecified;
+            }
+            set {
+                this.cantidadUnidadesFieldSpecified = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long kgLitroM3 {
+            get {
+                return this.kgLitroM3Field;
+            }
+            set {
+                this.kgLitroM3Field = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool kgLitroM3Specified {
+            get {
+                return this.kgLitroM3FieldSpecified;
+            }
+            set {
+                this.kgLitroM3FieldSpecified = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public IntervinientesAutomotorDGSolicitud intervinientes {
+            get {
+                return this.intervinientesField;
+            }
+            set {
+                this.intervinientesField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public DestinoAutomotorDGSolicitud destino {
+            get {
+                return this.destinoField;
+            }
+            set {
+                this.destinoField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long cuitDestinatario {
+            get {
+                return this.cuitDestinatarioField;
+            }
+            set {
+                this.cuitDestinatarioField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool cuitDestinatarioSpecified {
+            get {
+                return this.cuitDestinatarioFieldSpecified;
+            }
+            set {
+                this.cuitDestinatarioFieldSpecified = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public decimal tarifa {
+            get {
+                return this.tarifaField;
+            }
+            set {
+                this.tarifaField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool tarifaSpecified {
+            get {
+                return this.tarifaFieldSpecified;
+            }
+            set {
+                this.tarifaFieldSpecified = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long cuitPagadorFlete {
+            get {
+                return this.cuitPagadorFleteField;
+            }
+            set {
+                this.cuitPagadorFleteField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long cuitIntermediarioFlete {
+            get {
+                return this.cuitIntermediarioFleteField;
+            }
+            set {
+                this.cuitIntermediarioFleteField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool cuitIntermediarioFleteSpecified {
+            get {
+                return this.cuitIntermediarioFleteFieldSpecified;
+            }
+            set {
+                this.cuitIntermediarioFleteFieldSpecified = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public int kmRecorrer {
+            get {
+                return this.kmRecorrerField;
+            }
+            set {
+                this.kmRecorrerField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public int pesoBruto {
+            get {
+                return this.pesoBrutoField;
+            }
+            set {
+                this.pesoBrutoField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool pesoBrutoSpecified {
+            get {
+                return this.pesoBrutoFieldSpecified;
+            }
+            set {
+                this.pesoBrutoFieldSpecified = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute("dominio", Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public string[] dominio {
+            get {
+                return this.dominioField;
+            }
+            set {
+                this.dominioField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public string observaciones {
+            get {
+                return this.observacionesField;
+            }
+            set {
+                this.observacionesField = value;
+            }
+        }
+    }
+}

@@ -1,0 +1,38 @@
+namespace WSAFIPFEC.CPETest {
+    using System;
+    using System.Diagnostics;
+    using System.Xml.Serialization;
+    
+    
+    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3062.0")]
+    [System.SerializableAttribute()]
+    [System.Diagnostics.DebuggerStepThroughAttribute()]
+    [System.ComponentModel.DesignerCategoryAttribute("code")]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="https://serviciosjava.afip.gob.ar/wscpe/")]
+    public partial class OrigenProductorAutomotorSolicitud {
+        
+        private int codProvinciaField;
+        
+        private int codLocalidadField;
+        
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public int codProvincia {
+            get {
+                return this.codProvinciaField;
+            }
+            set {
+                this.codProvinciaField = value;
+            }
+        }
+        
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public int codLocalidad {
+            get {
+                return this.codLocalidadField;
+            }
+            set {
+                this.codLocalidadField = value;
+            }
+        }
+    }
+}

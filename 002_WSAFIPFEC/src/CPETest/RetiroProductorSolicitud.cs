@@ -1,0 +1,26 @@
+namespace WSAFIPFEC.CPETest {
+    using System;
+    using System.Diagnostics;
+    using System.Xml.Serialization;
+    
+    
+    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3062.0")]
+    [System.SerializableAttribute()]
+    [System.Diagnostics.DebuggerStepThroughAttribute()]
+    [System.ComponentModel.DesignerCategoryAttribute("code")]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="https://serviciosjava.afip.gob.ar/wscpe/")]
+    public partial class RetiroProductorSolicitud {
+        
+        private long cuitRemitenteComercialProductorField;
+        
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long cuitRemitenteComercialProductor {
+            get {
+                return this.cuitRemitenteComercialProductorField;
+            }
+            set {
+                this.cuitRemitenteComercialProductorField = value;
+            }
+        }
+    }
+}

@@ -1,0 +1,246 @@
+namespace WSAFIPFEC.CPETest {
+    using System.Xml.Serialization;
+    
+    /// <remarks/>
+    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3062.0")]
+    [System.SerializableAttribute()]
+    [System.Diagnostics.DebuggerStepThroughAttribute()]
+    [System.ComponentModel.DesignerCategoryAttribute("code")]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="https://serviciosjava.afip.gob.ar/wscpe/")]
+    public partial class TransporteFerroviariaDGSolicitud {
+        
+        private long cuitTransportistaField;
+        
+        private long cuitTransportistaTramo2Field;
+        
+        private bool cuitTransportistaTramo2FieldSpecified;
+        
+        private int nroVagonField;
+        
+        private string[] nroPrecintoField;
+        
+        private long nroOperativoField;
+        
+        private Ramal ramalField;
+        
+        private System.DateTime fechaHoraPartidaTrenField;
+        
+        private int kmRecorrerField;
+        
+        private long cuitConductorField;
+        
+        private bool cuitConductorFieldSpecified;
+        
+        private long cuitConductorTramo2Field;
+        
+        private bool cuitConductorTramo2FieldSpecified;
+        
+        private decimal tarifaField;
+        
+        private bool tarifaFieldSpecified;
+        
+        private long cuitPagadorFleteField;
+        
+        private long cuitIntermediarioFleteField;
+        
+        private bool cuitIntermediarioFleteFieldSpecified;
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long cuitTransportista {
+            get {
+                return this.cuitTransportistaField;
+            }
+            set {
+                this.cuitTransportistaField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long cuitTransportistaTramo2 {
+            get {
+                return this.cuitTransportistaTramo2Field;
+            }
+            set {
+                this.cuitTransportistaTramo2Field = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool cuitTransportistaTramo2Specified {
+            get {
+                return this.cuitTransportistaTramo2FieldSpecified;
+            }
+            set {
+                this.cuitTransportistaTramo2FieldSpecified = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public int nroVagon {
+            get {
+                return this.nroVagonField;
+            }
+            set {
+                this.nroVagonField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute("nroPrecinto", Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public string[] nroPrecinto {
+            get {
+                return this.nroPrecintoField;
+            }
+            set {
+                this.nroPrecintoField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long nroOperativo {
+            get {
+                return this.nroOperativoField;
+            }
+            set {
+                this.nroOperativoField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public Ramal ramal {
+            get {
+                return this.ramalField;
+            }
+            set {
+                this.ramalField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public System.DateTime fechaHoraPartidaTren {
+            get {
+                return this.fechaHoraPartidaTrenField;
+            }
+            set {
+                this.fechaHoraPartidaTrenField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public int kmRecorrer {
+            get {
+                return this.kmRecorrerField;
+            }
+            set {
+                this.kmRecorrerField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long cuitConductor {
+            get {
+                return this.cuitConductorField;
+            }
+            set {
+                this.cuitConductorField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool cuitConductorSpecified {
+            get {
+                return this.cuitConductorFieldSpecified;
+            }
+            set {
+                this.cuitConductorFieldSpecified = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long cuitConductorTramo2 {
+            get {
+                return this.cuitConductorTramo2Field;
+            }
+            set {
+                this.cuitConductorTramo2Field = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool cuitConductorTramo2Specified {
+            get {
+                return this.cuitConductorTramo2FieldSpecified;
+            }
+            set {
+                this.cuitConductorTramo2FieldSpecified = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public decimal tarifa {
+            get {
+                return this.tarifaField;
+            }
+            set {
+                this.tarifaField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool tarifaSpecified {
+            get {
+                return this.tarifaFieldSpecified;
+            }
+            set {
+                this.tarifaFieldSpecified = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long cuitPagadorFlete {
+            get {
+                return this.cuitPagadorFleteField;
+            }
+            set {
+                this.cuitPagadorFleteField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long cuitIntermediarioFlete {
+            get {
+                return this.cuitIntermediarioFleteField;
+            }
+            set {
+                this.cuitIntermediarioFleteField = value;
+            }
+        }
+        
+        /// <remarks/>
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public bool cuitIntermediarioFleteSpecified {
+            get {
+                return this.cuitIntermediarioFleteFieldSpecified;
+            }
+            set {
+                this.cuitIntermediarioFleteFieldSpecified = value;
+            }
+        }
+    }
+}
