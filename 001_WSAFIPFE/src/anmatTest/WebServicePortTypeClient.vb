@@ -71,9 +71,9 @@ Namespace anmatTest
             ' The cast to the interface routes the call through the message-contract
             ' implementation above, not straight to the channel.
             Dim retVal As WSAFIPFE.anmatTest.sendMedicamentosFraccionResponse = CType(Me,WSAFIPFE.anmatTest.IWebServicePortType).sendMedicamentosFraccion(inValue)
-            ' @return escapes the keyword used as the member name. If the response object is
+            ' [return] escapes the keyword used as the member name. If the response object is
             ' Nothing, this line throws NullReferenceException.
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -91,7 +91,7 @@ Namespace anmatTest
             inValue.arg1 = arg1
             inValue.arg2 = arg2
             Dim retVal As WSAFIPFE.anmatTest.sendConfirmaTransaccResponse = CType(Me,WSAFIPFE.anmatTest.IWebServicePortType).sendConfirmaTransacc(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -108,7 +108,7 @@ Namespace anmatTest
             inValue.arg1 = arg1
             inValue.arg2 = arg2
             Dim retVal As WSAFIPFE.anmatTest.sendCancelacTransaccResponse = CType(Me,WSAFIPFE.anmatTest.IWebServicePortType).sendCancelacTransacc(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -144,7 +144,7 @@ Namespace anmatTest
             inValue.arg19 = arg19
             inValue.arg20 = arg20
             Dim retVal As WSAFIPFE.anmatTest.getTransaccionesNoConfirmadasResponse = CType(Me,WSAFIPFE.anmatTest.IWebServicePortType).getTransaccionesNoConfirmadas(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -161,7 +161,7 @@ Namespace anmatTest
             inValue.arg1 = arg1
             inValue.arg2 = arg2
             Dim retVal As WSAFIPFE.anmatTest.sendAlertaTransaccResponse = CType(Me,WSAFIPFE.anmatTest.IWebServicePortType).sendAlertaTransacc(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -175,7 +175,7 @@ Namespace anmatTest
             inValue.arg1 = arg1
             inValue.arg2 = arg2
             Dim retVal As WSAFIPFE.anmatTest.sendMedicamentosResponse = CType(Me,WSAFIPFE.anmatTest.IWebServicePortType).sendMedicamentos(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -201,7 +201,7 @@ Namespace anmatTest
             inValue.arg9 = arg9
             inValue.arg10 = arg10
             Dim retVal As WSAFIPFE.anmatTest.getConsultaStockResponse = CType(Me,WSAFIPFE.anmatTest.IWebServicePortType).getConsultaStock(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -233,7 +233,7 @@ Namespace anmatTest
             inValue.arg14 = arg14
             inValue.arg15 = arg15
             Dim retVal As WSAFIPFE.anmatTest.getEnviosPropiosAlertadosResponse = CType(Me,WSAFIPFE.anmatTest.IWebServicePortType).getEnviosPropiosAlertados(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -253,7 +253,7 @@ Namespace anmatTest
             inValue.arg3 = arg3
             inValue.arg4 = arg4
             Dim retVal As WSAFIPFE.anmatTest.sendCancelacTransaccParcialResponse = CType(Me,WSAFIPFE.anmatTest.IWebServicePortType).sendCancelacTransaccParcial(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -286,7 +286,7 @@ Namespace anmatTest
             inValue.arg16 = arg16
             inValue.arg17 = arg17
             Dim retVal As WSAFIPFE.anmatTest.getTransaccionesWSResponse = CType(Me,WSAFIPFE.anmatTest.IWebServicePortType).getTransaccionesWS(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -308,7 +308,7 @@ Namespace anmatTest
             inValue.arg6 = arg6
             inValue.arg7 = arg7
             Dim retVal As WSAFIPFE.anmatTest.getCatalogoElectronicoByGTINResponse = CType(Me,WSAFIPFE.anmatTest.IWebServicePortType).getCatalogoElectronicoByGTIN(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -333,7 +333,7 @@ Namespace anmatTest
             inValue.arg8 = arg8
             inValue.arg9 = arg9
             Dim retVal As WSAFIPFE.anmatTest.getCatalogoElectronicoByGLNResponse = CType(Me,WSAFIPFE.anmatTest.IWebServicePortType).getCatalogoElectronicoByGLN(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -351,7 +351,7 @@ Namespace anmatTest
             inValue.arg1 = arg1
             inValue.arg2 = arg2
             Dim retVal As WSAFIPFE.anmatTest.sendMedicamentosDHSerieResponse = CType(Me,WSAFIPFE.anmatTest.IWebServicePortType).sendMedicamentosDHSerie(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
     End Class
 End Namespace

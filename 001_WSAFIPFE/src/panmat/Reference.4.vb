@@ -78,7 +78,7 @@ Namespace panmat
             Dim retVal As WSAFIPFE.panmat.informarProductoResponse = CType(Me,WSAFIPFE.panmat.IWebService).informarProducto(inValue)
             ' This dereferences retVal, so a Nothing response from the channel surfaces here as a
             ' NullReferenceException rather than a Nothing result.
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -117,7 +117,7 @@ Namespace panmat
             inValue.offset = offset
             inValue.orderBy = orderBy
             Dim retVal As WSAFIPFE.panmat.getTransaccionesWSResponse = CType(Me,WSAFIPFE.panmat.IWebService).getTransaccionesWS(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -141,7 +141,7 @@ Namespace panmat
             inValue.pagina = pagina
             inValue.offset = offset
             Dim retVal As WSAFIPFE.panmat.getCatalogoElectronicoByGLNResponse = CType(Me,WSAFIPFE.panmat.IWebService).getCatalogoElectronicoByGLN(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -158,7 +158,7 @@ Namespace panmat
             inValue.usuario = usuario
             inValue.password = password
             Dim retVal As WSAFIPFE.panmat.sendCancelacTransaccResponse = CType(Me,WSAFIPFE.panmat.IWebService).sendCancelacTransacc(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -176,7 +176,7 @@ Namespace panmat
             inValue.password = password
             inValue.cuit = cuit
             Dim retVal As WSAFIPFE.panmat.getMedicoResponse = CType(Me,WSAFIPFE.panmat.IWebService).getMedico(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -197,7 +197,7 @@ Namespace panmat
             inValue.gtin = gtin
             inValue.serie = serie
             Dim retVal As WSAFIPFE.panmat.sendCancelacTransaccParcialResponse = CType(Me,WSAFIPFE.panmat.IWebService).sendCancelacTransaccParcial(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -222,7 +222,7 @@ Namespace panmat
             inValue.pagina = pagina
             inValue.offset = offset
             Dim retVal As WSAFIPFE.panmat.getCatalogoElectronicoByGTINResponse = CType(Me,WSAFIPFE.panmat.IWebService).getCatalogoElectronicoByGTIN(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
     End Class
 End Namespace

@@ -60,7 +60,7 @@ Namespace ssenasatest
         ''' Every record in arg0 travels in one request message, so one call returns a single
         ''' webServiceResult for the whole array.
         ''' </summary>
-        Public Function saveTransacciones(ByVal arg0() As WSAFIPFE.vsenasa.transaccionSenasaDTO, ByVal arg1 As String, ByVal arg2 As String) As WSAFIPFE.ssenasatest.webServiceResult
+        Public Function saveTransacciones(ByVal arg0() As WSAFIPFE.ssenasatest.transaccionSenasaDTO, ByVal arg1 As String, ByVal arg2 As String) As WSAFIPFE.ssenasatest.webServiceResult
             Dim inValue As WSAFIPFE.ssenasatest.saveTransacciones = New WSAFIPFE.ssenasatest.saveTransacciones()
             inValue.arg0 = arg0
             inValue.arg1 = arg1
@@ -68,7 +68,7 @@ Namespace ssenasatest
             ' The cast routes the call through the interface implementation above, so both
             ' overloads end in the same channel call.
             Dim retVal As WSAFIPFE.ssenasatest.saveTransaccionesResponse = CType(Me,WSAFIPFE.ssenasatest.IWebServiceSenasaPortType).saveTransacciones(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -103,7 +103,7 @@ Namespace ssenasatest
             inValue.arg17 = arg17
             inValue.arg18 = arg18
             Dim retVal As WSAFIPFE.ssenasatest.getTransaccionesAlertadasResponse = CType(Me,WSAFIPFE.ssenasatest.IWebServiceSenasaPortType).getTransaccionesAlertadas(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -117,7 +117,7 @@ Namespace ssenasatest
             inValue.arg1 = arg1
             inValue.arg2 = arg2
             Dim retVal As WSAFIPFE.ssenasatest.sendCancelaTransacResponse = CType(Me,WSAFIPFE.ssenasatest.IWebServiceSenasaPortType).sendCancelaTransac(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -134,7 +134,7 @@ Namespace ssenasatest
             inValue.arg1 = arg1
             inValue.arg2 = arg2
             Dim retVal As WSAFIPFE.ssenasatest.sendAlertaTransaccResponse = CType(Me,WSAFIPFE.ssenasatest.IWebServiceSenasaPortType).sendAlertaTransacc(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -145,13 +145,13 @@ Namespace ssenasatest
         ''' <summary>
         ''' All confirmations in arg2 are sent in one message and answered by one result.
         ''' </summary>
-        Public Function sendConfirmaTransacc(ByVal arg0 As String, ByVal arg1 As String, ByVal arg2() As WSAFIPFE.vsenasa.confirmacionTransaccionSenasaDTO) As WSAFIPFE.ssenasatest.webServiceResult
+        Public Function sendConfirmaTransacc(ByVal arg0 As String, ByVal arg1 As String, ByVal arg2() As WSAFIPFE.ssenasatest.confirmacionTransaccionSenasaDTO) As WSAFIPFE.ssenasatest.webServiceResult
             Dim inValue As WSAFIPFE.ssenasatest.sendConfirmaTransacc = New WSAFIPFE.ssenasatest.sendConfirmaTransacc()
             inValue.arg0 = arg0
             inValue.arg1 = arg1
             inValue.arg2 = arg2
             Dim retVal As WSAFIPFE.ssenasatest.sendConfirmaTransaccResponse = CType(Me,WSAFIPFE.ssenasatest.IWebServiceSenasaPortType).sendConfirmaTransacc(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -182,7 +182,7 @@ Namespace ssenasatest
             inValue.arg14 = arg14
             inValue.arg15 = arg15
             Dim retVal As WSAFIPFE.ssenasatest.getTransaccionesResponse = CType(Me,WSAFIPFE.ssenasatest.IWebServiceSenasaPortType).getTransacciones(inValue)
-            Return retVal.@return
+            Return retVal.[return]
         End Function
     End Class
 End Namespace
