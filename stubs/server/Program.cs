@@ -1,0 +1,27 @@
+// Stand-in for the tax authority's homologation servers (wsaahomo, wswhomo and the other
+// homologation host names mapped to 127.0.0.1 by stubs/start): one Kestrel process that answers
+// the login service WSAA and the electronic invoice service wsfev1 over https and http.
+// Options: --cert and --key (PEM server certificate), --data (folder with wsaa.json and
+// wsfev1.json), --bind (address, default 127.0.0.1), --https-port (443), --http-port (80).
+using System.Net;
+using System.Security.Cryptography.X509Certificates;
+using StandIn;
+
+var builder = WebApplication.CreateBuilder(args);
+builder.Logging.SetMinimumLevel(LogLevel.Warning);
+var cfg = builder.Configuration;
+var bind = IPAddress.Parse(cfg["bind"] ?? "127.0.0.1");
+var data = StandInData.Load(cfg["data"] ?? Path.Combine(AppContext.BaseDirectory, "data"));
+var cert = X509Certificate2.CreateFromPemFile(cfg["cert"] ?? "server.crt", cfg["key"] ?? "server.key");
+
+builder.WebHost.ConfigureKestrel(k =>
+{
+    k.Listen(bind, int.Parse(cfg["http-port"] ?? "80"));
+    k.Listen(bind, int.Parse(cfg["https-port"] ?? "443"), o => o.UseHttps(cert));
+});
+
+var app = builder.Build();
+app.MapGet("/", () => "stand-in up\n");
+app.MapPost("/ws/services/LoginCms", (HttpRequest req) => Wsaa.Handle(req, data));
+app.MapPost("/wsfev1/service.asmx", (HttpRequest req) => Wsfev1.Handle(req, data));
+app.Run();
