@@ -306,19 +306,3 @@ Namespace rhAFIPTest
     Public Delegate Sub consultarTiposEstadoCompletedEventHandler(ByVal sender As Object, ByVal e As consultarTiposEstadoCompletedEventArgs)
     
 End Namespace
-
-Namespace rpAFIPTest
-    
-    ''' <summary>
-    ''' Completion callback for consultarConstanciaPorLote_v2. Its event args type is the one
-    ''' declared in rpAFIPTest.
-    ''' </summary>
-    <  _
-     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.34209")>  _
-    Public Delegate Sub consultarConstanciaPorLote_v2CompletedEventHandler(ByVal sender As Object, ByVal e As consultarConstanciaPorLote_v2CompletedEventArgs)
-    
-    <  _
-     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.34209")>  _
-    Public Delegate Sub dummyCompletedEventHandler(ByVal sender As Object, ByVal e As dummyCompletedEventArgs)
-    
-End Namespace

@@ -49,9 +49,6 @@ Namespace rhAFIPTest
     End Class
     
     '''<remarks/>
-    Public Delegate Sub consultarTiposEstadoCompletedEventHandler(ByVal sender As Object, ByVal e As consultarTiposEstadoCompletedEventArgs)
-    
-    '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.81.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code")>  _
@@ -125,7 +122,7 @@ Namespace rhAFIPTest
             Get
                 Me.RaiseExceptionIfNecessary
                 ' The value returned holds the list of issuing points, read through its
-                ' puntoEmision property.
+                ' arrayPuntosEmision property.
                 Return CType(Me.results(0),ConsultarPuntosEmisionReturnType)
             End Get
         End Property
@@ -363,7 +360,7 @@ Namespace rhAFIPTest
         Public ReadOnly Property Result() As ConsultarPaisesReturnType
             Get
                 Me.RaiseExceptionIfNecessary
-                ' Countries use string codes, so each entry is a CodigoDescripcionStringType.
+                ' Countries come as PaisType entries in arrayPaises.
                 Return CType(Me.results(0),ConsultarPaisesReturnType)
             End Get
         End Property
@@ -410,7 +407,7 @@ Namespace rhAFIPTest
         Public ReadOnly Property Result() As ConsultarProvinciasReturnType
             Get
                 Me.RaiseExceptionIfNecessary
-                ' Provinces use their own entry type, CodigoDescripcionProvinciaType.
+                ' Provinces come as CodigoDescripcionStringType entries in arrayProvincias.
                 Return CType(Me.results(0),ConsultarProvinciasReturnType)
             End Get
         End Property
@@ -458,43 +455,9 @@ Namespace rhAFIPTest
         Public ReadOnly Property Result() As consultarReceptoresValidosReturnType
             Get
                 Me.RaiseExceptionIfNecessary
-                ' The result carries the receiver codes as plain strings.
+                ' The result carries resultado and the observation and error lists.
                 Return CType(Me.results(0),consultarReceptoresValidosReturnType)
             End Get
-        End Property
-    End Class
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.81.0")>  _
-    Public Delegate Sub consultarCodigosDomicilioCompletedEventHandler(ByVal sender As Object, ByVal e As consultarCodigosDomicilioCompletedEventArgs)
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.6.81.0"),  _
-     System.SerializableAttribute(),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://impl.service.wsremito.afip.gov.ar/rh_AFIP_FE_Remito_Service/")>  _
-    Partial Public Class ConsultarPuntosEmisionReturnType
-        Inherits OperacionReturnType
-        
-        ''' <summary>
-        ''' On the wire the list is a "puntoEmisions" wrapper holding "puntoEmision" items. If the
-        ''' wrapper is absent, this field stays Nothing rather than an empty array, so callers must
-        ''' test for Nothing before looping. Because IsNullable is false, Nothing entries are left
-        ''' out when serializing.
-        ''' </summary>
-        Private puntoEmisionField() As PuntoEmisionType
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlArrayItemAttribute("puntoEmision", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified, IsNullable:=false),  _
-         System.Xml.Serialization.XmlArrayAttribute("puntoEmisions", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property puntoEmision() As PuntoEmisionType()
-            Get
-                Return Me.puntoEmisionField
-            End Get
-            Set
-                Me.puntoEmisionField = value
-            End Set
         End Property
     End Class
     
@@ -555,199 +518,5 @@ Namespace rhAFIPTest
             End Set
         End Property
     End Class
-    
-    '''<remarks/>
-    Public Delegate Sub consultarPuntosEmisionCompletedEventHandler(ByVal sender As Object, ByVal e As consultarPuntosEmisionCompletedEventArgs)
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.81.0")>  _
-    Public Delegate Sub consultarTiposEmbalajeCompletedEventHandler(ByVal sender As Object, ByVal e As consultarTiposEmbalajeCompletedEventArgs)
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.6.81.0"),  _
-     System.SerializableAttribute(),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://impl.service.wsremito.afip.gov.ar/rh_AFIP_FE_Remito_Service/")>  _
-    Partial Public Class ConsultarRemitosReturnType
-        Inherits OperacionReturnType
-        
-        ''' <summary>
-        ''' The list is a "remitos" wrapper with "remito" items. It stays Nothing when the wrapper
-        ''' is absent.
-        ''' </summary>
-        Private remitoField() As RemitoType
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlArrayItemAttribute("remito", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified, IsNullable:=false),  _
-         System.Xml.Serialization.XmlArrayAttribute("remitos", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property remito() As RemitoType()
-            Get
-                Return Me.remitoField
-            End Get
-            Set
-                Me.remitoField = value
-            End Set
-        End Property
-    End Class
-    
-    '''<remarks/>
-    Public Delegate Sub consultarRemitosEmisorCompletedEventHandler(ByVal sender As Object, ByVal e As consultarRemitosEmisorCompletedEventArgs)
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.81.0")>  _
-    Public Delegate Sub consultarRemitosAutorizadorCompletedEventHandler(ByVal sender As Object, ByVal e As consultarRemitosAutorizadorCompletedEventArgs)
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.81.0")>  _
-    Public Delegate Sub consultarRemitosReceptorCompletedEventHandler(ByVal sender As Object, ByVal e As consultarRemitosReceptorCompletedEventArgs)
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.6.81.0"),  _
-     System.SerializableAttribute(),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://impl.service.wsremito.afip.gov.ar/rh_AFIP_FE_Remito_Service/")>  _
-    Partial Public Class ConsultarEstadosRemitoReturnType
-        Inherits OperacionReturnType
-        
-        ''' <summary>
-        ''' The list is an "estadosRemito" wrapper with "estadoRemito" items. It stays Nothing when
-        ''' the wrapper is absent.
-        ''' </summary>
-        Private estadoRemitoField() As EstadoRemitoType
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlArrayItemAttribute("estadoRemito", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified, IsNullable:=false),  _
-         System.Xml.Serialization.XmlArrayAttribute("estadosRemito", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property estadoRemito() As EstadoRemitoType()
-            Get
-                Return Me.estadoRemitoField
-            End Get
-            Set
-                Me.estadoRemitoField = value
-            End Set
-        End Property
-    End Class
-    
-    '''<remarks/>
-    Public Delegate Sub consultarEstadosRemitoCompletedEventHandler(ByVal sender As Object, ByVal e As consultarEstadosRemitoCompletedEventArgs)
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.81.0")>  _
-    Public Delegate Sub registrarReingresoCompletedEventHandler(ByVal sender As Object, ByVal e As registrarReingresoCompletedEventArgs)
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.81.0")>  _
-    Public Delegate Sub registrarRedestinoCompletedEventHandler(ByVal sender As Object, ByVal e As registrarRedestinoCompletedEventArgs)
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.6.81.0"),  _
-     System.SerializableAttribute(),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://impl.service.wsremito.afip.gov.ar/rh_AFIP_FE_Remito_Service/")>  _
-    Partial Public Class ConsultarPaisesReturnType
-        Inherits OperacionReturnType
-        
-        ''' <summary>
-        ''' The list is a "tiposPais" wrapper with "tipoPais" items. It stays Nothing when the
-        ''' wrapper is absent.
-        ''' </summary>
-        Private tipoPaisField() As CodigoDescripcionStringType
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlArrayItemAttribute("tipoPais", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified, IsNullable:=false),  _
-         System.Xml.Serialization.XmlArrayAttribute("tiposPais", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property tipoPais() As CodigoDescripcionStringType()
-            Get
-                Return Me.tipoPaisField
-            End Get
-            Set
-                Me.tipoPaisField = value
-            End Set
-        End Property
-    End Class
-    
-    '''<remarks/>
-    Public Delegate Sub consultarPaisesCompletedEventHandler(ByVal sender As Object, ByVal e As consultarPaisesCompletedEventArgs)
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.81.0")>  _
-    Public Delegate Sub consultarAduanasCompletedEventHandler(ByVal sender As Object, ByVal e As consultarAduanasCompletedEventArgs)
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.6.81.0"),  _
-     System.SerializableAttribute(),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://impl.service.wsremito.afip.gov.ar/rh_AFIP_FE_Remito_Service/")>  _
-    Partial Public Class ConsultarProvinciasReturnType
-        Inherits OperacionReturnType
-        
-        ''' <summary>
-        ''' The list is a "provincias" wrapper with "provincia" items. It stays Nothing when the
-        ''' wrapper is absent.
-        ''' </summary>
-        Private provinciaField() As CodigoDescripcionProvinciaType
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlArrayItemAttribute("provincia", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified, IsNullable:=false),  _
-         System.Xml.Serialization.XmlArrayAttribute("provincias", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property provincia() As CodigoDescripcionProvinciaType()
-            Get
-                Return Me.provinciaField
-            End Get
-            Set
-                Me.provinciaField = value
-            End Set
-        End Property
-    End Class
-    
-    '''<remarks/>
-    Public Delegate Sub consultarProvinciasCompletedEventHandler(ByVal sender As Object, ByVal e As consultarProvinciasCompletedEventArgs)
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.81.0")>  _
-    Public Delegate Sub registrarExportacionCompletedEventHandler(ByVal sender As Object, ByVal e As registrarExportacionCompletedEventArgs)
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.6.81.0"),  _
-     System.SerializableAttribute(),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://impl.service.wsremito.afip.gov.ar/rh_AFIP_FE_Remito_Service/")>  _
-    Partial Public Class consultarReceptoresValidosReturnType
-        Inherits OperacionReturnType
-        
-        ''' <summary>
-        ''' The list is a "codigosReceptores" wrapper with "codigoReceptor" string items. It stays
-        ''' Nothing when the wrapper is absent. Nothing entries are skipped on send.
-        ''' </summary>
-        Private codigoReceptorField() As String
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlArrayItemAttribute("codigoReceptor", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified, IsNullable:=false),  _
-         System.Xml.Serialization.XmlArrayAttribute("codigosReceptores", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property codigoReceptor() As String()
-            Get
-                Return Me.codigoReceptorField
-            End Get
-            Set
-                Me.codigoReceptorField = value
-            End Set
-        End Property
-    End Class
-    
-    '''<remarks/>
-    Public Delegate Sub consultarReceptoresValidosCompletedEventHandler(ByVal sender As Object, ByVal e As consultarReceptoresValidosCompletedEventArgs)
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.81.0")>  _
-    Public Delegate Sub consultarTiposMercaderiaCompletedEventHandler(ByVal sender As Object, ByVal e As consultarTiposMercaderiaCompletedEventArgs)
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.81.0")>  _
-    Public Delegate Sub consultarUnidadesVentaCompletedEventHandler(ByVal sender As Object, ByVal e As consultarUnidadesVentaCompletedEventArgs)
 
 End Namespace
