@@ -399,28 +399,4 @@ Namespace afipPadron4
         End Property
     End Class
     
-    ''' <summary>
-    ''' Result throws TargetInvocationException wrapping the error if the call failed, and
-    ''' InvalidOperationException if it was cancelled.
-    ''' </summary>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.33440"),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code")>  _
-    Public Class dummyCompletedEventArgs
-        Inherits System.ComponentModel.AsyncCompletedEventArgs
-        
-        Private results() As Object
-        
-        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
-            MyBase.New(exception, cancelled, userState)
-            Me.results = results
-        End Sub
-        
-        Public ReadOnly Property Result() As dummyReturn
-            Get
-                Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),dummyReturn)
-            End Get
-        End Property
-    End Class
 End Namespace
