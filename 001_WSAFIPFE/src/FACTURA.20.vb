@@ -1,7 +1,7 @@
 Imports System.Xml
 Imports System.Xml.XPath
 
-Imports WSAFIPFE.afip
+Imports WSAFIPFE.afipTest
 Imports System.Web
 Imports System.Web.Services.Protocols
 Imports WSAFIPFE.facturaCAEA
@@ -313,7 +313,7 @@ Partial Public Class Factura
 
             If TicketValido Then
                 'Autorizacion
-                Dim oAuth As New afip.FEAuthRequest
+                Dim oAuth As New afipTest.FEAuthRequest
                 Try
                     oAuth.cuit = cuit
                     oAuth.Token = token
@@ -326,10 +326,10 @@ Partial Public Class Factura
 
                 If bReturn Then
                     Try
-                        Dim oLastCMPtype As New afip.FELastCMPtype
+                        Dim oLastCMPtype As New afipTest.FELastCMPtype
                         oLastCMPtype.TipoCbte = pTipoComprobante
                         oLastCMPtype.PtoVta = pPuntoVenta
-                        Dim oRecupCMP As New afip.Service
+                        Dim oRecupCMP As New afipTest.Service
 
                         If ProxyUserName = "" Then
                         Else
@@ -345,7 +345,7 @@ Partial Public Class Factura
                             oRecupCMP.Timeout = TimeOut
                         End If
 
-                        Dim oReturnCMPResponse As afip.FERecuperaLastCMPResponse
+                        Dim oReturnCMPResponse As afipTest.FERecuperaLastCMPResponse
 
                         oReturnCMPResponse = oRecupCMP.FERecuperaLastCMPRequest(oAuth, oLastCMPtype)
 
@@ -362,10 +362,10 @@ Partial Public Class Factura
                 If bReturn Then
                     ' This block builds and sends the batch the same way as the test branch, using
                     ' the production types.
-                    Dim objFERequest As New afip.FERequest
-                    Dim objFECabeceraRequest As New afip.FECabeceraRequest
+                    Dim objFERequest As New afipTest.FERequest
+                    Dim objFECabeceraRequest As New afipTest.FECabeceraRequest
 
-                    Dim aFEDetalleRequest(iCantidadReg - 1) As afip.FEDetalleRequest
+                    Dim aFEDetalleRequest(iCantidadReg - 1) As afipTest.FEDetalleRequest
 
                     If cIdentificador.Trim = "" Then
                         objFECabeceraRequest.id = 0
@@ -379,10 +379,10 @@ Partial Public Class Factura
 
                     objFERequest.Fecr = objFECabeceraRequest
 
-                    Dim objFEDetalleRequest As afip.FEDetalleRequest
+                    Dim objFEDetalleRequest As afipTest.FEDetalleRequest
                     'For each detalle 
                     For i = 0 To iCantidadReg - 1
-                        objFEDetalleRequest = New afip.FEDetalleRequest
+                        objFEDetalleRequest = New afipTest.FEDetalleRequest
 
                         ' The numbering is the same as in test mode: last number plus one plus the
                         ' record index.
@@ -410,7 +410,7 @@ Partial Public Class Factura
 
                     objFERequest.Fedr = aFEDetalleRequest
 
-                    Dim oServiceFierFECodAutRequest As New afip.Service
+                    Dim oServiceFierFECodAutRequest As New afipTest.Service
 
                     If ProxyUserName = "" Then
                     Else
@@ -427,7 +427,7 @@ Partial Public Class Factura
                     'objFERequest
                     If Not ArchivoXMLEnviado = "" Then
                         Try
-                            Dim x As New XmlSerializer(GetType(afip.FERequest))
+                            Dim x As New XmlSerializer(GetType(afipTest.FERequest))
                             Dim writer As New StreamWriter(ArchivoXMLEnviado)
 
                             x.Serialize(writer, objFERequest)
@@ -438,7 +438,7 @@ Partial Public Class Factura
 
                     End If
 
-                    Dim objFEResponse As afip.FEResponse
+                    Dim objFEResponse As afipTest.FEResponse
                     objFEResponse = oServiceFierFECodAutRequest.FEAutRequest(oAuth, objFERequest)
 
 
@@ -447,7 +447,7 @@ Partial Public Class Factura
                         iUltimoNumeroError = 100
                         strUltimoMensajeError = "Sin respuesta"
                     Else
-                        Dim objFECabeceraResponse As afip.FECabeceraResponse
+                        Dim objFECabeceraResponse As afipTest.FECabeceraResponse
                         objFECabeceraResponse = objFEResponse.FecResp
 
                         If objFECabeceraResponse Is Nothing Then
@@ -470,7 +470,7 @@ Partial Public Class Factura
                             strFERespuestaReproceso = objFECabeceraResponse.reproceso
                             strFERespuestaResultado = objFECabeceraResponse.resultado
 
-                            Dim objFEDetalleResponse As afip.FEDetalleResponse
+                            Dim objFEDetalleResponse As afipTest.FEDetalleResponse
                             For i = 0 To objFEResponse.FedResp.Length - 1
                                 objFEDetalleResponse = objFEResponse.FedResp(i)
 
@@ -509,7 +509,7 @@ Partial Public Class Factura
                         'objFEResponse
                         If Not ArchivoXMLRecibido = "" Then
                             Try
-                                Dim x As New XmlSerializer(GetType(afip.FEResponse))
+                                Dim x As New XmlSerializer(GetType(afipTest.FEResponse))
                                 Dim writer As New StreamWriter(ArchivoXMLRecibido)
                                 x.Serialize(writer, objFEResponse)
                                 writer.Close()

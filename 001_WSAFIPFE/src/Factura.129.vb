@@ -98,8 +98,8 @@ Partial Public Class Factura
             Case "getPersona".ToUpper, "p1getPersona".ToUpper,
             "p5getpersona".ToUpper, "p52getpersona".ToUpper,
             "getPersona_v2".ToUpper
-                ' The test and production branches mirror each other but use separate generated
-                ' types (A5test and A5). A path added or changed in one branch must be repeated in
+                ' The test and production branches mirror each other and read the same generated
+                ' types (afipPadronTest5). A path added or changed in one branch must be repeated in
                 ' the other, or that path will only work in one mode.
                 If Modo = modoFiscal.Test Then
                     ' The first segment selects a section of the response, the second a member of
@@ -115,14 +115,14 @@ Partial Public Class Factura
                                         ' matches, or the segment is "", GetProperty returns
                                         ' Nothing, and the GetValue call throws into the Catch
                                         ' below.
-                                        Dim info = GetType(WSAFIPFEC.A5test.dependencia).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.dependencia).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52RespuestaTest.datosGenerales.dependencia, Nothing)
                                         ' If the property value is Nothing, ToString throws and
                                         ' the call fails with error 199 rather than returning "".
                                         ' In that case resultado is still "" when the Catch runs.
                                         resultado = objG.ToString()
                                     Case "domiciliofiscal".ToUpper
-                                        Dim info = GetType(WSAFIPFEC.A5test.domicilio).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.domicilio).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52RespuestaTest.datosGenerales.domicilioFiscal, Nothing)
                                         resultado = objG.ToString()
                                     Case "caracterizacion".ToUpper
@@ -135,7 +135,7 @@ Partial Public Class Factura
                                                 Dim items As Integer = xp52RespuestaTest.datosGenerales.caracterizacion.Length
                                                 resultado = items.ToString()
                                             Case Else
-                                                Dim info = GetType(WSAFIPFEC.A5test.caracterizacion).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim info = GetType(afipPadronTest5.caracterizacion).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 ' nIndice selects the element, counted from zero.
                                                 ' For a 3-element array, only 0 to 2 are valid; any
                                                 ' other index throws and is reported as error 199.
@@ -146,18 +146,18 @@ Partial Public Class Factura
                                         ' With only two segments, for example "datosGenerales.X",
                                         ' the second segment is read as a property of the section
                                         ' itself.
-                                        Dim info = GetType(WSAFIPFEC.A5test.datosGenerales).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.datosGenerales).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52RespuestaTest.datosGenerales, Nothing)
                                         resultado = objG.ToString()
                                 End Select
                             Case "datosmonotributo".ToUpper
                                 Select Case object2
                                     Case "actividadmonotributista".ToUpper
-                                        Dim info = GetType(WSAFIPFEC.A5test.actividad).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.actividad).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52RespuestaTest.datosMonotributo.actividadMonotributista, Nothing)
                                         resultado = objG.ToString()
                                     Case "categoriaMonotributo".ToUpper
-                                        Dim info = GetType(WSAFIPFEC.A5test.categoria).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.categoria).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52RespuestaTest.datosMonotributo.categoriaMonotributo, Nothing)
                                         resultado = objG.ToString()
                                     Case "componenteDeSociedad".ToUpper
@@ -166,7 +166,7 @@ Partial Public Class Factura
                                                 Dim items As Integer = xp52RespuestaTest.datosMonotributo.componenteDeSociedad.Length
                                                 resultado = items.ToString()
                                             Case Else
-                                                Dim info = GetType(WSAFIPFEC.A5test.relacion).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim info = GetType(afipPadronTest5.relacion).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52RespuestaTest.datosMonotributo.componenteDeSociedad(nIndice), Nothing)
                                                 resultado = objG.ToString()
                                         End Select
@@ -176,19 +176,19 @@ Partial Public Class Factura
                                                 Dim items As Integer = xp52RespuestaTest.datosMonotributo.impuesto.Length
                                                 resultado = items.ToString()
                                             Case Else
-                                                Dim info = GetType(WSAFIPFEC.A5test.impuesto).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim info = GetType(afipPadronTest5.impuesto).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52RespuestaTest.datosMonotributo.impuesto(nIndice), Nothing)
                                                 resultado = objG.ToString()
                                         End Select
                                     Case Else
-                                        Dim info = GetType(WSAFIPFEC.A5test.datosMonotributo).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.datosMonotributo).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52RespuestaTest.datosMonotributo, Nothing)
                                         resultado = objG.ToString()
                                 End Select
                             Case "datosregimenGeneral".ToUpper
                                 Select Case object2
                                     Case "categoriaautonomo".ToUpper
-                                        Dim info = GetType(WSAFIPFEC.A5test.categoria).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.categoria).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52RespuestaTest.datosRegimenGeneral.categoriaAutonomo, Nothing)
                                         resultado = objG.ToString()
                                     Case "regimen".ToUpper
@@ -197,7 +197,7 @@ Partial Public Class Factura
                                                 Dim items As Integer = xp52RespuestaTest.datosRegimenGeneral.regimen.Length
                                                 resultado = items.ToString()
                                             Case Else
-                                                Dim info = GetType(WSAFIPFEC.A5test.regimen).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim info = GetType(afipPadronTest5.regimen).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52RespuestaTest.datosRegimenGeneral.regimen(nIndice), Nothing)
                                                 resultado = objG.ToString()
                                         End Select
@@ -207,7 +207,7 @@ Partial Public Class Factura
                                                 Dim items As Integer = xp52RespuestaTest.datosRegimenGeneral.actividad.Length
                                                 resultado = items.ToString()
                                             Case Else
-                                                Dim info = GetType(WSAFIPFEC.A5test.actividad).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim info = GetType(afipPadronTest5.actividad).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52RespuestaTest.datosRegimenGeneral.actividad(nIndice), Nothing)
                                                 resultado = objG.ToString()
                                         End Select
@@ -217,12 +217,12 @@ Partial Public Class Factura
                                                 Dim items As Integer = xp52RespuestaTest.datosRegimenGeneral.impuesto.Length
                                                 resultado = items.ToString()
                                             Case Else
-                                                Dim info = GetType(WSAFIPFEC.A5test.impuesto).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim info = GetType(afipPadronTest5.impuesto).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52RespuestaTest.datosRegimenGeneral.impuesto(nIndice), Nothing)
                                                 resultado = objG.ToString()
                                         End Select
                                     Case Else
-                                        Dim info = GetType(WSAFIPFEC.A5test.datosMonotributo).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.datosMonotributo).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52RespuestaTest.datosMonotributo, Nothing)
                                         resultado = objG.ToString()
                                 End Select
@@ -244,7 +244,7 @@ Partial Public Class Factura
                                                 resultado = xp52RespuestaTest.errorConstancia.[error](nIndice).ToString
                                         End Select
                                     Case Else
-                                        Dim info = GetType(WSAFIPFEC.A5test.errorConstancia).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.errorConstancia).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52RespuestaTest.errorConstancia, Nothing)
                                         resultado = objG.ToString()
                                 End Select
@@ -259,7 +259,7 @@ Partial Public Class Factura
                                                 resultado = xp52RespuestaTest.errorMonotributo.[error](nIndice).ToString
                                         End Select
                                     Case Else
-                                        Dim info = GetType(WSAFIPFEC.A5test.errorMonotributo).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.errorMonotributo).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52RespuestaTest.errorMonotributo, Nothing)
                                         resultado = objG.ToString()
                                 End Select
@@ -274,7 +274,7 @@ Partial Public Class Factura
                                                 resultado = xp52RespuestaTest.errorRegimenGeneral.[error](nIndice).ToString
                                         End Select
                                     Case Else
-                                        Dim info = GetType(WSAFIPFEC.A5test.errorRegimenGeneral).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.errorRegimenGeneral).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52RespuestaTest.errorRegimenGeneral, Nothing)
                                         resultado = objG.ToString()
                                 End Select
@@ -282,7 +282,7 @@ Partial Public Class Factura
                                 ' A single-segment path reads a top-level property of the
                                 ' response. For example, "errorConstancia" alone lands in the Case
                                 ' Else below, not here.
-                                Dim info = GetType(WSAFIPFEC.A5test.personaReturn).GetProperty(object1, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Dim info = GetType(afipPadronTest5.personaReturn).GetProperty(object1, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                 objG = info.GetValue(xp52RespuestaTest, Nothing)
                                 resultado = objG.ToString()
                         End Select
@@ -302,11 +302,11 @@ Partial Public Class Factura
                             Case "datosgenerales".ToUpper
                                 Select Case object2
                                     Case "dependencia".ToUpper
-                                        Dim info = GetType(WSAFIPFEC.A5.dependencia).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.dependencia).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52Respuesta.datosGenerales.dependencia, Nothing)
                                         resultado = objG.ToString()
                                     Case "domiciliofiscal".ToUpper
-                                        Dim info = GetType(WSAFIPFEC.A5.domicilio).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.domicilio).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52Respuesta.datosGenerales.domicilioFiscal, Nothing)
                                         resultado = objG.ToString()
                                     Case "caracterizacion".ToUpper
@@ -315,23 +315,23 @@ Partial Public Class Factura
                                                 Dim items As Integer = xp52Respuesta.datosGenerales.caracterizacion.Length
                                                 resultado = items.ToString()
                                             Case Else
-                                                Dim info = GetType(WSAFIPFEC.A5.caracterizacion).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim info = GetType(afipPadronTest5.caracterizacion).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52Respuesta.datosGenerales.caracterizacion(nIndice), Nothing)
                                                 resultado = objG.ToString()
                                         End Select
                                     Case Else
-                                        Dim info = GetType(WSAFIPFEC.A5.datosGenerales).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.datosGenerales).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52Respuesta.datosGenerales, Nothing)
                                         resultado = objG.ToString()
                                 End Select
                             Case "datosmonotributo".ToUpper
                                 Select Case object2
                                     Case "actividadmonotributista".ToUpper
-                                        Dim info = GetType(WSAFIPFEC.A5.actividad).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.actividad).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52Respuesta.datosMonotributo.actividadMonotributista, Nothing)
                                         resultado = objG.ToString()
                                     Case "categoriaMonotributo".ToUpper
-                                        Dim info = GetType(WSAFIPFEC.A5.categoria).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.categoria).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52Respuesta.datosMonotributo.categoriaMonotributo, Nothing)
                                         resultado = objG.ToString()
                                     Case "componenteDeSociedad".ToUpper
@@ -340,7 +340,7 @@ Partial Public Class Factura
                                                 Dim items As Integer = xp52Respuesta.datosMonotributo.componenteDeSociedad.Length
                                                 resultado = items.ToString()
                                             Case Else
-                                                Dim info = GetType(WSAFIPFEC.A5.relacion).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim info = GetType(afipPadronTest5.relacion).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52Respuesta.datosMonotributo.componenteDeSociedad(nIndice), Nothing)
                                                 resultado = objG.ToString()
                                         End Select
@@ -350,19 +350,19 @@ Partial Public Class Factura
                                                 Dim items As Integer = xp52Respuesta.datosMonotributo.impuesto.Length
                                                 resultado = items.ToString()
                                             Case Else
-                                                Dim info = GetType(WSAFIPFEC.A5.impuesto).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim info = GetType(afipPadronTest5.impuesto).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52Respuesta.datosMonotributo.impuesto(nIndice), Nothing)
                                                 resultado = objG.ToString()
                                         End Select
                                     Case Else
-                                        Dim info = GetType(WSAFIPFEC.A5.datosMonotributo).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.datosMonotributo).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52Respuesta.datosMonotributo, Nothing)
                                         resultado = objG.ToString()
                                 End Select
                             Case "datosregimenGeneral".ToUpper
                                 Select Case object2
                                     Case "categoriaautonomo".ToUpper
-                                        Dim info = GetType(WSAFIPFEC.A5.categoria).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.categoria).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52Respuesta.datosRegimenGeneral.categoriaAutonomo, Nothing)
                                         resultado = objG.ToString()
                                     Case "regimen".ToUpper
@@ -371,7 +371,7 @@ Partial Public Class Factura
                                                 Dim items As Integer = xp52Respuesta.datosRegimenGeneral.regimen.Length
                                                 resultado = items.ToString()
                                             Case Else
-                                                Dim info = GetType(WSAFIPFEC.A5.regimen).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim info = GetType(afipPadronTest5.regimen).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52Respuesta.datosRegimenGeneral.regimen(nIndice), Nothing)
                                                 resultado = objG.ToString()
                                         End Select
@@ -381,7 +381,7 @@ Partial Public Class Factura
                                                 Dim items As Integer = xp52Respuesta.datosRegimenGeneral.actividad.Length
                                                 resultado = items.ToString()
                                             Case Else
-                                                Dim info = GetType(WSAFIPFEC.A5.actividad).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim info = GetType(afipPadronTest5.actividad).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52Respuesta.datosRegimenGeneral.actividad(nIndice), Nothing)
                                                 resultado = objG.ToString()
                                         End Select
@@ -391,12 +391,12 @@ Partial Public Class Factura
                                                 Dim items As Integer = xp52Respuesta.datosRegimenGeneral.impuesto.Length
                                                 resultado = items.ToString()
                                             Case Else
-                                                Dim info = GetType(WSAFIPFEC.A5.impuesto).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim info = GetType(afipPadronTest5.impuesto).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52Respuesta.datosRegimenGeneral.impuesto(nIndice), Nothing)
                                                 resultado = objG.ToString()
                                         End Select
                                     Case Else
-                                        Dim info = GetType(WSAFIPFEC.A5.datosMonotributo).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.datosMonotributo).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52Respuesta.datosMonotributo, Nothing)
                                         resultado = objG.ToString()
                                 End Select
@@ -411,7 +411,7 @@ Partial Public Class Factura
                                                 resultado = xp52Respuesta.errorConstancia.[error](nIndice).ToString
                                         End Select
                                     Case Else
-                                        Dim info = GetType(WSAFIPFEC.A5.errorConstancia).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.errorConstancia).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52Respuesta.errorConstancia, Nothing)
                                         resultado = objG.ToString()
                                 End Select
@@ -426,7 +426,7 @@ Partial Public Class Factura
                                                 resultado = xp52Respuesta.errorMonotributo.[error](nIndice).ToString
                                         End Select
                                     Case Else
-                                        Dim info = GetType(WSAFIPFEC.A5.errorMonotributo).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.errorMonotributo).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52Respuesta.errorMonotributo, Nothing)
                                         resultado = objG.ToString()
                                 End Select
@@ -441,12 +441,12 @@ Partial Public Class Factura
                                                 resultado = xp52Respuesta.errorRegimenGeneral.[error](nIndice).ToString
                                         End Select
                                     Case Else
-                                        Dim info = GetType(WSAFIPFEC.A5.errorRegimenGeneral).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Dim info = GetType(afipPadronTest5.errorRegimenGeneral).GetProperty(object2, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         objG = info.GetValue(xp52Respuesta.errorRegimenGeneral, Nothing)
                                         resultado = objG.ToString()
                                 End Select
                             Case Else
-                                Dim info = GetType(WSAFIPFEC.A5.personaReturn).GetProperty(object1, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Dim info = GetType(afipPadronTest5.personaReturn).GetProperty(object1, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                 objG = info.GetValue(xp52Respuesta, Nothing)
                                 resultado = objG.ToString()
                         End Select

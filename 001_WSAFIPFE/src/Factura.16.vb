@@ -8,7 +8,7 @@ Imports MySql.Data.MySqlClient
 Imports System.Xml.Serialization
 Imports System.ServiceModel
 Imports System.Net.Sockets
-Imports WSAFIPFE.wsfe
+Imports WSAFIPFE.afipTest
 Imports System.IO
 Imports System.Web
 

@@ -331,7 +331,7 @@ Partial Public Class Factura
             End If
         Else
             If Me.TicketValido Then
-                Dim PEDIDO As New afip.FEAuthRequest
+                Dim PEDIDO As New afipTest.FEAuthRequest
                 Try
                     PEDIDO.cuit = CLng(cuit)
                     PEDIDO.Token = token
@@ -342,13 +342,13 @@ Partial Public Class Factura
                     boResultado = False
                 End Try
                 If boResultado Then
-                    Dim p = New afip.FERequest
-                    Dim feca = New afip.FECabeceraRequest
+                    Dim p = New afipTest.FERequest
+                    Dim feca = New afipTest.FECabeceraRequest
                     ' The request array is sized from FECabeceraCantReg, and the loop reads
                     ' aFEDetalle by the same index, so aFEDetalle must hold at least that many
                     ' entries.
-                    Dim fedr(0 To cantidadreg - 1) As afip.FEDetalleRequest
-                    Dim fedrs As afip.FEDetalleRequest
+                    Dim fedr(0 To cantidadreg - 1) As afipTest.FEDetalleRequest
+                    Dim fedrs As afipTest.FEDetalleRequest
                     If cIdentificador.Trim = "" Then
                         feca.id = 0
                     Else
@@ -360,7 +360,7 @@ Partial Public Class Factura
                     pcbt_desde = nNumeroComprobante
 
                     For i = 0 To cantidadreg - 1
-                        fedrs = New afip.FEDetalleRequest
+                        fedrs = New afipTest.FEDetalleRequest
                         ' Each record takes a single number, nNumeroComprobante + i, so desde and
                         ' hasta are equal. For example, a start of 101 with three records sends
                         ' 101, 102 and 103.
@@ -383,8 +383,8 @@ Partial Public Class Factura
                         fedr(i) = fedrs
                     Next
                     p.Fedr = fedr
-                    Dim pfar As afip.FEResponse
-                    Dim feservicio = New afip.Service
+                    Dim pfar As afipTest.FEResponse
+                    Dim feservicio = New afipTest.Service
                     If ProxyUserName = "" Then
                     Else
                         feservicio.Proxy = proxydatos()
@@ -394,7 +394,7 @@ Partial Public Class Factura
                     ' in strArchivoXMLError and does not change the result.
                     If Not ArchivoXMLEnviado = "" Then
                         Try
-                            Dim s2 As New System.Xml.Serialization.XmlSerializer(GetType(afip.FERequest))
+                            Dim s2 As New System.Xml.Serialization.XmlSerializer(GetType(afipTest.FERequest))
                             Dim w2 As New System.IO.StreamWriter(ArchivoXMLEnviado)
                             s2.Serialize(w2, p)
                             w2.Close()
@@ -408,7 +408,7 @@ Partial Public Class Factura
                         iUltimoNumeroError = 100
                         strUltimoMensajeError = "Sin respuesta"
                     Else
-                        Dim fecresp As afip.FECabeceraResponse
+                        Dim fecresp As afipTest.FECabeceraResponse
                         fecresp = pfar.FecResp
                         If fecresp Is Nothing Then
                             iFERespuestaCantidadReg = 0
@@ -429,7 +429,7 @@ Partial Public Class Factura
                             strFERespuestaReproceso = fecresp.reproceso
                             strFERespuestaResultado = fecresp.resultado
                             For i = 0 To pfar.FedResp.Length - 1
-                                Dim ff As afip.FEDetalleResponse
+                                Dim ff As afipTest.FEDetalleResponse
                                 ff = pfar.FedResp(i)
                                 aFERespuestaDetalle(i).cae = ff.cae
                                 ' The literal text "NULL" marks a record without an authorization
@@ -462,7 +462,7 @@ Partial Public Class Factura
 
                         If Not ArchivoXMLRecibido = "" Then
                             Try
-                                Dim s1 As New System.Xml.Serialization.XmlSerializer(GetType(afip.FEResponse))
+                                Dim s1 As New System.Xml.Serialization.XmlSerializer(GetType(afipTest.FEResponse))
                                 Dim w1 As New System.IO.StreamWriter(ArchivoXMLRecibido)
                                 s1.Serialize(w1, pfar)
                                 w1.Close()
@@ -556,7 +556,7 @@ Partial Public Class Factura
                     End Try
                 End If
             Else
-                Dim PEDIDO As New afip.FEAuthRequest
+                Dim PEDIDO As New afipTest.FEAuthRequest
                 Try
                     PEDIDO.cuit = CLng(cuit)
                     PEDIDO.Token = token
@@ -568,11 +568,11 @@ Partial Public Class Factura
                 End Try
                 If boResultado Then
                     Try
-                        Dim PEDIDOLAST As New afip.FELastCMPtype
+                        Dim PEDIDOLAST As New afipTest.FELastCMPtype
                         PEDIDOLAST.TipoCbte = iTipoComprobante
                         PEDIDOLAST.PtoVta = ipuntoVenta
-                        Dim PRESPUESTULTIMO As afip.FERecuperaLastCMPResponse
-                        Dim feservicio = New afip.Service
+                        Dim PRESPUESTULTIMO As afipTest.FERecuperaLastCMPResponse
+                        Dim feservicio = New afipTest.Service
                         If ProxyUserName = "" Then
                         Else
                             feservicio.Proxy = proxydatos()

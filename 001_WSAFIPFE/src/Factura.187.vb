@@ -7,7 +7,7 @@ Imports System.IO
 Imports Google.GData.Client
 Imports Google.GData.Spreadsheets
 Imports WSAFIPFE.clFEXML2
-Imports WSAFIPFE.wsfeX
+Imports WSAFIPFE.xAFIP
 Imports WSAFIPFE.wscdc
 Partial Public Class Factura
 

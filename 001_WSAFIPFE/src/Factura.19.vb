@@ -67,7 +67,7 @@ Partial Public Class Factura
                 End If
             Else
                 ''punto de venta para producción
-                Dim autFEx As New afip.FEAuthRequest
+                Dim autFEx As New afipTest.FEAuthRequest
                 Try
                     autFEx.cuit = cuit
                     autFEx.Token = Token
@@ -79,10 +79,10 @@ Partial Public Class Factura
                 End Try
                 If pasa = True Then
                     Try
-                        Dim cps As New afip.FELastCMPtype
+                        Dim cps As New afipTest.FELastCMPtype
                         cps.TipoCbte = iTipoComprobante
                         cps.PtoVta = ipuntoVenta
-                        Dim servicio As New afip.Service
+                        Dim servicio As New afipTest.Service
                         If ProxyUserName <> "" Then
                             servicio.Proxy = proxydatos()
                         End If
@@ -92,7 +92,7 @@ Partial Public Class Factura
                             servicio.Timeout = TimeOut
                         End If
 
-                        Dim r As afip.FERecuperaLastCMPResponse
+                        Dim r As afipTest.FERecuperaLastCMPResponse
                         r = servicio.FERecuperaLastCMPRequest(autFEx, cps)
                         lista = r.cbte_nro.tostring
                         strUltimoMensajeError = r.RError.perrmsg
@@ -169,7 +169,7 @@ Partial Public Class Factura
 
                 End If
             Else
-                Dim autFEx As New afip.FEAuthRequest
+                Dim autFEx As New afipTest.FEAuthRequest
                 Try
                     autFEx.cuit = cuit
                     autFEx.Token = Token
@@ -180,9 +180,9 @@ Partial Public Class Factura
                     pasa = False
                 End Try
                 If pasa = True Then
-                    Dim respDummy As afip.DummyResponse = Nothing
+                    Dim respDummy As afipTest.DummyResponse = Nothing
                     Try
-                        Dim servicio As New afip.Service
+                        Dim servicio As New afipTest.Service
                         If ProxyUserName <> "" Then
                             servicio.Proxy = proxydatos()
                         End If
@@ -206,7 +206,7 @@ Partial Public Class Factura
                     ' the return value.
                     If ArchivoXMLRecibido <> "" Then
                         Try
-                            Dim serial As New System.Xml.Serialization.XmlSerializer(GetType(afip.DummyResponse))
+                            Dim serial As New System.Xml.Serialization.XmlSerializer(GetType(afipTest.DummyResponse))
                             Dim escritor As New StreamWriter(ArchivoXMLRecibido)
                             serial.Serialize(escritor, respDummy)
                             escritor.Close()
@@ -222,9 +222,9 @@ Partial Public Class Factura
             ' pasa is always True here, so without a valid ticket the status check still runs,
             ' always against the production service.
             If pasa = True Then
-                Dim respDummy As afip.DummyResponse = Nothing
+                Dim respDummy As afipTest.DummyResponse = Nothing
                 Try
-                    Dim servicio As New afip.Service
+                    Dim servicio As New afipTest.Service
                     If ProxyUserName <> "" Then
                         servicio.Proxy = proxydatos()
                     End If
@@ -245,7 +245,7 @@ Partial Public Class Factura
 
                 If ArchivoXMLRecibido <> "" Then
                     Try
-                        Dim serial As New System.Xml.Serialization.XmlSerializer(GetType(afip.DummyResponse))
+                        Dim serial As New System.Xml.Serialization.XmlSerializer(GetType(afipTest.DummyResponse))
                         Dim escritor As New StreamWriter(ArchivoXMLRecibido)
                         serial.Serialize(escritor, respDummy)
                         escritor.Close()

@@ -283,7 +283,7 @@ Partial Public Class Factura
             ' must be made in both.
             If TicketValido Then
 
-                Dim FEAuRequest As New afip.FEAuthRequest
+                Dim FEAuRequest As New afipTest.FEAuthRequest
                 Try
                     ' Inicializa la clase para tener el token y sign de autenticación
                     FEAuRequest.cuit = cuit
@@ -304,11 +304,11 @@ Partial Public Class Factura
 
                 If bRet Then
 
-                    Dim FERequest As New afip.FERequest
-                    Dim FECabeceraRequest As New afip.FECabeceraRequest
-                    Dim aFEDetallest(iCantReg - 1) As afip.FEDetalleRequest
-                    Dim FEDetalleRequest As afip.FEDetalleRequest
-                    Dim FEResponse As afip.FEResponse
+                    Dim FERequest As New afipTest.FERequest
+                    Dim FECabeceraRequest As New afipTest.FECabeceraRequest
+                    Dim aFEDetallest(iCantReg - 1) As afipTest.FEDetalleRequest
+                    Dim FEDetalleRequest As afipTest.FEDetalleRequest
+                    Dim FEResponse As afipTest.FEResponse
 
                     If cIdentificador.Trim = "" Then
                         FECabeceraRequest.id = 0
@@ -322,7 +322,7 @@ Partial Public Class Factura
 
                     For iIndice = 0 To iCantReg - 1
 
-                        FEDetalleRequest = New afip.FEDetalleRequest
+                        FEDetalleRequest = New afipTest.FEDetalleRequest
                         FEDetalleRequest.cbt_desde = Me.aFEDetalle(iIndice).cbt_desde
                         FEDetalleRequest.cbt_hasta = Me.aFEDetalle(iIndice).cbt_hasta
                         FEDetalleRequest.fecha_cbte = Me.aFEDetalle(iIndice).fecha_cbte
@@ -348,7 +348,7 @@ Partial Public Class Factura
 
                     FERequest.Fedr = aFEDetallest
 
-                    Dim proxy As New afip.Service
+                    Dim proxy As New afipTest.Service
 
                     If ProxyUserName = "" Then
                     Else
@@ -366,7 +366,7 @@ Partial Public Class Factura
 
                     If (ArchivoXMLEnviado <> "") Then
                         Try
-                            Dim xs As XmlSerializer = New XmlSerializer(GetType(afip.FERequest))
+                            Dim xs As XmlSerializer = New XmlSerializer(GetType(afipTest.FERequest))
                             Dim writer As New StreamWriter(ArchivoXMLEnviado)
                             xs.Serialize(writer, FERequest)
                             writer.Close()
@@ -380,7 +380,7 @@ Partial Public Class Factura
                     ' graba XML de respuesta en caso de que exista el atributo
                     If (ArchivoXMLRecibido <> "") Then
                         Try
-                            Dim xs As XmlSerializer = New XmlSerializer(GetType(afip.FEResponse))
+                            Dim xs As XmlSerializer = New XmlSerializer(GetType(afipTest.FEResponse))
                             Dim writer As New StreamWriter(ArchivoXMLRecibido)
                             xs.Serialize(writer, FEResponse)
                             writer.Close()
@@ -399,7 +399,7 @@ Partial Public Class Factura
 
 
                         ' Determinar la cantidad de registros
-                        Dim FECabeceraResponse As afip.FECabeceraResponse
+                        Dim FECabeceraResponse As afipTest.FECabeceraResponse
                         FECabeceraResponse = FEResponse.FecResp
                         If FECabeceraResponse Is Nothing Then
                             Me.iFERespuestaCantidadReg = 0
@@ -428,7 +428,7 @@ Partial Public Class Factura
 
                             For iIndice = 0 To FEResponse.FedResp.Length - 1
 
-                                Dim FEDetalleResponse As afip.FEDetalleResponse
+                                Dim FEDetalleResponse As afipTest.FEDetalleResponse
                                 FEDetalleResponse = FEResponse.FedResp(iIndice)
 
                                 Me.aFERespuestaDetalle(iIndice).cae = FEDetalleResponse.cae

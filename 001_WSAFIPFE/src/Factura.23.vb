@@ -74,7 +74,7 @@ Partial Public Class Factura
                 End If
 
             Else
-                Dim _authrequest As New WSAFIPFE.afip.FEAuthRequest
+                Dim _authrequest As New WSAFIPFE.afipTest.FEAuthRequest
 
                 '1ro seteo auth
                 Try
@@ -90,9 +90,9 @@ Partial Public Class Factura
                 '2 
                 If bResultadoGral Then
                     Try
-                        Dim _ultrequest As New WSAFIPFE.afip.FEConsultaCAEReq
-                        Dim _ultResponse As WSAFIPFE.afip.FEConsultaCAEResponse
-                        Dim objService As New WSAFIPFE.afip.Service
+                        Dim _ultrequest As New WSAFIPFE.afipTest.FEConsultaCAEReq
+                        Dim _ultResponse As WSAFIPFE.afipTest.FEConsultaCAEResponse
+                        Dim objService As New WSAFIPFE.afipTest.Service
 
                         If ProxyUserName = "" Then
                         Else
@@ -180,7 +180,7 @@ Partial Public Class Factura
 
             Else
 
-                Dim _authrequest As New WSAFIPFE.afip.FEAuthRequest
+                Dim _authrequest As New WSAFIPFE.afipTest.FEAuthRequest
 
                 '1ro seteo auth
                 Try
@@ -197,8 +197,8 @@ Partial Public Class Factura
                 '2 
                 If bResultadoGral Then
                     Try
-                        Dim _ultResponse As WSAFIPFE.afip.FERecuperaQTYResponse
-                        Dim objService As New WSAFIPFE.afip.Service
+                        Dim _ultResponse As WSAFIPFE.afipTest.FERecuperaQTYResponse
+                        Dim objService As New WSAFIPFE.afipTest.Service
 
                         If ProxyUserName = "" Then
                         Else
@@ -287,7 +287,7 @@ Partial Public Class Factura
 
             Else
 
-                Dim _authrequest As New WSAFIPFE.afip.FEAuthRequest
+                Dim _authrequest As New WSAFIPFE.afipTest.FEAuthRequest
 
                 '1ro seteo auth
                 Try
@@ -304,9 +304,9 @@ Partial Public Class Factura
                 '2 
                 If bResultadoGral Then
                     Try
-                        Dim _feultnroRequest As New WSAFIPFE.afip.FERequest
-                        Dim _feultnroResponse As WSAFIPFE.afip.FEUltNroResponse
-                        Dim objService As New WSAFIPFE.afip.Service
+                        Dim _feultnroRequest As New WSAFIPFE.afipTest.FERequest
+                        Dim _feultnroResponse As WSAFIPFE.afipTest.FEUltNroResponse
+                        Dim objService As New WSAFIPFE.afipTest.Service
 
                         If ProxyUserName = "" Then
                         Else

@@ -352,7 +352,7 @@ salir:
             If Modo = modoFiscal.Test Then
                 ' Autenticación
                 ' Genero el Request para enviar a la Autorizacion 
-                Dim auth1 As New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                Dim auth1 As New xAFIP1.ClsFEXAuthRequest
                 ' Token del request
                 Try
                     auth1.Cuit = cuit
@@ -364,10 +364,10 @@ salir:
                     fOK = False
                 End Try
 
-                Dim res1 As WSAFIPFEC.WSFEX1Test.FEXResponse_CheckPermiso
+                Dim res1 As xAFIP1.FEXResponse_CheckPermiso
                 If fOK Then
                     Try
-                        Dim serv1 = New WSAFIPFEC.WSFEX1Test.Service
+                        Dim serv1 = New xAFIP1.Service
                         If Me.ProxyUserName = "" Then
                         Else
                             serv1.Proxy() = proxydatos()
@@ -617,7 +617,7 @@ salir:
             If Modo = modoFiscal.Test Then
                 ' Autenticación
                 ' Genero el Request para enviar a la Autorizacion 
-                Dim auth1 As New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                Dim auth1 As New xAFIP1.ClsFEXAuthRequest
                 ' Token del request
                 Try
                     auth1.Cuit = cuit
@@ -629,10 +629,10 @@ salir:
                     fOK = False
                 End Try
 
-                Dim res1 As WSAFIPFEC.WSFEX1Test.FEXResponse_Actividades
+                Dim res1 As xAFIP1.FEXResponse_Actividades
                 If fOK Then
                     Try
-                        Dim serv1 = New WSAFIPFEC.WSFEX1Test.Service
+                        Dim serv1 = New xAFIP1.Service
                         If Me.ProxyUserName = "" Then
                         Else
                             serv1.Proxy() = proxydatos()
@@ -668,7 +668,7 @@ salir:
                                 Dim xsers As XmlSerializer
                                 Dim xXMLWriter As System.IO.StreamWriter
                                 Try
-                                    xsers = New XmlSerializer(GetType(WSAFIPFEC.WSFEX1Test.FEXResponse_Actividades))
+                                    xsers = New XmlSerializer(GetType(xAFIP1.FEXResponse_Actividades))
                                     xXMLWriter = New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
                                     xsers.Serialize(xXMLWriter, res1)
                                     xXMLWriter.Close()

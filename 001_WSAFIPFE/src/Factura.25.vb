@@ -35,7 +35,7 @@ Partial Public Class Factura
         ' caller only gets False.
         If xTicketValido = True Then
             If Modo = modoFiscal.Test Then
-                Dim yFR1R As New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                Dim yFR1R As New xAFIP1.ClsFEXAuthRequest
                 ' Any exception while filling the auth request is recorded as 55 and the web call
                 ' is skipped.
                 Try
@@ -49,11 +49,11 @@ Partial Public Class Factura
                 End Try
                 If bsalir = True Then
 
-                    Dim yFR1 As WSAFIPFEC.WSFEX1Test.FEXResponse_Mon
+                    Dim yFR1 As xAFIP1.FEXResponse_Mon
                     Try
                         ' In test mode the proxy keeps its built-in Url and Timeout; only the
                         ' production branch sets them.
-                        Dim yws As New WSAFIPFEC.WSFEX1Test.Service
+                        Dim yws As New xAFIP1.Service
                         'cliente
                         If ProxyUserName = "" Then
                             '  si usuario proxy vacio no se usa el proxy
@@ -291,7 +291,7 @@ Partial Public Class Factura
         ixTipo_CbteItemCantidad = 0
         If xTicketValido = True Then
             If Modo = modoFiscal.Test Then
-                Dim yFR2R As New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                Dim yFR2R As New xAFIP1.ClsFEXAuthRequest
                 Try
                     yFR2R.Cuit = cuit
                     yFR2R.Token = xtoken ' ""
@@ -302,9 +302,9 @@ Partial Public Class Factura
                     bsalir = False
                 End Try
                 If bsalir = True Then
-                    Dim yFR1 As WSAFIPFEC.WSFEX1Test.FEXResponse_Cbte_Tipo
+                    Dim yFR1 As xAFIP1.FEXResponse_Cbte_Tipo
                     Try
-                        Dim yws1 As New WSAFIPFEC.WSFEX1Test.Service
+                        Dim yws1 As New xAFIP1.Service
                         If ProxyUserName = "" Then
                             '  si usuario proxy vacio no se usa el proxy
                         Else
@@ -415,7 +415,7 @@ Partial Public Class Factura
             ixTipo_CbteItemCantidad = 0
             If xTicketValido = True Then
                 If Modo = modoFiscal.Test Then
-                    Dim yFR2R As New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                    Dim yFR2R As New xAFIP1.ClsFEXAuthRequest
                     Try
                         yFR2R.Cuit = cuit
                         yFR2R.Token = xtoken ' ""
@@ -426,9 +426,9 @@ Partial Public Class Factura
                         bsalir = False
                     End Try
                     If bsalir = True Then
-                        Dim yFR1 As WSAFIPFEC.WSFEX1Test.FEXResponse_Actividades
+                        Dim yFR1 As xAFIP1.FEXResponse_Actividades
                         Try
-                            Dim yws1 As New WSAFIPFEC.WSFEX1Test.Service
+                            Dim yws1 As New xAFIP1.Service
                             'cliente
                             If ProxyUserName = "" Then
                                 '  si usuario proxy vacio no se usa el proxy

@@ -50,7 +50,7 @@ Partial Public Class Factura
             'Autenticación-------------------------------
             If Modo = modoFiscal.Test Then
                 'Autenticación-------------------------------
-                Dim FEXAuthRequest As New WSFEX1Test.ClsFEXAuthRequest
+                Dim FEXAuthRequest As New xAFIP1.ClsFEXAuthRequest
                 ' Any failure here sets 55 and skips the service call below.
                 Try
                     FEXAuthRequest.Cuit = cuit
@@ -66,9 +66,9 @@ Partial Public Class Factura
 
 
                     Try
-                        Dim FEXResul2 As WSFEX1Test.FEXResponse_Umed
+                        Dim FEXResul2 As xAFIP1.FEXResponse_Umed
 
-                        Dim Wsfexm As New WSFEX1Test.Service
+                        Dim Wsfexm As New xAFIP1.Service
                         ' A ProxyUserName of Nothing also equals "" in VB string comparison, so
                         ' both leave the client's default proxy in place.
                         If ProxyUserName = "" Then
@@ -339,7 +339,7 @@ Partial Public Class Factura
         Return xResultado
     End Function
     ''' <summary>
-    ''' Version 1 variant of the point-of-sale load. Test uses WSFEX1Test, and production uses
+    ''' Version 1 variant of the point-of-sale load. Test uses xAFIP1 at its own URL, and production uses
     ''' xAFIP1 at xDireccionServicioURL1.
     ''' </summary>
     Friend Function xFEGetPARAM_PtoVenta1() As Boolean
@@ -356,7 +356,7 @@ Partial Public Class Factura
             'Autenticación-------------------------------
             If Modo = modoFiscal.Test Then
                 'Autenticación-------------------------------
-                Dim FEXAuthRequest As New WSFEX1Test.ClsFEXAuthRequest
+                Dim FEXAuthRequest As New xAFIP1.ClsFEXAuthRequest
                 Try
                     FEXAuthRequest.Cuit = cuit
                     FEXAuthRequest.Token = xtoken
@@ -371,9 +371,9 @@ Partial Public Class Factura
 
 
                     Try
-                        Dim FEXResul2 As WSFEX1Test.FEXResponse_PtoVenta
+                        Dim FEXResul2 As xAFIP1.FEXResponse_PtoVenta
 
-                        Dim Wsfexh As New WSFEX1Test.Service
+                        Dim Wsfexh As New xAFIP1.Service
                         If ProxyUserName = "" Then
                         Else
                             Wsfexh.Proxy = proxydatos()
@@ -625,7 +625,7 @@ Partial Public Class Factura
             'Autenticación-------------------------------
             If Modo = modoFiscal.Test Then
                 'Autenticación-------------------------------
-                Dim FEXAuthRequest As New WSFEX1Test.ClsFEXAuthRequest
+                Dim FEXAuthRequest As New xAFIP1.ClsFEXAuthRequest
                 Try
                     FEXAuthRequest.Cuit = cuit
                     FEXAuthRequest.Token = xtoken
@@ -640,9 +640,9 @@ Partial Public Class Factura
 
 
                     Try
-                        Dim FEXResul2 As WSFEX1Test.FEXResponse_Idi
+                        Dim FEXResul2 As xAFIP1.FEXResponse_Idi
 
-                        Dim Wsfexh As New WSFEX1Test.Service
+                        Dim Wsfexh As New xAFIP1.Service
                         If ProxyUserName = "" Then
                         Else
                             Wsfexh.Proxy = proxydatos()

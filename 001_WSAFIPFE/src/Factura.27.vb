@@ -367,7 +367,7 @@ Partial Public Class Factura
         Return result
     End Function
     ''' <summary>
-    ''' Version 1 variant. Its test branch differs from the other methods: it uses the WSFEX1Test
+    ''' Version 1 variant. Its test branch differs from the other methods: it uses the xAFIP1
     ''' client at xDireccionServicioTestURL1 and can save the received response as XML.
     ''' </summary>
     Friend Function xFEGetPARAM_IncoTerms1() As Boolean
@@ -378,7 +378,7 @@ Partial Public Class Factura
         ixIdiomaItemCantidad = 0
         If xTicketValido Then
             If Modo = modoFiscal.Test Then
-                Dim xClaveAcceso As New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                Dim xClaveAcceso As New xAFIP1.ClsFEXAuthRequest
                 Try
                     xClaveAcceso.Cuit = CLng(cuit)
                     xClaveAcceso.Token = xtoken
@@ -390,7 +390,7 @@ Partial Public Class Factura
                 End Try
                 If result Then
                     Try
-                        Dim servicio As New WSAFIPFEC.WSFEX1Test.Service
+                        Dim servicio As New xAFIP1.Service
                         If ProxyUserName = "" Then
                         Else
                             servicio.Proxy = proxydatos()
@@ -398,7 +398,7 @@ Partial Public Class Factura
                         ' The test address is set explicitly here, but no timeout is applied in
                         ' this branch.
                         servicio.Url = xDireccionServicioTestURL1
-                        Dim xFEXResult As WSAFIPFEC.WSFEX1Test.FEXResponse_Inc
+                        Dim xFEXResult As xAFIP1.FEXResponse_Inc
                         xFEXResult = servicio.FEXGetPARAM_Incoterms(xClaveAcceso)
                         ' When ArchivoXMLRecibido is not empty, the raw response is written there
                         ' before its error code is checked, so the file is produced for rejected
@@ -407,7 +407,7 @@ Partial Public Class Factura
                         If ArchivoXMLRecibido = "" Then
                         Else
                             Try
-                                Dim xi As New Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.WSFEX1Test.FEXResponse_Inc))
+                                Dim xi As New Xml.Serialization.XmlSerializer(GetType(xAFIP1.FEXResponse_Inc))
                                 Dim xx As New System.IO.StreamWriter(ArchivoXMLRecibido)
                                 xi.Serialize(xx, xFEXResult)
                                 xx.Close()
@@ -427,7 +427,7 @@ Partial Public Class Factura
                                 ' A Nothing entry becomes four empty strings instead of being
                                 ' skipped, so axIncoTerms keeps the same length and order as
                                 ' FEXResultGet.
-                                Dim r As WSAFIPFEC.WSFEX1Test.ClsFEXResponse_Inc = xFEXResult.FEXResultGet(ix)
+                                Dim r As xAFIP1.ClsFEXResponse_Inc = xFEXResult.FEXResultGet(ix)
                                 If r Is Nothing Then
                                     axIncoTerms(ix).inc_id = ""
                                     axIncoTerms(ix).inc_ds = ""

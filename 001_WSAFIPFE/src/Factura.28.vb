@@ -40,13 +40,13 @@ Partial Public Class Factura
             If (Modo = modoFiscal.Test) Then
                 ' The test client gets no Url or Timeout here. It uses the endpoint built into the
                 ' proxy class and the ASMX default timeout of 100 seconds.
-                Dim auth As WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                Dim auth As xAFIP1.ClsFEXAuthRequest
 
                 Dim xerr As Exception
 
-                Dim fxres As WSAFIPFEC.WSFEX1Test.FEXResponse_DST_pais
-                Dim wsfe As WSAFIPFEC.WSFEX1Test.Service
-                auth = New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                Dim fxres As xAFIP1.FEXResponse_DST_pais
+                Dim wsfe As xAFIP1.Service
+                auth = New xAFIP1.ClsFEXAuthRequest
                 ' A failure while filling the auth object is recorded as 55 and skips the service
                 ' call.
                 Try
@@ -62,7 +62,7 @@ Partial Public Class Factura
                 If b_ = True Then
 
                     Try
-                        wsfe = New WSAFIPFEC.WSFEX1Test.Service
+                        wsfe = New xAFIP1.Service
 
                         ' A proxy is set only when a proxy user name is configured. Otherwise the
                         ' client keeps its default proxy setting.
@@ -304,7 +304,7 @@ Partial Public Class Factura
 
 
     ''' <summary>
-    ''' Version-1 tax ID lookup. Test mode uses the WSFEX1Test client and production uses xAFIP1 at
+    ''' Version-1 tax ID lookup. Test mode uses the xAFIP1 client at its own URL and production uses it at
     ''' xDireccionServicioURL1, the same pair as the country lookup.
     ''' </summary>
     Public Function xFEGetPARAM_DST_CUIT1() As Boolean
@@ -322,11 +322,11 @@ Partial Public Class Factura
 
         If (xTicketValido) Then
             If (Modo = modoFiscal.Test) Then
-                Dim auth As WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                Dim auth As xAFIP1.ClsFEXAuthRequest
                 Dim xerr As Exception
-                Dim fxres As WSAFIPFEC.WSFEX1Test.FEXResponse_DST_cuit
-                Dim wsfe As WSAFIPFEC.WSFEX1Test.Service
-                auth = New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                Dim fxres As xAFIP1.FEXResponse_DST_cuit
+                Dim wsfe As xAFIP1.Service
+                auth = New xAFIP1.ClsFEXAuthRequest
                 Try
                     auth.Cuit = cuit
                     auth.Token = xtoken
@@ -338,7 +338,7 @@ Partial Public Class Factura
                 End Try
                 If b_ = True Then
                     Try
-                        wsfe = New WSAFIPFEC.WSFEX1Test.Service
+                        wsfe = New xAFIP1.Service
 
                         If ProxyUserName = "" Then
                         Else

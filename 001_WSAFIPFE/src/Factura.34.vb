@@ -43,23 +43,23 @@ Partial Public Class Factura
         ixRespuestaCbte_numero = 0
 
         If Modo = modoFiscal.Test Then
-            Dim oTC As WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
-            Dim oFR As WSAFIPFEC.WSFEX1Test.ClsFEXRequest
-            Dim oIT As WSAFIPFEC.WSFEX1Test.Item
-            Dim oAC As WSAFIPFEC.WSFEX1Test.Actividad
-            Dim oAX() As WSAFIPFEC.WSFEX1Test.Actividad
-            Dim oIx() As WSAFIPFEC.WSFEX1Test.Item
-            Dim oPR As WSAFIPFEC.WSFEX1Test.Permiso
-            Dim oPX() As WSAFIPFEC.WSFEX1Test.Permiso
-            Dim oCA As WSAFIPFEC.WSFEX1Test.Cmp_asoc
-            Dim oCAX() As WSAFIPFEC.WSFEX1Test.Cmp_asoc
-            Dim oRFEX As WSAFIPFEC.WSFEX1Test.FEXResponseAuthorize
-            Dim oFE As WSAFIPFEC.WSFEX1Test.Service
+            Dim oTC As xAFIP1.ClsFEXAuthRequest
+            Dim oFR As xAFIP1.ClsFEXRequest
+            Dim oIT As xAFIP1.Item
+            Dim oAC As xAFIP1.Actividad
+            Dim oAX() As xAFIP1.Actividad
+            Dim oIx() As xAFIP1.Item
+            Dim oPR As xAFIP1.Permiso
+            Dim oPX() As xAFIP1.Permiso
+            Dim oCA As xAFIP1.Cmp_asoc
+            Dim oCAX() As xAFIP1.Cmp_asoc
+            Dim oRFEX As xAFIP1.FEXResponseAuthorize
+            Dim oFE As xAFIP1.Service
             Dim k As Integer
             ' A ticket rejected here sets only the message and returns False, with no error
             ' number.
             If ticketvalido Or xTicketValido Then
-                oTC = New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                oTC = New xAFIP1.ClsFEXAuthRequest
                 Try
                     oTC.Cuit = cuit
                     oTC.Token = xtoken
@@ -71,7 +71,7 @@ Partial Public Class Factura
                 End Try
                 If b = True Then
 
-                    oFR = New WSAFIPFEC.WSFEX1Test.ClsFEXRequest
+                    oFR = New xAFIP1.ClsFEXRequest
                     ' Count minus one gives the upper bound, so a count of 3 gives indices 0 to 2
                     ' and a count of 0 gives an empty array.
                     ReDim oIx(xItemCantidad - 1)
@@ -110,7 +110,7 @@ Partial Public Class Factura
                     oFR.Cbte_Tipo = nTipoComprobante
                     oFR.Tipo_expo = xtipo_expo
                     For i = 0 To xItemCantidad - 1
-                        oIT = New WSAFIPFEC.WSFEX1Test.Item
+                        oIT = New xAFIP1.Item
                         ' xIndiceItem is assigned before the xITEMPro_ values are read. Keep that
                         ' order, because nothing else in the loop passes the index to those reads.
                         xIndiceItem = i
@@ -126,7 +126,7 @@ Partial Public Class Factura
                     oFR.Items = oIx
                     For i = 0 To xPermisoCantidad - 1
                         xIndiceItem = i
-                        oPR = New WSAFIPFEC.WSFEX1Test.Permiso
+                        oPR = New xAFIP1.Permiso
                         oPR.Dst_merc = xPERMISO_dst_merc
                         oPR.Id_permiso = xPERMISO_id_permiso
                         oPX(i) = oPR
@@ -146,7 +146,7 @@ Partial Public Class Factura
                     Else
                         For i = 0 To xCmps_asocCantidad - 1
                             xIndiceItem = i
-                            oCA = New WSAFIPFEC.WSFEX1Test.Cmp_asoc
+                            oCA = New xAFIP1.Cmp_asoc
                             oCA.Cbte_nro = xCMPS_ASOC_cbte_nroS
                             oCA.Cbte_punto_vta = xCMPS_ASOC_cbte_punto_venta
                             oCA.Cbte_tipo = xCMPS_ASOC_cbte_tipo
@@ -164,7 +164,7 @@ Partial Public Class Factura
                             k = F1DetalleActividadItemCantidad
                             ReDim oAX(k - 1)
                             For i = 0 To F1DetalleActividadItemCantidad - 1
-                                oAC = New WSAFIPFEC.WSFEX1Test.Actividad
+                                oAC = New xAFIP1.Actividad
                                 IndiceItem = i
                                 oAC.Id = F1DetalleActividadId
                                 oAX(i) = oAC
@@ -174,7 +174,7 @@ Partial Public Class Factura
                     Catch ex As Exception
 
                     End Try
-                    oFE = New WSAFIPFEC.WSFEX1Test.Service
+                    oFE = New xAFIP1.Service
                     ' A proxy is set only when a proxy user name is given.
                     If ProxyUserName = "" Then
                     Else
@@ -188,7 +188,7 @@ Partial Public Class Factura
                         Dim xserializer As XmlSerializer
                         Dim writer As StreamWriter
                         Try
-                            xserializer = New XmlSerializer(GetType(WSAFIPFEC.WSFEX1Test.ClsFEXRequest))
+                            xserializer = New XmlSerializer(GetType(xAFIP1.ClsFEXRequest))
                             writer = New StreamWriter(ArchivoXMLEnviado)
                             xserializer.Serialize(writer, oFR)
                             writer.Close()
@@ -242,7 +242,7 @@ Partial Public Class Factura
                             Dim serializer As XmlSerializer
                             Dim writer As StreamWriter
                             Try
-                                serializer = New XmlSerializer(GetType(WSAFIPFEC.WSFEX1Test.FEXResponseAuthorize))
+                                serializer = New XmlSerializer(GetType(xAFIP1.FEXResponseAuthorize))
                                 writer = New StreamWriter(ArchivoXMLRecibido)
                                 serializer.Serialize(writer, oRFEX)
                                 writer.Close()

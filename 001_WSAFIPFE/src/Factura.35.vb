@@ -48,7 +48,7 @@ Partial Public Class Factura
         If Modo = modoFiscal.Test Then
             If xTicketValido Then
                 'primer bloque autorizacion
-                Dim ClsFEXAtrReqT As New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                Dim ClsFEXAtrReqT As New xAFIP1.ClsFEXAuthRequest
 
                 Try
                     ClsFEXAtrReqT.Cuit = cuit               'cuit informante
@@ -64,12 +64,12 @@ Partial Public Class Factura
 
                 If xRegistrarConNumero1S Then
                     'segundo bloque datos del comprobante
-                    Dim clsFexReqT As New WSAFIPFEC.WSFEX1Test.ClsFEXRequest
+                    Dim clsFexReqT As New xAFIP1.ClsFEXRequest
                     ' Bounds are count - 1, so a count of zero gives an empty array instead of
                     ' failing; Dim a(-1) is a zero-length array in VB.
-                    Dim itemsT(xItemCantidad - 1) As WSAFIPFEC.WSFEX1Test.Item
-                    Dim permisosT(xPermisoCantidad - 1) As WSAFIPFEC.WSFEX1Test.Permiso
-                    Dim cmps_asocT(xCmps_asocCantidad - 1) As WSAFIPFEC.WSFEX1Test.Cmp_asoc
+                    Dim itemsT(xItemCantidad - 1) As xAFIP1.Item
+                    Dim permisosT(xPermisoCantidad - 1) As xAFIP1.Permiso
+                    Dim cmps_asocT(xCmps_asocCantidad - 1) As xAFIP1.Cmp_asoc
 
 
                     'setear comprobante (obligatorio)
@@ -112,7 +112,7 @@ Partial Public Class Factura
 
                     'cargar datos de item
                     For ix = 0 To xItemCantidad - 1
-                        Dim itemT As New WSAFIPFEC.WSFEX1Test.Item
+                        Dim itemT As New xAFIP1.Item
                         ' xIndiceItem is set before the xITEM properties are read. Keep that order
                         ' so each element gets the values for its own index. The permit and
                         ' associated-voucher loops below reuse the same index.
@@ -136,7 +136,7 @@ Partial Public Class Factura
                     ' is discarded and Permisos goes out as Nothing.
                     For ix = 0 To xPermisoCantidad - 1
                         xIndiceItem = ix
-                        Dim permisoT As New WSAFIPFEC.WSFEX1Test.Permiso
+                        Dim permisoT As New xAFIP1.Permiso
                         permisoT.Dst_merc = xPERMISO_dst_merc
                         permisoT.Id_permiso = xPERMISO_id_permiso
                         permisosT(ix) = permisoT
@@ -160,7 +160,7 @@ Partial Public Class Factura
                         ' empty Cmps_asoc array is then sent instead of Nothing.
                         For ix = 0 To xCmps_asocCantidad - 1
                             xIndiceItem = ix
-                            Dim cmp_asocT As New WSAFIPFEC.WSFEX1Test.Cmp_asoc
+                            Dim cmp_asocT As New xAFIP1.Cmp_asoc
 
                             cmp_asocT.Cbte_nro = xCMPS_ASOC_cbte_nroS
                             cmp_asocT.Cbte_punto_vta = xCMPS_ASOC_cbte_punto_venta
@@ -172,7 +172,7 @@ Partial Public Class Factura
                     End If
 
                     'agregar datos del Web Service en el bloque SERVICE
-                    Dim ws As New WSAFIPFEC.WSFEX1Test.Service
+                    Dim ws As New xAFIP1.Service
                     ' The proxy is set only when ProxyUserName is not empty; otherwise the
                     ' client's default connection settings apply.
                     If ProxyUserName = "" Then
@@ -186,7 +186,7 @@ Partial Public Class Factura
                         ' Only its message is kept in strArchivoXMLError.
                         Try
                             Dim ser As _
-                            New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.WSFEX1Test.ClsFEXRequest))
+                            New System.Xml.Serialization.XmlSerializer(GetType(xAFIP1.ClsFEXRequest))
                             ' The request is written before the call, so it is on disk even if
                             ' FEXAuthorize throws. StreamWriter(path) overwrites an existing file.
                             Dim writer As TextWriter = New StreamWriter(ArchivoXMLEnviado)
@@ -198,7 +198,7 @@ Partial Public Class Factura
                     End If
 
                     'llamada al WS
-                    Dim fexT As WSAFIPFEC.WSFEX1Test.FEXResponseAuthorize
+                    Dim fexT As xAFIP1.FEXResponseAuthorize
 
                     ' In this branch neither Url nor Timeout is set, so the endpoint and timeout
                     ' built into the test proxy class are used.
@@ -258,7 +258,7 @@ Partial Public Class Factura
                         If ArchivoXMLRecibido <> "" Then
                             Try
                                 Dim ser As _
-                                New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.WSFEX1Test.FEXResponseAuthorize))
+                                New System.Xml.Serialization.XmlSerializer(GetType(xAFIP1.FEXResponseAuthorize))
                                 Dim writer As TextWriter = New StreamWriter(ArchivoXMLRecibido)
                                 ser.Serialize(writer, fexT)
                                 writer.Close()

@@ -53,7 +53,7 @@ Partial Public Class Factura
         n1 = 1
         If Modo = modoFiscal.Test Then
             If xTicketValido = True Then
-                Dim oAuth1 As New WSFEX1Test.ClsFEXAuthRequest
+                Dim oAuth1 As New xAFIP1.ClsFEXAuthRequest
                 Try
                     oAuth1.Cuit = cuit
                     oAuth1.Token = xtoken
@@ -67,7 +67,7 @@ Partial Public Class Factura
                 End Try
 
                 If xComp = True Then
-                    Dim oRef As New WSFEX1Test.Service
+                    Dim oRef As New xAFIP1.Service
                     ' A proxy is attached only when ProxyUserName is not empty.
                     If ProxyUserName = "" Then
 
@@ -75,14 +75,14 @@ Partial Public Class Factura
                         oRef.Proxy = proxydatos()
                     End If
 
-                    Dim oget As New WSFEX1Test.ClsFEXGetCMP
+                    Dim oget As New xAFIP1.ClsFEXGetCMP
                     oget.Cbte_nro = nNumeroComprobante
                     oget.Punto_vta = nPuntoVenta
                     oget.Cbte_tipo = nTipoComprobante
 
                     ' The test branch sets neither Url nor Timeout, so the proxy's own defaults
                     ' apply.
-                    Dim oResp As WSFEX1Test.FEXGetCMPResponse = oRef.FEXGetCMP(oAuth1, oget)
+                    Dim oResp As xAFIP1.FEXGetCMPResponse = oRef.FEXGetCMP(oAuth1, oget)
                     If oResp Is Nothing Then
                         xComp = False
                         strUltimoMensajeError = "sin respuesta "
@@ -277,7 +277,7 @@ Partial Public Class Factura
                         ' failure only sets strArchivoXMLError without changing the return value.
                         If ArchivoXMLRecibido <> "" Then
                             Try
-                                Dim myXmlSerializer As New XmlSerializer(GetType(WSFEX1Test.FEXGetCMPResponse))
+                                Dim myXmlSerializer As New XmlSerializer(GetType(xAFIP1.FEXGetCMPResponse))
                                 Dim myWriter As New StreamWriter(ArchivoXMLRecibido)
                                 myXmlSerializer.Serialize(myWriter, oResp)
                                 myWriter.Close()

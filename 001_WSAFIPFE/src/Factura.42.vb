@@ -4,7 +4,7 @@ Option Explicit On
 Imports System.Web.Services.Protocols
 Imports System.Security.Cryptography.X509Certificates
 Imports System.IO
-Imports WSAFIPFEC.WSFEX1Test
+Imports WSAFIPFE.xAFIP1
 Imports System.Web
 Imports System.Net.Mail
 Imports Google.GData.Spreadsheets
@@ -38,7 +38,7 @@ Partial Public Class Factura
             If Me.xTicketValido Then
 
                 '----------------------- EMPIEZA PRUEBA -----------------------'
-                Dim ta As New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                Dim ta As New xAFIP1.ClsFEXAuthRequest
                 ' A failure while copying the credentials is recorded as error 520, and the
                 ' service is then never called.
                 Try
@@ -51,7 +51,7 @@ Partial Public Class Factura
                     xFEGetCMP1S = False
                 End Try
                 If xFEGetCMP1S Then
-                    Dim SERVICIO As New WSAFIPFEC.WSFEX1Test.Service
+                    Dim SERVICIO As New xAFIP1.Service
                     ' A proxy is set only when a proxy user name is given; otherwise the client's
                     ' own connection settings apply.
                     If Me.ProxyUserName = "" Then
@@ -60,7 +60,7 @@ Partial Public Class Factura
                     End If
                     '-----------------------------------------------------------------------'
 
-                    Dim oPtoVenta As New WSAFIPFEC.WSFEX1Test.ClsFEXGetCMP
+                    Dim oPtoVenta As New xAFIP1.ClsFEXGetCMP
 
                     ' CLng throws on a non-numeric or out-of-range number. This is not caught
                     ' here, so the exception reaches the caller.
@@ -70,7 +70,7 @@ Partial Public Class Factura
 
                     ' A SOAP fault or network error from this call is not caught here and reaches
                     ' the caller.
-                    Dim eRespuesta As WSAFIPFEC.WSFEX1Test.FEXGetCMPResponse = SERVICIO.FEXGetCMP(ta, oPtoVenta)
+                    Dim eRespuesta As xAFIP1.FEXGetCMPResponse = SERVICIO.FEXGetCMP(ta, oPtoVenta)
 
                     ' An empty reply is recorded as error 519.
                     If eRespuesta Is Nothing Then
@@ -276,7 +276,7 @@ Partial Public Class Factura
                         '**************************************
                         If Not Me.ArchivoXMLRecibido = "" Then
                             Try
-                                Dim writerF As XmlSerializer = New XmlSerializer(GetType(WSAFIPFEC.WSFEX1Test.FEXGetCMPResponse))
+                                Dim writerF As XmlSerializer = New XmlSerializer(GetType(xAFIP1.FEXGetCMPResponse))
                                 ' This StreamWriter constructor overwrites an existing file at the
                                 ' path.
                                 Dim fileF As System.IO.StreamWriter = New System.IO.StreamWriter(Me.ArchivoXMLRecibido)

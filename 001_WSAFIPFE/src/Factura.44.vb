@@ -763,7 +763,7 @@ Partial Public Class Factura
 
                     Try
 
-                        Dim objAuthRequest As New WSAFIPFEC.WSFEX1Test.ClsFEX_LastCMP
+                        Dim objAuthRequest As New xAFIP1.ClsFEX_LastCMP
                         objAuthRequest.Cuit = CLng(cuit)
                         ' CShort throws OverflowException for a point of sale outside
                         ' -32768..32767, and that is recorded as 518. The production branch
@@ -772,16 +772,16 @@ Partial Public Class Factura
                         objAuthRequest.Sign = xsign
                         objAuthRequest.Cbte_Tipo = nTipoComprobante
                         objAuthRequest.Token = xtoken
-                        ' The test client comes from the WSAFIPFEC.WSFEX1Test namespace, while
+                        ' The test client is xAFIP1 at its own URL, while
                         ' production uses xAFIP1.
-                        Dim objFactura As New WSAFIPFEC.WSFEX1Test.Service
+                        Dim objFactura As New xAFIP1.Service
                         If ProxyUserName = "" Then
 
                         Else
 
                             objFactura.Proxy = proxydatos()
                         End If
-                        Dim objRes As WSAFIPFEC.WSFEX1Test.FEXResponseLast_CMP = objFactura.FEXGetLast_CMP(objAuthRequest)
+                        Dim objRes As xAFIP1.FEXResponseLast_CMP = objFactura.FEXGetLast_CMP(objAuthRequest)
 
                         ixerrcode = objRes.FEXErr.ErrCode
                         strxerrmsg = objRes.FEXErr.ErrMsg

@@ -52,7 +52,7 @@ Partial Public Class Factura
                         pCbteTipo = CShort(nTipoComprobante)
                         pPtoVenta = CShort(nPuntoVenta)
                         ' Arma el Layout del requerimiento del comprobante
-                        Dim xLastCMP = New WSAFIPFEC.WSFEX1Test.ClsFEX_LastCMP
+                        Dim xLastCMP = New xAFIP1.ClsFEX_LastCMP
                         xLastCMP.Cuit = Me.cuit
                         xLastCMP.Pto_venta = pPtoVenta
                         xLastCMP.Sign = Me.xsign
@@ -60,7 +60,7 @@ Partial Public Class Factura
                         xLastCMP.Token = Me.xtoken
 
                         ' Instancia el Web Function
-                        Dim FacturaElectronica As New WSFEX1Test.Service
+                        Dim FacturaElectronica As New xAFIP1.Service
                         ' An empty ProxyUserName leaves Proxy unset. proxydatos() is only called
                         ' when a user name is given.
                         If Me.ProxyUserName = "" Then
@@ -69,7 +69,7 @@ Partial Public Class Factura
                         End If
                         ' Solicitud del Servicio mediante el metodo de la Web Function
                         ' Recibe el layout de respuesta del comprobante
-                        Dim xFEResult As WSFEX1Test.FEXResponseLast_CMP
+                        Dim xFEResult As xAFIP1.FEXResponseLast_CMP
                         xFEResult = FacturaElectronica.FEXGetLast_CMP(xLastCMP)
 
                         ixerrcode = xFEResult.FEXErr.ErrCode
@@ -295,20 +295,20 @@ Partial Public Class Factura
                 If blState Then
                     Try
                         ' Siguiente numero autorizado que debemos usar
-                        Dim xAuth = New WSFEX1Test.ClsFEXAuthRequest
+                        Dim xAuth = New xAFIP1.ClsFEXAuthRequest
                         xAuth.Cuit = Me.cuit
                         xAuth.Sign = Me.xsign
                         xAuth.Token = Me.xtoken
 
                         ' Instancia el Web Function
-                        Dim FacturaElectronica As New WSFEX1Test.Service
+                        Dim FacturaElectronica As New xAFIP1.Service
                         If Me.ProxyUserName = "" Then
                         Else
                             FacturaElectronica.Proxy = proxydatos()
                         End If
                         ' Solicitud del Servicio mediante el metodo de la Web Function
                         ' Recibe el layout de respuesta del comprobante
-                        Dim xFEResult As WSFEX1Test.FEXResponse_LastID
+                        Dim xFEResult As xAFIP1.FEXResponse_LastID
                         xFEResult = FacturaElectronica.FEXGetLast_ID(xAuth)
 
                         ixerrcode = xFEResult.FEXErr.ErrCode

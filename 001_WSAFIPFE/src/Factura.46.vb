@@ -58,8 +58,8 @@ Partial Public Class Factura
         ' still cleared.
         If xTicketValido = True Then
             If Modo = modoFiscal.Test Then
-                Dim lFEAuthRequest As WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
-                lFEAuthRequest = New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                Dim lFEAuthRequest As xAFIP1.ClsFEXAuthRequest
+                lFEAuthRequest = New xAFIP1.ClsFEXAuthRequest
 
                 Try
                     ' CLng throws when cuit is not numeric or does not fit in a Long. That becomes
@@ -75,8 +75,8 @@ Partial Public Class Factura
 
                 If xBln = True Then
                     Try
-                        Dim lFEXResponseMonCotizacion As WSAFIPFEC.WSFEX1Test.FEXResponse_Mon_CON_COTIZACION = Nothing
-                        Dim svcWSAFIPFE As New WSAFIPFEC.WSFEX1Test.Service
+                        Dim lFEXResponseMonCotizacion As xAFIP1.FEXResponse_Mon_CON_COTIZACION = Nothing
+                        Dim svcWSAFIPFE As New xAFIP1.Service
 
                         ' With no proxy user name, the client's own proxy settings stay in effect.
                         If ProxyUserName = "" Then
@@ -97,7 +97,7 @@ Partial Public Class Factura
                             Try
                                 Dim textWriter As StreamWriter
                                 Dim xmlSerialize As XmlSerializer
-                                xmlSerialize = New XmlSerializer(GetType(WSAFIPFEC.WSFEX1Test.FEXResponse_Mon_CON_COTIZACION))
+                                xmlSerialize = New XmlSerializer(GetType(xAFIP1.FEXResponse_Mon_CON_COTIZACION))
                                 ' This StreamWriter constructor overwrites any existing file at
                                 ' that path.
                                 textWriter = New StreamWriter(ArchivoXMLRecibido)
@@ -279,8 +279,8 @@ Partial Public Class Factura
 
         If xTicketValido = True Then
             If Modo = modoFiscal.Test Then
-                Dim lFEAuthRequest As WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
-                lFEAuthRequest = New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                Dim lFEAuthRequest As xAFIP1.ClsFEXAuthRequest
+                lFEAuthRequest = New xAFIP1.ClsFEXAuthRequest
 
                 Try
                     lFEAuthRequest.Cuit = CLng(cuit)
@@ -294,9 +294,9 @@ Partial Public Class Factura
 
                 If xBln = True Then
                     Try
-                        Dim lFEXResponseMonCtz As WSAFIPFEC.WSFEX1Test.FEXResponse_Ctz
+                        Dim lFEXResponseMonCtz As xAFIP1.FEXResponse_Ctz
                         Dim sFecha As String
-                        Dim svcWSAFIPFE As New WSAFIPFEC.WSFEX1Test.Service
+                        Dim svcWSAFIPFE As New xAFIP1.Service
 
                         If ProxyUserName = "" Then
                         Else
@@ -457,8 +457,8 @@ Partial Public Class Factura
 
         If xTicketValido = True Then
             If Modo = modoFiscal.Test Then
-                Dim lFEAuthRequest As WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
-                lFEAuthRequest = New WSAFIPFEC.WSFEX1Test.ClsFEXAuthRequest
+                Dim lFEAuthRequest As xAFIP1.ClsFEXAuthRequest
+                lFEAuthRequest = New xAFIP1.ClsFEXAuthRequest
 
                 Try
                     lFEAuthRequest.Cuit = CLng(cuit)
@@ -472,7 +472,7 @@ Partial Public Class Factura
 
                 If xBln = True Then
                     Try
-                        Dim svcWSAFIPFE As New WSAFIPFEC.WSFEX1Test.Service
+                        Dim svcWSAFIPFE As New xAFIP1.Service
 
                         If ProxyUserName = "" Then
                         Else
@@ -480,7 +480,7 @@ Partial Public Class Factura
                         End If
 
 
-                        Dim lFEXResponseMonCtz As WSAFIPFEC.WSFEX1Test.FEXResponse_Ctz
+                        Dim lFEXResponseMonCtz As xAFIP1.FEXResponse_Ctz
                         ' cfecha is sent unchanged; xFEGetPARAM_CTZ1 builds this same argument as
                         ' yyyyMMdd.
                         lFEXResponseMonCtz = svcWSAFIPFE.FEXGetPARAM_Ctz(lFEAuthRequest, strMon_id, cfecha)
@@ -699,8 +699,8 @@ Partial Public Class Factura
         If Modo = modoFiscal.Test Then
             If xDummy1 = True Then
                 Try
-                    Dim xResponse As WSAFIPFEC.WSFEX1Test.DummyResponse
-                    Dim SvWSAFIPFE As New WSAFIPFEC.WSFEX1Test.Service
+                    Dim xResponse As xAFIP1.DummyResponse
+                    Dim SvWSAFIPFE As New xAFIP1.Service
 
                     If ProxyUserName = "" Then
                     Else
@@ -796,13 +796,13 @@ Partial Public Class Factura
             If f1Dummy = True Then
 
                 Try
-                    Dim SvWSAFIPFE As New WSAFIPFE.f1AFIP.Service
+                    Dim SvWSAFIPFE As New WSAFIPFE.f1AFIPTest.Service
                     If ProxyUserName = "" Then
                     Else
                         SvWSAFIPFE.Proxy = proxydatos()
                     End If
                     SvWSAFIPFE.Url = f1DireccionServicioURL
-                    Dim xResponse As WSAFIPFE.f1AFIP.DummyResponse
+                    Dim xResponse As WSAFIPFE.f1AFIPTest.DummyResponse
                     xResponse = SvWSAFIPFE.FEDummy
                     strf1RespuestaDummyDbServer = xResponse.DbServer
                     strf1RespuestaDummyAuthServer = xResponse.AuthServer

@@ -603,8 +603,8 @@ Public Partial Class Factura
             ' call is skipped, error 66 is set and False is returned.
             If p1TicketValido Then
                 Try
-                    Dim xp1v5 As New WSAFIPFEC.A5test.PersonaServiceA5
-                    Dim resp As WSAFIPFEC.A5test.personaReturn
+                    Dim xp1v5 As New afipPadronTest5.PersonaServiceA5
+                    Dim resp As afipPadronTest5.personaReturn
                     Dim constancia As Long
 
                     If ProxyUserName = "" Then
@@ -626,7 +626,7 @@ Public Partial Class Factura
                             Dim sw As StreamWriter
                             Dim xs As XmlSerializer
 
-                            xs = New XmlSerializer(GetType(WSAFIPFEC.A5test.personaReturn))
+                            xs = New XmlSerializer(GetType(afipPadronTest5.personaReturn))
                             sw = New StreamWriter(ArchivoXMLRecibido)
                             xs.Serialize(sw, resp)
                             sw.Close()
@@ -649,8 +649,8 @@ Public Partial Class Factura
         Else
             If p1TicketValido And (Modo = modoFiscal.Test Or (Modo = modoFiscal.Fiscal And p1LicenciaValida = True)) Then
                 Try
-                    Dim xp1v5 As New WSAFIPFEC.A5.PersonaServiceA5
-                    Dim resp As WSAFIPFEC.A5.personaReturn
+                    Dim xp1v5 As New afipPadronTest5.PersonaServiceA5
+                    Dim resp As afipPadronTest5.personaReturn
                     Dim constancia As Long
 
                     If ProxyUserName = "" Then
@@ -670,7 +670,7 @@ Public Partial Class Factura
                             Dim sw As StreamWriter
                             Dim xs As XmlSerializer
 
-                            xs = New XmlSerializer(GetType(WSAFIPFEC.A5.personaReturn))
+                            xs = New XmlSerializer(GetType(afipPadronTest5.personaReturn))
                             sw = New StreamWriter(ArchivoXMLRecibido)
                             xs.Serialize(sw, resp)
                             sw.Close()

@@ -146,7 +146,7 @@ Partial Public Class Factura
                 End If
             Else
                 ' The production branch repeats the test branch with the f1AFIP proxy types.
-                Dim authRequest As New f1AFIP.FEAuthRequest()
+                Dim authRequest As New f1AFIPTest.FEAuthRequest()
                 Try
                     authRequest.Cuit = CType(Me.cuit, Long)
                     authRequest.Token = Me.f1token
@@ -158,7 +158,7 @@ Partial Public Class Factura
                 End Try
                 If (blnreturn = True) Then
                     Try
-                        Dim ws As New f1AFIP.Service()
+                        Dim ws As New f1AFIPTest.Service()
                         If Me.ProxyUserName = "" Then
                         Else
                             ws.Proxy = proxydatos()
@@ -167,7 +167,7 @@ Partial Public Class Factura
                         ' Production calls go to f1DireccionServicioURL. The test branch above
                         ' assigns no Url.
                         ws.Url = Me.f1DireccionServicioURL
-                        Dim serviceResponse As f1AFIP.CbteTipoResponse = ws.FEParamGetTiposCbte(authRequest)
+                        Dim serviceResponse As f1AFIPTest.CbteTipoResponse = ws.FEParamGetTiposCbte(authRequest)
 
                         If serviceResponse.Errors Is Nothing Then
                             Me.if1ErrorItemCantidad = 0
@@ -348,7 +348,7 @@ Partial Public Class Factura
                     End Try
                 End If
             Else
-                Dim authRequest As New f1AFIP.FEAuthRequest()
+                Dim authRequest As New f1AFIPTest.FEAuthRequest()
                 Try
                     authRequest.Cuit = CType(Me.cuit, Long)
                     authRequest.Token = Me.f1token
@@ -361,7 +361,7 @@ Partial Public Class Factura
                 End Try
                 If (blnreturn = True) Then
                     Try
-                        Dim ws As New f1AFIP.Service()
+                        Dim ws As New f1AFIPTest.Service()
                         If Me.ProxyUserName = "" Then
                         Else
                             ws.Proxy = proxydatos()
@@ -369,7 +369,7 @@ Partial Public Class Factura
 
                         ' No Url is assigned in this production branch, so the request goes to the
                         ' Service's own address, not to f1DireccionServicioURL.
-                        Dim serviceResponse As f1AFIP.FEActividadesResponse = ws.FEParamGetActividades(authRequest)
+                        Dim serviceResponse As f1AFIPTest.FEActividadesResponse = ws.FEParamGetActividades(authRequest)
 
                         If serviceResponse.Errors Is Nothing Then
                             Me.if1ErrorItemCantidad = 0
@@ -417,7 +417,7 @@ Partial Public Class Factura
 
                         If Me.ArchivoXMLRecibido <> "" Then
                             Try
-                                Dim mySerializer As XmlSerializer = New XmlSerializer(GetType(f1AFIP.FEActividadesResponse))
+                                Dim mySerializer As XmlSerializer = New XmlSerializer(GetType(f1AFIPTest.FEActividadesResponse))
                                 Dim myWriter As New StreamWriter(Me.ArchivoXMLRecibido)
                                 mySerializer.Serialize(myWriter, serviceResponse)
                                 myWriter.Close()
@@ -569,7 +569,7 @@ Partial Public Class Factura
                     End Try
                 End If
             Else
-                Dim authRequest As New f1AFIP.FEAuthRequest()
+                Dim authRequest As New f1AFIPTest.FEAuthRequest()
                 Try
                     authRequest.Cuit = CType(Me.cuit, Long)
                     authRequest.Token = Me.f1token
@@ -582,14 +582,14 @@ Partial Public Class Factura
                 End Try
                 If (blnreturn = True) Then
                     Try
-                        Dim ws As New f1AFIP.Service()
+                        Dim ws As New f1AFIPTest.Service()
                         If Me.ProxyUserName = "" Then
                         Else
                             ws.Proxy = proxydatos()
                         End If
                         ws.Url = Me.f1DireccionServicioURL
 
-                        Dim serviceResponse As f1AFIP.CondicionIvaReceptorResponse
+                        Dim serviceResponse As f1AFIPTest.CondicionIvaReceptorResponse
 
                         ' The same blank rule as in the test branch applies here. Whitespace-only
                         ' input is treated as no filter.
@@ -645,7 +645,7 @@ Partial Public Class Factura
 
                         If Me.ArchivoXMLRecibido <> "" Then
                             Try
-                                Dim mySerializer As XmlSerializer = New XmlSerializer(GetType(f1AFIP.CondicionIvaReceptorResponse))
+                                Dim mySerializer As XmlSerializer = New XmlSerializer(GetType(f1AFIPTest.CondicionIvaReceptorResponse))
                                 Dim myWriter As New StreamWriter(Me.ArchivoXMLRecibido)
                                 mySerializer.Serialize(myWriter, serviceResponse)
                                 myWriter.Close()

@@ -233,7 +233,7 @@ Partial Public Class Factura
         Else
             ' The production branch repeats the Test steps with the f1AFIP types. It also points
             ' the client at f1DireccionServicioURL.
-            Dim oAuth As New f1AFIP.FEAuthRequest
+            Dim oAuth As New f1AFIPTest.FEAuthRequest
             Try
                 oAuth.Cuit = Me.cuit
                 oAuth.Token = Me.f1token
@@ -245,7 +245,7 @@ Partial Public Class Factura
             End Try
             If bRetorno Then
                 Try
-                    Dim oReq As New f1AFIP.Service
+                    Dim oReq As New f1AFIPTest.Service
                     If Me.ProxyUserName = "" Then
                     Else
                         oReq.Proxy = Me.proxydatos()
@@ -253,7 +253,7 @@ Partial Public Class Factura
                     ' Set after the proxy and before the call, so the request goes to the
                     ' configured endpoint and not the client's default.
                     oReq.Url = Me.f1DireccionServicioURL
-                    Dim oFEAuthResponse1 As f1AFIP.FEPtoVentaResponse = oReq.FEParamGetPtosVenta(oAuth)
+                    Dim oFEAuthResponse1 As f1AFIPTest.FEPtoVentaResponse = oReq.FEParamGetPtosVenta(oAuth)
                     If oFEAuthResponse1.Errors Is Nothing Then
                         Me.if1ErrorItemCantidad = 0
                         iCantidadErrores = Me.f1ErrorItemCantidad
@@ -417,7 +417,7 @@ Partial Public Class Factura
                 End Try
             End If
         Else
-            Dim oAuth As New f1AFIP.FEAuthRequest
+            Dim oAuth As New f1AFIPTest.FEAuthRequest
             Try
                 oAuth.Cuit = Me.cuit
                 oAuth.Token = Me.f1token
@@ -429,7 +429,7 @@ Partial Public Class Factura
             End Try
             If bRetorno Then
                 Try
-                    Dim oReq As New f1AFIP.Service
+                    Dim oReq As New f1AFIPTest.Service
                     If Me.ProxyUserName = "" Then
                     Else
                         oReq.Proxy = Me.proxydatos()
@@ -437,7 +437,7 @@ Partial Public Class Factura
                     ' The endpoint comes from f1DireccionServicioURL only in this branch. Test
                     ' mode uses the Test client's own default Url.
                     oReq.Url = Me.f1DireccionServicioURL
-                    Dim oFEAuthResponse1 As f1AFIP.MonedaResponse = oReq.FEParamGetTiposMonedas(oAuth)
+                    Dim oFEAuthResponse1 As f1AFIPTest.MonedaResponse = oReq.FEParamGetTiposMonedas(oAuth)
                     If oFEAuthResponse1.Errors Is Nothing Then
                         Me.if1ErrorItemCantidad = 0
                         iCantidadErrores = Me.f1ErrorItemCantidad

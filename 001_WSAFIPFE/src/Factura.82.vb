@@ -128,7 +128,7 @@ Partial Public Class Factura
             Else
                 ' The production branch repeats the test branch but uses the production proxy
                 ' classes.
-                Dim xFEAuthRequest As New f1AFIP.FEAuthRequest
+                Dim xFEAuthRequest As New f1AFIPTest.FEAuthRequest
 
 
                 Try
@@ -143,10 +143,10 @@ Partial Public Class Factura
                 End Try
 
                 If f1ParamGetTiposTributo = True Then
-                    Dim xResponse As f1AFIP.FETributoResponse
-                    Dim xService As f1AFIP.Service
+                    Dim xResponse As f1AFIPTest.FETributoResponse
+                    Dim xService As f1AFIPTest.Service
                     Try
-                        xService = New f1AFIP.Service
+                        xService = New f1AFIPTest.Service
                         If Me.ProxyUserName = "" Then
                         Else
                             xService.Proxy = proxydatos()
@@ -316,7 +316,7 @@ Partial Public Class Factura
                     End Try
                 End If
             Else
-                Dim xFEAuthRequest As New f1AFIP.FEAuthRequest
+                Dim xFEAuthRequest As New f1AFIPTest.FEAuthRequest
 
 
                 Try
@@ -331,10 +331,10 @@ Partial Public Class Factura
                 End Try
 
                 If f1ParamGetTiposOpcional = True Then
-                    Dim xResponse As f1AFIP.OpcionalTipoResponse
-                    Dim xService As f1AFIP.Service
+                    Dim xResponse As f1AFIPTest.OpcionalTipoResponse
+                    Dim xService As f1AFIPTest.Service
                     Try
-                        xService = New f1AFIP.Service
+                        xService = New f1AFIPTest.Service
                         If Me.ProxyUserName = "" Then
                         Else
                             xService.Proxy = proxydatos()

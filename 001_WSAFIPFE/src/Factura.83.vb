@@ -147,7 +147,7 @@ Partial Public Class Factura
                 End If
 
             Else
-                Dim fc As New f1AFIP.FEAuthRequest
+                Dim fc As New f1AFIPTest.FEAuthRequest
                 Try
                     fc.Cuit = CLng(cuit)
                     fc.Token = Me.f1token
@@ -163,7 +163,7 @@ Partial Public Class Factura
 
                 If blnRetorno Then
                     Try
-                        Dim serv As New f1AFIP.Service
+                        Dim serv As New f1AFIPTest.Service
                         If ProxyUserName = "" Then
                         Else
                             serv.Proxy = proxydatos()
@@ -173,7 +173,7 @@ Partial Public Class Factura
                         ' equivalent line, so changing that property affects only production mode.
                         serv.Url = f1DireccionServicioURL
 
-                        Dim wsFEParamGetTiposIva As f1AFIP.IvaTipoResponse
+                        Dim wsFEParamGetTiposIva As f1AFIPTest.IvaTipoResponse
                         wsFEParamGetTiposIva = serv.FEParamGetTiposIva(fc)
                         'Errores---------------------------------------------------------------
                         If wsFEParamGetTiposIva.Errors Is Nothing Then
@@ -366,7 +366,7 @@ Partial Public Class Factura
             Else
 
                 'REALIZAR LA AUTENTIFICACION
-                Dim fc As New f1AFIP.FEAuthRequest
+                Dim fc As New f1AFIPTest.FEAuthRequest
                 Try
                     fc.Cuit = CLng(cuit)
                     fc.Token = Me.f1token
@@ -383,7 +383,7 @@ Partial Public Class Factura
 
                 If blnRetorno Then
                     Try
-                        Dim serv As New f1AFIP.Service
+                        Dim serv As New f1AFIPTest.Service
                         If ProxyUserName = "" Then
                         Else
                             serv.Proxy = proxydatos()
@@ -393,7 +393,7 @@ Partial Public Class Factura
                         ' uses the client's own URL.
                         serv.Url = f1DireccionServicioURL
 
-                        Dim wsFEParamGetTiposDoc As f1AFIP.DocTipoResponse
+                        Dim wsFEParamGetTiposDoc As f1AFIPTest.DocTipoResponse
 
                         wsFEParamGetTiposDoc = serv.FEParamGetTiposDoc(fc)
 
@@ -584,7 +584,7 @@ Partial Public Class Factura
                     End Try
                 End If
             Else
-                Dim fc As New f1AFIP.FEAuthRequest
+                Dim fc As New f1AFIPTest.FEAuthRequest
                 Try
                     fc.Cuit = CLng(cuit)
                     fc.Token = Me.f1token
@@ -600,7 +600,7 @@ Partial Public Class Factura
 
                 If blnRetorno Then
                     Try
-                        Dim serv As New f1AFIP.Service
+                        Dim serv As New f1AFIPTest.Service
                         If ProxyUserName = "" Then
                         Else
                             serv.Proxy = proxydatos()
@@ -610,7 +610,7 @@ Partial Public Class Factura
                         ' client's built-in URL.
                         serv.Url = f1DireccionServicioURL
 
-                        Dim wsFEParamGetTiposConcepto As f1AFIP.ConceptoTipoResponse
+                        Dim wsFEParamGetTiposConcepto As f1AFIPTest.ConceptoTipoResponse
                         wsFEParamGetTiposConcepto = serv.FEParamGetTiposConcepto(fc)
 
                         'Errores---------------------------------------------------------------

@@ -460,7 +460,7 @@ Partial Public Class Factura
             End If
             '''''''''''''''''''''''''''''''produccion
         ElseIf f1TicketValido And (Modo = modoFiscal.Test Or (Modo = modoFiscal.Fiscal And f1LicenciaValidaCae)) Then
-            Dim fea As New f1AFIP.FEAuthRequest
+            Dim fea As New f1AFIPTest.FEAuthRequest
             Try
                 fea.Cuit = cuit
                 fea.Token = f1token
@@ -471,17 +471,17 @@ Partial Public Class Factura
                 res = False
             End Try
             If res Then
-                Dim r As f1AFIP.FECAEResponse = Nothing
-                Dim c As New f1AFIP.FECAERequest
-                Dim ch As New f1AFIP.FECAECabRequest
-                Dim ad(h - 1) As f1AFIP.FECAEDetRequest  'detalle de la factura
-                Dim cbma(0) As f1AFIP.CbteAsoc
-                Dim ai(0) As f1AFIP.AlicIva
-                Dim o(0) As f1AFIP.Opcional
-                Dim t(0) As f1AFIP.Tributo
-                Dim cp(0) As f1AFIP.Comprador
+                Dim r As f1AFIPTest.FECAEResponse = Nothing
+                Dim c As New f1AFIPTest.FECAERequest
+                Dim ch As New f1AFIPTest.FECAECabRequest
+                Dim ad(h - 1) As f1AFIPTest.FECAEDetRequest  'detalle de la factura
+                Dim cbma(0) As f1AFIPTest.CbteAsoc
+                Dim ai(0) As f1AFIPTest.AlicIva
+                Dim o(0) As f1AFIPTest.Opcional
+                Dim t(0) As f1AFIPTest.Tributo
+                Dim cp(0) As f1AFIPTest.Comprador
 
-                Dim a(0) As f1AFIP.Actividad
+                Dim a(0) As f1AFIPTest.Actividad
                 ch.CantReg = F1CabeceraCantReg
                 ch.CbteTipo = F1CabeceraCbteTipo
                 ch.PtoVta = F1CabeceraPtoVta
@@ -489,7 +489,7 @@ Partial Public Class Factura
                     ' This branch sets indice, not f1Indice, before the per-record F1Detalle
                     ' reads.
                     indice = i
-                    Dim d As New f1AFIP.FECAEDetRequest  'detalle de la factura
+                    Dim d As New f1AFIPTest.FECAEDetRequest  'detalle de la factura
                     d.CbteDesde = F1DetalleCbteDesde
                     d.CbteHasta = F1DetalleCbteHasta
 
@@ -501,7 +501,7 @@ Partial Public Class Factura
                         q = F1DetalleCbtesAsocItemCantidad
                         ReDim cbma(q - 1)
                         For s = 0 To F1DetalleCbtesAsocItemCantidad - 1
-                            Dim cb As New f1AFIP.CbteAsoc
+                            Dim cb As New f1AFIPTest.CbteAsoc
                             IndiceItem = s
                             cb.Nro = F1DetalleCbtesAsocNro
                             cb.PtoVta = F1DetalleCbtesAsocPtoVta
@@ -520,7 +520,7 @@ Partial Public Class Factura
                         q = F1DetalleIvaItemCantidad
                         ReDim ai(q - 1)
                         For s = 0 To F1DetalleIvaItemCantidad - 1
-                            Dim cb As New f1AFIP.AlicIva
+                            Dim cb As New f1AFIPTest.AlicIva
                             IndiceItem = s
                             cb.BaseImp = F1DetalleIvaBaseImp
                             cb.Id = F1DetalleIvaId
@@ -539,7 +539,7 @@ Partial Public Class Factura
                         q = F1DetalleCompradorItemCantidad
                         ReDim cp(q - 1)
                         For s = 0 To F1DetalleCompradorItemCantidad - 1
-                            Dim cb As New f1AFIP.Comprador
+                            Dim cb As New f1AFIPTest.Comprador
                             IndiceItem = s
                             cb.DocNro = F1DetalleCompradorDocNro
                             cb.DocTipo = F1DetalleCompradorDocTipo
@@ -557,7 +557,7 @@ Partial Public Class Factura
                         q = F1DetalleOpcionalItemCantidad
                         ReDim o(q - 1)
                         For s = 0 To F1DetalleOpcionalItemCantidad - 1
-                            Dim o1 As New f1AFIP.Opcional
+                            Dim o1 As New f1AFIPTest.Opcional
                             IndiceItem = s
                             o1.Id = F1DetalleOpcionalId
                             o1.Valor = F1DetalleOpcionalValor
@@ -574,7 +574,7 @@ Partial Public Class Factura
                         q = F1DetalleTributoItemCantidad
                         ReDim t(q - 1)
                         For s = 0 To F1DetalleTributoItemCantidad - 1
-                            Dim o1 As New f1AFIP.Tributo
+                            Dim o1 As New f1AFIPTest.Tributo
                             IndiceItem = s
                             o1.Alic = F1DetalleTributoAlic
                             o1.BaseImp = F1DetalleTributoBaseImp
@@ -597,7 +597,7 @@ Partial Public Class Factura
                             q = F1DetalleActividadItemCantidad
                             ReDim a(q - 1)
                             For s = 0 To F1DetalleActividadItemCantidad - 1
-                                Dim o1 As New f1AFIP.Actividad
+                                Dim o1 As New f1AFIPTest.Actividad
                                 IndiceItem = s
                                 o1.Id = F1DetalleActividadId
 
@@ -649,7 +649,7 @@ Partial Public Class Factura
 
                     If F1DetallePeriodoAsocFchDesde = "" Then
                     Else
-                        d.PeriodoAsoc = New f1AFIP.Periodo
+                        d.PeriodoAsoc = New f1AFIPTest.Periodo
                         d.PeriodoAsoc.FchDesde = F1DetallePeriodoAsocFchDesde
                     End If
                     ' As in the test branch, FchHasta depends on the PeriodoAsoc object created
@@ -668,7 +668,7 @@ Partial Public Class Factura
                 ' partial batch is never sent.
                 c.FeDetReq = ad
 
-                Dim s1 As New f1AFIP.Service
+                Dim s1 As New f1AFIPTest.Service
 
 
                 If ProxyUserName = "" Then
@@ -682,7 +682,7 @@ Partial Public Class Factura
 
                 If ArchivoXMLEnviado <> "" Then
                     Try
-                        Dim x1 As New XmlSerializer(GetType(f1AFIP.FECAERequest))
+                        Dim x1 As New XmlSerializer(GetType(f1AFIPTest.FECAERequest))
                         Dim writer1 As New StreamWriter(ArchivoXMLEnviado)
 
                         x1.Serialize(writer1, c)
@@ -711,7 +711,7 @@ Partial Public Class Factura
                 If ArchivoXMLRecibido <> "" Then
                     Try
 
-                        Dim x As New XmlSerializer(GetType(f1AFIP.FECAEResponse))
+                        Dim x As New XmlSerializer(GetType(f1AFIPTest.FECAEResponse))
                         Dim writer As New StreamWriter(ArchivoXMLRecibido)
 
                         x.Serialize(writer, r)
@@ -727,8 +727,8 @@ Partial Public Class Factura
                 If r Is Nothing Then
                     res = False
                 Else
-                    Dim b As f1AFIP.FECAEDetResponse() = r.FeDetResp
-                    Dim bd As f1AFIP.FECAEDetResponse
+                    Dim b As f1AFIPTest.FECAEDetResponse() = r.FeDetResp
+                    Dim bd As f1AFIPTest.FECAEDetResponse
 
                     If r.FeCabResp Is Nothing Then
                     Else

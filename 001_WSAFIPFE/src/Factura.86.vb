@@ -504,7 +504,7 @@ Partial Public Class Factura
             ' The production branch mirrors the test branch with the f1AFIP types.
             If f1TicketValido = True Then
                 'Se define el ticket de acceso-----------------------------------------------------------------------------
-                Dim TokenGuid As New WSAFIPFE.f1AFIP.FEAuthRequest
+                Dim TokenGuid As New WSAFIPFE.f1AFIPTest.FEAuthRequest
                 ' A failure while building the ticket gives error 20 and skips the service call.
                 Try
                     TokenGuid.Cuit = cuit
@@ -518,14 +518,14 @@ Partial Public Class Factura
 
                 If bReturn = True Then
                     'Define el comprobante del tipo WSAFIPFE-----------------------------------------------------------------------
-                    Dim f1CompConsultaReq As New WSAFIPFE.f1AFIP.FECompConsultaReq
+                    Dim f1CompConsultaReq As New WSAFIPFE.f1AFIPTest.FECompConsultaReq
                     Dim iTotalObs As Integer = 0
 
                     f1CompConsultaReq.CbteNro = iCbteNro
                     f1CompConsultaReq.CbteTipo = iCbteTipo
                     f1CompConsultaReq.PtoVta = iPtoVta
                     'Creamos el servicio
-                    Dim service As New WSAFIPFE.f1AFIP.Service
+                    Dim service As New WSAFIPFE.f1AFIPTest.Service
                     ' A proxy is set only when a proxy user name is configured.
                     If ProxyUserName = "" Then
                     Else
@@ -534,7 +534,7 @@ Partial Public Class Factura
                     ' The production endpoint comes from f1DireccionServicioURL and must be set
                     ' before the call.
                     service.Url = f1DireccionServicioURL
-                    Dim f1CompConsultarResponse As WSAFIPFE.f1AFIP.FECompConsultaResponse
+                    Dim f1CompConsultarResponse As WSAFIPFE.f1AFIPTest.FECompConsultaResponse
 
                     ' The request is written before the call. A write error is kept only in
                     ' strArchivoXMLError.
@@ -543,7 +543,7 @@ Partial Public Class Factura
                             Dim Serializer As System.Xml.Serialization.XmlSerializer
                             Dim myWriter As System.IO.StreamWriter
                             Serializer = New  _
-                              System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.f1AFIP.FECompConsultaReq))
+                              System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.f1AFIPTest.FECompConsultaReq))
                             myWriter = New System.IO.StreamWriter(ArchivoXMLEnviado)
                             Serializer.Serialize(myWriter, f1CompConsultaReq)
                             myWriter.Close()
@@ -568,7 +568,7 @@ Partial Public Class Factura
                             Dim Serializer As System.Xml.Serialization.XmlSerializer
                             Dim myWriter As System.IO.StreamWriter
                             Serializer = New  _
-                              System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.f1AFIP.FECompConsultaResponse))
+                              System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.f1AFIPTest.FECompConsultaResponse))
                             myWriter = New System.IO.StreamWriter(ArchivoXMLRecibido)
                             Serializer.Serialize(myWriter, f1CompConsultarResponse)
                             myWriter.Close()
@@ -648,7 +648,7 @@ Partial Public Class Factura
 
                                 strF1RespuestaFchProceso = f1CompConsultarResponse.ResultGet.FchProceso
                                 strF1RespuestaResultado = f1CompConsultarResponse.ResultGet.Resultado
-                                Dim ResultGet As WSAFIPFE.f1AFIP.FECompConsResponse = f1CompConsultarResponse.ResultGet
+                                Dim ResultGet As WSAFIPFE.f1AFIPTest.FECompConsResponse = f1CompConsultarResponse.ResultGet
                                 Dim arrlength2 As Integer = F1RespuestaCantidadReg
 
                                 ReDim aF1RespuestaDetalle(arrlength2 - 1)
@@ -718,7 +718,7 @@ Partial Public Class Factura
                                     ' The item count comes first, then IndiceItem = i1 before each
                                     ' item's fields. Keep that order when adding fields.
                                     For i1 As Integer = 0 To F1DetalleCbtesAsocItemCantidad - 1
-                                        Dim CbtesAsoc As WSAFIPFE.f1AFIP.CbteAsoc = ResultGet.CbtesAsoc(i1)
+                                        Dim CbtesAsoc As WSAFIPFE.f1AFIPTest.CbteAsoc = ResultGet.CbtesAsoc(i1)
                                         IndiceItem = i1
                                         F1DetalleCbtesAsocNro = CbtesAsoc.Nro
                                         F1DetalleCbtesAsocPtoVta = CbtesAsoc.PtoVta
@@ -751,7 +751,7 @@ Partial Public Class Factura
                                     ' The count comes first, then IndiceItem before the fields of
                                     ' each VAT rate.
                                     For i1 As Integer = 0 To F1DetalleIvaItemCantidad - 1
-                                        Dim Iva As WSAFIPFE.f1AFIP.AlicIva = ResultGet.Iva(i1)
+                                        Dim Iva As WSAFIPFE.f1AFIPTest.AlicIva = ResultGet.Iva(i1)
                                         IndiceItem = i1
                                         F1DetalleIvaBaseImp = Iva.BaseImp
                                         F1DetalleIvaId = Iva.Id
@@ -772,7 +772,7 @@ Partial Public Class Factura
                                     ' Buyers follow the same order. The document number is stored
                                     ' as text.
                                     For i1 As Integer = 0 To F1DetalleCompradorItemCantidad - 1
-                                        Dim Comprador As WSAFIPFE.f1AFIP.Comprador = ResultGet.Compradores(i1)
+                                        Dim Comprador As WSAFIPFE.f1AFIPTest.Comprador = ResultGet.Compradores(i1)
                                         IndiceItem = i1
                                         F1DetalleCompradorDocNro = Comprador.DocNro.ToString
                                         F1DetalleCompradorDocTipo = Comprador.DocTipo
@@ -792,7 +792,7 @@ Partial Public Class Factura
                                     iTotalObs = F1DetalleOpcionalItemCantidad
                                     ' Optional data follow the same order.
                                     For i1 As Integer = 0 To F1DetalleOpcionalItemCantidad - 1
-                                        Dim Opcional As WSAFIPFE.f1AFIP.Opcional = ResultGet.Opcionales(i1)
+                                        Dim Opcional As WSAFIPFE.f1AFIPTest.Opcional = ResultGet.Opcionales(i1)
                                         IndiceItem = i1
                                         F1DetalleOpcionalId = Opcional.Id
                                         F1DetalleOpcionalValor = Opcional.Valor
@@ -813,7 +813,7 @@ Partial Public Class Factura
                                     iTotalObs = F1DetalleTributoItemCantidad
                                     ' Taxes follow the same order.
                                     For i1 As Integer = 0 To F1DetalleTributoItemCantidad - 1
-                                        Dim Tributo As WSAFIPFE.f1AFIP.Tributo = ResultGet.Tributos(i1)
+                                        Dim Tributo As WSAFIPFE.f1AFIPTest.Tributo = ResultGet.Tributos(i1)
                                         IndiceItem = i1
                                         F1DetalleTributoAlic = Tributo.Alic
                                         F1DetalleTributoBaseImp = Tributo.BaseImp
@@ -836,7 +836,7 @@ Partial Public Class Factura
                                     ' Activities follow the same order, and the Id is stored as
                                     ' text.
                                     For i1 As Integer = 0 To F1DetalleActividadItemCantidad - 1
-                                        Dim Actividad As WSAFIPFE.f1AFIP.Actividad = ResultGet.Actividades(i1)
+                                        Dim Actividad As WSAFIPFE.f1AFIPTest.Actividad = ResultGet.Actividades(i1)
                                         IndiceItem = i1
                                         F1DetalleActividadId = Actividad.Id.ToString
                                     Next i1

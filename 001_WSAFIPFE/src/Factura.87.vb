@@ -53,7 +53,7 @@ Partial Public Class Factura
         k = 0
 
         Dim feAuth As f1AFIPTest.FEAuthRequest
-        Dim feAuthAfip As f1AFIP.FEAuthRequest
+        Dim feAuthAfip As f1AFIPTest.FEAuthRequest
         If Modo = modoFiscal.Test Then ' nos mandan en test
             If f1TicketValido = True Then ' el test de ticket no está vencido
                 feAuth = New f1AFIPTest.FEAuthRequest
@@ -457,7 +457,7 @@ Partial Public Class Factura
             End If
         ElseIf f1TicketValido = True And (Modo = modoFiscal.Test Or (Modo = modoFiscal.Fiscal And f1LicenciaValidaCaea = True)) Then
             ' nos mandan en homologación o en Fiscal con Licencia Ocupada, Reservada o Completa
-            feAuthAfip = New f1AFIP.FEAuthRequest
+            feAuthAfip = New f1AFIPTest.FEAuthRequest
             ' Credentials are handled as in the test branch: a CUIT that CLng cannot convert gives
             ' error 20 and no request.
             Try
@@ -471,33 +471,33 @@ Partial Public Class Factura
                 Resultado = False
             End Try
             If Resultado = True Then
-                Dim F1Solicitud As f1AFIP.FECAEARequest
-                F1Solicitud = New f1AFIP.FECAEARequest
+                Dim F1Solicitud As f1AFIPTest.FECAEARequest
+                F1Solicitud = New f1AFIPTest.FECAEARequest
 
-                Dim FeCabReq As f1AFIP.FECAEACabRequest
-                FeCabReq = New f1AFIP.FECAEACabRequest
+                Dim FeCabReq As f1AFIPTest.FECAEACabRequest
+                FeCabReq = New f1AFIPTest.FECAEACabRequest
 
-                Dim FeDetReq() As f1AFIP.FECAEADetRequest
-                Dim FEDetSolChild As f1AFIP.FECAEADetRequest
+                Dim FeDetReq() As f1AFIPTest.FECAEADetRequest
+                Dim FEDetSolChild As f1AFIPTest.FECAEADetRequest
                 ReDim FeDetReq(cantidadDeRegistros - 1)
 
-                Dim CbtesAsoc() As f1AFIP.CbteAsoc
-                Dim CbteAsocChild As f1AFIP.CbteAsoc
+                Dim CbtesAsoc() As f1AFIPTest.CbteAsoc
+                Dim CbteAsocChild As f1AFIPTest.CbteAsoc
                 ReDim CbtesAsoc(0)
-                Dim Iva() As f1AFIP.AlicIva
-                Dim IvaChild As f1AFIP.AlicIva
+                Dim Iva() As f1AFIPTest.AlicIva
+                Dim IvaChild As f1AFIPTest.AlicIva
                 ReDim Iva(0)
-                Dim Opcionales() As f1AFIP.Opcional
-                Dim OpcionalesChild As f1AFIP.Opcional
+                Dim Opcionales() As f1AFIPTest.Opcional
+                Dim OpcionalesChild As f1AFIPTest.Opcional
                 ReDim Opcionales(0)
-                Dim Tributos() As f1AFIP.Tributo
-                Dim TributosChild As f1AFIP.Tributo
+                Dim Tributos() As f1AFIPTest.Tributo
+                Dim TributosChild As f1AFIPTest.Tributo
                 ReDim Tributos(0)
-                Dim Actividades() As f1AFIP.Actividad
-                Dim ActividadesChild As f1AFIP.Actividad
+                Dim Actividades() As f1AFIPTest.Actividad
+                Dim ActividadesChild As f1AFIPTest.Actividad
                 ReDim Actividades(0)
-                Dim Compradores() As f1AFIP.Comprador
-                Dim CompradoresChild As f1AFIP.Comprador
+                Dim Compradores() As f1AFIPTest.Comprador
+                Dim CompradoresChild As f1AFIPTest.Comprador
                 ReDim Compradores(0)
 ' =========================================================================
                 FeCabReq.CantReg = F1CabeceraCantReg
@@ -505,7 +505,7 @@ Partial Public Class Factura
                 FeCabReq.PtoVta = F1CabeceraPtoVta
                 For i = 0 To cantidadDeRegistros - 1
                     indice = i
-                    FEDetSolChild = New f1AFIP.FECAEADetRequest
+                    FEDetSolChild = New f1AFIPTest.FECAEADetRequest
                     FEDetSolChild.CbteDesde = F1DetalleCbteDesde
                     FEDetSolChild.CbteHasta = F1DetalleCbteHasta
                     F1Detalleqrtipocodigo = "A"
@@ -517,7 +517,7 @@ Partial Public Class Factura
                         cantidadItems = F1DetalleCbtesAsocItemCantidad
                         ReDim CbtesAsoc(cantidadItems - 1)
                         For j = 0 To F1DetalleCbtesAsocItemCantidad - 1
-                            CbteAsocChild = New f1AFIP.CbteAsoc
+                            CbteAsocChild = New f1AFIPTest.CbteAsoc
                             IndiceItem = j
                             CbteAsocChild.Nro = F1DetalleCbtesAsocNro
                             CbteAsocChild.PtoVta = F1DetalleCbtesAsocPtoVta
@@ -536,7 +536,7 @@ Partial Public Class Factura
                         cantidadItems = F1DetalleIvaItemCantidad
                         ReDim Iva(cantidadItems - 1)
                         For j = 0 To F1DetalleIvaItemCantidad - 1
-                            IvaChild = New f1AFIP.AlicIva
+                            IvaChild = New f1AFIPTest.AlicIva
                             IndiceItem = j
                             IvaChild.BaseImp = F1DetalleIvaBaseImp
                             IvaChild.Id = F1DetalleIvaId
@@ -553,7 +553,7 @@ Partial Public Class Factura
                         cantidadItems = F1DetalleCompradorItemCantidad
                         ReDim Compradores(cantidadItems - 1)
                         For j = 0 To F1DetalleCompradorItemCantidad - 1
-                            CompradoresChild = New f1AFIP.Comprador
+                            CompradoresChild = New f1AFIPTest.Comprador
                             IndiceItem = j
                             CompradoresChild.DocNro = F1DetalleCompradorDocNro
                             CompradoresChild.DocTipo = F1DetalleCompradorDocTipo
@@ -570,7 +570,7 @@ Partial Public Class Factura
                         cantidadItems = F1DetalleOpcionalItemCantidad
                         ReDim Opcionales(cantidadItems - 1)
                         For j = 0 To F1DetalleOpcionalItemCantidad - 1
-                            OpcionalesChild = New f1AFIP.Opcional
+                            OpcionalesChild = New f1AFIPTest.Opcional
                             IndiceItem = j
                             OpcionalesChild.Id = F1DetalleOpcionalId
                             OpcionalesChild.Valor = F1DetalleOpcionalValor
@@ -586,7 +586,7 @@ Partial Public Class Factura
                         cantidadItems = F1DetalleTributoItemCantidad
                         ReDim Tributos(cantidadItems - 1)
                         For j = 0 To F1DetalleTributoItemCantidad - 1
-                            TributosChild = New f1AFIP.Tributo
+                            TributosChild = New f1AFIPTest.Tributo
                             IndiceItem = j
                             TributosChild.Alic = F1DetalleTributoAlic
                             TributosChild.BaseImp = F1DetalleTributoBaseImp
@@ -606,7 +606,7 @@ Partial Public Class Factura
                             cantidadItems = F1DetalleActividadItemCantidad
                             ReDim Actividades(cantidadItems - 1)
                             For j = 0 To F1DetalleActividadItemCantidad - 1
-                                ActividadesChild = New f1AFIP.Actividad
+                                ActividadesChild = New f1AFIPTest.Actividad
                                 IndiceItem = j
                                 ActividadesChild.Id = F1DetalleActividadId
                                 Actividades(j) = ActividadesChild
@@ -661,7 +661,7 @@ Partial Public Class Factura
                     FEDetSolChild.CAEA = F1DetalleCAEA
                     If F1DetallePeriodoAsocFchDesde = "" Then
                     Else
-                        FEDetSolChild.PeriodoAsoc = New f1AFIP.Periodo
+                        FEDetSolChild.PeriodoAsoc = New f1AFIPTest.Periodo
                         FEDetSolChild.PeriodoAsoc.FchDesde = F1DetallePeriodoAsocFchDesde
                     End If
 
@@ -674,8 +674,8 @@ Partial Public Class Factura
                 F1Solicitud.FeCabReq = FeCabReq
                 F1Solicitud.FeDetReq = FeDetReq
 
-                Dim SricesF02 As f1AFIP.Service
-                SricesF02 = New f1AFIP.Service
+                Dim SricesF02 As f1AFIPTest.Service
+                SricesF02 = New f1AFIPTest.Service
                 If ProxyUserName = "" Then
                 Else
                     SricesF02.Proxy = proxydatos()
@@ -686,7 +686,7 @@ Partial Public Class Factura
                 ' guarda los valores enviados en archvo XML
                 If Not ArchivoXMLEnviado = "" Then
                     Try
-                        Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(f1AFIP.FECAEARequest))
+                        Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(f1AFIPTest.FECAEARequest))
                         Dim writer As New StreamWriter(ArchivoXMLEnviado)
                         serializer.Serialize(writer, F1Solicitud)
                         writer.Close()
@@ -699,12 +699,12 @@ Partial Public Class Factura
                 Else
                     SricesF02.Timeout = TimeOut
                 End If
-                Dim F1RespuestaServidor As f1AFIP.FECAEAResponse
+                Dim F1RespuestaServidor As f1AFIPTest.FECAEAResponse
                 F1RespuestaServidor = SricesF02.FECAEARegInformativo(feAuthAfip, F1Solicitud)
                 ' guarda los valores recibidos en un xml
                 If Not ArchivoXMLRecibido = "" Then
                     Try
-                        Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(f1AFIP.FECAEAResponse))
+                        Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(f1AFIPTest.FECAEAResponse))
                         Dim writer As New StreamWriter(ArchivoXMLRecibido)
                         serializer.Serialize(writer, F1RespuestaServidor)
                         writer.Close()
@@ -712,7 +712,7 @@ Partial Public Class Factura
                         strArchivoXMLError = ex.Message
                     End Try
                 End If
-                Dim FeResp() As f1AFIP.FECAEADetResponse
+                Dim FeResp() As f1AFIPTest.FECAEADetResponse
                 indice = 0
                 IndiceItem = 0
                 If F1RespuestaServidor Is Nothing Then
@@ -766,7 +766,7 @@ Partial Public Class Factura
                         iF1RespuetaCantidadReg = F1RespuestaServidor.FeDetResp.Length
                         ReDim aF1RespuestaDetalle(F1RespuestaCantidadReg - 1)
                         For i = 0 To iF1RespuetaCantidadReg - 1
-                            Dim renglon As f1AFIP.FECAEADetResponse
+                            Dim renglon As f1AFIPTest.FECAEADetResponse
                             renglon = F1RespuestaServidor.FeDetResp(i)
                             aF1RespuestaDetalle(i).CAE = renglon.CAEA
                             aF1RespuestaDetalle(i).CAEA = renglon.CAEA

@@ -204,7 +204,7 @@ Partial Public Class Factura
 
             If f1TicketValido Then
 
-                Dim FEAuth As New f1AFIP.FEAuthRequest
+                Dim FEAuth As New f1AFIPTest.FEAuthRequest
                 ' A failure while filling the credentials sets error 20 and skips the service
                 ' call.
                 Try
@@ -219,7 +219,7 @@ Partial Public Class Factura
 
                 If F1CAEASolicitar Then
 
-                    Dim wsAfip As New f1AFIP.Service
+                    Dim wsAfip As New f1AFIPTest.Service
                     If ProxyUserName = "" Then
 
                     Else
@@ -238,7 +238,7 @@ Partial Public Class Factura
 
                     ' Exceptions from the service call are not caught here and reach the caller,
                     ' with the result fields left in their cleared state.
-                    Dim autRes As f1AFIP.FECAEAGetResponse = wsAfip.FECAEASolicitar(FEAuth, iPeriodo, iOrden2)
+                    Dim autRes As f1AFIPTest.FECAEAGetResponse = wsAfip.FECAEASolicitar(FEAuth, iPeriodo, iOrden2)
 
 
                     ' The raw response is saved before the null check. A write failure only sets
@@ -246,7 +246,7 @@ Partial Public Class Factura
                     ' overwritten.
                     If ArchivoXMLRecibido <> "" Then
                         Try
-                            Dim Serializer As New System.Xml.Serialization.XmlSerializer(GetType(f1AFIP.FECAEAGetResponse))
+                            Dim Serializer As New System.Xml.Serialization.XmlSerializer(GetType(f1AFIPTest.FECAEAGetResponse))
                             Dim sw As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
                             Serializer.Serialize(sw, autRes)
                             sw.Close()
@@ -519,7 +519,7 @@ Partial Public Class Factura
 
             If f1TicketValido Then
 
-                Dim FEAuth As New f1AFIP.FEAuthRequest
+                Dim FEAuth As New f1AFIPTest.FEAuthRequest
                 Try
                     FEAuth.Cuit = cuit
                     FEAuth.Token = f1token
@@ -532,7 +532,7 @@ Partial Public Class Factura
 
                 If F1CAEAConsultar Then
 
-                    Dim wsAfip As New f1AFIP.Service
+                    Dim wsAfip As New f1AFIPTest.Service
                     If ProxyUserName = "" Then
 
                     Else
@@ -545,7 +545,7 @@ Partial Public Class Factura
 
                     ' Exceptions from the service call are not caught here and reach the caller,
                     ' with the result fields left in their cleared state.
-                    Dim autRes As f1AFIP.FECAEAGetResponse = wsAfip.FECAEAConsultar(FEAuth, iPeriodo, iOrden)
+                    Dim autRes As f1AFIPTest.FECAEAGetResponse = wsAfip.FECAEAConsultar(FEAuth, iPeriodo, iOrden)
 
 
                     ' The raw response is saved before the null check. A write failure only sets
@@ -553,7 +553,7 @@ Partial Public Class Factura
                     ' overwritten.
                     If ArchivoXMLRecibido <> "" Then
                         Try
-                            Dim Serializer As New System.Xml.Serialization.XmlSerializer(GetType(f1AFIP.FECAEAGetResponse))
+                            Dim Serializer As New System.Xml.Serialization.XmlSerializer(GetType(f1AFIPTest.FECAEAGetResponse))
                             Dim sw As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
                             Serializer.Serialize(sw, autRes)
                             sw.Close()

@@ -138,8 +138,8 @@ Partial Public Class Factura
 			End If
 		Else
 			If f1TicketValido = True Then
-				Dim f1AuthRequest As New f1AFIP.FEAuthRequest
-				Dim f1Retorno As f1AFIP.FECAEASinMovConsResponse
+				Dim f1AuthRequest As New f1AFIPTest.FEAuthRequest
+				Dim f1Retorno As f1AFIPTest.FECAEASinMovConsResponse
 				Try
 					f1AuthRequest.Cuit = CLng(cuit)
 					f1AuthRequest.Token = f1token
@@ -150,7 +150,7 @@ Partial Public Class Factura
 					F1CAEASinMovimientoConsultar = False
 				End Try
 				If F1CAEASinMovimientoConsultar = True Then
-					Dim f1Serv As New f1AFIP.Service
+					Dim f1Serv As New f1AFIPTest.Service
 					If ProxyUserName = "" Then
 					Else
 						f1Serv.Proxy = proxydatos()
@@ -163,7 +163,7 @@ Partial Public Class Factura
 						Try
 							Dim srWSAFIP As System.IO.StreamWriter
 							Dim xs As XmlSerializer
-							xs = New XmlSerializer(GetType(f1AFIP.FECAEASinMovConsResponse))
+							xs = New XmlSerializer(GetType(f1AFIPTest.FECAEASinMovConsResponse))
 							srWSAFIP = New System.IO.StreamWriter(ArchivoXMLRecibido)
 							xs.Serialize(srWSAFIP, f1Retorno)
 							srWSAFIP.Close()
@@ -352,8 +352,8 @@ Partial Public Class Factura
 			End If
 		Else
 			If f1TicketValido = True Then
-				Dim f1AuthRequest As New f1AFIP.FEAuthRequest
-				Dim f1Retorno As f1AFIP.FECAEASinMovResponse
+				Dim f1AuthRequest As New f1AFIPTest.FEAuthRequest
+				Dim f1Retorno As f1AFIPTest.FECAEASinMovResponse
 				Try
 					f1AuthRequest.Cuit = CLng(cuit)
 					f1AuthRequest.Token = f1token
@@ -364,7 +364,7 @@ Partial Public Class Factura
 					F1CAEASinMovimientoInformar = False
 				End Try
 				If F1CAEASinMovimientoInformar = True Then
-					Dim f1Serv As New f1AFIP.Service
+					Dim f1Serv As New f1AFIPTest.Service
 					If ProxyUserName = "" Then
 					Else
 						f1Serv.Proxy = proxydatos()
@@ -375,7 +375,7 @@ Partial Public Class Factura
 						Try
 							Dim srWSAFIP As System.IO.StreamWriter
 							Dim xs As XmlSerializer
-							xs = New XmlSerializer(GetType(f1AFIP.FECAEASinMovResponse))
+							xs = New XmlSerializer(GetType(f1AFIPTest.FECAEASinMovResponse))
 							srWSAFIP = New System.IO.StreamWriter(ArchivoXMLRecibido)
 							xs.Serialize(srWSAFIP, f1Retorno)
 							srWSAFIP.Close()

@@ -167,7 +167,7 @@ Partial Public Class Factura
 
             If f1TicketValido Then
                 '//- ARMADO Y ENCABEZADO DEL CReq (Comunes a ambos Métodos)
-                Dim f1Credencial As New WSAFIPFE.f1AFIP.FEAuthRequest
+                Dim f1Credencial As New WSAFIPFE.f1AFIPTest.FEAuthRequest
                 Try
                     f1Credencial.Cuit = cuit
                     f1Credencial.Token = f1token
@@ -180,7 +180,7 @@ Partial Public Class Factura
 
                 If blnError Then
 
-                    Dim origenf1 As New WSAFIPFE.f1AFIP.Service
+                    Dim origenf1 As New WSAFIPFE.f1AFIPTest.Service
                     If ProxyUserName = "" Then
 
                     Else
@@ -190,11 +190,11 @@ Partial Public Class Factura
                     origenf1.Url = f1DireccionServicioURL
 
 
-                    Dim reciboResponsef1 As WSAFIPFE.f1AFIP.FECotizacionResponse = origenf1.FEParamGetCotizacion(f1Credencial, strMonId, cFecha)
+                    Dim reciboResponsef1 As WSAFIPFE.f1AFIPTest.FECotizacionResponse = origenf1.FEParamGetCotizacion(f1Credencial, strMonId, cFecha)
 
                     If ArchivoXMLRecibido <> "" Then
                         Try
-                            Dim xsReceptorf1 As New XmlSerializer(GetType(WSAFIPFE.f1AFIP.FECotizacionResponse))
+                            Dim xsReceptorf1 As New XmlSerializer(GetType(WSAFIPFE.f1AFIPTest.FECotizacionResponse))
                             Dim writerf1 As New StreamWriter(ArchivoXMLRecibido)
                             xsReceptorf1.Serialize(writerf1, reciboResponsef1)
                             writerf1.Close()
@@ -389,7 +389,7 @@ Partial Public Class Factura
         Else
             If f1TicketValido Then
                 '//- ARMADO Y ENCABEZADO DEL CReq (Comunes a ambos Métodos)
-                Dim f1Credencial As New WSAFIPFE.f1AFIP.FEAuthRequest
+                Dim f1Credencial As New WSAFIPFE.f1AFIPTest.FEAuthRequest
                 Try
                     f1Credencial.Cuit = cuit
                     f1Credencial.Token = f1token
@@ -403,7 +403,7 @@ Partial Public Class Factura
                 If blnError Then
 
 
-                    Dim origenf1 As New WSAFIPFE.f1AFIP.Service
+                    Dim origenf1 As New WSAFIPFE.f1AFIPTest.Service
                     If ProxyUserName = "" Then
 
                     Else
@@ -412,7 +412,7 @@ Partial Public Class Factura
 
                     origenf1.Url = f1DireccionServicioURL
 
-                    Dim reciboResponsef1 As WSAFIPFE.f1AFIP.FERecuperaLastCbteResponse
+                    Dim reciboResponsef1 As WSAFIPFE.f1AFIPTest.FERecuperaLastCbteResponse
                     Try
                         reciboResponsef1 = origenf1.FECompUltimoAutorizado(f1Credencial, iPtoVta, iCbteTipo)
                     Catch ex As Exception
@@ -423,7 +423,7 @@ Partial Public Class Factura
 
                     If ArchivoXMLRecibido <> "" Then
                         Try
-                            Dim xsReceptorf1 As New XmlSerializer(GetType(WSAFIPFE.f1AFIP.FERecuperaLastCbteResponse))
+                            Dim xsReceptorf1 As New XmlSerializer(GetType(WSAFIPFE.f1AFIPTest.FERecuperaLastCbteResponse))
                             Dim writerf1 As New StreamWriter(ArchivoXMLRecibido)
                             xsReceptorf1.Serialize(writerf1, reciboResponsef1)
                             writerf1.Close()

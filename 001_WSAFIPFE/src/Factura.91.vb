@@ -385,7 +385,7 @@ Partial Public Class Factura
         Else
             'fe f1
             If f1TicketValido Then
-                Dim f1au As New f1AFIP.FEAuthRequest
+                Dim f1au As New f1AFIPTest.FEAuthRequest
 
                 Try
                     f1au.Cuit = cuit
@@ -399,7 +399,7 @@ Partial Public Class Factura
                 End Try
 
                 If bEstado Then
-                    Dim f1s As New f1AFIP.Service
+                    Dim f1s As New f1AFIPTest.Service
                     If ProxyUserName <> "" Then
                         f1s.Proxy = proxydatos()
                     End If
@@ -407,7 +407,7 @@ Partial Public Class Factura
                     ' The test client keeps its own default address.
                     f1s.Url = f1DireccionServicioURL
 
-                    Dim f1f1CompUltimoAutorizadoResponse As f1AFIP.FERecuperaLastCbteResponse = Nothing
+                    Dim f1f1CompUltimoAutorizadoResponse As f1AFIPTest.FERecuperaLastCbteResponse = Nothing
                     Try
                         f1f1CompUltimoAutorizadoResponse = f1s.FECompUltimoAutorizado(f1au, iPtoVta, iCbteTipo)
                     Catch ex As Exception
@@ -421,7 +421,7 @@ Partial Public Class Factura
                             Dim xmlS As System.Xml.Serialization.XmlSerializer
                             Dim streamW As System.IO.StreamWriter
 
-                            xmlS = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.f1AFIP.FERecuperaLastCbteResponse))
+                            xmlS = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.f1AFIPTest.FERecuperaLastCbteResponse))
                             streamW = New System.IO.StreamWriter(ArchivoXMLRecibido)
                             xmlS.Serialize(streamW, f1f1CompUltimoAutorizadoResponse)
                             streamW.Close()
@@ -610,7 +610,7 @@ Partial Public Class Factura
         Else
             'fe f1
             If f1TicketValido Then
-                Dim f1au As New f1AFIP.FEAuthRequest
+                Dim f1au As New f1AFIPTest.FEAuthRequest
 
                 Try
                     f1au.Cuit = cuit
@@ -624,14 +624,14 @@ Partial Public Class Factura
                 End Try
 
                 If bEstado Then
-                    Dim f1s As New f1AFIP.Service
+                    Dim f1s As New f1AFIPTest.Service
                     If ProxyUserName <> "" Then
                         f1s.Proxy = proxydatos()
                     End If
                     ' The production address comes from f1DireccionServicioURL, the same as in
                     ' F1CompUltimoAutorizadoS.
                     f1s.Url = f1DireccionServicioURL
-                    Dim f1f1CompTotXRequestResponse As f1AFIP.FERegXReqResponse
+                    Dim f1f1CompTotXRequestResponse As f1AFIPTest.FERegXReqResponse
                     f1f1CompTotXRequestResponse = f1s.FECompTotXRequest(f1au)
 
                     If ArchivoXMLRecibido <> "" Then
@@ -639,7 +639,7 @@ Partial Public Class Factura
                             Dim xmlS As System.Xml.Serialization.XmlSerializer
                             Dim streamW As System.IO.StreamWriter
 
-                            xmlS = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.f1AFIP.FERegXReqResponse))
+                            xmlS = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.f1AFIPTest.FERegXReqResponse))
                             streamW = New System.IO.StreamWriter(ArchivoXMLRecibido)
                             xmlS.Serialize(streamW, f1f1CompTotXRequestResponse)
                             streamW.Close()

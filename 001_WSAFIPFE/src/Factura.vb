@@ -6,11 +6,11 @@ Imports WSAFIPFE.InteropFacturaElectronica
 Imports QRCoder
 Imports System.Drawing.Imaging
 Imports System.Data.SqlClient
-Imports WSAFIPFE.wsfe
+Imports WSAFIPFE.afipTest
 Imports WSAFIPFE.lpgAFIP
 Imports WSAFIPFE.lpgAFIPTest
 Imports WSAFIPFE.FE
-Imports WSAFIPFE.wsfeX
+Imports WSAFIPFE.xAFIP
 Imports WSAFIPFE.lumAFIPTest
 Imports WSAFIPFE.lumAFIP
 Imports WSAFIPFE.lspAFIPTest
@@ -1273,19 +1273,19 @@ Partial Public Class Factura
 
     Private xp5Respuesta As WSAFIPFE.afipPadron5.personaReturn
     ''' <summary>
-    ''' This uses the WSAFIPFEC.A5 proxy, not afipPadron5, so xp5Respuesta and xp52Respuesta are
+    ''' This uses the afipPadronTest5 proxy, not afipPadron5, so xp5Respuesta and xp52Respuesta are
     ''' different types and are not interchangeable.
     ''' </summary>
-    Private xp52Respuesta As WSAFIPFEC.A5.personaReturn
-    Private xp52RespuestaTest As WSAFIPFEC.A5test.personaReturn
+    Private xp52Respuesta As afipPadronTest5.personaReturn
+    Private xp52RespuestaTest As afipPadronTest5.personaReturn
     Private xp5RespuestaTest As WSAFIPFE.afipPadronTest5.personaReturn
 
     ''' <summary>
-    ''' The test field is typed from A5test while the production one uses WSPADRON13, so the two
+    ''' The test field is typed from afipPadronTest5, the production one from WSPADRON13, so the two
     ''' come from different proxy namespaces.
     ''' </summary>
     Private xp13Respuesta As WSAFIPFEC.WSPADRON13.personaReturn
-    Private xp13RespuestaTest As WSAFIPFEC.A5test.personaReturn
+    Private xp13RespuestaTest As afipPadronTest5.personaReturn
 
     Private xp100Respuesta As WSAFIPFE.afippadron100.parameterCollectionReturn
     Private xp100RespuestaTest As WSAFIPFE.afipPadronTest100.parameterCollectionReturn
