@@ -1,7 +1,6 @@
 Imports System.Xml
 Imports System.Xml.XPath
 
-Imports WSAFIPFE.afipTest
 Imports System.Web
 Imports System.Web.Services.Protocols
 Imports WSAFIPFE.facturaCAEA

@@ -3,46 +3,12 @@ Imports System.Web.Script.Serialization
 
 Partial Public Class Factura
 
-    Dim oLicencia As SClicencia
-    Dim oLicenciaJava As SCLicenciaJava
-    Dim oLicenciaDiccionario As Dictionary(Of String, String)
-
-    ''' <summary>
-    ''' Exception message from the last QR generation or decoding. It is reset at the start of
-    ''' f1qrGenerar and f1qrLeer.
-    ''' </summary>
-    Dim strArchivoQRError As String
-
-    ''' <summary>
-    ''' Per-service ticket flags, all cleared by IniciarYActivar.
-    ''' </summary>
-    Private bbTicketValido As Boolean
-    Private bxTicketValido As Boolean
-    Private bgTicketValido As Boolean
-    Private boTicketValido As Boolean
-    Private bsTicketValido As Boolean
-    Private strCuit As String
-    Private strUltimoMensajeError As String
-    Private iUltimoNumeroError As Integer
 
 
-    Private iModo As modoFiscal
 
-    Private lTicketValido As Boolean
-    Private iIndice As Integer
 
-    Private iF1CabeceraCantReg As Integer
-    Private aF1Detalle() As F1Detalle
-    Private aF1DetalleCbtesAsoc(,) As F1DetalleCbtesAsoc
-    Private aF1DetalleTributo(,) As F1DetalleTributo
-    Private aF1DetalleIva(,) As F1DetalleIva
-    Private aF1DetalleComprador(,) As F1DetalleComprador
-    Private aF1DetalleOpcional(,) As F1DetalleOpcional
-    ''' <summary>
-    ''' Upper index of the per-record item arrays, read only when F1CabeceraCantReg is set.
-    ''' </summary>
-    Private aif1LimiteLote As Integer
-    Private aF1RespuestaDetalleObs(,) As F1DetalleRespuestaObs
+
+
 
     Public Property F1CabeceraCantReg() As Integer
         Get

@@ -28,57 +28,9 @@ Partial Public Class Factura
 
 #Region "propiedades Publicas"
 
-    ''' <summary>
-    ''' Para uso en conjunto con otros sistemas
-    ''' (pendiente un desarrollo orgánico y más estructurado). 
-    ''' Por ahora sólo disponible para la funcionalidades disponibles
-    ''' hasta la 43. 
-    ''' Entre ellas se destacan: 29,30,31,33,34,35,38,39,40,42.
-    ''' </summary>
-    Public Property ProxyUserName As String
-    ''' <summary>
-    ''' De uso sólo para ciertos métodos y funcionalidades (especificado puntualmente en los métodos/propiedades correspondientes).
-    ''' (Ejemplos de métodos para los cuales se requiere archivos para recibir "crudos" los XML enviados y recibidos
-    ''' son los de auditoria y los de logueo, como también para facilidad del programador al momento de su 
-    ''' desarrollo y/o mantenimiento).
-    ''' </summary>
-    Public Property ArchivoXMLRecibido As String
-    ''' <summary>
-    ''' De uso sólo para ciertos métodos y funcionalidades (especificado puntualmente en los métodos/propiedades correspondientes).
-    ''' (Ejemplos de métodos para los cuales se requiere archivos para recibir "crudos" los XML enviados y recibidos
-    ''' son los de auditoria y los de logueo, como también para facilidad del programador al momento de su 
-    ''' desarrollo y/o mantenimiento).
-    ''' </summary>
-    Public Property ArchivoXMLEnviado As String
-    ''' <summary>
-    ''' Only 1 and 4 are routed elsewhere. Every other value uses the v1.1 code in
-    ''' g1ConfirmarCTGDefinitivamente.
-    ''' </summary>
-    Public Property g1Version As Integer
 
-    ''' <summary>
-    ''' These methods read gtoken and gsign, not token and sign.
-    ''' </summary>
-    Public Property token As String
-    Public Property gtoken As String
-    Public Property sign As String
-    Public Property gsign As String
-    Public Property Modo As modoFiscal
 
-    ''' <summary>
-    ''' g1 addresses serve confirmarDefinitivo (v1.1) and g4 addresses serve
-    ''' desviarCTGAOtroEstablecimiento (v4.0). Which one is used depends on Modo.
-    ''' </summary>
-    Public Property g1DireccionServicioURL As String
-    Public Property g4DireccionServicioURL As String
-    Public Property g1DireccionServicioTestURL As String
-    Public Property g4DireccionServicioTestURL As String
 
-    ''' <summary>
-    ''' Passed on only when g1Version is 1 or 4. Set it before calling g1ConfirmarCTGDefinitivamente
-    ''' with those versions.
-    ''' </summary>
-    Public Property g1CTGCodigoCosecha As String
 #End Region
 
     ''' <summary>

@@ -18,16 +18,7 @@ Partial Public Class Factura
 
 #Region "Variables"
 
-    Private strArchivoXMLError As String
-    Private strUltimoMensajeError As String
-    Private iUltimoNumeroError As Integer
 
-    Private afxLista() As fxLista
-    Private ifxListaItemCantidad As Integer
-    Private afxError() As fxError
-    Private ifxErrorItemCantidad As Integer
-    Private afxEvent() As f1Event
-    Private ifxEventItemCantidad As Integer
 
 #End Region
 

@@ -20,27 +20,10 @@ Imports System.Web.HttpUtility
 Imports System.Net.Mail
 
 Partial Public Class Factura
-    Private strArchivoXMLError As String
 
 
-    Private gstrErrorMensaje As String
-    Private gstrErrorCodigo As String
 
-    Private g1lRespuestaCTGCartaPorte As Long
-    Private g1lRespuestaCTG As Long
-    Private g1lRespuestaCTGCodigoOperacion As Long
-    Private g1strRespuestaCTGFechaEmision As String
-    Private g1strRespuestaCTGVigenciaDesde As String
-    Private g1strRespuestaCTGFecha As String
-    Private g1strRespuestaCTGVigenciaHasta As String
 
-    Private g1iRespuestaCTGControlItemCantidad As Integer
-    Private ag1RespuestaCTGControles() As g1CTGControl
-    Private g1iRespuestaCTGErrorItemCantidad As Integer
-    Private ag1RespuestaCTGErrores() As g1CTGErrores
-    Private g1ccNoEspecificar As Collection
-    Private strUltimoMensajeError As String
-    Private iUltimoNumeroError As Integer
 
 
     'NO CORRESPONDE USAR FORMATO V2 PARA FACILITAR SU CONVERSION A COM
