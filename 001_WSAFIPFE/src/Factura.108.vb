@@ -26,8 +26,8 @@ Partial Public Class Factura
         If cTexto.ToUpper = "LIMPIAR" Then
             iUltimoNumeroError = 0
             strUltimoMensajeError = ""
-            xsriCertificado = New WSAFIPFEC.sriTest.certificado
-            xsriCertificadoAnulacion = New WSAFIPFEC.sriTest.certificadoAnulacion
+            xsriCertificado = New WSAFIPFEC.sri.certificado
+            xsriCertificadoAnulacion = New WSAFIPFEC.sri.certificadoAnulacion
             xsrirealCertificado = New WSAFIPFEC.sri.certificado
             xsrirealCertificadoAnulacion = New WSAFIPFEC.sri.certificadoAnulacion
 
@@ -115,7 +115,7 @@ Partial Public Class Factura
                         ' The lookup ignores case because the path was upper-cased. A name
                         ' with no matching public property gives Nothing, and the next line
                         ' then throws, which ends as error 199.
-                        Dim cpropSriTest As System.Reflection.PropertyInfo = GetType(WSAFIPFEC.sriTest.certificadoAnulacion).GetProperty(cPropiedad, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                        Dim cpropSriTest As System.Reflection.PropertyInfo = GetType(WSAFIPFEC.sri.certificadoAnulacion).GetProperty(cPropiedad, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
 
 
                         ' The conversion is chosen by the property's CLR type. A failed parse
@@ -169,7 +169,7 @@ Partial Public Class Factura
 
                         End If
 
-                        Dim cpropSriTest As System.Reflection.PropertyInfo = GetType(WSAFIPFEC.sriTest.certificado).GetProperty(cPropiedad, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                        Dim cpropSriTest As System.Reflection.PropertyInfo = GetType(WSAFIPFEC.sri.certificado).GetProperty(cPropiedad, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
 
 
                         Select Case cpropSriTest.PropertyType.FullName.ToUpper

@@ -614,19 +614,19 @@ Partial Public Class Factura
                                                 ' The fourth segment names the Coordenada property.
                                                 ' With a three-segment path it is "", GetProperty
                                                 ' returns Nothing and the read fails with error 199.
-                                                Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2TEST.Coordenada).GetProperty(cSubSubPropiedad, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2TEST.GMS).GetProperty(cSubSubPropiedad, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 Dim valor As Object
                                                 valor = propiedad1.GetValue(xcpe2ConsultarLocalidadesProductorRespuesta.localidad(nIndice).coordenadas(nSubIndice).latitud, Nothing)
                                                 cValorRetorno = valor.ToString
                                             Case "longitud".ToUpper
-                                                Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2TEST.Coordenada).GetProperty(cSubSubPropiedad, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2TEST.GMS).GetProperty(cSubSubPropiedad, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 Dim valor As Object
                                                 valor = propiedad1.GetValue(xcpe2ConsultarLocalidadesProductorRespuesta.localidad(nIndice).coordenadas(nSubIndice).longitud, Nothing)
                                                 cValorRetorno = valor.ToString
                                             Case Else
                                                 ' CoordenadasGPS is the type read for a coordinate
                                                 ' entry, and the third segment names its property.
-                                                Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2TEST.CoordenadasGPS).GetProperty(cSubPropiedad, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2TEST.CoordenadasGPSSolicitud).GetProperty(cSubPropiedad, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 Dim valor As Object
                                                 valor = propiedad1.GetValue(xcpe2ConsultarLocalidadesProductorRespuesta.localidad(nIndice).coordenadas(nSubIndice), Nothing)
                                                 cValorRetorno = valor.ToString
@@ -659,17 +659,17 @@ Partial Public Class Factura
                                             Case "itemcantidad".ToUpper
                                                 cValorRetorno = xcpe2RealConsultarLocalidadesProductorRespuesta.localidad(nIndice).coordenadas.Length.ToString
                                             Case "latitud".ToUpper
-                                                Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2.Coordenada).GetProperty(cSubSubPropiedad, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2.GMS).GetProperty(cSubSubPropiedad, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 Dim valor As Object
                                                 valor = propiedad1.GetValue(xcpe2RealConsultarLocalidadesProductorRespuesta.localidad(nIndice).coordenadas(nSubIndice).latitud, Nothing)
                                                 cValorRetorno = valor.ToString
                                             Case "longitud".ToUpper
-                                                Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2.Coordenada).GetProperty(cSubSubPropiedad, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2.GMS).GetProperty(cSubSubPropiedad, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 Dim valor As Object
                                                 valor = propiedad1.GetValue(xcpe2RealConsultarLocalidadesProductorRespuesta.localidad(nIndice).coordenadas(nSubIndice).longitud, Nothing)
                                                 cValorRetorno = valor.ToString
                                             Case Else
-                                                Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2.CoordenadasGPS).GetProperty(cSubPropiedad, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                                Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2.CoordenadasGPSSolicitud).GetProperty(cSubPropiedad, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 Dim valor As Object
                                                 valor = propiedad1.GetValue(xcpe2RealConsultarLocalidadesProductorRespuesta.localidad(nIndice).coordenadas(nSubIndice), Nothing)
                                                 cValorRetorno = valor.ToString

@@ -1575,7 +1575,7 @@ emision:
                                         Dim prop As Reflection.PropertyInfo
 
 
-                                        prop = GetType(WSAFIPFEC.CPE2TEST.CPEDGPendienteActivacionRespuesta).GetProperty(par1, Reflection.BindingFlags.Public Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance)
+                                        prop = GetType(WSAFIPFEC.CPE2TEST.CPEResumenRespuesta).GetProperty(par1, Reflection.BindingFlags.Public Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance)
                                         Dim valor As Object = prop.GetValue(xcpe2ConsultarCPEDGPendienteActivacionRespuesta.cartaPorte(nIndice), Nothing)
                                         sDevolver = valor.ToString
                                 End Select
@@ -1606,7 +1606,7 @@ emision:
                                         sDevolver = xcpe2RealConsultarCPEDGPendienteActivacionRespuesta.cartaPorte.Length.ToString
                                     Case Else
                                         Dim prop As Reflection.PropertyInfo
-                                        prop = GetType(WSAFIPFEC.CPE2.CPEDGPendienteActivacionRespuesta).GetProperty(par1, Reflection.BindingFlags.Public Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance)
+                                        prop = GetType(WSAFIPFEC.CPE2.CPEResumenRespuesta).GetProperty(par1, Reflection.BindingFlags.Public Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance)
                                         Dim valor As Object = prop.GetValue(xcpe2RealConsultarCPEDGPendienteActivacionRespuesta.cartaPorte(nIndice), Nothing)
                                         sDevolver = valor.ToString
                                 End Select
@@ -1647,7 +1647,7 @@ emision:
                                         Dim prop As Reflection.PropertyInfo
 
 
-                                        prop = GetType(WSAFIPFEC.CPE2TEST.CPEEmitidasDestinoDGRespuesta).GetProperty(par1, Reflection.BindingFlags.Public Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance)
+                                        prop = GetType(WSAFIPFEC.CPE2TEST.CPEResumenRespuesta).GetProperty(par1, Reflection.BindingFlags.Public Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance)
                                         Dim valor As Object = prop.GetValue(xcpe2ConsultarCPEEmitidasDestinoDGPendientesActivacionRespuesta.cartaPorte(nIndice), Nothing)
                                         sDevolver = valor.ToString
                                 End Select
@@ -1683,7 +1683,7 @@ emision:
                                         Dim prop As Reflection.PropertyInfo
 
 
-                                        prop = GetType(WSAFIPFEC.CPE2.CPEEmitidasDestinoDGRespuesta).GetProperty(par1, Reflection.BindingFlags.Public Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance)
+                                        prop = GetType(WSAFIPFEC.CPE2.CPEResumenRespuesta).GetProperty(par1, Reflection.BindingFlags.Public Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance)
                                         Dim valor As Object = prop.GetValue(xcpe2RealConsultarCPEEmitidasDestinoDGPendientesActivacionRespuesta.cartaPorte(nIndice), Nothing)
                                         sDevolver = valor.ToString
                                 End Select

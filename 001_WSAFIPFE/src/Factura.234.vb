@@ -761,7 +761,7 @@ fecrealsalir:
         Shared bIntervenido As Boolean = False
 
         Private sriLLamador As WSAFIPFEC.sri.C2005SoapService
-        Private sriTestLLamador As WSAFIPFEC.sriTest.C2005SoapService
+        Private sriTestLLamador As WSAFIPFEC.sri.C2005SoapService
         Private cpeLLamador As WSAFIPFEC.CPE.CpeService
         Private cpe2LLamador As WSAFIPFEC.CPE2.CpeService
         Private cpeTestLLamador As WSAFIPFEC.CPETest.CpeService

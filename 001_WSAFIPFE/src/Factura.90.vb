@@ -513,9 +513,9 @@ Partial Public Class Factura
 
                 If blnError Then
 
-                    Dim reciboTest As New WSAFIPFEC.sriTest.certificado
+                    Dim reciboTest As New WSAFIPFEC.sri.certificado
                     Dim responsesri As String
-                    Dim serviciosri As New WSAFIPFEC.sriTest.C2005SoapService
+                    Dim serviciosri As New WSAFIPFEC.sri.C2005SoapService
                     If ProxyUserName = "" Then
 
                     Else
@@ -531,7 +531,7 @@ Partial Public Class Factura
                         ' file exists even when emitir fails. In test mode it comes from
                         ' xsriCertificado, in production from xsrirealCertificado.
                         Try
-                            Dim xSerializer As New XmlSerializer(GetType(WSAFIPFEC.sriTest.certificado))
+                            Dim xSerializer As New XmlSerializer(GetType(WSAFIPFEC.sri.certificado))
 
                             ' To write the file, a TextWriter is used.
                             Dim writer As TextWriter = _

@@ -37,11 +37,12 @@ Partial Public Class Factura
 
         If Modo = modoFiscal.Test Then
 
-            Dim cert As New WSAFIPFEC.sriTest.certificado
-            Dim sri As New WSAFIPFEC.sriTest.C2005SoapService
+            Dim cert As New WSAFIPFEC.sri.certificado
+            Dim sri As New WSAFIPFEC.sri.C2005SoapService
             If ProxyUserName <> "" Then
                 sri.Proxy = proxydatos()
             End If
+            sri.Url = sriDireccionServicioTestURL
 
 
             ' para depurar generando log
@@ -52,7 +53,7 @@ Partial Public Class Factura
                     Dim xmlS As System.Xml.Serialization.XmlSerializer
                     Dim streamW As System.IO.StreamWriter
 
-                    xmlS = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.sriTest.certificadoAnulacion))
+                    xmlS = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.sri.certificadoAnulacion))
                     streamW = New System.IO.StreamWriter(ArchivoXMLEnviado)
                     xmlS.Serialize(streamW, xsriCertificadoAnulacion)
                     streamW.Close()

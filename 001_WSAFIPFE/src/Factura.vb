@@ -1694,8 +1694,8 @@ Partial Public Class Factura
     Private xccRespuesta As ccRespuesta
     Private xccPedido As ccPedido
 
-    Private xsriCertificado As WSAFIPFEC.sriTest.certificado
-    Private xsriCertificadoAnulacion As WSAFIPFEC.sriTest.certificadoAnulacion
+    Private xsriCertificado As WSAFIPFEC.sri.certificado
+    Private xsriCertificadoAnulacion As WSAFIPFEC.sri.certificadoAnulacion
     ''' <summary>
     ''' The sri replies are kept as plain strings, not typed objects, so any parsing happens
     ''' wherever they are read.

@@ -89,14 +89,14 @@ namespace WSAFIPFEC.CPE
 
         private void OndummyOperationCompleted(object arg)
         {
-            // Handlers are read from the field it when the call finishes. If none are attached
+            // Handlers are read from the field dummyCompleted when the call finishes. If none are attached
             // then, the result and any error are dropped without an exception.
-            if ((this.it != null))
+            if ((this.dummyCompleted != null))
             {
                 // Error is set when the call failed, for example on a SOAP fault or a transport
                 // failure. Cancelled is set when the call was cancelled.
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.it(this, new dummyCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.dummyCompleted(this, new dummyCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -132,11 +132,11 @@ namespace WSAFIPFEC.CPE
 
         private void OnconsultarProvinciasOperationCompleted(object arg)
         {
-            // Same pattern as dummy, with handlers held in iu.
-            if ((this.iu != null))
+            // Same pattern as dummy, with handlers held in consultarProvinciasCompleted.
+            if ((this.consultarProvinciasCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.iu(this, new consultarProvinciasCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarProvinciasCompleted(this, new consultarProvinciasCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -171,10 +171,10 @@ namespace WSAFIPFEC.CPE
 
         private void OnconsultarCPEDGPendienteActivacionOperationCompleted(object arg)
         {
-            if ((this.iv != null))
+            if ((this.consultarCPEDGPendienteActivacionCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.iv(this, new consultarCPEDGPendienteActivacionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEDGPendienteActivacionCompleted(this, new consultarCPEDGPendienteActivacionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -206,10 +206,10 @@ namespace WSAFIPFEC.CPE
 
         private void OnconsultarCPEEmitidasDestinoDGPendientesActivacionOperationCompleted(object arg)
         {
-            if ((this.iw != null))
+            if ((this.consultarCPEEmitidasDestinoDGPendientesActivacionCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.iw(this, new consultarCPEEmitidasDestinoDGPendientesActivacionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEEmitidasDestinoDGPendientesActivacionCompleted(this, new consultarCPEEmitidasDestinoDGPendientesActivacionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -239,10 +239,10 @@ namespace WSAFIPFEC.CPE
 
         private void OnconsultarTiposEmbalajeOperationCompleted(object arg)
         {
-            if ((this.ix != null))
+            if ((this.consultarTiposEmbalajeCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ix(this, new consultarTiposEmbalajeCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarTiposEmbalajeCompleted(this, new consultarTiposEmbalajeCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -272,10 +272,10 @@ namespace WSAFIPFEC.CPE
 
         private void OnconsultarUnidadesMedidaOperationCompleted(object arg)
         {
-            if ((this.iy != null))
+            if ((this.consultarUnidadesMedidaCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.iy(this, new consultarUnidadesMedidaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarUnidadesMedidaCompleted(this, new consultarUnidadesMedidaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -305,10 +305,10 @@ namespace WSAFIPFEC.CPE
 
         private void OnconsultarDerivadosGranariosOperationCompleted(object arg)
         {
-            if ((this.iz != null))
+            if ((this.consultarDerivadosGranariosCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.iz(this, new consultarDerivadosGranariosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarDerivadosGranariosCompleted(this, new consultarDerivadosGranariosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -340,10 +340,10 @@ namespace WSAFIPFEC.CPE
 
         private void OnconsultarLocalidadesPorProvinciaOperationCompleted(object arg)
         {
-            if ((this.ja != null))
+            if ((this.consultarLocalidadesPorProvinciaCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ja(this, new consultarLocalidadesPorProvinciaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarLocalidadesPorProvinciaCompleted(this, new consultarLocalidadesPorProvinciaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -381,12 +381,12 @@ namespace WSAFIPFEC.CPE
 
         private void OnconsultarDomiciliosPorCUITOperationCompleted(object arg)
         {
-            // Handlers are read from jb only when the reply arrives, so a handler attached after
+            // Handlers are read from consultarDomiciliosPorCUITCompleted only when the reply arrives, so a handler attached after
             // the call starts is still notified.
-            if ((this.jb != null))
+            if ((this.consultarDomiciliosPorCUITCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.jb(this, new consultarDomiciliosPorCUITCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarDomiciliosPorCUITCompleted(this, new consultarDomiciliosPorCUITCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
     }

@@ -56,16 +56,16 @@ namespace WSAFIPFEC.CPE {
 
         /// <summary>
         /// This runs once per finished async call, and arg is always the InvokeCompletedEventArgs
-        /// built by InvokeAsync. When jc is null nothing is forwarded, so the result, any error and
+        /// built by InvokeAsync. When consultarLocalidadesProductorCompleted is null nothing is forwarded, so the result, any error and
         /// any cancellation are all dropped silently.
         /// </summary>
         private void OnconsultarLocalidadesProductorOperationCompleted(object arg) {
-            if ((this.jc != null)) {
+            if ((this.consultarLocalidadesProductorCompleted != null)) {
                 // Error, Cancelled and UserState are copied as they arrive. Reading the typed
                 // result from the new arguments throws if Error is set or the call was cancelled,
                 // so a handler must check those first.
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.jc(this, new consultarLocalidadesProductorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarLocalidadesProductorCompleted(this, new consultarLocalidadesProductorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -102,12 +102,12 @@ namespace WSAFIPFEC.CPE {
         }
 
         /// <summary>
-        /// When jd is null the outcome of the call, including any error, is discarded.
+        /// When consultarTiposGranoCompleted is null the outcome of the call, including any error, is discarded.
         /// </summary>
         private void OnconsultarTiposGranoOperationCompleted(object arg) {
-            if ((this.jd != null)) {
+            if ((this.consultarTiposGranoCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.jd(this, new consultarTiposGranoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarTiposGranoCompleted(this, new consultarTiposGranoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -146,12 +146,12 @@ namespace WSAFIPFEC.CPE {
         }
 
         /// <summary>
-        /// When je is null the completion is ignored, including any exception carried in Error.
+        /// When consultarUltNroOrdenCompleted is null the completion is ignored, including any exception carried in Error.
         /// </summary>
         private void OnconsultarUltNroOrdenOperationCompleted(object arg) {
-            if ((this.je != null)) {
+            if ((this.consultarUltNroOrdenCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.je(this, new consultarUltNroOrdenCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarUltNroOrdenCompleted(this, new consultarUltNroOrdenCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -187,12 +187,12 @@ namespace WSAFIPFEC.CPE {
         }
 
         /// <summary>
-        /// When jf is null the outcome is dropped without notice.
+        /// When informarContingenciaCompleted is null the outcome is dropped without notice.
         /// </summary>
         private void OninformarContingenciaOperationCompleted(object arg) {
-            if ((this.jf != null)) {
+            if ((this.informarContingenciaCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.jf(this, new informarContingenciaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.informarContingenciaCompleted(this, new informarContingenciaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -227,12 +227,12 @@ namespace WSAFIPFEC.CPE {
         }
 
         /// <summary>
-        /// When jg is null completions, including failures, are discarded.
+        /// When anularCPECompleted is null completions, including failures, are discarded.
         /// </summary>
         private void OnanularCPEOperationCompleted(object arg) {
-            if ((this.jg != null)) {
+            if ((this.anularCPECompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.jg(this, new anularCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.anularCPECompleted(this, new anularCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -268,12 +268,12 @@ namespace WSAFIPFEC.CPE {
         }
 
         /// <summary>
-        /// When jh is null the completion is dropped.
+        /// When anularCPEEmisionDestinoDGCompleted is null the completion is dropped.
         /// </summary>
         private void OnanularCPEEmisionDestinoDGOperationCompleted(object arg) {
-            if ((this.jh != null)) {
+            if ((this.anularCPEEmisionDestinoDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.jh(this, new anularCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.anularCPEEmisionDestinoDGCompleted(this, new anularCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -308,12 +308,12 @@ namespace WSAFIPFEC.CPE {
         }
 
         /// <summary>
-        /// When ji is null the result and any error are discarded.
+        /// When confirmarArriboCPECompleted is null the result and any error are discarded.
         /// </summary>
         private void OnconfirmarArriboCPEOperationCompleted(object arg) {
-            if ((this.ji != null)) {
+            if ((this.confirmarArriboCPECompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ji(this, new confirmarArriboCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.confirmarArriboCPECompleted(this, new confirmarArriboCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -344,12 +344,12 @@ namespace WSAFIPFEC.CPE {
         }
 
         /// <summary>
-        /// When jj is null the completion is ignored.
+        /// When rechazoCPECompleted is null the completion is ignored.
         /// </summary>
         private void OnrechazoCPEOperationCompleted(object arg) {
-            if ((this.jj != null)) {
+            if ((this.rechazoCPECompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.jj(this, new rechazoCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.rechazoCPECompleted(this, new rechazoCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -384,12 +384,12 @@ namespace WSAFIPFEC.CPE {
         }
 
         /// <summary>
-        /// When jk is null the outcome is dropped.
+        /// When descargadoDestinoCPECompleted is null the outcome is dropped.
         /// </summary>
         private void OndescargadoDestinoCPEOperationCompleted(object arg) {
-            if ((this.jk != null)) {
+            if ((this.descargadoDestinoCPECompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.jk(this, new descargadoDestinoCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.descargadoDestinoCPECompleted(this, new descargadoDestinoCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -424,12 +424,12 @@ namespace WSAFIPFEC.CPE {
         }
 
         /// <summary>
-        /// When jl is null the completion is dropped.
+        /// When descargadoDestinoCPEEmisionDestinoDGCompleted is null the completion is dropped.
         /// </summary>
         private void OndescargadoDestinoCPEEmisionDestinoDGOperationCompleted(object arg) {
-            if ((this.jl != null)) {
+            if ((this.descargadoDestinoCPEEmisionDestinoDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.jl(this, new descargadoDestinoCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.descargadoDestinoCPEEmisionDestinoDGCompleted(this, new descargadoDestinoCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -460,12 +460,12 @@ namespace WSAFIPFEC.CPE {
         }
 
         /// <summary>
-        /// When jm is null the result and any error are discarded.
+        /// When aceptarEmisionDGCompleted is null the result and any error are discarded.
         /// </summary>
         private void OnaceptarEmisionDGOperationCompleted(object arg) {
-            if ((this.jm != null)) {
+            if ((this.aceptarEmisionDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.jm(this, new aceptarEmisionDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.aceptarEmisionDGCompleted(this, new aceptarEmisionDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -496,12 +496,12 @@ namespace WSAFIPFEC.CPE {
         }
 
         /// <summary>
-        /// When jn is null the completion is ignored.
+        /// When rechazarEmisionDGCompleted is null the completion is ignored.
         /// </summary>
         private void OnrechazarEmisionDGOperationCompleted(object arg) {
-            if ((this.jn != null)) {
+            if ((this.rechazarEmisionDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.jn(this, new rechazarEmisionDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.rechazarEmisionDGCompleted(this, new rechazarEmisionDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 

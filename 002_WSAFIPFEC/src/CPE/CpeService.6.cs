@@ -6,10 +6,6 @@ namespace WSAFIPFEC.CPE {
     using System.Xml.Serialization;
     
     
-    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3062.0")]
-    [System.Diagnostics.DebuggerStepThroughAttribute()]
-    [System.ComponentModel.DesignerCategoryAttribute("code")]
-    [System.Web.Services.WebServiceBindingAttribute(Name="wscpeSOAP", Namespace="https://serviciosjava.afip.gob.ar/wscpe/")]
     public partial class CpeService : System.Web.Services.Protocols.SoapHttpClientProtocol {
         
         private void OnaceptarEmisionDestinoDGOperationCompleted(object arg) {

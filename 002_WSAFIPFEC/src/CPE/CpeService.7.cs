@@ -55,11 +55,11 @@ namespace WSAFIPFEC.CPE {
         /// unchanged.
         /// </summary>
         private void OnconsultarCPEEmisionDestinoDGOperationCompleted(object arg) {
-            // When kb is null, the completed result is dropped, including any error. A failed call
+            // When consultarCPEEmisionDestinoDGCompleted is null, the completed result is dropped, including any error. A failed call
             // then gives no sign to the caller.
-            if ((this.kb != null)) {
+            if ((this.consultarCPEEmisionDestinoDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kb(this, new consultarCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEEmisionDestinoDGCompleted(this, new consultarCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -97,12 +97,12 @@ namespace WSAFIPFEC.CPE {
         }
         
         /// <summary>
-        /// When kc is null, the result and any error are discarded.
+        /// When consultarCPEDuctosCompleted is null, the result and any error are discarded.
         /// </summary>
         private void OnconsultarCPEDuctosOperationCompleted(object arg) {
-            if ((this.kc != null)) {
+            if ((this.consultarCPEDuctosCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kc(this, new consultarCPEDuctosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEDuctosCompleted(this, new consultarCPEDuctosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -138,12 +138,12 @@ namespace WSAFIPFEC.CPE {
         }
         
         /// <summary>
-        /// When kd is null, the completion is not reported.
+        /// When nuevoDestinoDestinatarioCPEFerroviariaCompleted is null, the completion is not reported.
         /// </summary>
         private void OnnuevoDestinoDestinatarioCPEFerroviariaOperationCompleted(object arg) {
-            if ((this.kd != null)) {
+            if ((this.nuevoDestinoDestinatarioCPEFerroviariaCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kd(this, new nuevoDestinoDestinatarioCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.nuevoDestinoDestinatarioCPEFerroviariaCompleted(this, new nuevoDestinoDestinatarioCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -175,12 +175,12 @@ namespace WSAFIPFEC.CPE {
         }
         
         /// <summary>
-        /// When ke is null, the completion, including an error, is dropped.
+        /// When nuevoDestinoDestinatarioCPEFerroviariaDGCompleted is null, the completion, including an error, is dropped.
         /// </summary>
         private void OnnuevoDestinoDestinatarioCPEFerroviariaDGOperationCompleted(object arg) {
-            if ((this.ke != null)) {
+            if ((this.nuevoDestinoDestinatarioCPEFerroviariaDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ke(this, new nuevoDestinoDestinatarioCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.nuevoDestinoDestinatarioCPEFerroviariaDGCompleted(this, new nuevoDestinoDestinatarioCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -212,12 +212,12 @@ namespace WSAFIPFEC.CPE {
         }
         
         /// <summary>
-        /// When kf is null, the completion is dropped.
+        /// When nuevoDestinoDestinatarioCPEAutomotorDGCompleted is null, the completion is dropped.
         /// </summary>
         private void OnnuevoDestinoDestinatarioCPEAutomotorDGOperationCompleted(object arg) {
-            if ((this.kf != null)) {
+            if ((this.nuevoDestinoDestinatarioCPEAutomotorDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kf(this, new nuevoDestinoDestinatarioCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.nuevoDestinoDestinatarioCPEAutomotorDGCompleted(this, new nuevoDestinoDestinatarioCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         

@@ -63,11 +63,11 @@ namespace WSAFIPFEC.CPE {
         private void OnconfirmacionDefinitivaCPEFerroviariaDGOperationCompleted(object arg) {
             // With no subscriber, the reply and any error are dropped without notice. Attach the
             // handler before starting the call.
-            if ((this.confirmacionDefinitivaCPEFerroviariaDGCompleted != null)) {
+            if ((this.km != null)) {
                 // The argument passed in is always the InvokeCompletedEventArgs built by the base
                 // class for this operation, so the cast holds.
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.confirmacionDefinitivaCPEFerroviariaDGCompleted(this, new confirmacionDefinitivaCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.km(this, new confirmacionDefinitivaCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -109,9 +109,9 @@ namespace WSAFIPFEC.CPE {
         /// Otherwise the outcome is discarded.
         /// </summary>
         private void OnconfirmacionDefinitivaCPEAutomotorDGOperationCompleted(object arg) {
-            if ((this.confirmacionDefinitivaCPEAutomotorDGCompleted != null)) {
+            if ((this.kn != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.confirmacionDefinitivaCPEAutomotorDGCompleted(this, new confirmacionDefinitivaCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.kn(this, new confirmacionDefinitivaCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -150,9 +150,9 @@ namespace WSAFIPFEC.CPE {
         /// Without a subscriber, a failed pipeline confirmation produces no visible error.
         /// </summary>
         private void OnconfirmacionDefinitivaCPEDuctosDGOperationCompleted(object arg) {
-            if ((this.confirmacionDefinitivaCPEDuctosDGCompleted != null)) {
+            if ((this.ko != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.confirmacionDefinitivaCPEDuctosDGCompleted(this, new confirmacionDefinitivaCPEDuctosDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.ko(this, new confirmacionDefinitivaCPEDuctosDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -195,9 +195,9 @@ namespace WSAFIPFEC.CPE {
         /// error, cancellation flag and userState.
         /// </summary>
         private void OnconsultaCPEFerroviariaPorNroOperativoOperationCompleted(object arg) {
-            if ((this.consultaCPEFerroviariaPorNroOperativoCompleted != null)) {
+            if ((this.kp != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.consultaCPEFerroviariaPorNroOperativoCompleted(this, new consultaCPEFerroviariaPorNroOperativoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.kp(this, new consultaCPEFerroviariaPorNroOperativoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -237,9 +237,9 @@ namespace WSAFIPFEC.CPE {
         /// time.
         /// </summary>
         private void OneditarCPEFerroviariaOperationCompleted(object arg) {
-            if ((this.editarCPEFerroviariaCompleted != null)) {
+            if ((this.kq != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.editarCPEFerroviariaCompleted(this, new editarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.kq(this, new editarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -277,9 +277,9 @@ namespace WSAFIPFEC.CPE {
         /// Unobserved completions are dropped, including service faults.
         /// </summary>
         private void OneditarCPEDGFerroviariaOperationCompleted(object arg) {
-            if ((this.editarCPEDGFerroviariaCompleted != null)) {
+            if ((this.kr != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.editarCPEDGFerroviariaCompleted(this, new editarCPEDGFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.kr(this, new editarCPEDGFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -318,9 +318,9 @@ namespace WSAFIPFEC.CPE {
         /// Forwards results, error, cancellation and userState unchanged to the typed arguments.
         /// </summary>
         private void OneditarCPEDGAutomotorOperationCompleted(object arg) {
-            if ((this.editarCPEDGAutomotorCompleted != null)) {
+            if ((this.ks != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.editarCPEDGAutomotorCompleted(this, new editarCPEDGAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.ks(this, new editarCPEDGAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -358,9 +358,9 @@ namespace WSAFIPFEC.CPE {
         /// No handler means no notice of success or failure.
         /// </summary>
         private void OneditarCPEDGDuctosOperationCompleted(object arg) {
-            if ((this.editarCPEDGDuctosCompleted != null)) {
+            if ((this.kt != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.editarCPEDGDuctosCompleted(this, new editarCPEDGDuctosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.kt(this, new editarCPEDGDuctosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -398,9 +398,9 @@ namespace WSAFIPFEC.CPE {
         /// Raises editarCPEConfirmadaFerroviariaCompleted only when it is subscribed.
         /// </summary>
         private void OneditarCPEConfirmadaFerroviariaOperationCompleted(object arg) {
-            if ((this.editarCPEConfirmadaFerroviariaCompleted != null)) {
+            if ((this.ku != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.editarCPEConfirmadaFerroviariaCompleted(this, new editarCPEConfirmadaFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.ku(this, new editarCPEConfirmadaFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -440,9 +440,9 @@ namespace WSAFIPFEC.CPE {
         /// Typed event arguments are built from the base completion data.
         /// </summary>
         private void OnautorizarCPEAutomotorOperationCompleted(object arg) {
-            if ((this.autorizarCPEAutomotorCompleted != null)) {
+            if ((this.kv != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.autorizarCPEAutomotorCompleted(this, new autorizarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.kv(this, new autorizarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -480,9 +480,9 @@ namespace WSAFIPFEC.CPE {
         /// Without a subscriber, the authorization outcome is lost.
         /// </summary>
         private void OnautorizarCPEAutomotorDGOperationCompleted(object arg) {
-            if ((this.autorizarCPEAutomotorDGCompleted != null)) {
+            if ((this.kw != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.autorizarCPEAutomotorDGCompleted(this, new autorizarCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.kw(this, new autorizarCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         

@@ -12,13 +12,13 @@ namespace WSAFIPFEC.CPE {
         /// and any error are dropped without notice.
         /// </summary>
         private void OnautorizarCPEDuctosDGOperationCompleted(object arg) {
-            if ((this.autorizarCPEDuctosDGCompleted != null)) {
+            if ((this.kx != null)) {
                 // The cast holds because InvokeAsync always hands an InvokeCompletedEventArgs to
                 // the completion callback.
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
                 // Error and Cancelled are passed along with Results, so the subscriber must check
                 // them before reading the result. A failed call does not throw here.
-                this.autorizarCPEDuctosDGCompleted(this, new autorizarCPEDuctosDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.kx(this, new autorizarCPEDuctosDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         /// <summary>
@@ -67,11 +67,11 @@ namespace WSAFIPFEC.CPE {
         private void OnautorizarCPEEmisionDestinoDGOperationCompleted(object arg) {
             // Unhandled completions are discarded, so subscribe before calling the async overload
             // or the outcome is lost.
-            if ((this.autorizarCPEEmisionDestinoDGCompleted != null)) {
+            if ((this.ky != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
                 // The completed event carries the same respuesta that the synchronous call would
                 // return, wrapped with Error, Cancelled and UserState.
-                this.autorizarCPEEmisionDestinoDGCompleted(this, new autorizarCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.ky(this, new autorizarCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -112,9 +112,9 @@ namespace WSAFIPFEC.CPE {
         /// time. Unsubscribing before the reply arrives drops the result.
         /// </summary>
         private void OnconsultarCPEAutomotorOperationCompleted(object arg) {
-            if ((this.consultarCPEAutomotorCompleted != null)) {
+            if ((this.kz != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.consultarCPEAutomotorCompleted(this, new consultarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.kz(this, new consultarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -150,9 +150,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OnnuevoDestinoDestinatarioCPEAutomotorOperationCompleted(object arg) {
-            if ((this.nuevoDestinoDestinatarioCPEAutomotorCompleted != null)) {
+            if ((this.la != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.nuevoDestinoDestinatarioCPEAutomotorCompleted(this, new nuevoDestinoDestinatarioCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.la(this, new nuevoDestinoDestinatarioCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -186,9 +186,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OnregresoOrigenCPEAutomotorOperationCompleted(object arg) {
-            if ((this.regresoOrigenCPEAutomotorCompleted != null)) {
+            if ((this.lb != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.regresoOrigenCPEAutomotorCompleted(this, new regresoOrigenCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.lb(this, new regresoOrigenCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -222,9 +222,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OnregresoOrigenCPEAutomotorDGOperationCompleted(object arg) {
-            if ((this.regresoOrigenCPEAutomotorDGCompleted != null)) {
+            if ((this.lc != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.regresoOrigenCPEAutomotorDGCompleted(this, new regresoOrigenCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.lc(this, new regresoOrigenCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -258,9 +258,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OnregresoOrigenCPEFerroviariaDGOperationCompleted(object arg) {
-            if ((this.regresoOrigenCPEFerroviariaDGCompleted != null)) {
+            if ((this.ld != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.regresoOrigenCPEFerroviariaDGCompleted(this, new regresoOrigenCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.ld(this, new regresoOrigenCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -292,9 +292,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OnregresoOrigenCPEEmisionDestinoDGOperationCompleted(object arg) {
-            if ((this.regresoOrigenCPEEmisionDestinoDGCompleted != null)) {
+            if ((this.le != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.regresoOrigenCPEEmisionDestinoDGCompleted(this, new regresoOrigenCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.le(this, new regresoOrigenCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -328,9 +328,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OndesvioCPEAutomotorOperationCompleted(object arg) {
-            if ((this.desvioCPEAutomotorCompleted != null)) {
+            if ((this.lf != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.desvioCPEAutomotorCompleted(this, new desvioCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.lf(this, new desvioCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -364,9 +364,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OnconfirmacionDefinitivaCPEAutomotorOperationCompleted(object arg) {
-            if ((this.confirmacionDefinitivaCPEAutomotorCompleted != null)) {
+            if ((this.lg != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.confirmacionDefinitivaCPEAutomotorCompleted(this, new confirmacionDefinitivaCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.lg(this, new confirmacionDefinitivaCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -400,9 +400,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OneditarCPEAutomotorOperationCompleted(object arg) {
-            if ((this.editarCPEAutomotorCompleted != null)) {
+            if ((this.lh != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.editarCPEAutomotorCompleted(this, new editarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.lh(this, new editarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -436,9 +436,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OneditarCPEConfirmadaAutomotorOperationCompleted(object arg) {
-            if ((this.editarCPEConfirmadaAutomotorCompleted != null)) {
+            if ((this.li != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.editarCPEConfirmadaAutomotorCompleted(this, new editarCPEConfirmadaAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.li(this, new editarCPEConfirmadaAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         

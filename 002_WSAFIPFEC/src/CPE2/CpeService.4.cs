@@ -102,15 +102,15 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OndummyOperationCompleted(object arg) {
-            // When cv holds no handler, the completion is dropped along with any error in it, so a
+            // When dummyCompleted holds no handler, the completion is dropped along with any error in it, so a
             // failed call that nobody observes goes unreported.
-            if ((this.cv != null)) {
+            if ((this.dummyCompleted != null)) {
                 // The cast holds because InvokeAsync always hands this callback an
                 // InvokeCompletedEventArgs.
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
                 // Results, Error, Cancelled and UserState are passed through unchanged, so
                 // handlers check Error and Cancelled before using the response.
-                this.cv(this, new dummyCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.dummyCompleted(this, new dummyCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -145,11 +145,11 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OnconsultarProvinciasOperationCompleted(object arg) {
-            // As with the other completions, a missing handler in cw means the result and any
+            // As with the other completions, a missing handler in consultarProvinciasCompleted means the result and any
             // error are discarded.
-            if ((this.cw != null)) {
+            if ((this.consultarProvinciasCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.cw(this, new consultarProvinciasCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarProvinciasCompleted(this, new consultarProvinciasCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -184,10 +184,10 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OnconsultarCPEDGPendienteActivacionOperationCompleted(object arg) {
-            // No handler in cx means the completion, including any error, is dropped.
-            if ((this.cx != null)) {
+            // No handler in consultarCPEDGPendienteActivacionCompleted means the completion, including any error, is dropped.
+            if ((this.consultarCPEDGPendienteActivacionCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.cx(this, new consultarCPEDGPendienteActivacionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEDGPendienteActivacionCompleted(this, new consultarCPEDGPendienteActivacionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -223,10 +223,10 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OnconsultarCPEEmitidasDestinoDGPendientesActivacionOperationCompleted(object arg) {
-            // No handler in cy means the completion is discarded without being observed.
-            if ((this.cy != null)) {
+            // No handler in consultarCPEEmitidasDestinoDGPendientesActivacionCompleted means the completion is discarded without being observed.
+            if ((this.consultarCPEEmitidasDestinoDGPendientesActivacionCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.cy(this, new consultarCPEEmitidasDestinoDGPendientesActivacionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEEmitidasDestinoDGPendientesActivacionCompleted(this, new consultarCPEEmitidasDestinoDGPendientesActivacionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -255,10 +255,10 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OnconsultarTiposEmbalajeOperationCompleted(object arg) {
-            // No handler in cz means the result and any error are discarded.
-            if ((this.cz != null)) {
+            // No handler in consultarTiposEmbalajeCompleted means the result and any error are discarded.
+            if ((this.consultarTiposEmbalajeCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.cz(this, new consultarTiposEmbalajeCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarTiposEmbalajeCompleted(this, new consultarTiposEmbalajeCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -288,10 +288,10 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OnconsultarUnidadesMedidaOperationCompleted(object arg) {
-            // No handler in da means the completion is dropped.
-            if ((this.da != null)) {
+            // No handler in consultarUnidadesMedidaCompleted means the completion is dropped.
+            if ((this.consultarUnidadesMedidaCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.da(this, new consultarUnidadesMedidaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarUnidadesMedidaCompleted(this, new consultarUnidadesMedidaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -321,10 +321,10 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OnconsultarDerivadosGranariosOperationCompleted(object arg) {
-            // No handler in db means the completion is dropped.
-            if ((this.db != null)) {
+            // No handler in consultarDerivadosGranariosCompleted means the completion is dropped.
+            if ((this.consultarDerivadosGranariosCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.db(this, new consultarDerivadosGranariosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarDerivadosGranariosCompleted(this, new consultarDerivadosGranariosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -358,10 +358,10 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OnconsultarLocalidadesPorProvinciaOperationCompleted(object arg) {
-            // No handler in dc means the completion, including any error, is discarded.
-            if ((this.dc != null)) {
+            // No handler in consultarLocalidadesPorProvinciaCompleted means the completion, including any error, is discarded.
+            if ((this.consultarLocalidadesPorProvinciaCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.dc(this, new consultarLocalidadesPorProvinciaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarLocalidadesPorProvinciaCompleted(this, new consultarLocalidadesPorProvinciaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
     }

@@ -11,10 +11,10 @@ namespace WSAFIPFEC.CPE2 {
         
         /// <summary>
         /// Runs when a background acceptance call finishes. Nothing is raised when no handler is
-        /// attached through dq, so a caller that subscribes late never learns how the call ended.
+        /// attached through aceptarEmisionDGCompleted, so a caller that subscribes late never learns how the call ended.
         /// </summary>
         private void OnaceptarEmisionDGOperationCompleted(object arg) {
-            if ((this.dq != null)) {
+            if ((this.aceptarEmisionDGCompleted != null)) {
                 // The argument is always the InvokeCompletedEventArgs that InvokeAsync passes
                 // back. It carries the results, any error, the cancelled flag and the caller's
                 // user state, and all four are handed on unchanged.
@@ -22,7 +22,7 @@ namespace WSAFIPFEC.CPE2 {
                 // Results is not read here. The typed event args only unpack Results[0] when the
                 // handler reads the result, and if Error is set that access throws in place of
                 // returning a value.
-                this.dq(this, new aceptarEmisionDGCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.aceptarEmisionDGCompleted(this, new aceptarEmisionDGCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
 
@@ -73,12 +73,12 @@ namespace WSAFIPFEC.CPE2 {
         
         /// <summary>
         /// Completion for the background rejection call. It is silently dropped when no handler is
-        /// attached through dr.
+        /// attached through rechazarEmisionDGCompleted.
         /// </summary>
         private void OnrechazarEmisionDGOperationCompleted(object arg) {
-            if ((this.dr != null)) {
+            if ((this.rechazarEmisionDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs e = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.dr(this, new rechazarEmisionDGCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.rechazarEmisionDGCompleted(this, new rechazarEmisionDGCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -116,13 +116,13 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         /// <summary>
-        /// Completion for the background destination acceptance. It forwards to ds only when that
+        /// Completion for the background destination acceptance. It forwards to aceptarEmisionDestinoDGCompleted only when that
         /// handler is set.
         /// </summary>
         private void OnaceptarEmisionDestinoDGOperationCompleted(object arg) {
-            if ((this.ds != null)) {
+            if ((this.aceptarEmisionDestinoDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs e = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ds(this, new aceptarEmisionDestinoDGCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.aceptarEmisionDestinoDGCompleted(this, new aceptarEmisionDestinoDGCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -153,12 +153,12 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         /// <summary>
-        /// Completion for the background destination rejection, raised through dt.
+        /// Completion for the background destination rejection, raised through rechazarEmisionDestinoDGCompleted.
         /// </summary>
         private void OnrechazarEmisionDestinoDGOperationCompleted(object arg) {
-            if ((this.dt != null)) {
+            if ((this.rechazarEmisionDestinoDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs e = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.dt(this, new rechazarEmisionDestinoDGCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.rechazarEmisionDestinoDGCompleted(this, new rechazarEmisionDestinoDGCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -193,13 +193,13 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         /// <summary>
-        /// Completion for the background query by destination, raised through du. Error and
+        /// Completion for the background query by destination, raised through consultarCPEPorDestinoCompleted. Error and
         /// Cancelled must be checked before the result is read.
         /// </summary>
         private void OnconsultarCPEPorDestinoOperationCompleted(object arg) {
-            if ((this.du != null)) {
+            if ((this.consultarCPEPorDestinoCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs e = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.du(this, new consultarCPEPorDestinoCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.consultarCPEPorDestinoCompleted(this, new consultarCPEPorDestinoCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -232,12 +232,12 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         /// <summary>
-        /// Completion for the background pending-resolution query, raised through dv.
+        /// Completion for the background pending-resolution query, raised through consultarCPEPPendientesDeResolucionCompleted.
         /// </summary>
         private void OnconsultarCPEPPendientesDeResolucionOperationCompleted(object arg) {
-            if ((this.dv != null)) {
+            if ((this.consultarCPEPPendientesDeResolucionCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs e = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.dv(this, new consultarCPEPPendientesDeResolucionCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.consultarCPEPPendientesDeResolucionCompleted(this, new consultarCPEPPendientesDeResolucionCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -271,12 +271,12 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         /// <summary>
-        /// Completion for the background contingency close, raised through dw.
+        /// Completion for the background contingency close, raised through cerrarContingenciaCPECompleted.
         /// </summary>
         private void OncerrarContingenciaCPEOperationCompleted(object arg) {
-            if ((this.dw != null)) {
+            if ((this.cerrarContingenciaCPECompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs e = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.dw(this, new cerrarContingenciaCPECompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.cerrarContingenciaCPECompleted(this, new cerrarContingenciaCPECompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -307,12 +307,12 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         /// <summary>
-        /// Completion for the background close of a destination contingency, raised through dx.
+        /// Completion for the background close of a destination contingency, raised through cerrarContingenciaCPEEmisionDestinoDGCompleted.
         /// </summary>
         private void OncerrarContingenciaCPEEmisionDestinoDGOperationCompleted(object arg) {
-            if ((this.dx != null)) {
+            if ((this.cerrarContingenciaCPEEmisionDestinoDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs e = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.dx(this, new cerrarContingenciaCPEEmisionDestinoDGCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.cerrarContingenciaCPEEmisionDestinoDGCompleted(this, new cerrarContingenciaCPEEmisionDestinoDGCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -342,12 +342,12 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         /// <summary>
-        /// Completion for the background plant listing, raised through dy.
+        /// Completion for the background plant listing, raised through consultarPlantasCompleted.
         /// </summary>
         private void OnconsultarPlantasOperationCompleted(object arg) {
-            if ((this.dy != null)) {
+            if ((this.consultarPlantasCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs e = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.dy(this, new consultarPlantasCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.consultarPlantasCompleted(this, new consultarPlantasCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -378,12 +378,12 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         /// <summary>
-        /// Completion for the background DG plant listing, raised through dz.
+        /// Completion for the background DG plant listing, raised through consultarPlantasDGCompleted.
         /// </summary>
         private void OnconsultarPlantasDGOperationCompleted(object arg) {
-            if ((this.dz != null)) {
+            if ((this.consultarPlantasDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs e = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.dz(this, new consultarPlantasDGCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.consultarPlantasDGCompleted(this, new consultarPlantasDGCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -416,12 +416,12 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         /// <summary>
-        /// Completion for the background rail authorisation, raised through ea.
+        /// Completion for the background rail authorisation, raised through autorizarCPEFerroviariaCompleted.
         /// </summary>
         private void OnautorizarCPEFerroviariaOperationCompleted(object arg) {
-            if ((this.ea != null)) {
+            if ((this.autorizarCPEFerroviariaCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs e = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ea(this, new autorizarCPEFerroviariaCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.autorizarCPEFerroviariaCompleted(this, new autorizarCPEFerroviariaCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -452,12 +452,12 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         /// <summary>
-        /// Completion for the background DG rail authorisation, raised through eb.
+        /// Completion for the background DG rail authorisation, raised through autorizarCPEFerroviariaDGCompleted.
         /// </summary>
         private void OnautorizarCPEFerroviariaDGOperationCompleted(object arg) {
-            if ((this.eb != null)) {
+            if ((this.autorizarCPEFerroviariaDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs e = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.eb(this, new autorizarCPEFerroviariaDGCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.autorizarCPEFerroviariaDGCompleted(this, new autorizarCPEFerroviariaDGCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -488,12 +488,12 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         /// <summary>
-        /// Completion for the background rail lookup, raised through ec.
+        /// Completion for the background rail lookup, raised through consultarCPEFerroviariaCompleted.
         /// </summary>
         private void OnconsultarCPEFerroviariaOperationCompleted(object arg) {
-            if ((this.ec != null)) {
+            if ((this.consultarCPEFerroviariaCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs e = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ec(this, new consultarCPEFerroviariaCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.consultarCPEFerroviariaCompleted(this, new consultarCPEFerroviariaCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
     }

@@ -7,10 +7,6 @@ namespace WSAFIPFEC.CPE2 {
     
     
     /// <remarks/>
-    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3062.0")]
-    [System.Diagnostics.DebuggerStepThroughAttribute()]
-    [System.ComponentModel.DesignerCategoryAttribute("code")]
-    [System.Web.Services.WebServiceBindingAttribute(Name="wscpeSOAP", Namespace="https://serviciosjava.afip.gob.ar/wscpe/")]
     public partial class CpeService : System.Web.Services.Protocols.SoapHttpClientProtocol {
         
         /// <remarks/>

@@ -41,14 +41,14 @@ namespace WSAFIPFEC.CPE2 {
             // If nobody has subscribed, the completion is dropped silently, including any error or
             // fault from the service. Callers of the async overloads must subscribe before calling
             // to learn the outcome.
-            if ((this.eo != null)) {
+            if ((this.desvioCPEAutomotorDGCompleted != null)) {
                 // The cast holds only because the argument always comes from the base class's
                 // InvokeAsync; calling this method directly with anything else throws
                 // InvalidCastException.
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
                 // The results array is handed over as is. Its first element is the response
                 // object, in the same position the synchronous method reads it from.
-                this.eo(this, new desvioCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.desvioCPEAutomotorDGCompleted(this, new desvioCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -87,9 +87,9 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OnconfirmacionDefinitivaCPEFerroviariaOperationCompleted(object arg) {
-            if ((this.ep != null)) {
+            if ((this.confirmacionDefinitivaCPEFerroviariaCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ep(this, new confirmacionDefinitivaCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.confirmacionDefinitivaCPEFerroviariaCompleted(this, new confirmacionDefinitivaCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -128,9 +128,9 @@ namespace WSAFIPFEC.CPE2 {
         private void OnconfirmacionDefinitivaCPEFerroviariaDGOperationCompleted(object arg) {
             // The completion for this operation is raised only if something is subscribed, and it
             // is dropped otherwise. Errors from an async call are reported only through this path.
-            if ((this.eq != null)) {
+            if ((this.confirmacionDefinitivaCPEFerroviariaDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.eq(this, new confirmacionDefinitivaCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.confirmacionDefinitivaCPEFerroviariaDGCompleted(this, new confirmacionDefinitivaCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -162,9 +162,9 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OnconfirmacionDefinitivaCPEAutomotorDGOperationCompleted(object arg) {
-            if ((this.er != null)) {
+            if ((this.confirmacionDefinitivaCPEAutomotorDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.er(this, new confirmacionDefinitivaCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.confirmacionDefinitivaCPEAutomotorDGCompleted(this, new confirmacionDefinitivaCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -196,9 +196,9 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OnconfirmacionDefinitivaCPEDuctosDGOperationCompleted(object arg) {
-            if ((this.es != null)) {
+            if ((this.confirmacionDefinitivaCPEDuctosDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.es(this, new confirmacionDefinitivaCPEDuctosDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.confirmacionDefinitivaCPEDuctosDGCompleted(this, new confirmacionDefinitivaCPEDuctosDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -236,9 +236,9 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OnconsultaCPEFerroviariaPorNroOperativoOperationCompleted(object arg) {
-            if ((this.et != null)) {
+            if ((this.consultaCPEFerroviariaPorNroOperativoCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.et(this, new consultaCPEFerroviariaPorNroOperativoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultaCPEFerroviariaPorNroOperativoCompleted(this, new consultaCPEFerroviariaPorNroOperativoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -270,9 +270,9 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OneditarCPEFerroviariaOperationCompleted(object arg) {
-            if ((this.eu != null)) {
+            if ((this.editarCPEFerroviariaCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.eu(this, new editarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEFerroviariaCompleted(this, new editarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -304,9 +304,9 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OneditarCPEDGFerroviariaOperationCompleted(object arg) {
-            if ((this.ev != null)) {
+            if ((this.editarCPEDGFerroviariaCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ev(this, new editarCPEDGFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEDGFerroviariaCompleted(this, new editarCPEDGFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -338,9 +338,9 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OneditarCPEDGAutomotorOperationCompleted(object arg) {
-            if ((this.ew != null)) {
+            if ((this.editarCPEDGAutomotorCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ew(this, new editarCPEDGAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEDGAutomotorCompleted(this, new editarCPEDGAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -371,9 +371,9 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OneditarCPEDGDuctosOperationCompleted(object arg) {
-            if ((this.ex != null)) {
+            if ((this.editarCPEDGDuctosCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ex(this, new editarCPEDGDuctosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEDGDuctosCompleted(this, new editarCPEDGDuctosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -405,9 +405,9 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OneditarCPEConfirmadaFerroviariaOperationCompleted(object arg) {
-            if ((this.ey != null)) {
+            if ((this.editarCPEConfirmadaFerroviariaCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ey(this, new editarCPEConfirmadaFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEConfirmadaFerroviariaCompleted(this, new editarCPEConfirmadaFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -446,9 +446,9 @@ namespace WSAFIPFEC.CPE2 {
             // The authorization result reaches the caller only through this event when called
             // asynchronously. Without a subscriber, the result of the authorization is lost on the
             // client side.
-            if ((this.ez != null)) {
+            if ((this.autorizarCPEAutomotorCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ez(this, new autorizarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.autorizarCPEAutomotorCompleted(this, new autorizarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
     }

@@ -2,15 +2,15 @@ namespace WSAFIPFEC.CPE2TEST {
     public partial class CpeService : System.Web.Services.Protocols.SoapHttpClientProtocol {
 
         private void OnaceptarEmisionDGOperationCompleted(object arg) {
-            // When gq is null nothing is raised, so the outcome of the call, including any error
+            // When aceptarEmisionDGCompleted is null nothing is raised, so the outcome of the call, including any error
             // it carries, is discarded without notice.
-            if ((this.gq != null)) {
+            if ((this.aceptarEmisionDGCompleted != null)) {
                 // The framework posts an InvokeCompletedEventArgs to this callback, so the cast
                 // holds for any call started through InvokeAsync with this delegate.
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
                 // Results, Error, Cancelled and UserState are passed on unchanged. When Error is
                 // set or the call was cancelled, Results must not be read as a valid reply.
-                this.gq(this, new aceptarEmisionDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.aceptarEmisionDGCompleted(this, new aceptarEmisionDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -57,13 +57,13 @@ namespace WSAFIPFEC.CPE2TEST {
         /// context it runs on the UI thread.
         /// </summary>
         private void OnrechazarEmisionDGOperationCompleted(object arg) {
-            // When gr is null the completion is silently dropped, and any error it carries is
+            // When rechazarEmisionDGCompleted is null the completion is silently dropped, and any error it carries is
             // lost.
-            if ((this.gr != null)) {
+            if ((this.rechazarEmisionDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
                 // Error and Cancelled are forwarded as received. Reading the result from the event
                 // arguments after a failure throws, so check them first.
-                this.gr(this, new rechazarEmisionDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.rechazarEmisionDGCompleted(this, new rechazarEmisionDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -101,10 +101,10 @@ namespace WSAFIPFEC.CPE2TEST {
         }
 
         private void OnaceptarEmisionDestinoDGOperationCompleted(object arg) {
-            // When gs is null the result of the call is discarded.
-            if ((this.gs != null)) {
+            // When aceptarEmisionDestinoDGCompleted is null the result of the call is discarded.
+            if ((this.aceptarEmisionDestinoDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.gs(this, new aceptarEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.aceptarEmisionDestinoDGCompleted(this, new aceptarEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -138,10 +138,10 @@ namespace WSAFIPFEC.CPE2TEST {
         }
 
         private void OnrechazarEmisionDestinoDGOperationCompleted(object arg) {
-            // When gt is null the completion is dropped.
-            if ((this.gt != null)) {
+            // When rechazarEmisionDestinoDGCompleted is null the completion is dropped.
+            if ((this.rechazarEmisionDestinoDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.gt(this, new rechazarEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.rechazarEmisionDestinoDGCompleted(this, new rechazarEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -176,10 +176,10 @@ namespace WSAFIPFEC.CPE2TEST {
         }
 
         private void OnconsultarCPEPorDestinoOperationCompleted(object arg) {
-            // When gu is null the completion, including any error, is ignored.
-            if ((this.gu != null)) {
+            // When consultarCPEPorDestinoCompleted is null the completion, including any error, is ignored.
+            if ((this.consultarCPEPorDestinoCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.gu(this, new consultarCPEPorDestinoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEPorDestinoCompleted(this, new consultarCPEPorDestinoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -213,10 +213,10 @@ namespace WSAFIPFEC.CPE2TEST {
         }
 
         private void OnconsultarCPEPPendientesDeResolucionOperationCompleted(object arg) {
-            // When gv is null the result is discarded.
-            if ((this.gv != null)) {
+            // When consultarCPEPPendientesDeResolucionCompleted is null the result is discarded.
+            if ((this.consultarCPEPPendientesDeResolucionCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.gv(this, new consultarCPEPPendientesDeResolucionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEPPendientesDeResolucionCompleted(this, new consultarCPEPPendientesDeResolucionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -252,10 +252,10 @@ namespace WSAFIPFEC.CPE2TEST {
         }
 
         private void OncerrarContingenciaCPEOperationCompleted(object arg) {
-            // When gw is null the completion is dropped.
-            if ((this.gw != null)) {
+            // When cerrarContingenciaCPECompleted is null the completion is dropped.
+            if ((this.cerrarContingenciaCPECompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.gw(this, new cerrarContingenciaCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.cerrarContingenciaCPECompleted(this, new cerrarContingenciaCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -288,10 +288,10 @@ namespace WSAFIPFEC.CPE2TEST {
         }
 
         private void OncerrarContingenciaCPEEmisionDestinoDGOperationCompleted(object arg) {
-            // When gx is null the completion is dropped.
-            if ((this.gx != null)) {
+            // When cerrarContingenciaCPEEmisionDestinoDGCompleted is null the completion is dropped.
+            if ((this.cerrarContingenciaCPEEmisionDestinoDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.gx(this, new cerrarContingenciaCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.cerrarContingenciaCPEEmisionDestinoDGCompleted(this, new cerrarContingenciaCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -324,10 +324,10 @@ namespace WSAFIPFEC.CPE2TEST {
         }
 
         private void OnconsultarPlantasOperationCompleted(object arg) {
-            // When gy is null the result is ignored.
-            if ((this.gy != null)) {
+            // When consultarPlantasCompleted is null the result is ignored.
+            if ((this.consultarPlantasCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.gy(this, new consultarPlantasCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarPlantasCompleted(this, new consultarPlantasCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -361,10 +361,10 @@ namespace WSAFIPFEC.CPE2TEST {
         }
 
         private void OnconsultarPlantasDGOperationCompleted(object arg) {
-            // When gz is null the completion is dropped.
-            if ((this.gz != null)) {
+            // When consultarPlantasDGCompleted is null the completion is dropped.
+            if ((this.consultarPlantasDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.gz(this, new consultarPlantasDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarPlantasDGCompleted(this, new consultarPlantasDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -400,10 +400,10 @@ namespace WSAFIPFEC.CPE2TEST {
         }
 
         private void OnautorizarCPEFerroviariaOperationCompleted(object arg) {
-            // When ha is null the outcome of the call is lost to the caller.
-            if ((this.ha != null)) {
+            // When autorizarCPEFerroviariaCompleted is null the outcome of the call is lost to the caller.
+            if ((this.autorizarCPEFerroviariaCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ha(this, new autorizarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.autorizarCPEFerroviariaCompleted(this, new autorizarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -436,10 +436,10 @@ namespace WSAFIPFEC.CPE2TEST {
         }
 
         private void OnautorizarCPEFerroviariaDGOperationCompleted(object arg) {
-            // When hb is null the completion is dropped.
-            if ((this.hb != null)) {
+            // When autorizarCPEFerroviariaDGCompleted is null the completion is dropped.
+            if ((this.autorizarCPEFerroviariaDGCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.hb(this, new autorizarCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.autorizarCPEFerroviariaDGCompleted(this, new autorizarCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -472,10 +472,10 @@ namespace WSAFIPFEC.CPE2TEST {
         }
 
         private void OnconsultarCPEFerroviariaOperationCompleted(object arg) {
-            // When hc is null the result is ignored.
-            if ((this.hc != null)) {
+            // When consultarCPEFerroviariaCompleted is null the result is ignored.
+            if ((this.consultarCPEFerroviariaCompleted != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.hc(this, new consultarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEFerroviariaCompleted(this, new consultarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
     }

@@ -31,10 +31,10 @@ namespace WSAFIPFEC.CPE2TEST
 
         private void OndesvioCPEAutomotorDGOperationCompleted(object arg)
         {
-            if ((this.ho != null))
+            if ((this.desvioCPEAutomotorDGCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ho(this, new desvioCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.desvioCPEAutomotorDGCompleted(this, new desvioCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -70,10 +70,10 @@ namespace WSAFIPFEC.CPE2TEST
 
         private void OnconfirmacionDefinitivaCPEFerroviariaOperationCompleted(object arg)
         {
-            if ((this.hp != null))
+            if ((this.confirmacionDefinitivaCPEFerroviariaCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.hp(this, new confirmacionDefinitivaCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.confirmacionDefinitivaCPEFerroviariaCompleted(this, new confirmacionDefinitivaCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -109,10 +109,10 @@ namespace WSAFIPFEC.CPE2TEST
 
         private void OnconfirmacionDefinitivaCPEFerroviariaDGOperationCompleted(object arg)
         {
-            if ((this.hq != null))
+            if ((this.confirmacionDefinitivaCPEFerroviariaDGCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.hq(this, new confirmacionDefinitivaCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.confirmacionDefinitivaCPEFerroviariaDGCompleted(this, new confirmacionDefinitivaCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -148,10 +148,10 @@ namespace WSAFIPFEC.CPE2TEST
 
         private void OnconfirmacionDefinitivaCPEAutomotorDGOperationCompleted(object arg)
         {
-            if ((this.hr != null))
+            if ((this.confirmacionDefinitivaCPEAutomotorDGCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.hr(this, new confirmacionDefinitivaCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.confirmacionDefinitivaCPEAutomotorDGCompleted(this, new confirmacionDefinitivaCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -187,10 +187,10 @@ namespace WSAFIPFEC.CPE2TEST
 
         private void OnconfirmacionDefinitivaCPEDuctosDGOperationCompleted(object arg)
         {
-            if ((this.hs != null))
+            if ((this.confirmacionDefinitivaCPEDuctosDGCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.hs(this, new confirmacionDefinitivaCPEDuctosDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.confirmacionDefinitivaCPEDuctosDGCompleted(this, new confirmacionDefinitivaCPEDuctosDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -226,10 +226,10 @@ namespace WSAFIPFEC.CPE2TEST
 
         private void OnconsultaCPEFerroviariaPorNroOperativoOperationCompleted(object arg)
         {
-            if ((this.ht != null))
+            if ((this.consultaCPEFerroviariaPorNroOperativoCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ht(this, new consultaCPEFerroviariaPorNroOperativoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultaCPEFerroviariaPorNroOperativoCompleted(this, new consultaCPEFerroviariaPorNroOperativoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -265,10 +265,10 @@ namespace WSAFIPFEC.CPE2TEST
 
         private void OneditarCPEFerroviariaOperationCompleted(object arg)
         {
-            if ((this.hu != null))
+            if ((this.editarCPEFerroviariaCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.hu(this, new editarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEFerroviariaCompleted(this, new editarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -304,10 +304,10 @@ namespace WSAFIPFEC.CPE2TEST
 
         private void OneditarCPEDGFerroviariaOperationCompleted(object arg)
         {
-            if ((this.hv != null))
+            if ((this.editarCPEDGFerroviariaCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.hv(this, new editarCPEDGFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEDGFerroviariaCompleted(this, new editarCPEDGFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -343,10 +343,10 @@ namespace WSAFIPFEC.CPE2TEST
 
         private void OneditarCPEDGAutomotorOperationCompleted(object arg)
         {
-            if ((this.hw != null))
+            if ((this.editarCPEDGAutomotorCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.hw(this, new editarCPEDGAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEDGAutomotorCompleted(this, new editarCPEDGAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -382,10 +382,10 @@ namespace WSAFIPFEC.CPE2TEST
 
         private void OneditarCPEDGDuctosOperationCompleted(object arg)
         {
-            if ((this.hx != null))
+            if ((this.editarCPEDGDuctosCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.hx(this, new editarCPEDGDuctosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEDGDuctosCompleted(this, new editarCPEDGDuctosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -421,10 +421,10 @@ namespace WSAFIPFEC.CPE2TEST
 
         private void OneditarCPEConfirmadaFerroviariaOperationCompleted(object arg)
         {
-            if ((this.hy != null))
+            if ((this.editarCPEConfirmadaFerroviariaCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.hy(this, new editarCPEConfirmadaFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEConfirmadaFerroviariaCompleted(this, new editarCPEConfirmadaFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -460,10 +460,10 @@ namespace WSAFIPFEC.CPE2TEST
 
         private void OnautorizarCPEAutomotorOperationCompleted(object arg)
         {
-            if ((this.hz != null))
+            if ((this.autorizarCPEAutomotorCompleted != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.hz(this, new autorizarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.autorizarCPEAutomotorCompleted(this, new autorizarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
     }

@@ -255,9 +255,9 @@ namespace WSAFIPFEC.CPETest {
         }
         
         private void OnrechazoCPEOperationCompleted(object arg) {
-            if ((this.rechazoCPECompleted != null)) {
+            if ((this.r != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.rechazoCPECompleted(this, new rechazoCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.r(this, new rechazoCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -288,9 +288,9 @@ namespace WSAFIPFEC.CPETest {
         }
         
         private void OndescargadoDestinoCPEOperationCompleted(object arg) {
-            if ((this.descargadoDestinoCPECompleted != null)) {
+            if ((this.s != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.descargadoDestinoCPECompleted(this, new descargadoDestinoCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.s(this, new descargadoDestinoCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -321,9 +321,9 @@ namespace WSAFIPFEC.CPETest {
         }
         
         private void OndescargadoDestinoCPEEmisionDestinoDGOperationCompleted(object arg) {
-            if ((this.descargadoDestinoCPEEmisionDestinoDGCompleted != null)) {
+            if ((this.u != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.descargadoDestinoCPEEmisionDestinoDGCompleted(this, new descargadoDestinoCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.u(this, new descargadoDestinoCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 
@@ -354,9 +354,9 @@ namespace WSAFIPFEC.CPETest {
         }
         
         private void OnaceptarEmisionDGOperationCompleted(object arg) {
-            if ((this.aceptarEmisionDGCompleted != null)) {
+            if ((this.v != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.aceptarEmisionDGCompleted(this, new aceptarEmisionDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.v(this, new aceptarEmisionDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -386,9 +386,9 @@ namespace WSAFIPFEC.CPETest {
         }
         
         private void OnrechazarEmisionDGOperationCompleted(object arg) {
-            if ((this.rechazarEmisionDGCompleted != null)) {
+            if ((this.w != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.rechazarEmisionDGCompleted(this, new rechazarEmisionDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.w(this, new rechazarEmisionDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -419,9 +419,9 @@ namespace WSAFIPFEC.CPETest {
         }
         
         private void OnaceptarEmisionDestinoDGOperationCompleted(object arg) {
-            if ((this.aceptarEmisionDestinoDGCompleted != null)) {
+            if ((this.x != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.aceptarEmisionDestinoDGCompleted(this, new aceptarEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.x(this, new aceptarEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -452,9 +452,9 @@ namespace WSAFIPFEC.CPETest {
         }
         
         private void OnrechazarEmisionDestinoDGOperationCompleted(object arg) {
-            if ((this.rechazarEmisionDestinoDGCompleted != null)) {
+            if ((this.y != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.rechazarEmisionDestinoDGCompleted(this, new rechazarEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.y(this, new rechazarEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
 

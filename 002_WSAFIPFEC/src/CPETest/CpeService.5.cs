@@ -68,14 +68,14 @@ namespace WSAFIPFEC.CPETest
         /// </summary>
         private void OnconsultarCPEPorDestinoOperationCompleted(object arg)
         {
-            if ((this.consultarCPEPorDestinoCompleted != null))
+            if ((this.z != null))
             {
                 // InvokeAsync hands this callback an InvokeCompletedEventArgs, which is what makes
                 // the cast hold.
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
                 // Results is the same array the synchronous path reads at index 0. It is passed
                 // whole, along with Error, Cancelled and the caller's userState.
-                this.consultarCPEPorDestinoCompleted(this, new consultarCPEPorDestinoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.z(this, new consultarCPEPorDestinoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -122,10 +122,10 @@ namespace WSAFIPFEC.CPETest
         /// </summary>
         private void OnconsultarCPEPPendientesDeResolucionOperationCompleted(object arg)
         {
-            if ((this.consultarCPEPPendientesDeResolucionCompleted != null))
+            if ((this.aa != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.consultarCPEPPendientesDeResolucionCompleted(this, new consultarCPEPPendientesDeResolucionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.aa(this, new consultarCPEPPendientesDeResolucionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -172,10 +172,10 @@ namespace WSAFIPFEC.CPETest
         /// </summary>
         private void OncerrarContingenciaCPEOperationCompleted(object arg)
         {
-            if ((this.cerrarContingenciaCPECompleted != null))
+            if ((this.ab != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.cerrarContingenciaCPECompleted(this, new cerrarContingenciaCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.ab(this, new cerrarContingenciaCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -217,10 +217,10 @@ namespace WSAFIPFEC.CPETest
         
         private void OncerrarContingenciaCPEEmisionDestinoDGOperationCompleted(object arg)
         {
-            if ((this.cerrarContingenciaCPEEmisionDestinoDGCompleted != null))
+            if ((this.ac != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.cerrarContingenciaCPEEmisionDestinoDGCompleted(this, new cerrarContingenciaCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.ac(this, new cerrarContingenciaCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -263,10 +263,10 @@ namespace WSAFIPFEC.CPETest
         
         private void OnconsultarPlantasOperationCompleted(object arg)
         {
-            if ((this.consultarPlantasCompleted != null))
+            if ((this.ad != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.consultarPlantasCompleted(this, new consultarPlantasCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.ad(this, new consultarPlantasCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -305,10 +305,10 @@ namespace WSAFIPFEC.CPETest
         
         private void OnconsultarPlantasDGOperationCompleted(object arg)
         {
-            if ((this.consultarPlantasDGCompleted != null))
+            if ((this.ae != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.consultarPlantasDGCompleted(this, new consultarPlantasDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.ae(this, new consultarPlantasDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -356,10 +356,10 @@ namespace WSAFIPFEC.CPETest
         /// </summary>
         private void OnautorizarCPEFerroviariaOperationCompleted(object arg)
         {
-            if ((this.autorizarCPEFerroviariaCompleted != null))
+            if ((this.af != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.autorizarCPEFerroviariaCompleted(this, new autorizarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.af(this, new autorizarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -397,10 +397,10 @@ namespace WSAFIPFEC.CPETest
         
         private void OnautorizarCPEFerroviariaDGOperationCompleted(object arg)
         {
-            if ((this.autorizarCPEFerroviariaDGCompleted != null))
+            if ((this.ag != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.autorizarCPEFerroviariaDGCompleted(this, new autorizarCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.ag(this, new autorizarCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -439,10 +439,10 @@ namespace WSAFIPFEC.CPETest
         
         private void OnconsultarCPEFerroviariaOperationCompleted(object arg)
         {
-            if ((this.consultarCPEFerroviariaCompleted != null))
+            if ((this.ah != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.consultarCPEFerroviariaCompleted(this, new consultarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.ah(this, new consultarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -478,10 +478,10 @@ namespace WSAFIPFEC.CPETest
         
         private void OnconsultarCPEFerroviariaDGOperationCompleted(object arg)
         {
-            if ((this.consultarCPEFerroviariaDGCompleted != null))
+            if ((this.ai != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.consultarCPEFerroviariaDGCompleted(this, new consultarCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.ai(this, new consultarCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -519,10 +519,10 @@ namespace WSAFIPFEC.CPETest
         
         private void OnconsultarCPEAutomotorDGOperationCompleted(object arg)
         {
-            if ((this.consultarCPEAutomotorDGCompleted != null))
+            if ((this.aj != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.consultarCPEAutomotorDGCompleted(this, new consultarCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.aj(this, new consultarCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -566,10 +566,10 @@ namespace WSAFIPFEC.CPETest
         /// </summary>
         private void OnconsultarCPEEmisionDestinoDGOperationCompleted(object arg)
         {
-            if ((this.consultarCPEEmisionDestinoDGCompleted != null))
+            if ((this.ak != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.consultarCPEEmisionDestinoDGCompleted(this, new consultarCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.ak(this, new consultarCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
