@@ -201,7 +201,7 @@ Partial Public Class Factura
         Else
 
             If fxTicketValido = True Then
-                Dim objAuth2 As New WSAFIPFE.fxAFIP.AuthRequestType
+                Dim objAuth2 As New WSAFIPFEC.FXTEST.AuthRequestType
                 Try
                     ' A cuit that does not convert to Long lands in the Catch with error 20. The
                     ' False result then stops the service call below.
@@ -214,12 +214,12 @@ Partial Public Class Factura
                     fxConsultarCAEA = False
                 End Try
                 If fxConsultarCAEA Then
-                    Dim miResultado3 As New WSAFIPFE.fxAFIP.SolicitudCAEAType
-                    Dim miResultadoGet3 As WSAFIPFE.fxAFIP.CAEAResponseType = Nothing
-                    Dim miResultadoError3 As WSAFIPFE.fxAFIP.CodigoDescripcionType() = Nothing
-                    Dim miResultadoEvents3 As WSAFIPFE.fxAFIP.CodigoDescripcionType = Nothing
+                    Dim miResultado3 As New WSAFIPFEC.FXTEST.SolicitudCAEAType
+                    Dim miResultadoGet3 As WSAFIPFEC.FXTEST.CAEAResponseType = Nothing
+                    Dim miResultadoError3 As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
+                    Dim miResultadoEvents3 As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
                     Dim lngConsultarCAEAStr As Long
-                    Dim miResultadoService3 As New WSAFIPFE.fxAFIP.MTXCAService
+                    Dim miResultadoService3 As New WSAFIPFEC.FXTEST.MTXCAService
                     If ProxyUserName = "" Then
 
                     Else
@@ -240,7 +240,7 @@ Partial Public Class Factura
                         ' depends on the service response.
                         If ArchivoXMLRecibido <> "" Then
                             Try
-                                Dim XMLSerial3 As New XmlSerializer(GetType(WSAFIPFE.fxAFIP.CAEAResponseType))
+                                Dim XMLSerial3 As New XmlSerializer(GetType(WSAFIPFEC.FXTEST.CAEAResponseType))
                                 Dim XMLArchivo3 As New StreamWriter(ArchivoXMLRecibido)
                                 'Escribe el nuevo documento en el archivo XML.
                                 XMLSerial3.Serialize(XMLArchivo3, miResultadoGet3)
@@ -514,7 +514,7 @@ Partial Public Class Factura
 
             If Me.fxTicketValido = True Then
 
-                Dim objAuth2 As New WSAFIPFE.fxAFIP.AuthRequestType
+                Dim objAuth2 As New WSAFIPFEC.FXTEST.AuthRequestType
 
                 Try
                     ' A cuit that does not convert to Long lands in the Catch with error 20, which
@@ -528,11 +528,11 @@ Partial Public Class Factura
                     fxInformarCAEANoUtilizado = False
                 End Try
                 If fxInformarCAEANoUtilizado Then
-                    Dim miResultado2 As WSAFIPFE.fxAFIP.ResultadoSimpleType = WSAFIPFE.fxAFIP.ResultadoSimpleType.A
-                    Dim miResultadoError3 As WSAFIPFE.fxAFIP.CodigoDescripcionType() = Nothing
-                    Dim miResultadoEvents3 As WSAFIPFE.fxAFIP.CodigoDescripcionType = Nothing
+                    Dim miResultado2 As WSAFIPFEC.FXTEST.ResultadoSimpleType = WSAFIPFEC.FXTEST.ResultadoSimpleType.A
+                    Dim miResultadoError3 As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
+                    Dim miResultadoEvents3 As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
                     Dim lngAutorizadoHasta3 As Long
-                    Dim miResultadoService3 As New WSAFIPFE.fxAFIP.MTXCAService
+                    Dim miResultadoService3 As New WSAFIPFEC.FXTEST.MTXCAService
                     ' A strCAEA that does not convert to Long throws here, outside the Try that
                     ' wraps the service call, so the exception reaches the caller.
                     lngAutorizadoHasta3 = CType(strCAEA, Long)
@@ -555,7 +555,7 @@ Partial Public Class Factura
                         ' strArchivoXMLError and does not change the result.
                         If ArchivoXMLRecibido <> "" Then
                             Try
-                                Dim XMLSerial3 As New XmlSerializer(GetType(WSAFIPFE.fxAFIP.ResultadoSimpleType))
+                                Dim XMLSerial3 As New XmlSerializer(GetType(WSAFIPFEC.FXTEST.ResultadoSimpleType))
                                 Dim XMLArchivo3 As New StreamWriter(ArchivoXMLRecibido)
                                 'Escribe el nuevo documento en el archivo XML.
                                 XMLSerial3.Serialize(XMLArchivo3, miResultado2)
@@ -609,7 +609,7 @@ Partial Public Class Factura
                         strfxRespuestaResultado = miResultado2.ToString
                         ' An R result makes the function return False. Exit Try skips the True
                         ' assignment below.
-                        If miResultado2 = WSAFIPFE.fxAFIP.ResultadoSimpleType.R Then
+                        If miResultado2 = WSAFIPFEC.FXTEST.ResultadoSimpleType.R Then
                             fxInformarCAEANoUtilizado = False
                             Exit Try
                         End If

@@ -206,7 +206,7 @@ Partial Public Class Factura
             ' The production branch mirrors the test branch step by step, but uses the fxAFIP
             ' reference types.
             If fxTicketValido Then
-                Dim objAuthRequest As New WSAFIPFE.fxAFIP.AuthRequestType
+                Dim objAuthRequest As New WSAFIPFEC.FXTEST.AuthRequestType
                 Try
                     objAuthRequest.cuitRepresentada = cuit
                     objAuthRequest.token = fxtoken
@@ -219,15 +219,15 @@ Partial Public Class Factura
 
                 If blnVal Then
 
-                    Dim objRespuesta As WSAFIPFE.fxAFIP.ResultadoSimpleType
-                    Dim objEvento As WSAFIPFE.fxAFIP.CodigoDescripcionType
-                    Dim objError() As WSAFIPFE.fxAFIP.CodigoDescripcionType
-                    objRespuesta = WSAFIPFE.fxAFIP.ResultadoSimpleType.A
+                    Dim objRespuesta As WSAFIPFEC.FXTEST.ResultadoSimpleType
+                    Dim objEvento As WSAFIPFEC.FXTEST.CodigoDescripcionType
+                    Dim objError() As WSAFIPFEC.FXTEST.CodigoDescripcionType
+                    objRespuesta = WSAFIPFEC.FXTEST.ResultadoSimpleType.A
                     objEvento = Nothing
                     objError = Nothing
                     ' Unlike the test branch, the Url of this client is set from
                     ' fxDireccionServicioURL before the call.
-                    Dim objFacServicioRef As New WSAFIPFE.fxAFIP.MTXCAService
+                    Dim objFacServicioRef As New WSAFIPFEC.FXTEST.MTXCAService
 
                     Dim lCAEA As Long
                     Dim iPuntoVenta As Short
@@ -257,7 +257,7 @@ Partial Public Class Factura
                             Try
                                 Dim objStreamWrite As StreamWriter
                                 Dim objXMLSerial As XmlSerializer
-                                objXMLSerial = New XmlSerializer(GetType(WSAFIPFE.fxAFIP.ResultadoSimpleType))
+                                objXMLSerial = New XmlSerializer(GetType(WSAFIPFEC.FXTEST.ResultadoSimpleType))
                                 objStreamWrite = New StreamWriter(ArchivoXMLRecibido)
                                 objXMLSerial.Serialize(objStreamWrite, objRespuesta)
                                 objStreamWrite.Close()
@@ -319,7 +319,7 @@ Partial Public Class Factura
 
                         ' A result of R makes the function return False, but everything read above
                         ' stays available to the caller.
-                        If objRespuesta = WSAFIPFE.fxAFIP.ResultadoSimpleType.R Then
+                        If objRespuesta = WSAFIPFEC.FXTEST.ResultadoSimpleType.R Then
                             blnVal = False
                             Exit Try
                         End If
@@ -554,7 +554,7 @@ Partial Public Class Factura
             End If
         Else
             If fxTicketValido Then
-                Dim objAuthRequest As New WSAFIPFE.fxAFIP.AuthRequestType
+                Dim objAuthRequest As New WSAFIPFEC.FXTEST.AuthRequestType
                 Try
                     objAuthRequest.cuitRepresentada = cuit
                     objAuthRequest.token = fxtoken
@@ -566,13 +566,13 @@ Partial Public Class Factura
                 End Try
 
                 If blnVal Then
-                    Dim objRespuesta() As WSAFIPFE.fxAFIP.PuntoVentaType
-                    Dim objEvento As WSAFIPFE.fxAFIP.CodigoDescripcionType
-                    Dim objError() As WSAFIPFE.fxAFIP.CodigoDescripcionType
+                    Dim objRespuesta() As WSAFIPFEC.FXTEST.PuntoVentaType
+                    Dim objEvento As WSAFIPFEC.FXTEST.CodigoDescripcionType
+                    Dim objError() As WSAFIPFEC.FXTEST.CodigoDescripcionType
                     objRespuesta = Nothing
                     objEvento = Nothing
                     objError = Nothing
-                    Dim objFacServicioRef As New WSAFIPFE.fxAFIP.MTXCAService
+                    Dim objFacServicioRef As New WSAFIPFEC.FXTEST.MTXCAService
 
                     Dim lCAEA As Long
                     ' The conversion runs outside the Try, so a CAEA that is not a whole number
@@ -595,7 +595,7 @@ Partial Public Class Factura
                             Try
                                 Dim objStreamWrite As StreamWriter
                                 Dim objXMLSerial As XmlSerializer
-                                objXMLSerial = New XmlSerializer(GetType(WSAFIPFE.fxAFIP.PuntoVentaType()))
+                                objXMLSerial = New XmlSerializer(GetType(WSAFIPFEC.FXTEST.PuntoVentaType()))
                                 objStreamWrite = New StreamWriter(ArchivoXMLRecibido)
                                 objXMLSerial.Serialize(objStreamWrite, objRespuesta)
                                 objStreamWrite.Close()

@@ -186,7 +186,7 @@ Salida:
             End If
         Else
             If fxTicketValido Then
-                Dim ocAuth As New WSAFIPFE.fxAFIP.AuthRequestType
+                Dim ocAuth As New WSAFIPFEC.FXTEST.AuthRequestType
                 Try
                     ocAuth.cuitRepresentada = cuit
                     ocAuth.token = fxtoken
@@ -199,11 +199,11 @@ Salida:
                 End Try
 
                 If fxConsultarCAEAEntreFechas = True Then
-                    Dim SolicitudCAEA As New WSAFIPFE.fxAFIP.SolicitudCAEAType
-                    Dim res As WSAFIPFE.fxAFIP.CAEAResponseType() = Nothing
-                    Dim y As WSAFIPFE.fxAFIP.CodigoDescripcionType = Nothing
-                    Dim Ferror As WSAFIPFE.fxAFIP.CodigoDescripcionType() = Nothing
-                    Dim COCService As New WSAFIPFE.fxAFIP.MTXCAService
+                    Dim SolicitudCAEA As New WSAFIPFEC.FXTEST.SolicitudCAEAType
+                    Dim res As WSAFIPFEC.FXTEST.CAEAResponseType() = Nothing
+                    Dim y As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
+                    Dim Ferror As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
+                    Dim COCService As New WSAFIPFEC.FXTEST.MTXCAService
 
                     ' ProxyUserName se establece fuera con información 
                     If ProxyUserName = "" Then
@@ -218,7 +218,7 @@ Salida:
                         res = COCService.consultarCAEAEntreFechas(ocAuth, dDesde, dHasta, Ferror, y)
                         If ArchivoXMLRecibido <> "" Then
                             Try
-                                Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.fxAFIP.CAEAResponseType))
+                                Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.CAEAResponseType))
                                 Dim file As New System.IO.StreamWriter(ArchivoXMLRecibido)
                                 writer.Serialize(file, res(0))
                                 file.Close()

@@ -423,7 +423,7 @@ Partial Public Class Factura
             ' These are the same steps as the test branch, using the production types.
             If Me.fxTicketValido = True Then 'Verifica que el ticket de acceso seas valido
                 'Creamos la autorizacion
-                Dim fxAuth As New fxAFIP.AuthRequestType
+                Dim fxAuth As New WSAFIPFEC.FXTEST.AuthRequestType
 
                 Try
                     fxAuth.cuitRepresentada = Me.cuit
@@ -436,10 +436,10 @@ Partial Public Class Factura
                 End Try
 
                 If lError Then
-                    Dim fxconsul As New fxAFIP.ConsultaUltimoComprobanteAutorizadoRequestType()
-                    Dim fxEvent As New fxAFIP.CodigoDescripcionType
-                    Dim fxEvento() As fxAFIP.CodigoDescripcionType = Nothing
-                    Dim fxMT As New fxAFIP.MTXCAService
+                    Dim fxconsul As New WSAFIPFEC.FXTEST.ConsultaUltimoComprobanteAutorizadoRequestType()
+                    Dim fxEvent As New WSAFIPFEC.FXTEST.CodigoDescripcionType
+                    Dim fxEvento() As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
+                    Dim fxMT As New WSAFIPFEC.FXTEST.MTXCAService
 
                     If Me.ProxyUserName = "" Then
 
@@ -669,7 +669,7 @@ Partial Public Class Factura
 
             If Me.fxTicketValido = True Then 'Verifica que el ticket de acceso seas valido
                 'Creamos la autorizacion
-                Dim fxAuth As New fxAFIP.AuthRequestType
+                Dim fxAuth As New WSAFIPFEC.FXTEST.AuthRequestType
 
                 Try
                     fxAuth.cuitRepresentada = Me.cuit
@@ -682,10 +682,10 @@ Partial Public Class Factura
                 End Try
 
                 If lError Then
-                    Dim fxconsul As New fxAFIP.ConsultaUltimoComprobanteAutorizadoRequestType()
-                    Dim fxEvent As New fxAFIP.CodigoDescripcionType
-                    Dim fxEvento() As fxAFIP.CodigoDescripcionType = Nothing
-                    Dim fxMT As New fxAFIP.MTXCAService
+                    Dim fxconsul As New WSAFIPFEC.FXTEST.ConsultaUltimoComprobanteAutorizadoRequestType()
+                    Dim fxEvent As New WSAFIPFEC.FXTEST.CodigoDescripcionType
+                    Dim fxEvento() As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
+                    Dim fxMT As New WSAFIPFEC.FXTEST.MTXCAService
 
                     If Me.ProxyUserName = "" Then
 

@@ -180,7 +180,7 @@ Partial Public Class Factura
             If fxTicketValido Then
                 ' The production branch uses the fxAFIP client types and repeats the test steps
                 ' above.
-                Dim fxTicketRequest As New fxAFIP.AuthRequestType
+                Dim fxTicketRequest As New WSAFIPFEC.FXTEST.AuthRequestType
                 Try
                     fxTicketRequest.cuitRepresentada = cuit
                     fxTicketRequest.token = Me.fxtoken
@@ -194,11 +194,11 @@ Partial Public Class Factura
                 If blnOk Then
 
 
-                    Dim fxParamRequest As New fxAFIP.ConsultaUltimoComprobanteAutorizadoRequestType
-                    Dim fxParamResponse As New fxAFIP.CodigoDescripcionType
-                    Dim objResultado() As fxAFIP.CodigoDescripcionType = Nothing
+                    Dim fxParamRequest As New WSAFIPFEC.FXTEST.ConsultaUltimoComprobanteAutorizadoRequestType
+                    Dim fxParamResponse As New WSAFIPFEC.FXTEST.CodigoDescripcionType
+                    Dim objResultado() As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
 
-                    Dim wsfe As New fxAFIP.MTXCAService
+                    Dim wsfe As New WSAFIPFEC.FXTEST.MTXCAService
 
                     If Me.ProxyUserName = "" Then
 

@@ -430,7 +430,7 @@ Partial Public Class Factura
             End If
         Else
             If fxTicketValido Then
-                Dim xFAAuth As New fxAFIP.AuthRequestType
+                Dim xFAAuth As New WSAFIPFEC.FXTEST.AuthRequestType
                 Try
                     xFAAuth.cuitRepresentada = cuit
                     xFAAuth.token = fxtoken
@@ -441,16 +441,16 @@ Partial Public Class Factura
                     fxConsultarComprobante = False
                 End Try
                 If fxConsultarComprobante Then
-                    Dim fxCbteEncabezado As fxAFIP.ComprobanteType = Nothing
-                    Dim fxCbteConsulta As fxAFIP.ConsultaComprobanteRequestType = New fxAFIP.ConsultaComprobanteRequestType
+                    Dim fxCbteEncabezado As WSAFIPFEC.FXTEST.ComprobanteType = Nothing
+                    Dim fxCbteConsulta As WSAFIPFEC.FXTEST.ConsultaComprobanteRequestType = New WSAFIPFEC.FXTEST.ConsultaComprobanteRequestType
                     Dim jj As Integer = 0
-                    Dim UBObservacionesMsg As fxAFIP.CodigoDescripcionType() = Nothing
-                    Dim UBErroresMsg As fxAFIP.CodigoDescripcionType() = Nothing
-                    Dim UBEventosMsg As fxAFIP.CodigoDescripcionType = Nothing
+                    Dim UBObservacionesMsg As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
+                    Dim UBErroresMsg As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
+                    Dim UBEventosMsg As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
                     fxCbteConsulta.codigoTipoComprobante = iCbteTipo
                     fxCbteConsulta.numeroComprobante = iCbteNro
                     fxCbteConsulta.numeroPuntoVenta = iPtoVta
-                    Dim fxProvFX As New fxAFIP.MTXCAService
+                    Dim fxProvFX As New WSAFIPFEC.FXTEST.MTXCAService
                     If ProxyUserName = "" Then
                     Else
                         fxProvFX.Proxy = proxydatos()
@@ -464,7 +464,7 @@ Partial Public Class Factura
                     Else
                         Dim writerEnviado As System.IO.StreamWriter
                         Try
-                            Dim serializerEnviado As New XmlSerializer(GetType(fxAFIP.ConsultaComprobanteRequestType))
+                            Dim serializerEnviado As New XmlSerializer(GetType(WSAFIPFEC.FXTEST.ConsultaComprobanteRequestType))
                             writerEnviado = New System.IO.StreamWriter(ArchivoXMLEnviado)
                             serializerEnviado.Serialize(writerEnviado, fxCbteConsulta)
                             writerEnviado.Close()
@@ -497,7 +497,7 @@ Partial Public Class Factura
                     Else
                         Dim writerRecibido As System.IO.StreamWriter
                         Try
-                            Dim serializerRecibido As New XmlSerializer(GetType(fxAFIP.ComprobanteType))
+                            Dim serializerRecibido As New XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteType))
                             writerRecibido = New System.IO.StreamWriter(ArchivoXMLRecibido)
                             serializerRecibido.Serialize(writerRecibido, fxCbteEncabezado)
                             writerRecibido.Close()
@@ -589,7 +589,7 @@ Partial Public Class Factura
                                 fxCondicionIvaReceptor = fxCbteEncabezado.condicionIVAReceptor
 
                                 If fxCbteEncabezado.cancelaEnMismaMonedaExtranjeraSpecified Then
-                                    If fxCbteEncabezado.cancelaEnMismaMonedaExtranjera = fxAFIP.SiNoSimpleType.S Then
+                                    If fxCbteEncabezado.cancelaEnMismaMonedaExtranjera = WSAFIPFEC.FXTEST.SiNoSimpleType.S Then
                                         fxCanMisMonExt = "SI"
                                     Else
                                         fxCanMisMonExt = "NO"
@@ -614,8 +614,8 @@ Partial Public Class Factura
                                 fxImporteNoGravadoNO = Not fxCbteEncabezado.importeNoGravadoSpecified
                                 fxImporteOtrosTributosNO = Not fxCbteEncabezado.importeOtrosTributosSpecified
                                 fxNumeroDocumentoNO = Not fxCbteEncabezado.numeroDocumentoSpecified
-                                Dim cti As fxAFIP.ComprobanteAsociadoType
-                                Dim UBlfxComprobanteAsociado As fxAFIP.ComprobanteAsociadoType()
+                                Dim cti As WSAFIPFEC.FXTEST.ComprobanteAsociadoType
+                                Dim UBlfxComprobanteAsociado As WSAFIPFEC.FXTEST.ComprobanteAsociadoType()
                                 If fxCbteEncabezado.arrayComprobantesAsociados Is Nothing Then
                                     fxComprobantesAsociadosItemCantidad = 0
                                 Else
@@ -644,8 +644,8 @@ Partial Public Class Factura
                                     fxComprobanteAsociadoPeridoFechaDesde = fxCbteEncabezado.periodoComprobantesAsociados.fechaDesde.ToString()
                                     fxComprobanteAsociadoPeridoFechaHasta = fxCbteEncabezado.periodoComprobantesAsociados.fechaHasta.ToString()
                                 End If
-                                Dim cst As fxAFIP.SubtotalIVAType
-                                Dim fxlSubtotalIva As fxAFIP.SubtotalIVAType()
+                                Dim cst As WSAFIPFEC.FXTEST.SubtotalIVAType
+                                Dim fxlSubtotalIva As WSAFIPFEC.FXTEST.SubtotalIVAType()
                                 If fxCbteEncabezado.arraySubtotalesIVA Is Nothing Then
                                     fxSubTotalesItemCantidad = 0
                                 Else
@@ -661,8 +661,8 @@ Partial Public Class Factura
                                 Next
 
 
-                                Dim cot As fxAFIP.OtroTributoType
-                                Dim lfxOtroTributo As fxAFIP.OtroTributoType()
+                                Dim cot As WSAFIPFEC.FXTEST.OtroTributoType
+                                Dim lfxOtroTributo As WSAFIPFEC.FXTEST.OtroTributoType()
                                 If fxCbteEncabezado.arrayOtrosTributos Is Nothing Then
                                     fxOtrosTributosItemCantidad = 0
                                 Else
@@ -679,7 +679,7 @@ Partial Public Class Factura
                                     fxOtrosTributosImporte = cot.importe
                                 Next
 
-                                Dim cit As fxAFIP.ItemType
+                                Dim cit As WSAFIPFEC.FXTEST.ItemType
                                 If fxCbteEncabezado.arrayItems Is Nothing Then
                                     fxItemsItemCantidad = 0
                                 Else

@@ -594,7 +594,7 @@ Partial Public Class Factura
                 ' condicionIVAReceptor is omitted when zero, activities are built after the items,
                 ' and buyers are built outside a Try, so a failure there ends with error 516
                 ' instead of being ignored.
-                Dim authreq As fxAFIP.AuthRequestType = New fxAFIP.AuthRequestType()
+                Dim authreq As WSAFIPFEC.FXTEST.AuthRequestType = New WSAFIPFEC.FXTEST.AuthRequestType()
                 Try
                     authreq.cuitRepresentada = cuit
                     authreq.token = fxtoken
@@ -607,14 +607,14 @@ Partial Public Class Factura
                 If lResultado = True Then
                     Try
                         ' Define the variables
-                        Dim t As fxAFIP.ComprobanteType = New fxAFIP.ComprobanteType()
-                        Dim srv As fxAFIP.MTXCAService = New fxAFIP.MTXCAService()
-                        Dim ids() As fxAFIP.CompradorType = New fxAFIP.CompradorType(0) {}
-                        Dim evento As fxAFIP.CodigoDescripcionType = Nothing
-                        Dim fi As fxAFIP.ComprobanteCAEResponseType = Nothing
-                        Dim observaciones() As fxAFIP.CodigoDescripcionType = Nothing
-                        Dim errores() As fxAFIP.CodigoDescripcionType = Nothing
-                        Dim resultado As fxAFIP.ResultadoSimpleType
+                        Dim t As WSAFIPFEC.FXTEST.ComprobanteType = New WSAFIPFEC.FXTEST.ComprobanteType()
+                        Dim srv As WSAFIPFEC.FXTEST.MTXCAService = New WSAFIPFEC.FXTEST.MTXCAService()
+                        Dim ids() As WSAFIPFEC.FXTEST.CompradorType = New WSAFIPFEC.FXTEST.CompradorType(0) {}
+                        Dim evento As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
+                        Dim fi As WSAFIPFEC.FXTEST.ComprobanteCAEResponseType = Nothing
+                        Dim observaciones() As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
+                        Dim errores() As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
+                        Dim resultado As WSAFIPFEC.FXTEST.ResultadoSimpleType
                         ' Assign some values
                         If ProxyUserName <> "" Then
                             srv.Proxy = proxydatos()
@@ -624,28 +624,28 @@ Partial Public Class Factura
                         srv.Url = fxDireccionServicioURL
 
                         iPermisoCantidadItemsOriginal = fxItemsItemCantidad
-                        Dim asociados As fxAFIP.ComprobanteAsociadoType
-                        Dim asociado() As fxAFIP.ComprobanteAsociadoType = New fxAFIP.ComprobanteAsociadoType(0) {}
+                        Dim asociados As WSAFIPFEC.FXTEST.ComprobanteAsociadoType
+                        Dim asociado() As WSAFIPFEC.FXTEST.ComprobanteAsociadoType = New WSAFIPFEC.FXTEST.ComprobanteAsociadoType(0) {}
 
-                        Dim subtotal As fxAFIP.SubtotalIVAType
-                        Dim subtotales() As fxAFIP.SubtotalIVAType = New fxAFIP.SubtotalIVAType(0) {}
-
-
-                        Dim otrotributo As fxAFIP.OtroTributoType
-                        Dim otrotributos() As fxAFIP.OtroTributoType = New fxAFIP.OtroTributoType(0) {}
+                        Dim subtotal As WSAFIPFEC.FXTEST.SubtotalIVAType
+                        Dim subtotales() As WSAFIPFEC.FXTEST.SubtotalIVAType = New WSAFIPFEC.FXTEST.SubtotalIVAType(0) {}
 
 
-                        Dim datoadicional As fxAFIP.DatoAdicionalType
-                        Dim datoadicionales() As fxAFIP.DatoAdicionalType = New fxAFIP.DatoAdicionalType(0) {}
+                        Dim otrotributo As WSAFIPFEC.FXTEST.OtroTributoType
+                        Dim otrotributos() As WSAFIPFEC.FXTEST.OtroTributoType = New WSAFIPFEC.FXTEST.OtroTributoType(0) {}
 
 
-                        Dim item As fxAFIP.ItemType
-                        Dim items() As fxAFIP.ItemType = New fxAFIP.ItemType(0) {}
+                        Dim datoadicional As WSAFIPFEC.FXTEST.DatoAdicionalType
+                        Dim datoadicionales() As WSAFIPFEC.FXTEST.DatoAdicionalType = New WSAFIPFEC.FXTEST.DatoAdicionalType(0) {}
 
-                        Dim actividad As fxAFIP.ActividadType
-                        Dim actividadesItemsAFIP1() As fxAFIP.ActividadType = New fxAFIP.ActividadType(0) {}
 
-                        Dim comprador As fxAFIP.CompradorType
+                        Dim item As WSAFIPFEC.FXTEST.ItemType
+                        Dim items() As WSAFIPFEC.FXTEST.ItemType = New WSAFIPFEC.FXTEST.ItemType(0) {}
+
+                        Dim actividad As WSAFIPFEC.FXTEST.ActividadType
+                        Dim actividadesItemsAFIP1() As WSAFIPFEC.FXTEST.ActividadType = New WSAFIPFEC.FXTEST.ActividadType(0) {}
+
+                        Dim comprador As WSAFIPFEC.FXTEST.CompradorType
 
 
                         If fxFechaServicioDesde = "20010101" Then
@@ -687,9 +687,9 @@ Partial Public Class Factura
                         t.codigoConcepto = fxCodigoConcepto
                         t.codigoMoneda = fxCodigoMoneda
                         If fxCodigoTipoAutorizacion = "A" Then
-                            t.codigoTipoAutorizacion = fxAFIP.CodigoTipoAutorizacionSimpleType.A
+                            t.codigoTipoAutorizacion = WSAFIPFEC.FXTEST.CodigoTipoAutorizacionSimpleType.A
                         Else
-                            t.codigoTipoAutorizacion = fxAFIP.CodigoTipoAutorizacionSimpleType.E
+                            t.codigoTipoAutorizacion = WSAFIPFEC.FXTEST.CodigoTipoAutorizacionSimpleType.E
                         End If
                         t.codigoTipoComprobante = fxCodigoTipoComprobante
                         t.codigoTipoDocumento = fxCodigoTipoDocumento
@@ -733,9 +733,9 @@ Partial Public Class Factura
                         t.cancelaEnMismaMonedaExtranjeraSpecified = True
                         Select Case fxCanMisMonExt.ToUpper
                             Case "si".ToUpper
-                                t.cancelaEnMismaMonedaExtranjera = fxAFIP.SiNoSimpleType.S
+                                t.cancelaEnMismaMonedaExtranjera = WSAFIPFEC.FXTEST.SiNoSimpleType.S
                             Case "no".ToUpper
-                                t.cancelaEnMismaMonedaExtranjera = fxAFIP.SiNoSimpleType.N
+                                t.cancelaEnMismaMonedaExtranjera = WSAFIPFEC.FXTEST.SiNoSimpleType.N
                             Case Else
                                 t.cancelaEnMismaMonedaExtranjeraSpecified = False
                         End Select
@@ -750,7 +750,7 @@ Partial Public Class Factura
                             indexPermisoItemCantidad = 0
                             For index = indexPermisoItemCantidad To fxComprobantesAsociadosItemCantidad - 1
                                 ' cada Comprobante Asociado del banco de asociados
-                                asociados = New fxAFIP.ComprobanteAsociadoType()
+                                asociados = New WSAFIPFEC.FXTEST.ComprobanteAsociadoType()
                                 fxIndiceItem = index
                                 asociados.codigoTipoComprobante = fxComprobanteAsosiadoCodigoTipoComprobante
                                 asociados.numeroComprobante = fxComprobanteAsosiadoNumeroComprobante
@@ -766,7 +766,7 @@ Partial Public Class Factura
                         ' start-date branch creates the period object.
                         If fxComprobanteAsociadoPeridoFechaDesde = "" Then
                         Else
-                            t.periodoComprobantesAsociados = New fxAFIP.PeriodoComprobantesAsociadosType
+                            t.periodoComprobantesAsociados = New WSAFIPFEC.FXTEST.PeriodoComprobantesAsociadosType
                             t.periodoComprobantesAsociados.fechaDesde = Date.ParseExact(fxComprobanteAsociadoPeridoFechaDesde, "yyyyMMdd", Nothing)
                         End If
                         If fxComprobanteAsociadoPeridoFechaHasta = "" Then
@@ -782,7 +782,7 @@ Partial Public Class Factura
                             ReDim subtotales(iPermisoCantidadItemsOriginal - 1)
                             indexPermisoItemCantidad = 0
                             For index = indexPermisoItemCantidad To fxSubTotalesItemCantidad - 1
-                                subtotal = New fxAFIP.SubtotalIVAType()
+                                subtotal = New WSAFIPFEC.FXTEST.SubtotalIVAType()
                                 fxIndiceItem = index
                                 subtotal.codigo = fxSubTotalesIvaCodigo
                                 subtotal.importe = fxSubTotalesIvaImporte
@@ -801,7 +801,7 @@ Partial Public Class Factura
                             indexPermisoItemCantidad = 0
                             For index = indexPermisoItemCantidad To fxOtrosTributosItemCantidad - 1
                                 ' cada tributo del banco de otros tributos
-                                otrotributo = New fxAFIP.OtroTributoType()
+                                otrotributo = New WSAFIPFEC.FXTEST.OtroTributoType()
                                 fxIndiceItem = index
                                 otrotributo.baseImponible = fxOtrosTributosBaseImponible
                                 otrotributo.codigo = fxOtrosTributosCodigo
@@ -822,7 +822,7 @@ Partial Public Class Factura
                             indexPermisoItemCantidad = 0
                             For index = indexPermisoItemCantidad To fxDatosAdicionalesItemCantidad - 1
                                 ' cada dato del banco de datos adicionales
-                                datoadicional = New fxAFIP.DatoAdicionalType()
+                                datoadicional = New WSAFIPFEC.FXTEST.DatoAdicionalType()
                                 fxIndiceItem = index
                                 datoadicional.c1 = fxDatosAdicionalesC1
                                 datoadicional.c2 = fxDatosAdicionalesC2
@@ -848,7 +848,7 @@ Partial Public Class Factura
                             indexPermisoItemCantidad = 0
                             For index = indexPermisoItemCantidad To F1DetalleCompradorItemCantidad - 1
                                 ' cada comprador del banco de compradores
-                                comprador = New fxAFIP.CompradorType()
+                                comprador = New WSAFIPFEC.FXTEST.CompradorType()
                                 IndiceItem = index
                                 comprador.numeroDocumento = F1DetalleCompradorDocNro
                                 comprador.codigoTipoDocumento = F1DetalleCompradorDocTipo
@@ -865,7 +865,7 @@ Partial Public Class Factura
                             ReDim items(iPermisoCantidadItemsOriginal - 1)
                             indexPermisoItemCantidad = 0
                             For index = indexPermisoItemCantidad To fxItemsItemCantidad - 1
-                                item = New fxAFIP.ItemType()
+                                item = New WSAFIPFEC.FXTEST.ItemType()
                                 fxIndiceItem = index
                                 item.cantidadSpecified = Not fxItemCantidadNO
                                 item.importeBonificacionSpecified = Not fxItemImporteBonificacionNO
@@ -899,7 +899,7 @@ Partial Public Class Factura
                                 ReDim actividadesItemsAFIP1(iPermisoCantidadItemsOriginal - 1)
                                 indexPermisoItemCantidad = 0
                                 For index = indexPermisoItemCantidad To F1DetalleActividadItemCantidad - 1
-                                    actividad = New fxAFIP.ActividadType()
+                                    actividad = New WSAFIPFEC.FXTEST.ActividadType()
                                     IndiceItem = index
                                     actividad.codigo = F1DetalleActividadId
                                     actividadesItemsAFIP1(index) = actividad
@@ -914,7 +914,7 @@ Partial Public Class Factura
                         If ArchivoXMLEnviado <> "" Then
                             Try
                                 Dim writer As StreamWriter
-                                Dim serializer As XmlSerializer = New XmlSerializer(GetType(fxAFIP.ComprobanteType))
+                                Dim serializer As XmlSerializer = New XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteType))
                                 writer = New StreamWriter(ArchivoXMLEnviado)
                                 serializer.Serialize(writer, t)
                                 writer.Close()
@@ -935,8 +935,8 @@ Partial Public Class Factura
                                 Dim writer As StreamWriter
                                 Dim archivoerror As String
                                 Dim archivoobs As String
-                                Dim codigoDescripcion As fxAFIP.CodigoDescripcionType
-                                Dim serializer As XmlSerializer = New XmlSerializer(GetType(fxAFIP.ComprobanteCAEResponseType))
+                                Dim codigoDescripcion As WSAFIPFEC.FXTEST.CodigoDescripcionType
+                                Dim serializer As XmlSerializer = New XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteCAEResponseType))
                                 writer = New StreamWriter(ArchivoXMLRecibido)
                                 serializer.Serialize(writer, fi)
                                 writer.Close()
@@ -952,7 +952,7 @@ Partial Public Class Factura
                                 Else
                                     archivoerror = ArchivoXMLRecibido.Substring(0, k) + "Error." + ArchivoXMLRecibido.Substring(k + 1, ArchivoXMLRecibido.Length - k - 1)
                                 End If
-                                serializer = New XmlSerializer(GetType(fxAFIP.CodigoDescripcionType))
+                                serializer = New XmlSerializer(GetType(WSAFIPFEC.FXTEST.CodigoDescripcionType))
                                 writer = New StreamWriter(archivoerror)
                                 serializer.Serialize(writer, codigoDescripcion)
                                 writer.Close()
@@ -968,7 +968,7 @@ Partial Public Class Factura
                                 Else
                                     archivoobs = ArchivoXMLRecibido.Substring(0, k) + "Obs." + ArchivoXMLRecibido.Substring(k + 1, ArchivoXMLRecibido.Length - k - 1)
                                 End If
-                                serializer = New XmlSerializer(GetType(fxAFIP.CodigoDescripcionType))
+                                serializer = New XmlSerializer(GetType(WSAFIPFEC.FXTEST.CodigoDescripcionType))
                                 writer = New StreamWriter(archivoobs)
                                 serializer.Serialize(writer, codigoDescripcion)
                                 writer.Close()
@@ -979,7 +979,7 @@ Partial Public Class Factura
                                 Else
                                     archivoerror = ArchivoXMLRecibido.Substring(0, k) + "Respuesta." + ArchivoXMLRecibido.Substring(k + 1, ArchivoXMLRecibido.Length - k - 1)
                                 End If
-                                serializer = New XmlSerializer(GetType(fxAFIP.ResultadoSimpleType))
+                                serializer = New XmlSerializer(GetType(WSAFIPFEC.FXTEST.ResultadoSimpleType))
                                 writer = New StreamWriter(archivoerror)
                                 serializer.Serialize(writer, resultado)
                                 writer.Close()

@@ -1,6 +1,6 @@
 Imports WSAFIPFEC
 Imports System.Xml.Serialization
-Imports WSAFIPFE.fxAFIP
+Imports WSAFIPFEC.FXTEST
 
 Partial Public Class Factura
 
@@ -502,7 +502,7 @@ Partial Public Class Factura
             Else
                 ' Production branch. It repeats the test branch step by step, using the fxAFIP
                 ' proxy types and the endpoint set on the proxy below.
-                Dim iniAuth As New WSAFIPFE.fxAFIP.AuthRequestType
+                Dim iniAuth As New WSAFIPFEC.FXTEST.AuthRequestType
                 Try
                     iniAuth.cuitRepresentada = CLng(cuit)
                     iniAuth.token = fxtoken
@@ -514,27 +514,27 @@ Partial Public Class Factura
                 End Try
                 If result Then
 
-                    Dim FXTestComprobante As WSAFIPFE.fxAFIP.ComprobanteType
-                    Dim FXTestResultadoAjusteIVACAEAResponse As WSAFIPFE.fxAFIP.ComprobanteCAEAResponseType
-                    Dim FXTestResultadoObservacionType() As WSAFIPFE.fxAFIP.CodigoDescripcionType
-                    Dim FXTestCAEARespuesta As WSAFIPFE.fxAFIP.CodigoDescripcionType
-                    Dim FXTestResultadoEventosType() As WSAFIPFE.fxAFIP.CodigoDescripcionType
-                    Dim FXTestResultado As WSAFIPFE.fxAFIP.ResultadoSimpleType
+                    Dim FXTestComprobante As WSAFIPFEC.FXTEST.ComprobanteType
+                    Dim FXTestResultadoAjusteIVACAEAResponse As WSAFIPFEC.FXTEST.ComprobanteCAEAResponseType
+                    Dim FXTestResultadoObservacionType() As WSAFIPFEC.FXTEST.CodigoDescripcionType
+                    Dim FXTestCAEARespuesta As WSAFIPFEC.FXTEST.CodigoDescripcionType
+                    Dim FXTestResultadoEventosType() As WSAFIPFEC.FXTEST.CodigoDescripcionType
+                    Dim FXTestResultado As WSAFIPFEC.FXTEST.ResultadoSimpleType
                     Try
-                        FXTestComprobante = New WSAFIPFE.fxAFIP.ComprobanteType
-                        Dim wsafipfeTest As WSAFIPFE.fxAFIP.MTXCAService = New WSAFIPFE.fxAFIP.MTXCAService()
+                        FXTestComprobante = New WSAFIPFEC.FXTEST.ComprobanteType
+                        Dim wsafipfeTest As WSAFIPFEC.FXTEST.MTXCAService = New WSAFIPFEC.FXTEST.MTXCAService()
 
-                        Dim FXTestComprobanteAsociado As WSAFIPFE.fxAFIP.ComprobanteAsociadoType
-                        Dim FXTestDatoAdicional As WSAFIPFE.fxAFIP.DatoAdicionalType
-                        Dim FXTestItem As WSAFIPFE.fxAFIP.ItemType
-                        Dim FXTestSubtotalIVA As WSAFIPFE.fxAFIP.SubtotalIVAType
-                        Dim FXTestOtroTributo As WSAFIPFE.fxAFIP.OtroTributoType
+                        Dim FXTestComprobanteAsociado As WSAFIPFEC.FXTEST.ComprobanteAsociadoType
+                        Dim FXTestDatoAdicional As WSAFIPFEC.FXTEST.DatoAdicionalType
+                        Dim FXTestItem As WSAFIPFEC.FXTEST.ItemType
+                        Dim FXTestSubtotalIVA As WSAFIPFEC.FXTEST.SubtotalIVAType
+                        Dim FXTestOtroTributo As WSAFIPFEC.FXTEST.OtroTributoType
 
-                        Dim FXTestComprobantesAsociados() As WSAFIPFE.fxAFIP.ComprobanteAsociadoType
-                        Dim FXTestSubtotalesIVA() As WSAFIPFE.fxAFIP.SubtotalIVAType
-                        Dim FXTestOtrosTributos() As WSAFIPFE.fxAFIP.OtroTributoType
-                        Dim FXTestDatosAdicionales() As WSAFIPFE.fxAFIP.DatoAdicionalType
-                        Dim FXTestItems() As WSAFIPFE.fxAFIP.ItemType
+                        Dim FXTestComprobantesAsociados() As WSAFIPFEC.FXTEST.ComprobanteAsociadoType
+                        Dim FXTestSubtotalesIVA() As WSAFIPFEC.FXTEST.SubtotalIVAType
+                        Dim FXTestOtrosTributos() As WSAFIPFEC.FXTEST.OtroTributoType
+                        Dim FXTestDatosAdicionales() As WSAFIPFEC.FXTEST.DatoAdicionalType
+                        Dim FXTestItems() As WSAFIPFEC.FXTEST.ItemType
 
                         FXTestCAEARespuesta = Nothing
                         FXTestResultadoAjusteIVACAEAResponse = Nothing
@@ -587,9 +587,9 @@ Partial Public Class Factura
 
                         ' As in test mode, anything other than "E" is sent as A.
                         If fxCodigoTipoAutorizacion = "E" Then
-                            FXTestComprobante.codigoTipoAutorizacion = fxAFIP.CodigoTipoAutorizacionSimpleType.E
+                            FXTestComprobante.codigoTipoAutorizacion = WSAFIPFEC.FXTEST.CodigoTipoAutorizacionSimpleType.E
                         Else
-                            FXTestComprobante.codigoTipoAutorizacion = fxAFIP.CodigoTipoAutorizacionSimpleType.A
+                            FXTestComprobante.codigoTipoAutorizacion = WSAFIPFEC.FXTEST.CodigoTipoAutorizacionSimpleType.A
                         End If
 
 
@@ -622,7 +622,7 @@ Partial Public Class Factura
                             intCantidadItems = fxComprobantesAsociadosItemCantidad
                             ReDim FXTestComprobantesAsociados(intCantidadItems - 1)
                             For intFor = 0 To fxComprobantesAsociadosItemCantidad - 1
-                                FXTestComprobanteAsociado = New WSAFIPFE.fxAFIP.ComprobanteAsociadoType
+                                FXTestComprobanteAsociado = New WSAFIPFEC.FXTEST.ComprobanteAsociadoType
                                 ' As in test mode, the index is set before the per-entry values
                                 ' are read.
                                 fxIndiceItem = intFor
@@ -643,7 +643,7 @@ Partial Public Class Factura
                             intCantidadItems = fxSubTotalesItemCantidad
                             ReDim FXTestSubtotalesIVA(intCantidadItems - 1)
                             For intFor = 0 To fxSubTotalesItemCantidad - 1
-                                FXTestSubtotalIVA = New WSAFIPFE.fxAFIP.SubtotalIVAType
+                                FXTestSubtotalIVA = New WSAFIPFEC.FXTEST.SubtotalIVAType
                                 fxIndiceItem = intFor
                                 FXTestSubtotalIVA.codigo = CShort(fxSubTotalesIvaCodigo)
                                 FXTestSubtotalIVA.importe = CDec(fxSubTotalesIvaImporte)
@@ -659,7 +659,7 @@ Partial Public Class Factura
                             intCantidadItems = fxOtrosTributosItemCantidad
                             ReDim FXTestOtrosTributos(intCantidadItems - 1)
                             For intFor = 0 To fxOtrosTributosItemCantidad - 1
-                                FXTestOtroTributo = New WSAFIPFE.fxAFIP.OtroTributoType
+                                FXTestOtroTributo = New WSAFIPFEC.FXTEST.OtroTributoType
                                 fxIndiceItem = intFor
                                 FXTestOtroTributo.baseImponible = CDec(fxOtrosTributosBaseImponible)
                                 FXTestOtroTributo.codigo = CShort(fxOtrosTributosCodigo)
@@ -677,7 +677,7 @@ Partial Public Class Factura
                             intCantidadItems = fxDatosAdicionalesItemCantidad
                             ReDim FXTestDatosAdicionales(intCantidadItems - 1)
                             For intFor = 0 To fxDatosAdicionalesItemCantidad - 1
-                                FXTestDatoAdicional = New WSAFIPFE.fxAFIP.DatoAdicionalType
+                                FXTestDatoAdicional = New WSAFIPFEC.FXTEST.DatoAdicionalType
                                 fxIndiceItem = intFor
                                 FXTestDatoAdicional.c1 = fxDatosAdicionalesC1
                                 FXTestDatoAdicional.c2 = fxDatosAdicionalesC2
@@ -697,7 +697,7 @@ Partial Public Class Factura
                             intCantidadItems = fxItemsItemCantidad
                             ReDim FXTestItems(intCantidadItems - 1)
                             For intFor = 0 To fxItemsItemCantidad - 1
-                                FXTestItem = New WSAFIPFE.fxAFIP.ItemType
+                                FXTestItem = New WSAFIPFEC.FXTEST.ItemType
                                 fxIndiceItem = intFor
                                 FXTestItem.cantidadSpecified = Not fxItemCantidadNO
                                 FXTestItem.importeBonificacionSpecified = Not fxItemImporteBonificacionNO
@@ -722,7 +722,7 @@ Partial Public Class Factura
                         ''''''   ENVIAR
                         If ArchivoXMLEnviado <> "" Then
                             Try
-                                Dim serializerModel As New XmlSerializer(GetType(WSAFIPFE.fxAFIP.ComprobanteType))
+                                Dim serializerModel As New XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteType))
                                 Dim strWriterModel As New System.IO.StreamWriter(ArchivoXMLEnviado)
                                 serializerModel.Serialize(strWriterModel, FXTestComprobante)
                                 strWriterModel.Close()
@@ -738,13 +738,13 @@ Partial Public Class Factura
                         ''''' RECIBIDO
                         If ArchivoXMLRecibido <> "" Then
                             Try
-                                Dim serializerModel As New XmlSerializer(GetType(WSAFIPFE.fxAFIP.ComprobanteCAEAResponseType))
+                                Dim serializerModel As New XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteCAEAResponseType))
                                 Dim strWriterModel As New System.IO.StreamWriter(ArchivoXMLRecibido)
                                 serializerModel.Serialize(strWriterModel, FXTestResultadoAjusteIVACAEAResponse)
                                 strWriterModel.Close()
 
 
-                                Dim CodigoDescripcionTypeModel As WSAFIPFE.fxAFIP.CodigoDescripcionType
+                                Dim CodigoDescripcionTypeModel As WSAFIPFEC.FXTEST.CodigoDescripcionType
                                 If FXTestResultadoEventosType Is Nothing Then
                                     CodigoDescripcionTypeModel = Nothing
                                 Else
@@ -759,7 +759,7 @@ Partial Public Class Factura
                                 Else
                                     ArchivoXMLRecibidoModelo = (ArchivoXMLRecibido.Substring(0, intModeloLugarPunto) & "Error." & ArchivoXMLRecibido.Substring(intModeloLugarPunto + 1, ArchivoXMLRecibido.Length - intModeloLugarPunto - 1))
                                 End If
-                                serializerModel = New XmlSerializer(GetType(WSAFIPFE.fxAFIP.CodigoDescripcionType))
+                                serializerModel = New XmlSerializer(GetType(WSAFIPFEC.FXTEST.CodigoDescripcionType))
                                 strWriterModel = New System.IO.StreamWriter(ArchivoXMLRecibidoModelo)
                                 serializerModel.Serialize(strWriterModel, CodigoDescripcionTypeModel)
                                 strWriterModel.Close()
@@ -778,7 +778,7 @@ Partial Public Class Factura
                                 Else
                                     ArchivoXMLRecibidoModelo = ArchivoXMLRecibido.Substring(0, intModeloLugarPunto) & "Obs." & ArchivoXMLRecibido.Substring(intModeloLugarPunto + 1, ArchivoXMLRecibido.Length - intModeloLugarPunto - 1)
                                 End If
-                                serializerModel = New XmlSerializer(GetType(WSAFIPFE.fxAFIP.CodigoDescripcionType))
+                                serializerModel = New XmlSerializer(GetType(WSAFIPFEC.FXTEST.CodigoDescripcionType))
                                 strWriterModel = New System.IO.StreamWriter(ArchivoXMLRecibidoModelo)
                                 serializerModel.Serialize(strWriterModel, CodigoDescripcionTypeModel)
                                 strWriterModel.Close()
@@ -789,7 +789,7 @@ Partial Public Class Factura
                                 Else
                                     ArchivoXMLRecibidoModelo = ArchivoXMLRecibido.Substring(0, intModeloLugarPunto) & "Respuesta." & ArchivoXMLRecibido.Substring(intModeloLugarPunto + 1, ArchivoXMLRecibido.Length - intModeloLugarPunto - 1)
                                 End If
-                                serializerModel = New XmlSerializer(GetType(WSAFIPFE.fxAFIP.ResultadoSimpleType))
+                                serializerModel = New XmlSerializer(GetType(WSAFIPFEC.FXTEST.ResultadoSimpleType))
                                 strWriterModel = New System.IO.StreamWriter(ArchivoXMLRecibidoModelo)
                                 serializerModel.Serialize(strWriterModel, FXTestResultado)
                                 strWriterModel.Close()

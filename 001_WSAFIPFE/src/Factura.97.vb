@@ -279,7 +279,7 @@ Partial Public Class Factura
             Else
                 '----------------------ENTORNO PRODUCCION
 
-                Dim oTok As WSAFIPFE.fxAFIP.AuthRequestType = New WSAFIPFE.fxAFIP.AuthRequestType
+                Dim oTok As WSAFIPFEC.FXTEST.AuthRequestType = New WSAFIPFEC.FXTEST.AuthRequestType
                 Try
                     oTok.cuitRepresentada = Me.cuit
                     oTok.token = fxtoken
@@ -294,13 +294,13 @@ Partial Public Class Factura
 
                 If objret = True Then
                     Try
-                        Dim oServicio As New fxAFIP.MTXCAService
-                        Dim oErr As fxAFIP.CodigoDescripcionType = Nothing
-                        Dim CondicionIVA As WSAFIPFE.fxAFIP.CodigoDescripcionType() = Nothing
-                        Dim optAdi As fxAFIP.PuntoVentaType() = Nothing
-                        Dim moneda As WSAFIPFE.fxAFIP.CodigoDescripcionStringType() = Nothing
-                        Dim salida As WSAFIPFE.fxAFIP.CodigoDescripcionType() = Nothing
-                        Dim oActividad As WSAFIPFE.fxAFIP.ActividadVigenteType()
+                        Dim oServicio As New WSAFIPFEC.FXTEST.MTXCAService
+                        Dim oErr As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
+                        Dim CondicionIVA As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
+                        Dim optAdi As WSAFIPFEC.FXTEST.PuntoVentaType() = Nothing
+                        Dim moneda As WSAFIPFEC.FXTEST.CodigoDescripcionStringType() = Nothing
+                        Dim salida As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
+                        Dim oActividad As WSAFIPFEC.FXTEST.ActividadVigenteType()
 
                         If Me.ProxyUserName = "" Then
                         Else
@@ -339,7 +339,7 @@ Partial Public Class Factura
                                 If Me.ArchivoXMLRecibido <> "" Then
                                     Try
                                         Dim writerX As System.IO.StreamWriter
-                                        Dim x As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.fxAFIP.CodigoDescripcionType()))
+                                        Dim x As XmlSerializer = New XmlSerializer(GetType(WSAFIPFEC.FXTEST.CodigoDescripcionType()))
                                         writerX = New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
                                         x.Serialize(writerX, salida)
                                         writerX.Close()
@@ -350,7 +350,7 @@ Partial Public Class Factura
                             Case "TIPOACTIVIDADES"
                                 oActividad = oServicio.consultarActividadesVigentes(oTok, Nothing, oErr)
                             Case "CONDICIONIVARECEPTOR"
-                                Dim oClase As New fxAFIP.ConsultaCondicionesIVARequestType
+                                Dim oClase As New WSAFIPFEC.FXTEST.ConsultaCondicionesIVARequestType
                                 Dim iCLASE As Integer
                                 Try
                                     iCLASE = CInt(cDato)

@@ -254,12 +254,12 @@ Partial Public Class Factura
 
 				'Parámetros
 				' Cargamos el objeto AuthRequest de WSAA.
-				Dim ACT As New fxAFIP.AuthRequestType
-				Dim SOCT As fxAFIP.SolicitudCAEAType
-				Dim fxRta As fxAFIP.CAEAResponseType
-				Dim f1EventoResp As fxAFIP.CodigoDescripcionType
-				Dim f1ErrorResp() As fxAFIP.CodigoDescripcionType
-				Dim servicio As fxAFIP.MTXCAService
+				Dim ACT As New WSAFIPFEC.FXTEST.AuthRequestType
+				Dim SOCT As WSAFIPFEC.FXTEST.SolicitudCAEAType
+				Dim fxRta As WSAFIPFEC.FXTEST.CAEAResponseType
+				Dim f1EventoResp As WSAFIPFEC.FXTEST.CodigoDescripcionType
+				Dim f1ErrorResp() As WSAFIPFEC.FXTEST.CodigoDescripcionType
+				Dim servicio As WSAFIPFEC.FXTEST.MTXCAService
 
 				Try
 					ACT.cuitRepresentada = cuit
@@ -276,11 +276,11 @@ Partial Public Class Factura
 
 					' Parámetros del método
 
-					SOCT = New fxAFIP.SolicitudCAEAType
+					SOCT = New WSAFIPFEC.FXTEST.SolicitudCAEAType
 					fxRta = Nothing
 					f1EventoResp = Nothing
 					f1ErrorResp = Nothing
-					servicio = New fxAFIP.MTXCAService
+					servicio = New WSAFIPFEC.FXTEST.MTXCAService
 
 					If ProxyUserName = "" Then
 					Else
@@ -297,7 +297,7 @@ Partial Public Class Factura
 						Dim ss As XmlSerializer
 						Dim objStreamWriterEnviado As StreamWriter
 						Try
-							ss = New XmlSerializer(GetType(WSAFIPFE.fxAFIP.SolicitudCAEAType))
+							ss = New XmlSerializer(GetType(WSAFIPFEC.FXTEST.SolicitudCAEAType))
 							objStreamWriterEnviado = New System.IO.StreamWriter(ArchivoXMLEnviado)
 							ss.Serialize(objStreamWriterEnviado, SOCT)
 							objStreamWriterEnviado.Close()
@@ -313,7 +313,7 @@ Partial Public Class Factura
 							Dim ss As XmlSerializer
 							Dim objStreamWriter As StreamWriter
 							Try
-								ss = New XmlSerializer(GetType(WSAFIPFE.fxAFIP.CAEAResponseType))
+								ss = New XmlSerializer(GetType(WSAFIPFEC.FXTEST.CAEAResponseType))
 								objStreamWriter = New StreamWriter(ArchivoXMLRecibido)
 								ss.Serialize(objStreamWriter, fxRta)
 								objStreamWriter.Close()

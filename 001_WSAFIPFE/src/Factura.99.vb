@@ -405,7 +405,7 @@ Partial Public Class Factura
                 ' The production branch runs the same steps with the fxAFIP types, with two
                 ' differences: the service URL comes from fxDireccionServicioURL, and associated
                 ' vouchers always leave the CUIT out.
-                Dim FEAuthRequest As New fxAFIP.AuthRequestType
+                Dim FEAuthRequest As New WSAFIPFEC.FXTEST.AuthRequestType
                 Try
                     FEAuthRequest.cuitRepresentada = cuit
                     FEAuthRequest.token = fxtoken
@@ -418,14 +418,14 @@ Partial Public Class Factura
                 ' Declaracion de variables
                 If lOk Then
                     Try
-                        Dim FEFactura As New fxAFIP.ComprobanteType
-                        Dim miProxy As New fxAFIP.MTXCAService
-                        Dim fxEventos As fxAFIP.CodigoDescripcionType = Nothing
-                        Dim resultado As fxAFIP.ComprobanteCAEResponseType = Nothing
-                        Dim fxObservacion() As fxAFIP.CodigoDescripcionType = Nothing
-                        Dim fxError() As fxAFIP.CodigoDescripcionType = Nothing
+                        Dim FEFactura As New WSAFIPFEC.FXTEST.ComprobanteType
+                        Dim miProxy As New WSAFIPFEC.FXTEST.MTXCAService
+                        Dim fxEventos As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
+                        Dim resultado As WSAFIPFEC.FXTEST.ComprobanteCAEResponseType = Nothing
+                        Dim fxObservacion() As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
+                        Dim fxError() As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
 
-                        Dim FEResult As fxAFIP.ResultadoSimpleType
+                        Dim FEResult As WSAFIPFEC.FXTEST.ResultadoSimpleType
                         If ProxyUserName = "" Then
                         Else
                             miProxy.Proxy = proxydatos()
@@ -435,11 +435,11 @@ Partial Public Class Factura
                         miProxy.Url = fxDireccionServicioURL
 
                         lCantidad = fxItemCantidad
-                        Dim aComprobantesAsociados(0) As fxAFIP.ComprobanteAsociadoType
-                        Dim aSubtotalesIVA(0) As fxAFIP.SubtotalIVAType
-                        Dim aOtrosTributos(0) As fxAFIP.OtroTributoType
-                        Dim aDatosAdicionales(0) As fxAFIP.DatoAdicionalType
-                        Dim aItems(0) As fxAFIP.ItemType
+                        Dim aComprobantesAsociados(0) As WSAFIPFEC.FXTEST.ComprobanteAsociadoType
+                        Dim aSubtotalesIVA(0) As WSAFIPFEC.FXTEST.SubtotalIVAType
+                        Dim aOtrosTributos(0) As WSAFIPFEC.FXTEST.OtroTributoType
+                        Dim aDatosAdicionales(0) As WSAFIPFEC.FXTEST.DatoAdicionalType
+                        Dim aItems(0) As WSAFIPFEC.FXTEST.ItemType
 
                         If fxFechaServicioDesde = "20010101" Then
                             fxFechaServicioDesdeNO = True
@@ -479,9 +479,9 @@ Partial Public Class Factura
                         FEFactura.codigoConcepto = fxCodigoConcepto
                         FEFactura.codigoMoneda = fxCodigoMoneda
                         If fxCodigoTipoAutorizacion = "A" Then
-                            FEFactura.codigoTipoAutorizacion = fxAFIP.CodigoTipoAutorizacionSimpleType.A
+                            FEFactura.codigoTipoAutorizacion = WSAFIPFEC.FXTEST.CodigoTipoAutorizacionSimpleType.A
                         Else
-                            FEFactura.codigoTipoAutorizacion = fxAFIP.CodigoTipoAutorizacionSimpleType.E
+                            FEFactura.codigoTipoAutorizacion = WSAFIPFEC.FXTEST.CodigoTipoAutorizacionSimpleType.E
                         End If
                         FEFactura.codigoTipoComprobante = fxCodigoTipoComprobante
                         FEFactura.codigoTipoDocumento = fxCodigoTipoDocumento
@@ -509,7 +509,7 @@ Partial Public Class Factura
                             ii = fxComprobantesAsociadosItemCantidad
                             ReDim aComprobantesAsociados(ii - 1)
                             For x = 0 To fxComprobantesAsociadosItemCantidad - 1
-                                Dim fxComprobanteAsociado As New fxAFIP.ComprobanteAsociadoType
+                                Dim fxComprobanteAsociado As New WSAFIPFEC.FXTEST.ComprobanteAsociadoType
                                 fxIndiceItem = x
                                 fxComprobanteAsociado.codigoTipoComprobante = fxComprobanteAsosiadoCodigoTipoComprobante
                                 fxComprobanteAsociado.numeroComprobante = fxComprobanteAsosiadoNumeroComprobante
@@ -529,7 +529,7 @@ Partial Public Class Factura
                             ii = fxSubTotalesItemCantidad
                             ReDim aSubtotalesIVA(ii - 1)
                             For x = 0 To fxSubTotalesItemCantidad - 1
-                                Dim fxSubtotalIVA As New fxAFIP.SubtotalIVAType
+                                Dim fxSubtotalIVA As New WSAFIPFEC.FXTEST.SubtotalIVAType
                                 fxIndiceItem = x
                                 fxSubtotalIVA.codigo = fxSubTotalesIvaCodigo
                                 fxSubtotalIVA.importe = fxSubTotalesIvaImporte
@@ -545,7 +545,7 @@ Partial Public Class Factura
                             ii = fxOtrosTributosItemCantidad
                             ReDim aOtrosTributos(ii - 1)
                             For x = 0 To fxOtrosTributosItemCantidad - 1
-                                Dim fxOtroTributo As New fxAFIP.OtroTributoType
+                                Dim fxOtroTributo As New WSAFIPFEC.FXTEST.OtroTributoType
                                 fxIndiceItem = x
                                 fxOtroTributo.baseImponible = fxOtrosTributosBaseImponible
                                 fxOtroTributo.codigo = fxOtrosTributosCodigo
@@ -563,7 +563,7 @@ Partial Public Class Factura
                             ii = fxDatosAdicionalesItemCantidad
                             ReDim aDatosAdicionales(ii - 1)
                             For x = 0 To fxDatosAdicionalesItemCantidad - 1
-                                Dim fxDatoAdicional As New fxAFIP.DatoAdicionalType
+                                Dim fxDatoAdicional As New WSAFIPFEC.FXTEST.DatoAdicionalType
                                 fxIndiceItem = x
                                 fxDatoAdicional.c1 = fxDatosAdicionalesC1
                                 fxDatoAdicional.c2 = fxDatosAdicionalesC2
@@ -584,7 +584,7 @@ Partial Public Class Factura
                             ii = fxItemsItemCantidad
                             ReDim aItems(ii - 1)
                             For x = 0 To fxItemsItemCantidad - 1
-                                Dim fxItemToer As New fxAFIP.ItemType
+                                Dim fxItemToer As New WSAFIPFEC.FXTEST.ItemType
                                 fxIndiceItem = x
                                 fxItemToer.cantidadSpecified = Not fxItemCantidadNO
                                 fxItemToer.importeBonificacionSpecified = Not fxItemImporteBonificacionNO
@@ -612,7 +612,7 @@ Partial Public Class Factura
                         ' SERIALIZAR ENVIADO
                         If ArchivoXMLEnviado <> "" Then
                             Try
-                                Dim serializer As New XmlSerializer(GetType(fxAFIP.ComprobanteType))
+                                Dim serializer As New XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteType))
                                 Dim writer As New StreamWriter(ArchivoXMLEnviado)
                                 serializer.Serialize(writer, FEFactura)
                                 writer.Close()
@@ -627,7 +627,7 @@ Partial Public Class Factura
                         ' Recepcion RECIBIDO
                         If ArchivoXMLRecibido <> "" Then
                             Try
-                                Dim serializerRecibido As New XmlSerializer(GetType(fxAFIP.ComprobanteCAEResponseType))
+                                Dim serializerRecibido As New XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteCAEResponseType))
                                 Dim writerRRecibido As New StreamWriter(ArchivoXMLRecibido)
                                 serializerRecibido.Serialize(writerRRecibido, resultado)
                                 writerRRecibido.Close()

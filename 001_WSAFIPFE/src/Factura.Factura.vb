@@ -653,7 +653,7 @@ Partial Public Class Factura
                 ' Production branch: the same steps as the test branch, using the fxAFIP proxy
                 ' types. In this branch the activity list is built after the items, and
                 ' condicionIVAReceptor has its own Specified rule.
-                Dim fxAuth As WSAFIPFE.fxAFIP.AuthRequestType = New WSAFIPFE.fxAFIP.AuthRequestType()
+                Dim fxAuth As WSAFIPFEC.FXTEST.AuthRequestType = New WSAFIPFEC.FXTEST.AuthRequestType()
 
 
                 Try
@@ -671,14 +671,14 @@ Partial Public Class Factura
                     Try
 
                         'Instanciar el objeto del Web Service
-                        Dim objFactura As New WSAFIPFE.fxAFIP.ComprobanteType
-                        Dim proxy As New WSAFIPFE.fxAFIP.MTXCAService
+                        Dim objFactura As New WSAFIPFEC.FXTEST.ComprobanteType
+                        Dim proxy As New WSAFIPFEC.FXTEST.MTXCAService
                         'Asignar los datos
-                        Dim fxcodigositem As WSAFIPFE.fxAFIP.CodigoDescripcionType = Nothing
-                        Dim rtaNOFE1 As WSAFIPFE.fxAFIP.ComprobanteCAEAResponseType = Nothing
-                        Dim rta2 As WSAFIPFE.fxAFIP.ResultadoSimpleType
-                        Dim fxobservaciones As WSAFIPFE.fxAFIP.CodigoDescripcionType() = Nothing
-                        Dim fxEvento As WSAFIPFE.fxAFIP.CodigoDescripcionType() = Nothing
+                        Dim fxcodigositem As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
+                        Dim rtaNOFE1 As WSAFIPFEC.FXTEST.ComprobanteCAEAResponseType = Nothing
+                        Dim rta2 As WSAFIPFEC.FXTEST.ResultadoSimpleType
+                        Dim fxobservaciones As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
+                        Dim fxEvento As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
 
                         If ProxyUserName = "" Then
                         Else
@@ -691,12 +691,12 @@ Partial Public Class Factura
 
                         LNGfxItem = fxItemsItemCantidad
 
-                        Dim objArrayComprobanteAsociado(0) As WSAFIPFE.fxAFIP.ComprobanteAsociadoType
-                        Dim objArraySubtotalesIVA(0) As WSAFIPFE.fxAFIP.SubtotalIVAType
-                        Dim objArrayOtrosTributos(0) As WSAFIPFE.fxAFIP.OtroTributoType
-                        Dim objArrayDatosAdicionales(0) As WSAFIPFE.fxAFIP.DatoAdicionalType
-                        Dim objArrayItems(0) As WSAFIPFE.fxAFIP.ItemType
-                        Dim actividad(0) As WSAFIPFE.fxAFIP.ActividadType
+                        Dim objArrayComprobanteAsociado(0) As WSAFIPFEC.FXTEST.ComprobanteAsociadoType
+                        Dim objArraySubtotalesIVA(0) As WSAFIPFEC.FXTEST.SubtotalIVAType
+                        Dim objArrayOtrosTributos(0) As WSAFIPFEC.FXTEST.OtroTributoType
+                        Dim objArrayDatosAdicionales(0) As WSAFIPFEC.FXTEST.DatoAdicionalType
+                        Dim objArrayItems(0) As WSAFIPFEC.FXTEST.ItemType
+                        Dim actividad(0) As WSAFIPFEC.FXTEST.ActividadType
 
                         ' The same "20010101" marker as in the test branch; these flags are only
                         ' ever raised here, never cleared.
@@ -747,9 +747,9 @@ Partial Public Class Factura
                         objFactura.codigoMoneda = fxCodigoMoneda
 
                         If fxCodigoTipoAutorizacion = "E" Then
-                            objFactura.codigoTipoAutorizacion = WSAFIPFE.fxAFIP.CodigoTipoAutorizacionSimpleType.E
+                            objFactura.codigoTipoAutorizacion = WSAFIPFEC.FXTEST.CodigoTipoAutorizacionSimpleType.E
                         Else
-                            objFactura.codigoTipoAutorizacion = WSAFIPFE.fxAFIP.CodigoTipoAutorizacionSimpleType.A
+                            objFactura.codigoTipoAutorizacion = WSAFIPFEC.FXTEST.CodigoTipoAutorizacionSimpleType.A
                         End If
 
                         objFactura.codigoTipoComprobante = fxCodigoTipoComprobante
@@ -764,9 +764,9 @@ Partial Public Class Factura
                         objFactura.cancelaEnMismaMonedaExtranjeraSpecified = True
                         Select Case fxCanMisMonExt.ToUpper
                             Case "si".ToUpper
-                                objFactura.cancelaEnMismaMonedaExtranjera = WSAFIPFE.fxAFIP.SiNoSimpleType.S
+                                objFactura.cancelaEnMismaMonedaExtranjera = WSAFIPFEC.FXTEST.SiNoSimpleType.S
                             Case "no".ToUpper
-                                objFactura.cancelaEnMismaMonedaExtranjera = WSAFIPFE.fxAFIP.SiNoSimpleType.N
+                                objFactura.cancelaEnMismaMonedaExtranjera = WSAFIPFEC.FXTEST.SiNoSimpleType.N
                             Case Else
                                 objFactura.cancelaEnMismaMonedaExtranjeraSpecified = False
                         End Select
@@ -811,7 +811,7 @@ Partial Public Class Factura
                             ReDim objArrayComprobanteAsociado(largoComprobanteAsociado - 1)
 
                             For i As Integer = 0 To fxComprobantesAsociadosItemCantidad - 1
-                                Dim comprobanteAsociado As New WSAFIPFE.fxAFIP.ComprobanteAsociadoType()
+                                Dim comprobanteAsociado As New WSAFIPFEC.FXTEST.ComprobanteAsociadoType()
                                 ' The per-item properties depend on nothing but fxIndiceItem, so
                                 ' it is set before they are read.
                                 fxIndiceItem = i
@@ -830,7 +830,7 @@ Partial Public Class Factura
                         ' fechaHasta again requires fechaDesde, because
                         ' periodoComprobantesAsociados is created only here.
                         If fxComprobanteAsociadoPeridoFechaDesde <> "" Then
-                            objFactura.periodoComprobantesAsociados = New WSAFIPFE.fxAFIP.PeriodoComprobantesAsociadosType()
+                            objFactura.periodoComprobantesAsociados = New WSAFIPFEC.FXTEST.PeriodoComprobantesAsociadosType()
                             objFactura.periodoComprobantesAsociados.fechaDesde = Date.ParseExact(fxComprobanteAsociadoPeridoFechaDesde, "yyyyMMdd", Nothing)
                         End If
 
@@ -848,7 +848,7 @@ Partial Public Class Factura
                             ReDim objArraySubtotalesIVA(largoSubtotalesIVA - 1)
 
                             For i As Integer = 0 To fxSubTotalesItemCantidad - 1
-                                Dim SubTotalesIVA As New WSAFIPFE.fxAFIP.SubtotalIVAType()
+                                Dim SubTotalesIVA As New WSAFIPFEC.FXTEST.SubtotalIVAType()
                                 fxIndiceItem = i
                                 SubTotalesIVA.codigo = fxSubTotalesIvaCodigo
                                 SubTotalesIVA.importe = fxSubTotalesIvaImporte
@@ -868,7 +868,7 @@ Partial Public Class Factura
                             ReDim objArrayOtrosTributos(largoOtrosTributos - 1)
 
                             For i As Integer = 0 To fxOtrosTributosItemCantidad - 1
-                                Dim OtrosTributos As New WSAFIPFE.fxAFIP.OtroTributoType()
+                                Dim OtrosTributos As New WSAFIPFEC.FXTEST.OtroTributoType()
                                 fxIndiceItem = i
                                 OtrosTributos.baseImponible = fxOtrosTributosBaseImponible
                                 OtrosTributos.codigo = fxOtrosTributosCodigo
@@ -889,7 +889,7 @@ Partial Public Class Factura
                             ReDim objArrayDatosAdicionales(largoDatosAdicionales - 1)
 
                             For i As Integer = 0 To fxDatosAdicionalesItemCantidad - 1
-                                Dim DatosAdicionales As New WSAFIPFE.fxAFIP.DatoAdicionalType()
+                                Dim DatosAdicionales As New WSAFIPFEC.FXTEST.DatoAdicionalType()
                                 fxIndiceItem = i
                                 DatosAdicionales.c1 = fxDatosAdicionalesC1
                                 DatosAdicionales.c2 = fxDatosAdicionalesC2
@@ -915,7 +915,7 @@ Partial Public Class Factura
                             ReDim objArrayItems(largoItems - 1)
 
                             For i As Integer = 0 To fxItemsItemCantidad - 1
-                                Dim objItem As New WSAFIPFE.fxAFIP.ItemType()
+                                Dim objItem As New WSAFIPFEC.FXTEST.ItemType()
                                 fxIndiceItem = i
                                 objItem.cantidadSpecified = Not fxItemCantidadNO
                                 objItem.importeBonificacionSpecified = Not fxItemImporteBonificacionNO
@@ -954,7 +954,7 @@ Partial Public Class Factura
                                 ReDim actividad(largoActividades - 1)
 
                                 For i As Integer = 0 To F1DetalleActividadItemCantidad - 1
-                                    Dim detalleActividad As New WSAFIPFE.fxAFIP.ActividadType()
+                                    Dim detalleActividad As New WSAFIPFEC.FXTEST.ActividadType()
                                     IndiceItem = i
                                     detalleActividad.codigo = F1DetalleActividadId
                                     actividad(i) = detalleActividad
@@ -972,7 +972,7 @@ Partial Public Class Factura
                         If ArchivoXMLEnviado <> "" Then
                             Try
 
-                                Dim fXMLser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.fxAFIP.ComprobanteType))
+                                Dim fXMLser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteType))
                                 Dim fSWr2 As New StreamWriter(ArchivoXMLEnviado)
                                 fXMLser.Serialize(fSWr2, objFactura)
                                 fSWr2.Close()
@@ -992,12 +992,12 @@ Partial Public Class Factura
                         If ArchivoXMLRecibido <> "" Then
 
                             Try
-                                Dim fXMLser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.fxAFIP.ComprobanteCAEAResponseType))
+                                Dim fXMLser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteCAEAResponseType))
                                 Dim fSWr1 As New StreamWriter(ArchivoXMLRecibido)
                                 fXMLser.Serialize(fSWr1, rtaNOFE1)
                                 fSWr1.Close()
 
-                                Dim fxcodigositemAConvertir As WSAFIPFE.fxAFIP.CodigoDescripcionType
+                                Dim fxcodigositemAConvertir As WSAFIPFEC.FXTEST.CodigoDescripcionType
                                 Dim laux1 As String
                                 Dim posPunto As Integer
 
@@ -1018,7 +1018,7 @@ Partial Public Class Factura
                                     laux1 = ArchivoXMLRecibido.Substring(0, posPunto) + "Error." + ArchivoXMLRecibido.Substring(posPunto + 1, ArchivoXMLRecibido.Length - posPunto - 1)
                                 End If
 
-                                fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.fxAFIP.CodigoDescripcionType))
+                                fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.CodigoDescripcionType))
                                 fSWr1 = New StreamWriter(laux1)
                                 fXMLser.Serialize(fSWr1, fxcodigositemAConvertir)
                                 fSWr1.Close()
@@ -1037,7 +1037,7 @@ Partial Public Class Factura
                                     laux1 = ArchivoXMLRecibido.Substring(0, posPunto) + "Obs." + ArchivoXMLRecibido.Substring(posPunto + 1, ArchivoXMLRecibido.Length - posPunto - 1)
                                 End If
 
-                                fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.fxAFIP.CodigoDescripcionType))
+                                fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.CodigoDescripcionType))
                                 fSWr1 = New StreamWriter(laux1)
                                 fXMLser.Serialize(fSWr1, fxcodigositemAConvertir)
                                 fSWr1.Close()
@@ -1050,7 +1050,7 @@ Partial Public Class Factura
                                     laux1 = ArchivoXMLRecibido.Substring(0, posPunto) + "Respuesta." + ArchivoXMLRecibido.Substring(posPunto + 1, ArchivoXMLRecibido.Length - posPunto - 1)
                                 End If
 
-                                fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.fxAFIP.ResultadoSimpleType))
+                                fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.ResultadoSimpleType))
                                 fSWr1 = New StreamWriter(laux1)
                                 fXMLser.Serialize(fSWr1, rta2)
                                 fSWr1.Close()

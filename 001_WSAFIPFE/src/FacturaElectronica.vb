@@ -330,12 +330,12 @@ Partial Public Class Factura
             If bRetorno Then
                 Try
                     
-                    Dim ctr As New WSAFIPFE.fxAFIP.MTXCAService
+                    Dim ctr As New WSAFIPFEC.FXTEST.MTXCAService
                     If ProxyUserName <> "" Then
                         ctr.Proxy = proxydatos()
                     End If
                     ctr.Url = fxDireccionServicioURL
-                    Dim ctrDummy As WSAFIPFE.fxAFIP.DummyResponseType
+                    Dim ctrDummy As WSAFIPFEC.FXTEST.DummyResponseType
                     ctrDummy = ctr.dummy
                     strfxRespuestaDummyDbServer = ctrDummy.dbserver
                     strfxRespuestaDummyAuthServer = ctrDummy.authserver
