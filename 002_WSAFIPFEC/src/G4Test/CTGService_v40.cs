@@ -135,6 +135,14 @@ namespace WSAFIPFEC.G4Test {
             return ((CTGsPendientesResolucionReturnType)(results[0]));
         }
         
+        [System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://impl.service.wsctg.afip.gov.ar/CTGService_v4.0/cambiarDestinoDestinatarioCTGRechazado", RequestNamespace="http://impl.service.wsctg.afip.gov.ar/CTGService_v4.0/", ResponseNamespace="http://impl.service.wsctg.afip.gov.ar/CTGService_v4.0/", Use=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)]
+        [return: System.Xml.Serialization.XmlElementAttribute("response", Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public operacionCTGReturnType cambiarDestinoDestinatarioCTGRechazado([System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)] cambiarDestinoDestinatarioCTGRechazadoRequestType request) {
+            object[] results = this.Invoke("cambiarDestinoDestinatarioCTGRechazado", new object[] {
+                        request});
+            return ((operacionCTGReturnType)(results[0]));
+        }
+        
         [System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://impl.service.wsctg.afip.gov.ar/CTGService_v4.0/desviarCTGAOtroDestino", RequestNamespace="http://impl.service.wsctg.afip.gov.ar/CTGService_v4.0/", ResponseNamespace="http://impl.service.wsctg.afip.gov.ar/CTGService_v4.0/", Use=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)]
         [return: System.Xml.Serialization.XmlElementAttribute("response", Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
         public operacionCTGReturnType desviarCTGAOtroDestino([System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)] desviarCTGAOtroDestinoRequestType request) {

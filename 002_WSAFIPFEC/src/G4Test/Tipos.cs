@@ -2551,4 +2551,129 @@ namespace WSAFIPFEC.G4Test {
             }
         }
     }
+
+    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.6.81.0")]
+    [System.SerializableAttribute()]
+    [System.Diagnostics.DebuggerStepThroughAttribute()]
+    [System.ComponentModel.DesignerCategoryAttribute("code")]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="http://impl.service.wsctg.afip.gov.ar/CTGService_v4.0/")]
+    public partial class datosCambiarDestinoDestinatarioCTGRechazadoType {
+        
+        private long cartaPorteField;
+        
+        private long ctgField;
+        
+        private int codigoLocalidadDestinoField;
+        
+        private long cuitDestinoField;
+        
+        private long cuitDestinatarioField;
+        
+        private uint kmARecorrerField;
+        
+        private string turnoField;
+        
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long cartaPorte {
+            get {
+                return this.cartaPorteField;
+            }
+            set {
+                this.cartaPorteField = value;
+            }
+        }
+        
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long ctg {
+            get {
+                return this.ctgField;
+            }
+            set {
+                this.ctgField = value;
+            }
+        }
+        
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public int codigoLocalidadDestino {
+            get {
+                return this.codigoLocalidadDestinoField;
+            }
+            set {
+                this.codigoLocalidadDestinoField = value;
+            }
+        }
+        
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long cuitDestino {
+            get {
+                return this.cuitDestinoField;
+            }
+            set {
+                this.cuitDestinoField = value;
+            }
+        }
+        
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public long cuitDestinatario {
+            get {
+                return this.cuitDestinatarioField;
+            }
+            set {
+                this.cuitDestinatarioField = value;
+            }
+        }
+        
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public uint kmARecorrer {
+            get {
+                return this.kmARecorrerField;
+            }
+            set {
+                this.kmARecorrerField = value;
+            }
+        }
+        
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public string turno {
+            get {
+                return this.turnoField;
+            }
+            set {
+                this.turnoField = value;
+            }
+        }
+    }
+
+    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.6.81.0")]
+    [System.SerializableAttribute()]
+    [System.Diagnostics.DebuggerStepThroughAttribute()]
+    [System.ComponentModel.DesignerCategoryAttribute("code")]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="http://impl.service.wsctg.afip.gov.ar/CTGService_v4.0/")]
+    public partial class cambiarDestinoDestinatarioCTGRechazadoRequestType {
+        
+        private authType authField;
+        
+        private datosCambiarDestinoDestinatarioCTGRechazadoType datosCambiarDestinoDestinatarioCTGRechazadoField;
+        
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public authType auth {
+            get {
+                return this.authField;
+            }
+            set {
+                this.authField = value;
+            }
+        }
+        
+        [System.Xml.Serialization.XmlElementAttribute(Form=System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public datosCambiarDestinoDestinatarioCTGRechazadoType datosCambiarDestinoDestinatarioCTGRechazado {
+            get {
+                return this.datosCambiarDestinoDestinatarioCTGRechazadoField;
+            }
+            set {
+                this.datosCambiarDestinoDestinatarioCTGRechazadoField = value;
+            }
+        }
+    }
+
 }
