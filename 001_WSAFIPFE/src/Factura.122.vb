@@ -10,7 +10,6 @@ Imports WSAFIPFE.dummyRegistrosTipo
 Imports WSAFIPFE.dummyValoresPrueba
 Imports WSAFIPFE.dummyValoresProduccion
 Imports WSAFIPFE.clsOrm
-Imports MySql.Data.MySqlClient
 Imports System.Security.Cryptography.X509Certificates
 Imports WSAFIPFE.clsReglasFactura
 Imports WSAFIPFE.clsEnvioMail
@@ -199,7 +198,7 @@ Partial Public Class Factura
                                                 ' the machine culture is, so "1234.56" gives
                                                 ' 1234.56. The comma is the en-US group separator
                                                 ' and is accepted, so "1,5" is read as 15, not 1.5.
-                                                Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                                Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.ajusteFinanciero.gasto(nIndice), Convert.ToDecimal(cValor, formatProvider), Nothing)
                                             Case "SYSTEM.DATETIME"
                                                 ' Dates must be exactly eight digits (year, month,
@@ -258,7 +257,7 @@ Partial Public Class Factura
                                             Case "SYSTEM.INT16"
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.ajusteFinanciero.tributo(nIndice), CType(cValor, System.Int16), Nothing)
                                             Case "SYSTEM.DECIMAL"
-                                                Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                                Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.ajusteFinanciero.tributo(nIndice), Convert.ToDecimal(cValor, formatProvider), Nothing)
                                             Case "SYSTEM.DATETIME"
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.ajusteFinanciero.tributo(nIndice), DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -302,7 +301,7 @@ Partial Public Class Factura
                                     Case "SYSTEM.INT16"
                                         lpropiedad.SetValue(xlspAjustarLiquidacion.ajusteFinanciero, CType(cValor, System.Int16), Nothing)
                                     Case "SYSTEM.DECIMAL"
-                                        Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                        Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                         lpropiedad.SetValue(xlspAjustarLiquidacion.ajusteFinanciero, Convert.ToDecimal(cValor, formatProvider), Nothing)
                                     Case "SYSTEM.DATETIME"
                                         lpropiedad.SetValue(xlspAjustarLiquidacion.ajusteFinanciero, DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -350,7 +349,7 @@ Partial Public Class Factura
                                             Case "SYSTEM.INT16"
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.emisor.comprobanteAAjustar, CType(cValor, System.Int16), Nothing)
                                             Case "SYSTEM.DECIMAL"
-                                                Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                                Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.emisor.comprobanteAAjustar, Convert.ToDecimal(cValor, formatProvider), Nothing)
                                             Case "SYSTEM.DATETIME"
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.ajusteFinanciero.gasto(nIndice), DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -386,7 +385,7 @@ Partial Public Class Factura
                                     Case "SYSTEM.INT16"
                                         lpropiedad.SetValue(xlspAjustarLiquidacion.emisor, CType(cValor, System.Int16), Nothing)
                                     Case "SYSTEM.DECIMAL"
-                                        Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                        Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                         lpropiedad.SetValue(xlspAjustarLiquidacion.emisor, Convert.ToDecimal(cValor, formatProvider), Nothing)
                                     Case "SYSTEM.DATETIME"
                                         lpropiedad.SetValue(xlspAjustarLiquidacion.emisor, DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -435,7 +434,7 @@ Partial Public Class Factura
                                             Case "SYSTEM.INT16"
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteMonetario, CType(cValor, System.Int16), Nothing)
                                             Case "SYSTEM.DECIMAL"
-                                                Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                                Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteMonetario, Convert.ToDecimal(cValor, formatProvider), Nothing)
                                             Case "SYSTEM.DATETIME"
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteMonetario, DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -475,7 +474,7 @@ Partial Public Class Factura
                                             Case "SYSTEM.INT16"
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteFisico, CType(cValor, System.Int16), Nothing)
                                             Case "SYSTEM.DECIMAL"
-                                                Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                                Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteFisico, Convert.ToDecimal(cValor, formatProvider), Nothing)
                                             Case "SYSTEM.DATETIME"
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteFisico, DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -530,7 +529,7 @@ Partial Public Class Factura
                                             Case "SYSTEM.INT16"
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteCompraAsociada(nSubIndice), CType(cValor, System.Int16), Nothing)
                                             Case "SYSTEM.DECIMAL"
-                                                Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                                Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteCompraAsociada(nSubIndice), Convert.ToDecimal(cValor, formatProvider), Nothing)
                                             Case "SYSTEM.DATETIME"
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteCompraAsociada(nSubIndice), DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -582,7 +581,7 @@ Partial Public Class Factura
                                     Case "SYSTEM.INT16"
                                         lpropiedad.SetValue(xlspAjustarLiquidacion.itemDetalleAjusteLiquidacion(nIndice), CType(cValor, System.Int16), Nothing)
                                     Case "SYSTEM.DECIMAL"
-                                        Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                        Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                         lpropiedad.SetValue(xlspAjustarLiquidacion.itemDetalleAjusteLiquidacion(nIndice), Convert.ToDecimal(cValor, formatProvider), Nothing)
                                     Case "SYSTEM.DATETIME"
                                         lpropiedad.SetValue(xlspAjustarLiquidacion.itemDetalleAjusteLiquidacion(nIndice), DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -622,7 +621,7 @@ Partial Public Class Factura
                             Case "SYSTEM.INT16"
                                 lpropiedad.SetValue(xlspAjustarLiquidacion, CType(cValor, System.Int16), Nothing)
                             Case "SYSTEM.DECIMAL"
-                                Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                 lpropiedad.SetValue(xlspAjustarLiquidacion, Convert.ToDecimal(cValor, formatProvider), Nothing)
                             Case "SYSTEM.DATETIME"
                                 lpropiedad.SetValue(xlspAjustarLiquidacion, DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -704,7 +703,7 @@ Partial Public Class Factura
                                             Case "SYSTEM.INT16"
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.ajusteFinanciero.gasto(nIndice), CType(cValor, System.Int16), Nothing)
                                             Case "SYSTEM.DECIMAL"
-                                                Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                                Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.ajusteFinanciero.gasto(nIndice), Convert.ToDecimal(cValor, formatProvider), Nothing)
                                             Case "SYSTEM.DATETIME"
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.ajusteFinanciero.gasto(nIndice), DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -752,7 +751,7 @@ Partial Public Class Factura
                                             Case "SYSTEM.INT16"
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.ajusteFinanciero.tributo(nIndice), CType(cValor, System.Int16), Nothing)
                                             Case "SYSTEM.DECIMAL"
-                                                Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                                Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.ajusteFinanciero.tributo(nIndice), Convert.ToDecimal(cValor, formatProvider), Nothing)
                                             Case "SYSTEM.DATETIME"
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.ajusteFinanciero.tributo(nIndice), DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -790,7 +789,7 @@ Partial Public Class Factura
                                     Case "SYSTEM.INT16"
                                         lpropiedad.SetValue(xlspAjustarRealLiquidacion.ajusteFinanciero, CType(cValor, System.Int16), Nothing)
                                     Case "SYSTEM.DECIMAL"
-                                        Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                        Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                         lpropiedad.SetValue(xlspAjustarRealLiquidacion.ajusteFinanciero, Convert.ToDecimal(cValor, formatProvider), Nothing)
                                     Case "SYSTEM.DATETIME"
                                         lpropiedad.SetValue(xlspAjustarRealLiquidacion.ajusteFinanciero, DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -834,7 +833,7 @@ Partial Public Class Factura
                                             Case "SYSTEM.INT16"
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.emisor.comprobanteAAjustar, CType(cValor, System.Int16), Nothing)
                                             Case "SYSTEM.DECIMAL"
-                                                Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                                Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.emisor.comprobanteAAjustar, Convert.ToDecimal(cValor, formatProvider), Nothing)
                                             Case "SYSTEM.DATETIME"
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.ajusteFinanciero.gasto(nIndice), DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -867,7 +866,7 @@ Partial Public Class Factura
                                     Case "SYSTEM.INT16"
                                         lpropiedad.SetValue(xlspAjustarRealLiquidacion.emisor, CType(cValor, System.Int16), Nothing)
                                     Case "SYSTEM.DECIMAL"
-                                        Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                        Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                         lpropiedad.SetValue(xlspAjustarRealLiquidacion.emisor, Convert.ToDecimal(cValor, formatProvider), Nothing)
                                     Case "SYSTEM.DATETIME"
                                         lpropiedad.SetValue(xlspAjustarRealLiquidacion.emisor, DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -914,7 +913,7 @@ Partial Public Class Factura
                                             Case "SYSTEM.INT16"
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteMonetario, CType(cValor, System.Int16), Nothing)
                                             Case "SYSTEM.DECIMAL"
-                                                Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                                Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteMonetario, Convert.ToDecimal(cValor, formatProvider), Nothing)
                                             Case "SYSTEM.DATETIME"
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteMonetario, DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -952,7 +951,7 @@ Partial Public Class Factura
                                             Case "SYSTEM.INT16"
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteFisico, CType(cValor, System.Int16), Nothing)
                                             Case "SYSTEM.DECIMAL"
-                                                Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                                Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteFisico, Convert.ToDecimal(cValor, formatProvider), Nothing)
                                             Case "SYSTEM.DATETIME"
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteFisico, DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -1001,7 +1000,7 @@ Partial Public Class Factura
                                             Case "SYSTEM.INT16"
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteCompraAsociada(nSubIndice), CType(cValor, System.Int16), Nothing)
                                             Case "SYSTEM.DECIMAL"
-                                                Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                                Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteCompraAsociada(nSubIndice), Convert.ToDecimal(cValor, formatProvider), Nothing)
                                             Case "SYSTEM.DATETIME"
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteCompraAsociada(nSubIndice), DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -1048,7 +1047,7 @@ Partial Public Class Factura
                                     Case "SYSTEM.INT16"
                                         lpropiedad.SetValue(xlspAjustarRealLiquidacion.itemDetalleAjusteLiquidacion(nIndice), CType(cValor, System.Int16), Nothing)
                                     Case "SYSTEM.DECIMAL"
-                                        Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                        Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                         lpropiedad.SetValue(xlspAjustarRealLiquidacion.itemDetalleAjusteLiquidacion(nIndice), Convert.ToDecimal(cValor, formatProvider), Nothing)
                                     Case "SYSTEM.DATETIME"
                                         lpropiedad.SetValue(xlspAjustarRealLiquidacion.itemDetalleAjusteLiquidacion(nIndice), DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
@@ -1083,7 +1082,7 @@ Partial Public Class Factura
                             Case "SYSTEM.INT16"
                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion, CType(cValor, System.Int16), Nothing)
                             Case "SYSTEM.DECIMAL"
-                                Dim formatProvider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion, Convert.ToDecimal(cValor, formatProvider), Nothing)
                             Case "SYSTEM.DATETIME"
                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion, DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)

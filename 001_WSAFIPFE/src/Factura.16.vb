@@ -683,8 +683,8 @@ Partial Public Class Factura
 
         Dim bResultado As Boolean = False
         Dim sDireccionWSAAWSDL As String
-        ' rpLicenciaValida 06042023
-        If (rpLicenciaValida Or rpLicenciaValida) And Not Me.LicenciaFechaValida(Date.Today) And Modo <> modoFiscal.Test Then
+        ' rp is checked with the wsfev1 licence, whose lists it fills (06042023)
+        If (f1LicenciaValidaCae Or f1LicenciaValidaCaea) And Not Me.LicenciaFechaValida(Date.Today) And Modo <> modoFiscal.Test Then
             bResultado = False : strUltimoMensajeError = "Licencia no válida"
             bResultado = False : strUltimoMensajeError = getLicenciaMal()
             Return bResultado

@@ -24,7 +24,7 @@ Partial Public Class Factura
 
         ' Or is not short-circuit in VB, so both license entries are always read. Without either
         ' entry, test mode still runs and only Fiscal mode is refused.
-        If getLicenciaInfo(30) = "SI" Or getLicenciaInfo(34) = "SI" Then
+        If getLicenciaInfo(30, 0) = "SI" Or getLicenciaInfo(34, 0) = "SI" Then
             'factura electrónica incluido
         Else
             'factura electrónica solo homologación
@@ -408,7 +408,7 @@ L1192:
     Public Function cpeConsultarProvincia() As Boolean
 
         ' Same license rule as the locality query: without either entry, only test mode runs.
-        If getLicenciaInfo(30) = "SI" Or getLicenciaInfo(34) = "SI" Then
+        If getLicenciaInfo(30, 0) = "SI" Or getLicenciaInfo(34, 0) = "SI" Then
             'factura electrónica incluido
         Else
             'factura electrónica solo homologación

@@ -440,7 +440,7 @@ finConsultarComprobanteReal:
                 If ArchivoXMLEnviado <> "" Then
                     ''''' GUARDAR ARCHIVO
                     Try
-                        Dim writer As Xml.Serialization.XmlSerializer = New Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarComprobanteReturnType))
+                        Dim writer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarComprobanteReturnType))
                         Dim fs As StreamWriter = New StreamWriter(ArchivoXMLEnviado)
                         fs.Close()
                     Catch ex As Exception
@@ -488,7 +488,7 @@ ConsultarComprobante:
                 If ArchivoXMLRecibido <> "" Then
                     ''''' GUARDAR ARCHIVO
                     Try
-                        Dim writer As Xml.Serialization.XmlSerializer = New Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarComprobanteReturnType))
+                        Dim writer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarComprobanteReturnType))
                         ' StreamWriter replaces any existing file at this path rather than
                         ' appending to it.
                         Dim fs As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
@@ -515,7 +515,7 @@ ConsultarComprobante:
                 If ArchivoXMLEnviado <> "" Then
                     ''''' GUARDAR ARCHIVO
                     Try
-                        Dim writer As Xml.Serialization.XmlSerializer = New Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarComprobanteReturnType))
+                        Dim writer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarComprobanteReturnType))
                         Dim fs As StreamWriter = New StreamWriter(ArchivoXMLEnviado)
                         fs.Close()
                     Catch ex As Exception
@@ -554,7 +554,7 @@ ConsultarComprobanteReal:
                 If ArchivoXMLRecibido <> "" Then
                     ''''' GUARDAR ARCHIVO
                     Try
-                        Dim writer As Xml.Serialization.XmlSerializer = New Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarComprobanteReturnType))
+                        Dim writer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarComprobanteReturnType))
                         Dim fs As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
                         writer.Serialize(fs, liRetorno)
                         fs.Close()
@@ -641,7 +641,7 @@ ConsultarComprobanteReal:
 ConsultarCotizacion:
                 If ArchivoXMLRecibido <> "" Then
                     Try
-                        Dim writer As Xml.Serialization.XmlSerializer = New Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarCotizacionReturnType))
+                        Dim writer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarCotizacionReturnType))
                         Dim fs As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
                         writer.Serialize(fs, xDatos)
                         fs.Close()
@@ -692,7 +692,7 @@ ConsultarCotizacion:
 ConsultarCotizacionReal:
                 If ArchivoXMLRecibido <> "" Then
                     Try
-                        Dim writer As Xml.Serialization.XmlSerializer = New Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarCotizacionReturnType))
+                        Dim writer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarCotizacionReturnType))
                         Dim fs As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
                         writer.Serialize(fs, xDatos)
                         fs.Close()

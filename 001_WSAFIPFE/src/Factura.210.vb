@@ -108,7 +108,7 @@ Partial Public Class Factura
 
                     Try
 
-                        Dim x As New Xml.Serialization.XmlSerializer(GetType(rhAFIPTest.ConsultarCodigoDescripcionReturnType))
+                        Dim x As New System.Xml.Serialization.XmlSerializer(GetType(rhAFIPTest.ConsultarCodigoDescripcionReturnType))
                         Dim xw As New StreamWriter(ArchivoXMLRecibido)
                         x.Serialize(xw, lrta)
                         xw.Close()
@@ -182,7 +182,7 @@ Partial Public Class Factura
 
                     Try
 
-                        Dim x As New Xml.Serialization.XmlSerializer(GetType(rhAFIP.ConsultarCodigoDescripcionReturnType))
+                        Dim x As New System.Xml.Serialization.XmlSerializer(GetType(rhAFIP.ConsultarCodigoDescripcionReturnType))
                         Dim xw As New StreamWriter(ArchivoXMLRecibido)
                         x.Serialize(xw, lrta)
                         xw.Close()
@@ -277,7 +277,7 @@ Partial Public Class Factura
 
                     Try
 
-                        Dim x As New Xml.Serialization.XmlSerializer(GetType(raAFIPTest.ConsultarCodigoDescripcionReturnType))
+                        Dim x As New System.Xml.Serialization.XmlSerializer(GetType(raAFIPTest.ConsultarCodigoDescripcionReturnType))
                         Dim xw As New StreamWriter(ArchivoXMLRecibido)
                         x.Serialize(xw, lrta)
                         xw.Close()
@@ -347,7 +347,7 @@ Partial Public Class Factura
 
                     Try
 
-                        Dim x As New Xml.Serialization.XmlSerializer(GetType(raAFIP.ConsultarCodigoDescripcionReturnType))
+                        Dim x As New System.Xml.Serialization.XmlSerializer(GetType(raAFIP.ConsultarCodigoDescripcionReturnType))
                         Dim xw As New StreamWriter(ArchivoXMLRecibido)
                         x.Serialize(xw, lrta)
                         xw.Close()
@@ -460,7 +460,7 @@ Partial Public Class Factura
 
                     Try
 
-                        Dim x As New Xml.Serialization.XmlSerializer(GetType(rhAFIPTest.ConsultarCodigoDescripcionReturnType))
+                        Dim x As New System.Xml.Serialization.XmlSerializer(GetType(rhAFIPTest.ConsultarCodigoDescripcionReturnType))
                         Dim xw As New StreamWriter(ArchivoXMLRecibido)
                         x.Serialize(xw, lrta)
                         xw.Close()
@@ -530,7 +530,7 @@ Partial Public Class Factura
 
                     Try
 
-                        Dim x As New Xml.Serialization.XmlSerializer(GetType(rhAFIP.ConsultarCodigoDescripcionReturnType))
+                        Dim x As New System.Xml.Serialization.XmlSerializer(GetType(rhAFIP.ConsultarCodigoDescripcionReturnType))
                         Dim xw As New StreamWriter(ArchivoXMLRecibido)
                         x.Serialize(xw, lrta)
                         xw.Close()
@@ -632,7 +632,7 @@ Partial Public Class Factura
 
                     Try
 
-                        Dim x As New Xml.Serialization.XmlSerializer(GetType(raAFIPTest.ConsultarCodigoDescripcionReturnType))
+                        Dim x As New System.Xml.Serialization.XmlSerializer(GetType(raAFIPTest.ConsultarCodigoDescripcionReturnType))
                         Dim xw As New StreamWriter(ArchivoXMLRecibido)
                         x.Serialize(xw, lrta)
                         xw.Close()
@@ -705,7 +705,7 @@ Partial Public Class Factura
 
                     Try
 
-                        Dim x As New Xml.Serialization.XmlSerializer(GetType(raAFIP.ConsultarCodigoDescripcionReturnType))
+                        Dim x As New System.Xml.Serialization.XmlSerializer(GetType(raAFIP.ConsultarCodigoDescripcionReturnType))
                         Dim xw As New StreamWriter(ArchivoXMLRecibido)
                         x.Serialize(xw, lrta)
                         xw.Close()

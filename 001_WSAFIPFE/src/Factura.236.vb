@@ -427,7 +427,7 @@ Partial Public Class Factura
 
                         If oGoogle.conectarConsulta("codigo=" & strMail.Trim) Then
 
-                            If oGoogle.CeldaCountConsulta = 1 Then
+                            If oGoogle.CeldaCountConsulta(True) = 1 Then
 
                                 oPermisos = New SCPermisos
                                 oPermisos.Codigo = oGoogle.CeldaValueconsulta(1, 1)
@@ -478,7 +478,7 @@ Partial Public Class Factura
 
                     If bOk Then bOk = oGoogle.conectarConsulta("codigo=" & Me.Mail.Trim & " AND datos=" & strDatos.ToString)
                     If bOk Then
-                        If oGoogle.CeldaCountConsulta = 0 Then
+                        If oGoogle.CeldaCountConsulta(True) = 0 Then
                             iUso = 0
                         Else
                             iUso = oGoogle.CeldaValueconsulta(1, 5)

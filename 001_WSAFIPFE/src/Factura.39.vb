@@ -176,7 +176,7 @@ Partial Public Class Factura
                         'grabo el xml de respuesta en el pedido para futura verificacion sin necesidad de repetir la solicitud
                         If ArchivoXMLRecibido <> "" Then
                             Try
-                                Dim ser As New Xml.Serialization.XmlSerializer(GetType(bAFIPTest1.BFEGetCMPResponse))
+                                Dim ser As New System.Xml.Serialization.XmlSerializer(GetType(bAFIPTest1.BFEGetCMPResponse))
                                 ' This StreamWriter constructor overwrites an existing file at
                                 ' ArchivoXMLRecibido.
                                 Dim tw As New IO.StreamWriter(ArchivoXMLRecibido)
@@ -333,7 +333,7 @@ Partial Public Class Factura
                             Try
                                 ' Serialized with the production response type. A test-mode
                                 ' response cannot be read back with this serializer.
-                                Dim ser As New Xml.Serialization.XmlSerializer(GetType(bAFIP1.BFEGetCMPResponse))
+                                Dim ser As New System.Xml.Serialization.XmlSerializer(GetType(bAFIP1.BFEGetCMPResponse))
                                 Dim tw As New IO.StreamWriter(ArchivoXMLRecibido)
                                 ser.Serialize(tw, varSolicitud)
                                 tw.Close()

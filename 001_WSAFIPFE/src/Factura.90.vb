@@ -107,8 +107,8 @@ Partial Public Class Factura
                             if1ErrorItemCantidad = 0
                             ReDim af1Error(f1ErrorItemCantidad - 1)
                             For i = 0 To f1ErrorItemCantidad - 1
-                                af1Error(i).code = reciboResponsef1.Errors.Item(i).Code
-                                af1Error(i).msg = reciboResponsef1.Errors.Item(i).Msg
+                                af1Error(i).code = reciboResponsef1.Errors(i).Code
+                                af1Error(i).msg = reciboResponsef1.Errors(i).Msg
                             Next
                         Else
                             ' The array is sized to exactly the number of errors returned. With
@@ -116,24 +116,24 @@ Partial Public Class Factura
                             if1ErrorItemCantidad = reciboResponsef1.Errors.Length
                             ReDim af1Error(f1ErrorItemCantidad - 1)
                             For i = 0 To f1ErrorItemCantidad - 1
-                                af1Error(i).code = reciboResponsef1.Errors.Item(i).Code
-                                af1Error(i).msg = reciboResponsef1.Errors.Item(i).Msg
+                                af1Error(i).code = reciboResponsef1.Errors(i).Code
+                                af1Error(i).msg = reciboResponsef1.Errors(i).Msg
                             Next
                         End If
                         If reciboResponsef1.Events Is Nothing Then
                             if1EventItemCantidad = 0
                             ReDim af1Event(f1EventItemCantidad - 1)
                             For i = 0 To f1EventItemCantidad - 1
-                                af1Event(i).code = reciboResponsef1.Events.Item(i).Code
-                                af1Event(i).msg = reciboResponsef1.Events.Item(i).Msg
+                                af1Event(i).code = reciboResponsef1.Events(i).Code
+                                af1Event(i).msg = reciboResponsef1.Events(i).Msg
                             Next
                         Else
                             ' The events array is sized the same way from Events.Length.
                             if1EventItemCantidad = reciboResponsef1.Events.Length
                             ReDim af1Event(f1EventItemCantidad - 1)
                             For i = 0 To f1EventItemCantidad - 1
-                                af1Event(i).code = reciboResponsef1.Events.Item(i).Code
-                                af1Event(i).msg = reciboResponsef1.Events.Item(i).Msg
+                                af1Event(i).code = reciboResponsef1.Events(i).Code
+                                af1Event(i).msg = reciboResponsef1.Events(i).Msg
                             Next
                         End If
                         If reciboResponsef1.ResultGet Is Nothing Then
@@ -217,30 +217,30 @@ Partial Public Class Factura
                             if1ErrorItemCantidad = 0
                             ReDim af1Error(f1ErrorItemCantidad - 1)
                             For i = 0 To f1ErrorItemCantidad - 1
-                                af1Error(i).code = reciboResponsef1.Errors.Item(i).Code
-                                af1Error(i).msg = reciboResponsef1.Errors.Item(i).Msg
+                                af1Error(i).code = reciboResponsef1.Errors(i).Code
+                                af1Error(i).msg = reciboResponsef1.Errors(i).Msg
                             Next
                         Else
                             if1ErrorItemCantidad = reciboResponsef1.Errors.Length
                             ReDim af1Error(f1ErrorItemCantidad - 1)
                             For i = 0 To f1ErrorItemCantidad - 1
-                                af1Error(i).code = reciboResponsef1.Errors.Item(i).Code
-                                af1Error(i).msg = reciboResponsef1.Errors.Item(i).Msg
+                                af1Error(i).code = reciboResponsef1.Errors(i).Code
+                                af1Error(i).msg = reciboResponsef1.Errors(i).Msg
                             Next
                         End If
                         If reciboResponsef1.Events Is Nothing Then
                             if1EventItemCantidad = 0
                             ReDim af1Event(f1EventItemCantidad - 1)
                             For i = 0 To f1EventItemCantidad - 1
-                                af1Event(i).code = reciboResponsef1.Events.Item(i).Code
-                                af1Event(i).msg = reciboResponsef1.Events.Item(i).Msg
+                                af1Event(i).code = reciboResponsef1.Events(i).Code
+                                af1Event(i).msg = reciboResponsef1.Events(i).Msg
                             Next
                         Else
                             if1EventItemCantidad = reciboResponsef1.Events.Length
                             ReDim af1Event(f1EventItemCantidad - 1)
                             For i = 0 To f1EventItemCantidad - 1
-                                af1Event(i).code = reciboResponsef1.Events.Item(i).Code
-                                af1Event(i).msg = reciboResponsef1.Events.Item(i).Msg
+                                af1Event(i).code = reciboResponsef1.Events(i).Code
+                                af1Event(i).msg = reciboResponsef1.Events(i).Msg
                             Next
                         End If
                         If reciboResponsef1.ResultGet Is Nothing Then
@@ -344,15 +344,15 @@ Partial Public Class Factura
                             if1ErrorItemCantidad = 0
                             ReDim af1Error(f1ErrorItemCantidad - 1)
                             For i = 0 To f1ErrorItemCantidad - 1
-                                af1Error(i).code = reciboResponsef1.Errors.Item(i).Code
-                                af1Error(i).msg = reciboResponsef1.Errors.Item(i).Msg
+                                af1Error(i).code = reciboResponsef1.Errors(i).Code
+                                af1Error(i).msg = reciboResponsef1.Errors(i).Msg
                             Next
                         Else
                             if1ErrorItemCantidad = reciboResponsef1.Errors.Length
                             ReDim af1Error(f1ErrorItemCantidad - 1)
                             For i = 0 To f1ErrorItemCantidad - 1
-                                af1Error(i).code = reciboResponsef1.Errors.Item(i).Code
-                                af1Error(i).msg = reciboResponsef1.Errors.Item(i).Msg
+                                af1Error(i).code = reciboResponsef1.Errors(i).Code
+                                af1Error(i).msg = reciboResponsef1.Errors(i).Msg
                             Next
                         End If
 
@@ -360,15 +360,15 @@ Partial Public Class Factura
                             if1EventItemCantidad = 0
                             ReDim af1Event(f1EventItemCantidad - 1)
                             For i = 0 To f1EventItemCantidad - 1
-                                af1Event(i).code = reciboResponsef1.Events.Item(i).Code
-                                af1Event(i).msg = reciboResponsef1.Events.Item(i).Msg
+                                af1Event(i).code = reciboResponsef1.Events(i).Code
+                                af1Event(i).msg = reciboResponsef1.Events(i).Msg
                             Next
                         Else
                             if1EventItemCantidad = reciboResponsef1.Events.Length
                             ReDim af1Event(f1EventItemCantidad - 1)
                             For i = 0 To f1EventItemCantidad - 1
-                                af1Event(i).code = reciboResponsef1.Events.Item(i).Code
-                                af1Event(i).msg = reciboResponsef1.Events.Item(i).Msg
+                                af1Event(i).code = reciboResponsef1.Events(i).Code
+                                af1Event(i).msg = reciboResponsef1.Events(i).Msg
                             Next
                         End If
                         ' On any failure path this function returns Integer's default 0. A 0 is
@@ -444,15 +444,15 @@ Partial Public Class Factura
                             if1ErrorItemCantidad = 0
                             ReDim af1Error(f1ErrorItemCantidad - 1)
                             For i = 0 To f1ErrorItemCantidad - 1
-                                af1Error(i).code = reciboResponsef1.Errors.Item(i).Code
-                                af1Error(i).msg = reciboResponsef1.Errors.Item(i).Msg
+                                af1Error(i).code = reciboResponsef1.Errors(i).Code
+                                af1Error(i).msg = reciboResponsef1.Errors(i).Msg
                             Next
                         Else
                             if1ErrorItemCantidad = reciboResponsef1.Errors.Length
                             ReDim af1Error(f1ErrorItemCantidad - 1)
                             For i = 0 To f1ErrorItemCantidad - 1
-                                af1Error(i).code = reciboResponsef1.Errors.Item(i).Code
-                                af1Error(i).msg = reciboResponsef1.Errors.Item(i).Msg
+                                af1Error(i).code = reciboResponsef1.Errors(i).Code
+                                af1Error(i).msg = reciboResponsef1.Errors(i).Msg
                             Next
                         End If
 
@@ -460,15 +460,15 @@ Partial Public Class Factura
                             if1EventItemCantidad = 0
                             ReDim af1Event(f1EventItemCantidad - 1)
                             For i = 0 To f1EventItemCantidad - 1
-                                af1Event(i).code = reciboResponsef1.Events.Item(i).Code
-                                af1Event(i).msg = reciboResponsef1.Events.Item(i).Msg
+                                af1Event(i).code = reciboResponsef1.Events(i).Code
+                                af1Event(i).msg = reciboResponsef1.Events(i).Msg
                             Next
                         Else
                             if1EventItemCantidad = reciboResponsef1.Events.Length
                             ReDim af1Event(f1EventItemCantidad - 1)
                             For i = 0 To f1EventItemCantidad - 1
-                                af1Event(i).code = reciboResponsef1.Events.Item(i).Code
-                                af1Event(i).msg = reciboResponsef1.Events.Item(i).Msg
+                                af1Event(i).code = reciboResponsef1.Events(i).Code
+                                af1Event(i).msg = reciboResponsef1.Events(i).Msg
                             Next
                         End If
                         F1CompUltimoAutorizado = reciboResponsef1.CbteNro

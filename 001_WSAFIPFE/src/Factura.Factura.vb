@@ -220,7 +220,7 @@ Partial Public Class Factura
                         objFactura.condicionIVAReceptor = fxCondicionIvaReceptor
 
                         objFactura.numeroPuntoVenta = fxNumeroPuntoVenta
-                        objFactura.observaciones = fxObservaciones
+                        objFactura.observaciones = Me.fxObservaciones
 
                         Dim largoComprobanteAsociado As Integer
 
@@ -798,7 +798,7 @@ Partial Public Class Factura
                             objFactura.condicionIVAReceptorSpecified = True
                         End If
 
-                        objFactura.observaciones = fxObservaciones
+                        objFactura.observaciones = Me.fxObservaciones
 
 
                         Dim largoComprobanteAsociado As Integer

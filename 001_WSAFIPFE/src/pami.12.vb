@@ -105,26 +105,26 @@ Partial Public Class pami
 
                 ' With no return body the call still returns True, with zero items and zero
                 ' errors.
-                If respanmatTest.@return Is Nothing Then
+                If respanmatTest.[return] Is Nothing Then
                     'No asignamos nada en este caso.
                 Else
-                    If respanmatTest.@return.errores Is Nothing Then
+                    If respanmatTest.[return].errores Is Nothing Then
                         'No asignamaos nada en este caso.
                     Else
                         'Ponemos en nuestro haber el que recibimos del otro.
-                        Me.iaErrorItemCantidad = respanmatTest.@return.errores.Length
+                        Me.iaErrorItemCantidad = respanmatTest.[return].errores.Length
                         ' The array is resized to exactly the number of service errors. For
                         ' example, 2 errors give indices 0 and 1.
                         ReDim Me.aaErrores(Me.iaErrorItemCantidad - 1)
-                        For iItem = 0 To respanmatTest.@return.errores.Length - 1
-                            Me.aaErrores(iItem).codigo = respanmatTest.@return.errores(iItem)._c_error
-                            Me.aaErrores(iItem).descripcion = respanmatTest.@return.errores(iItem)._d_error
+                        For iItem = 0 To respanmatTest.[return].errores.Length - 1
+                            Me.aaErrores(iItem).codigo = respanmatTest.[return].errores(iItem)._c_error
+                            Me.aaErrores(iItem).descripcion = respanmatTest.[return].errores(iItem)._d_error
                         Next
                     End If
 
                     ' A missing list means zero results, even though errors may have been copied
                     ' just above.
-                    If respanmatTest.@return.list Is Nothing Then
+                    If respanmatTest.[return].list Is Nothing Then
                         aTransaccionItemCantidad = 0
                     Else
 
@@ -132,92 +132,92 @@ Partial Public Class pami
                         ' The result count comes from the list length. The results are written
                         ' into aaTransacciones at the same indices without resizing it, so it must
                         ' already have at least that many slots.
-                        aTransaccionItemCantidad = respanmatTest.@return.list.Length
-                        For iItem = 0 To respanmatTest.@return.list.Length - 1
+                        aTransaccionItemCantidad = respanmatTest.[return].list.Length
+                        For iItem = 0 To respanmatTest.[return].list.Length - 1
                             ' When the service sends Nothing for a text field, the existing value
                             ' in that slot is kept. That may be the filter value sent in the
                             ' request, for example the gln_destino used as a filter.
-                            If respanmatTest.@return.list(iItem)._gln_destino Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._gln_destino Is Nothing Then
                             Else
-                                aaTransacciones(iItem).gln_destino = respanmatTest.@return.list(iItem)._gln_destino
+                                aaTransacciones(iItem).gln_destino = respanmatTest.[return].list(iItem)._gln_destino
                             End If
 
-                            If respanmatTest.@return.list(iItem)._gln_origen Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._gln_origen Is Nothing Then
                             Else
-                                aaTransacciones(iItem).gln_origen = respanmatTest.@return.list(iItem)._gln_origen
+                                aaTransacciones(iItem).gln_origen = respanmatTest.[return].list(iItem)._gln_origen
                             End If
 
-                            If respanmatTest.@return.list(iItem)._gtin Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._gtin Is Nothing Then
                             Else
-                                aaTransacciones(iItem).gtin = respanmatTest.@return.list(iItem)._gtin
+                                aaTransacciones(iItem).gtin = respanmatTest.[return].list(iItem)._gtin
                             End If
 
                             ' For this optional numeric field the Specified flag tells whether the
                             ' service sent it. When it is absent the slot is set to "" rather than
                             ' kept, unlike the text fields.
-                            If respanmatTest.@return.list(iItem)._id_estadoSpecified Then 'x8.79
-                                aaTransacciones(iItem).idEstado = respanmatTest.@return.list(iItem)._id_estado.ToString() 'x8.79
+                            If respanmatTest.[return].list(iItem)._id_estadoSpecified Then 'x8.79
+                                aaTransacciones(iItem).idEstado = respanmatTest.[return].list(iItem)._id_estado.ToString() 'x8.79
                             Else 'x8.79
                                 aaTransacciones(iItem).idEstado = "" 'x8.79
                             End If 'x8.79
 
-                            If respanmatTest.@return.list(iItem)._id_transaccion_global Then
-                                aaTransacciones(iItem).id_transaccion_global = respanmatTest.@return.list(iItem)._id_transaccion_global
+                            If respanmatTest.[return].list(iItem)._id_transaccion_global Then
+                                aaTransacciones(iItem).id_transaccion_global = respanmatTest.[return].list(iItem)._id_transaccion_global
                             Else
                                 aaTransacciones(iItem).id_transaccion_global = ""
                             End If
 
                             ' For a missing transaction id, the previous value in this slot stays
                             ' in place.
-                            If respanmatTest.@return.list(iItem)._id_transaccion Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._id_transaccion Is Nothing Then
                             Else
-                                aaTransacciones(iItem).id_transaccion = respanmatTest.@return.list(iItem)._id_transaccion
+                                aaTransacciones(iItem).id_transaccion = respanmatTest.[return].list(iItem)._id_transaccion
                             End If
 
-                            If respanmatTest.@return.list(iItem)._d_evento Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._d_evento Is Nothing Then
                             Else
-                                aaTransacciones(iItem).d_evento = respanmatTest.@return.list(iItem)._d_evento
+                                aaTransacciones(iItem).d_evento = respanmatTest.[return].list(iItem)._d_evento
                             End If
 
-                            If respanmatTest.@return.list(iItem)._f_evento Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._f_evento Is Nothing Then
                             Else
-                                aaTransacciones(iItem).f_evento = respanmatTest.@return.list(iItem)._f_evento
+                                aaTransacciones(iItem).f_evento = respanmatTest.[return].list(iItem)._f_evento
                             End If
 
-                            If respanmatTest.@return.list(iItem)._lote Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._lote Is Nothing Then
                             Else
-                                aaTransacciones(iItem).lote = respanmatTest.@return.list(iItem)._lote
+                                aaTransacciones(iItem).lote = respanmatTest.[return].list(iItem)._lote
                             End If
 
-                            If respanmatTest.@return.list(iItem)._n_remito Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._n_remito Is Nothing Then
                             Else
-                                aaTransacciones(iItem).n_remito = respanmatTest.@return.list(iItem)._n_remito
+                                aaTransacciones(iItem).n_remito = respanmatTest.[return].list(iItem)._n_remito
                             End If
 
-                            If respanmatTest.@return.list(iItem)._nombre Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._nombre Is Nothing Then
                             Else
-                                aaTransacciones(iItem).nombre = respanmatTest.@return.list(iItem)._nombre
+                                aaTransacciones(iItem).nombre = respanmatTest.[return].list(iItem)._nombre
                             End If
 
-                            If respanmatTest.@return.list(iItem)._numero_serial Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._numero_serial Is Nothing Then
                             Else
-                                aaTransacciones(iItem).numero_serial = respanmatTest.@return.list(iItem)._numero_serial
+                                aaTransacciones(iItem).numero_serial = respanmatTest.[return].list(iItem)._numero_serial
                             End If
 
-                            If respanmatTest.@return.list(iItem)._razon_social_destino Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._razon_social_destino Is Nothing Then
                             Else
-                                aaTransacciones(iItem).razon_social_destino = respanmatTest.@return.list(iItem)._razon_social_destino
+                                aaTransacciones(iItem).razon_social_destino = respanmatTest.[return].list(iItem)._razon_social_destino
                             End If
 
-                            If respanmatTest.@return.list(iItem)._razon_social_origen Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._razon_social_origen Is Nothing Then
                             Else
-                                aaTransacciones(iItem).razon_social_origen = respanmatTest.@return.list(iItem)._razon_social_origen
+                                aaTransacciones(iItem).razon_social_origen = respanmatTest.[return].list(iItem)._razon_social_origen
                             End If
 
                             ' As with the state id, a missing detail id becomes "" instead of
                             ' keeping the earlier value.
-                            If respanmatTest.@return.list(iItem)._id_detalle_eventoSpecified Then 'x8.79
-                                aaTransacciones(iItem).id_detalle_evento = respanmatTest.@return.list(iItem)._id_detalle_evento 'x8.79
+                            If respanmatTest.[return].list(iItem)._id_detalle_eventoSpecified Then 'x8.79
+                                aaTransacciones(iItem).id_detalle_evento = respanmatTest.[return].list(iItem)._id_detalle_evento 'x8.79
                             Else 'x8.79
                                 aaTransacciones(iItem).id_detalle_evento = "" 'x8.79
                             End If 'x8.79
@@ -290,110 +290,110 @@ Partial Public Class pami
                 End If
 
                 ' A missing return body still gives True with no items and no errors.
-                If respanmat.@return Is Nothing Then
+                If respanmat.[return] Is Nothing Then
                     'No asignamos nada en este caso.
                 Else
-                    If respanmat.@return.errores Is Nothing Then
+                    If respanmat.[return].errores Is Nothing Then
                         'No asignamaos nada en este caso.
                     Else
                         'Ponemos en nuestro haber el que recibimos del otro.
-                        Me.iaErrorItemCantidad = respanmat.@return.errores.Length
+                        Me.iaErrorItemCantidad = respanmat.[return].errores.Length
                         ' The array is sized to the exact number of errors the service returned.
                         ReDim Me.aaErrores(Me.iaErrorItemCantidad - 1)
-                        For iItem = 0 To respanmat.@return.errores.Length - 1
-                            Me.aaErrores(iItem).codigo = respanmat.@return.errores(iItem)._c_error
-                            Me.aaErrores(iItem).descripcion = respanmat.@return.errores(iItem)._d_error
+                        For iItem = 0 To respanmat.[return].errores.Length - 1
+                            Me.aaErrores(iItem).codigo = respanmat.[return].errores(iItem)._c_error
+                            Me.aaErrores(iItem).descripcion = respanmat.[return].errores(iItem)._d_error
                         Next
                     End If
 
-                    If respanmat.@return.list Is Nothing Then
+                    If respanmat.[return].list Is Nothing Then
                         aTransaccionItemCantidad = 0
                     Else
 
                         bRetorno = True
                         ' Results go into aaTransacciones by index without resizing, so it needs
                         ' at least this many slots.
-                        aTransaccionItemCantidad = respanmat.@return.list.Length
-                        For iItem = 0 To respanmat.@return.list.Length - 1
+                        aTransaccionItemCantidad = respanmat.[return].list.Length
+                        For iItem = 0 To respanmat.[return].list.Length - 1
                             ' Fields the service omits keep the value already in the slot.
-                            If respanmat.@return.list(iItem)._gln_destino Is Nothing Then
+                            If respanmat.[return].list(iItem)._gln_destino Is Nothing Then
                             Else
-                                aaTransacciones(iItem).gln_destino = respanmat.@return.list(iItem)._gln_destino
+                                aaTransacciones(iItem).gln_destino = respanmat.[return].list(iItem)._gln_destino
                             End If
 
-                            If respanmat.@return.list(iItem)._gln_origen Is Nothing Then
+                            If respanmat.[return].list(iItem)._gln_origen Is Nothing Then
                             Else
-                                aaTransacciones(iItem).gln_origen = respanmat.@return.list(iItem)._gln_origen
+                                aaTransacciones(iItem).gln_origen = respanmat.[return].list(iItem)._gln_origen
                             End If
 
-                            If respanmat.@return.list(iItem)._gtin Is Nothing Then
+                            If respanmat.[return].list(iItem)._gtin Is Nothing Then
                             Else
-                                aaTransacciones(iItem).gtin = respanmat.@return.list(iItem)._gtin
+                                aaTransacciones(iItem).gtin = respanmat.[return].list(iItem)._gtin
                             End If
 
                             ' A missing state id is stored as "" instead of keeping the earlier
                             ' value.
-                            If respanmat.@return.list(iItem)._id_estadoSpecified Then 'x8.79
-                                aaTransacciones(iItem).idEstado = respanmat.@return.list(iItem)._id_estado.ToString() 'x8.79
+                            If respanmat.[return].list(iItem)._id_estadoSpecified Then 'x8.79
+                                aaTransacciones(iItem).idEstado = respanmat.[return].list(iItem)._id_estado.ToString() 'x8.79
                             Else 'x8.79
                                 aaTransacciones(iItem).idEstado = "" 'x8.79
                             End If 'x8.79
 
-                            If respanmat.@return.list(iItem)._id_transaccion_global Then
-                                aaTransacciones(iItem).id_transaccion_global = respanmat.@return.list(iItem)._id_transaccion_global
+                            If respanmat.[return].list(iItem)._id_transaccion_global Then
+                                aaTransacciones(iItem).id_transaccion_global = respanmat.[return].list(iItem)._id_transaccion_global
                             Else
                                 aaTransacciones(iItem).id_transaccion_global = ""
                             End If
 
-                            If respanmat.@return.list(iItem)._id_transaccion Is Nothing Then
+                            If respanmat.[return].list(iItem)._id_transaccion Is Nothing Then
                             Else
-                                aaTransacciones(iItem).id_transaccion = respanmat.@return.list(iItem)._id_transaccion
+                                aaTransacciones(iItem).id_transaccion = respanmat.[return].list(iItem)._id_transaccion
                             End If
 
-                            If respanmat.@return.list(iItem)._d_evento Is Nothing Then
+                            If respanmat.[return].list(iItem)._d_evento Is Nothing Then
                             Else
-                                aaTransacciones(iItem).d_evento = respanmat.@return.list(iItem)._d_evento
+                                aaTransacciones(iItem).d_evento = respanmat.[return].list(iItem)._d_evento
                             End If
 
-                            If respanmat.@return.list(iItem)._f_evento Is Nothing Then
+                            If respanmat.[return].list(iItem)._f_evento Is Nothing Then
                             Else
-                                aaTransacciones(iItem).f_evento = respanmat.@return.list(iItem)._f_evento
+                                aaTransacciones(iItem).f_evento = respanmat.[return].list(iItem)._f_evento
                             End If
 
-                            If respanmat.@return.list(iItem)._lote Is Nothing Then
+                            If respanmat.[return].list(iItem)._lote Is Nothing Then
                             Else
-                                aaTransacciones(iItem).lote = respanmat.@return.list(iItem)._lote
+                                aaTransacciones(iItem).lote = respanmat.[return].list(iItem)._lote
                             End If
 
-                            If respanmat.@return.list(iItem)._n_remito Is Nothing Then
+                            If respanmat.[return].list(iItem)._n_remito Is Nothing Then
                             Else
-                                aaTransacciones(iItem).n_remito = respanmat.@return.list(iItem)._n_remito
+                                aaTransacciones(iItem).n_remito = respanmat.[return].list(iItem)._n_remito
                             End If
 
-                            If respanmat.@return.list(iItem)._nombre Is Nothing Then
+                            If respanmat.[return].list(iItem)._nombre Is Nothing Then
                             Else
-                                aaTransacciones(iItem).nombre = respanmat.@return.list(iItem)._nombre
+                                aaTransacciones(iItem).nombre = respanmat.[return].list(iItem)._nombre
                             End If
 
-                            If respanmat.@return.list(iItem)._numero_serial Is Nothing Then
+                            If respanmat.[return].list(iItem)._numero_serial Is Nothing Then
                             Else
-                                aaTransacciones(iItem).numero_serial = respanmat.@return.list(iItem)._numero_serial
+                                aaTransacciones(iItem).numero_serial = respanmat.[return].list(iItem)._numero_serial
                             End If
 
-                            If respanmat.@return.list(iItem)._razon_social_destino Is Nothing Then
+                            If respanmat.[return].list(iItem)._razon_social_destino Is Nothing Then
                             Else
-                                aaTransacciones(iItem).razon_social_destino = respanmat.@return.list(iItem)._razon_social_destino
+                                aaTransacciones(iItem).razon_social_destino = respanmat.[return].list(iItem)._razon_social_destino
                             End If
 
-                            If respanmat.@return.list(iItem)._razon_social_origen Is Nothing Then
+                            If respanmat.[return].list(iItem)._razon_social_origen Is Nothing Then
                             Else
-                                aaTransacciones(iItem).razon_social_origen = respanmat.@return.list(iItem)._razon_social_origen
+                                aaTransacciones(iItem).razon_social_origen = respanmat.[return].list(iItem)._razon_social_origen
                             End If
 
                             ' A missing detail id is stored as "" instead of keeping the earlier
                             ' value.
-                            If respanmat.@return.list(iItem)._id_detalle_eventoSpecified Then 'x8.79
-                                aaTransacciones(iItem).id_detalle_evento = respanmat.@return.list(iItem)._id_detalle_evento 'x8.79
+                            If respanmat.[return].list(iItem)._id_detalle_eventoSpecified Then 'x8.79
+                                aaTransacciones(iItem).id_detalle_evento = respanmat.[return].list(iItem)._id_detalle_evento 'x8.79
                             Else 'x8.79
                                 aaTransacciones(iItem).id_detalle_evento = "" 'x8.79
                             End If 'x8.79
@@ -510,109 +510,109 @@ TerminarEjecucion:
                 End If
 
                 ' No return body means True with no items and no errors.
-                If respanmatTest.@return Is Nothing Then
+                If respanmatTest.[return] Is Nothing Then
                     'No asignamos nada en este caso.
                 Else
-                    If respanmatTest.@return.errores Is Nothing Then
+                    If respanmatTest.[return].errores Is Nothing Then
                         'No asignamaos nada en este caso.
                     Else
                         'Ponemos en nuestro haber el que recibimos del otro.
-                        Me.iaErrorItemCantidad = respanmatTest.@return.errores.Length
+                        Me.iaErrorItemCantidad = respanmatTest.[return].errores.Length
                         ' The error array is resized to exactly the number of service errors.
                         ReDim Me.aaErrores(Me.iaErrorItemCantidad - 1)
-                        For iItem = 0 To respanmatTest.@return.errores.Length - 1
-                            Me.aaErrores(iItem).codigo = respanmatTest.@return.errores(iItem)._c_error
-                            Me.aaErrores(iItem).descripcion = respanmatTest.@return.errores(iItem)._d_error
+                        For iItem = 0 To respanmatTest.[return].errores.Length - 1
+                            Me.aaErrores(iItem).codigo = respanmatTest.[return].errores(iItem)._c_error
+                            Me.aaErrores(iItem).descripcion = respanmatTest.[return].errores(iItem)._d_error
                         Next
                     End If
 
-                    If respanmatTest.@return.list Is Nothing Then
+                    If respanmatTest.[return].list Is Nothing Then
                         aTransaccionItemCantidad = 0
                     Else
 
                         bRetorno = True
                         ' Results overwrite aaTransacciones by index. The array is not resized and
                         ' must already be large enough for the list.
-                        aTransaccionItemCantidad = respanmatTest.@return.list.Length
-                        For iItem = 0 To respanmatTest.@return.list.Length - 1
+                        aTransaccionItemCantidad = respanmatTest.[return].list.Length
+                        For iItem = 0 To respanmatTest.[return].list.Length - 1
                             ' Text fields the service leaves out keep whatever the slot held
                             ' before this call.
-                            If respanmatTest.@return.list(iItem)._gln_destino Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._gln_destino Is Nothing Then
                             Else
-                                aaTransacciones(iItem).gln_destino = respanmatTest.@return.list(iItem)._gln_destino
+                                aaTransacciones(iItem).gln_destino = respanmatTest.[return].list(iItem)._gln_destino
                             End If
 
-                            If respanmatTest.@return.list(iItem)._gln_origen Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._gln_origen Is Nothing Then
                             Else
-                                aaTransacciones(iItem).gln_origen = respanmatTest.@return.list(iItem)._gln_origen
+                                aaTransacciones(iItem).gln_origen = respanmatTest.[return].list(iItem)._gln_origen
                             End If
 
-                            If respanmatTest.@return.list(iItem)._gtin Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._gtin Is Nothing Then
                             Else
-                                aaTransacciones(iItem).gtin = respanmatTest.@return.list(iItem)._gtin
+                                aaTransacciones(iItem).gtin = respanmatTest.[return].list(iItem)._gtin
                             End If
 
                             ' An absent optional numeric field becomes "" rather than being kept.
-                            If respanmatTest.@return.list(iItem)._id_estadoSpecified Then 'x8.79
-                                aaTransacciones(iItem).idEstado = respanmatTest.@return.list(iItem)._id_estado.ToString() 'x8.79
+                            If respanmatTest.[return].list(iItem)._id_estadoSpecified Then 'x8.79
+                                aaTransacciones(iItem).idEstado = respanmatTest.[return].list(iItem)._id_estado.ToString() 'x8.79
                             Else 'x8.79
                                 aaTransacciones(iItem).idEstado = "" 'x8.79
                             End If 'x8.79
 
-                            If respanmatTest.@return.list(iItem)._id_transaccion_global Then
-                                aaTransacciones(iItem).id_transaccion_global = respanmatTest.@return.list(iItem)._id_transaccion_global
+                            If respanmatTest.[return].list(iItem)._id_transaccion_global Then
+                                aaTransacciones(iItem).id_transaccion_global = respanmatTest.[return].list(iItem)._id_transaccion_global
                             Else
                                 aaTransacciones(iItem).id_transaccion_global = ""
                             End If
 
-                            If respanmatTest.@return.list(iItem)._id_transaccion Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._id_transaccion Is Nothing Then
                             Else
-                                aaTransacciones(iItem).id_transaccion = respanmatTest.@return.list(iItem)._id_transaccion
+                                aaTransacciones(iItem).id_transaccion = respanmatTest.[return].list(iItem)._id_transaccion
                             End If
 
-                            If respanmatTest.@return.list(iItem)._d_evento Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._d_evento Is Nothing Then
                             Else
-                                aaTransacciones(iItem).d_evento = respanmatTest.@return.list(iItem)._d_evento
+                                aaTransacciones(iItem).d_evento = respanmatTest.[return].list(iItem)._d_evento
                             End If
 
-                            If respanmatTest.@return.list(iItem)._f_evento Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._f_evento Is Nothing Then
                             Else
-                                aaTransacciones(iItem).f_evento = respanmatTest.@return.list(iItem)._f_evento
+                                aaTransacciones(iItem).f_evento = respanmatTest.[return].list(iItem)._f_evento
                             End If
 
-                            If respanmatTest.@return.list(iItem)._lote Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._lote Is Nothing Then
                             Else
-                                aaTransacciones(iItem).lote = respanmatTest.@return.list(iItem)._lote
+                                aaTransacciones(iItem).lote = respanmatTest.[return].list(iItem)._lote
                             End If
 
-                            If respanmatTest.@return.list(iItem)._n_remito Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._n_remito Is Nothing Then
                             Else
-                                aaTransacciones(iItem).n_remito = respanmatTest.@return.list(iItem)._n_remito
+                                aaTransacciones(iItem).n_remito = respanmatTest.[return].list(iItem)._n_remito
                             End If
 
-                            If respanmatTest.@return.list(iItem)._nombre Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._nombre Is Nothing Then
                             Else
-                                aaTransacciones(iItem).nombre = respanmatTest.@return.list(iItem)._nombre
+                                aaTransacciones(iItem).nombre = respanmatTest.[return].list(iItem)._nombre
                             End If
 
-                            If respanmatTest.@return.list(iItem)._numero_serial Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._numero_serial Is Nothing Then
                             Else
-                                aaTransacciones(iItem).numero_serial = respanmatTest.@return.list(iItem)._numero_serial
+                                aaTransacciones(iItem).numero_serial = respanmatTest.[return].list(iItem)._numero_serial
                             End If
 
-                            If respanmatTest.@return.list(iItem)._razon_social_destino Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._razon_social_destino Is Nothing Then
                             Else
-                                aaTransacciones(iItem).razon_social_destino = respanmatTest.@return.list(iItem)._razon_social_destino
+                                aaTransacciones(iItem).razon_social_destino = respanmatTest.[return].list(iItem)._razon_social_destino
                             End If
 
-                            If respanmatTest.@return.list(iItem)._razon_social_origen Is Nothing Then
+                            If respanmatTest.[return].list(iItem)._razon_social_origen Is Nothing Then
                             Else
-                                aaTransacciones(iItem).razon_social_origen = respanmatTest.@return.list(iItem)._razon_social_origen
+                                aaTransacciones(iItem).razon_social_origen = respanmatTest.[return].list(iItem)._razon_social_origen
                             End If
 
                             ' An absent detail id becomes "" rather than being kept.
-                            If respanmatTest.@return.list(iItem)._id_detalle_eventoSpecified Then 'x8.79
-                                aaTransacciones(iItem).id_detalle_evento = respanmatTest.@return.list(iItem)._id_detalle_evento 'x8.79
+                            If respanmatTest.[return].list(iItem)._id_detalle_eventoSpecified Then 'x8.79
+                                aaTransacciones(iItem).id_detalle_evento = respanmatTest.[return].list(iItem)._id_detalle_evento 'x8.79
                             Else 'x8.79
                                 aaTransacciones(iItem).id_detalle_evento = "" 'x8.79
                             End If 'x8.79
@@ -680,108 +680,108 @@ TerminarEjecucion:
                     GoTo TerminarEjecucion
                 End If
 
-                If respanmat.@return Is Nothing Then
+                If respanmat.[return] Is Nothing Then
                     'No asignamos nada en este caso.
                 Else
-                    If respanmat.@return.errores Is Nothing Then
+                    If respanmat.[return].errores Is Nothing Then
                         'No asignamaos nada en este caso.
                     Else
                         'Ponemos en nuestro haber el que recibimos del otro.
-                        Me.iaErrorItemCantidad = respanmat.@return.errores.Length
+                        Me.iaErrorItemCantidad = respanmat.[return].errores.Length
                         ' The error array is rebuilt with the exact count from the service.
                         ReDim Me.aaErrores(Me.iaErrorItemCantidad - 1)
-                        For iItem = 0 To respanmat.@return.errores.Length - 1
-                            Me.aaErrores(iItem).codigo = respanmat.@return.errores(iItem)._c_error
-                            Me.aaErrores(iItem).descripcion = respanmat.@return.errores(iItem)._d_error
+                        For iItem = 0 To respanmat.[return].errores.Length - 1
+                            Me.aaErrores(iItem).codigo = respanmat.[return].errores(iItem)._c_error
+                            Me.aaErrores(iItem).descripcion = respanmat.[return].errores(iItem)._d_error
                         Next
                     End If
 
-                    If respanmat.@return.list Is Nothing Then
+                    If respanmat.[return].list Is Nothing Then
                         aTransaccionItemCantidad = 0
                     Else
 
                         bRetorno = True
                         ' aaTransacciones must already have at least this many slots. The results
                         ' are written in place.
-                        aTransaccionItemCantidad = respanmat.@return.list.Length
-                        For iItem = 0 To respanmat.@return.list.Length - 1
+                        aTransaccionItemCantidad = respanmat.[return].list.Length
+                        For iItem = 0 To respanmat.[return].list.Length - 1
                             ' Text fields the service omits keep the slot's previous value.
-                            If respanmat.@return.list(iItem)._gln_destino Is Nothing Then
+                            If respanmat.[return].list(iItem)._gln_destino Is Nothing Then
                             Else
-                                aaTransacciones(iItem).gln_destino = respanmat.@return.list(iItem)._gln_destino
+                                aaTransacciones(iItem).gln_destino = respanmat.[return].list(iItem)._gln_destino
                             End If
 
-                            If respanmat.@return.list(iItem)._gln_origen Is Nothing Then
+                            If respanmat.[return].list(iItem)._gln_origen Is Nothing Then
                             Else
-                                aaTransacciones(iItem).gln_origen = respanmat.@return.list(iItem)._gln_origen
+                                aaTransacciones(iItem).gln_origen = respanmat.[return].list(iItem)._gln_origen
                             End If
 
-                            If respanmat.@return.list(iItem)._gtin Is Nothing Then
+                            If respanmat.[return].list(iItem)._gtin Is Nothing Then
                             Else
-                                aaTransacciones(iItem).gtin = respanmat.@return.list(iItem)._gtin
+                                aaTransacciones(iItem).gtin = respanmat.[return].list(iItem)._gtin
                             End If
 
                             ' A missing state id becomes "".
-                            If respanmat.@return.list(iItem)._id_estadoSpecified Then 'x8.79
-                                aaTransacciones(iItem).idEstado = respanmat.@return.list(iItem)._id_estado.ToString() 'x8.79
+                            If respanmat.[return].list(iItem)._id_estadoSpecified Then 'x8.79
+                                aaTransacciones(iItem).idEstado = respanmat.[return].list(iItem)._id_estado.ToString() 'x8.79
                             Else 'x8.79
                                 aaTransacciones(iItem).idEstado = "" 'x8.79
                             End If 'x8.79
 
-                            If respanmat.@return.list(iItem)._id_transaccion_global Then
-                                aaTransacciones(iItem).id_transaccion_global = respanmat.@return.list(iItem)._id_transaccion_global
+                            If respanmat.[return].list(iItem)._id_transaccion_global Then
+                                aaTransacciones(iItem).id_transaccion_global = respanmat.[return].list(iItem)._id_transaccion_global
                             Else
                                 aaTransacciones(iItem).id_transaccion_global = ""
                             End If
 
-                            If respanmat.@return.list(iItem)._id_transaccion Is Nothing Then
+                            If respanmat.[return].list(iItem)._id_transaccion Is Nothing Then
                             Else
-                                aaTransacciones(iItem).id_transaccion = respanmat.@return.list(iItem)._id_transaccion
+                                aaTransacciones(iItem).id_transaccion = respanmat.[return].list(iItem)._id_transaccion
                             End If
 
-                            If respanmat.@return.list(iItem)._d_evento Is Nothing Then
+                            If respanmat.[return].list(iItem)._d_evento Is Nothing Then
                             Else
-                                aaTransacciones(iItem).d_evento = respanmat.@return.list(iItem)._d_evento
+                                aaTransacciones(iItem).d_evento = respanmat.[return].list(iItem)._d_evento
                             End If
 
-                            If respanmat.@return.list(iItem)._f_evento Is Nothing Then
+                            If respanmat.[return].list(iItem)._f_evento Is Nothing Then
                             Else
-                                aaTransacciones(iItem).f_evento = respanmat.@return.list(iItem)._f_evento
+                                aaTransacciones(iItem).f_evento = respanmat.[return].list(iItem)._f_evento
                             End If
 
-                            If respanmat.@return.list(iItem)._lote Is Nothing Then
+                            If respanmat.[return].list(iItem)._lote Is Nothing Then
                             Else
-                                aaTransacciones(iItem).lote = respanmat.@return.list(iItem)._lote
+                                aaTransacciones(iItem).lote = respanmat.[return].list(iItem)._lote
                             End If
 
-                            If respanmat.@return.list(iItem)._n_remito Is Nothing Then
+                            If respanmat.[return].list(iItem)._n_remito Is Nothing Then
                             Else
-                                aaTransacciones(iItem).n_remito = respanmat.@return.list(iItem)._n_remito
+                                aaTransacciones(iItem).n_remito = respanmat.[return].list(iItem)._n_remito
                             End If
 
-                            If respanmat.@return.list(iItem)._nombre Is Nothing Then
+                            If respanmat.[return].list(iItem)._nombre Is Nothing Then
                             Else
-                                aaTransacciones(iItem).nombre = respanmat.@return.list(iItem)._nombre
+                                aaTransacciones(iItem).nombre = respanmat.[return].list(iItem)._nombre
                             End If
 
-                            If respanmat.@return.list(iItem)._numero_serial Is Nothing Then
+                            If respanmat.[return].list(iItem)._numero_serial Is Nothing Then
                             Else
-                                aaTransacciones(iItem).numero_serial = respanmat.@return.list(iItem)._numero_serial
+                                aaTransacciones(iItem).numero_serial = respanmat.[return].list(iItem)._numero_serial
                             End If
 
-                            If respanmat.@return.list(iItem)._razon_social_destino Is Nothing Then
+                            If respanmat.[return].list(iItem)._razon_social_destino Is Nothing Then
                             Else
-                                aaTransacciones(iItem).razon_social_destino = respanmat.@return.list(iItem)._razon_social_destino
+                                aaTransacciones(iItem).razon_social_destino = respanmat.[return].list(iItem)._razon_social_destino
                             End If
 
-                            If respanmat.@return.list(iItem)._razon_social_origen Is Nothing Then
+                            If respanmat.[return].list(iItem)._razon_social_origen Is Nothing Then
                             Else
-                                aaTransacciones(iItem).razon_social_origen = respanmat.@return.list(iItem)._razon_social_origen
+                                aaTransacciones(iItem).razon_social_origen = respanmat.[return].list(iItem)._razon_social_origen
                             End If
 
                             ' A missing detail id becomes "".
-                            If respanmat.@return.list(iItem)._id_detalle_eventoSpecified Then 'x8.79
-                                aaTransacciones(iItem).id_detalle_evento = respanmat.@return.list(iItem)._id_detalle_evento 'x8.79
+                            If respanmat.[return].list(iItem)._id_detalle_eventoSpecified Then 'x8.79
+                                aaTransacciones(iItem).id_detalle_evento = respanmat.[return].list(iItem)._id_detalle_evento 'x8.79
                             Else 'x8.79
                                 aaTransacciones(iItem).id_detalle_evento = "" 'x8.79
                             End If 'x8.79

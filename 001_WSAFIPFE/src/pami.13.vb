@@ -117,83 +117,83 @@ Partial Public Class pami
                 If crpc Is Nothing Then
                     blnRes = False
                 Else
-                    ' An empty _return still counts as success because blnRes keeps its initial
+                    ' An empty [return] still counts as success because blnRes keeps its initial
                     ' True.
-                    If crpc._return Is Nothing Then
+                    If crpc.[return] Is Nothing Then
                     Else
 
                         blnRes = True
 
                         ' Optional value elements come with a Specified flag. When the flag is
                         ' False, the values reset at the top (0 pages, no error) stay.
-                        If crpc._return.cantPaginasSpecified Then
+                        If crpc.[return].cantPaginasSpecified Then
 
-                            Me.iaCantPaginas = crpc._return.cantPaginas
+                            Me.iaCantPaginas = crpc.[return].cantPaginas
                         End If
-                        If crpc._return.hay_errorSpecified Then
+                        If crpc.[return].hay_errorSpecified Then
 
-                            Me.iaHayError = crpc._return.hay_error
+                            Me.iaHayError = crpc.[return].hay_error
                         End If
 
-                        If crpc._return.errores Is Nothing Then
+                        If crpc.[return].errores Is Nothing Then
 
                         Else
 
-                            Me.iaErrorItemCantidad = crpc._return.errores.Length
+                            Me.iaErrorItemCantidad = crpc.[return].errores.Length
 
                             ' ReDim takes the upper bound, so n errors need n - 1. For example, 3
                             ' errors give ReDim(2) and indices 0 to 2.
                             ReDim Me.aaErrores(Me.iaErrorItemCantidad - 1)
-                            For l = 0 To crpc._return.errores.Length - 1
+                            For l = 0 To crpc.[return].errores.Length - 1
 
-                                Me.aaErrores(l).codigo = crpc._return.errores(l)._c_error
-                                Me.aaErrores(l).descripcion = crpc._return.errores(l)._d_error
+                                Me.aaErrores(l).codigo = crpc.[return].errores(l)._c_error
+                                Me.aaErrores(l).descripcion = crpc.[return].errores(l)._d_error
                             Next
 
                         End If
 
 
-                        If crpc._return.list Is Nothing Then
+                        If crpc.[return].list Is Nothing Then
                             Me.aTransaccionItemCantidad = 0
                         Else
-                            Me.aTransaccionItemCantidad = crpc._return.list.Length
+                            Me.aTransaccionItemCantidad = crpc.[return].list.Length
 
                             ' Results are written into the existing slots of aaTransacciones and
                             ' the array is not resized here. It must already hold at least
                             ' list.Length items. Slots past that count keep their earlier data.
-                            For l = 0 To crpc._return.list.Length - 1
-                                Me.aaTransacciones(l).gln_destino = crpc._return.list(l)._gln_destino
-                                Me.aaTransacciones(l).gln_origen = crpc._return.list(l)._gln_origen
-                                Me.aaTransacciones(l).gtin = crpc._return.list(l)._gtin
+                            For l = 0 To crpc.[return].list.Length - 1
+                                Me.aaTransacciones(l).gln_destino = crpc.[return].list(l)._gln_destino
+                                Me.aaTransacciones(l).gln_origen = crpc.[return].list(l)._gln_origen
+                                Me.aaTransacciones(l).gtin = crpc.[return].list(l)._gtin
                                 ' An omitted estado is stored as "", so callers can tell it apart
                                 ' from a value the service returned.
-                                If crpc._return.list(l)._id_estadoSpecified Then
-                                    Me.aaTransacciones(l).idEstado = crpc._return.list(l)._id_estado
+                                If crpc.[return].list(l)._id_estadoSpecified Then
+                                    Me.aaTransacciones(l).idEstado = crpc.[return].list(l)._id_estado
                                 Else
                                     Me.aaTransacciones(l).idEstado = ""
                                 End If
-                                If crpc._return.list(l)._id_transaccion_global Then
-                                    Me.aaTransacciones(l).id_transaccion_global = crpc._return.list(l)._id_transaccion_global
+                                If crpc.[return].list(l)._id_transaccion_global Then
+                                    Me.aaTransacciones(l).id_transaccion_global = crpc.[return].list(l)._id_transaccion_global
 
                                 Else
                                     Me.aaTransacciones(l).id_transaccion_global = ""
                                 End If
-                                Me.aaTransacciones(l).id_transaccion = crpc._return.list(l)._id_transaccion
-                                Me.aaTransacciones(l).d_evento = crpc._return.list(l)._d_evento
-                                Me.aaTransacciones(l).f_evento = crpc._return.list(l)._f_evento
-                                Me.aaTransacciones(l).lote = crpc._return.list(l)._lote
-                                Me.aaTransacciones(l).n_remito = crpc._return.list(l)._n_remito
-                                Me.aaTransacciones(l).nombre = crpc._return.list(l)._nombre
-                                Me.aaTransacciones(l).numero_serial = crpc._return.list(l)._numero_serial
-                                Me.aaTransacciones(l).razon_social_destino = crpc._return.list(l)._razon_social_destino
-                                Me.aaTransacciones(l).razon_social_origen = crpc._return.list(l)._razon_social_origen
-                                If crpc._return.list(l)._id_detalle_eventoSpecified Then
-                                    Me.aaTransacciones(l).id_detalle_evento = crpc._return.list(l)._id_detalle_evento
+                                Me.aaTransacciones(l).id_transaccion = crpc.[return].list(l)._id_transaccion
+                                Me.aaTransacciones(l).d_evento = crpc.[return].list(l)._d_evento
+                                Me.aaTransacciones(l).f_evento = crpc.[return].list(l)._f_evento
+                                Me.aaTransacciones(l).lote = crpc.[return].list(l)._lote
+                                Me.aaTransacciones(l).n_remito = crpc.[return].list(l)._n_remito
+                                Me.aaTransacciones(l).nombre = crpc.[return].list(l)._nombre
+                                Me.aaTransacciones(l).numero_serial = crpc.[return].list(l)._numero_serial
+                                Me.aaTransacciones(l).razon_social_destino = crpc.[return].list(l)._razon_social_destino
+                                Me.aaTransacciones(l).razon_social_origen = crpc.[return].list(l)._razon_social_origen
+                                If crpc.[return].list(l)._id_detalle_eventoSpecified Then
+                                    Me.aaTransacciones(l).id_detalle_evento = crpc.[return].list(l)._id_detalle_evento
                                 Else
-                                    Me.aaTransacciones(l).id_detalle_evento = crpc._return.list(l)._id_detalle_evento
+                                    Me.aaTransacciones(l).id_detalle_evento = crpc.[return].list(l)._id_detalle_evento
                                 End If
 
-                                Me.aaTransacciones(l).vencimiento = crpc._return.list(l)._vencimiento
+                                Me.aaTransacciones(l).vencimiento = crpc.[return].list(l)._vencimiento
 
 
                             Next
@@ -272,76 +272,76 @@ Partial Public Class pami
                     blnRes = False
 
                 Else
-                    ' An empty _return leaves blnRes True here as well.
-                    If crpc._return Is Nothing Then
+                    ' An empty [return] leaves blnRes True here as well.
+                    If crpc.[return] Is Nothing Then
                     Else
 
                         blnRes = True
 
                         ' Unflagged values keep the reset defaults, as in the test branch.
-                        If crpc._return.cantPaginasSpecified Then
+                        If crpc.[return].cantPaginasSpecified Then
 
-                            Me.iaCantPaginas = crpc._return.cantPaginas
+                            Me.iaCantPaginas = crpc.[return].cantPaginas
                         End If
-                        If crpc._return.hay_errorSpecified Then
+                        If crpc.[return].hay_errorSpecified Then
 
-                            Me.iaHayError = crpc._return.hay_error
+                            Me.iaHayError = crpc.[return].hay_error
                         End If
 
-                        If crpc._return.errores Is Nothing Then
+                        If crpc.[return].errores Is Nothing Then
 
                         Else
 
-                            Me.iaErrorItemCantidad = crpc._return.errores.Length
+                            Me.iaErrorItemCantidad = crpc.[return].errores.Length
 
                             ReDim Me.aaErrores(Me.iaErrorItemCantidad - 1)
-                            For l = 0 To crpc._return.errores.Length - 1
+                            For l = 0 To crpc.[return].errores.Length - 1
 
-                                Me.aaErrores(l).codigo = crpc._return.errores(l)._c_error
-                                Me.aaErrores(l).descripcion = crpc._return.errores(l)._d_error
+                                Me.aaErrores(l).codigo = crpc.[return].errores(l)._c_error
+                                Me.aaErrores(l).descripcion = crpc.[return].errores(l)._d_error
                             Next
 
                         End If
 
 
-                        If crpc._return.list Is Nothing Then
+                        If crpc.[return].list Is Nothing Then
                             Me.aTransaccionItemCantidad = 0
                         Else
-                            Me.aTransaccionItemCantidad = crpc._return.list.Length
+                            Me.aTransaccionItemCantidad = crpc.[return].list.Length
 
                             ' Writes into existing slots of aaTransacciones without resizing, as
                             ' in the test branch.
-                            For l = 0 To crpc._return.list.Length - 1
-                                Me.aaTransacciones(l).gln_destino = crpc._return.list(l)._gln_destino
-                                Me.aaTransacciones(l).gln_origen = crpc._return.list(l)._gln_origen
-                                Me.aaTransacciones(l).gtin = crpc._return.list(l)._gtin
-                                If crpc._return.list(l)._id_estadoSpecified Then
-                                    Me.aaTransacciones(l).idEstado = crpc._return.list(l)._id_estado
+                            For l = 0 To crpc.[return].list.Length - 1
+                                Me.aaTransacciones(l).gln_destino = crpc.[return].list(l)._gln_destino
+                                Me.aaTransacciones(l).gln_origen = crpc.[return].list(l)._gln_origen
+                                Me.aaTransacciones(l).gtin = crpc.[return].list(l)._gtin
+                                If crpc.[return].list(l)._id_estadoSpecified Then
+                                    Me.aaTransacciones(l).idEstado = crpc.[return].list(l)._id_estado
                                 Else
                                     Me.aaTransacciones(l).idEstado = ""
                                 End If
-                                If crpc._return.list(l)._id_transaccion_global Then
-                                    Me.aaTransacciones(l).id_transaccion_global = crpc._return.list(l)._id_transaccion_global
+                                If crpc.[return].list(l)._id_transaccion_global Then
+                                    Me.aaTransacciones(l).id_transaccion_global = crpc.[return].list(l)._id_transaccion_global
 
                                 Else
                                     Me.aaTransacciones(l).id_transaccion_global = ""
                                 End If
-                                Me.aaTransacciones(l).id_transaccion = crpc._return.list(l)._id_transaccion
-                                Me.aaTransacciones(l).d_evento = crpc._return.list(l)._d_evento
-                                Me.aaTransacciones(l).f_evento = crpc._return.list(l)._f_evento
-                                Me.aaTransacciones(l).lote = crpc._return.list(l)._lote
-                                Me.aaTransacciones(l).n_remito = crpc._return.list(l)._n_remito
-                                Me.aaTransacciones(l).nombre = crpc._return.list(l)._nombre
-                                Me.aaTransacciones(l).numero_serial = crpc._return.list(l)._numero_serial
-                                Me.aaTransacciones(l).razon_social_destino = crpc._return.list(l)._razon_social_destino
-                                Me.aaTransacciones(l).razon_social_origen = crpc._return.list(l)._razon_social_origen
-                                If crpc._return.list(l)._id_detalle_eventoSpecified Then
-                                    Me.aaTransacciones(l).id_detalle_evento = crpc._return.list(l)._id_detalle_evento
+                                Me.aaTransacciones(l).id_transaccion = crpc.[return].list(l)._id_transaccion
+                                Me.aaTransacciones(l).d_evento = crpc.[return].list(l)._d_evento
+                                Me.aaTransacciones(l).f_evento = crpc.[return].list(l)._f_evento
+                                Me.aaTransacciones(l).lote = crpc.[return].list(l)._lote
+                                Me.aaTransacciones(l).n_remito = crpc.[return].list(l)._n_remito
+                                Me.aaTransacciones(l).nombre = crpc.[return].list(l)._nombre
+                                Me.aaTransacciones(l).numero_serial = crpc.[return].list(l)._numero_serial
+                                Me.aaTransacciones(l).razon_social_destino = crpc.[return].list(l)._razon_social_destino
+                                Me.aaTransacciones(l).razon_social_origen = crpc.[return].list(l)._razon_social_origen
+                                If crpc.[return].list(l)._id_detalle_eventoSpecified Then
+                                    Me.aaTransacciones(l).id_detalle_evento = crpc.[return].list(l)._id_detalle_evento
                                 Else
-                                    Me.aaTransacciones(l).id_detalle_evento = crpc._return.list(l)._id_detalle_evento
+                                    Me.aaTransacciones(l).id_detalle_evento = crpc.[return].list(l)._id_detalle_evento
                                 End If
 
-                                Me.aaTransacciones(l).vencimiento = crpc._return.list(l)._vencimiento
+                                Me.aaTransacciones(l).vencimiento = crpc.[return].list(l)._vencimiento
 
 
                             Next
@@ -469,21 +469,21 @@ Partial Public Class pami
 
                     Me.atRespuestaTransacciones = xrpc
 
-                    If xrpc._return Is Nothing Then
+                    If xrpc.[return] Is Nothing Then
 
                     Else
 
-                        If xrpc._return.errores Is Nothing Then
+                        If xrpc.[return].errores Is Nothing Then
 
                         Else
 
-                            Me.iaErrorItemCantidad = xrpc._return.errores.Length
+                            Me.iaErrorItemCantidad = xrpc.[return].errores.Length
 
                             ReDim Me.aaErrores(Me.iaErrorItemCantidad - 1)
-                            For l = 0 To xrpc._return.errores.Length - 1
+                            For l = 0 To xrpc.[return].errores.Length - 1
 
-                                Me.aaErrores(l).codigo = xrpc._return.errores(l).c_error
-                                Me.aaErrores(l).descripcion = xrpc._return.errores(l).d_error
+                                Me.aaErrores(l).codigo = xrpc.[return].errores(l).c_error
+                                Me.aaErrores(l).descripcion = xrpc.[return].errores(l).d_error
                             Next
 
                         End If
@@ -582,21 +582,21 @@ Partial Public Class pami
 
                     Me.apRespuestaTransacciones = xrpc
 
-                    If xrpc._return Is Nothing Then
+                    If xrpc.[return] Is Nothing Then
 
                     Else
 
-                        If xrpc._return.errores Is Nothing Then
+                        If xrpc.[return].errores Is Nothing Then
 
                         Else
 
-                            Me.iaErrorItemCantidad = xrpc._return.errores.Length
+                            Me.iaErrorItemCantidad = xrpc.[return].errores.Length
 
                             ReDim Me.aaErrores(Me.iaErrorItemCantidad - 1)
-                            For l = 0 To xrpc._return.errores.Length - 1
+                            For l = 0 To xrpc.[return].errores.Length - 1
 
-                                Me.aaErrores(l).codigo = xrpc._return.errores(l).c_error
-                                Me.aaErrores(l).descripcion = xrpc._return.errores(l).d_error
+                                Me.aaErrores(l).codigo = xrpc.[return].errores(l).c_error
+                                Me.aaErrores(l).descripcion = xrpc.[return].errores(l).d_error
                             Next
 
                         End If
@@ -670,31 +670,31 @@ Partial Public Class pami
 
 
                 Else
-                    If xrpc._return Is Nothing Then
+                    If xrpc.[return] Is Nothing Then
                     Else
-                        If xrpc._return.erroresWS Is Nothing Then
+                        If xrpc.[return].erroresWS Is Nothing Then
 
                         Else
 
-                            Me.iaErrorItemCantidad = xrpc._return.erroresWS.Length
+                            Me.iaErrorItemCantidad = xrpc.[return].erroresWS.Length
 
                             ReDim Me.aaErrores(Me.iaErrorItemCantidad - 1)
 
-                            For l = 0 To xrpc._return.erroresWS.Length - 1
+                            For l = 0 To xrpc.[return].erroresWS.Length - 1
 
-                                Me.aaErrores(l).codigo = xrpc._return.erroresWS(l).c_error
-                                Me.aaErrores(l).descripcion = xrpc._return.erroresWS(l).d_error
+                                Me.aaErrores(l).codigo = xrpc.[return].erroresWS(l).c_error
+                                Me.aaErrores(l).descripcion = xrpc.[return].erroresWS(l).d_error
                             Next
 
                         End If
-                        If xrpc._return.lstAgentes Is Nothing Then
+                        If xrpc.[return].lstAgentes Is Nothing Then
                             Me.aTransaccionItemCantidad = 0
                         Else
                             blnRes = True
                             ' Here aTransaccionItemCantidad holds the number of agents returned,
                             ' not transactions. The agents themselves are read from the stored
                             ' response.
-                            Me.aTransaccionItemCantidad = xrpc._return.lstAgentes.Length
+                            Me.aTransaccionItemCantidad = xrpc.[return].lstAgentes.Length
                         End If
                     End If
                 End If
@@ -740,29 +740,29 @@ Partial Public Class pami
 
 
                 Else
-                    If xrpc._return Is Nothing Then
+                    If xrpc.[return] Is Nothing Then
                     Else
-                        If xrpc._return.erroresWS Is Nothing Then
+                        If xrpc.[return].erroresWS Is Nothing Then
 
                         Else
 
-                            Me.iaErrorItemCantidad = xrpc._return.erroresWS.Length
+                            Me.iaErrorItemCantidad = xrpc.[return].erroresWS.Length
 
                             ReDim Me.aaErrores(Me.iaErrorItemCantidad - 1)
 
-                            For l = 0 To xrpc._return.erroresWS.Length - 1
+                            For l = 0 To xrpc.[return].erroresWS.Length - 1
 
-                                Me.aaErrores(l).codigo = xrpc._return.erroresWS(l).c_error
-                                Me.aaErrores(l).descripcion = xrpc._return.erroresWS(l).d_error
+                                Me.aaErrores(l).codigo = xrpc.[return].erroresWS(l).c_error
+                                Me.aaErrores(l).descripcion = xrpc.[return].erroresWS(l).d_error
                             Next
 
                         End If
-                        If xrpc._return.lstAgentes Is Nothing Then
+                        If xrpc.[return].lstAgentes Is Nothing Then
                             Me.aTransaccionItemCantidad = 0
                         Else
                             blnRes = True
                             ' Number of agents, as in the test branch.
-                            Me.aTransaccionItemCantidad = xrpc._return.lstAgentes.Length
+                            Me.aTransaccionItemCantidad = xrpc.[return].lstAgentes.Length
                         End If
                     End If
                 End If

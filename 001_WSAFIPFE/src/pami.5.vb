@@ -78,24 +78,24 @@ Partial Public Class pami
                 ' A response without a body still returns True, with an empty transaction code,
                 ' resultado False and no errors. Callers must read the result fields rather than
                 ' rely on the return value alone.
-                If ssendCancelaTransacResponse.@return Is Nothing Then
+                If ssendCancelaTransacResponse.[return] Is Nothing Then
                     Return bResultado
                 End If
 
-                strsRespuestaCodigoTransaccion = ssendCancelaTransacResponse.@return.codigoTransaccion
+                strsRespuestaCodigoTransaccion = ssendCancelaTransacResponse.[return].codigoTransaccion
                 ' resultado is copied only when the service marked it as present; otherwise it
                 ' stays False from the reset.
-                If ssendCancelaTransacResponse.@return.resultadoSpecified Then
-                    isRespuestaResultado = ssendCancelaTransacResponse.@return.resultado
+                If ssendCancelaTransacResponse.[return].resultadoSpecified Then
+                    isRespuestaResultado = ssendCancelaTransacResponse.[return].resultado
                 End If
-                If Not ssendCancelaTransacResponse.@return.errores Is Nothing Then
-                    isErrorItemCantidad = ssendCancelaTransacResponse.@return.errores.Length
+                If Not ssendCancelaTransacResponse.[return].errores Is Nothing Then
+                    isErrorItemCantidad = ssendCancelaTransacResponse.[return].errores.Length
                     ' The array is sized to the returned count, so three errors give indices 0 to
                     ' 2, matching isErrorItemCantidad = 3.
                     ReDim asErrores(isErrorItemCantidad - 1)
-                    For iIndice = 0 To ssendCancelaTransacResponse.@return.errores.Length - 1
-                        asErrores(iIndice).codigo = ssendCancelaTransacResponse.@return.errores(iIndice).c_error
-                        asErrores(iIndice).descripcion = ssendCancelaTransacResponse.@return.errores(iIndice).d_error
+                    For iIndice = 0 To ssendCancelaTransacResponse.[return].errores.Length - 1
+                        asErrores(iIndice).codigo = ssendCancelaTransacResponse.[return].errores(iIndice).c_error
+                        asErrores(iIndice).descripcion = ssendCancelaTransacResponse.[return].errores(iIndice).d_error
                     Next
                 End If
             Catch exc As Exception
@@ -136,19 +136,19 @@ Partial Public Class pami
                     Return bResultado
                 End If
 
-                If ssendCancelaTransacResponse.@return Is Nothing Then
+                If ssendCancelaTransacResponse.[return] Is Nothing Then
                     Return bResultado
                 End If
-                strsRespuestaCodigoTransaccion = ssendCancelaTransacResponse.@return.codigoTransaccion
-                If ssendCancelaTransacResponse.@return.resultadoSpecified Then
-                    isRespuestaResultado = ssendCancelaTransacResponse.@return.resultado
+                strsRespuestaCodigoTransaccion = ssendCancelaTransacResponse.[return].codigoTransaccion
+                If ssendCancelaTransacResponse.[return].resultadoSpecified Then
+                    isRespuestaResultado = ssendCancelaTransacResponse.[return].resultado
                 End If
-                If Not ssendCancelaTransacResponse.@return.errores Is Nothing Then
-                    isErrorItemCantidad = ssendCancelaTransacResponse.@return.errores.Length
+                If Not ssendCancelaTransacResponse.[return].errores Is Nothing Then
+                    isErrorItemCantidad = ssendCancelaTransacResponse.[return].errores.Length
                     ReDim asErrores(isErrorItemCantidad - 1)
-                    For iIndice = 0 To ssendCancelaTransacResponse.@return.errores.Length - 1
-                        asErrores(iIndice).codigo = ssendCancelaTransacResponse.@return.errores(iIndice).c_error
-                        asErrores(iIndice).descripcion = ssendCancelaTransacResponse.@return.errores(iIndice).d_error
+                    For iIndice = 0 To ssendCancelaTransacResponse.[return].errores.Length - 1
+                        asErrores(iIndice).codigo = ssendCancelaTransacResponse.[return].errores(iIndice).c_error
+                        asErrores(iIndice).descripcion = ssendCancelaTransacResponse.[return].errores(iIndice).d_error
                     Next
                 End If
             Catch exc As Exception
@@ -206,20 +206,20 @@ Partial Public Class pami
                     Return bResultado
                 End If
 
-                If vsendCancelaTransacResponse.@return Is Nothing Then
+                If vsendCancelaTransacResponse.[return] Is Nothing Then
                     Return bResultado
                 End If
 
-                strsRespuestaCodigoTransaccion = vsendCancelaTransacResponse.@return.codigoTransaccion
-                If vsendCancelaTransacResponse.@return.resultadoSpecified Then
-                    isRespuestaResultado = vsendCancelaTransacResponse.@return.resultado
+                strsRespuestaCodigoTransaccion = vsendCancelaTransacResponse.[return].codigoTransaccion
+                If vsendCancelaTransacResponse.[return].resultadoSpecified Then
+                    isRespuestaResultado = vsendCancelaTransacResponse.[return].resultado
                 End If
-                If Not vsendCancelaTransacResponse.@return.errores Is Nothing Then
-                    isErrorItemCantidad = vsendCancelaTransacResponse.@return.errores.Length
+                If Not vsendCancelaTransacResponse.[return].errores Is Nothing Then
+                    isErrorItemCantidad = vsendCancelaTransacResponse.[return].errores.Length
                     ReDim asErrores(isErrorItemCantidad - 1)
-                    For iIndice = 0 To vsendCancelaTransacResponse.@return.errores.Length - 1
-                        asErrores(iIndice).codigo = vsendCancelaTransacResponse.@return.errores(iIndice).c_error
-                        asErrores(iIndice).descripcion = vsendCancelaTransacResponse.@return.errores(iIndice).d_error
+                    For iIndice = 0 To vsendCancelaTransacResponse.[return].errores.Length - 1
+                        asErrores(iIndice).codigo = vsendCancelaTransacResponse.[return].errores(iIndice).c_error
+                        asErrores(iIndice).descripcion = vsendCancelaTransacResponse.[return].errores(iIndice).d_error
                     Next
                 End If
             Catch exc As Exception
@@ -255,19 +255,19 @@ Partial Public Class pami
                     Return bResultado
                 End If
 
-                If vsendCancelaTransacResponse.@return Is Nothing Then
+                If vsendCancelaTransacResponse.[return] Is Nothing Then
                     Return bResultado
                 End If
-                strsRespuestaCodigoTransaccion = vsendCancelaTransacResponse.@return.codigoTransaccion
-                If vsendCancelaTransacResponse.@return.resultadoSpecified Then
-                    isRespuestaResultado = vsendCancelaTransacResponse.@return.resultado
+                strsRespuestaCodigoTransaccion = vsendCancelaTransacResponse.[return].codigoTransaccion
+                If vsendCancelaTransacResponse.[return].resultadoSpecified Then
+                    isRespuestaResultado = vsendCancelaTransacResponse.[return].resultado
                 End If
-                If Not vsendCancelaTransacResponse.@return.errores Is Nothing Then
-                    isErrorItemCantidad = vsendCancelaTransacResponse.@return.errores.Length
+                If Not vsendCancelaTransacResponse.[return].errores Is Nothing Then
+                    isErrorItemCantidad = vsendCancelaTransacResponse.[return].errores.Length
                     ReDim asErrores(isErrorItemCantidad - 1)
-                    For iIndice = 0 To vsendCancelaTransacResponse.@return.errores.Length - 1
-                        asErrores(iIndice).codigo = vsendCancelaTransacResponse.@return.errores(iIndice).c_error
-                        asErrores(iIndice).descripcion = vsendCancelaTransacResponse.@return.errores(iIndice).d_error
+                    For iIndice = 0 To vsendCancelaTransacResponse.[return].errores.Length - 1
+                        asErrores(iIndice).codigo = vsendCancelaTransacResponse.[return].errores(iIndice).c_error
+                        asErrores(iIndice).descripcion = vsendCancelaTransacResponse.[return].errores(iIndice).d_error
                     Next
                 End If
             Catch exc As Exception
@@ -362,20 +362,20 @@ Partial Public Class pami
 
                 ' As in the cancel call, a response with no body returns True with the fields at
                 ' their reset values.
-                If ssendAlertaTransaccResponse.@return Is Nothing Then
+                If ssendAlertaTransaccResponse.[return] Is Nothing Then
                     Return bResultado
                 End If
 
-                strsRespuestaCodigoTransaccion = ssendAlertaTransaccResponse.@return.codigoTransaccion
-                If ssendAlertaTransaccResponse.@return.resultadoSpecified Then
-                    isRespuestaResultado = ssendAlertaTransaccResponse.@return.resultado
+                strsRespuestaCodigoTransaccion = ssendAlertaTransaccResponse.[return].codigoTransaccion
+                If ssendAlertaTransaccResponse.[return].resultadoSpecified Then
+                    isRespuestaResultado = ssendAlertaTransaccResponse.[return].resultado
                 End If
-                If Not ssendAlertaTransaccResponse.@return.errores Is Nothing Then
-                    isErrorItemCantidad = ssendAlertaTransaccResponse.@return.errores.Length
+                If Not ssendAlertaTransaccResponse.[return].errores Is Nothing Then
+                    isErrorItemCantidad = ssendAlertaTransaccResponse.[return].errores.Length
                     ReDim asErrores(isErrorItemCantidad - 1)
-                    For iIndice = 0 To ssendAlertaTransaccResponse.@return.errores.Length - 1
-                        asErrores(iIndice).codigo = ssendAlertaTransaccResponse.@return.errores(iIndice).c_error
-                        asErrores(iIndice).descripcion = ssendAlertaTransaccResponse.@return.errores(iIndice).d_error
+                    For iIndice = 0 To ssendAlertaTransaccResponse.[return].errores.Length - 1
+                        asErrores(iIndice).codigo = ssendAlertaTransaccResponse.[return].errores(iIndice).c_error
+                        asErrores(iIndice).descripcion = ssendAlertaTransaccResponse.[return].errores(iIndice).d_error
                     Next
                 End If
             Catch exc As Exception
@@ -434,19 +434,19 @@ Partial Public Class pami
                     Return bResultado
                 End If
 
-                If ssendAlertaTransaccResponse.@return Is Nothing Then
+                If ssendAlertaTransaccResponse.[return] Is Nothing Then
                     Return bResultado
                 End If
-                strsRespuestaCodigoTransaccion = ssendAlertaTransaccResponse.@return.codigoTransaccion
-                If ssendAlertaTransaccResponse.@return.resultadoSpecified Then
-                    isRespuestaResultado = ssendAlertaTransaccResponse.@return.resultado
+                strsRespuestaCodigoTransaccion = ssendAlertaTransaccResponse.[return].codigoTransaccion
+                If ssendAlertaTransaccResponse.[return].resultadoSpecified Then
+                    isRespuestaResultado = ssendAlertaTransaccResponse.[return].resultado
                 End If
-                If Not ssendAlertaTransaccResponse.@return.errores Is Nothing Then
-                    isErrorItemCantidad = ssendAlertaTransaccResponse.@return.errores.Length
+                If Not ssendAlertaTransaccResponse.[return].errores Is Nothing Then
+                    isErrorItemCantidad = ssendAlertaTransaccResponse.[return].errores.Length
                     ReDim asErrores(isErrorItemCantidad - 1)
-                    For iIndice = 0 To ssendAlertaTransaccResponse.@return.errores.Length - 1
-                        asErrores(iIndice).codigo = ssendAlertaTransaccResponse.@return.errores(iIndice).c_error
-                        asErrores(iIndice).descripcion = ssendAlertaTransaccResponse.@return.errores(iIndice).d_error
+                    For iIndice = 0 To ssendAlertaTransaccResponse.[return].errores.Length - 1
+                        asErrores(iIndice).codigo = ssendAlertaTransaccResponse.[return].errores(iIndice).c_error
+                        asErrores(iIndice).descripcion = ssendAlertaTransaccResponse.[return].errores(iIndice).d_error
                     Next
                 End If
             Catch exc As Exception
@@ -524,20 +524,20 @@ Partial Public Class pami
                     Return bResultado
                 End If
 
-                If vsendAlertaTransaccResponse.@return Is Nothing Then
+                If vsendAlertaTransaccResponse.[return] Is Nothing Then
                     Return bResultado
                 End If
 
-                strsRespuestaCodigoTransaccion = vsendAlertaTransaccResponse.@return.codigoTransaccion
-                If vsendAlertaTransaccResponse.@return.resultadoSpecified Then
-                    isRespuestaResultado = vsendAlertaTransaccResponse.@return.resultado
+                strsRespuestaCodigoTransaccion = vsendAlertaTransaccResponse.[return].codigoTransaccion
+                If vsendAlertaTransaccResponse.[return].resultadoSpecified Then
+                    isRespuestaResultado = vsendAlertaTransaccResponse.[return].resultado
                 End If
-                If Not vsendAlertaTransaccResponse.@return.errores Is Nothing Then
-                    isErrorItemCantidad = vsendAlertaTransaccResponse.@return.errores.Length
+                If Not vsendAlertaTransaccResponse.[return].errores Is Nothing Then
+                    isErrorItemCantidad = vsendAlertaTransaccResponse.[return].errores.Length
                     ReDim asErrores(isErrorItemCantidad - 1)
-                    For iIndice = 0 To vsendAlertaTransaccResponse.@return.errores.Length - 1
-                        asErrores(iIndice).codigo = vsendAlertaTransaccResponse.@return.errores(iIndice).c_error
-                        asErrores(iIndice).descripcion = vsendAlertaTransaccResponse.@return.errores(iIndice).d_error
+                    For iIndice = 0 To vsendAlertaTransaccResponse.[return].errores.Length - 1
+                        asErrores(iIndice).codigo = vsendAlertaTransaccResponse.[return].errores(iIndice).c_error
+                        asErrores(iIndice).descripcion = vsendAlertaTransaccResponse.[return].errores(iIndice).d_error
                     Next
                 End If
             Catch exc As Exception
@@ -595,19 +595,19 @@ Partial Public Class pami
                     Return bResultado
                 End If
 
-                If vsendAlertaTransaccResponse.@return Is Nothing Then
+                If vsendAlertaTransaccResponse.[return] Is Nothing Then
                     Return bResultado
                 End If
-                strsRespuestaCodigoTransaccion = vsendAlertaTransaccResponse.@return.codigoTransaccion
-                If vsendAlertaTransaccResponse.@return.resultadoSpecified Then
-                    isRespuestaResultado = vsendAlertaTransaccResponse.@return.resultado
+                strsRespuestaCodigoTransaccion = vsendAlertaTransaccResponse.[return].codigoTransaccion
+                If vsendAlertaTransaccResponse.[return].resultadoSpecified Then
+                    isRespuestaResultado = vsendAlertaTransaccResponse.[return].resultado
                 End If
-                If Not vsendAlertaTransaccResponse.@return.errores Is Nothing Then
-                    isErrorItemCantidad = vsendAlertaTransaccResponse.@return.errores.Length
+                If Not vsendAlertaTransaccResponse.[return].errores Is Nothing Then
+                    isErrorItemCantidad = vsendAlertaTransaccResponse.[return].errores.Length
                     ReDim asErrores(isErrorItemCantidad - 1)
-                    For iIndice = 0 To vsendAlertaTransaccResponse.@return.errores.Length - 1
-                        asErrores(iIndice).codigo = vsendAlertaTransaccResponse.@return.errores(iIndice).c_error
-                        asErrores(iIndice).descripcion = vsendAlertaTransaccResponse.@return.errores(iIndice).d_error
+                    For iIndice = 0 To vsendAlertaTransaccResponse.[return].errores.Length - 1
+                        asErrores(iIndice).codigo = vsendAlertaTransaccResponse.[return].errores(iIndice).c_error
+                        asErrores(iIndice).descripcion = vsendAlertaTransaccResponse.[return].errores(iIndice).d_error
                     Next
                 End If
             Catch exc As Exception

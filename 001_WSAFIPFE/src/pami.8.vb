@@ -106,106 +106,106 @@ Partial Public Class pami
 
                 'Verifico si envio un mensaje de error'
 
-                If varResponse.@return Is Nothing Then
+                If varResponse.[return] Is Nothing Then
                     'No hay data para verificar. 
                 Else
                     'Verifico si trajo un mensaje de error. 
-                    strsRespuestaCodigoTransaccion = varResponse.@return.codigoTransaccion
+                    strsRespuestaCodigoTransaccion = varResponse.[return].codigoTransaccion
                     ' An omitted resultado is read as success, so a response without that element
                     ' reports True.
-                    If varResponse.@return.resultadoSpecified Then
-                        isRespuestaResultado = varResponse.@return.resultado
+                    If varResponse.[return].resultadoSpecified Then
+                        isRespuestaResultado = varResponse.[return].resultado
                     Else
                         isRespuestaResultado = True
                     End If
 
-                    If varResponse.@return.errores Is Nothing Then
+                    If varResponse.[return].errores Is Nothing Then
                         'El array no tiene datos'
                     Else
-                        isErrorItemCantidad = varResponse.@return.errores.Length
+                        isErrorItemCantidad = varResponse.[return].errores.Length
                         ' ReDim without Preserve drops earlier entries. An empty errores array
                         ' gives ReDim asErrores(-1), the same empty state set at the start. For
                         ' example, three errors give ReDim asErrores(2), indices 0 to 2.
                         ReDim asErrores(isErrorItemCantidad - 1)
-                        For i = 0 To varResponse.@return.errores.Length - 1
-                            asErrores(i).codigo = varResponse.@return.errores(i).c_error
-                            asErrores(i).descripcion = varResponse.@return.errores(i).d_error
+                        For i = 0 To varResponse.[return].errores.Length - 1
+                            asErrores(i).codigo = varResponse.[return].errores(i).c_error
+                            asErrores(i).descripcion = varResponse.[return].errores(i).d_error
                         Next
                     End If
 
                     ' A missing list sets the count to 0 but leaves asTransacciones as it was.
                     ' Callers must read only the first sTransaccionItemCantidad elements.
-                    If varResponse.@return.list Is Nothing Then
+                    If varResponse.[return].list Is Nothing Then
                         'El array no tiene datos'
                         sTransaccionItemCantidad = 0
                     Else
                         'El array si tiene datos'
-                        sTransaccionItemCantidad = varResponse.@return.list.Length
+                        sTransaccionItemCantidad = varResponse.[return].list.Length
                         ' The array is not resized here, so asTransacciones must already hold at
                         ' least as many elements as the returned list. Otherwise the index error
                         ' lands in the outer Catch and the method returns False with error 1.
                         ' Element 0, which held the request, is overwritten by the first returned
                         ' item.
-                        For i = 0 To varResponse.@return.list.Length - 1
+                        For i = 0 To varResponse.[return].list.Length - 1
 
                             ' nvl turns Nothing into "", so the string fields copied through it
                             ' are never Nothing afterwards.
-                            asTransacciones(i).apellidoNombres = nvl(varResponse.@return.list(i).apellidoNombres)
-                            If varResponse.@return.list(i).cantidadSpecified Then
-                                asTransacciones(i).n_cantidad = varResponse.@return.list(i).cantidad
+                            asTransacciones(i).apellidoNombres = nvl(varResponse.[return].list(i).apellidoNombres)
+                            If varResponse.[return].list(i).cantidadSpecified Then
+                                asTransacciones(i).n_cantidad = varResponse.[return].list(i).cantidad
                             Else
                                 ' An absent cantidad is stored as 0, which cannot be told apart
                                 ' from a real quantity of 0.
                                 asTransacciones(i).n_cantidad = 0
                             End If
 
-                            asTransacciones(i).cod_producto = nvl(varResponse.@return.list(i).cod_producto)
-                            asTransacciones(i).cuit = nvl(varResponse.@return.list(i).cuit)
+                            asTransacciones(i).cod_producto = nvl(varResponse.[return].list(i).cod_producto)
+                            asTransacciones(i).cuit = nvl(varResponse.[return].list(i).cuit)
                             ' provincia is copied without nvl and can be Nothing.
-                            asTransacciones(i).provincia = varResponse.@return.list(i).provincia
-                            asTransacciones(i).observaciones = nvl(varResponse.@return.list(i).observaciones)
+                            asTransacciones(i).provincia = varResponse.[return].list(i).provincia
+                            asTransacciones(i).observaciones = nvl(varResponse.[return].list(i).observaciones)
                             ' When numero is absent the element keeps whatever it held before.
                             ' Element 0 can therefore still carry the number from the request, and
                             ' later elements can carry values from an earlier call.
-                            If varResponse.@return.list(i).numeroSpecified Then
-                                asTransacciones(i).numero = varResponse.@return.list(i).numero
+                            If varResponse.[return].list(i).numeroSpecified Then
+                                asTransacciones(i).numero = varResponse.[return].list(i).numero
                             End If
 
-                            asTransacciones(i).n_serie = nvl(varResponse.@return.list(i).n_serie)
-                            asTransacciones(i).n_remito = nvl(varResponse.@return.list(i).n_remito)
-                            asTransacciones(i).n_manifiesto = nvl(varResponse.@return.list(i).n_manifiesto)
-                            asTransacciones(i).n_lote = nvl(varResponse.@return.list(i).n_lote)
-                            asTransacciones(i).n_cai = nvl(varResponse.@return.list(i).n_cai)
-                            asTransacciones(i).n_cae = nvl(varResponse.@return.list(i).n_cae)
-                            asTransacciones(i).motivo_devolucion = nvl(varResponse.@return.list(i).motivo_devolucion)
-                            asTransacciones(i).clocalidad = nvl(varResponse.@return.list(i).localidad)
+                            asTransacciones(i).n_serie = nvl(varResponse.[return].list(i).n_serie)
+                            asTransacciones(i).n_remito = nvl(varResponse.[return].list(i).n_remito)
+                            asTransacciones(i).n_manifiesto = nvl(varResponse.[return].list(i).n_manifiesto)
+                            asTransacciones(i).n_lote = nvl(varResponse.[return].list(i).n_lote)
+                            asTransacciones(i).n_cai = nvl(varResponse.[return].list(i).n_cai)
+                            asTransacciones(i).n_cae = nvl(varResponse.[return].list(i).n_cae)
+                            asTransacciones(i).motivo_devolucion = nvl(varResponse.[return].list(i).motivo_devolucion)
+                            asTransacciones(i).clocalidad = nvl(varResponse.[return].list(i).localidad)
 
-                            asTransacciones(i).f_vto = nvl(varResponse.@return.list(i).f_vencimiento)
+                            asTransacciones(i).f_vto = nvl(varResponse.[return].list(i).f_vencimiento)
                             ' In this method f_operacion is filled from the service's
                             ' f_transaccion. sGetTransaccionesManual maps f_operacion and
                             ' f_transaccion to separate fields.
-                            asTransacciones(i).f_operacion = nvl(varResponse.@return.list(i).f_transaccion)
-                            asTransacciones(i).f_elaboracion = nvl(varResponse.@return.list(i).f_elaboracion)
+                            asTransacciones(i).f_operacion = nvl(varResponse.[return].list(i).f_transaccion)
+                            asTransacciones(i).f_elaboracion = nvl(varResponse.[return].list(i).f_elaboracion)
 
                             ' Only an empty value or the exact strings "false" or "falso" mean not
                             ' in transit. Any other text, including "False", "0" or "no", becomes
                             ' True, because the comparison is case-sensitive under the default
                             ' Option Compare Binary.
-                            If String.IsNullOrEmpty(varResponse.@return.list(i).en_transporte) Or varResponse.@return.list(i).en_transporte = "false" Or varResponse.@return.list(i).en_transporte = "falso" Then
+                            If String.IsNullOrEmpty(varResponse.[return].list(i).en_transporte) Or varResponse.[return].list(i).en_transporte = "false" Or varResponse.[return].list(i).en_transporte = "falso" Then
                                 asTransacciones(i).en_transporte = False
                             Else
                                 asTransacciones(i).en_transporte = True
                             End If
 
-                            asTransacciones(i).direccion = nvl(varResponse.@return.list(i).direccion)
-                            asTransacciones(i).gln_destino = nvl(varResponse.@return.list(i).d_agente_destino)
-                            asTransacciones(i).gln_informador = nvl(varResponse.@return.list(i).d_agente_informador)
-                            asTransacciones(i).gln_origen = nvl(varResponse.@return.list(i).d_agente_origen)
-                            asTransacciones(i).id_transaccion = varResponse.@return.list(i).id_transaccion.ToString
-                            asTransacciones(i).d_producto = nvl(varResponse.@return.list(i).d_producto)
-                            asTransacciones(i).id_tipotransaccion = nvl(varResponse.@return.list(i).d_tipo_transaccion)
-                            asTransacciones(i).d_evento = nvl(varResponse.@return.list(i).d_evento)
-                            asTransacciones(i).d_estado_transaccion = nvl(varResponse.@return.list(i).d_estado_transaccion)
+                            asTransacciones(i).direccion = nvl(varResponse.[return].list(i).direccion)
+                            asTransacciones(i).gln_destino = nvl(varResponse.[return].list(i).d_agente_destino)
+                            asTransacciones(i).gln_informador = nvl(varResponse.[return].list(i).d_agente_informador)
+                            asTransacciones(i).gln_origen = nvl(varResponse.[return].list(i).d_agente_origen)
+                            asTransacciones(i).id_transaccion = varResponse.[return].list(i).id_transaccion.ToString
+                            asTransacciones(i).d_producto = nvl(varResponse.[return].list(i).d_producto)
+                            asTransacciones(i).id_tipotransaccion = nvl(varResponse.[return].list(i).d_tipo_transaccion)
+                            asTransacciones(i).d_evento = nvl(varResponse.[return].list(i).d_evento)
+                            asTransacciones(i).d_estado_transaccion = nvl(varResponse.[return].list(i).d_estado_transaccion)
 
                         Next
                     End If
@@ -271,78 +271,78 @@ Partial Public Class pami
 
                 'Verifico si envio un mensaje de error'
 
-                If varResponse.@return Is Nothing Then
+                If varResponse.[return] Is Nothing Then
                     'No hay data para verificar. 
                 Else
                     'Verifico si trajo un mensaje de error. 
-                    strsRespuestaCodigoTransaccion = varResponse.@return.codigoTransaccion
-                    If varResponse.@return.resultadoSpecified Then
-                        isRespuestaResultado = varResponse.@return.resultado
+                    strsRespuestaCodigoTransaccion = varResponse.[return].codigoTransaccion
+                    If varResponse.[return].resultadoSpecified Then
+                        isRespuestaResultado = varResponse.[return].resultado
                     Else
                         isRespuestaResultado = True
                     End If
 
-                    If varResponse.@return.errores Is Nothing Then
+                    If varResponse.[return].errores Is Nothing Then
                         'El array no tiene datos'
                     Else
-                        isErrorItemCantidad = varResponse.@return.errores.Length
+                        isErrorItemCantidad = varResponse.[return].errores.Length
                         ReDim asErrores(isErrorItemCantidad - 1)
-                        For i = 0 To varResponse.@return.errores.Length - 1
-                            asErrores(i).codigo = varResponse.@return.errores(i).c_error
-                            asErrores(i).descripcion = varResponse.@return.errores(i).d_error
+                        For i = 0 To varResponse.[return].errores.Length - 1
+                            asErrores(i).codigo = varResponse.[return].errores(i).c_error
+                            asErrores(i).descripcion = varResponse.[return].errores(i).d_error
                         Next
                     End If
 
-                    If varResponse.@return.list Is Nothing Then
+                    If varResponse.[return].list Is Nothing Then
                         'El array no tiene datos'
                         sTransaccionItemCantidad = 0
                     Else
                         'El array si tiene datos'
-                        sTransaccionItemCantidad = varResponse.@return.list.Length
-                        For i = 0 To varResponse.@return.list.Length - 1
+                        sTransaccionItemCantidad = varResponse.[return].list.Length
+                        For i = 0 To varResponse.[return].list.Length - 1
 
-                            asTransacciones(i).apellidoNombres = nvl(varResponse.@return.list(i).apellidoNombres)
-                            If varResponse.@return.list(i).cantidadSpecified Then
-                                asTransacciones(i).n_cantidad = varResponse.@return.list(i).cantidad
+                            asTransacciones(i).apellidoNombres = nvl(varResponse.[return].list(i).apellidoNombres)
+                            If varResponse.[return].list(i).cantidadSpecified Then
+                                asTransacciones(i).n_cantidad = varResponse.[return].list(i).cantidad
                             Else
                                 asTransacciones(i).n_cantidad = 0
                             End If
 
-                            asTransacciones(i).cod_producto = nvl(varResponse.@return.list(i).cod_producto)
-                            asTransacciones(i).cuit = nvl(varResponse.@return.list(i).cuit)
-                            asTransacciones(i).provincia = varResponse.@return.list(i).provincia
-                            asTransacciones(i).observaciones = nvl(varResponse.@return.list(i).observaciones)
-                            If varResponse.@return.list(i).numeroSpecified Then
-                                asTransacciones(i).numero = varResponse.@return.list(i).numero
+                            asTransacciones(i).cod_producto = nvl(varResponse.[return].list(i).cod_producto)
+                            asTransacciones(i).cuit = nvl(varResponse.[return].list(i).cuit)
+                            asTransacciones(i).provincia = varResponse.[return].list(i).provincia
+                            asTransacciones(i).observaciones = nvl(varResponse.[return].list(i).observaciones)
+                            If varResponse.[return].list(i).numeroSpecified Then
+                                asTransacciones(i).numero = varResponse.[return].list(i).numero
                             End If
-                            asTransacciones(i).n_serie = nvl(varResponse.@return.list(i).n_serie)
-                            asTransacciones(i).n_remito = nvl(varResponse.@return.list(i).n_remito)
-                            asTransacciones(i).n_manifiesto = nvl(varResponse.@return.list(i).n_manifiesto)
-                            asTransacciones(i).n_lote = nvl(varResponse.@return.list(i).n_lote)
-                            asTransacciones(i).n_cai = nvl(varResponse.@return.list(i).n_cai)
-                            asTransacciones(i).n_cae = nvl(varResponse.@return.list(i).n_cae)
-                            asTransacciones(i).motivo_devolucion = nvl(varResponse.@return.list(i).motivo_devolucion)
-                            asTransacciones(i).clocalidad = nvl(varResponse.@return.list(i).localidad)
+                            asTransacciones(i).n_serie = nvl(varResponse.[return].list(i).n_serie)
+                            asTransacciones(i).n_remito = nvl(varResponse.[return].list(i).n_remito)
+                            asTransacciones(i).n_manifiesto = nvl(varResponse.[return].list(i).n_manifiesto)
+                            asTransacciones(i).n_lote = nvl(varResponse.[return].list(i).n_lote)
+                            asTransacciones(i).n_cai = nvl(varResponse.[return].list(i).n_cai)
+                            asTransacciones(i).n_cae = nvl(varResponse.[return].list(i).n_cae)
+                            asTransacciones(i).motivo_devolucion = nvl(varResponse.[return].list(i).motivo_devolucion)
+                            asTransacciones(i).clocalidad = nvl(varResponse.[return].list(i).localidad)
 
-                            asTransacciones(i).f_vto = nvl(varResponse.@return.list(i).f_vencimiento)
-                            asTransacciones(i).f_operacion = nvl(varResponse.@return.list(i).f_transaccion)
-                            asTransacciones(i).f_elaboracion = nvl(varResponse.@return.list(i).f_elaboracion)
+                            asTransacciones(i).f_vto = nvl(varResponse.[return].list(i).f_vencimiento)
+                            asTransacciones(i).f_operacion = nvl(varResponse.[return].list(i).f_transaccion)
+                            asTransacciones(i).f_elaboracion = nvl(varResponse.[return].list(i).f_elaboracion)
 
-                            If String.IsNullOrEmpty(varResponse.@return.list(i).en_transporte) Or varResponse.@return.list(i).en_transporte = "false" Or varResponse.@return.list(i).en_transporte = "falso" Then
+                            If String.IsNullOrEmpty(varResponse.[return].list(i).en_transporte) Or varResponse.[return].list(i).en_transporte = "false" Or varResponse.[return].list(i).en_transporte = "falso" Then
                                 asTransacciones(i).en_transporte = False
                             Else
                                 asTransacciones(i).en_transporte = True
                             End If
 
-                            asTransacciones(i).direccion = nvl(varResponse.@return.list(i).direccion)
-                            asTransacciones(i).gln_destino = nvl(varResponse.@return.list(i).d_agente_destino)
-                            asTransacciones(i).gln_informador = nvl(varResponse.@return.list(i).d_agente_informador)
-                            asTransacciones(i).gln_origen = nvl(varResponse.@return.list(i).d_agente_origen)
-                            asTransacciones(i).id_transaccion = varResponse.@return.list(i).id_transaccion.ToString
-                            asTransacciones(i).d_producto = nvl(varResponse.@return.list(i).d_producto)
-                            asTransacciones(i).id_tipotransaccion = nvl(varResponse.@return.list(i).d_tipo_transaccion)
-                            asTransacciones(i).d_evento = nvl(varResponse.@return.list(i).d_evento)
-                            asTransacciones(i).d_estado_transaccion = nvl(varResponse.@return.list(i).d_estado_transaccion)
+                            asTransacciones(i).direccion = nvl(varResponse.[return].list(i).direccion)
+                            asTransacciones(i).gln_destino = nvl(varResponse.[return].list(i).d_agente_destino)
+                            asTransacciones(i).gln_informador = nvl(varResponse.[return].list(i).d_agente_informador)
+                            asTransacciones(i).gln_origen = nvl(varResponse.[return].list(i).d_agente_origen)
+                            asTransacciones(i).id_transaccion = varResponse.[return].list(i).id_transaccion.ToString
+                            asTransacciones(i).d_producto = nvl(varResponse.[return].list(i).d_producto)
+                            asTransacciones(i).id_tipotransaccion = nvl(varResponse.[return].list(i).d_tipo_transaccion)
+                            asTransacciones(i).d_evento = nvl(varResponse.[return].list(i).d_evento)
+                            asTransacciones(i).d_estado_transaccion = nvl(varResponse.[return].list(i).d_estado_transaccion)
 
                         Next
                     End If
@@ -460,92 +460,92 @@ Partial Public Class pami
 
                 'Verifico si envio un mensaje de error'
 
-                If varResponse.@return Is Nothing Then
+                If varResponse.[return] Is Nothing Then
                     'No hay data para verificar. 
                 Else
                     'Verifico si trajo un mensaje de error. 
-                    strsRespuestaCodigoTransaccion = varResponse.@return.codigoTransaccion
-                    If varResponse.@return.resultadoSpecified Then
-                        isRespuestaResultado = varResponse.@return.resultado
+                    strsRespuestaCodigoTransaccion = varResponse.[return].codigoTransaccion
+                    If varResponse.[return].resultadoSpecified Then
+                        isRespuestaResultado = varResponse.[return].resultado
                     Else
                         isRespuestaResultado = True
                     End If
 
-                    If varResponse.@return.errores Is Nothing Then
+                    If varResponse.[return].errores Is Nothing Then
                         'El array no tiene datos'
                     Else
-                        isErrorItemCantidad = varResponse.@return.errores.Length
+                        isErrorItemCantidad = varResponse.[return].errores.Length
                         ReDim asErrores(isErrorItemCantidad - 1)
-                        For i = 0 To varResponse.@return.errores.Length - 1
-                            asErrores(i).codigo = varResponse.@return.errores(i).c_error
-                            asErrores(i).descripcion = varResponse.@return.errores(i).d_error
+                        For i = 0 To varResponse.[return].errores.Length - 1
+                            asErrores(i).codigo = varResponse.[return].errores(i).c_error
+                            asErrores(i).descripcion = varResponse.[return].errores(i).d_error
                         Next
                     End If
 
-                    If varResponse.@return.list Is Nothing Then
+                    If varResponse.[return].list Is Nothing Then
                         'El array no tiene datos'
                         sTransaccionItemCantidad = 0
                     Else
                         'El array si tiene datos'
-                        sTransaccionItemCantidad = varResponse.@return.list.Length
+                        sTransaccionItemCantidad = varResponse.[return].list.Length
                         ' As in vGetTransacciones, the array is not resized here and must already
                         ' hold at least list.Length elements.
-                        For i = 0 To varResponse.@return.list.Length - 1
+                        For i = 0 To varResponse.[return].list.Length - 1
 
-                            asTransacciones(i).apellidoNombres = nvl(varResponse.@return.list(i).apellidoNombres)
-                            If varResponse.@return.list(i).cantidadSpecified Then
-                                asTransacciones(i).n_cantidad = varResponse.@return.list(i).cantidad
+                            asTransacciones(i).apellidoNombres = nvl(varResponse.[return].list(i).apellidoNombres)
+                            If varResponse.[return].list(i).cantidadSpecified Then
+                                asTransacciones(i).n_cantidad = varResponse.[return].list(i).cantidad
                             Else
                                 asTransacciones(i).n_cantidad = 0
                             End If
 
-                            asTransacciones(i).cod_producto = nvl(varResponse.@return.list(i).cod_producto)
-                            asTransacciones(i).cuit = nvl(varResponse.@return.list(i).cuit)
-                            asTransacciones(i).provincia = varResponse.@return.list(i).provincia
-                            asTransacciones(i).observaciones = nvl(varResponse.@return.list(i).observaciones)
-                            If varResponse.@return.list(i).numeroSpecified Then
-                                asTransacciones(i).numero = varResponse.@return.list(i).numero
+                            asTransacciones(i).cod_producto = nvl(varResponse.[return].list(i).cod_producto)
+                            asTransacciones(i).cuit = nvl(varResponse.[return].list(i).cuit)
+                            asTransacciones(i).provincia = varResponse.[return].list(i).provincia
+                            asTransacciones(i).observaciones = nvl(varResponse.[return].list(i).observaciones)
+                            If varResponse.[return].list(i).numeroSpecified Then
+                                asTransacciones(i).numero = varResponse.[return].list(i).numero
                             End If
-                            asTransacciones(i).n_serie = nvl(varResponse.@return.list(i).n_serie)
-                            asTransacciones(i).n_remito = nvl(varResponse.@return.list(i).n_remito)
-                            asTransacciones(i).n_manifiesto = nvl(varResponse.@return.list(i).n_manifiesto)
-                            asTransacciones(i).n_lote = nvl(varResponse.@return.list(i).n_lote)
-                            asTransacciones(i).n_cai = nvl(varResponse.@return.list(i).n_cai)
-                            asTransacciones(i).n_cae = nvl(varResponse.@return.list(i).n_cae)
-                            asTransacciones(i).motivo_devolucion = nvl(varResponse.@return.list(i).motivo_devolucion)
-                            asTransacciones(i).clocalidad = nvl(varResponse.@return.list(i).localidad)
+                            asTransacciones(i).n_serie = nvl(varResponse.[return].list(i).n_serie)
+                            asTransacciones(i).n_remito = nvl(varResponse.[return].list(i).n_remito)
+                            asTransacciones(i).n_manifiesto = nvl(varResponse.[return].list(i).n_manifiesto)
+                            asTransacciones(i).n_lote = nvl(varResponse.[return].list(i).n_lote)
+                            asTransacciones(i).n_cai = nvl(varResponse.[return].list(i).n_cai)
+                            asTransacciones(i).n_cae = nvl(varResponse.[return].list(i).n_cae)
+                            asTransacciones(i).motivo_devolucion = nvl(varResponse.[return].list(i).motivo_devolucion)
+                            asTransacciones(i).clocalidad = nvl(varResponse.[return].list(i).localidad)
 
-                            asTransacciones(i).f_vto = nvl(varResponse.@return.list(i).f_vencimiento)
+                            asTransacciones(i).f_vto = nvl(varResponse.[return].list(i).f_vencimiento)
                             ' f_operacion, ftransaccion and idtransaccionglobal are assigned only
                             ' when the service marks them as specified. Otherwise each element
                             ' keeps its previous value.
-                            If varResponse.@return.list(i).f_operacionSpecified Then
-                                asTransacciones(i).f_operacion = nvl(varResponse.@return.list(i).f_operacion)
+                            If varResponse.[return].list(i).f_operacionSpecified Then
+                                asTransacciones(i).f_operacion = nvl(varResponse.[return].list(i).f_operacion)
                             End If
 
-                            If varResponse.@return.list(i).f_transaccionSpecified Then
-                                asTransacciones(i).ftransaccion = nvl(varResponse.@return.list(i).f_transaccion)
+                            If varResponse.[return].list(i).f_transaccionSpecified Then
+                                asTransacciones(i).ftransaccion = nvl(varResponse.[return].list(i).f_transaccion)
                             End If
-                            asTransacciones(i).f_elaboracion = nvl(varResponse.@return.list(i).f_elaboracion)
+                            asTransacciones(i).f_elaboracion = nvl(varResponse.[return].list(i).f_elaboracion)
 
-                            If String.IsNullOrEmpty(varResponse.@return.list(i).en_transporte) Or varResponse.@return.list(i).en_transporte = "false" Or varResponse.@return.list(i).en_transporte = "falso" Then
+                            If String.IsNullOrEmpty(varResponse.[return].list(i).en_transporte) Or varResponse.[return].list(i).en_transporte = "false" Or varResponse.[return].list(i).en_transporte = "falso" Then
                                 asTransacciones(i).en_transporte = False
                             Else
                                 asTransacciones(i).en_transporte = True
                             End If
 
-                            asTransacciones(i).direccion = nvl(varResponse.@return.list(i).direccion)
-                            asTransacciones(i).gln_destino = nvl(varResponse.@return.list(i).d_agente_destino)
-                            asTransacciones(i).gln_informador = nvl(varResponse.@return.list(i).d_agente_informador)
-                            asTransacciones(i).gln_origen = nvl(varResponse.@return.list(i).d_agente_origen)
-                            asTransacciones(i).id_transaccion = varResponse.@return.list(i).id_transaccion.ToString
-                            asTransacciones(i).d_producto = nvl(varResponse.@return.list(i).d_producto)
-                            asTransacciones(i).id_tipotransaccion = nvl(varResponse.@return.list(i).d_tipo_transaccion)
-                            If varResponse.@return.list(i).id_transaccion_globalSpecified Then
-                                asTransacciones(i).idtransaccionglobal = varResponse.@return.list(i).id_transaccion_global
+                            asTransacciones(i).direccion = nvl(varResponse.[return].list(i).direccion)
+                            asTransacciones(i).gln_destino = nvl(varResponse.[return].list(i).d_agente_destino)
+                            asTransacciones(i).gln_informador = nvl(varResponse.[return].list(i).d_agente_informador)
+                            asTransacciones(i).gln_origen = nvl(varResponse.[return].list(i).d_agente_origen)
+                            asTransacciones(i).id_transaccion = varResponse.[return].list(i).id_transaccion.ToString
+                            asTransacciones(i).d_producto = nvl(varResponse.[return].list(i).d_producto)
+                            asTransacciones(i).id_tipotransaccion = nvl(varResponse.[return].list(i).d_tipo_transaccion)
+                            If varResponse.[return].list(i).id_transaccion_globalSpecified Then
+                                asTransacciones(i).idtransaccionglobal = varResponse.[return].list(i).id_transaccion_global
                             End If
-                            asTransacciones(i).d_evento = nvl(varResponse.@return.list(i).d_evento)
-                            asTransacciones(i).d_estado_transaccion = nvl(varResponse.@return.list(i).d_estado_transaccion)
+                            asTransacciones(i).d_evento = nvl(varResponse.[return].list(i).d_evento)
+                            asTransacciones(i).d_estado_transaccion = nvl(varResponse.[return].list(i).d_estado_transaccion)
 
 
                         Next
@@ -608,87 +608,87 @@ Partial Public Class pami
 
                 'Verifico si envio un mensaje de error'
 
-                If varResponse.@return Is Nothing Then
+                If varResponse.[return] Is Nothing Then
                     'No hay data para verificar. 
                 Else
                     'Verifico si trajo un mensaje de error. 
-                    strsRespuestaCodigoTransaccion = varResponse.@return.codigoTransaccion
-                    If varResponse.@return.resultadoSpecified Then
-                        isRespuestaResultado = varResponse.@return.resultado
+                    strsRespuestaCodigoTransaccion = varResponse.[return].codigoTransaccion
+                    If varResponse.[return].resultadoSpecified Then
+                        isRespuestaResultado = varResponse.[return].resultado
                     Else
                         isRespuestaResultado = True
                     End If
 
-                    If varResponse.@return.errores Is Nothing Then
+                    If varResponse.[return].errores Is Nothing Then
                         'El array no tiene datos'
                     Else
-                        isErrorItemCantidad = varResponse.@return.errores.Length
+                        isErrorItemCantidad = varResponse.[return].errores.Length
                         ReDim asErrores(isErrorItemCantidad - 1)
-                        For i = 0 To varResponse.@return.errores.Length - 1
-                            asErrores(i).codigo = varResponse.@return.errores(i).c_error
-                            asErrores(i).descripcion = varResponse.@return.errores(i).d_error
+                        For i = 0 To varResponse.[return].errores.Length - 1
+                            asErrores(i).codigo = varResponse.[return].errores(i).c_error
+                            asErrores(i).descripcion = varResponse.[return].errores(i).d_error
                         Next
                     End If
 
-                    If varResponse.@return.list Is Nothing Then
+                    If varResponse.[return].list Is Nothing Then
                         'El array no tiene datos'
                         sTransaccionItemCantidad = 0
                     Else
                         'El array si tiene datos'
-                        sTransaccionItemCantidad = varResponse.@return.list.Length
-                        For i = 0 To varResponse.@return.list.Length - 1
+                        sTransaccionItemCantidad = varResponse.[return].list.Length
+                        For i = 0 To varResponse.[return].list.Length - 1
 
-                            asTransacciones(i).apellidoNombres = nvl(varResponse.@return.list(i).apellidoNombres)
-                            If varResponse.@return.list(i).cantidadSpecified Then
-                                asTransacciones(i).n_cantidad = varResponse.@return.list(i).cantidad
+                            asTransacciones(i).apellidoNombres = nvl(varResponse.[return].list(i).apellidoNombres)
+                            If varResponse.[return].list(i).cantidadSpecified Then
+                                asTransacciones(i).n_cantidad = varResponse.[return].list(i).cantidad
                             Else
                                 asTransacciones(i).n_cantidad = 0
                             End If
 
-                            asTransacciones(i).cod_producto = nvl(varResponse.@return.list(i).cod_producto)
-                            asTransacciones(i).cuit = nvl(varResponse.@return.list(i).cuit)
-                            asTransacciones(i).provincia = varResponse.@return.list(i).provincia
-                            asTransacciones(i).observaciones = nvl(varResponse.@return.list(i).observaciones)
-                            If varResponse.@return.list(i).numeroSpecified Then
-                                asTransacciones(i).numero = varResponse.@return.list(i).numero
+                            asTransacciones(i).cod_producto = nvl(varResponse.[return].list(i).cod_producto)
+                            asTransacciones(i).cuit = nvl(varResponse.[return].list(i).cuit)
+                            asTransacciones(i).provincia = varResponse.[return].list(i).provincia
+                            asTransacciones(i).observaciones = nvl(varResponse.[return].list(i).observaciones)
+                            If varResponse.[return].list(i).numeroSpecified Then
+                                asTransacciones(i).numero = varResponse.[return].list(i).numero
                             End If
 
-                            asTransacciones(i).n_serie = nvl(varResponse.@return.list(i).n_serie)
-                            asTransacciones(i).n_remito = nvl(varResponse.@return.list(i).n_remito)
-                            asTransacciones(i).n_manifiesto = nvl(varResponse.@return.list(i).n_manifiesto)
-                            asTransacciones(i).n_lote = nvl(varResponse.@return.list(i).n_lote)
-                            asTransacciones(i).n_cai = nvl(varResponse.@return.list(i).n_cai)
-                            asTransacciones(i).n_cae = nvl(varResponse.@return.list(i).n_cae)
-                            asTransacciones(i).motivo_devolucion = nvl(varResponse.@return.list(i).motivo_devolucion)
-                            asTransacciones(i).clocalidad = nvl(varResponse.@return.list(i).localidad)
+                            asTransacciones(i).n_serie = nvl(varResponse.[return].list(i).n_serie)
+                            asTransacciones(i).n_remito = nvl(varResponse.[return].list(i).n_remito)
+                            asTransacciones(i).n_manifiesto = nvl(varResponse.[return].list(i).n_manifiesto)
+                            asTransacciones(i).n_lote = nvl(varResponse.[return].list(i).n_lote)
+                            asTransacciones(i).n_cai = nvl(varResponse.[return].list(i).n_cai)
+                            asTransacciones(i).n_cae = nvl(varResponse.[return].list(i).n_cae)
+                            asTransacciones(i).motivo_devolucion = nvl(varResponse.[return].list(i).motivo_devolucion)
+                            asTransacciones(i).clocalidad = nvl(varResponse.[return].list(i).localidad)
 
-                            asTransacciones(i).f_vto = nvl(varResponse.@return.list(i).f_vencimiento)
-                            If varResponse.@return.list(i).f_operacionSpecified Then
-                                asTransacciones(i).f_operacion = nvl(varResponse.@return.list(i).f_operacion)
+                            asTransacciones(i).f_vto = nvl(varResponse.[return].list(i).f_vencimiento)
+                            If varResponse.[return].list(i).f_operacionSpecified Then
+                                asTransacciones(i).f_operacion = nvl(varResponse.[return].list(i).f_operacion)
                             End If
 
-                            If varResponse.@return.list(i).f_transaccionSpecified Then
-                                asTransacciones(i).ftransaccion = nvl(varResponse.@return.list(i).f_transaccion)
+                            If varResponse.[return].list(i).f_transaccionSpecified Then
+                                asTransacciones(i).ftransaccion = nvl(varResponse.[return].list(i).f_transaccion)
                             End If
-                            asTransacciones(i).f_elaboracion = nvl(varResponse.@return.list(i).f_elaboracion)
+                            asTransacciones(i).f_elaboracion = nvl(varResponse.[return].list(i).f_elaboracion)
 
-                            If String.IsNullOrEmpty(varResponse.@return.list(i).en_transporte) Or varResponse.@return.list(i).en_transporte = "false" Or varResponse.@return.list(i).en_transporte = "falso" Then
+                            If String.IsNullOrEmpty(varResponse.[return].list(i).en_transporte) Or varResponse.[return].list(i).en_transporte = "false" Or varResponse.[return].list(i).en_transporte = "falso" Then
                                 asTransacciones(i).en_transporte = False
                             Else
                                 asTransacciones(i).en_transporte = True
                             End If
 
-                            asTransacciones(i).direccion = nvl(varResponse.@return.list(i).direccion)
-                            asTransacciones(i).gln_destino = nvl(varResponse.@return.list(i).d_agente_destino)
-                            asTransacciones(i).gln_informador = nvl(varResponse.@return.list(i).d_agente_informador)
-                            asTransacciones(i).gln_origen = nvl(varResponse.@return.list(i).d_agente_origen)
-                            asTransacciones(i).id_transaccion = varResponse.@return.list(i).id_transaccion.ToString
-                            asTransacciones(i).d_producto = nvl(varResponse.@return.list(i).d_producto)
-                            asTransacciones(i).id_tipotransaccion = nvl(varResponse.@return.list(i).d_tipo_transaccion)
-                            asTransacciones(i).d_evento = nvl(varResponse.@return.list(i).d_evento)
-                            asTransacciones(i).d_estado_transaccion = nvl(varResponse.@return.list(i).d_estado_transaccion)
-                            If varResponse.@return.list(i).id_transaccion_globalSpecified Then
-                                asTransacciones(i).idtransaccionglobal = varResponse.@return.list(i).id_transaccion_global
+                            asTransacciones(i).direccion = nvl(varResponse.[return].list(i).direccion)
+                            asTransacciones(i).gln_destino = nvl(varResponse.[return].list(i).d_agente_destino)
+                            asTransacciones(i).gln_informador = nvl(varResponse.[return].list(i).d_agente_informador)
+                            asTransacciones(i).gln_origen = nvl(varResponse.[return].list(i).d_agente_origen)
+                            asTransacciones(i).id_transaccion = varResponse.[return].list(i).id_transaccion.ToString
+                            asTransacciones(i).d_producto = nvl(varResponse.[return].list(i).d_producto)
+                            asTransacciones(i).id_tipotransaccion = nvl(varResponse.[return].list(i).d_tipo_transaccion)
+                            asTransacciones(i).d_evento = nvl(varResponse.[return].list(i).d_evento)
+                            asTransacciones(i).d_estado_transaccion = nvl(varResponse.[return].list(i).d_estado_transaccion)
+                            If varResponse.[return].list(i).id_transaccion_globalSpecified Then
+                                asTransacciones(i).idtransaccionglobal = varResponse.[return].list(i).id_transaccion_global
                             End If
                         Next
                     End If

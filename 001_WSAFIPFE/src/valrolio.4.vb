@@ -998,14 +998,14 @@ Partial Public Class valrolio
             request.Method = "POST"
             request.Accept = "application/json"
             Dim postReqWriter = New StreamWriter(request.GetRequestStream)
-            Dim datosjson As Dictionary(Of String, String)
-            datosjson = New Dictionary(Of String, String)
-            datosjson.Add("usernamme", xApiEnvio.telepromusuario)
-            datosjson.Add("password", xApiEnvio.teleprompassord)
+            Dim datoslogin As Dictionary(Of String, String)
+            datoslogin = New Dictionary(Of String, String)
+            datoslogin.Add("usernamme", xApiEnvio.telepromusuario)
+            datoslogin.Add("password", xApiEnvio.teleprompassord)
 
             Dim js As JavaScriptSerializer
             js = New JavaScriptSerializer()
-            Dim json As String = js.Serialize(datosjson)
+            Dim json As String = js.Serialize(datoslogin)
 
             ' The user and password are inserted unescaped between double quotes, so they must
             ' not contain a double quote or a backslash.

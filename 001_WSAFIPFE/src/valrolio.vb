@@ -91,7 +91,7 @@ Partial Public Class valrolio
 
     Private strarchivolicencia As String
 
-    Private oLicencia As SClicencia
+    Private oLicencia As Factura.SClicencia
 
     Friend resultadobuscarcuit As mdbuscarCUIT = Nothing
 
@@ -124,7 +124,7 @@ Partial Public Class valrolio
         End Get
     End Property
 
-    Friend ReadOnly Property Licencia As SClicencia
+    Friend ReadOnly Property Licencia As Factura.SClicencia
         Get
             Return oLicencia
         End Get

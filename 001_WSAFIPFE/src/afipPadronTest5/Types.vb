@@ -881,6 +881,8 @@ Namespace afipPadronTest5
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://a5.soap.ws.server.puc.sr/")>  _
     Partial Public Class datosMonotributo
         
+        Private actividadField() As actividad
+        
         Private actividadMonotributistaField As actividad
         
         Private categoriaMonotributoField As categoria
@@ -888,6 +890,16 @@ Namespace afipPadronTest5
         Private componenteDeSociedadField() As relacion
         
         Private impuestoField() As impuesto
+        
+        <System.Xml.Serialization.XmlElementAttribute("actividad", Form:=System.Xml.Schema.XmlSchemaForm.Unqualified, IsNullable:=true)>  _
+        Public Property actividad() As actividad()
+            Get
+                Return Me.actividadField
+            End Get
+            Set
+                Me.actividadField = value
+            End Set
+        End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
         Public Property actividadMonotributista() As actividad
