@@ -385,6 +385,7 @@ Partial Public Class Factura
                     p.Fedr = fedr
                     Dim pfar As afipTest.FEResponse
                     Dim feservicio = New afipTest.Service
+                    feservicio.Url = DireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
                         feservicio.Proxy = proxydatos()

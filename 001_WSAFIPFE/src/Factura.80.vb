@@ -367,8 +367,7 @@ Partial Public Class Factura
                             ws.Proxy = proxydatos()
                         End If
 
-                        ' No Url is assigned in this production branch, so the request goes to the
-                        ' Service's own address, not to f1DireccionServicioURL.
+                        ws.Url = Me.f1DireccionServicioURL
                         Dim serviceResponse As f1AFIPTest.FEActividadesResponse = ws.FEParamGetActividades(authRequest)
 
                         If serviceResponse.Errors Is Nothing Then
