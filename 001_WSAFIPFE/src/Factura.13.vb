@@ -543,7 +543,7 @@ Partial Public Class Factura
                     f1qrLeer = False
                 End If
             Else
-                strUltimoMensajeError = "No se pudo decodificar el texto " + ArchivoQRError
+                strUltimoMensajeError = "No se pudo decodificar el texto " + ArchivoQRError + strUltimoMensajeError
             End If
         End If
 

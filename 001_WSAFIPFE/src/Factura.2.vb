@@ -146,7 +146,7 @@ Partial Public Class Factura
             f1qr.nroCmp = Me.bRespuestaCbte_numero
             f1qr.importe = Me.bImp_total
             f1qr.moneda = Me.bImp_moneda_id
-            f1qr.ctz = Me.bImp_total
+            f1qr.ctz = Me.bImp_moneda_ctz
             If Me.fxCodigoTipoDocumentoNO Then
                 f1qr.tipoDocRec = 0
             Else

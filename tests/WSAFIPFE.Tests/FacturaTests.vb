@@ -106,4 +106,40 @@ Public Class FacturaTests
         Assert.Equal(10016, CInt(s.Fe.F1RespuestaDetalleObservacionCode))
     End Sub
 
+    <Fact>
+    Public Sub f1qrGenerar_TrasElCAE_GuardaElQRDelComprobanteAutorizado()
+        Assert.True(s.TicketObtenido, s.Fe.UltimoMensajeError)
+        Dim archivo As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".bmp")
+        CargarFactura(s.Fe.F1CompUltimoAutorizado(3, 6) + 1)
+        s.Fe.F1DetalleQRArchivo = archivo
+
+        Assert.True(s.Fe.F1CAESolicitar(), s.Fe.UltimoMensajeError)
+        Assert.True(s.Fe.f1qrGenerar(0), s.Fe.ArchivoQRError)
+        Assert.True(File.Exists(archivo))
+        Assert.Contains("""codAut"":" & s.Fe.F1RespuestaDetalleCae & "}", s.Fe.f1qrTexto)
+    End Sub
+
+    <Fact>
+    Public Sub f1GuardarTicketAcceso_SeRestauraEnOtraSesionYSirve()
+        Assert.True(s.TicketObtenido, s.Fe.UltimoMensajeError)
+        Dim fe As New Factura
+        fe.iniciar(Factura.modoFiscal.Test, Cuit, s.Certificado, "")
+
+        Assert.True(fe.f1RestaurarTicketAcceso(s.Fe.f1GuardarTicketAcceso()), fe.UltimoMensajeError)
+        Assert.Equal(s.Fe.f1token, fe.f1token)
+        Assert.Equal(s.Fe.f1TicketHoraVencimiento, fe.f1TicketHoraVencimiento)
+        Assert.Equal(s.Fe.F1CompUltimoAutorizado(3, 6), fe.F1CompUltimoAutorizado(3, 6))
+        Assert.Equal(0, fe.UltimoNumeroError)
+    End Sub
+
+    <Fact>
+    Public Sub f1RestaurarTicketAcceso_TextoQueNoEsTicket_DaError()
+        Dim fe As New Factura
+        fe.iniciar(Factura.modoFiscal.Test, Cuit, "", "")
+
+        Assert.False(fe.f1RestaurarTicketAcceso("no es un ticket"))
+        Assert.Equal(1, fe.UltimoNumeroError)
+        Assert.False(fe.f1TicketValido)
+    End Sub
+
 End Class
