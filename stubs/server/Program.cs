@@ -1,6 +1,7 @@
 // Stand-in for the tax authority's homologation servers (wsaahomo, wswhomo and the other
 // homologation host names mapped to 127.0.0.1 by stubs/start): one Kestrel process that answers
-// the login service WSAA and the electronic invoice service wsfev1 over https and http.
+// the login service WSAA, the electronic invoice service wsfev1 and every IStandInService of this
+// project over https and http.
 // Options: --cert and --key (PEM server certificate), --data (folder with wsaa.json and
 // wsfev1.json), --bind (address, default 127.0.0.1), --https-port (443), --http-port (80).
 using System.Net;
@@ -24,4 +25,10 @@ var app = builder.Build();
 app.MapGet("/", () => "stand-in up\n");
 app.MapPost("/ws/services/LoginCms", (HttpRequest req) => Wsaa.Handle(req, data));
 app.MapPost("/wsfev1/service.asmx", (HttpRequest req) => Wsfev1.Handle(req, data));
+foreach (var t in typeof(IStandInService).Assembly.GetTypes().Where(t => t.IsClass && typeof(IStandInService).IsAssignableFrom(t)))
+{
+    var service = (IStandInService)Activator.CreateInstance(t)!;
+    foreach (var path in service.Paths)
+        app.MapPost(path, (HttpRequest req) => service.Handle(req, data));
+}
 app.Run();

@@ -6,28 +6,13 @@ Imports WSAFIPFE
 Public Class FacturaTests
     Implements IClassFixture(Of FacturaTests.Sesion)
 
-    Public Const Cuit As String = "20123456786"
+    Public Const Cuit As String = Certificados.Cuit
 
     ' One session a run: the login service gives one ticket per certificate and service.
     Public Class Sesion
-        Public ReadOnly Fe As New Factura
-        Public ReadOnly Certificado As String
-        Public ReadOnly TicketObtenido As Boolean
-
-        Public Sub New()
-            Dim raiz As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-            Do Until File.Exists(Path.Combine(raiz.FullName, "stubs", "mkcert"))
-                raiz = raiz.Parent
-            Loop
-            Dim carpeta As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
-            Dim p As Process = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(raiz.FullName, "stubs", "mkcert") & """ " & Cuit & " """ & carpeta & """ test") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Certificado = p.StandardOutput.ReadToEnd().Trim()
-            p.WaitForExit()
-
-            Fe.iniciar(Factura.modoFiscal.Test, Cuit, Certificado, "")
-            Fe.ArchivoCertificadoPassword = "test"
-            TicketObtenido = Fe.f1ObtenerTicketAcceso()
-        End Sub
+        Public ReadOnly Fe As Factura = Certificados.FacturaEnTest()
+        Public ReadOnly Certificado As String = Fe.RutaArchivoCertificado
+        Public ReadOnly TicketObtenido As Boolean = Fe.f1ObtenerTicketAcceso()
     End Class
 
     Private ReadOnly s As Sesion
