@@ -461,7 +461,7 @@ Partial Public Class Factura
 
         End If
 
-        bf1TicketValido = rpRestaurarTicketAcceso
+        brpTicketValido = rpRestaurarTicketAcceso
         Return rpRestaurarTicketAcceso
 
     End Function
