@@ -592,8 +592,10 @@ Public Partial Class Factura
 
         bRes = True
 
-        ' Only the production answer is cleared before each call.
+        ' Both answers are cleared before each call, so that a failed lookup leaves no earlier
+        ' taxpayer's answer for p52VerificarImpuesto to read.
         xp52Respuesta = Nothing
+        xp52RespuestaTest = Nothing
 
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0

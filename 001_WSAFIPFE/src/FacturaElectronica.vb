@@ -21,31 +21,30 @@ Partial Public Class Factura
 #Region "Padron A13 para obtener datos de persona"
     
     ''' <summary>
-    ''' Looks up one person in the registry. In test mode the reply goes to xp5RespuestaTest, and in
-    ''' live mode to xp13Respuesta. It returns False only when the call or the ID conversion throws;
-    ''' the message goes to strUltimoMensajeError with code 6.
+    ''' Looks up one person in the registry A13; the reply goes to xp13Respuesta in both modes. It
+    ''' returns False only when the call or the ID conversion throws; the message goes to
+    ''' strUltimoMensajeError with code 6.
     ''' </summary>
     Public Function p13GetPersona(cid As String) As Boolean
         Dim bRetorno = True
-        ' Both replies are cleared first, so a caller never reads a result left over from an
-        ' earlier lookup. After the call, at most one of them is set.
+        ' The reply is cleared first, so a caller never reads a result left over from an earlier
+        ' lookup.
         xp13Respuesta = Nothing
-        xp5RespuestaTest = Nothing
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        ' Test mode skips the ticket and licence checks and always calls the A5 test service. In
+        ' Test mode skips the ticket and licence checks and calls the A13 test address. In
         ' live mode, if the ticket or licence is not valid, no call is made and True is still
-        ' returned with both replies left as Nothing. Callers must check the reply as well as the
+        ' returned with the reply left as Nothing. Callers must check the reply as well as the
         ' return value.
         If Modo = modoFiscal.Test Then
             'test
             Dim ArchivoXML As String
             Dim idpersona As Long
-            Dim resultado1 As afipPadronTest5.personaReturn
+            Dim resultado1 As WSPADRON13.personaReturn
             If bRetorno Then
                 Try
 
-                    Dim wsFE1 As New afipPadronTest5.PersonaServiceA5
+                    Dim wsFE1 As New WSPADRON13.PersonaServiceA13
                     If ProxyUserName <> "" Then
                         wsFE1.Proxy = proxydatos()
                     End If
@@ -53,18 +52,18 @@ Partial Public Class Factura
                     ' non-numeric text throws and ends in error 6.
                     If cid.Trim = "" Then cid = "0"
                     idpersona = CLng(cid)
-                    wsFE1.Url = p5DireccionServicioURLTest
+                    wsFE1.Url = p13DireccionServicioURLTest
                     ' cuit is converted on every call, so a non-numeric cuit fails the same way as
                     ' a bad ID.
                     resultado1 = wsFE1.getPersona(p1token, p1sign, CLng(cuit), idpersona)
                     ' The reply is stored before the XML file is written, so a failed save never
                     ' loses it.
-                    xp5RespuestaTest = resultado1
+                    xp13Respuesta = resultado1
                     ArchivoXML = ArchivoXMLRecibido
                     If ArchivoXML <> "" Then
                         Try
                             Dim strWriter As System.IO.StreamWriter
-                            Dim x As New System.Xml.Serialization.XmlSerializer(GetType(afipPadronTest5.personaReturn))
+                            Dim x As New System.Xml.Serialization.XmlSerializer(GetType(WSPADRON13.personaReturn))
                             ' StreamWriter replaces any existing file at this path, so each call
                             ' keeps only the latest reply.
                             strWriter = New System.IO.StreamWriter(ArchivoXML)
@@ -97,8 +96,7 @@ Partial Public Class Factura
                 If cid.Trim = "" Then cid = "0"
                 idpersona = CLng(cid)
                 wsFE1.Url = p13DireccionServicioURL
-                ' This is the same call as the test branch, but it goes to p13DireccionServicioURL
-                ' and uses the A13 service types.
+                ' This is the same call as the test branch, but it goes to p13DireccionServicioURL.
                 resultado1 = wsFE1.getPersona(p1token, p1sign, CLng(cuit), idpersona)
                 xp13Respuesta = resultado1
                 ArchivoXML = ArchivoXMLRecibido
@@ -123,7 +121,7 @@ Partial Public Class Factura
     End Function
     ''' <summary>
     ''' Fetches a parameter collection by name into xp100RespuestaTest or xp100Respuesta. The
-    ''' ticket, licence, blank-ID and error rules are the same as in p13GetPersona.
+    ''' ticket, licence, blank-name and error rules are the same as in p13GetPersona.
     ''' </summary>
     Public Function p100GetPersona(cid As String) As Boolean
         Dim bRetorno = True
@@ -144,11 +142,8 @@ Partial Public Class Factura
                         wsFE1.Proxy = proxydatos()
                     End If
                     If cid.Trim = "" Then cid = "0"
-                    ' The converted number is not sent; cid itself goes to
-                    ' getParameterCollectionByName. CLng still runs, so a non-numeric cid raises
-                    ' here and ends in error 6.
-                    idpersona = CLng(cid)
-                    wsFE1.Url = p5DireccionServicioURLTest
+                    ' cid is the collection name, sent as it is to getParameterCollectionByName.
+                    wsFE1.Url = cp100DireccionServicioTestURL
                     resultado100 = wsFE1.getParameterCollectionByName(p1token, p1sign, CLng(cuit), cid)
                     xp100RespuestaTest = resultado100
                     ArchivoXML = ArchivoXMLRecibido
@@ -181,7 +176,6 @@ Partial Public Class Factura
                     wsFE1.Proxy = proxydatos()
                 End If
                 If cid.Trim = "" Then cid = "0"
-                idpersona = CLng(cid)
                 wsFE1.Url = p100DireccionServicioURL
                 ' Live mode points the A100 client at p100DireccionServicioURL before the call.
                 resultado100 = wsFE1.getParameterCollectionByName(p1token, p1sign, CLng(cuit), cid)
