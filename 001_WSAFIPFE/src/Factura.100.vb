@@ -410,7 +410,7 @@ Partial Public Class Factura
                     End If
                     Try
 
-                        miResultadoService3.informarCAEANoUtilizado(objAuth, lngAutorizadoHasta3, miFecha, miResultadoError3, miResultadoEvents3)
+                        miResultado2 = miResultadoService3.informarCAEANoUtilizado(objAuth, lngAutorizadoHasta3, miFecha, miResultadoError3, miResultadoEvents3)
                         ' The emission date comes back through the out parameter. It is copied
                         ' before the response file and error handling, so it is set even when the
                         ' result is R.
@@ -546,7 +546,7 @@ Partial Public Class Factura
                     miResultadoService3.Url = fxDireccionServicioURL
                     Try
 
-                        miResultadoService3.informarCAEANoUtilizado(objAuth2, lngAutorizadoHasta3, miFecha, miResultadoError3, miResultadoEvents3)
+                        miResultado2 = miResultadoService3.informarCAEANoUtilizado(objAuth2, lngAutorizadoHasta3, miFecha, miResultadoError3, miResultadoEvents3)
                         ' The emission date comes back through the out parameter. It is copied
                         ' before the response file and error handling, so it is set even when the
                         ' result is R.

@@ -334,7 +334,7 @@ Partial Public Class Factura
 
 
                         Else
-                            ReDim xccRespuesta.observaciones(cmpr.Observaciones.Length)
+                            ReDim xccRespuesta.observaciones(cmpr.Observaciones.Length - 1)
 
                             For i = 0 To cmpr.Observaciones.Length - 1
                                 xccRespuesta.observaciones(i).code = cmpr.Observaciones(i).Code
@@ -460,7 +460,7 @@ Partial Public Class Factura
 
 
                         Else
-                            ReDim xccRespuesta.observaciones(cmpr.Observaciones.Length)
+                            ReDim xccRespuesta.observaciones(cmpr.Observaciones.Length - 1)
 
                             For i = 0 To cmpr.Observaciones.Length - 1
                                 xccRespuesta.observaciones(i).code = cmpr.Observaciones(i).Code

@@ -953,7 +953,7 @@ Partial Public Class Factura
     Private ifxCodigoTipoComprobante As Integer
     Private ifxCodigoTipoDocumento As Integer
     Private ifxCotizacionMoneda As Double
-    Private strCanMisMonExt As String
+    Private strCanMisMonExt As String = ""
     ''' <summary>
     ''' These fx dates are typed Date, while the b, s and x dates above are kept as strings. Values
     ''' moving between the two need explicit conversion.

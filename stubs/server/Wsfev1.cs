@@ -226,6 +226,15 @@ public static class Wsfev1
         }
     }
 
+    /// <summary>The FECompConsultar record (ResultGet) of the voucher this CUIT had issued with that
+    /// point of sale, type and number, for the invoice check stand-in.</summary>
+    internal static XElement? Find(long cuit, int pto, int tipo, long nro)
+    {
+        lock (Gate)
+            return Issued.TryGetValue((cuit, pto, tipo), out var docs)
+                && docs.FirstOrDefault(x => x.Desde <= nro && nro <= x.Hasta) is { } d ? new XElement(d.Consulta) : null;
+    }
+
     static XElement? FindCaea(long cuit, string code) =>
         Caeas.Where(c => c.Key.Cuit == cuit && Soap.Text(c.Value, "CAEA") == code).Select(c => c.Value).FirstOrDefault();
 
