@@ -92,7 +92,7 @@ Partial Public Class Factura
                             ' SEGErr.ErrCode is 0. Either condition alone yields False with
                             ' the header fields still holding earlier values.
                             If FEResultGet.SEGErr.ErrCode = 0 Then
-                                sNro_doc = FEResultGet.SEGResultGet.Cbte_nro.ToString
+                                sNro_doc = FEResultGet.SEGResultGet.Nro_doc.ToString
                                 sFecha_cbte = FEResultGet.SEGResultGet.Fecha_cbte_orig
                                 sFecha_cbte_orig = FEResultGet.SEGResultGet.Fecha_cbte_orig
                                 sFecha_cbte_cae = FEResultGet.SEGResultGet.Fecha_cbte_cae
@@ -216,7 +216,7 @@ Partial Public Class Factura
                         strsRespuestaCAE = ""
                         If Not FEResultGet.SEGResultGet Is Nothing Then
                             If FEResultGet.SEGErr.ErrCode = 0 Then
-                                sNro_doc = FEResultGet.SEGResultGet.Cbte_nro.ToString
+                                sNro_doc = FEResultGet.SEGResultGet.Nro_doc.ToString
                                 sFecha_cbte = FEResultGet.SEGResultGet.Fecha_cbte_orig
                                 sFecha_cbte_orig = FEResultGet.SEGResultGet.Fecha_cbte_orig
                                 sFecha_cbte_cae = FEResultGet.SEGResultGet.Fecha_cbte_cae

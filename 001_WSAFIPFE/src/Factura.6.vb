@@ -1370,7 +1370,7 @@ Partial Public Class Factura
     Public ReadOnly Property bTipoIvaVig_hasta() As String
         Get
             If (IndiceItem >= 0) And (IndiceItem <= bTipoIvaItemCantidad - 1) Then
-                Return aBMoneda(IndiceItem).Vig_hasta
+                Return abTipoIva(IndiceItem).Vig_hasta
             Else
                 Return ""
             End If
@@ -1411,7 +1411,7 @@ Partial Public Class Factura
     Public ReadOnly Property sTipoIvaVig_hasta() As String
         Get
             If (IndiceItem >= 0) And (IndiceItem <= sTipoIvaItemCantidad - 1) Then
-                Return aSMoneda(IndiceItem).Vig_hasta
+                Return asTipoIva(IndiceItem).Vig_hasta
             Else
                 Return ""
             End If

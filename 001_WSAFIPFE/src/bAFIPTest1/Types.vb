@@ -73,8 +73,6 @@ Namespace bAFIPTest1
         Public Property Imp_internos As Double
         Public Property Imp_moneda_Id As String
         Public Property Imp_moneda_ctz As Double
-        <System.Xml.Serialization.XmlIgnore()>
-        Public Property Imp_moneda_ctzSpecified As Boolean
         Public Property Fecha_cbte As String
         Public Property Fecha_vto_pago As String
         Public Property Items As Item()
@@ -82,8 +80,6 @@ Namespace bAFIPTest1
         Public Property Opcionales As Opcional()
         Public Property CanMisMonExt As String
         Public Property CondicionIVAReceptorId As Integer
-        <System.Xml.Serialization.XmlIgnore()>
-        Public Property CondicionIVAReceptorIdSpecified As Boolean
     End Class
 
     <System.Serializable(),
