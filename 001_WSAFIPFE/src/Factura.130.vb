@@ -1391,7 +1391,7 @@ Partial Public Class Factura
             ' The poultry settlement replies are kept in xlspRespuestaLiquidacionAvicola for test
             ' mode and xlspRespuestaLiquidacionRealAvicola otherwise, separate from the livestock
             ' settlement fields.
-            Case "lspGenerarLiquidacionAvicola".ToUpper, "lspGenerarAjusteAvicola".ToUpper, "lspconsultarLiquidacionPorNroComprobante".ToUpper
+            Case "lspGenerarLiquidacionAvicola".ToUpper, "lspGenerarAjusteAvicola".ToUpper, "lspconsultarLiquidacionPorNroComprobanteAvicola".ToUpper
 
                 If Modo = modoFiscal.Test Then
                     Try

@@ -527,8 +527,7 @@ Partial Public Class Factura
         Dim bSuccess As Boolean
 
         bSuccess = True
-        ' The lsp query resets the same error counter the lum queries use.
-        lumErrorItemCantidad = 0
+        lspErrorItemCantidad = 0
         xlspRespuestaLiquidacion = Nothing
 
 

@@ -14,7 +14,7 @@ Partial Public Class Factura
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
         Dim Resultado As Boolean = True
-        lumErrorItemCantidad = 0
+        lspErrorItemCantidad = 0
 
         ' Only the Test-mode fields are cleared here. xlspRespuestaLiquidacionRealAvicola keeps
         ' its earlier value until a production call assigns it.

@@ -689,11 +689,11 @@ Namespace lumAFIP
         
         Private resultadoField As String
         
-        Private porcentajeField As Single
+        Private porcentajeField As Decimal
         
         Private porcentajeFieldSpecified As Boolean
         
-        Private importeField As Double
+        Private importeField As Decimal
         
         Private importeFieldSpecified As Boolean
         
@@ -728,7 +728,7 @@ Namespace lumAFIP
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property porcentaje() As Single
+        Public Property porcentaje() As Decimal
             Get
                 Return Me.porcentajeField
             End Get
@@ -748,7 +748,7 @@ Namespace lumAFIP
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property importe() As Double
+        Public Property importe() As Decimal
             Get
                 Return Me.importeField
             End Get
@@ -778,24 +778,24 @@ Namespace lumAFIP
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://serviciosjava.afip.gob.ar/wslum/")>  _
     Public Class ConceptosBasicosMercadoSolicitud
         
-        Private kgProduccionGBField As Double
+        Private kgProduccionGBField As Decimal
         
         Private kgProduccionGBFieldSpecified As Boolean
         
-        Private precioPorKgProduccionGBField As Double
+        Private precioPorKgProduccionGBField As Decimal
         
         Private precioPorKgProduccionGBFieldSpecified As Boolean
         
-        Private kgProduccionPRField As Double
+        Private kgProduccionPRField As Decimal
         
         Private kgProduccionPRFieldSpecified As Boolean
         
-        Private precioPorKgProduccionPRField As Double
+        Private precioPorKgProduccionPRField As Decimal
         
         Private precioPorKgProduccionPRFieldSpecified As Boolean
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property kgProduccionGB() As Double
+        Public Property kgProduccionGB() As Decimal
             Get
                 Return Me.kgProduccionGBField
             End Get
@@ -815,7 +815,7 @@ Namespace lumAFIP
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property precioPorKgProduccionGB() As Double
+        Public Property precioPorKgProduccionGB() As Decimal
             Get
                 Return Me.precioPorKgProduccionGBField
             End Get
@@ -835,7 +835,7 @@ Namespace lumAFIP
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property kgProduccionPR() As Double
+        Public Property kgProduccionPR() As Decimal
             Get
                 Return Me.kgProduccionPRField
             End Get
@@ -855,7 +855,7 @@ Namespace lumAFIP
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property precioPorKgProduccionPR() As Double
+        Public Property precioPorKgProduccionPR() As Decimal
             Get
                 Return Me.precioPorKgProduccionPRField
             End Get
@@ -893,11 +893,11 @@ Namespace lumAFIP
         
         Private litrosDecomisadosFieldSpecified As Boolean
         
-        Private kgGrasaField As Double
+        Private kgGrasaField As Decimal
         
         Private kgGrasaFieldSpecified As Boolean
         
-        Private kgProteinaField As Double
+        Private kgProteinaField As Decimal
         
         Private kgProteinaFieldSpecified As Boolean
         
@@ -942,7 +942,7 @@ Namespace lumAFIP
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property kgGrasa() As Double
+        Public Property kgGrasa() As Decimal
             Get
                 Return Me.kgGrasaField
             End Get
@@ -962,7 +962,7 @@ Namespace lumAFIP
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property kgProteina() As Double
+        Public Property kgProteina() As Decimal
             Get
                 Return Me.kgProteinaField
             End Get
@@ -996,15 +996,15 @@ Namespace lumAFIP
         
         Private detalleField As String
         
-        Private baseImponibleField As Double
+        Private baseImponibleField As Decimal
         
         Private baseImponibleFieldSpecified As Boolean
         
-        Private alicuotaField As Single
+        Private alicuotaField As Decimal
         
         Private alicuotaFieldSpecified As Boolean
         
-        Private importeField As Double
+        Private importeField As Decimal
         
         Private importeFieldSpecified As Boolean
         
@@ -1029,7 +1029,7 @@ Namespace lumAFIP
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property baseImponible() As Double
+        Public Property baseImponible() As Decimal
             Get
                 Return Me.baseImponibleField
             End Get
@@ -1049,7 +1049,7 @@ Namespace lumAFIP
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property alicuota() As Single
+        Public Property alicuota() As Decimal
             Get
                 Return Me.alicuotaField
             End Get
@@ -1069,7 +1069,7 @@ Namespace lumAFIP
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property importe() As Double
+        Public Property importe() As Decimal
             Get
                 Return Me.importeField
             End Get

@@ -414,11 +414,11 @@ Namespace lumAFIPTest
         
         Private litrosDecomisadosFieldSpecified As Boolean
         
-        Private kgGrasaField As Double
+        Private kgGrasaField As Decimal
         
         Private kgGrasaFieldSpecified As Boolean
         
-        Private kgProteinaField As Double
+        Private kgProteinaField As Decimal
         
         Private kgProteinaFieldSpecified As Boolean
         
@@ -463,7 +463,7 @@ Namespace lumAFIPTest
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property kgGrasa() As Double
+        Public Property kgGrasa() As Decimal
             Get
                 Return Me.kgGrasaField
             End Get
@@ -483,7 +483,7 @@ Namespace lumAFIPTest
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property kgProteina() As Double
+        Public Property kgProteina() As Decimal
             Get
                 Return Me.kgProteinaField
             End Get
@@ -519,11 +519,11 @@ Namespace lumAFIPTest
         
         Private resultadoField As String
         
-        Private porcentajeField As Single
+        Private porcentajeField As Decimal
         
         Private porcentajeFieldSpecified As Boolean
         
-        Private importeField As Double
+        Private importeField As Decimal
         
         Private importeFieldSpecified As Boolean
         
@@ -558,7 +558,7 @@ Namespace lumAFIPTest
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property porcentaje() As Single
+        Public Property porcentaje() As Decimal
             Get
                 Return Me.porcentajeField
             End Get
@@ -578,7 +578,7 @@ Namespace lumAFIPTest
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property importe() As Double
+        Public Property importe() As Decimal
             Get
                 Return Me.importeField
             End Get
@@ -608,24 +608,24 @@ Namespace lumAFIPTest
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://serviciosjava.afip.gob.ar/wslum/")>  _
     Public Class ConceptosBasicosMercadoSolicitud
         
-        Private kgProduccionGBField As Double
+        Private kgProduccionGBField As Decimal
         
         Private kgProduccionGBFieldSpecified As Boolean
         
-        Private precioPorKgProduccionGBField As Double
+        Private precioPorKgProduccionGBField As Decimal
         
         Private precioPorKgProduccionGBFieldSpecified As Boolean
         
-        Private kgProduccionPRField As Double
+        Private kgProduccionPRField As Decimal
         
         Private kgProduccionPRFieldSpecified As Boolean
         
-        Private precioPorKgProduccionPRField As Double
+        Private precioPorKgProduccionPRField As Decimal
         
         Private precioPorKgProduccionPRFieldSpecified As Boolean
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property kgProduccionGB() As Double
+        Public Property kgProduccionGB() As Decimal
             Get
                 Return Me.kgProduccionGBField
             End Get
@@ -645,7 +645,7 @@ Namespace lumAFIPTest
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property precioPorKgProduccionGB() As Double
+        Public Property precioPorKgProduccionGB() As Decimal
             Get
                 Return Me.precioPorKgProduccionGBField
             End Get
@@ -665,7 +665,7 @@ Namespace lumAFIPTest
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property kgProduccionPR() As Double
+        Public Property kgProduccionPR() As Decimal
             Get
                 Return Me.kgProduccionPRField
             End Get
@@ -685,7 +685,7 @@ Namespace lumAFIPTest
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property precioPorKgProduccionPR() As Double
+        Public Property precioPorKgProduccionPR() As Decimal
             Get
                 Return Me.precioPorKgProduccionPRField
             End Get
@@ -814,15 +814,15 @@ Namespace lumAFIPTest
         
         Private detalleField As String
         
-        Private baseImponibleField As Double
+        Private baseImponibleField As Decimal
         
         Private baseImponibleFieldSpecified As Boolean
         
-        Private alicuotaField As Single
+        Private alicuotaField As Decimal
         
         Private alicuotaFieldSpecified As Boolean
         
-        Private importeField As Double
+        Private importeField As Decimal
         
         Private importeFieldSpecified As Boolean
         
@@ -847,7 +847,7 @@ Namespace lumAFIPTest
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property baseImponible() As Double
+        Public Property baseImponible() As Decimal
             Get
                 Return Me.baseImponibleField
             End Get
@@ -867,7 +867,7 @@ Namespace lumAFIPTest
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property alicuota() As Single
+        Public Property alicuota() As Decimal
             Get
                 Return Me.alicuotaField
             End Get
@@ -887,7 +887,7 @@ Namespace lumAFIPTest
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Form:=System.Xml.Schema.XmlSchemaForm.Unqualified)>  _
-        Public Property importe() As Double
+        Public Property importe() As Decimal
             Get
                 Return Me.importeField
             End Get
