@@ -53,6 +53,7 @@ Partial Public Class Factura
                         End If
 
                         _ultrequest.cae = cCae
+                        _ultrequest.cuit_emisor = cCuit
                         _ultrequest.cbt_nro = iNumero
                         _ultrequest.fecha_cbte = cFecha
                         _ultrequest.imp_total = mTotal
@@ -107,6 +108,7 @@ Partial Public Class Factura
                         If TimeOut <> 0 Then objService.Timeout = Me.TimeOut
 
                         _ultrequest.cae = cCae
+                        _ultrequest.cuit_emisor = cCuit
                         _ultrequest.cbt_nro = iNumero
                         _ultrequest.fecha_cbte = cFecha
                         _ultrequest.imp_total = mTotal
@@ -125,6 +127,8 @@ Partial Public Class Factura
                     End Try
                 End If
             End If
+        Else
+            bResultadoGral = False
         End If
         FEConsultaCAERequest = bResultadoGral
     End Function

@@ -101,6 +101,7 @@ Partial Public Class Factura
                     oFR.Incoterms = xIncoTerms
                     oFR.Incoterms_Ds = xIncoTerms_ds
                     oFR.Moneda_ctz = xMoneda_ctz
+                    oFR.Moneda_ctzSpecified = (xMoneda_ctz <> 0)
                     oFR.Moneda_Id = xMoneda_id
                     oFR.CanMisMonExt = xCanMisMonExt
                     oFR.Obs = xObs

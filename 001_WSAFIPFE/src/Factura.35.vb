@@ -100,6 +100,7 @@ Partial Public Class Factura
                     clsFexReqT.Incoterms = xIncoTerms                   'Incoterms, palabra sujeta a Texto "CIF"
                     clsFexReqT.Incoterms_Ds = xIncoTerms_ds             'Incoterms, descripcion proporcionada por el exportador Texto "Cost Insurance and Freight"
                     clsFexReqT.Moneda_ctz = xMoneda_ctz                 'Cotización en pesos (Validada por el Asiste de validación de Factura)
+                    clsFexReqT.Moneda_ctzSpecified = (xMoneda_ctz <> 0)
                     clsFexReqT.Moneda_Id = xMoneda_id                   'identificador de la moneda    identificador de 3 caracteres
 
                     clsFexReqT.CanMisMonExt = xCanMisMonExt              'Cadena "N" indica moneda original extranjera 
