@@ -19,8 +19,7 @@ Partial Public Class Factura
 
 ''' <summary>
 ''' Returns True when the service answered, even if the answer carries format errors. Those errors
-''' are loaded through fecCargarErrores2 instead of failing the call. The CUIT queried is taken from
-''' the strCuit field, not from the parameter.
+''' are loaded through fecCargarErrores2 instead of failing the call.
 ''' </summary>
 Public Function fecconsultarObligadoRecepcion(ByVal cCuit As String) As Boolean
 
@@ -38,13 +37,12 @@ Public Function fecconsultarObligadoRecepcion(ByVal cCuit As String) As Boolean
         
         mBar = 0
 
-        ' This rewrites the field itself, so an empty CUIT stays "0" for every later call.
-        If strCuit = "" Then
-            strCuit = "0"
+        If cCuit = "" Then
+            cCuit = "0"
         End If
         ' Implicit string-to-Long conversion, e.g. "20123456789" becomes 20123456789. It runs
         ' outside any Try, so a non-numeric CUIT throws straight to the caller.
-        lcuit = strCuit
+        lcuit = cCuit
 
         If Modo = modoFiscal.Test Then
             Dim xAuth As New WSAFIPFEC.FECTest.AuthRequestType
@@ -289,7 +287,7 @@ Public Function fecconsultarFacturasAgtDptoCltv(ByVal cId As String, ByVal cDesd
         
         mBar = 0
 
-        ' The field is normalised here as in fecconsultarObligadoRecepcion, so an empty CUIT stays
+        ' The field is normalised here, so an empty CUIT stays
         ' "0" afterwards.
         If strCuit = "" Then
             strCuit = "0"

@@ -1,0 +1,173 @@
+Imports WSAFIPFE
+
+' Electronic waybill (wscpe, first generation, truck) through the real Factura class against the
+' stand-in: authorize, query, confirm arrival, divert, annul and the province list.
+Public Class FacturaCpeTests
+    Implements IClassFixture(Of FacturaCpeTests.Sesion)
+
+    Public Const Cuit As String = Certificados.Cuit
+    Private Const Sucursal As Integer = 1
+    Private Const Automotor As Integer = 74
+
+    ' One session a run: the login service gives one ticket per certificate and service.
+    Public Class Sesion
+        Public ReadOnly Fe As Factura = Certificados.FacturaEnTest()
+        Public ReadOnly TicketObtenido As Boolean = Fe.cpeObtenerTicketAcceso()
+    End Class
+
+    Private ReadOnly fe As Factura
+
+    Public Sub New(sesion As Sesion)
+        Assert.True(sesion.TicketObtenido, sesion.Fe.UltimoMensajeError)
+        fe = sesion.Fe
+    End Sub
+
+    Private Sub Cargar(cTexto As String, cValor As String, Optional nIndice As Integer = 0)
+        Assert.True(fe.CPECargarPropiedad("cpeAutorizar", cTexto, cValor, nIndice), fe.UltimoMensajeError)
+    End Sub
+
+    ' A truck waybill from Santa Fe, with this CUIT as destination and addressee; the next
+    ' order number unless one is given.
+    Private Function Autorizar(Optional nroOrden As Long = 0) As Boolean
+        If nroOrden = 0 Then nroOrden = CLng(fe.cpeconsultarUltNroOrdenS(Automotor, Sucursal.ToString())) + 1
+        Cargar("LIMPIAR", "")
+        Cargar("cabecera.tipoCP", Automotor.ToString())
+        Cargar("cabecera.cuitSolicitante", Cuit)
+        Cargar("cabecera.sucursal", Sucursal.ToString())
+        Cargar("cabecera.nroOrden", nroOrden.ToString())
+        Cargar("origen.operador.codProvincia", "12")
+        Cargar("origen.operador.codLocalidad", "5544")
+        Cargar("origen.operador.planta", "1938")
+        Cargar("correspondeRetiroProductor", "F")
+        Cargar("esSolicitanteCampo", "F")
+        Cargar("datosCarga.codGrano", "23")
+        Cargar("datosCarga.cosecha", "2425")
+        Cargar("datosCarga.pesoBruto", "30000")
+        Cargar("datosCarga.pesoTara", "10000")
+        Cargar("destino.cuit", Cuit)
+        Cargar("destino.codProvincia", "12")
+        Cargar("destino.codLocalidad", "3058")
+        Cargar("destino.planta", "1")
+        Cargar("destino.esDestinoCampo", "F")
+        Cargar("destinatario.cuit", Cuit)
+        Cargar("transporte.cuitTransportista", "20333333334")
+        Cargar("transporte.dominio", "AB123CD", 0)
+        Cargar("transporte.dominio", "AC456DE", 1)
+        Cargar("transporte.fechaHoraPartida", Date.Now.AddHours(1).ToString("yyyyMMddHHmmss"))
+        Cargar("transporte.kmRecorrer", "250")
+        Cargar("transporte.cuitChofer", "20333333334")
+        Cargar("transporte.mercaderiaFumigada", "F")
+        Return fe.cpeAutorizar()
+    End Function
+
+    Private Sub CargarCartaPorte(cMetodo As String, nroOrden As String)
+        Assert.True(fe.CPECargarPropiedad(cMetodo, "LIMPIAR", "", 0))
+        Assert.True(fe.CPECargarPropiedad(cMetodo, "cartaPorte.tipoCPE", Automotor.ToString(), 0), fe.UltimoMensajeError)
+        Assert.True(fe.CPECargarPropiedad(cMetodo, "cartaPorte.sucursal", Sucursal.ToString(), 0), fe.UltimoMensajeError)
+        Assert.True(fe.CPECargarPropiedad(cMetodo, "cartaPorte.nroOrden", nroOrden, 0), fe.UltimoMensajeError)
+    End Sub
+
+    Private Function PrimerError() As String
+        fe.IndiceItem = 0
+        Return fe.cpeErrorCodigo
+    End Function
+
+    <Fact>
+    Public Sub cpeAutorizar_ConsultarYConfirmarArribo_LaCartaDePortePasaDeActivaAConfirmada()
+        Assert.True(Autorizar(), fe.UltimoMensajeError)
+        Assert.Equal(0, fe.cpeErrorItemCantidad)
+        Dim ctg As String = fe.CPELeerPropiedad("cpeAutorizar", "cabecera.nroCTG", "", 0, 0)
+        Dim nroOrden As String = fe.CPELeerPropiedad("cpeAutorizar", "cabecera.nroOrden", "", 0, 0)
+        Assert.Matches("^\d{11}$", ctg)
+        Assert.Equal("AC", fe.CPELeerPropiedad("cpeAutorizar", "cabecera.estado", "", 0, 0))
+        Assert.Equal(nroOrden, fe.cpeconsultarUltNroOrdenS(Automotor, Sucursal.ToString()))
+
+        Assert.True(fe.cpeConsultarPorCTG(Cuit, ctg), fe.UltimoMensajeError)
+        Assert.Equal("AC", fe.CPELeerPropiedad("cpeConsultar", "cabecera.estado", "", 0, 0))
+        Assert.Equal("30000", fe.CPELeerPropiedad("cpeConsultar", "datosCarga.pesoBruto", "", 0, 0))
+
+        CargarCartaPorte("cpeConfirmarArribo", nroOrden)
+        Assert.True(fe.CPECargarPropiedad("cpeConfirmarArribo", "cuitSolicitante", Cuit, 0))
+        Assert.True(fe.cpeConfirmarArribo(), fe.UltimoMensajeError)
+        Assert.Equal(0, fe.cpeErrorItemCantidad)
+        Assert.Equal("CF", fe.CPELeerPropiedad("cartaporte", "cabecera.estado", "", 0, 0))
+        Assert.Equal(ctg, fe.CPELeerPropiedad("cartaporte", "cabecera.nroCTG", "", 0, 0))
+    End Sub
+
+    <Fact>
+    Public Sub cpeAutorizar_NumeroQueNoSigue_LoRechazaConError()
+        Dim siguiente As Long = CLng(fe.cpeconsultarUltNroOrdenS(Automotor, Sucursal.ToString())) + 1
+
+        Assert.True(Autorizar(siguiente + 1), fe.UltimoMensajeError)
+        Assert.Equal(1, fe.cpeErrorItemCantidad)
+        Assert.Equal("1012", PrimerError())
+        Assert.Equal((siguiente - 1).ToString(), fe.cpeconsultarUltNroOrdenS(Automotor, Sucursal.ToString()))
+    End Sub
+
+    <Fact>
+    Public Sub cpeAnular_AnulaLaActivaYNoUnaYaAnulada()
+        Assert.True(Autorizar(), fe.UltimoMensajeError)
+        Dim nroOrden As String = fe.CPELeerPropiedad("cpeAutorizar", "cabecera.nroOrden", "", 0, 0)
+
+        CargarCartaPorte("cpeAnular", nroOrden)
+        Assert.True(fe.CPECargarPropiedad("cpeAnular", "anulacionMotivo", "1", 0))
+        Assert.True(fe.CPECargarPropiedad("cpeAnular", "anulacionObservaciones", "error de carga", 0))
+        Assert.True(fe.cpeAnular(), fe.UltimoMensajeError)
+        Assert.Equal(0, fe.cpeErrorItemCantidad)
+        Assert.Equal("AN", fe.CPELeerPropiedad("cartaporte", "cabecera.estado", "", 0, 0))
+        Assert.Equal("error de carga", fe.CPELeerPropiedad("cartaporte", "cabecera.anulacionObservaciones", "", 0, 0))
+
+        Assert.True(fe.cpeAnular(), fe.UltimoMensajeError)
+        Assert.Equal("5002", PrimerError())
+
+        CargarCartaPorte("cpeConfirmarArribo", nroOrden)
+        Assert.True(fe.CPECargarPropiedad("cpeConfirmarArribo", "cuitSolicitante", Cuit, 0))
+        Assert.True(fe.cpeConfirmarArribo(), fe.UltimoMensajeError)
+        Assert.Equal("3002", PrimerError())
+    End Sub
+
+    <Fact>
+    Public Sub cpeDesvio_CambiaElDestinoDeLaActiva()
+        Assert.True(Autorizar(), fe.UltimoMensajeError)
+        Dim ctg As String = fe.CPELeerPropiedad("cpeAutorizar", "cabecera.nroCTG", "", 0, 0)
+        Dim nroOrden As String = fe.CPELeerPropiedad("cpeAutorizar", "cabecera.nroOrden", "", 0, 0)
+
+        CargarCartaPorte("cpeDesvio", nroOrden)
+        For Each campo As String() In {New String() {"cuitSolicitante", Cuit}, New String() {"destino.cuit", Cuit},
+                                        New String() {"destino.codProvincia", "3"}, New String() {"destino.codLocalidad", "9999"},
+                                        New String() {"destino.planta", "2"}, New String() {"destino.esDestinoCampo", "F"},
+                                        New String() {"transporte.fechaHoraPartida", Date.Now.ToString("yyyyMMddHHmmss")},
+                                        New String() {"transporte.kmRecorrer", "400"}}
+            Assert.True(fe.CPECargarPropiedad("cpeDesvio", campo(0), campo(1), 0), fe.UltimoMensajeError)
+        Next
+        Assert.True(fe.cpeDesvio(), fe.UltimoMensajeError)
+        Assert.Equal(0, fe.cpeErrorItemCantidad)
+        Assert.Equal("AC", fe.CPELeerPropiedad("cartaporte", "cabecera.estado", "", 0, 0))
+
+        Assert.True(fe.cpeConsultarPorCTG(Cuit, ctg), fe.UltimoMensajeError)
+        Assert.Equal("3", fe.CPELeerPropiedad("cpeConsultar", "destino.codProvincia", "", 0, 0))
+        Assert.Equal("400", fe.CPELeerPropiedad("cpeConsultar", "transporte.kmRecorrer", "", 0, 0))
+    End Sub
+
+    <Fact>
+    Public Sub cpeConsultarPorCTG_Inexistente_DaError()
+        Assert.True(fe.cpeConsultarPorCTG(Cuit, "99999999999"), fe.UltimoMensajeError)
+        Assert.Equal("2000", PrimerError())
+    End Sub
+
+    <Fact>
+    Public Sub cpeConsultarProvincia_DevuelveLaLista()
+        Assert.True(fe.cpeConsultarProvincia(), fe.UltimoMensajeError)
+        Dim cantidad As Integer = CInt(fe.CPELeerPropiedad("cpeconsultarprovincia", "provincia.itemcantidad", "", 0, 0))
+        Assert.True(cantidad > 20)
+        Dim santaFe As Integer = Enumerable.Range(0, cantidad).First(Function(i) fe.CPELeerPropiedad("cpeconsultarprovincia", "provincia.codigo", "", i, 0) = "12")
+        Assert.Equal("SANTA FE", fe.CPELeerPropiedad("cpeconsultarprovincia", "provincia.descripcion", "", santaFe, 0))
+    End Sub
+
+    <Fact>
+    Public Sub CPECargarPropiedad_CampoInexistente_DaError199()
+        Assert.False(fe.CPECargarPropiedad("cpeAutorizar", "cabecera.noExiste", "1", 0))
+        Assert.Equal(199, fe.UltimoNumeroError)
+    End Sub
+
+End Class
