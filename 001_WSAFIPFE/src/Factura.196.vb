@@ -478,7 +478,7 @@ Partial Public Class Factura
                             lpgxRespuesta.coeAjustado = xRes.ajusteUnificado.coeAjustado
                         End If
                         lpgxRespuesta.ptoemision = xRes.ajusteUnificado.ptoEmision
-                        lpgxRespuesta.nroOrden = xRes.ajusteUnificado.ptoEmision
+                        lpgxRespuesta.nroOrden = xRes.ajusteUnificado.nroOrden
                         lpgxRespuesta.numeroContrato = xRes.ajusteUnificado.nroContrato
                     End If
                 Catch excepcionAfip As Exception
@@ -870,7 +870,7 @@ Partial Public Class Factura
                             lpgxRespuesta.coeAjustado = xRes.ajusteUnificado.coeAjustado
                         End If
                         lpgxRespuesta.ptoemision = xRes.ajusteUnificado.ptoEmision
-                        lpgxRespuesta.nroOrden = xRes.ajusteUnificado.ptoEmision
+                        lpgxRespuesta.nroOrden = xRes.ajusteUnificado.nroOrden
                         lpgxRespuesta.numeroContrato = xRes.ajusteUnificado.nroContrato
                     End If
                 Catch excepcionAfip As Exception

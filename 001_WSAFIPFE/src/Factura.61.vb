@@ -309,13 +309,14 @@ Partial Public Class Factura
 
         'v2
         If g1Version = 1 Then
-            ' Version 1 and version 4 both hand off to g2desviarCTGAOtroDestino with a trailing 0,
-            ' so the inline request code below runs only when g1Version is neither 1 nor 4.
+            ' Version 1 hands off to g2desviarCTGAOtroDestino and version 4 to
+            ' g4desviarCTGAOtroDestino, so the inline request code below runs only when g1Version is
+            ' neither 1 nor 4.
             Return g2desviarCTGAOtroDestino(strCUITRepresentado, strCartaPorte, strCTG, nCodigoLocalidad, strCUIT, 0)
 
             'v4
         ElseIf g1Version = 4 Then
-            Return g2desviarCTGAOtroDestino(strCUITRepresentado, strCartaPorte, strCTG, nCodigoLocalidad, strCUIT, 0)
+            Return g4desviarCTGAOtroDestino(strCUITRepresentado, strCartaPorte, strCTG, nCodigoLocalidad, strCUIT, 0, "")
         End If
 
         'v1

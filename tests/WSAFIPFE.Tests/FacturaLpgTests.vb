@@ -1,0 +1,200 @@
+Imports WSAFIPFE
+
+' Grain settlement (wslpg) and grain certificates: authorize, adjust, cancel and query a
+' settlement, a list and the certificates' last order number, through the real Factura class
+' against the stand-in (stubs/server/Wslpg.cs) in test mode.
+Public Class FacturaLpgTests
+    Implements IClassFixture(Of FacturaLpgTests.Sesion)
+
+    Public Const Cuit As String = Certificados.Cuit
+    Public Const PtoEmision As String = "3"
+
+    ' One session a run: the login service gives one ticket per certificate and service.
+    Public Class Sesion
+        Public ReadOnly Fe As Factura = Certificados.FacturaEnTest()
+        Public ReadOnly TicketObtenido As Boolean = Fe.lpgObtenerTicketAcceso()
+    End Class
+
+    Private ReadOnly s As Sesion
+    Private ReadOnly fe As Factura
+
+    Public Sub New(sesion As Sesion)
+        s = sesion
+        fe = sesion.Fe
+    End Sub
+
+    ' A sale of 30 t of soybean at 250000 a tonne with 10.5 % VAT, numbered nroOrden.
+    Private Sub CargarLiquidacion(nroOrden As Long, Optional f As Factura = Nothing)
+        Dim fe As Factura = If(f, Me.fe)
+        fe.lpgptoEmision = PtoEmision
+        fe.lpgnroOrden = nroOrden.ToString()
+        fe.lpgcuitComprador = Cuit
+        fe.lpgnroActComprador = "40"
+        fe.lpgnroIngBrutoComprador = Cuit
+        fe.lpgcodTipoOperacion = "1"
+        fe.lpgcodPuerto = "14"
+        fe.lpgdesPuertoLocalidad = "ROSARIO"
+        fe.lpgcodGrano = "23"
+        fe.lpgcuitVendedor = "30500010912"
+        fe.lpgnroIngBrutoVendedor = "30500010912"
+        fe.lpgactuaCorredor = "N"
+        fe.lpgliquidaCorredor = "N"
+        fe.lpgprecioRefTn = 250000
+        fe.lpgcodGradoRef = "G1"
+        fe.lpgcodGradoEnt = "G1"
+        fe.lpgfactorEnt = 100
+        fe.lpgprecioFleteTn = 0
+        fe.lpgalicIvaOperacion = 10.5
+        fe.lpgcampaniaPPal = "2425"
+        fe.lpgcodLocalidadProcedencia = "2000"
+        fe.lpgcodProvProcedencia = "12"
+        fe.lpgfechaPrecioOperacion = Date.Today.ToString("yyyyMMdd")
+        fe.lpgcertificadosItemCantidad = 0
+        fe.lpgpesonetosincertificado = "30000"
+    End Sub
+
+    ' Authorizes the next settlement of PtoEmision and returns its COE.
+    Private Function Autorizar() As String
+        Dim ultimo As Integer = fe.lpgliquidacionUltimoNroOrdenConsultar(PtoEmision)
+        CargarLiquidacion(ultimo + 1)
+        Assert.True(fe.lpgliquidacionAutorizar(), fe.UltimoMensajeError)
+        Assert.Equal(0, fe.lpgErrorItemCantidad)
+        Assert.Equal(ultimo + 1, fe.lpgliquidacionUltimoNroOrdenConsultar(PtoEmision))
+        Return fe.lpgRespuestaCoe
+    End Function
+
+    <Fact>
+    Public Sub lpgliquidacionAutorizar_DaUnCOEQueLaConsultaMuestraActivo()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+        Dim coe As String = Autorizar()
+        Dim nroOrden As String = fe.lpgnroOrden
+
+        Assert.Matches("^\d{12}$", coe)
+        Assert.Equal("AC", fe.lpgRespuestaEstado)
+        Assert.Equal(7500000.0, fe.lpgRespuestasubtotal)
+        Assert.Equal(787500.0, fe.lpgRespuestaimporteiva)
+        Assert.Equal(8287500.0, fe.lpgRespuestatotalNetoAPagar)
+
+        Assert.True(fe.lpgliquidacionXCOEConsultar(coe), fe.UltimoMensajeError)
+        Assert.Equal(0, fe.lpgErrorItemCantidad)
+        Assert.Equal(coe, fe.lpgRespuestaCoe)
+        Assert.Equal("AC", fe.lpgRespuestaEstado)
+        Assert.Equal(nroOrden, fe.lpgRespuestanroOrden)
+    End Sub
+
+    <Fact>
+    Public Sub lpgliquidacionAutorizar_NumeroDeOrdenQueNoSigueOGranoDesconocido_DevuelveLosErrores()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+        Dim ultimo As Integer = fe.lpgliquidacionUltimoNroOrdenConsultar(PtoEmision)
+
+        CargarLiquidacion(ultimo + 2)
+        fe.lpgcodGrano = "999"
+        Assert.True(fe.lpgliquidacionAutorizar(), fe.UltimoMensajeError)
+        Assert.Equal(2, fe.lpgErrorItemCantidad)
+        fe.IndiceItem = 0
+        Assert.Equal("1103", fe.lpgErrorCodigo)
+        fe.IndiceItem = 1
+        Assert.Equal("1201", fe.lpgErrorCodigo)
+        Assert.Contains("no es correlativo", fe.lpgErrorDescripcion)
+        Assert.Equal(ultimo, fe.lpgliquidacionUltimoNroOrdenConsultar(PtoEmision))
+    End Sub
+
+    <Fact>
+    Public Sub lpgliquidacionAutorizar_SinTicket_DevuelveElErrorDeAutenticacion()
+        Dim sinTicket As New Factura
+        sinTicket.iniciar(Factura.modoFiscal.Test, Cuit, "", "")
+
+        CargarLiquidacion(1, sinTicket)
+        sinTicket.lpgliquidacionAutorizar()
+        Assert.Equal(0, sinTicket.UltimoNumeroError)
+        Assert.Equal(1, sinTicket.lpgErrorItemCantidad)
+        sinTicket.IndiceItem = 0
+        Assert.Equal("1000", sinTicket.lpgErrorCodigo)
+    End Sub
+
+    <Fact>
+    Public Sub lpgliquidacionAjustarUnificado_AjustaElCOEConElNumeroSiguiente()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+        Dim coe As String = Autorizar()
+        Dim nroOrden As Integer = fe.lpgliquidacionUltimoNroOrdenConsultar(PtoEmision) + 1
+
+        fe.lpgnroOrden = nroOrden.ToString()
+        fe.lpgcoeAjustado = coe
+        fe.lpgImputacion = -1
+        fe.lpgdiferenciaPrecioOperacion = 1000
+        fe.lpgdiferenciaPesoNeto = "30000"
+        fe.lpgcreditoItemcantidad = 1
+        fe.lpgdebitoItemcantidad = 0
+        Try
+            Assert.True(fe.lpgliquidacionAjustarUnificado(), fe.UltimoMensajeError)
+        Finally
+            fe.lpgcreditoItemcantidad = 0
+        End Try
+        Assert.Equal(0, fe.lpgErrorItemCantidad)
+        Assert.Matches("^\d{12}$", fe.lpgRespuestaCoe)
+        Assert.NotEqual(coe, fe.lpgRespuestaCoe)
+        Assert.Equal(coe, fe.lpgRespuestacoeAjustado)
+        Assert.Equal(nroOrden.ToString(), fe.lpgRespuestanroOrden)
+        Assert.Equal(nroOrden, fe.lpgliquidacionUltimoNroOrdenConsultar(PtoEmision))
+
+        Assert.Equal("R", fe.lpgliquidacionAnular(coe))
+        fe.IndiceItem = 0
+        Assert.Equal("1302", fe.lpgErrorCodigo)
+    End Sub
+
+    <Fact>
+    Public Sub lpgliquidacionAnular_LaAnulaYNoDosVeces()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+        Dim coe As String = Autorizar()
+
+        Assert.Equal("A", fe.lpgliquidacionAnular(coe))
+        Assert.Equal(0, fe.lpgErrorItemCantidad)
+        Assert.True(fe.lpgliquidacionXCOEConsultar(coe), fe.UltimoMensajeError)
+        Assert.Equal("AN", fe.lpgRespuestaEstado)
+
+        Assert.Equal("R", fe.lpgliquidacionAnular(coe))
+        fe.IndiceItem = 0
+        Assert.Equal("1301", fe.lpgErrorCodigo)
+    End Sub
+
+    <Fact>
+    Public Sub lpgliquidacionXCOEConsultar_COEDesconocido_DevuelveElError()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+
+        Assert.True(fe.lpgliquidacionXCOEConsultar("999999999999"), fe.UltimoMensajeError)
+        Assert.Equal(1, fe.lpgErrorItemCantidad)
+        fe.IndiceItem = 0
+        Assert.Equal("1300", fe.lpgErrorCodigo)
+    End Sub
+
+    <Fact>
+    Public Sub lpgtipoGranoConsultar_LeeLaListaDelServicio()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+
+        Assert.True(fe.lpgtipoGranoConsultar(), fe.UltimoMensajeError)
+        Assert.True(fe.lpgListaItemCantidad > 0)
+        Dim granos As New List(Of String)
+        For i As Integer = 0 To fe.lpgListaItemCantidad - 1
+            fe.IndiceItem = i
+            granos.Add(fe.lpgListaCodigo & " " & fe.lpgListaDescripcion)
+        Next
+        Assert.Contains("23 SOJA", granos)
+    End Sub
+
+    <Fact>
+    Public Sub cgConsultarUltimoNroOrden_LlevaSuPropiaNumeracion()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+        Autorizar()
+
+        Assert.True(fe.lpgliquidacionUltimoNroOrdenConsultar(PtoEmision) > 0)
+        Assert.Equal(0, fe.cgConsultarUltimoNroOrden(PtoEmision))
+        fe.lpgVersion = 2
+        Try
+            Assert.Equal(0, fe.lpgliquidacionUltimoNroOrdenConsultar(PtoEmision))
+        Finally
+            fe.lpgVersion = 0
+        End Try
+        Assert.Equal(0, fe.UltimoNumeroError)
+    End Sub
+
+End Class
