@@ -81,7 +81,7 @@ Partial Public Class Factura
 
         Select Case cMetodo
             Case "sriEmitir".ToUpper, "emitir".ToUpper
-                ' Both modes return the same reply for issuing.
+                ' Each mode returns the reply sriEmitir stored for it.
                 If Modo = modoFiscal.Test Then
                     Try
 
@@ -104,7 +104,7 @@ Partial Public Class Factura
                         Select Case cPropiedad
                             Case Else
 
-                                cOrden = xsriRespueta
+                                cOrden = xsrirealRespueta
                         End Select
 
                     Catch ex As Exception

@@ -97,7 +97,7 @@ Partial Public Class Factura
                                         rtLeerPropiedad = Me.respuestaarba.validacionesRemitos(0).remito(nIndice).errores(0).error.Length()
                                         Exit Function
                                     Else
-                                        propInfo = GetType(TBCOMPROBANTEValidacionesRemitosRemito).GetProperty(cPropiedad1, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public)
+                                        propInfo = GetType(TBCOMPROBANTEValidacionesRemitosRemitoErroresError).GetProperty(cPropiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public)
                                         Valor = propInfo.GetValue(Me.respuestaarba.validacionesRemitos(0).remito(0).errores(0).error(nIndice), Nothing)
                                         cString = Valor.ToString
                                     End If
