@@ -845,7 +845,7 @@ Partial Public Class Factura
                             Case "remitooutput".ToUpper, "remito".ToUpper, "remitoDatosAutorizacion".ToUpper
                                 Select Case cPropiedad2
                                     Case Else
-                                        Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIP.RemitoDatosAutorizacionType).GetProperty(cPropiedad2, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                        Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIPTest.RemitoDatosAutorizacionType).GetProperty(cPropiedad2, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
                                         rr = propertyInfo.GetValue(xraRespuestaRemito.remitoDatosAutorizacion, Nothing)
                                         cRes = rr.ToString
                                 End Select

@@ -858,10 +858,9 @@ Partial Public Class Factura
 #Region " - 82 - Obtener Ticket de Acceso con soporte para OC Otra Coneccion (En este caso turismo) "
 
     ''' <summary>
-    ''' Logs in for ocNombreServicio against its own pair of addresses: ocDireccionServicioTest
-    ''' outside Fiscal mode and ocDireccionServicio in Fiscal mode. The ticket is stored in the same
-    ''' fields g1ObtenerTicket uses: g1token, g1sign, tgTicketHora, tgTicketHoraVencimiento and
-    ''' bgTicketValido.
+    ''' Logs in for ocNombreServicio at the homologation login address outside Fiscal mode and at
+    ''' ocDireccionServicio in Fiscal mode. The ticket is stored in octoken, ocsign,
+    ''' tocTicketHora, tocTicketHoraVencimiento and bocTicketValido.
     ''' </summary>
     Friend Function ocObtenerTicket() As Boolean
 
@@ -879,9 +878,9 @@ Partial Public Class Factura
             '-----------------------------------------------------------------------
             Dim MiSolicitudAcceso As ticket
             '-----------------------------------------------------------------------
-            Dim dWSAAURL As String = ocDireccionServicioTest
-            ' Unlike the other methods, both addresses come from fields rather than from the fixed
-            ' URL and DireccionServicio.
+            Dim dWSAAURL As String = "https://wsaahomo.afip.gov.ar/ws/services/LoginCms?WSDL"
+            ' Unlike the other methods, Fiscal mode logs in at ocDireccionServicio rather than at
+            ' DireccionServicio.
             If Modo = modoFiscal.Fiscal Then dWSAAURL = ocDireccionServicio
 
             MiSolicitudAcceso = New ticket
@@ -910,12 +909,10 @@ Partial Public Class Factura
 
                 If MiSolicitudAcceso.lastErrorNumero = 0 Then
                     Identificador = MiSolicitudAcceso.UniqueId.ToString
-                    ' Replaces any ticket g1ObtenerTicket stored and the times gObtenerTicket
-                    ' stored.
-                    g1token = MiSolicitudAcceso.Token
-                    g1sign = MiSolicitudAcceso.Sign
-                    tgTicketHora = MiSolicitudAcceso.GenerationTime
-                    tgTicketHoraVencimiento = MiSolicitudAcceso.ExpirationTime
+                    octoken = MiSolicitudAcceso.Token
+                    ocsign = MiSolicitudAcceso.Sign
+                    tocTicketHora = MiSolicitudAcceso.GenerationTime
+                    tocTicketHoraVencimiento = MiSolicitudAcceso.ExpirationTime
 
                     strUltimoMensajeError = ""
                     iUltimoNumeroError = 0
@@ -935,9 +932,7 @@ Partial Public Class Factura
             ocObtenerTicket = False
             strUltimoMensajeError = getLicenciaMal()
         End If
-        ' Shared with gObtenerTicket and g1ObtenerTicket, so a failure here also marks their
-        ' ticket as not valid.
-        bgTicketValido = ocObtenerTicket
+        bocTicketValido = ocObtenerTicket
     End Function
 
 #End Region

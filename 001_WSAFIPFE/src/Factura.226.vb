@@ -235,7 +235,7 @@ Partial Public Class Factura
 
     ''' <summary>
     ''' Same flow for the RemHarinaService client, reached from rcconsultarUltimoRemitoEmitido when
-    ''' rcVersion is 1. The returned text comes from remitoOutput.estadoRemito and is "0" when there
+    ''' rcVersion is 1. The returned text comes from remitoOutput.datosAutAFIP.nroRemito and is "0" when there
     ''' is none or a step fails.
     ''' </summary>
     Friend Function rhconsultarUltimoRemitoEmitido(ntipoComprobante As Integer, nPuntoEmision As Integer) As String
@@ -311,7 +311,7 @@ Partial Public Class Factura
 
                         If objResp.remitoOutput IsNot Nothing Then
 
-                            completarNumero = objResp.remitoOutput.estadoRemito.ToString
+                            completarNumero = objResp.remitoOutput.datosAutAFIP.nroRemito.ToString
 
                         End If
 
@@ -389,7 +389,7 @@ Partial Public Class Factura
 
                         If objResp.remitoOutput IsNot Nothing Then
 
-                            completarNumero = objResp.remitoOutput.estadoRemito.ToString
+                            completarNumero = objResp.remitoOutput.datosAutAFIP.nroRemito.ToString
 
                         End If
 
