@@ -3,7 +3,8 @@
 // the login service WSAA, the electronic invoice service wsfev1 and every IStandInService of this
 // project over https and http.
 // Options: --cert and --key (PEM server certificate), --data (folder with wsaa.json and
-// wsfev1.json), --bind (address, default 127.0.0.1), --https-port (443), --http-port (80).
+// wsfev1.json), --bind (address, default 127.0.0.1), --https-port (443), --http-port (80),
+// --extra-port (one more http port, e.g. 8000 for the valrolio test service's localhost:8000).
 using System.Net;
 using System.Security.Cryptography.X509Certificates;
 using StandIn;
@@ -19,6 +20,7 @@ builder.WebHost.ConfigureKestrel(k =>
 {
     k.Listen(bind, int.Parse(cfg["http-port"] ?? "80"));
     k.Listen(bind, int.Parse(cfg["https-port"] ?? "443"), o => o.UseHttps(cert));
+    if (cfg["extra-port"] is string extra) k.Listen(bind, int.Parse(extra));
 });
 
 var app = builder.Build();
