@@ -218,7 +218,7 @@ Partial Public Class pami
     Friend Class pamiTest
 
         'url del servicio de pami
-        Private EndPointAddr As String = "https://servicios.pami.org.ar/trazamed.WebServiceSDRN"
+        Private EndPointAddr As String = My.Settings.WSAFIPFE_sPamiTest_WebServiceSDRN
 
 
         Public Function SendTransaccion(ByVal transacciones() As sPamiTest.transaccionDTO, ByVal usr As String, ByVal pass As String, ByVal TUsuario As String, ByVal TPassword As String) As sPamiTest.saveTransaccionesResponse
@@ -614,7 +614,7 @@ Partial Public Class pami
 
 
     Partial Friend Class aanmatTest
-        Private EndPointAddr As String = "https://servicios.pami.org.ar/trazamed.WebService"   'url del servicio de anmat
+        Private EndPointAddr As String = My.Settings.WSAFIPFE_anmatTest_WebService   'url del servicio de anmat
 
 
     End Class

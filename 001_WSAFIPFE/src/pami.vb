@@ -17,7 +17,11 @@ Partial Public Class pami
     Public Const ClassId As String = "4ee94f40-ab81-4f04-bd1b-321d6fdd64ce"
     Public Const InterfaceId As String = "c3b304bb-e156-4e75-afc7-4f4bf50ceb6c"
     Public Const EventsId As String = "76eb227f-86fd-4fb9-b957-ba8ae3a720d2"
-    Friend Const amtDireccionServicioTest As String = "https://186.153.145.2:9050/trazamed.WebService"
+    Friend Shared ReadOnly Property amtDireccionServicioTest As String
+        Get
+            Return My.Settings.WSAFIPFE_panmatTest_WebService
+        End Get
+    End Property
     ''' <summary>
     ''' PermisoWSREPE, PermisoWSSENASA and PermisoWSSENASA2 all hold 128. A comparison or mask test
     ''' against one of them also matches the other two; only the names tell them apart.

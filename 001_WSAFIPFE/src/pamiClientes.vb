@@ -19,7 +19,11 @@ Partial Public Class pami
 
     ' pami.17/pami.18 name the PAMI hosts; the SENASA services of the same provider live beside
     ' them under the name their contract namespace gives (business.WebServiceSenasa).
-    Friend Const ssDireccionServicioTest As String = "https://servicios.pami.org.ar/trazamed.WebServiceSenasa"
+    Friend Shared ReadOnly Property ssDireccionServicioTest As String
+        Get
+            Return My.Settings.WSAFIPFE_ssenasatest_WebServiceSenasa
+        End Get
+    End Property
     Friend Const ssDireccionServicio As String = "https://trazabilidad.pami.org.ar:59050/trazamed.WebServiceSenasa"
     Friend Const amtDireccionServicio As String = "https://trazabilidad.pami.org.ar:9050/trazamed.WebService"
 

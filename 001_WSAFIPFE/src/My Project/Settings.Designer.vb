@@ -397,6 +397,46 @@ Namespace My
             End Get
         End Property
 
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),
+         Global.System.Configuration.DefaultSettingValueAttribute("https://servicios.pami.org.ar/trazamed.WebService")>
+        Public ReadOnly Property WSAFIPFE_anmatTest_WebService() As String
+            Get
+                Return CType(Me("WSAFIPFE_anmatTest_WebService"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),
+         Global.System.Configuration.DefaultSettingValueAttribute("https://186.153.145.2:9050/trazamed.WebService")>
+        Public ReadOnly Property WSAFIPFE_panmatTest_WebService() As String
+            Get
+                Return CType(Me("WSAFIPFE_panmatTest_WebService"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),
+         Global.System.Configuration.DefaultSettingValueAttribute("https://servicios.pami.org.ar/trazamed.WebServiceSDRN")>
+        Public ReadOnly Property WSAFIPFE_sPamiTest_WebServiceSDRN() As String
+            Get
+                Return CType(Me("WSAFIPFE_sPamiTest_WebServiceSDRN"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),
+         Global.System.Configuration.DefaultSettingValueAttribute("https://servicios.pami.org.ar/trazamed.WebServiceSenasa")>
+        Public ReadOnly Property WSAFIPFE_ssenasatest_WebServiceSenasa() As String
+            Get
+                Return CType(Me("WSAFIPFE_ssenasatest_WebServiceSenasa"), String)
+            End Get
+        End Property
+
     End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),
