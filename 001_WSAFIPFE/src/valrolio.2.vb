@@ -142,27 +142,27 @@ Partial Public Class valrolio
                         ' Dictionary.Add throws on a key that is already present. Loading the same
                         ' key twice in one session raises an exception to the caller instead of
                         ' returning False, until "limpiar" rebuilds the objects.
-                        xApiEnvio.parametros.Add(GrupoPropiedad, cValor)
+                        xApiEnvio.parametros.Add(Propiedad, cValor)
                     Case "AUTORIZACION"
                         If xApiEnvio.autorizacion Is Nothing Then
                             xApiEnvio.autorizacion = New Dictionary(Of String, String)()
                         End If
-                        xApiEnvio.autorizacion.Add(GrupoPropiedad, cValor)
+                        xApiEnvio.autorizacion.Add(Propiedad, cValor)
 
                     Case "DATOS"
                         If xApiEnvio.datos Is Nothing Then
                             xApiEnvio.datos = New Dictionary(Of String, String)()
                         End If
-                        ' A two-segment path stores the value under the name the caller typed. A
+                        ' A three-segment path stores the value under its field name. A
                         ' longer path builds an indexed key instead.
-                        If Propiedad = "" Then
+                        If SubPropiedad = "" Then
 
-                            xApiEnvio.datos.Add(GrupoPropiedad, cValor)
+                            xApiEnvio.datos.Add(Propiedad, cValor)
                         Else
                             ' Str puts a leading space before non-negative numbers, so the Trim is
-                            ' needed. Str(2) gives " 2", which yields the key "datos[2][name]" for
-                            ' the path "woocommerce.datos.name".
-                            xApiEnvio.datos.Add(GrupoPropiedad & "[" & Str(nIndice).Trim() & "][" & Propiedad & "]", cValor)
+                            ' needed. Str(2) gives " 2", which yields the key "items[2][name]" for
+                            ' the path "woocommerce.datos.items.name".
+                            xApiEnvio.datos.Add(Propiedad & "[" & Str(nIndice).Trim() & "][" & SubPropiedad & "]", cValor)
                         End If
                     Case Else
                         xRetorno = False

@@ -31,6 +31,12 @@ public interface IStandInService
     Task<IResult> Handle(HttpRequest request, StandInData data);
 }
 
+/// <summary>A stand-in service whose paths answer other HTTP methods than POST (REST services).</summary>
+public interface IStandInMethods
+{
+    IEnumerable<string> Methods { get; }
+}
+
 public static class Log
 {
     public static void Line(string s) => Console.WriteLine($"{DateTime.Now:HH:mm:ss} {s}");

@@ -31,6 +31,6 @@ foreach (var t in typeof(IStandInService).Assembly.GetTypes().Where(t => t.IsCla
 {
     var service = (IStandInService)Activator.CreateInstance(t)!;
     foreach (var path in service.Paths)
-        app.MapPost(path, (HttpRequest req) => service.Handle(req, data));
+        app.MapMethods(path, service is IStandInMethods m ? m.Methods : ["POST"], (HttpRequest req) => service.Handle(req, data));
 }
 app.Run();
