@@ -11,4 +11,16 @@ Public Class CfeurTests
         Assert.Equal("", c.LeerDato("HNro"))
     End Sub
 
+    <Fact>
+    Public Sub iniciar_SinLicenciaSoloSigueEnModo1YActivarRechaza()
+        Dim c As New WSAFIPFE.cfeur()
+        Dim licencia As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".lic")
+
+        Assert.False(c.iniciar(0, "211234560018", "", licencia))
+        Assert.True(c.iniciar(1, "211234560018", "", licencia))
+        Assert.False(c.ActivarLicencia("211234560018", licencia, "usuario@example.com", "clave"))
+        Assert.StartsWith("fallo conexión-", c.UltimoMensajeError)
+        Assert.False(File.Exists(licencia))
+    End Sub
+
 End Class
