@@ -10,14 +10,9 @@ CREATE TABLE sms (
   estado SMALLINT NOT NULL DEFAULT 0
 );
 
-CREATE TABLE smsaenviar (
-  id INT NOT NULL PRIMARY KEY,
-  texto TEXT,
-  origen VARCHAR(100),
-  destino VARCHAR(100),
-  tipodestino INT,
-  estado SMALLINT NOT NULL DEFAULT 0
-);
+-- mdsmsConsultar reads the messages that mdsmsInsertar stores in sms through this name.
+CREATE VIEW smsaenviar AS
+  SELECT id, texto, origen, destino, tipodestino, estado FROM sms;
 
 CREATE TABLE vinculo (
   id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,

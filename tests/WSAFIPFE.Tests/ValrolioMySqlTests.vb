@@ -90,16 +90,21 @@ Public Class ValrolioMySqlTests
     Public Sub mdsms_InsertaConsultaYActualiza()
         Dim v As WSAFIPFE.valrolio = Conectado()
 
-        Dim id As String = v.mdsmsInsertar("su turno es mañana", "consultorio", "1155550000", 2)
-        Assert.True(CInt(id) > 0, v.UltimoMensajeError)
-        Assert.Equal("consultorio", Consultar(v, "SELECT origen FROM sms WHERE id = @p0", CInt(id)))
+        Dim id1 As String = v.mdsmsInsertar("su turno es mañana", "consultorio", "1155550000", 2)
+        Assert.True(CInt(id1) > 0, v.UltimoMensajeError)
+        Dim id2 As String = v.mdsmsInsertar("su pedido está listo", "comercio", "1144440000", 1)
+        Assert.True(CInt(id2) > CInt(id1), v.UltimoMensajeError)
 
-        Assert.True(v.mdsmsActualizar(id, 3))
-        Assert.Equal(3, CInt(Consultar(v, "SELECT estado FROM sms WHERE id = @p0", CInt(id))))
+        Assert.Equal("0", v.mdsmsConsultar(id1, "estado"))
+        Assert.Equal("1155550000", v.mdsmsConsultar(id1, "destino"))
+        Assert.Equal("su turno es mañana", v.mdsmsConsultar(id1, "texto"))
+        Assert.Equal("0", v.mdsmsConsultar(id2, "estado"))
+        Assert.Equal("1144440000", v.mdsmsConsultar(id2, "destino"))
+        Assert.Equal("su pedido está listo", v.mdsmsConsultar(id2, "texto"))
 
-        Consultar(v, "INSERT smsaenviar (id, texto, origen, destino, tipodestino, estado) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)", CInt(id), "su turno es mañana", "consultorio", "1155550000", 2, 1)
-        Assert.Equal("1", v.mdsmsConsultar(id, "estado"))
-        Assert.Equal("1155550000", v.mdsmsConsultar(id, "destino"))
+        Assert.True(v.mdsmsActualizar(id2, 3))
+        Assert.Equal("3", v.mdsmsConsultar(id2, "estado"))
+        Assert.Equal("0", v.mdsmsConsultar(id1, "estado"))
     End Sub
 
     <Fact>
@@ -110,7 +115,6 @@ Public Class ValrolioMySqlTests
         Assert.Equal("", v.UltimoNumeroError)
 
         Dim id As String = v.mdsmsInsertar("texto", "origen", "destino", 1)
-        Consultar(v, "INSERT smsaenviar (id, texto, estado) VALUES (@p0, @p1, @p2)", CInt(id), "texto", 0)
         Assert.Equal("", v.mdsmsConsultar(id, "nocampo"))
         Assert.Equal("102", v.UltimoNumeroError)
     End Sub
