@@ -1754,7 +1754,7 @@ Partial Public Class Factura
     Public ReadOnly Property xCodigoDeBarraAFIP() As String
         Get
             Dim lstr As String = ""
-            lstr = CodigoDeBarraAFIP(strCuit, xtipo_cbte, xPunto_vta, xRespuestaCAE, xRespuestaFch_cbte_cae)
+            lstr = CodigoDeBarraAFIP(strCuit, xtipo_cbte, xPunto_vta, xRespuestaCAE, xRespuestaFch_vence_cae)
             Return lstr
 
         End Get
@@ -1776,7 +1776,7 @@ Partial Public Class Factura
             Dim lstr As String = ""
             ' Same guard as in f1CodigoDeBarraAFIP, applied to aFERespuestaDetalle and indice.
             If Not aFERespuestaDetalle Is Nothing AndAlso indice + 1 <= aFERespuestaDetalle.Length Then
-                lstr = CodigoDeBarraAFIP(strCuit, FERespuestaDetalleTipo_cbte, FERespuestaDetalleCbt_desde, FERespuestaDetalleCae, FERespuestaDetalleFecha_vto)
+                lstr = CodigoDeBarraAFIP(strCuit, FERespuestaDetalleTipo_cbte, FERespuestaDetallePunto_vta, FERespuestaDetalleCae, FERespuestaDetalleFecha_vto)
             End If
             Return lstr
 

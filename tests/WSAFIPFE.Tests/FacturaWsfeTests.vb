@@ -45,6 +45,7 @@ Public Class FacturaWsfeTests
         Assert.Equal(ultimo + 1, s.Fe.FERespuestaDetalleCbt_desde)
         Assert.Matches("^\d{14}$", s.Fe.FERespuestaDetalleCae)
         Assert.Equal(Date.Today.AddDays(10).ToString("yyyyMMdd"), s.Fe.FERespuestaDetalleFecha_vto)
+        Assert.StartsWith(Certificados.Cuit & "01" & PuntoVenta.ToString("D4") & s.Fe.FERespuestaDetalleCae & s.Fe.FERespuestaDetalleFecha_vto, s.Fe.feCodigoDeBarraAFIP)
         Assert.Equal(0, s.Fe.PerCode)
         Assert.Equal(ultimo + 1, s.Fe.FERecuperaLastCMPRequest(PuntoVenta, Factura.TipoComprobante.FacturaA))
         Assert.Equal(CStr(ultimo + 1), s.Fe.RecuperaLastCPMS(PuntoVenta, Factura.TipoComprobante.FacturaA))

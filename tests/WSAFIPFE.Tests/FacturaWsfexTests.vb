@@ -72,6 +72,8 @@ Public Class FacturaWsfexTests
         Assert.Equal(id, f.xRespuestaId)
         Assert.Equal(CStr(ultimo + 1), f.xFEGetLastCMPS(PuntoVenta, FacturaE))
         Assert.Equal(id.ToString(), f.xFEGetLast_ID())
+        Dim vence As String = Date.Today.AddDays(10).ToString("yyyyMMdd")
+        Assert.Contains(f.xRespuestaCAE & vence, f.xCodigoDeBarraAFIP)
 
         Dim cae As String = f.xRespuestaCAE
         CargarFactura(f)
@@ -83,6 +85,7 @@ Public Class FacturaWsfexTests
         Assert.Equal(1, f.xItemCantidad)
         f.xIndiceItem = 0
         Assert.Equal("P-01", f.xITEMPro_codigo)
+        Assert.StartsWith(Certificados.Cuit & "19" & PuntoVenta.ToString("D4") & cae & vence, f.xCodigoDeBarraAFIP)
         Assert.True(f.xFEGetCMPS(PuntoVenta, FacturaE, CStr(ultimo + 1)), f.xerrcode & " " & f.xerrmsg)
     End Sub
 
