@@ -498,10 +498,10 @@ Partial Public Class Factura
                                 ReDim abProductoItem(0)
                                 bOperationResult = False
                             Else
-                                ' The count is one less than the array length. For example, 3
-                                ' items give bItemCantidad = 2, abProductoItem is ReDim(1) with
-                                ' two slots, and the loop reads Items(0) and Items(1).
-                                bItemCantidad = objResponseTest.BFEResultGet.Items.Length - 1
+                                ' The count is the array length: 3 items give bItemCantidad = 3,
+                                ' abProductoItem is ReDim(2) with three slots, and the loop reads
+                                ' Items(0) to Items(2).
+                                bItemCantidad = objResponseTest.BFEResultGet.Items.Length
 
                                 resultGetDataTest = bItemCantidad
                                 ReDim abProductoItem(resultGetDataTest - 1)
@@ -648,9 +648,8 @@ Partial Public Class Factura
                                 ReDim abProductoItem(0)
                                 bOperationResult = False
                             Else
-                                ' The same count rule as in test mode: the item array length minus
-                                ' one.
-                                bItemCantidad = objResponseProd.BFEResultGet.Items.Length - 1
+                                ' The same count rule as in test mode: the item array length.
+                                bItemCantidad = objResponseProd.BFEResultGet.Items.Length
 
                                 resultGetDataProd = bItemCantidad
                                 ReDim abProductoItem(resultGetDataProd - 1)

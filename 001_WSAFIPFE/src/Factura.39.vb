@@ -147,10 +147,9 @@ Partial Public Class Factura
                                 bloqueoError = False
 
                             Else
-                                ' bItemCantidad is the item count minus one. With 3 items it is 2,
-                                ' the array is sized 0 To 1 and the loop reads items 0 and 1. With
-                                ' 1 item the array is empty and the loop does not run.
-                                bItemCantidad = varSolicitud.BFEResultGet.Items.Length - 1
+                                ' bItemCantidad is the item count. With 3 items it is 3, the array
+                                ' is sized 0 To 2 and the loop reads items 0 to 2.
+                                bItemCantidad = varSolicitud.BFEResultGet.Items.Length
                                 bitem = bItemCantidad
                                 ReDim abProductoItem(0 To bitem - 1)
                                 For bitem = 0 To bItemCantidad - 1
@@ -305,9 +304,9 @@ Partial Public Class Factura
                                 ReDim abProductoItem(0 To 0)
                                 bloqueoError = False
                             Else
-                                ' Same sizing as in test mode: the count minus one, with the loop
-                                ' stopping before that value.
-                                bItemCantidad = varSolicitud.BFEResultGet.Items.Length - 1
+                                ' Same sizing as in test mode: the count, with the loop stopping
+                                ' before that value.
+                                bItemCantidad = varSolicitud.BFEResultGet.Items.Length
                                 bitem = bItemCantidad
                                 ReDim abProductoItem(0 To bitem - 1)
                                 For bitem = 0 To bItemCantidad - 1

@@ -117,7 +117,7 @@ Partial Public Class Factura
                                 strsRespuestaFch_cbte = FEResultGet.SEGResultGet.Fecha_cbte_cae
                                 strsRespuestaObs = FEResultGet.SEGResultGet.Obs
                                 strsRespuestaResultado = FEResultGet.SEGResultGet.Resultado
-                                sItemCantidad = FEResultGet.SEGResultGet.Items.Length - 1
+                                sItemCantidad = FEResultGet.SEGResultGet.Items.Length
 
                                 ReDim asItem(sItemCantidad - 1)
                                 For iItem = 0 To bItemCantidad - 1
@@ -241,7 +241,7 @@ Partial Public Class Factura
                                 strsRespuestaFch_cbte = FEResultGet.SEGResultGet.Fecha_cbte_cae
                                 strsRespuestaObs = FEResultGet.SEGResultGet.Obs
                                 strsRespuestaResultado = FEResultGet.SEGResultGet.Resultado
-                                sItemCantidad = FEResultGet.SEGResultGet.Items.Length - 1
+                                sItemCantidad = FEResultGet.SEGResultGet.Items.Length
 
                                 ReDim asItem(sItemCantidad - 1)
                                 For iItem = 0 To bItemCantidad - 1

@@ -16,7 +16,7 @@ Public Class FacturaWsbfeTests
         s = sesion
     End Sub
 
-    ' An invoice of 121 (100 net + 21 VAT) with one item, dated today.
+    ' An invoice of 121 (100 net + 21 VAT) with two items of 50, dated today.
     Private Shared Sub CargarBono(fe As Factura)
         fe.bTipo_Doc = 80
         fe.bNro_doc = "20111111112"
@@ -27,15 +27,17 @@ Public Class FacturaWsbfeTests
         fe.bImp_neto = 100
         fe.bimpto_liq = 21
         fe.bImp_total = 121
-        fe.bItemCantidad = 1
-        fe.IndiceItem = 0
-        fe.bITEMpro_codigo_ncm = "8471.30.12"
-        fe.bITEMpro_ds = "Computadora portatil"
-        fe.bITEMpro_qty = 1
-        fe.bITEMpro_umed = 7
-        fe.bITEMpro_precio_uni = 100
-        fe.bITEMimp_total = 100
-        fe.bITEMIva_id = 5
+        fe.bItemCantidad = 2
+        For i As Integer = 0 To 1
+            fe.IndiceItem = i
+            fe.bITEMpro_codigo_ncm = "8471.30.12"
+            fe.bITEMpro_ds = "Computadora portatil " & (i + 1)
+            fe.bITEMpro_qty = 1
+            fe.bITEMpro_umed = 7
+            fe.bITEMpro_precio_uni = 50
+            fe.bITEMimp_total = 50
+            fe.bITEMIva_id = 5
+        Next
     End Sub
 
     Private Function SiguienteId() As String
@@ -68,6 +70,9 @@ Public Class FacturaWsbfeTests
         Assert.Equal(cae, s.Fe.bRespuestaCAE)
         Assert.Equal(121.0, s.Fe.bImp_total)
         Assert.Equal("20111111112", s.Fe.bNro_doc)
+        Assert.Equal(2, s.Fe.bItemCantidad)
+        s.Fe.IndiceItem = 1
+        Assert.Equal("Computadora portatil 2", s.Fe.bITEMpro_ds)
     End Sub
 
     <Fact>
@@ -196,6 +201,9 @@ Public Class FacturaWsbfeTests
         Assert.True(fe.bFEGetCMP(6, 6, ultimo + 1))
         Assert.Equal(5, fe.bCondicionIvaReceptor)
         Assert.Equal(1.0, fe.bImp_moneda_ctz)
+        Assert.Equal(2, fe.bItemCantidad)
+        fe.IndiceItem = 1
+        Assert.Equal("Computadora portatil 2", fe.bITEMpro_ds)
         Assert.True(fe.BFEgetpararmopcionales(), fe.berrmsg)
         Assert.Equal(3, fe.bMonedaItemCantidad)
     End Sub

@@ -16,7 +16,7 @@ Public Class FacturaWssegTests
         s = sesion
     End Sub
 
-    ' A policy invoice of 1210 (1000 net + 210 VAT) with one item, dated today.
+    ' A policy invoice of 1210 (1000 net + 210 VAT) with two items of 500, dated today.
     Private Sub CargarPoliza()
         s.Fe.sTipo_Doc = 80
         s.Fe.sNro_doc = "30999999995"
@@ -27,17 +27,19 @@ Public Class FacturaWssegTests
         s.Fe.simpto_liq = 210
         s.Fe.sImp_otrib_prov = 0
         s.Fe.sImp_total = 1210
-        s.Fe.sItemCantidad = 1
-        s.Fe.IndiceItem = 0
-        s.Fe.sItemPoliza = "PC-1001"
-        s.Fe.sItemEndoso = "0"
-        s.Fe.sItemds = "Seguro de caucion"
-        s.Fe.sItemqty = 1
-        s.Fe.sItemprecio_uni = 1000
-        s.Fe.sItemimp_total = 1000
-        s.Fe.sItemimp_valor_aseg = 50000
-        s.Fe.sItemimp_moneda_vaseg = "1"
-        s.Fe.sItemIva_id = 5
+        s.Fe.sItemCantidad = 2
+        For i As Integer = 0 To 1
+            s.Fe.IndiceItem = i
+            s.Fe.sItemPoliza = "PC-100" & (i + 1)
+            s.Fe.sItemEndoso = "0"
+            s.Fe.sItemds = "Seguro de caucion"
+            s.Fe.sItemqty = 1
+            s.Fe.sItemprecio_uni = 500
+            s.Fe.sItemimp_total = 500
+            s.Fe.sItemimp_valor_aseg = 50000
+            s.Fe.sItemimp_moneda_vaseg = "1"
+            s.Fe.sItemIva_id = 5
+        Next
     End Sub
 
     Private Function SiguienteId() As String
@@ -68,6 +70,9 @@ Public Class FacturaWssegTests
         Assert.Equal(cae, s.Fe.sRespuestaCAE)
         Assert.Equal("30999999995", s.Fe.sNro_doc)
         Assert.Equal(1210.0, s.Fe.sImp_total)
+        Assert.Equal(2, s.Fe.sItemCantidad)
+        s.Fe.IndiceItem = 1
+        Assert.Equal("PC-1002", s.Fe.sItemPoliza)
     End Sub
 
     <Fact>
