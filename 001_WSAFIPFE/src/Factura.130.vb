@@ -1505,7 +1505,7 @@ Partial Public Class Factura
                                         cRetorno = nCant.ToString
 
                                     Case Else
-                                        pp = GetType(lspAFIPTest.ItemDetalleLiquidacionRespuesta).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
+                                        pp = GetType(lspAFIPTest.ItemDetalleLiquidacionAvicolaRespuesta).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
 
                                         oValor = pp.GetValue(xlspRespuestaLiquidacionAvicola.itemDetalleLiquidacion(nIndice), Nothing)
                                         cRetorno = oValor.ToString
@@ -1656,7 +1656,7 @@ Partial Public Class Factura
                                         cRetorno = nCant.ToString
 
                                     Case Else
-                                        pp = GetType(lspAFIP.ItemDetalleLiquidacionRespuesta).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
+                                        pp = GetType(lspAFIP.ItemDetalleLiquidacionAvicolaRespuesta).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
 
                                         oValor = pp.GetValue(xlspRespuestaLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice), Nothing)
                                         cRetorno = oValor.ToString

@@ -168,6 +168,7 @@ Public Class FacturaLspTests
         Assert.Equal(0, fe.lspErrorItemCantidad)
         Dim cae As String = Leer("lspGenerarLiquidacionAvicola", "cabecera.cae")
         Assert.Matches("^\d{14}$", cae)
+        Assert.Equal("12000", Leer("lspGenerarLiquidacionAvicola", "itemDetalleLiquidacion.cantidad"))
 
         Assert.True(fe.lspconsultarLiquidacionPorNroComprobanteAvicola(PtoVta, 192, numero.ToString), fe.UltimoMensajeError)
         Assert.Equal(cae, Leer("lspconsultarLiquidacionPorNroComprobanteAvicola", "cabecera.cae"))
