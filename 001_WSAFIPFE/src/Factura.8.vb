@@ -503,8 +503,7 @@ Partial Public Class Factura
     End Property
     ''' <summary>
     ''' The string passed is a lookup key and must match the property name exactly. Reading calls
-    ''' g1NoEspecificar with 2. Setting True calls g1NoEspecificar with 0, but setting False calls
-    ''' fxNoEspecificar with 1, so the two directions go through different routines.
+    ''' g1NoEspecificar with 2, setting True calls it with 0 and setting False with 1.
     ''' </summary>
     Public Property g1CTGCuitSolicitanteNO() As Boolean
         Get
@@ -514,7 +513,7 @@ Partial Public Class Factura
             If value = True Then
                 g1NoEspecificar("g1CTGCuitSolicitante", 0)
             Else
-                fxNoEspecificar("g1CTGCuitSolicitante", 1)
+                g1NoEspecificar("g1CTGCuitSolicitante", 1)
             End If
         End Set
 
@@ -564,7 +563,7 @@ Partial Public Class Factura
             If value = True Then
                 g1NoEspecificar("g1CTGCuitDestino", 0)
             Else
-                fxNoEspecificar("g1CTGCuitDestino", 1)
+                g1NoEspecificar("g1CTGCuitDestino", 1)
             End If
         End Set
 
@@ -587,7 +586,7 @@ Partial Public Class Factura
             If value = True Then
                 g1NoEspecificar("g1CTG", 0)
             Else
-                fxNoEspecificar("g1CTG", 1)
+                g1NoEspecificar("g1CTG", 1)
             End If
         End Set
 
@@ -670,7 +669,7 @@ Partial Public Class Factura
             If value = True Then
                 g1NoEspecificar("g1CTGCuitTrasnportista", 0)
             Else
-                fxNoEspecificar("g1CTGCuitTrasnportista", 1)
+                g1NoEspecificar("g1CTGCuitTrasnportista", 1)
             End If
         End Set
     End Property
@@ -682,7 +681,7 @@ Partial Public Class Factura
             If value = True Then
                 g1NoEspecificar("g1CTGCuitChofer", 0)
             Else
-                fxNoEspecificar("g1CTGCuitChofer", 1)
+                g1NoEspecificar("g1CTGCuitChofer", 1)
             End If
         End Set
 
@@ -699,7 +698,7 @@ Partial Public Class Factura
             If value = True Then
                 g1NoEspecificar("g1CTGCuitTrasnportista", 0)
             Else
-                fxNoEspecificar("g1CTGCuitTrasnportista", 1)
+                g1NoEspecificar("g1CTGCuitTrasnportista", 1)
             End If
         End Set
     End Property
@@ -761,7 +760,7 @@ Partial Public Class Factura
             If value = True Then
                 g1NoEspecificar("g1CTGCuitCanjeador", 0)
             Else
-                fxNoEspecificar("g1CTGCuitCanjeador", 1)
+                g1NoEspecificar("g1CTGCuitCanjeador", 1)
             End If
         End Set
 
@@ -775,7 +774,7 @@ Partial Public Class Factura
             If value = True Then
                 g1NoEspecificar("g1CTGCuitCorredor", 0)
             Else
-                fxNoEspecificar("g1CTGCuitCorredor", 1)
+                g1NoEspecificar("g1CTGCuitCorredor", 1)
             End If
         End Set
 
@@ -789,7 +788,7 @@ Partial Public Class Factura
             If value = True Then
                 g1NoEspecificar("g1CTGRemitenteComercialComoProductor", 0)
             Else
-                fxNoEspecificar("g1CTGRemitenteComercialComoProductor", 1)
+                g1NoEspecificar("g1CTGRemitenteComercialComoProductor", 1)
             End If
         End Set
     End Property
@@ -802,7 +801,7 @@ Partial Public Class Factura
             If value = True Then
                 g1NoEspecificar("g1CTGRemitenteComercialComoCanjeador", 0)
             Else
-                fxNoEspecificar("g1CTGRemitenteComercialComoCanjeador", 1)
+                g1NoEspecificar("g1CTGRemitenteComercialComoCanjeador", 1)
             End If
         End Set
     End Property
@@ -833,7 +832,7 @@ Partial Public Class Factura
             If value = True Then
                 g1NoEspecificar("g1CTGCartaPorte", 0)
             Else
-                fxNoEspecificar("g1CTGCartaPorte", 1)
+                g1NoEspecificar("g1CTGCartaPorte", 1)
             End If
         End Set
 

@@ -189,6 +189,15 @@ Public Class FacturaCtgTests
         Assert.False(fe.g1ConsultarCTG())
         Assert.Equal(0, fe.g1CTGConsultaItemCantidad)
         Assert.Contains("No se encontraron CTG", fe.g1CTGRespuestaError1)
+
+        fe.g1CTGCartaPorte = cartaPorte
+        fe.g1CTG = "1"
+        fe.g1CTGNO = True
+        fe.g1CTGCuitDestinoNO = True
+        fe.g1CTGCuitSolicitanteNO = True
+        fe.g1CTGNO = False
+        Assert.False(fe.g1ConsultarCTG())
+        Assert.Equal(0, fe.g1CTGConsultaItemCantidad)
     End Sub
 
     <Fact>
