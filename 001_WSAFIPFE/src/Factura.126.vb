@@ -140,7 +140,7 @@ Partial Public Class Factura
 
 
     ''' <summary>
-    ''' Registry lookup reader. p1Version values 52, 5, 55 and 4 are handed to their own readers.
+    ''' Registry lookup reader. p1Version values 52, 5, 55, 4 and 13 are handed to their own readers.
     ''' Any other value reads the persona reply through the code below, and only the methods
     ''' getPersona and p1getPersona are answered.
     ''' </summary>
@@ -153,6 +153,8 @@ Partial Public Class Factura
                 Return p5LeerPropiedad(cMetodo, cTexto, cValor, nIndice, nSubIndice)
             Case 4
                 Return p4LeerPropiedad(cMetodo, cTexto, cValor, nIndice, nSubIndice)
+            Case 13
+                Return p13LeerPropiedad(cMetodo, cTexto, cValor, nIndice, nSubIndice)
         End Select
         Dim bOK As Boolean = True
         Dim cPropiedad As String = ""

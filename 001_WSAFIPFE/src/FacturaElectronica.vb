@@ -119,6 +119,40 @@ Partial Public Class Factura
         End If
         Return bRetorno
     End Function
+
+    ''' <summary>
+    ''' Reads one value of the last A13 lookup (xp13Respuesta) as text, addressed by a dotted path
+    ''' such as "persona.domicilio.localidad". The reply keeps the elements as the service sent
+    ''' them, so each segment names a child element in any casing. The segment before the field of
+    ''' a three-segment path is a list entry chosen by nIndice, counted from zero, and ITEMCANTIDAD
+    ''' after a segment gives how many elements bear its name. A failure records error 199 and
+    ''' returns "".
+    ''' </summary>
+    Public Function p13LeerPropiedad(cMetodo As String, cTexto As String, cValor As String, nIndice As Integer, nSubIndice As Integer) As String
+        Dim cPartes() As String = cTexto.Trim.ToUpper.Split("."c)
+        Select Case cMetodo.ToUpper
+            Case "getPersona".ToUpper, "p1getPersona".ToUpper, "p13getPersona".ToUpper
+                Try
+                    Dim hijos As IEnumerable(Of XmlElement) = xp13Respuesta.Any
+                    Dim nodo As XmlElement = Nothing
+                    For i As Integer = 0 To cPartes.Length - 1
+                        Dim cParte As String = cPartes(i)
+                        Dim iguales As List(Of XmlElement) = hijos.Where(Function(e) e.LocalName.ToUpper = cParte).ToList()
+                        If i + 1 < cPartes.Length AndAlso cPartes(i + 1) = "ITEMCANTIDAD" Then
+                            Return iguales.Count.ToString()
+                        End If
+                        nodo = iguales(If(i > 0 AndAlso i = cPartes.Length - 2, nIndice, 0))
+                        hijos = nodo.ChildNodes.OfType(Of XmlElement)()
+                    Next
+                    Return nodo.InnerText
+                Catch ex As Exception
+                    iUltimoNumeroError = 199
+                    strUltimoMensajeError = ex.Message + " error propiedad" + String.Join("", cPartes) + nIndice.ToString()
+                End Try
+        End Select
+        Return ""
+    End Function
+
     ''' <summary>
     ''' Fetches a parameter collection by name into xp100RespuestaTest or xp100Respuesta. The
     ''' ticket, licence, blank-name and error rules are the same as in p13GetPersona.

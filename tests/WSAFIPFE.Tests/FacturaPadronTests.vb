@@ -139,6 +139,8 @@ Public Class FacturaPadronTests
         Dim xml As String = File.ReadAllText(archivo)
         Assert.Contains("<apellido>PEREZ</apellido>", xml)
         Assert.Contains("<idPersona>27222222228</idPersona>", xml)
+        Assert.Equal("12", fe.p1LeerPropiedad("p1getpersona", "persona.mesCierre", "", 0, 0))
+        Assert.Equal("ROSARIO", fe.p1LeerPropiedad("getPersona", "persona.domicilio.localidad", "", 0, 0))
 
         Assert.False(fe.p13GetPersona(Inexistente))
         Assert.Contains("No existe persona con ese Id", fe.UltimoMensajeError)

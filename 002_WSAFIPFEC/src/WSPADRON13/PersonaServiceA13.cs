@@ -3,8 +3,8 @@
 // It has the one operation that caller uses, getPersona, sent in the service namespace
 // http://a13.soap.ws.server.puc.sr/ with the same parts as the registry's other services
 // in the Visual Basic part (token, sign, cuitRepresentada, idPersona) and read back from
-// the personaReturn element. The caller only keeps the reply and writes it to a file, so
-// personaReturn keeps every element the service sends as it came.
+// the personaReturn element. The caller keeps the reply, writes it to a file and reads its
+// elements by name (p13LeerPropiedad), so personaReturn keeps every element as it came.
 namespace WSAFIPFEC.WSPADRON13 {
     
     
