@@ -1,10 +1,13 @@
 // Stand-in for the tax authority's tourism invoice service wsct (CTService, namespace
 // http://ar.gob.afip.wsct/CTService/, document/literal wrapped, children unqualified): the
 // operations the proxy 001_WSAFIPFE/src/turismoTest/CTService.vb is called with for vouchers
-// (autorizarComprobante, consultarUltimoComprobanteAutorizado, consultarComprobanteTipoPVentaNro)
-// and the code/description lists. Each call's authRequest must carry a token and sign issued by
+// (autorizarComprobante, consultarUltimoComprobanteAutorizado, consultarComprobanteTipoPVentaNro),
+// the exchange rate (consultarCotizacion) and the code/description lists (voucher and document
+// types, issuer-receiver relations, currencies, VAT rates and conditions, payment forms and the
+// cards of each, item types, tourism item codes, other taxes, additional data types, countries
+// and their CUITs, news). Each call's authRequest must carry a token and sign issued by
 // the stand-in login service for "wsct" and the CUIT of that certificate. Numbers and CAEs come
-// from this process's own state; codes and lists come from stubs/data/wsct.json. A voucher is
+// from this process's own state; codes, lists and rates come from stubs/data/wsct.json. A voucher is
 // authorized when its codes are listed, its number follows the last one, its VAT subtotals add
 // up to its items' VAT and its total is taxed + untaxed + exempt + VAT + other taxes - refund.
 using System.Globalization;
@@ -40,6 +43,7 @@ public sealed class Wsct : IStandInService
         {
             "autorizarComprobante" or "consultarUltimoComprobanteAutorizado" => method + "Return",
             "consultarComprobanteTipoPVentaNro" => "consultarComprobanteReturn",
+            "consultarCotizacion" => "consultarCotizacionReturn",
             _ when lists.TryGetProperty(method, out var l) => l.GetProperty("return").GetString(),
             _ => null,
         };
@@ -54,7 +58,8 @@ public sealed class Wsct : IStandInService
                 "autorizarComprobante" => Autorizar(Soap.Child(op, "comprobanteRequest"), cuit),
                 "consultarUltimoComprobanteAutorizado" => Ultimo(op, cuit),
                 "consultarComprobanteTipoPVentaNro" => Consultar(op, cuit),
-                _ => Lista(lists.GetProperty(method)),
+                "consultarCotizacion" => Cotizacion(op),
+                _ => Lista(lists.GetProperty(method), op),
             };
         Log.Line($"wsct {method} -> {Summary(body)}");
         return Soap.Reply(q.Is12, new XElement(N + (method + "Response"), new XElement(ret, body)));
@@ -94,12 +99,36 @@ public sealed class Wsct : IStandInService
         data!.Value.GetProperty("listas").GetProperty(list).GetProperty("rows").EnumerateArray()
             .Any(r => r.GetProperty("codigo").GetRawText().Trim('"') == code);
 
-    static object?[] Lista(JsonElement list)
+    /// <summary>A list of wsct.json. A list with a "filter" (consultarTiposTarjeta: formaPago) answers
+    /// the rows whose field of that name is the request's, without that field; the request's value
+    /// must be a listed payment form.</summary>
+    static object?[] Lista(JsonElement list, XElement op)
     {
         string item = list.GetProperty("item").GetString()!;
-        return [new XElement(list.GetProperty("array").GetString()!, list.GetProperty("rows").EnumerateArray().Select(r =>
-            new XElement(item, r.EnumerateObject().Select(p =>
+        IEnumerable<JsonElement> rows = list.GetProperty("rows").EnumerateArray();
+        string? filter = list.TryGetProperty("filter", out var fl) ? fl.GetString() : null;
+        if (filter != null)
+        {
+            string value = Soap.Text(op, filter);
+            if (!Listed("consultarFormasPago", value)) return [Errores([(2015, $"La forma de pago {value} no es valida")])];
+            rows = rows.Where(r => r.GetProperty(filter).GetRawText().Trim('"') == value);
+        }
+        return [new XElement(list.GetProperty("array").GetString()!, rows.Select(r =>
+            new XElement(item, r.EnumerateObject().Where(p => p.Name != filter).Select(p =>
                 new XElement(p.Name, p.Value.ValueKind == JsonValueKind.String ? p.Value.GetString() : p.Value.GetRawText())))))];
+    }
+
+    /// <summary>consultarCotizacion: the rate of a listed currency from wsct.json "cotizaciones", for a
+    /// date that is not in the future.</summary>
+    static object?[] Cotizacion(XElement op)
+    {
+        string moneda = Soap.Text(op, "codigoMoneda");
+        if (!Listed("consultarMonedas", moneda)) return [Errores([(2008, $"La moneda {moneda} no es valida")])];
+        if (DateTime.TryParse(Soap.Text(op, "fechaCotizacion"), Inv, DateTimeStyles.None, out var fecha) && fecha.Date > DateTime.Today)
+            return [Errores([(2017, "La fecha de cotizacion no puede ser posterior a la fecha actual")])];
+        if (!data!.Value.GetProperty("cotizaciones").TryGetProperty(moneda, out var v))
+            return [Errores([(2016, $"No hay cotizacion para la moneda {moneda}")])];
+        return [new XElement("cotizacionMoneda", v.GetRawText())];
     }
 
     static object?[] Ultimo(XElement op, long cuit)
