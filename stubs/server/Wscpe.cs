@@ -413,9 +413,22 @@ public sealed class Wscpe : IStandInService
         return DetalleOtra(cp);
     }
 
-    /// <summary>The header and the parts of a train or by-product waybill as they stand.</summary>
-    static object?[] DetalleOtra(CartaPorte cp) =>
-        [..Cabecera(cp), ..cp.Solicitud.Elements().Where(e => e.Name.LocalName is not ("cabecera" or "observaciones")).Select(e => new XElement(e))];
+    /// <summary>The header and the parts of a train or by-product waybill as they stand: a train's
+    /// origin is its issuer's plant; an address (domicilioOrigen, domicilioDestino) is answered as the
+    /// text of that CUIT's registered address.</summary>
+    static object?[] DetalleOtra(CartaPorte cp)
+    {
+        var parts = cp.Solicitud.Elements().Where(e => e.Name.LocalName is not ("cabecera" or "observaciones")).Select(e => new XElement(e)).ToList();
+        foreach (var d in parts.SelectMany(p => p.Elements()).Where(e => e.Name.LocalName.StartsWith("domicilio") && e.HasElements).ToList())
+        {
+            long duenio = Long(d.Parent, d.Parent!.Name.LocalName == "origen" ? "cuitOrigen" : "cuit");
+            var r = Rows("domicilios").FirstOrDefault(r => r.GetProperty("cuit").GetInt64() == duenio
+                && Raw(r, "tipo") == Soap.Text(d, "tipo") && Raw(r, "orden") == Soap.Text(d, "orden"));
+            d.ReplaceWith(new XElement(d.Name, r.ValueKind == JsonValueKind.Object ? Raw(r, "direccion") : $"tipo {Soap.Text(d, "tipo")} orden {Soap.Text(d, "orden")}"));
+        }
+        if (cp.Clase == 'F') parts.Insert(0, E("origen", E("cuit", cp.Emisor), E("planta", Long(Soap.Child(cp.Solicitud, "cabecera"), "planta"))));
+        return [..Cabecera(cp), ..parts];
+    }
 
     static object?[] ConsultarOtra(XElement? s, long cuit)
     {
@@ -511,21 +524,21 @@ public sealed class Wscpe : IStandInService
     }
 
     /// <summary>editarCPEAutomotor, editarCPEFerroviaria, editarCPEDGAutomotor: the issuer changes an
-    /// active waybill (by its CTG); each field given replaces the one of that name.</summary>
+    /// active waybill (by its CTG); each field given (not empty or 0) replaces the one of that name.</summary>
     static object?[] Editar(XElement? s, long cuit)
     {
         var (cp, error) = Para(s, cuit, c => cuit == c.Emisor, "el emisor", "AC");
         if (cp == null) return error!;
-        foreach (var f in s!.Elements().Where(e => e.Name.LocalName is not ("nroCTG" or "observaciones")))
+        foreach (var f in s!.Elements().Where(e => e.Name.LocalName is not ("nroCTG" or "observaciones" or "dominio")))
         {
             string name = f.Name.LocalName;
+            if (!f.HasElements && f.Value is "" or "0") continue;
             if (name == "destino")
             {
                 if (!DestinoValido(f)) return Error("1040", "destino: cuit y codProvincia (o planta) son obligatorios y válidos");
                 Cambiar(cp, f, null, null);
             }
             else if (name == "cuitDestinatario") Cambiar(cp, null, E("destinatario", E("cuit", f.Value)), null);
-            else if (name == "dominio") Cambiar(cp, null, null, s);
             else if (name == "codGrano" && !Listed("granos", Long(s, "codGrano"))) return Error("1030", "codGrano no válido");
             else if (f.HasElements)
             {
@@ -535,13 +548,15 @@ public sealed class Wscpe : IStandInService
             }
             else if (cp.Solicitud.Descendants().FirstOrDefault(d => d.Name.LocalName == name && !d.HasElements) is XElement field) field.Value = f.Value;
         }
+        if (s.Elements().Any(e => e.Name.LocalName == "dominio"))
+            Cambiar(cp, null, null, new XElement("transporte", s.Elements().Where(e => e.Name.LocalName == "dominio")));
         cp.InicioEstado = DateTime.Now;
         return Cabecera(cp);
     }
 
     static object?[] EditarConfirmada(XElement? s, long cuit)
     {
-        var (cp, error) = Para(s, cuit, c => EnDestino(c, cuit), "el destino o el destinatario", "CF", "CN");
+        var (cp, error) = Para(s, cuit, c => EnDestino(c, cuit), "el destino o el destinatario", "CF", "DD", "CN");
         if (cp == null) return error!;
         var part = Soap.Child(cp.Solicitud, "intervinientes");
         if (part == null) cp.Solicitud.Add(part = new XElement("intervinientes"));
