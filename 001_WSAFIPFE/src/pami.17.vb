@@ -343,6 +343,7 @@ Partial Public Class pami
             factory2 = New ChannelFactory(Of WSAFIPFE.sPamiTest.IWebServiceSDRNPortType)(binding, endpoint)
             factory2.Credentials.UserName.UserName = usr
             factory2.Credentials.UserName.Password = pass
+            pamiCabeceraUsuario.Aplicar(factory2)
             cliente = factory2.CreateChannel()
 
             Return cliente
@@ -373,7 +374,7 @@ Partial Public Class pami
             tm.ReaderQuotas.MaxNameTableCharCount = 16384
 
             binding.Elements.Add(tm)
-            binding.Elements.Add(tbe)
+            If Not pamiCabeceraUsuario.EnMono Then binding.Elements.Add(tbe)
             binding.Elements.Add(tc)
 
             Return binding
@@ -565,6 +566,7 @@ Partial Public Class pami
             factory2 = New ChannelFactory(Of WSAFIPFE.sPami.IWebServiceSDRNPortType)(binding, endpoint)
             factory2.Credentials.UserName.UserName = usr
             factory2.Credentials.UserName.Password = pass
+            pamiCabeceraUsuario.Aplicar(factory2)
             cliente = factory2.CreateChannel()
 
             Return cliente
@@ -595,7 +597,7 @@ Partial Public Class pami
             tm.ReaderQuotas.MaxNameTableCharCount = 16384
 
             binding.Elements.Add(tm)
-            binding.Elements.Add(tbe)
+            If Not pamiCabeceraUsuario.EnMono Then binding.Elements.Add(tbe)
             binding.Elements.Add(tc)
 
             Return binding

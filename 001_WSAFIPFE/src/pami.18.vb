@@ -258,6 +258,7 @@ Partial Public Class pami
             ' CreateMultiFactorAuthenticationBinding.
             sl.Credentials.UserName.UserName = usr
             sl.Credentials.UserName.Password = pass
+            pamiCabeceraUsuario.Aplicar(sl)
             customSecureClientChannel = sl.CreateChannel()
             Return customSecureClientChannel
         End Function
@@ -308,7 +309,7 @@ Partial Public Class pami
             multiFactorAuthenticationBinding.Elements.Add(encoding)
             ' WCF requires a fixed element order: encoding, then security, then transport last.
             ' Reordering makes channel creation fail.
-            multiFactorAuthenticationBinding.Elements.Add(securityBinding)
+            If Not pamiCabeceraUsuario.EnMono Then multiFactorAuthenticationBinding.Elements.Add(securityBinding)
             multiFactorAuthenticationBinding.Elements.Add(httpsTransport)
 
             Return multiFactorAuthenticationBinding

@@ -41,6 +41,7 @@ Partial Public Class pami
         Dim fabrica As New ChannelFactory(Of T)(binding, New EndpointAddress(direccion))
         fabrica.Credentials.UserName.UserName = usr
         fabrica.Credentials.UserName.Password = pass
+        pamiCabeceraUsuario.Aplicar(fabrica)
         Return fabrica.CreateChannel()
     End Function
 
