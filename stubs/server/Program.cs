@@ -6,6 +6,7 @@
 // wsfev1.json), --bind (address, default 127.0.0.1), --https-port (443), --http-port (80),
 // --extra-port (one more http port, e.g. 8000 for the valrolio test service's localhost:8000).
 using System.Net;
+using System.Security.Authentication;
 using System.Security.Cryptography.X509Certificates;
 using StandIn;
 
@@ -19,7 +20,14 @@ var cert = X509Certificate2.CreateFromPemFile(cfg["cert"] ?? "server.crt", cfg["
 builder.WebHost.ConfigureKestrel(k =>
 {
     k.Listen(bind, int.Parse(cfg["http-port"] ?? "80"));
-    k.Listen(bind, int.Parse(cfg["https-port"] ?? "443"), o => o.UseHttps(cert));
+    // TLS 1.0 and 1.1 too: the PAMI service client of the pq* jobs asks for TLS 1.0 only.
+#pragma warning disable SYSLIB0039
+    k.Listen(bind, int.Parse(cfg["https-port"] ?? "443"), o => o.UseHttps(h =>
+    {
+        h.ServerCertificate = cert;
+        h.SslProtocols = SslProtocols.Tls | SslProtocols.Tls11 | SslProtocols.Tls12 | SslProtocols.Tls13;
+    }));
+#pragma warning restore SYSLIB0039
     if (cfg["extra-port"] is string extra) k.Listen(bind, int.Parse(extra));
 });
 

@@ -410,7 +410,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),
-         Global.System.Configuration.DefaultSettingValueAttribute("https://186.153.145.2:9050/trazamed.WebService")>
+         Global.System.Configuration.DefaultSettingValueAttribute("https://servicios.pami.org.ar/trazamed.WebService")>
         Public ReadOnly Property WSAFIPFE_panmatTest_WebService() As String
             Get
                 Return CType(Me("WSAFIPFE_panmatTest_WebService"), String)
