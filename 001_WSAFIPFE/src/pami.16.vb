@@ -163,6 +163,7 @@ Partial Public Class pami
         End If
 ' Target of the GoTo statements above when the service returns no response.
 Finally1:
+        Return blnResultado
     End Function
 
 
@@ -251,6 +252,7 @@ Finally1:
             End Try
         End If
 Finally1:
+        Return blnResultado
     End Function
 
 
@@ -447,6 +449,7 @@ Finally1:
             End Try
         End If
 Finally1:
+        Return blnResultado
     End Function
 
 
@@ -664,6 +667,7 @@ Finally1:
             End Try
         End If
 Finally1:
+        Return blnResultado
     End Function
 
 
