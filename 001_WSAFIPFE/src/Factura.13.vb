@@ -209,6 +209,8 @@ Partial Public Class Factura
         ' removing the extension changes every web service proxy in the process, not only this
         ' object.
         Dim WSSection As Web.Services.Configuration.WebServicesSection = Web.Services.Configuration.WebServicesSection.Current
+        ' Mono's first WebServicesSection.Current is a copy that is not kept; the next one is the section its SOAP clients read.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then WSSection = Web.Services.Configuration.WebServicesSection.Current
         ' At most one GetRawResponseSoapExtension entry is kept. Activating when one exists
         ' returns True without changes, and deactivating removes the first match and returns at
         ' once. Deactivating when none is registered falls through and also returns True.
@@ -233,6 +235,8 @@ Partial Public Class Factura
                 fieldInfo = GetType(System.Configuration.ConfigurationElementCollection) _
                  .GetField("bReadOnly",
                           Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                ' Mono keeps the flag in ConfigurationElement's private field readOnly.
+                If Type.GetType("Mono.Runtime") IsNot Nothing Then fieldInfo = GetType(Configuration.ConfigurationElement).GetField("readOnly", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                 fieldInfo.SetValue(WSSection.SoapExtensionTypes, False)
 
                 Dim wsExt As Web.Services.Configuration.SoapExtensionTypeElement
