@@ -426,7 +426,7 @@ Partial Public Class Factura
                             lpgxRespuesta.coeAjustado = ajusteret.ajusteContrato.coeAjustado
                         End If
                         lpgxRespuesta.ptoemision = ajusteret.ajusteContrato.ptoEmision
-                        lpgxRespuesta.nroOrden = ajusteret.ajusteContrato.ptoEmision
+                        lpgxRespuesta.nroOrden = ajusteret.ajusteContrato.nroOrden
                         lpgxRespuesta.numeroContrato = ajusteret.ajusteContrato.nroContrato
                         lpgxRespuesta.codTipoOperacion = ajusteret.ajusteContrato.codTipoOperacion
                         lpgxRespuesta.estado = ajusteret.ajusteContrato.estado
@@ -800,7 +800,7 @@ Partial Public Class Factura
                             lpgxRespuesta.coeAjustado = ajusteret.ajusteContrato.coeAjustado
                         End If
                         lpgxRespuesta.ptoemision = ajusteret.ajusteContrato.ptoEmision
-                        lpgxRespuesta.nroOrden = ajusteret.ajusteContrato.ptoEmision
+                        lpgxRespuesta.nroOrden = ajusteret.ajusteContrato.nroOrden
                         lpgxRespuesta.numeroContrato = ajusteret.ajusteContrato.nroContrato
                         lpgxRespuesta.codTipoOperacion = ajusteret.ajusteContrato.codTipoOperacion
                         lpgxRespuesta.estado = ajusteret.ajusteContrato.estado

@@ -57,8 +57,8 @@ Partial Public Class Factura
             objFeAuth = New lpgAFIPTest.LpgAuthType
             Try
                 objFeAuth.cuit = cuit
-                objFeAuth.token = token
-                objFeAuth.sign = sign
+                objFeAuth.token = lpgtoken
+                objFeAuth.sign = lpgSign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -138,8 +138,8 @@ Partial Public Class Factura
             objFeAuth = New lpgAFIP.LpgAuthType
             Try
                 objFeAuth.cuit = cuit
-                objFeAuth.token = token
-                objFeAuth.sign = sign
+                objFeAuth.token = lpgtoken
+                objFeAuth.sign = lpgSign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message

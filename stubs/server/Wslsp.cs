@@ -1,12 +1,13 @@
 // Stand-in for the tax authority's livestock settlement service wslsp (LspService, namespace
 // http://serviciosjava.afip.gob.ar/wslsp/, document/literal wrapped, children unqualified): the
 // operations the proxy 001_WSAFIPFE/src/lspAFIPTest/LspService.vb is called with for settlements
-// (generarLiquidacion, generarAjuste, generarLiquidacionAvicola, consultarLiquidacionPorNroComprobante,
-// consultarLiquidacionAvicolaPorNroComp, consultarUltimoNroComprobantePorPtoVta) and the
-// code/description lists. Each call's auth must carry a token and sign issued by the stand-in
-// login service for "wslsp" and the CUIT of that certificate. Numbers and CAEs come from this
-// process's own state; codes and lists come from stubs/data/wslsp.json. Amounts are computed
-// from the request.
+// (generarLiquidacion, generarAjuste, generarLiquidacionAvicola, generarAjusteAvicola,
+// consultarLiquidacionPorNroComprobante, consultarLiquidacionAvicolaPorNroComp,
+// consultarUltimoNroComprobantePorPtoVta), the code/description lists, the poultry concepts
+// (consultarConceptosAvicola) and the localities of a province (consultarLocalidadesPorProvincia).
+// Each call's auth must carry a token and sign issued by the stand-in login service for "wslsp"
+// and the CUIT of that certificate. Numbers and CAEs come from this process's own state; codes and
+// lists come from stubs/data/wslsp.json. Amounts are computed from the request.
 using System.Globalization;
 using System.Security.Cryptography;
 using System.Text.Json;
@@ -47,7 +48,9 @@ public sealed class Wslsp : IStandInService
             "consultarUltimoNroComprobantePorPtoVta" => UltimoNro(sol, cuit),
             "generarLiquidacion" => Generar(sol, cuit, false),
             "generarLiquidacionAvicola" => Generar(sol, cuit, true),
-            "generarAjuste" => Ajustar(sol, cuit),
+            "generarAjuste" => Ajustar(sol, cuit, false),
+            "generarAjusteAvicola" => Ajustar(sol, cuit, true),
+            "consultarLocalidadesPorProvincia" => Localidades(sol),
             "consultarLiquidacionPorNroComprobante" => Consultar(sol, cuit, false),
             "consultarLiquidacionAvicolaPorNroComp" => Consultar(sol, cuit, true),
             _ when lists.TryGetProperty(method, out var list) => Lista(list),
@@ -95,8 +98,15 @@ public sealed class Wslsp : IStandInService
 
     static XElement[] Lista(JsonElement list) =>
         list.EnumerateObject().SelectMany(p => p.Value.EnumerateArray().Select(r =>
-            new XElement(p.Name, new XElement("codigo", r.GetProperty("codigo").GetString()),
-                new XElement("descripcion", r.GetProperty("descripcion").GetString())))).ToArray();
+            new XElement(p.Name, r.EnumerateObject().Select(f => new XElement(f.Name, f.Value.GetString()))))).ToArray();
+
+    static XElement[] Localidades(XElement? sol)
+    {
+        string prov = Soap.Text(sol, "codProvincia");
+        return data!.Value.GetProperty("localidades").TryGetProperty(prov, out var rows)
+            ? Lista(JsonSerializer.SerializeToElement(new { localidad = rows }))
+            : [Errores(("2050", $"No hay localidades para la provincia {prov}"))];
+    }
 
     static XElement[] UltimoNro(XElement? sol, long cuit)
     {
@@ -163,12 +173,15 @@ public sealed class Wslsp : IStandInService
         return (g, t, totG, ivaG, totT, errs);
     }
 
-    static XElement Resumen(decimal bruto, decimal ivaBruto, decimal gastos, decimal ivaGastos, decimal tributos) =>
+    static XElement Resumen(decimal bruto, decimal ivaBruto, decimal gastos, decimal ivaGastos, decimal tributos,
+        (decimal Bonif, decimal Penal)? avicola = null) =>
         new("resumenTotales",
             new XElement("importeBruto", Money(bruto)), new XElement("importeIVASobreBruto", Money(ivaBruto)),
             new XElement("importeTotalGastos", Money(gastos)), new XElement("importeIVASobreGastos", Money(ivaGastos)),
             new XElement("importeTotalTributos", Money(tributos)),
-            new XElement("importeTotalNeto", Money(bruto + ivaBruto - gastos - ivaGastos - tributos)));
+            avicola is { } a ? new XElement("importeBonificaciones", Money(a.Bonif)) : null,
+            avicola is { } p ? new XElement("importePenalizaciones", Money(p.Penal)) : null,
+            new XElement("importeTotalNeto", Money(bruto + ivaBruto - gastos - ivaGastos - tributos + (avicola?.Bonif ?? 0) - (avicola?.Penal ?? 0))));
 
     static XElement Cabecera(long cae, DateTime fecha, int codOperacion, long cuit, int tipo, int pto, long nro) =>
         new("cabecera",
@@ -275,9 +288,11 @@ public sealed class Wslsp : IStandInService
         }
     }
 
-    /// <summary>generarAjuste: a credit (C) or debit (D) adjustment of an issued settlement, with
-    /// its own number in the adjustment type that wslsp.json maps from the adjusted type.</summary>
-    static XElement[] Ajustar(XElement? sol, long cuit)
+    /// <summary>generarAjuste and generarAjusteAvicola: a credit (C) or debit (D) adjustment of an
+    /// issued settlement (a poultry one for the latter, which may add bonuses and penalties of the
+    /// poultry concepts), with its own number in the adjustment type that wslsp.json maps from the
+    /// adjusted type.</summary>
+    static XElement[] Ajustar(XElement? sol, long cuit, bool avicola)
     {
         var em = Soap.Child(sol, "emisor");
         var aj = Soap.Child(em, "comprobanteAAjustar");
@@ -294,7 +309,7 @@ public sealed class Wslsp : IStandInService
         var errs = new List<(string, string)>();
         lock (Gate)
         {
-            if (!Issued.TryGetValue(orig, out var doc) || (bool)doc.Attribute("avicola")!)
+            if (!Issued.TryGetValue(orig, out var doc) || (bool)doc.Attribute("avicola")! != avicola)
                 return [Errores(("2042", "El comprobante a ajustar no existe para la CUIT emisora"))];
             var origItems = doc.Elements("itemDetalleLiquidacion").ToList();
             decimal bruto = 0, ivaBruto = 0;
@@ -315,6 +330,7 @@ public sealed class Wslsp : IStandInService
                 items.Add(new XElement("itemDetalleLiquidacion", new XElement("nroItem", nItem),
                     o.Elements().Where(e => e.Name.LocalName is "cuitCliente" or "codCategoria").Select(e => new XElement(e)),
                     new XElement("cantidad", cant),
+                    fis?.Elements().Where(e => e.Name.LocalName is "cantidadCabezas" or "cantidadKgVivo").Select(e => new XElement(e.Name.LocalName, e.Value)),
                     o.Elements().Where(e => e.Name.LocalName is "tipoLiquidacion").Select(e => new XElement(e)),
                     new XElement("precioUnitario", precio.ToString(Inv)), new XElement("alicuotaIVA", ali.ToString(Inv)),
                     new XElement("importeBruto", Money(b)), new XElement("importeIVA", Money(iva)), new XElement("importeTotal", Money(b + iva))));
@@ -322,7 +338,20 @@ public sealed class Wslsp : IStandInService
             var af = Soap.Child(sol, "ajusteFinanciero");
             var fin = Financiero(af?.Elements("gasto") ?? [], af?.Elements("tributo") ?? [], "consultarGastos", "consultarTributos", "tributo");
             errs.AddRange(fin.Errs);
-            if (items.Count == 0 && af == null) errs.Add(("2045", "Debe informar al menos un item a ajustar o un ajuste financiero"));
+            decimal bonif = 0, penal = 0;
+            var bonifs = new List<XElement>();
+            foreach (var x in avicola ? sol.Elements("bonificacionesPenalizaciones") : [])
+            {
+                string cod = Soap.Text(x, "codigo");
+                var concepto = data!.Value.GetProperty("listas").GetProperty("consultarConceptosAvicola").GetProperty("concepto")
+                    .EnumerateArray().FirstOrDefault(r => r.GetProperty("codigo").GetString() == cod);
+                if (concepto.ValueKind == JsonValueKind.Undefined) { errs.Add(("2046", $"El concepto avicola {cod} no es valido")); continue; }
+                decimal imp = Dec(x, "importe") ?? 0;
+                if (concepto.GetProperty("tipo").GetString() == "B") bonif += imp; else penal += imp;
+                bonifs.Add(new XElement("bonificacionPenalizacion", new XElement("codigo", cod),
+                    new XElement("detalle", Soap.Text(x, "detalle")), new XElement("importe", Money(imp))));
+            }
+            if (items.Count == 0 && af == null && bonifs.Count == 0) errs.Add(("2045", "Debe informar al menos un item a ajustar o un ajuste financiero"));
             if (NextNumber(cuit, pto, tipo, nro) is var e && e != null) errs.Insert(0, e.Value);
             if (errs.Count > 0) return [Errores(errs.ToArray())];
             long cae = NewCae();
@@ -338,12 +367,13 @@ public sealed class Wslsp : IStandInService
                 new XElement(doc.Element("receptor")!),
             };
             resp.AddRange(items);
+            resp.AddRange(bonifs);
             resp.AddRange(fin.Gastos);
             resp.AddRange(fin.Tributos);
             resp.Add(new XElement("datosAdicionales", Soap.Text(sol, "datosAdicionales")));
-            resp.Add(Resumen(bruto, ivaBruto, fin.TotGastos, fin.IvaGastos, fin.TotTributos));
+            resp.Add(Resumen(bruto, ivaBruto, fin.TotGastos, fin.IvaGastos, fin.TotTributos, avicola ? (bonif, penal) : null));
             Last[(cuit, pto, tipo)] = nro;
-            Issued[(cuit, pto, tipo, nro)] = new XElement("r", new XAttribute("avicola", false), resp);
+            Issued[(cuit, pto, tipo, nro)] = new XElement("r", new XAttribute("avicola", avicola), resp);
             return resp.Select(x => new XElement(x)).ToArray();
         }
     }

@@ -2,11 +2,13 @@
 // http://serviciosjava.afip.gob.ar/wslum/, document/literal wrapped, children unqualified): the
 // operations the proxy 001_WSAFIPFE/src/lumAFIPTest/LumService.vb is called with for settlements
 // (generarLiquidacion, consultarLiquidacionPorNroComprobante, consultarLiquidacionPorCae,
-// consultarUltimoNroComprobantePorPtoVta) and the code/description lists. Each call's auth must
+// consultarUltimoNroComprobantePorPtoVta), the code/description lists, the bonus/penalty codes by
+// group (consultarBonificacionesPenalizaciones) and the localities of a province
+// (consultarLocalidadesPorProvincia). Each call's auth must
 // carry a token and sign issued by the stand-in login service for "wslum" and the CUIT of that
 // certificate, which is the buyer that issues the settlement. Numbers and CAEs come from this
 // process's own state; the settlement's voucher type, VAT rate, bonus/penalty and tax codes and the
-// lists come from stubs/data/wslum.json. Amounts are computed from the request.
+// lists and localities come from stubs/data/wslum.json. Amounts are computed from the request.
 using System.Globalization;
 using System.Security.Cryptography;
 using System.Text.Json;
@@ -37,7 +39,8 @@ public sealed class Wslum : IStandInService
         string method = name.EndsWith("Req") ? char.ToLowerInvariant(name[0]) + name[1..^3] : "";
         var lists = data.Value.GetProperty("listas");
         bool known = method is "generarLiquidacion" or "consultarLiquidacionPorNroComprobante" or "consultarLiquidacionPorCae"
-            or "consultarUltimoNroComprobantePorPtoVta" || lists.TryGetProperty(method, out _);
+            or "consultarUltimoNroComprobantePorPtoVta" or "consultarBonificacionesPenalizaciones" or "consultarLocalidadesPorProvincia"
+            || lists.TryGetProperty(method, out _);
         if (op.Name.Namespace != N || !known || (!string.IsNullOrEmpty(q.Action) && q.Action != N.NamespaceName + method))
             return Soap.Fault(q.Is12, true, $"Operacion desconocida: {q.Action ?? name}");
 
@@ -51,6 +54,11 @@ public sealed class Wslum : IStandInService
                 Long(sol, "cuitComprador") == cuit && Int(sol, "tipoComprobante") == Tipo
                 && x.Key.PtoVta == Int(sol, "puntoVenta") && x.Key.Nro == Long(sol, "nroComprobante")),
             "consultarLiquidacionPorCae" => Consultar(cuit, x => Soap.Text(x.Value.Element("encabezado"), "cae") == Soap.Text(sol, "cae")),
+            "consultarBonificacionesPenalizaciones" => BonificacionesPenalizaciones(),
+            "consultarLocalidadesPorProvincia" => data.Value.GetProperty("localidades").TryGetProperty(Soap.Text(sol, "codProvincia"), out var rows)
+                ? rows.EnumerateArray().Select(r => new XElement("localidad", new XElement("codigo", r.GetProperty("codigo").GetString()),
+                    new XElement("descripcion", r.GetProperty("descripcion").GetString()))).ToArray()
+                : [Errores(("2050", $"No hay localidades para la provincia {Soap.Text(sol, "codProvincia")}"))],
             _ => Lista(lists.GetProperty(method)),
         };
         Log.Line($"wslum {method} -> {Summary(body)}");
@@ -95,6 +103,17 @@ public sealed class Wslum : IStandInService
         list.EnumerateObject().SelectMany(p => p.Value.EnumerateArray().Select(r =>
             new XElement(p.Name, new XElement("codigo", r.GetProperty("codigo").GetString()),
                 new XElement("descripcion", r.GetProperty("descripcion").GetString())))).ToArray();
+
+    /// <summary>One tipo a group of bonificacionesPenalizaciones, its codes as subtipos; a bonus adds (+),
+    /// a penalty or debit takes off (-).</summary>
+    static XElement[] BonificacionesPenalizaciones() =>
+        data!.Value.GetProperty("grupos").EnumerateObject().Select(g => new XElement("tipo",
+            new XElement("codigo", g.Name), new XElement("descripcion", g.Value.GetString()),
+            data.Value.GetProperty("bonificacionesPenalizaciones").EnumerateArray()
+                .Where(r => r.GetProperty("grupo").GetString() == g.Name)
+                .Select(r => new XElement("subtipo", new XElement("codigo", r.GetProperty("codigo").GetString()),
+                    new XElement("descripcion", r.GetProperty("descripcion").GetString()),
+                    new XElement("signo", g.Name.StartsWith("bonificacion") ? "+" : "-"))))).ToArray();
 
     static JsonElement? Codigo(string list, string codigo) =>
         data!.Value.GetProperty(list).EnumerateArray().Cast<JsonElement?>()
