@@ -186,7 +186,7 @@ Partial Public Class Factura
                                             Case "ITEMCANTIDAD"
                                                 cgLeerPropiedad = xlpgRespuestaCGConsultar.primaria.calidad.detalleMuestraAnalisis.Length
                                             Case Else
-                                                myPropertySubSubHija = GetType(lpgAFIPTest.CgCTGType).GetProperty(cStpSubSubPropiedadHija, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                                myPropertySubSubHija = GetType(lpgAFIPTest.CgDetalleMuestraAnalisisType).GetProperty(cStpSubSubPropiedadHija, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
 
                                                 objPropiedad = myPropertySubSubHija.GetValue(xlpgRespuestaCGConsultar.primaria.calidad.detalleMuestraAnalisis(nIndice), Nothing)
                                                 Return objPropiedad.ToString
@@ -194,7 +194,7 @@ Partial Public Class Factura
 
                                     Case Else
 
-                                        myPropertySubHija = GetType(lpgAFIP.CgCalidadType).GetProperty(cStpSubPropiedadHija, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                        myPropertySubHija = GetType(lpgAFIPTest.CgCalidadType).GetProperty(cStpSubPropiedadHija, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
 
                                         objPropiedad = myPropertySubHija.GetValue(xlpgRespuestaCGConsultar.primaria.calidad, Nothing)
                                         Return objPropiedad.ToString
@@ -353,7 +353,7 @@ Partial Public Class Factura
                                             Case "ITEMCANTIDAD"
                                                 cgLeerPropiedad = xlpgRespuestaCGConsultarReal.primaria.calidad.detalleMuestraAnalisis.Length
                                             Case Else
-                                                myPropertySubSubHija = GetType(lpgAFIP.CgCTGType).GetProperty(cStpSubSubPropiedadHija, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                                myPropertySubSubHija = GetType(lpgAFIP.CgDetalleMuestraAnalisisType).GetProperty(cStpSubSubPropiedadHija, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
 
                                                 objPropiedad = myPropertySubSubHija.GetValue(xlpgRespuestaCGConsultarReal.primaria.calidad.detalleMuestraAnalisis(nIndice), Nothing)
                                                 Return objPropiedad.ToString

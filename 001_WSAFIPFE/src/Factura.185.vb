@@ -261,8 +261,8 @@ Partial Class Factura
 
 		'Limpiar Variables de Respuesta
 		'_________________________________________________________________________________
-		xlspRespuestaAjusteLiquidacionAvicola = Nothing			' SOAP Respuesta
-		xlspRespuestaAjusteLiquidacionREalAvicola = Nothing		' SOAP Respuesta
+		xlspRespuestaLiquidacionAvicola = Nothing			' SOAP Respuesta
+		xlspRespuestaLiquidacionRealAvicola = Nothing		' SOAP Respuesta
 
 		Dim iSoap As Integer = 0				' SOAP
 
@@ -328,7 +328,7 @@ Partial Class Factura
 					'RECIBO LA RESPUESTA DEL SERVICIO
 					'_________________________________________________________________________________
 					respuesta = liquidar.generarAjusteAvicola(authTEST, xlspGenerarAjusteAvicola)
-					xlspRespuestaAjusteLiquidacionAvicola = respuesta
+					xlspRespuestaLiquidacionAvicola = respuesta
 					If respuesta Is Nothing Then
 						bAuth = False
 					Else
@@ -410,7 +410,7 @@ Partial Class Factura
 						liquidar.Timeout = TimeOut
 					End If
 					respuesta = liquidar.generarAjusteAvicola(auth, xlspGenerarAjusterRealAvicola)
-					xlspRespuestaAjusteLiquidacionREalAvicola = respuesta
+					xlspRespuestaLiquidacionRealAvicola = respuesta
 					If respuesta Is Nothing Then
 						bAuth = False
 					Else
@@ -454,7 +454,7 @@ Partial Class Factura
 
 	Public Function lpgConfirmarAnulacion(strCOE As String) As Boolean
 
-		Return cgSolicitarAnulacion(strCOE)
+		Return cgConfirmarAnulacion(strCOE)
 
 	End Function
 
