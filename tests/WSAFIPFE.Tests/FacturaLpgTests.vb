@@ -1,8 +1,8 @@
 Imports WSAFIPFE
 
 ' Grain settlement (wslpg) and grain certificates: authorize, adjust, cancel and query a
-' settlement, a list and the certificates' last order number, through the real Factura class
-' against the stand-in (stubs/server/Wslpg.cs) in test mode.
+' settlement, a list, the certificates' last order number and a certificate's authorization,
+' through the real Factura class against the stand-in (stubs/server/Wslpg.cs) in test mode.
 Public Class FacturaLpgTests
     Implements IClassFixture(Of FacturaLpgTests.Sesion)
 
@@ -195,6 +195,36 @@ Public Class FacturaLpgTests
             fe.lpgVersion = 0
         End Try
         Assert.Equal(0, fe.UltimoNumeroError)
+    End Sub
+
+    <Fact>
+    Public Sub cgAutorizar_DaElCOEDelCertificadoQueLaConsultaMuestra()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+        Const Pto As String = "4"
+        Dim nro As Integer = fe.cgConsultarUltimoNroOrden(Pto) + 1
+        For Each p As String() In {
+                New String() {"LIMPIAR", ""}, New String() {"cabecera.tipoCertificado", "P"},
+                New String() {"cabecera.ptoEmision", Pto}, New String() {"cabecera.nroOrden", nro.ToString()},
+                New String() {"cabecera.nroIngBrutoDepositario", Cuit}, New String() {"cabecera.titularGrano", "T"},
+                New String() {"cabecera.cuitDepositante", "30500010912"}, New String() {"cabecera.cuitDepositanteNO", "F"},
+                New String() {"cabecera.codGrano", "23"}, New String() {"cabecera.campania", "2425"},
+                New String() {"primaria.nroActDepositario", "44"}, New String() {"primaria.ctg.itemcantidad", "1"},
+                New String() {"primaria.ctg.nroCTG", "10100001"}, New String() {"primaria.ctg.nroCartaDePorte", "500000001"},
+                New String() {"primaria.ctg.pesoNetoConfirmadoDefinitivo", "30000"},
+                New String() {"primaria.ctg.pesoNetoMermaSecado", "500"}}
+            Assert.True(fe.cgCargarPropiedad(p(0), p(1), 0), p(0) & ": " & fe.UltimoMensajeError)
+        Next
+
+        Assert.True(fe.cgAutorizar(), fe.UltimoMensajeError)
+        Assert.Equal(0, fe.lpgErrorItemCantidad)
+        Dim coe As String = fe.lpgRespuestaCoe
+        Assert.Matches("^\d{12}$", coe)
+        Assert.Equal(29500D, CDec(fe.cgLeerPropiedadRespuesta("cgautorizar", "pesosResumen.pesoNetoCertificado", 0)))
+        Assert.Equal(nro, fe.cgConsultarUltimoNroOrden(Pto))
+
+        Assert.True(fe.cgConsultarXCOE(coe), fe.UltimoMensajeError)
+        Assert.Equal(coe, fe.cgLeerPropiedad("cgConsultarXCOE", "autorizacion.coe", "", 0))
+        Assert.Equal("AC", fe.cgLeerPropiedad("cgConsultarXCOE", "autorizacion.estado", "", 0))
     End Sub
 
 End Class

@@ -1,7 +1,8 @@
 Imports WSAFIPFE
 
 ' Livestock settlement (wslsp) through the real Factura class against the stand-in
-' (stubs/server/Wslsp.cs): settle, adjust, query by number, last number and a code list.
+' (stubs/server/Wslsp.cs): settle, adjust (a poultry settlement too), query by number, last number
+' and a code list.
 Public Class FacturaLspTests
     Implements IClassFixture(Of FacturaLspTests.Sesion)
 
@@ -198,6 +199,50 @@ Public Class FacturaLspTests
         Assert.Equal("0", fe.lspconsultarUltimoNro(PtoVta, Tipo))
         fe.IndiceItem = 0
         Assert.Equal("1003", fe.lspErrorCodigo)
+    End Sub
+
+    <Fact>
+    Public Sub lspGenerarAjusteAvicola_AjustaLaLiquidacionAvicolaConSuPropioNumero()
+        Assert.True(s.TicketObtenido, s.Fe.UltimoMensajeError)
+        Dim fe As Factura = s.Fe
+        Dim numero As Long = CLng(fe.lspconsultarUltimoNro(PtoVta, 192)) + 1
+        Dim hoy As String = Date.Today.ToString("yyyyMMdd")
+        For Each p As String() In {
+                New String() {"LIMPIAR", ""}, New String() {"emisor.puntoVenta", PtoVta.ToString},
+                New String() {"emisor.tipoComprobante", "192"}, New String() {"emisor.nroComprobante", numero.ToString},
+                New String() {"emisor.codCaracter", "5"}, New String() {"receptor.nroDoc", "20222222223"},
+                New String() {"datosLiquidacion.fechaComprobante", hoy}, New String() {"itemDetalleLiquidacion.itemcantidad", "1"},
+                New String() {"itemDetalleLiquidacion.cantidad", "12000"}, New String() {"itemDetalleLiquidacion.precioUnitario", "980"},
+                New String() {"itemDetalleLiquidacion.alicuotaIVA", "10.5"}, New String() {"itemDetalleLiquidacion.alicuotaIVASpecified", "T"}}
+            Assert.True(fe.lspCargarPropiedadAvicola(p(0), p(1), 0, 0), p(0) & ": " & fe.UltimoMensajeError)
+        Next
+        Assert.True(fe.lspGenerarLiquidacionAvicola(), fe.UltimoMensajeError)
+        Dim caeLiquidacion As String = Leer("lspGenerarLiquidacionAvicola", "cabecera.cae")
+
+        ' A credit of 20 a unit on its item, less a mortality penalty of 5000.
+        Dim ajuste As Long = CLng(fe.lspconsultarUltimoNro(PtoVta, 193)) + 1
+        For Each p As String() In {
+                New String() {"LIMPIAR", ""}, New String() {"tipoAjuste", "C"}, New String() {"fechaComprobante", hoy},
+                New String() {"emisor.puntoVenta", PtoVta.ToString}, New String() {"emisor.nroComprobante", ajuste.ToString},
+                New String() {"emisor.comprobanteAAjustar.tipoComprobante", "192"},
+                New String() {"emisor.comprobanteAAjustar.puntoVenta", PtoVta.ToString},
+                New String() {"emisor.comprobanteAAjustar.nroComprobante", numero.ToString},
+                New String() {"itemDetalleAjusteLiquidacion.itemcantidad", "1"},
+                New String() {"itemDetalleAjusteLiquidacion.nroItemAjustar", "1"},
+                New String() {"itemDetalleAjusteLiquidacion.ajusteMonetario.precioUnitario", "20"},
+                New String() {"bonificacionPenalizacion.itemcantidad", "1"}, New String() {"bonificacionPenalizacion.codigo", "3"},
+                New String() {"bonificacionPenalizacion.importe", "5000"}}
+            Assert.True(fe.lspCargarPropiedadAjusteAvicola(p(0), p(1), 0, 0), p(0) & ": " & fe.UltimoMensajeError)
+        Next
+
+        Assert.True(fe.lspGenerarAjusteAvicola(), fe.UltimoMensajeError)
+        Assert.Equal(0, fe.lspErrorItemCantidad)
+        Dim cae As String = Leer("lspGenerarAjusteAvicola", "cabecera.cae")
+        Assert.Matches("^\d{14}$", cae)
+        Assert.NotEqual(caeLiquidacion, cae)
+        Assert.Equal(240000D, CDec(Leer("lspGenerarAjusteAvicola", "resumenTotales.importeBruto")))
+        Assert.Equal(260200D, CDec(Leer("lspGenerarAjusteAvicola", "resumenTotales.importeTotalNeto")))
+        Assert.Equal(ajuste.ToString, fe.lspconsultarUltimoNro(PtoVta, 193))
     End Sub
 
 End Class
