@@ -4,32 +4,78 @@ Imports System.Reflection
 Partial Public Class Factura
 
     ''' <summary>
-    ''' Fills one value of the request that a first-generation waybill method sends (cpeVersion 0:
-    ''' cpeAutorizar, cpeConfirmarArribo, cpeAnular, cpeDesvio), the counterpart of
-    ''' CPELeerPropiedad. cMetodo names the method, cTexto the dotted path inside its request (for
-    ''' example "cabecera.nroOrden" or "transporte.dominio"), cValor the value as text and nIndice
-    ''' the element of a list. The text "LIMPIAR" starts an empty request. Test mode fills the
-    ''' CPETest request and any other mode the CPE one. Setting a value also marks its
-    ''' ...Specified companion, if it has one. A failure is error 199 and returns False.
+    ''' Fills one value of the request that a waybill state-change method sends (cpeAutorizar,
+    ''' cpeConfirmarArribo, cpeConfirmacionDefinitiva, cpeDescargadoDestino, cpeDesvio, cpeRechazar,
+    ''' cpeAnular, cpeRegresarAOrigen, cpeNuevoDestino, cpeEditar, cpeEditarConfirmada(F),
+    ''' cpeInformarContingencia, cpeCerrarContingencia and the by-product ...Emision ones), the
+    ''' counterpart of CPELeerPropiedad. It is the request that method sends for the cpeVersion
+    ''' set (0 truck, 1 train, 20 and 21 their CPE2 forms, 220 by-products): in test mode the test
+    ''' one, in any other mode the production one. cMetodo names the method, cTexto the dotted path
+    ''' inside its request (for example "cabecera.nroOrden" or "transporte.dominio"), cValor the
+    ''' value as text and nIndice the element of a list. The text "LIMPIAR" starts an empty
+    ''' request. Setting a value also marks its ...Specified companion, if it has one. A failure is
+    ''' error 199 and returns False.
     ''' </summary>
     Public Function CPECargarPropiedad(ByVal cMetodo As String, ByVal cTexto As String, ByVal cValor As String, ByVal nIndice As Integer) As Boolean
-        Dim cSolicitud As String
+        ' The test request field each method sends: the first one for a cpeVersion that no
+        ' "versions:field" after it names.
+        Dim cCampos As String
         Select Case cMetodo.Trim.ToUpper
             Case "cpeAutorizar".ToUpper, "autorizarCPEAutomotor".ToUpper
-                cSolicitud = "AutorizarAutomotorSolicitud"
+                cCampos = "xcpeAutorizarAutomotorSolicitud 1:xcpeAutorizarFerroviarioSolicitud 20:xcpe2AutorizarAutomotorSolicitud 21:xcpe2AutorizarFerroviarioSolicitud 220:xcpe2AutorizarAutomotorDGSolicitud"
             Case "cpeConfirmarArribo".ToUpper, "confirmarArriboCPE".ToUpper
-                cSolicitud = "ConfirmarArriboSolicitud"
-            Case "cpeAnular".ToUpper, "anularCPE".ToUpper
-                cSolicitud = "AnularCPESolicitud"
+                cCampos = "xcpeConfirmarArriboSolicitud 20,21:xcpe2ConfirmarArriboSolicitud"
+            Case "cpeConfirmacionDefinitiva".ToUpper
+                cCampos = "xcpeConfirmacionAutomotorSolicitud 1:xcpeConfirmacionFerroviariaSolicitud 20:xcpe2ConfirmacionAutomotorSolicitud 21:xcpe2ConfirmacionFerroviariaSolicitud 220:xcpe2ConfirmacionAutomotorDGSolicitud"
+            Case "cpeDescargadoDestino".ToUpper
+                cCampos = "xcpeDescargadoDestinoCPESolicitud 20,21:xcpe2DescargadoDestinoCPESolicitud 220:xcpe2DescargadoDestinoCPEEmisionDestinoDGSolicitud"
             Case "cpeDesvio".ToUpper, "desvioCPEAutomotor".ToUpper
-                cSolicitud = "DesvioAutomotorSolicitud"
+                cCampos = "xcpeDesvioAutomotorSolicitud 1:xcpeDesvioFereviarioSolicitud 20:xcpe2DesvioAutomotorSolicitud 21:xcpe2DesvioFereviarioSolicitud 220:xcpe2DesvioAutomotorDGSolicitud"
+            Case "cpeRechazar".ToUpper
+                cCampos = "xcpeRechazoCPESolicitud 20,21:xcpe2RechazoCPESolicitud 220:xcpe2RechazarEmisionDG"
+            Case "cpeAnular".ToUpper, "anularCPE".ToUpper
+                cCampos = "xcpeAnularCPESolicitud 20,21,220,221,240:xcpe2AnularCPESolicitud"
+            Case "cpeRegresarAOrigen".ToUpper
+                cCampos = "xcpeRegresoOrigenAutomotorSolicitud 1:xcpeRegresoOrigenFerroviarioSolicitud 20:xcpe2RegresoOrigenAutomotorSolicitud 21:xcpe2RegresoOrigenFerroviarioSolicitud 220:xcpe2RegresoOrigenAutomotorDGSolicitud"
+            Case "cpeNuevoDestino".ToUpper
+                cCampos = "xcpeNuevoDestinoDestinatarioAutmotorSolicitud 1:xcpeNuevoDestinoDestinatarioFerroviariaSolicitud 20:xcpe2NuevoDestinoDestinatarioAutmotorSolicitud 220:xcpe2NuevoDestinoDestinatarioAutmotorDGSolicitud"
+            Case "cpeEditar".ToUpper
+                cCampos = "xcpeEditarActivaAutomotorSolicitud 1:xcpeEditarActivaFerroviariaSolicitud 20:xcpe2EditarActivaAutomotorSolicitud 220:xcpe2EditarActivaDGAutomotorSolicitud"
+            Case "cpeEditarConfirmada".ToUpper
+                cCampos = "xcpeEditarCPEConfirmadaAutomotorSolicitud 1:xcpeEditarCPEConfirmadaFerroviariaSolicitud 20:xcpe2EditarCPEConfirmadaAutomotorSolicitud"
+            Case "cpeEditarConfirmadaF".ToUpper
+                cCampos = "xcpeEditarCPEConfirmadaFerroviariaSolicitud"
+            Case "cpeInformarContingencia".ToUpper
+                cCampos = "xcpeInformarContingenciaSolicitud"
+            Case "cpeCerrarContingencia".ToUpper
+                cCampos = "xcpeCerrarContingenciaFerroviariaSolicitud"
+            Case "cpeCerrarEmisionContingencia".ToUpper
+                cCampos = "xcpe2CerrarContingenciaFerroviariaSolicitud"
+            Case "cpeAutorizarEmision".ToUpper
+                cCampos = "xcpe2AutorizarEmisionDestinoDGSolicitud"
+            Case "cpeAceptarEmision".ToUpper
+                cCampos = "xcpe2AceptarEmisionDGSolicitud"
+            Case "cpeAceptarEmisionDestino".ToUpper
+                cCampos = "xcpe2AceptarEmisionDestinoDGSolicitud"
+            Case "cpeRechazarEmision".ToUpper
+                cCampos = "xcpe2RechazarEmisionDG"
+            Case "cpeNuevoDestinoEmision".ToUpper
+                cCampos = "xcpe2NuevoDestinoDestinatarioEmisionDestinoDGSolicitud"
+            Case "cpeRegresaraOrigenEmision".ToUpper
+                cCampos = "xcpe2RegresoOrigenEmisionDestinoDGSolicitud"
             Case Else
                 iUltimoNumeroError = 199
                 strUltimoMensajeError = "Método desconocido " & cMetodo
                 Return False
         End Select
+        Dim cCampo As String = cCampos.Split(" "c)(0)
+        For Each cPar As String In cCampos.Split(" "c)
+            If Array.IndexOf(cPar.Split(":"c)(0).Split(","c), cpeVersion.ToString) >= 0 Then cCampo = cPar.Split(":"c)(1)
+        Next
+        ' A production field has "Real" after xcpe or xcpe2; field names differ in casing.
+        If Modo <> modoFiscal.Test Then cCampo = cCampo.Insert(If(cCampo.StartsWith("xcpe2"), 5, 4), "Real")
 
-        Dim fiSolicitud As FieldInfo = GetType(Factura).GetField(If(Modo = modoFiscal.Test, "xcpe", "xcpeReal") & cSolicitud, BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim fiSolicitud As FieldInfo = GetType(Factura).GetField(cCampo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.IgnoreCase)
         Dim cRuta As String = cTexto.Trim
         Try
             If cRuta.ToUpper = "LIMPIAR" Or fiSolicitud.GetValue(Me) Is Nothing Then

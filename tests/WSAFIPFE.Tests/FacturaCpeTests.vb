@@ -1,7 +1,8 @@
 Imports WSAFIPFE
 
-' Electronic waybill (wscpe, first generation, truck) through the real Factura class against the
-' stand-in: authorize, query, confirm arrival, divert, annul and the province list.
+' Electronic waybill (wscpe, truck) through the real Factura class against the stand-in: authorize,
+' query, confirm arrival and definitively (first generation and cpeVersion 20), divert, annul and
+' the province list.
 Public Class FacturaCpeTests
     Implements IClassFixture(Of FacturaCpeTests.Sesion)
 
@@ -20,6 +21,7 @@ Public Class FacturaCpeTests
     Public Sub New(sesion As Sesion)
         Assert.True(sesion.TicketObtenido, sesion.Fe.UltimoMensajeError)
         fe = sesion.Fe
+        fe.cpeVersion = 0
     End Sub
 
     Private Sub Cargar(cTexto As String, cValor As String, Optional nIndice As Integer = 0)
@@ -72,8 +74,9 @@ Public Class FacturaCpeTests
         Return fe.cpeErrorCodigo
     End Function
 
-    <Fact>
-    Public Sub cpeAutorizar_ConsultarYConfirmarArribo_LaCartaDePortePasaDeActivaAConfirmada()
+    <Theory, InlineData(0), InlineData(20)>
+    Public Sub cpeAutorizar_ConsultarYConfirmar_LaCartaDePortePasaDeActivaAConfirmadaYDefinitiva(version As Integer)
+        fe.cpeVersion = version
         Assert.True(Autorizar(), fe.UltimoMensajeError)
         Assert.Equal(0, fe.cpeErrorItemCantidad)
         Dim ctg As String = fe.CPELeerPropiedad("cpeAutorizar", "cabecera.nroCTG", "", 0, 0)
@@ -92,6 +95,13 @@ Public Class FacturaCpeTests
         Assert.Equal(0, fe.cpeErrorItemCantidad)
         Assert.Equal("CF", fe.CPELeerPropiedad("cartaporte", "cabecera.estado", "", 0, 0))
         Assert.Equal(ctg, fe.CPELeerPropiedad("cartaporte", "cabecera.nroCTG", "", 0, 0))
+
+        CargarCartaPorte("cpeConfirmacionDefinitiva", nroOrden)
+        Assert.True(fe.CPECargarPropiedad("cpeConfirmacionDefinitiva", "pesoBrutoDescarga", "29900", 0))
+        Assert.True(fe.CPECargarPropiedad("cpeConfirmacionDefinitiva", "pesoTaraDescarga", "10000", 0))
+        Assert.True(fe.cpeConfirmacionDefinitiva(), fe.UltimoMensajeError)
+        Assert.Equal(0, fe.cpeErrorItemCantidad)
+        Assert.Equal("CN", fe.CPELeerPropiedad("cartaporte", "cabecera.estado", "", 0, 0))
     End Sub
 
     <Fact>
