@@ -347,7 +347,7 @@ public sealed class Wscpe : IStandInService
             Copy("intervinientes", "cuitRemitenteComercialVentaPrimaria", "cuitRemitenteComercialVentaSecundaria",
                 "cuitRemitenteComercialVentaSecundaria2", "cuitMercadoATermino", "cuitCorredorVentaPrimaria",
                 "cuitCorredorVentaSecundaria", "cuitRepresentanteEntregador", "cuitRepresentanteRecibidor"),
-            Copy("datosCarga", "codGrano", "pesoBruto", "pesoTara", "cosecha"),
+            Copy("datosCarga", "codGrano", "pesoBruto", "pesoTara", "cosecha", "pesoBrutoDescarga", "pesoTaraDescarga"),
             Copy("destino", "cuit", "codProvincia", "codLocalidad", "planta"),
             Copy("destinatario", "cuit"),
             Copy("transporte", "cuitTransportista", "dominio", "fechaHoraPartida", "kmRecorrer", "codigoTurno", "cuitChofer",
