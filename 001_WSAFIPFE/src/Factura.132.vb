@@ -697,7 +697,7 @@ Partial Public Class Factura
 
                                     Case Else
                                         'Muestran el contenido de una propiedad en particular
-                                        objPropertyInfo = GetType(rcAFIPTest.RemitoType).GetProperty(cTextoMetodoPropiedad2, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                        objPropertyInfo = GetType(rcAFIPTest.RemitoImporteType).GetProperty(cTextoMetodoPropiedad2, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
                                         valorPropiedad = objPropertyInfo.GetValue(xrcRespuestaconsultarremitoImporte.remito, Nothing)
                                         cNombre = valorPropiedad.ToString()
                                 End Select
@@ -799,7 +799,7 @@ Partial Public Class Factura
 
                                     Case Else
                                         'Muestran el contenido de una propiedad en particular
-                                        objPropertyInfo = GetType(rcAFIP.RemitoType).GetProperty(cTextoMetodoPropiedad2, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                        objPropertyInfo = GetType(rcAFIP.RemitoImporteType).GetProperty(cTextoMetodoPropiedad2, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
                                         valorPropiedad = objPropertyInfo.GetValue(xrcRealRespuestaconsultarremitoImporte.remito, Nothing)
                                         cNombre = valorPropiedad.ToString()
                                 End Select

@@ -1,8 +1,8 @@
 Imports WSAFIPFE
 
 ' Meat, flour and sugar shipping notes (wsremcarne, wsremharina, wsremazucar), chosen by rcVersion
-' 0, 1 and 2: generating and emitting a note, looking it up, the last number issued and the voucher
-' types. Through the real Factura class against the stand-in, with one session holding a login
+' 0, 1 and 2: generating, emitting and cancelling a note, looking it up, the last number issued and
+' the voucher types. Through the real Factura class against the stand-in, with one session holding a login
 ' ticket for each of the three services. Each test uses its own point of issue, so the numbers of
 ' one never follow on from another's.
 Public Class FacturaRemitosTests
@@ -187,6 +187,24 @@ Public Class FacturaRemitosTests
 
         Assert.True(fe.rcGenerarRemito("1501"))
         Assert.Equal("105", fe.rcErrorCodigo1)
+    End Sub
+
+    <Fact>
+    Public Sub RemitoCarne_AnularEmitido_QuedaAnulado_YUnoSinEmitirSeRechaza()
+        CargarRemitoCarne(16, Hoy)
+        Assert.True(fe.rcGenerarRemito(""), fe.UltimoMensajeError)
+        Dim codigo As String = Leer("rcGenerarRemito", "codRemito")
+
+        Assert.True(fe.rcAnularRemito(codigo), fe.UltimoMensajeError)
+        Assert.Equal("131", fe.rcErrorCodigo1)
+        Assert.Equal("R", Leer("rcAnularRemito", "resultado"))
+
+        Assert.True(fe.rcEmitirRemito(codigo), fe.UltimoMensajeError)
+        Assert.True(fe.rcAnularRemito(codigo), fe.UltimoMensajeError)
+        Assert.Equal(0, fe.rcErrorItemCantidad)
+        Assert.Equal("A", Leer("rcAnularRemito", "resultado"))
+        Assert.True(fe.rcConsultarRemito(codigo, "", "", "", "", ""), fe.UltimoMensajeError)
+        Assert.Equal("ANULADO", Leer("rcConsultarRemito", "remito.estado"))
     End Sub
 
     <Fact>
