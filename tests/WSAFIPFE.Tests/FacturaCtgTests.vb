@@ -221,6 +221,26 @@ Public Class FacturaCtgTests
     End Sub
 
     <Fact>
+    Public Sub g1ObtenerLocalidadesTodas_ListaLocalidadesDeCadaProvincia()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+        Assert.True(fe.g1ConsultarProvincias(), fe.UltimoMensajeError)
+        Dim provincias As New SortedSet(Of Integer)
+        For i As Integer = 0 To fe.g1ProvinciaItemCantidad - 1
+            fe.IndiceItem = i
+            provincias.Add(fe.g1ProvinciaCodigo)
+        Next
+
+        Assert.True(fe.g1ObtenerLocalidadesTodas(), fe.UltimoMensajeError)
+        Dim conLocalidades As New SortedSet(Of Integer)
+        For i As Integer = 0 To fe.g1LocalidadTodasItemCantidad - 1
+            fe.IndiceItem = i
+            Assert.NotEqual(0, fe.g1LocalidadTodasCodigo)
+            conLocalidades.Add(fe.g1LocalidadTodasCodigoProvincia)
+        Next
+        Assert.Equal(provincias.ToList(), conLocalidades.ToList())
+    End Sub
+
+    <Fact>
     Public Sub g1Version1y4_UsanLosServicios30y40SobreElMismoCTG()
         Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
         Dim enviado As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xml")
