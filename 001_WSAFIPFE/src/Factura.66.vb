@@ -98,7 +98,7 @@ Partial Public Class Factura
                     datosSolicitudTest.cartaPorte = CLng(strCartaPorte)
                     datosSolicitudTest.codigoLocalidadDestino = nCodigoLocalidad
                     datosSolicitudTest.ctg = CLng(strCTG)
-                    datosSolicitudTest.cuitDestinatario = CLng(strCUITDestino)
+                    datosSolicitudTest.cuitDestino = CLng(strCUITDestino)
                     datosSolicitudTest.cuitDestinatario = CLng(strCUITDestinatario)
                     requestTest.datosCambiarDestinoDestinatarioCTGRechazado = datosSolicitudTest
 
@@ -220,7 +220,7 @@ errorControlado:
                     datosSolicitudTest.cartaPorte = CLng(strCartaPorte)
                     datosSolicitudTest.codigoLocalidadDestino = nCodigoLocalidad
                     datosSolicitudTest.ctg = CLng(strCTG)
-                    datosSolicitudTest.cuitDestinatario = CLng(strCUITDestino)
+                    datosSolicitudTest.cuitDestino = CLng(strCUITDestino)
                     datosSolicitudTest.cuitDestinatario = CLng(strCUITDestinatario)
                     requestTest.datosCambiarDestinoDestinatarioCTGRechazado = datosSolicitudTest
 
