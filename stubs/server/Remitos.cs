@@ -142,30 +142,30 @@ public sealed class Remitos : IStandInService
             "consultarRemitosReceptor" when !azucar => ("consultarRemitosReturn", Listar(svc, table, op, n =>
                 n.Receptor == cuit && Recepcion(n) == Soap.Text(op, "estadoRecepcion")
                 && (!Given(op, "cuitEmisor") || n.Cuit == Long(op, "cuitEmisor")))),
-            "anularRemito" when !azucar => (Ret("anularRemitoReturn"), Act(svc, Long(op, "codRemito"), cuit, n => Anular(n, cuit))),
+            "anularRemito" when !azucar => (Ret("anularRemitoReturn"), Act(svc, Long(op, "codRemito"), n => Anular(n, cuit))),
             "autorizarRemito" when !azucar => (Ret("autorizarRemitoReturn"),
-                Act(svc, Long(op, "codRemito"), cuit, n => Autorizar(n, cuit, Soap.Text(op, "estado") == "A"))),
+                Act(svc, Long(op, "codRemito"), n => Autorizar(n, cuit, Soap.Text(op, "estado") == "A"))),
             "autorizarRemitoTitular" when azucar => ("autorizarRemitoReturn",
-                Act(svc, Long(sugar, "codigoRemito"), cuit, n => Autorizar(n, cuit, Soap.Text(sugar, "autorizar") == "S"))),
-            "registrarRecepcion" when svc.Kind == Kind.Carne => ("registrarRecepcionReturn", Act(svc, Long(op, "codRemito"), cuit,
+                Act(svc, Long(sugar, "codigoRemito"), n => Autorizar(n, cuit, Soap.Text(sugar, "autorizar") == "S"))),
+            "registrarRecepcion" when svc.Kind == Kind.Carne => ("registrarRecepcionReturn", Act(svc, Long(op, "codRemito"),
                 n => RecepcionCarne(table, n, op, cuit))),
-            "registrarRecepcion" => ("operacionReturn", Act(svc, Long(op, "codRemito"), cuit,
+            "registrarRecepcion" => ("operacionReturn", Act(svc, Long(op, "codRemito"),
                 n => Recibir(n, cuit, Soap.Text(op, "aceptado") == "S", op, "pesoNetoKG", "pesoNetoRecKg"))),
-            "confirmarRecepcionMercaderia" when azucar => ("confirmarRecepcionMercaderiaReturn", Act(svc, Long(op, "codigoRemito"), cuit,
+            "confirmarRecepcionMercaderia" when azucar => ("confirmarRecepcionMercaderiaReturn", Act(svc, Long(op, "codigoRemito"),
                 n => Recibir(n, cuit, Soap.Text(op, "aceptaRecepcion") == "S", op, "cantidad", "cantidadRecibida"))),
-            "confirmarExportacionMercaderia" when azucar => ("confirmarRecepcionMercaderiaReturn", Act(svc, Long(op, "codigoRemito"), cuit,
+            "confirmarExportacionMercaderia" when azucar => ("confirmarRecepcionMercaderiaReturn", Act(svc, Long(op, "codigoRemito"),
                 n => Exportar(n, cuit, op))),
-            "convalidarEmisor" when azucar => ("convalidarEmisorReturn", Act(svc, Long(Soap.Child(op, "convalidaRechazoReceptor"), "codigoRemito"), cuit,
+            "convalidarEmisor" when azucar => ("convalidarEmisorReturn", Act(svc, Long(Soap.Child(op, "convalidaRechazoReceptor"), "codigoRemito"),
                 n => Convalidar(n, cuit, Soap.Text(Soap.Child(op, "convalidaRechazoReceptor"), "convalida") == "S"))),
-            "corregirConvalidacionEmisor" when azucar => ("convalidarEmisorReturn", Act(svc, Long(op, "codRemito"), cuit,
+            "corregirConvalidacionEmisor" when azucar => ("convalidarEmisorReturn", Act(svc, Long(op, "codRemito"),
                 n => Corregir(n, cuit))),
-            "registrarReingreso" when svc.Kind == Kind.Harina => ("operacionReturn", Act(svc, Long(op, "codRemito"), cuit,
+            "registrarReingreso" when svc.Kind == Kind.Harina => ("operacionReturn", Act(svc, Long(op, "codRemito"),
                 n => Reingresar(n, cuit))),
-            "modificarViaje" when !azucar => (Ret("modificarViajeReturn"), Act(svc, Long(op, "codRemito"), cuit,
+            "modificarViaje" when !azucar => (Ret("modificarViajeReturn"), Act(svc, Long(op, "codRemito"),
                 n => ModificarViaje(svc, n, cuit, op))),
-            "modificarConductor" when azucar => ("modificarConductorReturn", Act(svc, Long(sugar, "codRemito"), cuit,
+            "modificarConductor" when azucar => ("modificarConductorReturn", Act(svc, Long(sugar, "codRemito"),
                 n => ModificarConductor(n, cuit, sugar))),
-            "informarContingencia" => (Ret("informarContingenciaReturn"), Act(svc, Long(azucar ? sugar : op, azucar ? "codigoRemito" : "codRemito"), cuit,
+            "informarContingencia" => (Ret("informarContingenciaReturn"), Act(svc, Long(azucar ? sugar : op, azucar ? "codigoRemito" : "codRemito"),
                 n => Contingencia(svc, table, n, cuit, azucar ? sugar : Soap.Child(op, "contingencia")))),
             _ when table.TryGetProperty(name, out var rows) => Lista(svc, name, op, rows),
             _ => null,
@@ -393,7 +393,7 @@ public sealed class Remitos : IStandInService
 
     /// <summary>Finds the note <paramref name="cod"/> of any issuer, lets <paramref name="change"/> refuse or
     /// change it, and answers the note's code (sugar: only the result).</summary>
-    static object?[] Act(Service svc, long cod, long cuit, Func<Note, Refusal?> change)
+    static object?[] Act(Service svc, long cod, Func<Note, Refusal?> change)
     {
         lock (Gate)
         {
