@@ -1435,7 +1435,7 @@ Partial Public Class Factura
                                 Select Case cNivel2
 
                                     Case Else
-                                        pp = GetType(lspAFIPTest.EmisorRespuesta).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
+                                        pp = GetType(lspAFIPTest.EmisorAvicolaRespuesta).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
 
                                         oValor = pp.GetValue(xlspRespuestaLiquidacionAvicola.emisor, Nothing)
                                         cRetorno = oValor.ToString
@@ -1444,7 +1444,7 @@ Partial Public Class Factura
                                 Select Case cNivel2
 
                                     Case Else
-                                        pp = GetType(lspAFIPTest.ReceptorRespuesta).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
+                                        pp = GetType(lspAFIPTest.ReceptorAvicolaRespuesta).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
 
                                         oValor = pp.GetValue(xlspRespuestaLiquidacionAvicola.receptor, Nothing)
                                         cRetorno = oValor.ToString
@@ -1589,7 +1589,7 @@ Partial Public Class Factura
                                 Select Case cNivel2
 
                                     Case Else
-                                        pp = GetType(lspAFIP.EmisorRespuesta).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
+                                        pp = GetType(lspAFIP.EmisorAvicolaRespuesta).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
 
                                         oValor = pp.GetValue(xlspRespuestaLiquidacionRealAvicola.emisor, Nothing)
                                         cRetorno = oValor.ToString
@@ -1598,7 +1598,7 @@ Partial Public Class Factura
                                 Select Case cNivel2
 
                                     Case Else
-                                        pp = GetType(lspAFIP.ReceptorRespuesta).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
+                                        pp = GetType(lspAFIP.ReceptorAvicolaRespuesta).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
 
                                         oValor = pp.GetValue(xlspRespuestaLiquidacionRealAvicola.receptor, Nothing)
                                         cRetorno = oValor.ToString

@@ -170,6 +170,7 @@ Public Class FacturaLspTests
         Dim cae As String = Leer("lspGenerarLiquidacionAvicola", "cabecera.cae")
         Assert.Matches("^\d{14}$", cae)
         Assert.Equal("12000", Leer("lspGenerarLiquidacionAvicola", "itemDetalleLiquidacion.cantidad"))
+        Assert.Equal(numero.ToString, Leer("lspGenerarLiquidacionAvicola", "emisor.nroComprobante"))
 
         Assert.True(fe.lspconsultarLiquidacionPorNroComprobanteAvicola(PtoVta, 192, numero.ToString), fe.UltimoMensajeError)
         Assert.Equal(cae, Leer("lspconsultarLiquidacionPorNroComprobanteAvicola", "cabecera.cae"))
