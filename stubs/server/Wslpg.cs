@@ -8,10 +8,14 @@
 // ajusteXNroOrdenConsultar, ajustePorContratoConsultar) and the lists in wslpg.json. Grain
 // certificates: cgAutorizar, cgConsultarXCoe, cgConsultarXNroOrden, cgConsultarUltimoNroOrden,
 // cgSolicitarAnulacion, cgConfirmarAnulacion, cgInformarCalidad, cgBuscarCtg (the CTGs of its
-// primary certificates) and cgBuscarCertConSaldoDisponible; and dummy. Every call but dummy must
-// carry in auth a token and sign issued by the stand-in login service for "wslpg" and the CUIT of
-// that certificate. COEs, order numbers, states and the kilos left on a certificate come from this
-// process's own state; refusals come back in errores as the service gives them.
+// primary certificates) and cgBuscarCertConSaldoDisponible. Secondary settlements (the lpg methods
+// with lpgVersion 1): lsgAutorizar, lsgConsultarXCoe, lsgConsultarXNroOrden,
+// lsgConsultarUltimoNroOrden, lsgConsultarXContrato, lsgAnular, lsgAnularContraDocumento,
+// lsgAjustarXCoe and lsgAjustarXContrato, numbered apart from the primary ones, their COEs from the
+// same count. And dummy. Every call but dummy must carry in auth a token and sign issued by the
+// stand-in login service for "wslpg" and the CUIT of that certificate. COEs, order numbers, states
+// and the kilos left on a certificate come from this process's own state; refusals come back in
+// errores as the service gives them.
 using System.Globalization;
 using System.Text.Json;
 using System.Xml.Linq;
@@ -54,6 +58,9 @@ public sealed class Wslpg : IStandInService
     static readonly Dictionary<long, Cert> Certs = new();
     static readonly Dictionary<(long Cuit, long PtoEmision), long> LastOrden = new();
     static readonly Dictionary<(long Cuit, long PtoEmision), long> LastOrdenCg = new();
+    /// <summary>Secondary settlements and the documents on them, numbered apart; their COEs come from the same count.</summary>
+    static readonly Dictionary<long, Liq> Lsgs = new();
+    static readonly Dictionary<(long Cuit, long PtoEmision), long> LastOrdenLsg = new();
     static long lastCoe;
     static JsonElement? data;
 
@@ -77,7 +84,7 @@ public sealed class Wslpg : IStandInService
             "liqConsXCoeReq" => ("liqConsXCoeResp", "liqConsReturn", WithAuth(op, cuit => Consultar(cuit, l => l.Coe == Long(op, "coe"), $"con COE {Long(op, "coe")}"))),
             "liqConsXNroOrdenReq" => ("liqConsXNroOrdenResp", "liqConsReturn", WithAuth(op, cuit => Consultar(cuit,
                 l => l.PtoEmision == Long(op, "ptoEmision") && l.NroOrden == Long(op, "nroOrden"), $"con punto de emision {Long(op, "ptoEmision")} y numero de orden {Long(op, "nroOrden")}"))),
-            "liquidacionPorContratoConsultarReq" => ("liquidacionPorContratoConsultarResp", "liqPorContratoCons", WithAuth(op, cuit => PorContrato(op, cuit))),
+            "liquidacionPorContratoConsultarReq" => ("liquidacionPorContratoConsultarResp", "liqPorContratoCons", WithAuth(op, cuit => PorContrato(op, cuit, Liqs))),
             "ajusteXCoeConsReq" => ("ajusteXcoeConsResp", "ajusteConsReturn", WithAuth(op, cuit => ConsultarAjuste(cuit, l => l.Coe == Long(op, "coe"), $"con COE {Long(op, "coe")}"))),
             "ajusteXNroOrdenConsReq" => ("ajusteXNroOrdenConsResp", "ajusteXNroOrdenConsReturn", WithAuth(op, cuit => ConsultarAjuste(cuit,
                 l => l.PtoEmision == Long(op, "ptoEmision") && l.NroOrden == Long(op, "nroOrden"), $"con punto de emision {Long(op, "ptoEmision")} y numero de orden {Long(op, "nroOrden")}"))),
@@ -85,11 +92,21 @@ public sealed class Wslpg : IStandInService
                 l => l.Tipo == "contrato" && l.NroContrato == Soap.Text(op, "nroContrato"), $"para el contrato {Soap.Text(op, "nroContrato")}"))),
             "liqUltNroOrdenReq" => ("liqUltNroOrdenResp", "liqUltNroOrdenReturn", WithAuth(op, cuit => UltimoNroOrden(op, cuit, LastOrden))),
             "cgConsultarUltimoNroOrdenReq" => ("cgConsultarUltimoNroOrdenResp", "liqUltNroOrdenReturn", WithAuth(op, cuit => UltimoNroOrden(op, cuit, LastOrdenCg))),
-            "anulacionReq" => ("anulacionResp", "anulacionReturn", WithAuth(op, cuit => Anular(op, cuit))),
+            "anulacionReq" => ("anulacionResp", "anulacionReturn", WithAuth(op, cuit => Anular(op, cuit, Liqs))),
             "LpgAnularContraDocumentoReq" => ("LpgAnularContraDocumentoResp", "liqConsReturn", WithAuth(op, cuit => Contradocumento(op, cuit))),
             "LpgCancelarAnticipoReq" => ("LpgCancelarAnticipoResp", "liqConsReturn", WithAuth(op, cuit => CancelarAnticipo(op, cuit))),
             "ajustarUnificadoReq" => ("ajustarUnificadoResp", "ajusteUnifReturn", WithAuth(op, cuit => Ajustar(op, cuit))),
             "ajustarContratoReq" => ("ajustarContratoResp", "ajusteContratoReturn", WithAuth(op, cuit => AjustarContrato(op, cuit))),
+            "lsgAutorizarReq" => ("lsgAutorizarResp", "oReturn", WithAuth(op, cuit => LsgAutorizar(op, cuit, d))),
+            "lsgConsultarXCoeReq" => ("lsgConsultarXCoeResp", "oReturn", WithAuth(op, cuit => LsgConsultar(cuit, l => l.Coe == Long(op, "coe"), $"con COE {Long(op, "coe")}"))),
+            "lsgConsultarXNroOrdenReq" => ("lsgConsultarXNroOrdenResp", "oReturn", WithAuth(op, cuit => LsgConsultar(cuit,
+                l => l.PtoEmision == Long(op, "ptoEmision") && l.NroOrden == Long(op, "nroOrden"), $"con punto de emision {Long(op, "ptoEmision")} y numero de orden {Long(op, "nroOrden")}"))),
+            "lsgConsultarUltimoNroOrdenReq" => ("lsgConsultarUltimoNroOrdenResp", "liqUltNroOrdenReturn", WithAuth(op, cuit => UltimoNroOrden(op, cuit, LastOrdenLsg))),
+            "lsgConsultarXContratoReq" => ("lsgConsultarXContratoResp", "liqPorContratoCons", WithAuth(op, cuit => PorContrato(op, cuit, Lsgs))),
+            "lsgAnularReq" => ("lsgAnularResp", "anulacionReturn", WithAuth(op, cuit => Anular(op, cuit, Lsgs))),
+            "LsgAnularContraDocumentoReq" => ("LsgAnularContraDocumentoResp", "liqConsReturn", WithAuth(op, cuit => LsgContradocumento(op, cuit))),
+            "lsgAjustarXCoeReq" => ("lsgAjustarXCoeResp", "oReturn", WithAuth(op, cuit => LsgAjustar(op, cuit, false))),
+            "lsgAjustarXContratoReq" => ("lsgAjustarXContratoResp", "oReturn", WithAuth(op, cuit => LsgAjustar(op, cuit, true))),
             "cgAutorizarReq" => ("cgAutorizarResp", "oReturn", WithAuth(op, cuit => CgAutorizar(op, cuit, d))),
             "cgConsultarXCoeReq" => ("cgConsultarXCoeResp", "oReturn", WithAuth(op, cuit => CgConsultar(cuit, c => c.Coe == Long(op, "coe"), $"con COE {Long(op, "coe")}"))),
             "CgConsultarXNroOrdenReq" => ("CgConsultarXNroOrdenResp", "oReturn", WithAuth(op, cuit => CgConsultar(cuit,
@@ -252,16 +269,17 @@ public sealed class Wslpg : IStandInService
         }
     }
 
-    static object?[] Anular(XElement op, long cuit)
+    /// <summary>liquidacionAnular on the primary settlements, lsgAnular on the secondary ones.</summary>
+    static object?[] Anular(XElement op, long cuit, Dictionary<long, Liq> docs)
     {
         long coe = Long(op, "coe");
         lock (Gate)
         {
-            if (!Liqs.TryGetValue(coe, out var l) || l.Cuit != cuit)
+            if (!docs.TryGetValue(coe, out var l) || l.Cuit != cuit)
                 return [new XElement("resultado", "R"), Errores(("1300", $"No existe una liquidacion con COE {coe} para la CUIT {cuit}"))];
             if (l.Estado == Anulada)
                 return [new XElement("coe", coe), new XElement("resultado", "R"), Errores(("1301", $"La liquidacion con COE {coe} ya esta anulada"))];
-            if (Liqs.Values.Any(a => a.CoeAjustado == coe && a.Estado == Activa))
+            if (docs.Values.Any(a => a.CoeAjustado == coe && a.Estado == Activa))
                 return [new XElement("coe", coe), new XElement("resultado", "R"), Errores(("1302", $"La liquidacion con COE {coe} tiene ajustes activos"))];
             l.Estado = Anulada;
             return [new XElement("coe", coe), new XElement("resultado", "A")];
@@ -337,14 +355,14 @@ public sealed class Wslpg : IStandInService
         }))];
     }
 
-    /// <summary>The COEs of the settlements of a contract, filtered by the parties and grain given.</summary>
-    static object?[] PorContrato(XElement op, long cuit)
+    /// <summary>The COEs of the settlements of a contract among docs (primary or secondary), filtered by the parties and grain given.</summary>
+    static object?[] PorContrato(XElement op, long cuit, Dictionary<long, Liq> docs)
     {
         string contrato = Soap.Text(op, "nroContrato");
         bool Es(Liq l, string campo, string param) => Long(op, param) == 0 || Long(l.Liquidacion, campo) == Long(op, param);
         lock (Gate)
         {
-            var coes = Liqs.Values.Where(l => l.Cuit == cuit && l.Tipo is "liquidacion" or "anticipo" && l.NroContrato == contrato
+            var coes = docs.Values.Where(l => l.Cuit == cuit && l.Tipo is "liquidacion" or "anticipo" && l.NroContrato == contrato
                 && Es(l, "cuitComprador", "cuitComprador") && Es(l, "cuitVendedor", "cuitVendedor")
                 && Es(l, "cuitCorredor", "cuitCorredor") && Es(l, "codGrano", "codGrano")).Select(l => l.Coe).ToList();
             if (coes.Count == 0)
@@ -492,6 +510,184 @@ public sealed class Wslpg : IStandInService
         new XElement("subTotalDebCred", Num(t[0])), new XElement("totalBaseDeducciones", Num(t[1])),
         new XElement("subTotalGeneral", Num(t[0] - t[1])), new XElement("iva105", Num(t[2])), new XElement("iva21", Num(t[3])),
         new XElement("retencionesGanancias", Num(t[4])), new XElement("importeNeto", Num(t[5])), new XElement("pagoSCondicion", Num(t[5])));
+
+    static decimal R(decimal d) => Math.Round(d, 2, MidpointRounding.AwayFromZero);
+
+    /// <summary>The names a secondary settlement's fields take in the queries (LsgBaseType) where
+    /// they differ from the request's (LsgLiqBaseType).</summary>
+    static readonly Dictionary<string, string> LsgNombres = new()
+    {
+        ["cantidadTn"] = "pesoNetoEnTn", ["campaniaPPal"] = "campania", ["desPuertoLocalidad"] = "descripcionPuertoLocalidad",
+        ["precioRefTn"] = "precioReferenciaTn", ["precioOperacion"] = "precioOperacionTn", ["alicIvaOperacion"] = "alicuotaIvaOperacion",
+        ["codProvincia"] = "codProvinciaOperacion", ["codLocalidad"] = "codLocalidadOperacion", ["numeroContrato"] = "nroContrato",
+    };
+
+    /// <summary>lsgAutorizar: a secondary settlement of cantidadTn tonnes at precioOperacion a tonne,
+    /// its deductions with their VAT and its perceptions.</summary>
+    static object?[] LsgAutorizar(XElement op, long cuit, JsonElement d)
+    {
+        var liq = Soap.Child(op, "liqSecundariaBase");
+        if (liq == null) return [Errores(("1100", "No se informo la liquidacion"))];
+        var errors = new List<(string, string)>();
+        long pto = Long(liq, "ptoEmision"), nro = Long(liq, "nroOrden");
+        string grano = Soap.Text(liq, "codGrano");
+        if (Long(liq, "cuitComprador") != cuit)
+            errors.Add(("1101", "La CUIT del comprador debe ser la CUIT representada"));
+        if (!d.GetProperty("listas").GetProperty("tipoGranoReq").GetProperty("rows").EnumerateArray().Any(e => e.GetProperty("codigo").GetString() == grano))
+            errors.Add(("1103", $"El codigo de grano {grano} no es valido. Consultar tipoGranoConsultar"));
+        decimal alic = Dec(liq, "alicIvaOperacion"), precio = Dec(liq, "precioOperacion"), tn = Dec(liq, "cantidadTn");
+        if (Soap.Child(liq, "alicIvaOperacion") != null && !d.GetProperty("ivaAlicuotas").EnumerateArray().Any(e => e.GetDecimal() == alic))
+            errors.Add(("1104", $"La alicuota de IVA {alic.ToString(CultureInfo.InvariantCulture)} no es valida"));
+        if (precio <= 0) errors.Add(("1107", "El precio de operacion por tonelada debe ser mayor a cero"));
+        if (tn <= 0) errors.Add(("1108", "La cantidad de toneladas debe ser mayor a cero"));
+
+        lock (Gate)
+        {
+            if (Orden(cuit, pto, nro, LastOrdenLsg) is { } e) errors.Add(e);
+            if (errors.Count > 0) return [Errores([.. errors])];
+            decimal sub = R(precio * tn), iva = R(sub * alic / 100m);
+            decimal ded = R(liq.Elements().Where(x => x.Name.LocalName == "deduccion").Sum(x => Dec(x, "baseCalculo") * (1 + Dec(x, "alicuotaIVA") / 100m)));
+            decimal perc = R(liq.Elements().Where(x => x.Name.LocalName == "percepcion").Sum(x => Dec(x, "baseCalculo") * Dec(x, "alicuota") / 100m));
+            var l = new Liq
+            {
+                Coe = ++lastCoe, Cuit = cuit, PtoEmision = pto, NroOrden = nro, NroContrato = Soap.Text(liq, "numeroContrato"),
+                Liquidacion = new XElement("liquidacion", liq.Elements().Where(x => x.Name.LocalName != "opcionales")
+                        .Select(x => new XElement(LsgNombres.GetValueOrDefault(x.Name.LocalName, x.Name.LocalName), x.Nodes())),
+                    new XElement("totalDeducciones", Num(ded)), new XElement("todalPercepciones", Num(perc)), new XElement("estado", Activa)),
+                Autorizacion = new XElement("autorizacion",
+                    new XElement("ptoEmision", pto), new XElement("nroOrden", nro),
+                    new XElement("fechaLiquidacion", DateTime.Today.ToString("yyyy-MM-dd", CultureInfo.InvariantCulture)),
+                    new XElement("precioOperacion", Num(precio)), new XElement("subtotal", Num(sub)), new XElement("importeIva", Num(iva)),
+                    new XElement("operacionConIva", Num(sub + iva)), new XElement("coe", lastCoe),
+                    new XElement("totalDeducciones", Num(ded)), new XElement("totalPercepciones", Num(perc))),
+            };
+            Lsgs[l.Coe] = l;
+            LastOrdenLsg[(cuit, pto)] = nro;
+            return [new XElement(l.Autorizacion)];
+        }
+    }
+
+    /// <summary>lsgConsultarXCoe, lsgConsultarXNroOrden: the secondary settlement, adjustment or
+    /// counter-document of this CUIT that matches, with its current state.</summary>
+    static object?[] LsgConsultar(long cuit, Func<Liq, bool> match, string datos)
+    {
+        lock (Gate)
+        {
+            var l = Lsgs.Values.FirstOrDefault(x => x.Cuit == cuit && match(x));
+            if (l == null)
+                return [Errores(("1300", $"No existe una liquidacion secundaria {datos} para la CUIT {cuit}"))];
+            var doc = new XElement(l.Ajuste ?? l.Liquidacion);
+            doc.Element("estado")!.Value = l.Estado;
+            return [new XElement("liquidaciones", new XElement(l.Autorizacion), doc)];
+        }
+    }
+
+    /// <summary>lsgAnularContraDocumento: annuls a secondary settlement with a counter-document of its
+    /// own number, answered with the names of a primary settlement's autorizacion (LpgLiqConsReturnType).</summary>
+    static object?[] LsgContradocumento(XElement op, long cuit)
+    {
+        var b = Soap.Child(op, "anulacionBase");
+        long coe = Long(b, "coeAnular"), pto = Long(b, "puntoEmision"), nro = Long(b, "nroOrden");
+        lock (Gate)
+        {
+            if (!Lsgs.TryGetValue(coe, out var orig) || orig.Cuit != cuit || orig.Tipo != "liquidacion")
+                return [Errores(("1300", $"No existe una liquidacion con COE {coe} para la CUIT {cuit}"))];
+            if (orig.Estado != Activa)
+                return [Errores(("1301", $"La liquidacion con COE {coe} ya esta anulada"))];
+            if (Lsgs.Values.Any(a => a.CoeAjustado == coe && a.Estado == Activa))
+                return [Errores(("1302", $"La liquidacion con COE {coe} tiene ajustes activos"))];
+            if (Orden(cuit, pto, nro, LastOrdenLsg) is { } e) return [Errores(e)];
+            var l = new Liq
+            {
+                Coe = ++lastCoe, Cuit = cuit, PtoEmision = pto, NroOrden = nro, CoeAjustado = coe, Tipo = "contradocumento",
+                NroContrato = orig.NroContrato, Liquidacion = new XElement(orig.Liquidacion), Autorizacion = new XElement(orig.Autorizacion),
+            };
+            foreach (var (campo, valor) in new[] { ("ptoEmision", pto), ("nroOrden", nro), ("coe", l.Coe) })
+            {
+                l.Liquidacion.Element(campo)?.SetValue(valor);
+                l.Autorizacion.Element(campo)!.SetValue(valor);
+            }
+            l.Autorizacion.Element("coe")!.AddAfterSelf(new XElement("coeAjustado", coe));
+            Lsgs[l.Coe] = l;
+            LastOrdenLsg[(cuit, pto)] = nro;
+            orig.Estado = Anulada;
+            return [new XElement("autorizacion", l.Autorizacion.Elements().Select(x => new XElement(x.Name.LocalName switch
+            {
+                "subtotal" => "subTotal", "totalDeducciones" => "totalDeduccion", "totalPercepciones" => "totalPercepcion", var n => n,
+            }, x.Value)), new XElement("estado", Activa))];
+        }
+    }
+
+    /// <summary>lsgAjustarXCoe (the secondary settlement coe) and lsgAjustarXContrato (the secondary
+    /// settlements of nroContrato): a credit and/or debit by amounts at 0, 10.5 and 21 % VAT, plus
+    /// their perceptions.</summary>
+    static object?[] LsgAjustar(XElement op, long cuit, bool porContrato)
+    {
+        XElement? credito = Soap.Child(op, "ajusteCredito"), debito = Soap.Child(op, "ajusteDebito");
+        long pto = Long(op, "ptoEmision"), nro = Long(op, "nroOrden"), coe = porContrato ? 0 : Long(op, "coe");
+        string contrato = Soap.Text(op, "nroContrato");
+        lock (Gate)
+        {
+            var orig = porContrato
+                ? Lsgs.Values.FirstOrDefault(l => l.Cuit == cuit && l.Tipo == "liquidacion" && contrato != "" && l.NroContrato == contrato && l.Estado == Activa)
+                : Lsgs.GetValueOrDefault(coe) is { } o && o.Cuit == cuit && o.Tipo == "liquidacion" ? o : null;
+            if (orig == null)
+                return [Errores(porContrato ? ("1403", $"No existen liquidaciones activas del contrato {contrato} para la CUIT {cuit}")
+                    : ("1300", $"No existe una liquidacion con COE {coe} para la CUIT {cuit}"))];
+            if (orig.Estado != Activa)
+                return [Errores(("1401", $"La liquidacion con COE {orig.Coe} no esta activa: no se puede ajustar"))];
+            if (credito == null && debito == null)
+                return [Errores(("1402", "Se debe informar un ajuste de credito o de debito"))];
+            if (Orden(cuit, pto, nro, LastOrdenLsg) is { } e) return [Errores(e)];
+
+            // Totals, each part with its sign: subtotal, VAT 10.5, VAT 21, perception base, net.
+            var t = new decimal[5];
+            XElement? Parte(string name, XElement? a, int signo)
+            {
+                if (a == null) return null;
+                var importes = new[] { ("0", 0m), ("10", 10.5m), ("21", 21m) }
+                    .Select(c => (Concepto: Soap.Text(a, "conceptoIva" + c.Item1), Importe: Dec(a, "importeAjustar" + c.Item1), Alicuota: c.Item2))
+                    .Where(i => i.Importe != 0).ToList();
+                var percepciones = a.Elements().Where(x => x.Name.LocalName == "percepcion").ToList();
+                decimal perc = R(percepciones.Sum(x => Dec(x, "baseCalculo") * Dec(x, "alicuota") / 100m));
+                decimal[] parte = [importes.Sum(i => i.Importe), R(importes.Where(i => i.Alicuota == 10.5m).Sum(i => i.Importe) * 0.105m),
+                    R(importes.Where(i => i.Alicuota == 21m).Sum(i => i.Importe) * 0.21m), percepciones.Sum(x => Dec(x, "baseCalculo")), 0];
+                parte[4] = parte[0] + parte[1] + parte[2] + perc;
+                for (int i = 0; i < t.Length; i++) t[i] += signo * parte[i];
+                return new XElement(name,
+                    new XElement("fechaLiquidacion", DateTime.Today.ToString("yyyy-MM-dd", CultureInfo.InvariantCulture)),
+                    new XElement("subTotal", Num(parte[0])), new XElement("importeIVA", Num(parte[1] + parte[2])),
+                    importes.Select(i => new XElement("importe", new XElement("importe", Num(i.Importe)), new XElement("concepto", i.Concepto),
+                        new XElement("alicuota", Num(i.Alicuota)), new XElement("ivaCalculado", Num(R(i.Importe * i.Alicuota / 100m))))),
+                    percepciones.Select(x => new XElement("percepcion", x.Nodes())), new XElement("totalPercepcion", Num(perc)),
+                    new XElement("totalNetoAPagar", Num(parte[4])), new XElement("totalPagoSegunCondicion", Num(parte[4])));
+            }
+            XElement? pc = Parte("ajusteCredito", credito, -1), pd = Parte("ajusteDebito", debito, 1);
+            var totales = new XElement("totalesUnificados",
+                new XElement("subtotalCredDeb", Num(t[0])), new XElement("subtotalGeneral", Num(t[0] + t[1] + t[2])),
+                new XElement("iva105", Num(t[1])), new XElement("iva21", Num(t[2])), new XElement("totalBasePercepciones", Num(t[3])),
+                new XElement("importeNeto", Num(t[4])), new XElement("pagoSegunCondicion", Num(t[4])));
+            var l = new Liq
+            {
+                Coe = ++lastCoe, Cuit = cuit, PtoEmision = pto, NroOrden = nro, CoeAjustado = coe, Tipo = "ajuste",
+                NroContrato = porContrato ? contrato : orig.NroContrato, Liquidacion = new XElement(orig.Liquidacion),
+                Autorizacion = new XElement("autorizacion", new XElement("ptoEmision", pto), new XElement("nroOrden", nro),
+                    new XElement("fechaLiquidacion", DateTime.Today.ToString("yyyy-MM-dd", CultureInfo.InvariantCulture)),
+                    new XElement("subtotal", Num(t[0])), new XElement("importeIva", Num(t[1] + t[2])),
+                    new XElement("operacionConIva", Num(t[0] + t[1] + t[2])), new XElement("coe", lastCoe),
+                    coe != 0 ? new XElement("coeAjustado", coe) : null),
+                // What a query answers of it (LsgAjusteBaseRespType): its credit part, or else its debit part.
+                Ajuste = new XElement("ajuste", new XElement("tipoAjuste", credito != null ? "C" : "D"), new XElement("req", (credito ?? debito)!.Elements()),
+                    coe != 0 ? new XElement("coeAjustado", coe) : null, new XElement("codLocalidad", Long(op, "codLocalidad")),
+                    new XElement("codProvincia", Long(op, "codProvincia")), new XElement(totales), new XElement("estado", Activa)),
+            };
+            Lsgs[l.Coe] = l;
+            LastOrdenLsg[(cuit, pto)] = nro;
+            return [new XElement("ptoEmision", pto), new XElement("nroOrden", nro),
+                l.NroContrato != "" ? new XElement("nroContrato", l.NroContrato) : null,
+                coe != 0 ? new XElement("coeAjustado", coe) : null, new XElement("coe", l.Coe), pc, pd, totales, new XElement("estado", Activa)];
+        }
+    }
 
     /// <summary>cgAutorizar: a primary (P), withdrawal (R), transfer (T) or pre-existing (E)
     /// certificate; a withdrawal or transfer takes its kilos from a deposit certificate's balance.</summary>

@@ -1,8 +1,9 @@
 Imports WSAFIPFE
 
 ' Grain settlement (wslpg) and grain certificates: authorize, adjust, cancel and query a
-' settlement, a list, the certificates' last order number and a certificate's authorization,
-' through the real Factura class against the stand-in (stubs/server/Wslpg.cs) in test mode.
+' settlement, a secondary settlement (lpgVersion 1), a list, the certificates' last order number
+' and a certificate's authorization, through the real Factura class against the stand-in
+' (stubs/server/Wslpg.cs) in test mode.
 Public Class FacturaLpgTests
     Implements IClassFixture(Of FacturaLpgTests.Sesion)
 
@@ -80,6 +81,32 @@ Public Class FacturaLpgTests
         Assert.Equal(coe, fe.lpgRespuestaCoe)
         Assert.Equal("AC", fe.lpgRespuestaEstado)
         Assert.Equal(nroOrden, fe.lpgRespuestanroOrden)
+    End Sub
+
+    <Fact>
+    Public Sub lpgliquidacionAutorizar_Version1_AutorizaUnaSecundariaQueSuCOEMuestra()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+        fe.lpgVersion = 1
+        Try
+            Dim ultimo As Integer = fe.lpgliquidacionUltimoNroOrdenConsultar(PtoEmision)
+            CargarLiquidacion(ultimo + 1)
+            fe.lpgprecioOperacion = 260000
+            fe.lpgpesonetoFactor = 1000
+            Assert.True(fe.lpgliquidacionAutorizar(), fe.UltimoMensajeError)
+            Assert.Equal(0, fe.lpgErrorItemCantidad)
+            Dim coe As String = fe.lpgRespuestaCoe
+            Assert.Matches("^\d{12}$", coe)
+            Assert.Equal(7800000.0, fe.lpgRespuestasubtotal)
+            Assert.Equal(ultimo + 1, fe.lpgliquidacionUltimoNroOrdenConsultar(PtoEmision))
+
+            Assert.True(fe.lpgliquidacionXCOEConsultar(coe), fe.UltimoMensajeError)
+            Assert.Equal(coe, fe.lpgRespuestaCoe)
+            Assert.Equal("AC", fe.lpgRespuestaEstado)
+            Assert.Equal((ultimo + 1).ToString(), fe.lpgRespuestanroOrden)
+            Assert.Equal("30", fe.lpgLeerRespuestaConsulta("liquidacion.pesoNetoEnTn", 0, 0))
+        Finally
+            fe.lpgVersion = 0
+        End Try
     End Sub
 
     <Fact>
