@@ -1478,7 +1478,7 @@ Partial Public Class Factura
                                         cRetorno = nCant.ToString
 
                                     Case Else
-                                        pp = GetType(lspAFIPTest.DTERespuesta).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
+                                        pp = GetType(lspAFIPTest.DTEAvicolaRespuesta).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
 
                                         oValor = pp.GetValue(xlspRespuestaLiquidacionAvicola.dte(nIndice), Nothing)
                                         cRetorno = oValor.ToString
@@ -1629,7 +1629,7 @@ Partial Public Class Factura
                                         cRetorno = nCant.ToString
 
                                     Case Else
-                                        pp = GetType(lspAFIP.DTERespuesta).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
+                                        pp = GetType(lspAFIP.DTEAvicolaRespuesta).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
 
                                         oValor = pp.GetValue(xlspRespuestaLiquidacionRealAvicola.dte(nIndice), Nothing)
                                         cRetorno = oValor.ToString

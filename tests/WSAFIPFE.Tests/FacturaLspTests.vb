@@ -156,6 +156,7 @@ Public Class FacturaLspTests
                 New String() {"receptor.nroDoc", "20222222223"}, New String() {"receptor.nombreApellido", "Granja Sur"},
                 New String() {"datosLiquidacion.fechaComprobante", hoy}, New String() {"datosLiquidacion.fechaOperacion", hoy},
                 New String() {"datosLiquidacion.codMotivo", "1"},
+                New String() {"dte.itemcantidad", "1"}, New String() {"dte.nroDTE", "123456789"},
                 New String() {"itemDetalleLiquidacion.itemcantidad", "1"},
                 New String() {"itemDetalleLiquidacion.tipoLiquidacion", "1"},
                 New String() {"itemDetalleLiquidacion.cantidad", "12000"},
@@ -171,6 +172,7 @@ Public Class FacturaLspTests
         Assert.Matches("^\d{14}$", cae)
         Assert.Equal("12000", Leer("lspGenerarLiquidacionAvicola", "itemDetalleLiquidacion.cantidad"))
         Assert.Equal(numero.ToString, Leer("lspGenerarLiquidacionAvicola", "emisor.nroComprobante"))
+        Assert.Equal("123456789", Leer("lspGenerarLiquidacionAvicola", "dte.nroDTE"))
 
         Assert.True(fe.lspconsultarLiquidacionPorNroComprobanteAvicola(PtoVta, 192, numero.ToString), fe.UltimoMensajeError)
         Assert.Equal(cae, Leer("lspconsultarLiquidacionPorNroComprobanteAvicola", "cabecera.cae"))
