@@ -1,5 +1,9 @@
 ' Test client certificates for the stand-in login service, made by stubs/mkcert: a fresh one
 ' for each session, since the login service gives one ticket per certificate and service.
+' The test classes run one after another: with several starting at once, Mono 6.8 was seen to end
+' the test host with a SIGSEGV in its native code now and then.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Module Certificados
 
     Public Const Cuit As String = "20123456786"
