@@ -219,6 +219,10 @@ Partial Public Class Factura
                 If activar Then
                     Return True
                 Else
+                    ' The collection is locked again after Add, so the flag is cleared as below before RemoveAt.
+                    Dim fieldInfoQuitar As Reflection.FieldInfo = GetType(System.Configuration.ConfigurationElementCollection).GetField("bReadOnly", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                    If Type.GetType("Mono.Runtime") IsNot Nothing Then fieldInfoQuitar = GetType(Configuration.ConfigurationElement).GetField("readOnly", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                    fieldInfoQuitar.SetValue(WSSection.SoapExtensionTypes, False)
                     WSSection.SoapExtensionTypes.RemoveAt(i - 1)
                     Return True
                 End If

@@ -1,8 +1,9 @@
 Imports WSAFIPFE
 
-' Jobs of Factura that need no server: the QR and barcode of an invoice, and the packing
-' utilities. These utilities live in the Friend class SCActivador.SCSeguridad, so the tests make
-' the real instance by reflection and call it late bound.
+' Utility jobs of Factura: the QR and barcode of an invoice and the packing utilities, which need
+' no server, and traffic capture, against the stand-in. The packing utilities live in the Friend
+' class SCActivador.SCSeguridad, so the tests make the real instance by reflection and call it
+' late bound.
 Public Class FacturaUtilidadesTests
 
     Private Const Cuit As String = FacturaTests.Cuit
@@ -94,6 +95,35 @@ Public Class FacturaUtilidadesTests
         fe.iniciar(Factura.modoFiscal.Fiscal, Cuit, "", Temporal(".lic"))
         Assert.False(fe.f1qrLeer(1, texto64))
         Assert.Contains("Falta licencia 2020", fe.UltimoMensajeError)
+    End Sub
+
+    ' The SOAP client keeps the extension list of a proxy class from that class's first use in the
+    ' domain, so capture is tried in a domain of its own, and the call after switching it off goes
+    ' through a proxy class not used before there.
+    <Fact>
+    Public Sub registrarTrafico_CapturaHastaQueSeApaga()
+        Dim dominio As AppDomain = AppDomain.CreateDomain("captura", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        dominio.SetData("archivo", Temporal(".xml"))
+        dominio.DoCallBack(AddressOf CapturarYApagar)
+
+        Assert.Contains("FECompUltimoAutorizadoResponse", dominio.GetData("capturado"))
+        Assert.True(dominio.GetData("apagado"))
+        Assert.False(dominio.GetData("capturadoAlApagar"))
+    End Sub
+
+    Private Shared Sub CapturarYApagar()
+        Dim archivo As String = AppDomain.CurrentDomain.GetData("archivo")
+        Dim fe As Factura = Certificados.FacturaEnTest()
+        fe.f1ObtenerTicketAcceso()
+        fe.capturarTrafico(archivo, "TODOS", "TODOS", False)
+        fe.registrarTrafico(True)
+        fe.F1CompUltimoAutorizado(5, 6)
+        AppDomain.CurrentDomain.SetData("capturado", File.ReadAllText(archivo))
+
+        File.Delete(archivo)
+        AppDomain.CurrentDomain.SetData("apagado", fe.registrarTrafico(False))
+        fe.xDummy()
+        AppDomain.CurrentDomain.SetData("capturadoAlApagar", File.Exists(archivo))
     End Sub
 
     <Fact>
