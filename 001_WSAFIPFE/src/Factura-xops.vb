@@ -570,9 +570,9 @@ Partial Public Class Factura
 
             Try
                 Dim xs As New XmlSerializer(GetType(rtarba.rtremito))
-                Dim sw As New StreamWriter(Me.ArchivoXMLEnviado)
-                xs.Serialize(sw, arbaremito.remito(0))
-                sw.Close()
+                Using sw As New StreamWriter(Me.ArchivoXMLEnviado)
+                    xs.Serialize(sw, arbaremito.remito(0))
+                End Using
 
 
             Catch ex As Exception
@@ -653,21 +653,20 @@ Partial Public Class Factura
             httpRequest.Method = "POST"
 
 
-            Dim contentStream As Stream = httpRequest.GetRequestStream()
-            contentStream.Write(header, 0, header.Length)
-            Dim buffer As Byte() = My.Computer.FileSystem.ReadAllBytes(cnombrearchXMLSinFirmar)
-            contentStream.Write(buffer, 0, buffer.Length)
-            contentStream.Write(footer, 0, footer.Length)
-            contentStream.Close()
+            Using contentStream As Stream = httpRequest.GetRequestStream()
+                contentStream.Write(header, 0, header.Length)
+                Dim buffer As Byte() = My.Computer.FileSystem.ReadAllBytes(cnombrearchXMLSinFirmar)
+                contentStream.Write(buffer, 0, buffer.Length)
+                contentStream.Write(footer, 0, footer.Length)
+            End Using
 
             ' make the request and get the response
-            Dim httpResponse As HttpWebResponse = CType(httpRequest.GetResponse(), HttpWebResponse)
-            Dim reader As New StreamReader(httpResponse.GetResponseStream())
-            Dim respText As String = reader.ReadToEnd()
-            Me.rtstrRespuesta = respText
-
-            reader.Close()
-            httpResponse.Close()
+            Using httpResponse As HttpWebResponse = CType(httpRequest.GetResponse(), HttpWebResponse)
+                Using reader As New StreamReader(httpResponse.GetResponseStream())
+                    Dim respText As String = reader.ReadToEnd()
+                    Me.rtstrRespuesta = respText
+                End Using
+            End Using
             ' True only means the HTTP exchange finished. Whether the agency accepted the file
             ' is known only from which reply object below gets filled.
             bOK = True

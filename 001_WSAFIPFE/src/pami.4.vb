@@ -304,9 +304,9 @@ Partial Public Class pami
                             ' the byte count and must be set before GetRequestStream.
                             Dim toBytes As Byte() = System.Text.Encoding.ASCII.GetBytes(datos)
                             request.ContentLength = toBytes.Length
-                            Dim newStream As System.IO.Stream = request.GetRequestStream()
-                            newStream.Write(toBytes, 0, toBytes.Length)
-                            newStream.Close()
+                            Using newStream As System.IO.Stream = request.GetRequestStream()
+                                newStream.Write(toBytes, 0, toBytes.Length)
+                            End Using
                         End If
 
                         Try
@@ -522,9 +522,9 @@ Partial Public Class pami
                         toBytes = System.Text.Encoding.ASCII.GetBytes(mensajeArmado)
                         request.ContentLength = toBytes.Length
 
-                        Dim newStream As System.IO.Stream = request.GetRequestStream()
-                        newStream.Write(toBytes, 0, toBytes.Length)
-                        newStream.Close()
+                        Using newStream As System.IO.Stream = request.GetRequestStream()
+                            newStream.Write(toBytes, 0, toBytes.Length)
+                        End Using
                     End If
 
                     Try
@@ -743,9 +743,9 @@ Partial Public Class pami
                         ' count and be set before GetRequestStream.
                         Dim toBytes As Byte() = System.Text.Encoding.ASCII.GetBytes(mensajeArmado)
                         request.ContentLength = toBytes.Length
-                        Dim newStream As System.IO.Stream = request.GetRequestStream()
-                        newStream.Write(toBytes, 0, toBytes.Length)
-                        newStream.Close()
+                        Using newStream As System.IO.Stream = request.GetRequestStream()
+                            newStream.Write(toBytes, 0, toBytes.Length)
+                        End Using
                     End If
 
                     ' This checks ok again so that an authorization failure above skips the call.

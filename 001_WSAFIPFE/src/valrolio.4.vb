@@ -540,9 +540,9 @@ Partial Public Class valrolio
                ' ContentLength must equal the byte count written.
                Dim byteDATA As Byte() = System.Text.Encoding.ASCII.GetBytes(parametrosjson)
                httpWebRequest.ContentLength = byteDATA.Length
-               Dim stream As Stream = httpWebRequest.GetRequestStream()
-               stream.Write(byteDATA, 0, byteDATA.Length)
-               stream.Close()
+               Using stream As Stream = httpWebRequest.GetRequestStream()
+                  stream.Write(byteDATA, 0, byteDATA.Length)
+               End Using
 
                If ok Then
                   Try
@@ -837,9 +837,9 @@ Partial Public Class valrolio
 
                ' Unlike VALROLIO, a failure while writing the body is caught here as error 113.
                Try
-                  Dim stream As Stream = httpWebRequest.GetRequestStream()
-                  stream.Write(byteDATA, 0, byteDATA.Length)
-                  stream.Close()
+                  Using stream As Stream = httpWebRequest.GetRequestStream()
+                     stream.Write(byteDATA, 0, byteDATA.Length)
+                  End Using
                Catch ex As Exception
                   ok = False
                   iultimonumeroerror = 113
@@ -1277,9 +1277,9 @@ Partial Public Class valrolio
 
                   Dim byteDATA As Byte() = System.Text.Encoding.ASCII.GetBytes(datosTxt)
                   httpWebRequest.ContentLength = byteDATA.Length
-                  Dim stream As Stream = httpWebRequest.GetRequestStream()
-                  stream.Write(byteDATA, 0, byteDATA.Length)
-                  stream.Close()
+                  Using stream As Stream = httpWebRequest.GetRequestStream()
+                     stream.Write(byteDATA, 0, byteDATA.Length)
+                  End Using
                End If
 
                If ok Then
@@ -1490,9 +1490,9 @@ Partial Public Class valrolio
 
                   Dim byteDATA As Byte() = System.Text.Encoding.ASCII.GetBytes(json2)
                   httpWebRequest.ContentLength = byteDATA.Length
-                  Dim stream As Stream = httpWebRequest.GetRequestStream()
-                  stream.Write(byteDATA, 0, byteDATA.Length)
-                  stream.Close()
+                  Using stream As Stream = httpWebRequest.GetRequestStream()
+                     stream.Write(byteDATA, 0, byteDATA.Length)
+                  End Using
                End If
 
                If ok Then
@@ -1685,9 +1685,9 @@ Partial Public Class valrolio
                      ' any non-ASCII text into "?".
                      Dim byteDATA As Byte() = System.Text.Encoding.ASCII.GetBytes(json2)
                      httpWebRequest.ContentLength = byteDATA.Length
-                     Dim stream As Stream = httpWebRequest.GetRequestStream()
-                     stream.Write(byteDATA, 0, byteDATA.Length)
-                     stream.Close()
+                     Using stream As Stream = httpWebRequest.GetRequestStream()
+                        stream.Write(byteDATA, 0, byteDATA.Length)
+                     End Using
                   End If
 
                   If ok Then
