@@ -496,10 +496,10 @@ Partial Public Class Factura
                         fxInformarCAEANoUtilizado = False
                     End Try
 
-                    ' On every path through the Try above, including both Catch blocks, the last
-                    ' message is replaced here by fxErrorMsg1. The exception text set in a Catch
-                    ' does not survive, but iUltimoNumeroError keeps 13 or 516.
-                    strUltimoMensajeError = fxErrorMsg1
+                    ' On every path through the Try above, including the SOAP Catch, the last
+                    ' message is replaced here by fxErrorMsg1, and iUltimoNumeroError keeps 13.
+                    ' After any other failure (516) the exception text stays.
+                    If iUltimoNumeroError <> 516 Then strUltimoMensajeError = fxErrorMsg1
                 End If
             Else
                 ' No request is sent without a valid ticket. The result is error 15 with a fixed
@@ -632,10 +632,10 @@ Partial Public Class Factura
                         fxInformarCAEANoUtilizado = False
                     End Try
 
-                    ' On every path through the Try above, including both Catch blocks, the last
-                    ' message is replaced here by fxErrorMsg1. The exception text set in a Catch
-                    ' does not survive, but iUltimoNumeroError keeps 13 or 516.
-                    strUltimoMensajeError = fxErrorMsg1
+                    ' On every path through the Try above, including the SOAP Catch, the last
+                    ' message is replaced here by fxErrorMsg1, and iUltimoNumeroError keeps 13.
+                    ' After any other failure (516) the exception text stays.
+                    If iUltimoNumeroError <> 516 Then strUltimoMensajeError = fxErrorMsg1
                 End If
             Else
                 ' No request is sent without a valid ticket. The result is error 15 with a fixed

@@ -189,11 +189,11 @@ Partial Public Class Factura
                         ' Any other exception gets number 516, and no error entry is added for it.
                         iUltimoNumeroError = 516
                         blnVal = False
-                        Exit Try
+                        Return blnVal
                     End Try
-                    ' This runs after every path out of the Try, including both Catch blocks that
-                    ' leave by Exit Try. The message set there is replaced by fxErrorMsg1, while
-                    ' iUltimoNumeroError keeps 13 or 516.
+                    ' This runs after every path out of the Try except the general Catch block,
+                    ' which returns at once. The message set by the SOAP Catch is replaced by
+                    ' fxErrorMsg1, while iUltimoNumeroError keeps 13.
                     strUltimoMensajeError = fxErrorMsg1
                 End If
             Else
@@ -346,11 +346,11 @@ Partial Public Class Factura
                         strUltimoMensajeError = ex.Message
                         iUltimoNumeroError = 516
                         blnVal = False
-                        Exit Try
+                        Return blnVal
                     End Try
-                    ' This runs after every path out of the Try, including the Catch blocks, so
-                    ' the message they set is replaced by fxErrorMsg1. The error number set there
-                    ' is kept.
+                    ' This runs after every path out of the Try except the general Catch block,
+                    ' which returns at once. The message set by the SOAP Catch is replaced by
+                    ' fxErrorMsg1. The error number set there is kept.
                     strUltimoMensajeError = fxErrorMsg1
                 End If
             Else
@@ -540,11 +540,11 @@ Partial Public Class Factura
                         strUltimoMensajeError = ex.Message
                         iUltimoNumeroError = 516
                         blnVal = False
-                        Exit Try
+                        Return blnVal
                     End Try
-                    ' This runs after every path out of the Try, including the Catch blocks, so
-                    ' the message they set is replaced by fxErrorMsg1. The error number set there
-                    ' is kept.
+                    ' This runs after every path out of the Try except the general Catch block,
+                    ' which returns at once. The message set by the SOAP Catch is replaced by
+                    ' fxErrorMsg1. The error number set there is kept.
                     strUltimoMensajeError = fxErrorMsg1
                 End If
             Else
@@ -697,11 +697,11 @@ Partial Public Class Factura
                         strUltimoMensajeError = ex.Message
                         iUltimoNumeroError = 516
                         blnVal = False
-                        Exit Try
+                        Return blnVal
                     End Try
-                    ' This runs after every path out of the Try, including the Catch blocks, so
-                    ' the message they set is replaced by fxErrorMsg1. The error number set there
-                    ' is kept.
+                    ' This runs after every path out of the Try except the general Catch block,
+                    ' which returns at once. The message set by the SOAP Catch is replaced by
+                    ' fxErrorMsg1. The error number set there is kept.
                     strUltimoMensajeError = fxErrorMsg1
                 End If
             Else

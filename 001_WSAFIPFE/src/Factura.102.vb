@@ -177,7 +177,7 @@ Partial Public Class Factura
 
                     End Try
 Salida:
-                    strUltimoMensajeError = fxErrorMsg1
+                    If iUltimoNumeroError <> 516 Then strUltimoMensajeError = fxErrorMsg1
                 End If
             Else
                 fxConsultarCAEAEntreFechas = False
@@ -304,7 +304,7 @@ Salida:
 
                     End Try
 Salida2:
-                    strUltimoMensajeError = fxErrorMsg1
+                    If iUltimoNumeroError <> 516 Then strUltimoMensajeError = fxErrorMsg1
                 End If
             Else
                 fxConsultarCAEAEntreFechas = False

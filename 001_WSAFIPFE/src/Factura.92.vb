@@ -405,8 +405,9 @@ Partial Public Class Factura
                     End If
 
                     ' This runs on every path that reached the request, so it replaces the
-                    ' messages set in the Catch blocks. iUltimoNumeroError keeps 13 or 516.
-                    Me.strUltimoMensajeError = fxErrorMsg1
+                    ' message set in the SOAP Catch. After any other failure (516) the exception
+                    ' text stays.
+                    If Me.iUltimoNumeroError <> 516 Then Me.strUltimoMensajeError = fxErrorMsg1
 
                 End If
 
@@ -519,8 +520,8 @@ Partial Public Class Factura
 
                     End If
 
-                    ' As in test mode, this replaces any message set by the Catch blocks.
-                    Me.strUltimoMensajeError = fxErrorMsg1
+                    ' As in test mode, this replaces the message set by the SOAP Catch.
+                    If Me.iUltimoNumeroError <> 516 Then Me.strUltimoMensajeError = fxErrorMsg1
 
 
                 End If
@@ -652,9 +653,9 @@ Partial Public Class Factura
 
                     End If
 
-                    ' As in the Integer version, this overwrites the Catch messages while keeping
-                    ' the error number.
-                    Me.strUltimoMensajeError = fxErrorMsg1
+                    ' As in the Integer version, this overwrites the SOAP Catch message while
+                    ' keeping the error number.
+                    If Me.iUltimoNumeroError <> 516 Then Me.strUltimoMensajeError = fxErrorMsg1
 
                 End If
 
@@ -761,9 +762,9 @@ Partial Public Class Factura
 
                     End If
 
-                    ' As in the Integer version, this overwrites the Catch messages while keeping
-                    ' the error number.
-                    Me.strUltimoMensajeError = fxErrorMsg1
+                    ' As in the Integer version, this overwrites the SOAP Catch message while
+                    ' keeping the error number.
+                    If Me.iUltimoNumeroError <> 516 Then Me.strUltimoMensajeError = fxErrorMsg1
 
 
                 End If

@@ -414,9 +414,10 @@ Partial Public Class Factura
                         End If
                     End If
                     ' This runs after every call attempt, successful or not. So the text set by
-                    ' the catch blocks or by "Sin respuesta" is replaced here with fxErrorMsg1,
-                    ' and only iUltimoNumeroError keeps the specific cause.
-                    strUltimoMensajeError = fxErrorMsg1
+                    ' the SOAP catch block or by "Sin respuesta" is replaced here with fxErrorMsg1,
+                    ' and only iUltimoNumeroError keeps the specific cause. After any other
+                    ' failure (516) the exception text stays.
+                    If iUltimoNumeroError <> 516 Then strUltimoMensajeError = fxErrorMsg1
                 Else
                     ' Reached when setting the auth fields failed; error 20 and its message are
                     ' already set.
@@ -740,7 +741,7 @@ Partial Public Class Factura
                             End If
                         End If
                     End If
-                    strUltimoMensajeError = fxErrorMsg1
+                    If iUltimoNumeroError <> 516 Then strUltimoMensajeError = fxErrorMsg1
                 Else
                     fxConsultarComprobante = False
                 End If

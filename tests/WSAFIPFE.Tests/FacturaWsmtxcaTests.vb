@@ -234,6 +234,21 @@ Public Class FacturaWsmtxcaTests
     End Sub
 
     <Fact>
+    Public Sub fxInformarCAEANoUtilizadoPtoVta_SinConexion_DaElMensajeDelError516()
+        ' A proxy on a port where nothing listens: the call fails before any answer.
+        fe.ProxyHost = "localhost"
+        fe.ProxyPort = 9
+        fe.ProxyUserName = "usuario"
+        Try
+            Assert.False(fe.fxInformarCAEANoUtilizadoPtoVta("12345678901234", PtoCAEA))
+        Finally
+            fe.ProxyUserName = ""
+        End Try
+        Assert.Equal(516, fe.UltimoNumeroError)
+        Assert.NotEqual("", fe.UltimoMensajeError)
+    End Sub
+
+    <Fact>
     Public Sub fxAutorizarAjusteIva_ExigeElComprobanteAsociadoAutorizado()
         Dim ajustado As Integer = Autorizar()
 
