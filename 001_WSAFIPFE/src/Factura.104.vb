@@ -30,6 +30,7 @@ Partial Public Class Factura
         ' Reset what the caller reads afterwards, so that nothing from a previous call survives a
         ' call that fails partway.
         strUltimoMensajeError = ""
+        strArchivoXMLError = ""
         iUltimoNumeroError = 0
         Dim lpgConn As Boolean = True
         lpgListaItemCantidad = 0
@@ -209,9 +210,10 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim lpgSerializador1 As New XmlSerializer(GetType(lpgAFIPTest.LpgAutorizarAnticipoType))
-                            Dim lpgFileStream1 As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            lpgSerializador1.Serialize(lpgFileStream1, lpgActiAnt)
-                            lpgFileStream1.Close()
+                            Using lpgFileStream1 As New System.IO.StreamWriter(ArchivoXMLEnviado)
+                                lpgSerializador1.Serialize(lpgFileStream1, lpgActiAnt)
+                                lpgFileStream1.Close()
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -334,9 +336,10 @@ Partial Public Class Factura
                     If ArchivoXMLRecibido <> "" Then
                         Try
                             Dim lpgSerializador2 As New XmlSerializer(GetType(lpgAFIPTest.LpgLiqReturnType))
-                            Dim lpgFileStream2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                            lpgSerializador2.Serialize(lpgFileStream2, lpgResLiq)
-                            lpgFileStream2.Close()
+                            Using lpgFileStream2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                                lpgSerializador2.Serialize(lpgFileStream2, lpgResLiq)
+                                lpgFileStream2.Close()
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -493,9 +496,10 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim lpgSerializador1 As New XmlSerializer(GetType(lpgAFIP.LpgAutorizarAnticipoType))
-                            Dim lpgFileStream1 As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            lpgSerializador1.Serialize(lpgFileStream1, lpgActiAnt)
-                            lpgFileStream1.Close()
+                            Using lpgFileStream1 As New System.IO.StreamWriter(ArchivoXMLEnviado)
+                                lpgSerializador1.Serialize(lpgFileStream1, lpgActiAnt)
+                                lpgFileStream1.Close()
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -603,9 +607,10 @@ Partial Public Class Factura
                     If ArchivoXMLRecibido <> "" Then
                         Try
                             Dim lpgSerializador2 As New XmlSerializer(GetType(lpgAFIP.LpgLiqReturnType))
-                            Dim lpgFileStream2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                            lpgSerializador2.Serialize(lpgFileStream2, lpgResLiq)
-                            lpgFileStream2.Close()
+                            Using lpgFileStream2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                                lpgSerializador2.Serialize(lpgFileStream2, lpgResLiq)
+                                lpgFileStream2.Close()
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
