@@ -694,7 +694,7 @@ Partial Public Class Factura
                     If Modo = modoFiscal.Test Then
                         Try
                             Select Case cDato1
-                                Case "cartaporte".ToUpper, "cartaportes".ToString
+                                Case "cartaporte".ToUpper, "cartaportes".ToUpper
                                     Select Case cDato2
                                         Case "itemcantidad".ToUpper
                                             ' The number of cartaPorte entries in the summary.
@@ -728,7 +728,7 @@ Partial Public Class Factura
                     Else
                         Try
                             Select Case cDato1
-                                Case "cartaporte".ToUpper, "cartaportes".ToString
+                                Case "cartaporte".ToUpper, "cartaportes".ToUpper
                                     Select Case cDato2
                                         Case "itemcantidad".ToUpper
                                             cRetorno = xcpeRealCartaPorteFerroviarioResumenRespuesta.cartaPorte.Length.ToString
@@ -759,7 +759,7 @@ Partial Public Class Factura
                     If Modo = modoFiscal.Test Then
                         Try
                             Select Case cDato1
-                                Case "cartaporte".ToUpper, "cartaportes".ToString
+                                Case "cartaporte".ToUpper, "cartaportes".ToUpper
                                     Select Case cDato2
                                         Case "itemcantidad".ToUpper
                                             ' The count of pending entries, which bounds nIndice.
@@ -784,7 +784,7 @@ Partial Public Class Factura
                     Else
                         Try
                             Select Case cDato1
-                                Case "cartaporte".ToUpper, "cartaportes".ToString
+                                Case "cartaporte".ToUpper, "cartaportes".ToUpper
                                     Select Case cDato2
                                         Case "itemcantidad".ToUpper
                                             cRetorno = xcpeRealConsultarCPEPPendientesDeResolucionRespuesta.cartaPorte.Length.ToString
@@ -813,7 +813,7 @@ Partial Public Class Factura
                     If Modo = modoFiscal.Test Then
                         Try
                             Select Case cDato1
-                                Case "cartaporte".ToUpper, "cartaportes".ToString
+                                Case "cartaporte".ToUpper, "cartaportes".ToUpper
                                     Select Case cDato2
                                         Case "itemcantidad".ToUpper
                                             ' The count of cartaPorte entries in the por-destino
@@ -826,9 +826,9 @@ Partial Public Class Factura
                                             cRetorno = oCampoProvinciaValor.ToString
                                     End Select
                                 Case Else
-                                    Dim piCampoProvincia As PropertyInfo = GetType(CPETest.ConsultarCPEPPendientesDeResolucionRespuesta).GetProperty(cDato1, BindingFlags.IgnoreCase Or BindingFlags.Instance Or BindingFlags.Public)
+                                    Dim piCampoProvincia As PropertyInfo = xcpeConsultarCPEPorDestinoRespuesta.GetType().GetProperty(cDato1, BindingFlags.IgnoreCase Or BindingFlags.Instance Or BindingFlags.Public)
                                     Dim oCampoProvinciaValor As Object
-                                    oCampoProvinciaValor = piCampoProvincia.GetValue(xcpeConsultarCPEPPendientesDeResolucionRespuesta, Nothing)
+                                    oCampoProvinciaValor = piCampoProvincia.GetValue(xcpeConsultarCPEPorDestinoRespuesta, Nothing)
                                     cRetorno = oCampoProvinciaValor.ToString
                             End Select
                         Catch exProp As Exception
@@ -839,7 +839,7 @@ Partial Public Class Factura
                     Else
                         Try
                             Select Case cDato1
-                                Case "cartaporte".ToUpper, "cartaportes".ToString
+                                Case "cartaporte".ToUpper, "cartaportes".ToUpper
                                     Select Case cDato2
                                         Case "itemcantidad".ToUpper
                                             cRetorno = xcpeRealConsultarCPEPorDestinoRespuesta.cartaPorte.Length.ToString
@@ -850,9 +850,9 @@ Partial Public Class Factura
                                             cRetorno = oCampoProvinciaValor.ToString
                                     End Select
                                 Case Else
-                                    Dim piCampoProvincia As PropertyInfo = GetType(CPE.ConsultarCPEPPendientesDeResolucionRespuesta).GetProperty(cDato1, BindingFlags.IgnoreCase Or BindingFlags.Instance Or BindingFlags.Public)
+                                    Dim piCampoProvincia As PropertyInfo = xcpeRealConsultarCPEPorDestinoRespuesta.GetType().GetProperty(cDato1, BindingFlags.IgnoreCase Or BindingFlags.Instance Or BindingFlags.Public)
                                     Dim oCampoProvinciaValor As Object
-                                    oCampoProvinciaValor = piCampoProvincia.GetValue(xcpeRealConsultarCPEPPendientesDeResolucionRespuesta, Nothing)
+                                    oCampoProvinciaValor = piCampoProvincia.GetValue(xcpeRealConsultarCPEPorDestinoRespuesta, Nothing)
                                     cRetorno = oCampoProvinciaValor.ToString
                             End Select
                         Catch exProp As Exception
@@ -873,7 +873,7 @@ Partial Public Class Factura
                                 ' CARTAPORTE and CABECERA as first segment both read from the
                                 ' cabecera object, so "CARTAPORTE.X" and "CABECERA.X" return the
                                 ' same value.
-                                Case "cartaPorte".ToUpper, "cartaPortes".ToString, "cabecera".ToUpper
+                                Case "cartaPorte".ToUpper, "cartaPortes".ToUpper, "cabecera".ToUpper
                                     Dim cNombrePropiedad As String = cDato2
                                     Dim piCampoCarta As PropertyInfo = GetType(CPETest.CabeceraRespuesta).GetProperty(cDato2, BindingFlags.IgnoreCase Or BindingFlags.Instance Or BindingFlags.Public)
                                     Dim oCampoValorCarta As Object
@@ -900,7 +900,7 @@ Partial Public Class Factura
                     Else
                         Try
                             Select Case cDato1
-                                Case "cartaPorte".ToUpper, "cartaPortes".ToString, "cabecera".ToUpper
+                                Case "cartaPorte".ToUpper, "cartaPortes".ToUpper, "cabecera".ToUpper
                                     Dim cNombrePropiedad As String = cDato2
                                     Dim piCampoCarta As PropertyInfo = GetType(CPE.CabeceraRespuesta).GetProperty(cDato2, BindingFlags.IgnoreCase Or BindingFlags.Instance Or BindingFlags.Public)
                                     Dim oCampoValorCarta As Object

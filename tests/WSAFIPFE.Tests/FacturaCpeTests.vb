@@ -159,6 +159,17 @@ Public Class FacturaCpeTests
         Assert.Equal("400", fe.CPELeerPropiedad("cpeConsultar", "transporte.kmRecorrer", "", 0, 0))
     End Sub
 
+    <Theory, InlineData(0)>
+    Public Sub cpeconsultarPorDestino_LaListaSeLeeConElNombreEnPlural(version As Integer)
+        fe.cpeVersion = version
+        Assert.True(Autorizar(), fe.UltimoMensajeError)
+        Assert.True(fe.cpeconsultarPorDestino("1", Date.Today.ToString("yyyyMMdd"), Date.Today.AddDays(1).ToString("yyyyMMdd")), fe.UltimoMensajeError)
+
+        Dim cantidad As String = fe.CPELeerPropiedad("cpeconsultarPorDestino", "cartaPorte.itemcantidad", "", 0, 0)
+        Assert.True(CInt(cantidad) > 0)
+        Assert.Equal(cantidad, fe.CPELeerPropiedad("cpeconsultarPorDestino", "cartaPortes.itemcantidad", "", 0, 0))
+    End Sub
+
     <Fact>
     Public Sub cpeConsultarPorCTG_Inexistente_DaError()
         Assert.True(fe.cpeConsultarPorCTG(Cuit, "99999999999"), fe.UltimoMensajeError)
