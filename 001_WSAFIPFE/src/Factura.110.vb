@@ -694,7 +694,7 @@ Partial Public Class Factura
                 If Modo = modoFiscal.Test Then
                     Try
                         Select Case cApartado
-                            Case "cartaporte".ToUpper, "cartaportes".ToString
+                            Case "cartaporte".ToUpper, "cartaportes".ToUpper
                                 Select Case cPropiedad
                                     Case "itemcantidad".ToUpper
                                         ' Counts the cartaPorte entries. Any other property is
@@ -727,7 +727,7 @@ Partial Public Class Factura
                 Else
                     Try
                         Select Case cApartado
-                            Case "cartaporte".ToUpper, "cartaportes".ToString
+                            Case "cartaporte".ToUpper, "cartaportes".ToUpper
                                 Select Case cPropiedad
                                     Case "itemcantidad".ToUpper
                                         cValorRetorno = xcpe2RealCartaPorteFerroviarioResumenRespuesta.cartaPorte.Length.ToString
@@ -758,7 +758,7 @@ Partial Public Class Factura
                 If Modo = modoFiscal.Test Then
                     Try
                         Select Case cApartado
-                            Case "cartaporte".ToUpper, "cartaportes".ToString
+                            Case "cartaporte".ToUpper, "cartaportes".ToUpper
                                 Select Case cPropiedad
                                     Case "itemcantidad".ToUpper
                                         cValorRetorno = xcpe2ConsultarcpePPendientesDeResolucionRespuesta.cartaPorte.Length.ToString
@@ -784,7 +784,7 @@ Partial Public Class Factura
                 Else
                     Try
                         Select Case cApartado
-                            Case "cartaporte".ToUpper, "cartaportes".ToString
+                            Case "cartaporte".ToUpper, "cartaportes".ToUpper
                                 Select Case cPropiedad
                                     Case "itemcantidad".ToUpper
                                         cValorRetorno = xcpe2RealConsultarcpePPendientesDeResolucionRespuesta.cartaPorte.Length.ToString
@@ -812,7 +812,7 @@ Partial Public Class Factura
                 If Modo = modoFiscal.Test Then
                     Try
                         Select Case cApartado
-                            Case "cartaporte".ToUpper, "cartaportes".ToString
+                            Case "cartaporte".ToUpper, "cartaportes".ToUpper
                                 Select Case cPropiedad
                                     Case "itemcantidad".ToUpper
                                         cValorRetorno = xcpe2ConsultarcpePorDestinoRespuesta.cartaPorte.Length.ToString
@@ -823,9 +823,9 @@ Partial Public Class Factura
                                         cValorRetorno = valor.ToString
                                 End Select
                             Case Else
-                                Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2TEST.ConsultarCPEPPendientesDeResolucionRespuesta).GetProperty(cApartado, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Dim propiedad1 As System.Reflection.PropertyInfo = xcpe2ConsultarcpePorDestinoRespuesta.GetType().GetProperty(cApartado, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                 Dim valor As Object
-                                valor = propiedad1.GetValue(xcpe2ConsultarcpePPendientesDeResolucionRespuesta, Nothing)
+                                valor = propiedad1.GetValue(xcpe2ConsultarcpePorDestinoRespuesta, Nothing)
                                 cValorRetorno = valor.ToString
                         End Select
                     Catch ex As Exception
@@ -836,7 +836,7 @@ Partial Public Class Factura
                 Else
                     Try
                         Select Case cApartado
-                            Case "cartaporte".ToUpper, "cartaportes".ToString
+                            Case "cartaporte".ToUpper, "cartaportes".ToUpper
                                 Select Case cPropiedad
                                     Case "itemcantidad".ToUpper
                                         cValorRetorno = xcpe2RealConsultarcpePorDestinoRespuesta.cartaPorte.Length.ToString
@@ -847,9 +847,9 @@ Partial Public Class Factura
                                         cValorRetorno = valor.ToString
                                 End Select
                             Case Else
-                                Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2.ConsultarCPEPPendientesDeResolucionRespuesta).GetProperty(cApartado, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Dim propiedad1 As System.Reflection.PropertyInfo = xcpe2RealConsultarcpePorDestinoRespuesta.GetType().GetProperty(cApartado, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                 Dim valor As Object
-                                valor = propiedad1.GetValue(xcpe2RealConsultarcpePPendientesDeResolucionRespuesta, Nothing)
+                                valor = propiedad1.GetValue(xcpe2RealConsultarcpePorDestinoRespuesta, Nothing)
                                 cValorRetorno = valor.ToString
                         End Select
                     Catch ex As Exception
@@ -867,7 +867,7 @@ Partial Public Class Factura
                         Select Case cApartado
                             ' The CARTAPORTE and CABECERA sections both read from the response
                             ' header, so "CARTAPORTE.X" and "CABECERA.X" return the same value.
-                            Case "cartaporte".ToUpper, "cartaportes".ToString, "cabecera".ToUpper
+                            Case "cartaporte".ToUpper, "cartaportes".ToUpper, "cabecera".ToUpper
                                 Dim cPropiedad1 As String = cPropiedad
                                 Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2TEST.CabeceraRespuesta).GetProperty(cPropiedad, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                 Dim valor As Object
@@ -892,7 +892,7 @@ Partial Public Class Factura
                 Else
                     Try
                         Select Case cApartado
-                            Case "cartaporte".ToUpper, "cartaportes".ToString, "cabecera".ToUpper
+                            Case "cartaporte".ToUpper, "cartaportes".ToUpper, "cabecera".ToUpper
                                 Dim cPropiedad1 As String = cPropiedad
                                 Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2.CabeceraRespuesta).GetProperty(cPropiedad, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                 Dim valor As Object

@@ -159,7 +159,7 @@ Public Class FacturaCpeTests
         Assert.Equal("400", fe.CPELeerPropiedad("cpeConsultar", "transporte.kmRecorrer", "", 0, 0))
     End Sub
 
-    <Theory, InlineData(0)>
+    <Theory, InlineData(0), InlineData(20)>
     Public Sub cpeconsultarPorDestino_LaListaSeLeeConElNombreEnPlural(version As Integer)
         fe.cpeVersion = version
         Assert.True(Autorizar(), fe.UltimoMensajeError)
