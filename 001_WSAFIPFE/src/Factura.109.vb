@@ -513,6 +513,7 @@ Partial Public Class Factura
                             End Select
 
                         Catch exProp As Exception
+                            cRetorno = ""
                             iUltimoNumeroError = 199
                             strUltimoMensajeError = exProp.Message & " error propiedad" & cDato1 & cDato2 & cDato3 & cDato4 & nIndice.ToString
                             bSigue = False
@@ -535,6 +536,7 @@ Partial Public Class Factura
                             End Select
 
                         Catch exProp As Exception
+                            cRetorno = ""
                             iUltimoNumeroError = 199
                             strUltimoMensajeError = exProp.Message & " error propiedad" & cDato1 & cDato2 & cDato3 & cDato4 & nIndice.ToString
                             bSigue = False

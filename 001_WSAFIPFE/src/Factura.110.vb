@@ -481,6 +481,7 @@ Partial Public Class Factura
                                 End Select
                         End Select
                     Catch ex As Exception
+                        cValorRetorno = ""
                         iUltimoNumeroError = 199
                         strUltimoMensajeError = ex.Message & " error propiedad" & cApartado & cPropiedad & cSubPropiedad & cSubSubPropiedad & nIndice.ToString
                         lOk = False
@@ -501,6 +502,7 @@ Partial Public Class Factura
                                 End Select
                         End Select
                     Catch ex As Exception
+                        cValorRetorno = ""
                         iUltimoNumeroError = 199
                         strUltimoMensajeError = ex.Message & " error propiedad" & cApartado & cPropiedad & cSubPropiedad & cSubSubPropiedad & nIndice.ToString
                         lOk = False

@@ -1041,6 +1041,7 @@ emision:
                         End Select
 
                     Catch ex As Exception
+                        sDevolver = ""
                         iUltimoNumeroError = 199
                         strUltimoMensajeError = ex.Message & " error propiedad" & par0 & par1 & par2 & par3 & nIndice.ToString
                         lder = False
@@ -1069,6 +1070,7 @@ emision:
                         End Select
 
                     Catch ex As Exception
+                        sDevolver = ""
                         iUltimoNumeroError = 199
                         strUltimoMensajeError = ex.Message & " error propiedad" & par0 & par1 & par2 & par3 & nIndice.ToString
                         lder = False
@@ -1107,6 +1109,7 @@ emision:
                         End Select
 
                     Catch ex As Exception
+                        sDevolver = ""
                         iUltimoNumeroError = 199
                         strUltimoMensajeError = ex.Message & " error propiedad" & par0 & par1 & par2 & par3 & nIndice.ToString
                         lder = False
@@ -1135,6 +1138,7 @@ emision:
                         End Select
 
                     Catch ex As Exception
+                        sDevolver = ""
                         iUltimoNumeroError = 199
                         strUltimoMensajeError = ex.Message & " error propiedad" & par0 & par1 & par2 & par3 & nIndice.ToString
                         lder = False
@@ -1420,7 +1424,6 @@ emision:
                                         prop = GetType(WSAFIPFEC.CPE2TEST.CPEResumenRespuesta).GetProperty(par1, Reflection.BindingFlags.Public Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance)
                                         Dim valor As Object = prop.GetValue(xcpe2ConsultarcpePPendientesDeResolucionRespuesta.cartaPorte(nIndice), Nothing)
                                         sDevolver = valor.ToString
-                                        sDevolver = ""
                                 End Select
 
                             Case Else
@@ -1504,8 +1507,8 @@ emision:
                                 Dim prop As Reflection.PropertyInfo
 
 
-                                prop = GetType(WSAFIPFEC.CPE2TEST.ConsultarCPEPPendientesDeResolucionRespuesta).GetProperty(par0, Reflection.BindingFlags.Public Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance)
-                                Dim valor As Object = prop.GetValue(xcpe2ConsultarcpePPendientesDeResolucionRespuesta, Nothing)
+                                prop = xcpe2ConsultarcpePorDestinoRespuesta.GetType().GetProperty(par0, Reflection.BindingFlags.Public Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance)
+                                Dim valor As Object = prop.GetValue(xcpe2ConsultarcpePorDestinoRespuesta, Nothing)
                                 sDevolver = valor.ToString
 
 
@@ -1543,8 +1546,8 @@ emision:
                                 Dim prop As Reflection.PropertyInfo
 
 
-                                prop = GetType(WSAFIPFEC.CPE2.ConsultarCPEPPendientesDeResolucionRespuesta).GetProperty(par0, Reflection.BindingFlags.Public Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance)
-                                Dim valor As Object = prop.GetValue(xcpe2RealConsultarcpePPendientesDeResolucionRespuesta, Nothing)
+                                prop = xcpe2RealConsultarcpePorDestinoRespuesta.GetType().GetProperty(par0, Reflection.BindingFlags.Public Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance)
+                                Dim valor As Object = prop.GetValue(xcpe2RealConsultarcpePorDestinoRespuesta, Nothing)
                                 sDevolver = valor.ToString
 
 

@@ -186,6 +186,20 @@ Public Class FacturaCpeTests
     End Sub
 
     <Fact>
+    Public Sub cpeconsultarCPEPPendientesDeResolucion_Version220_LeeLaConfirmada()
+        Assert.True(Autorizar(), fe.UltimoMensajeError)
+        Dim ctg As String = fe.CPELeerPropiedad("cpeAutorizar", "cabecera.nroCTG", "", 0, 0)
+        CargarCartaPorte("cpeConfirmarArribo", fe.CPELeerPropiedad("cpeAutorizar", "cabecera.nroOrden", "", 0, 0))
+        Assert.True(fe.CPECargarPropiedad("cpeConfirmarArribo", "cuitSolicitante", Cuit, 0))
+        Assert.True(fe.cpeConfirmarArribo(), fe.UltimoMensajeError)
+
+        fe.cpeVersion = 220
+        Assert.True(fe.cpeconsultarCPEPPendientesDeResolucion("1"), fe.UltimoMensajeError)
+        Dim cantidad As Integer = CInt(fe.CPELeerPropiedad("cpeconsultarcpePPendientesDeResolucion", "cartaporte.itemcantidad", "", 0, 0))
+        Assert.Contains(ctg, Enumerable.Range(0, cantidad).Select(Function(i) fe.CPELeerPropiedad("cpeconsultarcpePPendientesDeResolucion", "cartaporte.nroCTG", "", i, 0)))
+    End Sub
+
+    <Fact>
     Public Sub CPECargarPropiedad_CampoInexistente_DaError199()
         Assert.False(fe.CPECargarPropiedad("cpeAutorizar", "cabecera.noExiste", "1", 0))
         Assert.Equal(199, fe.UltimoNumeroError)
