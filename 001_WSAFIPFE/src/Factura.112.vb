@@ -112,6 +112,7 @@ Partial Public Class Factura
         Catch ex As Exception
             iUltimoNumeroError = "90"
             strUltimoMensajeError = ex.Message
+            rtGenerarArchivo = False
         End Try
     End Function
 #End Region

@@ -139,6 +139,17 @@ Public Class FacturaCotTests
     End Sub
 
     <Fact>
+    Public Sub rtPresentar_RemitoSinProducto_NoSePresenta()
+        Dim fe As Factura = FacturaCot(Clave)
+        CargarRemito(fe)
+        Cargar(fe, "remito.item.itemcantidad", "0")
+
+        Assert.False(fe.rtPresentar(Carpeta))
+        Assert.Equal(90, fe.UltimoNumeroError)
+        Assert.Equal("", fe.rtRespuesta)
+    End Sub
+
+    <Fact>
     Public Sub rtPresentar_ModoFiscalSinLicencia_SeNiega()
         Dim fe As New Factura
         Assert.False(fe.iniciar(Factura.modoFiscal.Fiscal, Certificados.Cuit, Clave, Carpeta & "sin.lic"))
