@@ -124,12 +124,12 @@ Partial Public Class Factura
 
 
                         'si es especifica el tipo opr separado o directo datos
-                        If Microsoft.VisualBasic.Right(cObjeto, 2).ToUpper = "NO" And
+                        If Microsoft.VisualBasic.Right(cCampo, 2).ToUpper = "NO" And
                         (cValor.ToUpper = "VERDADERO" Or cValor.ToUpper = "FALSO" Or cValor.ToUpper = "V" Or
                             cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
                             'xxxNO = confiemmrsi
-                            cObjeto = cObjeto.Trim
-                            cObjeto = cObjeto.Substring(0, cObjeto.Length - 2) & "specified"
+                            cCampo = cCampo.Trim
+                            cCampo = cCampo.Substring(0, cCampo.Length - 2) & "specified"
                             If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                 cValor = "F"
                             Else
@@ -196,12 +196,12 @@ Partial Public Class Factura
                         End If
 
                         'si es especifica el tipo opr separado o directo datos
-                        If Microsoft.VisualBasic.Right(cObjeto, 2).ToUpper = "NO" And
+                        If Microsoft.VisualBasic.Right(cCampo, 2).ToUpper = "NO" And
                         (cValor.ToUpper = "VERDADERO" Or cValor.ToUpper = "FALSO" Or cValor.ToUpper = "V" Or
                             cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
                             'xxxNO = confiemmrsi
-                            cObjeto = cObjeto.Trim
-                            cObjeto = cObjeto.Substring(0, cObjeto.Length - 2) & "specified"
+                            cCampo = cCampo.Trim
+                            cCampo = cCampo.Substring(0, cCampo.Length - 2) & "specified"
                             If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                 cValor = "F"
                             Else
@@ -276,9 +276,9 @@ Partial Public Class Factura
                         End Select
                     Case "tipocancelacion".ToUpper
                         'enum
-                        Select Case cValor
+                        Select Case cValor.ToUpper
                             Case "TOT" : xfecAceptarCtaCte.tipoCancelacion = WSAFIPFEC.FECTest.TipoCancelacionSimpleType.TOT
-                            Case "PAR" : xfecAceptarCtaCte.tipoCancelacion = WSAFIPFEC.FECTest.TipoCancelacionSimpleType.PAR
+                            Case "PAR", "PARCIAL" : xfecAceptarCtaCte.tipoCancelacion = WSAFIPFEC.FECTest.TipoCancelacionSimpleType.PAR
                             Case Else : xfecAceptarCtaCte.tipoCancelacion = CInt(cValor)
                         End Select
 
@@ -727,12 +727,12 @@ Partial Public Class Factura
 
 
                         'si es especifica el tipo opr separado o directo datos
-                        If Microsoft.VisualBasic.Right(cObjeto, 2).ToUpper = "NO" And
+                        If Microsoft.VisualBasic.Right(cCampo, 2).ToUpper = "NO" And
                         (cValor.ToUpper = "VERDADERO" Or cValor.ToUpper = "FALSO" Or cValor.ToUpper = "V" Or
                             cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
                             'xxxNO = confiemmrsi
-                            cObjeto = cObjeto.Trim
-                            cObjeto = cObjeto.Substring(0, cObjeto.Length - 2) & "specified"
+                            cCampo = cCampo.Trim
+                            cCampo = cCampo.Substring(0, cCampo.Length - 2) & "specified"
                             If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                 cValor = "F"
                             Else
@@ -779,12 +779,12 @@ Partial Public Class Factura
                         End If
 
                         'si es especifica el tipo opr separado o directo datos
-                        If Microsoft.VisualBasic.Right(cObjeto, 2).ToUpper = "NO" And
+                        If Microsoft.VisualBasic.Right(cCampo, 2).ToUpper = "NO" And
                         (cValor.ToUpper = "VERDADERO" Or cValor.ToUpper = "FALSO" Or cValor.ToUpper = "V" Or
                             cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
                             'xxxNO = confiemmrsi
-                            cObjeto = cObjeto.Trim
-                            cObjeto = cObjeto.Substring(0, cObjeto.Length - 2) & "specified"
+                            cCampo = cCampo.Trim
+                            cCampo = cCampo.Substring(0, cCampo.Length - 2) & "specified"
                             If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                 cValor = "F"
                             Else
@@ -852,9 +852,9 @@ Partial Public Class Factura
                         End Select
                     Case "tipocancelacion".ToUpper
                         'enum
-                        Select Case cValor
+                        Select Case cValor.ToUpper
                             Case "TOT" : xfecRealAceptarCtaCte.tipoCancelacion = afipFEC.TipoCancelacionSimpleType.TOT
-                            Case "PAR" : xfecRealAceptarCtaCte.tipoCancelacion = afipFEC.TipoCancelacionSimpleType.PAR
+                            Case "PAR", "PARCIAL" : xfecRealAceptarCtaCte.tipoCancelacion = afipFEC.TipoCancelacionSimpleType.PAR
                             Case Else : xfecRealAceptarCtaCte.tipoCancelacion = CInt(cValor)
                         End Select
 

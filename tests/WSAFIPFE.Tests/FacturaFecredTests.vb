@@ -88,6 +88,12 @@ Public Class FacturaFecredTests
     End Sub
 
     <Fact>
+    Public Sub fecCargarPropiedad_TipoCancelacionParcial_SeCarga()
+        Assert.True(fe.fecCargarPropiedad("LIMPIAR", "", 0, 0))
+        Assert.True(fe.fecCargarPropiedad("tipoCancelacion", "Parcial", 0, 0), fe.UltimoMensajeError)
+    End Sub
+
+    <Fact>
     Public Sub fecconsultarCtasCte_Inexistente_DaError()
         Assert.True(fe.fecconsultarCtasCte("999999"), fe.UltimoMensajeError)
         Assert.True(fe.fecLeerPropiedad("fecconsultarCtaCte", "ctacte.saldo", "", 0, 0) = "")
