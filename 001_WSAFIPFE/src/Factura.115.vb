@@ -484,9 +484,9 @@ Partial Public Class Factura
                             End Select
 
 
-                        ' Both keys fill datosEmision. It is created on first use and kept until
+                        ' Each key fills datosEmision. It is created on first use and kept until
                         ' LIMPIAR. nIndice is not used for this single object.
-                        Case "datosAutorizacion".ToUpper, "datosmemision".ToUpper
+                        Case "datosAutorizacion".ToUpper, "datosmemision".ToUpper, "datosemision".ToUpper
 
                             If xrcRemito.datosEmision Is Nothing = True Then
                                 xrcRemito.datosEmision = New rcAFIPTest.DatosEmisionType
@@ -1027,8 +1027,8 @@ Partial Public Class Factura
                                     oPropiedad.SetValue(Me.xrcRealRemito.arrayContingencias(nIndice), cValor, Nothing)
                             End Select
 
-                        ' Both keys fill datosEmision, and nIndice is not used.
-                        Case "datosAutorizacion".ToUpper, "datosmemision".ToUpper
+                        ' Each key fills datosEmision, and nIndice is not used.
+                        Case "datosAutorizacion".ToUpper, "datosmemision".ToUpper, "datosemision".ToUpper
 
                             If xrcRealRemito.datosEmision Is Nothing = True Then
                                 xrcRealRemito.datosEmision = New rcAFIP.DatosEmisionType

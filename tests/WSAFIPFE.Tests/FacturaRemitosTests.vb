@@ -208,6 +208,12 @@ Public Class FacturaRemitosTests
     End Sub
 
     <Fact>
+    Public Sub RemitoCarne_DatosEmision_SeCarga()
+        CargarRemitoCarne(17, Hoy)
+        Cargar("datosEmision.nroRemito", "5")
+    End Sub
+
+    <Fact>
     Public Sub RemitoCarne_SinTicketDelServicio_DaError66()
         Dim otra As Factura = Certificados.FacturaEnTest()
         otra.rcVersion = Carne
