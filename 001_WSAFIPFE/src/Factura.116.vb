@@ -345,9 +345,9 @@ Partial Public Class Factura
                             Case "vehiculo".ToUpper
                                 If xrcRemitoNoCat.viaje.vehiculo Is Nothing Then xrcRemitoNoCat.viaje.vehiculo = New rcAFIPTest.VehiculoType
 
-                                If Right(cProp1, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or cValor.ToUpper = "FALSO" Or cValor.ToUpper = "V" Or cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
-                                    cProp1 = cProp1.Trim
-                                    cProp1 = cProp1.Substring(0, cProp1.Length - 2) & "specified"
+                                If Right(cProp3, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or cValor.ToUpper = "FALSO" Or cValor.ToUpper = "V" Or cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
+                                    cProp3 = cProp3.Trim
+                                    cProp3 = cProp3.Substring(0, cProp3.Length - 2) & "specified"
                                     If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                         cValor = "F"
                                     Else
@@ -717,7 +717,7 @@ Partial Public Class Factura
 
                                 If Right(cProp3, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or cValor.ToUpper = "FALSO" Or cValor.ToUpper = "V" Or cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
                                     cProp3 = cProp3.Trim
-                                    cProp3 = cProp3.Substring(0, cProp1.Length - 2) & "specified"
+                                    cProp3 = cProp3.Substring(0, cProp3.Length - 2) & "specified"
                                     If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                         cValor = "F"
                                     Else
