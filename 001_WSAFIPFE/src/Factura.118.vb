@@ -506,12 +506,12 @@ Partial Public Class Factura
 
                                     Case Else
 
-                                        If Right(Campo, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or cValor.ToUpper = "FALSO" Or
+                                        If Right(Campo2, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or cValor.ToUpper = "FALSO" Or
                                     cValor.ToUpper = "V" Or cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or
                                     cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
 
-                                            Campo = Campo.Trim
-                                            Campo = Campo.Substring(0, Campo.Length - 2) + "specified"
+                                            Campo2 = Campo2.Trim
+                                            Campo2 = Campo2.Substring(0, Campo2.Length - 2) + "specified"
                                             If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                                 cValor = "F"
                                             Else
@@ -651,12 +651,12 @@ Partial Public Class Factura
 
                                     Case Else
 
-                                        If Right(Campo, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or cValor.ToUpper = "FALSO" Or
+                                        If Right(Campo2, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or cValor.ToUpper = "FALSO" Or
                                         cValor.ToUpper = "V" Or cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or
                                         cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
 
-                                            Campo = Campo.Trim
-                                            Campo = Campo.Substring(0, Campo.Length - 2) + "specified"
+                                            Campo2 = Campo2.Trim
+                                            Campo2 = Campo2.Substring(0, Campo2.Length - 2) + "specified"
                                             If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                                 cValor = "F"
                                             Else
@@ -1407,12 +1407,12 @@ Partial Public Class Factura
 
                                     Case Else
 
-                                        If Right(Campo, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or cValor.ToUpper = "FALSO" Or
+                                        If Right(Campo2, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or cValor.ToUpper = "FALSO" Or
                                     cValor.ToUpper = "V" Or cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or
                                     cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
 
-                                            Campo = Campo.Trim
-                                            Campo = Campo.Substring(0, Campo.Length - 2) + "specified"
+                                            Campo2 = Campo2.Trim
+                                            Campo2 = Campo2.Substring(0, Campo2.Length - 2) + "specified"
                                             If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                                 cValor = "F"
                                             Else
@@ -1537,12 +1537,12 @@ Partial Public Class Factura
 
                                     Case Else
 
-                                        If Right(Campo, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or cValor.ToUpper = "FALSO" Or
+                                        If Right(Campo2, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or cValor.ToUpper = "FALSO" Or
                                         cValor.ToUpper = "V" Or cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or
                                         cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
 
-                                            Campo = Campo.Trim
-                                            Campo = Campo.Substring(0, Campo.Length - 2) + "specified"
+                                            Campo2 = Campo2.Trim
+                                            Campo2 = Campo2.Substring(0, Campo2.Length - 2) + "specified"
                                             If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                                 cValor = "F"
                                             Else
