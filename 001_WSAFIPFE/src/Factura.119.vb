@@ -57,12 +57,16 @@ Partial Public Class Factura
             xraRealmodificarconductor = Nothing
 
             xrhRealRegistrarRecepcionMercaderia = New rhAFIP.MercaderiaKgType(0) {}
+            xraRegistrarRecepcionMercaderia = Nothing
+            xraRealRegistrarRecepcionMercaderia = Nothing
+            xraferroviario = Nothing
+            xraautomotor = Nothing
+            xrhRealferroviario = Nothing
+            xrhRealautomotor = Nothing
 
 
-            ' This reset does not touch xraRegistrarRecepcionMercaderia,
-            ' xraRealRegistrarRecepcionMercaderia, xraferroviario, xraautomotor,
-            ' xrhAutorizarRemito, xrhRealAutorizarRemito, xrhRealRemito, xrhRealferroviario or
-            ' xrhRealautomotor. Those keep what the previous document put in them.
+            ' This reset does not touch xrhAutorizarRemito, xrhRealAutorizarRemito or
+            ' xrhRealRemito. Those keep what the previous document put in them.
             Return True
         End If
 
@@ -400,7 +404,7 @@ Partial Public Class Factura
                                                     '' si el campo tiene terminacion NO pero SI incluye especificar un valor lo seteo a true 
 
                                                     cSubPropiedad4 = cSubPropiedad4.Trim
-                                                    cSubPropiedad4 = cSubPropiedad4.Substring(0, cSubPropiedad.Length - 2) & "specified"
+                                                    cSubPropiedad4 = cSubPropiedad4.Substring(0, cSubPropiedad4.Length - 2) & "specified"
 
                                                     If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                                         cValor = "F"
@@ -460,13 +464,13 @@ Partial Public Class Factura
                                                 Select Case cSubPropiedad5
 
                                                     Case Else
-                                                        If Right(cSubPropiedad2, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or
+                                                        If Right(cSubPropiedad5, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or
                                                             cValor.ToUpper = "FALSO" Or cValor.ToUpper = "V" Or cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or
                                                             cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
                                                             '' si el campo tiene terminacion NO pero SI incluye especificar un valor lo seteo a true 
 
-                                                            cSubPropiedad2 = cSubPropiedad2.Trim
-                                                            cSubPropiedad2 = cSubPropiedad2.Substring(0, cSubPropiedad2.Length - 2) & "specified"
+                                                            cSubPropiedad5 = cSubPropiedad5.Trim
+                                                            cSubPropiedad5 = cSubPropiedad5.Substring(0, cSubPropiedad5.Length - 2) & "specified"
 
                                                             If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                                                 cValor = "F"
@@ -507,20 +511,20 @@ Partial Public Class Factura
                                                         ' the others are dropped from it.
                                                         xraautomotor.Item = xratransportenacional
                                                 End Select
-                                            Case "trasnporteextranjero".ToUpper
+                                            Case "trasnporteextranjero".ToUpper, "transporteextranjero".ToUpper
                                                 If xratransporteextranjero Is Nothing Then
                                                     xratransporteextranjero = New raAFIPTest.TransporteExtranjeroComplexType
                                                 End If
                                                 Select Case cSubPropiedad5
 
                                                     Case Else
-                                                        If Right(cSubPropiedad2, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or
+                                                        If Right(cSubPropiedad5, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or
                                                             cValor.ToUpper = "FALSO" Or cValor.ToUpper = "V" Or cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or
                                                             cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
                                                             '' si el campo tiene terminacion NO pero SI incluye especificar un valor lo seteo a true 
 
-                                                            cSubPropiedad2 = cSubPropiedad2.Trim
-                                                            cSubPropiedad2 = cSubPropiedad2.Substring(0, cSubPropiedad2.Length - 2) & "specified"
+                                                            cSubPropiedad5 = cSubPropiedad5.Trim
+                                                            cSubPropiedad5 = cSubPropiedad5.Substring(0, cSubPropiedad5.Length - 2) & "specified"
 
                                                             If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                                                 cValor = "F"
@@ -561,13 +565,13 @@ Partial Public Class Factura
                                                 If xraconductorextranjero Is Nothing Then
                                                     xraconductorextranjero = New raAFIPTest.ConductorExtranjeroRequestType
                                                 End If
-                                                If Right(cSubPropiedad4, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or
+                                                If Right(cSubPropiedad5, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or
                                                     cValor.ToUpper = "FALSO" Or cValor.ToUpper = "V" Or cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or
                                                     cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
                                                     '' si el campo tiene terminacion NO pero SI incluye especificar un valor lo seteo a true 
 
-                                                    cSubPropiedad4 = cSubPropiedad4.Trim
-                                                    cSubPropiedad4 = cSubPropiedad4.Substring(0, cSubPropiedad.Length - 2) & "specified"
+                                                    cSubPropiedad5 = cSubPropiedad5.Trim
+                                                    cSubPropiedad5 = cSubPropiedad5.Substring(0, cSubPropiedad5.Length - 2) & "specified"
 
                                                     If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                                         cValor = "F"
@@ -658,7 +662,7 @@ Partial Public Class Factura
                                                     '' si el campo tiene terminacion NO pero SI incluye especificar un valor lo seteo a true 
 
                                                     cSubPropiedad4 = cSubPropiedad4.Trim
-                                                    cSubPropiedad4 = cSubPropiedad4.Substring(0, cSubPropiedad5.Length - 2) & "specified"
+                                                    cSubPropiedad4 = cSubPropiedad4.Substring(0, cSubPropiedad4.Length - 2) & "specified"
 
                                                     If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                                         cValor = "F"
@@ -804,13 +808,13 @@ Partial Public Class Factura
                                         End Select
                                         xraEmitirRemito.transporte.conductor.Item = xraconductorextranjero
                                     Case Else
-                                        If Right(cSubPropiedad, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or
+                                        If Right(cSubPropiedad3, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or
                                             cValor.ToUpper = "FALSO" Or cValor.ToUpper = "V" Or cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or
                                             cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
                                             '' si el campo tiene terminacion NO pero SI incluye especificar un valor lo seteo a true 
 
-                                            cSubPropiedad = cSubPropiedad.Trim
-                                            cSubPropiedad = cSubPropiedad.Substring(0, cSubPropiedad.Length - 2) & "specified"
+                                            cSubPropiedad3 = cSubPropiedad3.Trim
+                                            cSubPropiedad3 = cSubPropiedad3.Substring(0, cSubPropiedad3.Length - 2) & "specified"
 
                                             If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                                 cValor = "F"
@@ -943,13 +947,13 @@ Partial Public Class Factura
                                         End Select
                                         xramodificarconductor.conductor.Item = xraconductorextranjero
                                     Case Else
-                                        If Right(cSubPropiedad, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or
+                                        If Right(cSubPropiedad3, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or
                                             cValor.ToUpper = "FALSO" Or cValor.ToUpper = "V" Or cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or
                                             cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
                                             '' si el campo tiene terminacion NO pero SI incluye especificar un valor lo seteo a true 
 
-                                            cSubPropiedad = cSubPropiedad.Trim
-                                            cSubPropiedad = cSubPropiedad.Substring(0, cSubPropiedad.Length - 2) & "specified"
+                                            cSubPropiedad3 = cSubPropiedad3.Trim
+                                            cSubPropiedad3 = cSubPropiedad3.Substring(0, cSubPropiedad3.Length - 2) & "specified"
 
                                             If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                                 cValor = "F"
@@ -1398,8 +1402,7 @@ Partial Public Class Factura
                                 Select Case cSubPropiedad3
                                     Case "ferroviario".ToUpper
                                         If xrhRealferroviario Is Nothing Then
-                                            ' Kept across calls; LIMPIAR does not clear it, so
-                                            ' values from an earlier document remain.
+                                            ' Kept across calls until LIMPIAR clears it.
                                             xrhRealferroviario = New rhAFIP.FerroviarioType
                                         End If
 
@@ -1459,7 +1462,7 @@ Partial Public Class Factura
 
                                     Case "automotor".ToUpper
                                         If xrhRealautomotor Is Nothing Then
-                                            ' Kept across calls; LIMPIAR does not clear it.
+                                            ' Kept across calls until LIMPIAR clears it.
                                             xrhRealautomotor = New rhAFIP.AutomotorType
                                         End If
 
@@ -1693,13 +1696,13 @@ Partial Public Class Factura
                                         ' This replaces any national driver attached earlier.
                                         xraRealmodificarconductor.conductor.Item = xraRealconductorextranjero
                                     Case Else
-                                        If Right(cSubPropiedad, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or
+                                        If Right(cSubPropiedad3, 2).ToUpper = "NO" And (cValor.ToUpper = "VERDADERO" Or
                                             cValor.ToUpper = "FALSO" Or cValor.ToUpper = "V" Or cValor.ToUpper = "F" Or cValor.ToUpper = "T" Or
                                             cValor.ToUpper = "1" Or cValor.ToUpper = "0") Then
                                             '' si el campo tiene terminacion NO pero SI incluye especificar un valor lo seteo a true 
 
-                                            cSubPropiedad = cSubPropiedad.Trim
-                                            cSubPropiedad = cSubPropiedad.Substring(0, cSubPropiedad.Length - 2) & "specified"
+                                            cSubPropiedad3 = cSubPropiedad3.Trim
+                                            cSubPropiedad3 = cSubPropiedad3.Substring(0, cSubPropiedad3.Length - 2) & "specified"
 
                                             If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                                 cValor = "F"

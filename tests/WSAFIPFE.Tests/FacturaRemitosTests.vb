@@ -271,4 +271,14 @@ Public Class FacturaRemitosTests
         Assert.Equal("994", Leer("rcConsultarTipoComprobante", "codigo"))
     End Sub
 
+    <Fact>
+    Public Sub RemitoAzucar_TramoConTransporteExtranjero_SeGenera()
+        CargarRemitoAzucar(32)
+        Cargar("viaje.tramo.itemcantidad", "1")
+        Cargar("viaje.tramo.automotor.dominioVehiculo", "AB123CD")
+        Cargar("viaje.tramo.automotor.transporteExtranjero.denomTransportista", "Transportes Andinos")
+        Assert.True(fe.rcGenerarRemito("3201"), fe.UltimoMensajeError)
+        Assert.Equal(0, fe.rcErrorItemCantidad)
+    End Sub
+
 End Class
