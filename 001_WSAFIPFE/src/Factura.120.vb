@@ -817,7 +817,7 @@ Partial Public Class Factura
                                         If CType(cValor, Integer) = 0 Then
                                             xlspGenerarLiquidacion.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada = Nothing
                                         Else
-                                            Dim ICA(CType(cValor, Integer)) As lspAFIPTest.LiquidacionCompraAsociada
+                                            Dim ICA(CType(cValor, Integer) - 1) As lspAFIPTest.LiquidacionCompraAsociada
 
                                             xlspGenerarLiquidacion.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada = ICA
 
@@ -1758,7 +1758,7 @@ Partial Public Class Factura
                                         If CType(cValor, Integer) = 0 Then
                                             xlspGenerarRealLiquidacion.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada = Nothing
                                         Else
-                                            Dim ICA(CType(cValor, Integer)) As lspAFIP.LiquidacionCompraAsociada
+                                            Dim ICA(CType(cValor, Integer) - 1) As lspAFIP.LiquidacionCompraAsociada
 
                                             xlspGenerarRealLiquidacion.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada = ICA
 
