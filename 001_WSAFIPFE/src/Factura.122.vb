@@ -142,7 +142,7 @@ Partial Public Class Factura
                                         If columnas = 0 Then
                                             xlspAjustarLiquidacion.ajusteFinanciero.gasto = Nothing
                                         Else
-                                            Dim Objetos As WSAFIPFE.lspAFIPTest.GastoSolicitud() = New WSAFIPFE.lspAFIPTest.GastoSolicitud(CInt(cValor)) {}
+                                            Dim Objetos As WSAFIPFE.lspAFIPTest.GastoSolicitud() = New WSAFIPFE.lspAFIPTest.GastoSolicitud(CInt(cValor) - 1) {}
                                             xlspAjustarLiquidacion.ajusteFinanciero.gasto = Objetos
                                             For x = 0 To CInt(cValor) - 1
                                                 xlspAjustarLiquidacion.ajusteFinanciero.gasto(x) = New WSAFIPFE.lspAFIPTest.GastoSolicitud
@@ -228,7 +228,7 @@ Partial Public Class Factura
                                         If columnas = 0 Then
                                             xlspAjustarLiquidacion.ajusteFinanciero.tributo = Nothing
                                         Else
-                                            Dim Objetos As WSAFIPFE.lspAFIPTest.TributoSolicitud() = New WSAFIPFE.lspAFIPTest.TributoSolicitud(CInt(cValor)) {}
+                                            Dim Objetos As WSAFIPFE.lspAFIPTest.TributoSolicitud() = New WSAFIPFE.lspAFIPTest.TributoSolicitud(CInt(cValor) - 1) {}
                                             xlspAjustarLiquidacion.ajusteFinanciero.tributo = Objetos
                                             For x = 0 To CInt(cValor) - 1
                                                 xlspAjustarLiquidacion.ajusteFinanciero.tributo(x) = New WSAFIPFE.lspAFIPTest.TributoSolicitud
@@ -352,7 +352,7 @@ Partial Public Class Factura
                                                 Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                                 lpropiedad.SetValue(xlspAjustarLiquidacion.emisor.comprobanteAAjustar, Convert.ToDecimal(cValor, formatProvider), Nothing)
                                             Case "SYSTEM.DATETIME"
-                                                lpropiedad.SetValue(xlspAjustarLiquidacion.ajusteFinanciero.gasto(nIndice), DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                                lpropiedad.SetValue(xlspAjustarLiquidacion.emisor.comprobanteAAjustar, DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                             Case "SYSTEM.BOOLEAN"
                                                 Dim lvalor As Boolean = False
                                                 If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then lvalor = True
@@ -676,7 +676,7 @@ Partial Public Class Factura
                                         If columnas = 0 Then
                                             xlspAjustarRealLiquidacion.ajusteFinanciero.gasto = Nothing
                                         Else
-                                            Dim Objetos As WSAFIPFE.lspAFIP.GastoSolicitud() = New WSAFIPFE.lspAFIP.GastoSolicitud(CInt(cValor)) {}
+                                            Dim Objetos As WSAFIPFE.lspAFIP.GastoSolicitud() = New WSAFIPFE.lspAFIP.GastoSolicitud(CInt(cValor) - 1) {}
                                             xlspAjustarRealLiquidacion.ajusteFinanciero.gasto = Objetos
                                             For x = 0 To CInt(cValor) - 1
                                                 xlspAjustarRealLiquidacion.ajusteFinanciero.gasto(x) = New WSAFIPFE.lspAFIP.GastoSolicitud
@@ -724,7 +724,7 @@ Partial Public Class Factura
                                         If columnas = 0 Then
                                             xlspAjustarRealLiquidacion.ajusteFinanciero.tributo = Nothing
                                         Else
-                                            Dim Objetos As WSAFIPFE.lspAFIP.TributoSolicitud() = New WSAFIPFE.lspAFIP.TributoSolicitud(CInt(cValor)) {}
+                                            Dim Objetos As WSAFIPFE.lspAFIP.TributoSolicitud() = New WSAFIPFE.lspAFIP.TributoSolicitud(CInt(cValor) - 1) {}
                                             xlspAjustarRealLiquidacion.ajusteFinanciero.tributo = Objetos
                                             For x = 0 To CInt(cValor) - 1
                                                 xlspAjustarRealLiquidacion.ajusteFinanciero.tributo(x) = New WSAFIPFE.lspAFIP.TributoSolicitud
@@ -836,7 +836,7 @@ Partial Public Class Factura
                                                 Dim formatProvider As System.IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                                 lpropiedad.SetValue(xlspAjustarRealLiquidacion.emisor.comprobanteAAjustar, Convert.ToDecimal(cValor, formatProvider), Nothing)
                                             Case "SYSTEM.DATETIME"
-                                                lpropiedad.SetValue(xlspAjustarRealLiquidacion.ajusteFinanciero.gasto(nIndice), DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                                lpropiedad.SetValue(xlspAjustarRealLiquidacion.emisor.comprobanteAAjustar, DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                             Case "SYSTEM.BOOLEAN"
                                                 Dim lvalor As Boolean = False
                                                 If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then lvalor = True
