@@ -195,7 +195,7 @@ Partial Public Class Factura
                                         If CInt(cValor) = 0 Then
                                             xlspGenerarAjusteAvicola.ajusteFinanciero.gasto = Nothing
                                         Else
-                                            Dim consulta(CInt(cValor)) As lspAFIPTest.GastoSolicitud
+                                            Dim consulta(CInt(cValor) - 1) As lspAFIPTest.GastoSolicitud
                                             xlspGenerarAjusteAvicola.ajusteFinanciero.gasto = consulta
                                             For i = 0 To CInt(cValor) - 1
                                                 xlspGenerarAjusteAvicola.ajusteFinanciero.gasto(i) = New lspAFIPTest.GastoSolicitud
@@ -258,7 +258,7 @@ Partial Public Class Factura
                                         If CInt(cValor) = 0 Then
                                             xlspGenerarAjusteAvicola.ajusteFinanciero.tributo = Nothing
                                         Else
-                                            Dim consulta(CInt(cValor)) As lspAFIPTest.TributoSolicitud
+                                            Dim consulta(CInt(cValor) - 1) As lspAFIPTest.TributoSolicitud
                                             xlspGenerarAjusteAvicola.ajusteFinanciero.tributo = consulta
                                             For i = 0 To CInt(cValor) - 1
                                                 xlspGenerarAjusteAvicola.ajusteFinanciero.tributo(i) = New lspAFIPTest.TributoSolicitud
@@ -698,7 +698,7 @@ Partial Public Class Factura
                                         If CInt(cValor) = 0 Then
                                             xlspGenerarAjusterRealAvicola.ajusteFinanciero.gasto = Nothing
                                         Else
-                                            Dim consulta(CInt(cValor)) As lspAFIP.GastoSolicitud
+                                            Dim consulta(CInt(cValor) - 1) As lspAFIP.GastoSolicitud
                                             xlspGenerarAjusterRealAvicola.ajusteFinanciero.gasto = consulta
                                             For i = 0 To CInt(cValor) - 1
                                                 xlspGenerarAjusterRealAvicola.ajusteFinanciero.gasto(i) = New lspAFIP.GastoSolicitud
@@ -758,7 +758,7 @@ Partial Public Class Factura
                                         If CInt(cValor) = 0 Then
                                             xlspGenerarAjusterRealAvicola.ajusteFinanciero.tributo = Nothing
                                         Else
-                                            Dim consulta(CInt(cValor)) As lspAFIP.TributoSolicitud
+                                            Dim consulta(CInt(cValor) - 1) As lspAFIP.TributoSolicitud
                                             xlspGenerarAjusterRealAvicola.ajusteFinanciero.tributo = consulta
                                             For i = 0 To CInt(cValor) - 1
                                                 xlspGenerarAjusterRealAvicola.ajusteFinanciero.tributo(i) = New lspAFIP.TributoSolicitud
