@@ -607,7 +607,7 @@ Partial Public Class Factura
 
                                         End If
                                     Case Else
-                                        pp = GetType(lspAFIPTest.CodigoDescripcion).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
+                                        pp = GetType(lspAFIP.CodigoDescripcion).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
 
                                         oValor = pp.GetValue(xlspRespuestaRealConsultaCategoriasRespuesta.categoria(nIndice), Nothing)
                                         cRetorno = oValor.ToString
@@ -763,7 +763,7 @@ Partial Public Class Factura
 
                                         End If
                                     Case Else
-                                        pp = GetType(lspAFIPTest.CodigoDescripcion).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
+                                        pp = GetType(lspAFIP.CodigoDescripcion).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
 
                                         oValor = pp.GetValue(xlspRespuestaRealConsultaRazasRespuesta.raza(nIndice), Nothing)
                                         cRetorno = oValor.ToString
@@ -780,7 +780,7 @@ Partial Public Class Factura
 
                                         End If
                                     Case Else
-                                        pp = GetType(lspAFIPTest.CodigoDescripcion).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
+                                        pp = GetType(lspAFIP.CodigoDescripcion).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
 
                                         oValor = pp.GetValue(xlspRespuestaRealConsultaRazasRespuesta.razaPorcina(nIndice), Nothing)
                                         cRetorno = oValor.ToString
@@ -970,7 +970,7 @@ Partial Public Class Factura
 
                                         End If
                                     Case Else
-                                        pp = GetType(lspAFIP.CodigoDescripcion).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
+                                        pp = GetType(lspAFIPTest.CodigoDescripcion).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
 
                                         oValor = pp.GetValue(xlspRespuestaConsultaTributoRespuesta.tributo(nIndice), Nothing)
                                         cRetorno = oValor.ToString
@@ -989,7 +989,7 @@ Partial Public Class Factura
 
                                         End If
                                     Case Else
-                                        pp = GetType(lspAFIP.CodigoDescripcion).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
+                                        pp = GetType(lspAFIPTest.CodigoDescripcion).GetProperty(cNivel2, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
 
                                         oValor = pp.GetValue(xlspRespuestaConsultaTributoRespuesta.tributoPorcino(nIndice), Nothing)
                                         cRetorno = oValor.ToString
@@ -1537,8 +1537,8 @@ Partial Public Class Factura
                                         cRetorno = oValor.ToString
                                 End Select
                             Case Else
-                                pp = GetType(lspAFIPTest.LiquidacionDetalleRespuesta).GetProperty(cNivel1, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
-                                oValor = pp.GetValue(xlspRespuestaLiquidacion, Nothing)
+                                pp = GetType(lspAFIPTest.LiquidacionAvicolaDetalleRespuesta).GetProperty(cNivel1, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
+                                oValor = pp.GetValue(xlspRespuestaLiquidacionAvicola, Nothing)
                                 cRetorno = oValor.ToString
                         End Select
 
@@ -1688,8 +1688,8 @@ Partial Public Class Factura
                                         cRetorno = oValor.ToString
                                 End Select
                             Case Else
-                                pp = GetType(lspAFIP.LiquidacionDetalleRespuesta).GetProperty(cNivel1, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
-                                oValor = pp.GetValue(xlspRespuestaLiquidacion, Nothing)
+                                pp = GetType(lspAFIP.LiquidacionAvicolaDetalleRespuesta).GetProperty(cNivel1, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public)
+                                oValor = pp.GetValue(xlspRespuestaLiquidacionRealAvicola, Nothing)
                                 cRetorno = oValor.ToString
                         End Select
 

@@ -194,6 +194,15 @@ Public Class FacturaLspTests
     End Sub
 
     <Fact>
+    Public Sub lspConsultarTributo_LeeLosCamposDeAmbasListas()
+        Assert.True(s.TicketObtenido, s.Fe.UltimoMensajeError)
+
+        Assert.True(s.Fe.lspConsultarTributo(), s.Fe.UltimoMensajeError)
+        Assert.Equal("Retencion ganancias", Leer("lspConsultarTributo", "tributo.descripcion", 1))
+        Assert.Equal("Retencion IVA", Leer("lspConsultarTributo", "tributoPorcino.descripcion"))
+    End Sub
+
+    <Fact>
     Public Sub lspconsultarUltimoNro_TicketDeOtroServicio_DaErrorDeAutenticacion()
         Dim fe As Factura = Certificados.FacturaEnTest()
         Assert.True(fe.lumObtenerTicketAcceso(), fe.UltimoMensajeError)
