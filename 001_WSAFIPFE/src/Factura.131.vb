@@ -522,11 +522,9 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                ' Only a missing reply object gives "0". A reply that exists but
-                                ' whose array is Nothing throws on Length and goes to the catch
-                                ' with error 199 and an empty result. The same holds for every
-                                ' code-table method below.
-                                If Me.xtRespuestaConsultarTiposDatosAdicionales Is Nothing Then
+                                ' A missing reply object or a missing array gives "0". The same
+                                ' holds for every code-table method below.
+                                If Me.xtRespuestaConsultarTiposDatosAdicionales Is Nothing OrElse Me.xtRespuestaConsultarTiposDatosAdicionales.arrayTiposDatosAdicionales Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRespuestaConsultarTiposDatosAdicionales.arrayTiposDatosAdicionales.Length
@@ -556,7 +554,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRealRespuestaConsultarTiposDatosAdicionales Is Nothing Then
+                                If Me.xtRealRespuestaConsultarTiposDatosAdicionales Is Nothing OrElse Me.xtRealRespuestaConsultarTiposDatosAdicionales.arrayTiposDatosAdicionales Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRealRespuestaConsultarTiposDatosAdicionales.arrayTiposDatosAdicionales.Length
@@ -582,7 +580,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRespuestaConsultarConsultarTiposTarjeta Is Nothing Then
+                                If Me.xtRespuestaConsultarConsultarTiposTarjeta Is Nothing OrElse Me.xtRespuestaConsultarConsultarTiposTarjeta.arrayTiposTarjeta Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRespuestaConsultarConsultarTiposTarjeta.arrayTiposTarjeta.Length
@@ -605,7 +603,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRealRespuestaConsultarConsultarTiposTarjeta Is Nothing Then
+                                If Me.xtRealRespuestaConsultarConsultarTiposTarjeta Is Nothing OrElse Me.xtRealRespuestaConsultarConsultarTiposTarjeta.arrayTiposTarjeta Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRealRespuestaConsultarConsultarTiposTarjeta.arrayTiposTarjeta.Length
@@ -632,7 +630,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRespuestaConsultarConsultarTiposTributo Is Nothing Then
+                                If Me.xtRespuestaConsultarConsultarTiposTributo Is Nothing OrElse Me.xtRespuestaConsultarConsultarTiposTributo.arrayTiposTributo Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRespuestaConsultarConsultarTiposTributo.arrayTiposTributo.Length
@@ -655,7 +653,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRealRespuestaConsultarConsultarTiposTributo Is Nothing Then
+                                If Me.xtRealRespuestaConsultarConsultarTiposTributo Is Nothing OrElse Me.xtRealRespuestaConsultarConsultarTiposTributo.arrayTiposTributo Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRealRespuestaConsultarConsultarTiposTributo.arrayTiposTributo.Length
@@ -680,7 +678,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRespuestaConsultarTiposIVA Is Nothing Then
+                                If Me.xtRespuestaConsultarTiposIVA Is Nothing OrElse Me.xtRespuestaConsultarTiposIVA.arrayTiposIVA Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRespuestaConsultarTiposIVA.arrayTiposIVA.Length
@@ -703,7 +701,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRealRespuestaConsultarTiposIVA Is Nothing Then
+                                If Me.xtRealRespuestaConsultarTiposIVA Is Nothing OrElse Me.xtRealRespuestaConsultarTiposIVA.arrayTiposIVA Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRealRespuestaConsultarTiposIVA.arrayTiposIVA.Length
@@ -728,7 +726,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRespuestaConsultarTiposItem Is Nothing Then
+                                If Me.xtRespuestaConsultarTiposItem Is Nothing OrElse Me.xtRespuestaConsultarTiposItem.arrayTiposItem Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRespuestaConsultarTiposItem.arrayTiposItem.Length
@@ -750,7 +748,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRealRespuestaConsultarTiposItem Is Nothing Then
+                                If Me.xtRealRespuestaConsultarTiposItem Is Nothing OrElse Me.xtRealRespuestaConsultarTiposItem.arrayTiposItem Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRealRespuestaConsultarTiposItem.arrayTiposItem.Length
@@ -775,7 +773,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRespuestaConsultarCodigosItemTurismo Is Nothing Then
+                                If Me.xtRespuestaConsultarCodigosItemTurismo Is Nothing OrElse Me.xtRespuestaConsultarCodigosItemTurismo.arrayCodigosItem Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRespuestaConsultarCodigosItemTurismo.arrayCodigosItem.Length
@@ -797,7 +795,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRealRespuestaConsultarCodigosItemTurismo Is Nothing Then
+                                If Me.xtRealRespuestaConsultarCodigosItemTurismo Is Nothing OrElse Me.xtRealRespuestaConsultarCodigosItemTurismo.arrayCodigosItem Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRealRespuestaConsultarCodigosItemTurismo.arrayCodigosItem.Length
@@ -823,7 +821,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRespuestaConsultarTiposDocumento Is Nothing Then
+                                If Me.xtRespuestaConsultarTiposDocumento Is Nothing OrElse Me.xtRespuestaConsultarTiposDocumento.arrayTiposDocumento Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRespuestaConsultarTiposDocumento.arrayTiposDocumento.Length
@@ -845,7 +843,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRealRespuestaConsultarTiposDocumento Is Nothing Then
+                                If Me.xtRealRespuestaConsultarTiposDocumento Is Nothing OrElse Me.xtRealRespuestaConsultarTiposDocumento.arrayTiposDocumento Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRealRespuestaConsultarTiposDocumento.arrayTiposDocumento.Length
@@ -870,7 +868,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRespuestaConsultarCondicionesIVA Is Nothing Then
+                                If Me.xtRespuestaConsultarCondicionesIVA Is Nothing OrElse Me.xtRespuestaConsultarCondicionesIVA.arrayCondicionesIVA Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRespuestaConsultarCondicionesIVA.arrayCondicionesIVA.Length
@@ -892,7 +890,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRealRespuestaConsultarCondicionesIVA Is Nothing Then
+                                If Me.xtRealRespuestaConsultarCondicionesIVA Is Nothing OrElse Me.xtRealRespuestaConsultarCondicionesIVA.arrayCondicionesIVA Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRealRespuestaConsultarCondicionesIVA.arrayCondicionesIVA.Length
@@ -919,7 +917,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRespuestaConsultarFormasPago Is Nothing Then
+                                If Me.xtRespuestaConsultarFormasPago Is Nothing OrElse Me.xtRespuestaConsultarFormasPago.arrayFormasPago Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRespuestaConsultarFormasPago.arrayFormasPago.Length
@@ -941,7 +939,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRealRespuestaConsultarFormasPago Is Nothing Then
+                                If Me.xtRealRespuestaConsultarFormasPago Is Nothing OrElse Me.xtRealRespuestaConsultarFormasPago.arrayFormasPago Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRealRespuestaConsultarFormasPago.arrayFormasPago.Length
@@ -966,7 +964,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRespuestaConsultarCuitPaises Is Nothing Then
+                                If Me.xtRespuestaConsultarCuitPaises Is Nothing OrElse Me.xtRespuestaConsultarCuitPaises.arrayCuitPaises Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRespuestaConsultarCuitPaises.arrayCuitPaises.Length
@@ -988,7 +986,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRealRespuestaConsultarCuitPaises Is Nothing Then
+                                If Me.xtRealRespuestaConsultarCuitPaises Is Nothing OrElse Me.xtRealRespuestaConsultarCuitPaises.arrayCuitPaises Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRealRespuestaConsultarCuitPaises.arrayCuitPaises.Length
@@ -1013,7 +1011,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRespuestaConsultarMonedas Is Nothing Then
+                                If Me.xtRespuestaConsultarMonedas Is Nothing OrElse Me.xtRespuestaConsultarMonedas.arrayTiposMoneda Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRespuestaConsultarMonedas.arrayTiposMoneda.Length
@@ -1035,7 +1033,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRealRespuestaConsultarMonedas Is Nothing Then
+                                If Me.xtRealRespuestaConsultarMonedas Is Nothing OrElse Me.xtRealRespuestaConsultarMonedas.arrayTiposMoneda Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRealRespuestaConsultarMonedas.arrayTiposMoneda.Length
@@ -1060,7 +1058,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRespuestaConsultarNovedades Is Nothing Then
+                                If Me.xtRespuestaConsultarNovedades Is Nothing OrElse Me.xtRespuestaConsultarNovedades.arrayNovedades Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRespuestaConsultarNovedades.arrayNovedades.Length
@@ -1082,7 +1080,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRealRespuestaConsultarNovedades Is Nothing Then
+                                If Me.xtRealRespuestaConsultarNovedades Is Nothing OrElse Me.xtRealRespuestaConsultarNovedades.arrayNovedades Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRealRespuestaConsultarNovedades.arrayNovedades.Length
@@ -1107,7 +1105,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRespuestaConsultarPaises Is Nothing Then
+                                If Me.xtRespuestaConsultarPaises Is Nothing OrElse Me.xtRespuestaConsultarPaises.arrayPaises Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRespuestaConsultarPaises.arrayPaises.Length
@@ -1129,7 +1127,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRealRespuestaConsultarPaises Is Nothing Then
+                                If Me.xtRealRespuestaConsultarPaises Is Nothing OrElse Me.xtRealRespuestaConsultarPaises.arrayPaises Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRealRespuestaConsultarPaises.arrayPaises.Length
@@ -1154,7 +1152,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRespuestaConsultarRelacionEmisorReceptor Is Nothing Then
+                                If Me.xtRespuestaConsultarRelacionEmisorReceptor Is Nothing OrElse Me.xtRespuestaConsultarRelacionEmisorReceptor.arrayRelacionesEmisorReceptor Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRespuestaConsultarRelacionEmisorReceptor.arrayRelacionesEmisorReceptor.Length
@@ -1176,7 +1174,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRealRespuestaConsultarRelacionEmisorReceptor Is Nothing Then
+                                If Me.xtRealRespuestaConsultarRelacionEmisorReceptor Is Nothing OrElse Me.xtRealRespuestaConsultarRelacionEmisorReceptor.arrayRelacionesEmisorReceptor Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRealRespuestaConsultarRelacionEmisorReceptor.arrayRelacionesEmisorReceptor.Length
@@ -1201,7 +1199,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRespuestaConsultarTiposComprobantes Is Nothing Then
+                                If Me.xtRespuestaConsultarTiposComprobantes Is Nothing OrElse Me.xtRespuestaConsultarTiposComprobantes.arrayTiposComprobantes Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRespuestaConsultarTiposComprobantes.arrayTiposComprobantes.Length
@@ -1223,7 +1221,7 @@ Partial Public Class Factura
                     Try
                         Select Case cPropiedad1
                             Case "itemcantidad".ToUpper
-                                If Me.xtRealRespuestaConsultarTiposComprobantes Is Nothing Then
+                                If Me.xtRealRespuestaConsultarTiposComprobantes Is Nothing OrElse Me.xtRealRespuestaConsultarTiposComprobantes.arrayTiposComprobantes Is Nothing Then
                                     cResultado = "0"
                                 Else
                                     cResultado = Me.xtRealRespuestaConsultarTiposComprobantes.arrayTiposComprobantes.Length
