@@ -218,7 +218,7 @@ Partial Public Class Factura
                             ' Four names are accepted for the status array. itemcantidad gives its
                             ' length, and any other second segment reads a property of the status
                             ' at nIndice.
-                            Case Is = "estado".ToUpper(), "estados".ToUpper(), "arrayestado".ToUpper(), "arrayrestados".ToUpper()
+                            Case Is = "estado".ToUpper(), "estados".ToUpper(), "arrayestado".ToUpper(), "arrayrestados".ToUpper(), "arrayestados".ToUpper()
                                 Select Case cTextoMetodoPropiedad2
                                     Case Is = "itemcantidad".ToUpper()
                                         ' The count has no Nothing check, so an absent
@@ -235,8 +235,8 @@ Partial Public Class Factura
 
                             Case Else
                                 'Muestran el contenido de una propiedad en particular
-                                objPropertyInfo = GetType(rcAFIPTest.ConsultarRemitosReturnType).GetProperty(cTextoMetodoPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
-                                valorPropiedad = objPropertyInfo.GetValue(xrcrespuestaconsultarremitoemisor, Nothing)
+                                objPropertyInfo = GetType(rcAFIPTest.ConsultarEstadosRemitoReturnType).GetProperty(cTextoMetodoPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                valorPropiedad = objPropertyInfo.GetValue(xrcrespuestaconsultarEstadoremito, Nothing)
                                 cNombre = valorPropiedad.ToString()
 
                         End Select
@@ -252,7 +252,7 @@ Partial Public Class Factura
                     ' the xrcReal fields. Keep the two in step when adding paths.
                     Try
                         Select Case cTextoMetodoPropiedad1
-                            Case Is = "estado".ToUpper(), "estados".ToUpper(), "arrayestado".ToUpper(), "arrayrestados".ToUpper()
+                            Case Is = "estado".ToUpper(), "estados".ToUpper(), "arrayestado".ToUpper(), "arrayrestados".ToUpper(), "arrayestados".ToUpper()
                                 Select Case cTextoMetodoPropiedad2
                                     Case Is = "itemcantidad".ToUpper()
                                         cNombre = xrcRealrespuestaconsultarEstadoremito.arrayEstados.Length.ToString()
@@ -265,8 +265,8 @@ Partial Public Class Factura
 
                             Case Else
                                 'Muestran el contenido de una propiedad en particular
-                                objPropertyInfo = GetType(rcAFIP.ConsultarRemitosReturnType).GetProperty(cTextoMetodoPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
-                                valorPropiedad = objPropertyInfo.GetValue(xrcRealrespuestaconsultarremitoemisor, Nothing)
+                                objPropertyInfo = GetType(rcAFIP.ConsultarEstadosRemitoReturnType).GetProperty(cTextoMetodoPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                valorPropiedad = objPropertyInfo.GetValue(xrcRealrespuestaconsultarEstadoremito, Nothing)
                                 cNombre = valorPropiedad.ToString()
 
                         End Select

@@ -100,7 +100,7 @@ Partial Public Class Factura
                 If Modo = modoFiscal.Test Then
                     Try
                         Select Case cPropiedad1
-                            Case "estado".ToUpper, "estados".ToUpper, "arrayestado".ToUpper, "arrayrestados".ToUpper
+                            Case "estado".ToUpper, "estados".ToUpper, "arrayestado".ToUpper, "arrayrestados".ToUpper, "arrayestados".ToUpper
 
 
                                 Select Case cPropiedad2
@@ -122,7 +122,7 @@ Partial Public Class Factura
                 Else
                     Try
                         Select Case cPropiedad1
-                            Case "estado".ToUpper, "estados".ToUpper, "arrayestado".ToUpper, "arrayrestados".ToUpper
+                            Case "estado".ToUpper, "estados".ToUpper, "arrayestado".ToUpper, "arrayrestados".ToUpper, "arrayestados".ToUpper
 
 
                                 Select Case cPropiedad2
@@ -139,8 +139,8 @@ Partial Public Class Factura
                                 ' finds a property declared in mixed case. If no property has that
                                 ' name, GetProperty returns Nothing and the next line throws. The
                                 ' Catch then records error 199.
-                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIP.ConsultarRemitosReturnType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
-                                rr = propertyInfo.GetValue(xraRealrespuestaconsultarremitoemisor, Nothing)
+                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIP.ConsultarEstadosRemitoReturnType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                rr = propertyInfo.GetValue(xraRealrespuestaconsultarEstadoremito, Nothing)
                                 ' A property that holds Nothing also throws at ToString, so a
                                 ' missing field is reported as error 199 rather than returned as
                                 ' "".

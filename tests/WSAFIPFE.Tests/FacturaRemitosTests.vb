@@ -222,6 +222,17 @@ Public Class FacturaRemitosTests
         Assert.Equal(66, otra.UltimoNumeroError)
     End Sub
 
+    <Fact>
+    Public Sub RemitoCarne_ConsultarEstado_LeeElRemitoYSusEstados()
+        CargarRemitoCarne(17, Hoy)
+        Assert.True(fe.rcGenerarRemito(""), fe.UltimoMensajeError)
+        Dim codigo As String = Leer("rcGenerarRemito", "codRemito")
+
+        Assert.True(fe.rcConsultarRemitoEstado(codigo, "", "", "", "", ""), fe.UltimoMensajeError)
+        Assert.Equal(codigo, Leer("rcConsultarRemitoEstado", "codRemito"))
+        Assert.Equal("1", Leer("rcConsultarRemitoEstado", "arrayestados.itemcantidad"))
+    End Sub
+
     ' ---- Flour ------------------------------------------------------------------------------
 
     <Fact>
