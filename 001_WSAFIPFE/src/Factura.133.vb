@@ -202,7 +202,7 @@ Partial Public Class Factura
                 If Modo = ModoFiscal.Test Then
                     Try
                         Select Case cTextoMetodo
-                            Case "estado".ToUpper, "estados".ToUpper, "arrayestado".ToUpper, "arrayrestados".ToUpper
+                            Case "estado".ToUpper, "estados".ToUpper, "arrayestado".ToUpper, "arrayrestados".ToUpper, "arrayestados".ToUpper
                                 ' ESTADOS.ITEMCANTIDAD returns the number of status entries.
                                 ' ESTADOS.<name> reads an InfoEstadoRemitoType property of entry
                                 ' nIndice, counting from zero.
@@ -217,8 +217,8 @@ Partial Public Class Factura
                                         rhLeerPropiedad = oValor1.ToString
                                 End Select
                             Case Else
-                                Dim pi As System.Reflection.PropertyInfo = GetType(rhAFIPTest.ConsultarRemitosReturnType).GetProperty(cTextoMetodo, Reflection.BindingFlags.Public Or Reflection.BindingFlags.instance Or Reflection.BindingFlags.IgnoreCase)
-                                oValor = pi.GetValue(xrhrespuestaconsultarremitoemisor, Nothing)
+                                Dim pi As System.Reflection.PropertyInfo = GetType(rhAFIPTest.ConsultarEstadosRemitoReturnType).GetProperty(cTextoMetodo, Reflection.BindingFlags.Public Or Reflection.BindingFlags.instance Or Reflection.BindingFlags.IgnoreCase)
+                                oValor = pi.GetValue(xrhrespuestaconsultarEstadoremito, Nothing)
                                 rhLeerPropiedad = oValor.ToString
                         End Select
                     Catch Ex As Exception
@@ -230,7 +230,7 @@ Partial Public Class Factura
                 Else
                     Try
                         Select Case cTextoMetodo
-                            Case "estado".ToUpper, "estados".ToUpper, "arrayestado".ToUpper, "arrayrestados".ToUpper
+                            Case "estado".ToUpper, "estados".ToUpper, "arrayestado".ToUpper, "arrayrestados".ToUpper, "arrayestados".ToUpper
                                 Select Case cTextoMetodo1
                                     Case "itemcantidad".ToUpper
                                         rhLeerPropiedad = CStr(xrhRealrespuestaconsultarEstadoremito.arrayEstados.Length)
@@ -240,8 +240,8 @@ Partial Public Class Factura
                                         rhLeerPropiedad = oValor1.ToString
                                 End Select
                             Case Else
-                                Dim pi As System.Reflection.PropertyInfo = GetType(rhAFIP.ConsultarRemitosReturnType).GetProperty(cTextoMetodo, Reflection.BindingFlags.Public Or Reflection.BindingFlags.instance Or Reflection.BindingFlags.IgnoreCase)
-                                oValor = pi.GetValue(xrhRealrespuestaconsultarremitoemisor, Nothing)
+                                Dim pi As System.Reflection.PropertyInfo = GetType(rhAFIP.ConsultarEstadosRemitoReturnType).GetProperty(cTextoMetodo, Reflection.BindingFlags.Public Or Reflection.BindingFlags.instance Or Reflection.BindingFlags.IgnoreCase)
+                                oValor = pi.GetValue(xrhRealrespuestaconsultarEstadoremito, Nothing)
                                 rhLeerPropiedad = oValor.ToString
                         End Select
                     Catch Ex As Exception

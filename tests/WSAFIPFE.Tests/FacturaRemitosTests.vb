@@ -257,6 +257,17 @@ Public Class FacturaRemitosTests
         Assert.Equal("993", Leer("rcConsultarTipoComprobante", "codigo"))
     End Sub
 
+    <Fact>
+    Public Sub RemitoHarina_ConsultarEstado_LeeElRemitoYSusEstados()
+        CargarRemitoHarina(22)
+        Assert.True(fe.rcGenerarRemito(""), fe.UltimoMensajeError)
+        Dim codigo As String = Leer("rcGenerarRemito", "remitooutput.codRemito")
+
+        Assert.True(fe.rcConsultarRemitoEstado(codigo, "", "", "", "", ""), fe.UltimoMensajeError)
+        Assert.Equal(codigo, Leer("rcConsultarRemitoEstado", "codRemito"))
+        Assert.Equal("1", Leer("rcConsultarRemitoEstado", "arrayestados.itemcantidad"))
+    End Sub
+
     ' ---- Sugar ------------------------------------------------------------------------------
 
     <Fact>
