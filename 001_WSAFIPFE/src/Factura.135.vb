@@ -786,8 +786,8 @@ Partial Public Class Factura
                                                 Select Case strCampo2.ToUpper()
                                                     Case "itemcantidad".ToUpper()
                                                         ' The count is "0" when the account holds no
-                                                        ' invoice.
-                                                        If (Me.xfecrespuestaconsultarCtasCte.ctaCte.factura Is Nothing) Then
+                                                        ' invoice or the invoice has no items.
+                                                        If (Me.xfecrespuestaconsultarCtasCte.ctaCte.factura Is Nothing) OrElse (Me.xfecrespuestaconsultarCtasCte.ctaCte.factura.arrayItems Is Nothing) Then
                                                             rspropiedad = "0"
                                                         Else
                                                             rspropiedad = (Me.xfecrespuestaconsultarCtasCte.ctaCte.factura.arrayItems.Length).ToString
@@ -805,7 +805,7 @@ Partial Public Class Factura
                                             Case "arrayMotivosRechazo".ToUpper(), "items".ToUpper()
                                                 Select Case strCampo2.ToUpper()
                                                     Case "itemcantidad".ToUpper()
-                                                        If (Me.xfecrespuestaconsultarCtasCte.ctaCte.factura Is Nothing) Then
+                                                        If (Me.xfecrespuestaconsultarCtasCte.ctaCte.factura Is Nothing) OrElse (Me.xfecrespuestaconsultarCtasCte.ctaCte.factura.arrayMotivosRechazo Is Nothing) Then
                                                             rspropiedad = "0"
                                                         Else
                                                             rspropiedad = (Me.xfecrespuestaconsultarCtasCte.ctaCte.factura.arrayMotivosRechazo.Length).ToString
@@ -823,7 +823,7 @@ Partial Public Class Factura
                                             Case "arraySubtotalesIVA".ToUpper()
                                                 Select Case strCampo2.ToUpper()
                                                     Case "itemcantidad".ToUpper()
-                                                        If (Me.xfecrespuestaconsultarCtasCte.ctaCte.factura Is Nothing) Then
+                                                        If (Me.xfecrespuestaconsultarCtasCte.ctaCte.factura Is Nothing) OrElse (Me.xfecrespuestaconsultarCtasCte.ctaCte.factura.arraySubtotalesIVA Is Nothing) Then
                                                             rspropiedad = "0"
                                                         Else
                                                             rspropiedad = (Me.xfecrespuestaconsultarCtasCte.ctaCte.factura.arraySubtotalesIVA.Length).ToString
@@ -841,7 +841,7 @@ Partial Public Class Factura
                                             Case "arrayOtrosTributos".ToUpper(), "items".ToUpper()
                                                 Select Case strCampo2.ToUpper()
                                                     Case "itemcantidad".ToUpper()
-                                                        If (Me.xfecrespuestaconsultarCtasCte.ctaCte.factura Is Nothing) Then
+                                                        If (Me.xfecrespuestaconsultarCtasCte.ctaCte.factura Is Nothing) OrElse (Me.xfecrespuestaconsultarCtasCte.ctaCte.factura.arrayOtrosTributos Is Nothing) Then
                                                             rspropiedad = "0"
                                                         Else
                                                             rspropiedad = (Me.xfecrespuestaconsultarCtasCte.ctaCte.factura.arrayOtrosTributos.Length).ToString
@@ -1130,7 +1130,7 @@ Partial Public Class Factura
                                             Case "arrayitems".ToUpper(), "items".ToUpper()
                                                 Select Case strCampo2.ToUpper()
                                                     Case "itemcantidad".ToUpper()
-                                                        If (Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura Is Nothing) Then
+                                                        If (Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura Is Nothing) OrElse (Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura.arrayItems Is Nothing) Then
                                                             rspropiedad = "0"
                                                         Else
                                                             rspropiedad = (Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura.arrayItems.Length).ToString
@@ -1148,7 +1148,7 @@ Partial Public Class Factura
                                             Case "arrayMotivosRechazo".ToUpper(), "items".ToUpper()
                                                 Select Case strCampo2.ToUpper()
                                                     Case "itemcantidad".ToUpper()
-                                                        If (Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura Is Nothing) Then
+                                                        If (Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura Is Nothing) OrElse (Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura.arrayMotivosRechazo Is Nothing) Then
                                                             rspropiedad = "0"
                                                         Else
                                                             rspropiedad = (Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura.arrayMotivosRechazo.Length).ToString
@@ -1166,7 +1166,7 @@ Partial Public Class Factura
                                             Case "arraySubtotalesIVA".ToUpper()
                                                 Select Case strCampo2.ToUpper()
                                                     Case "itemcantidad".ToUpper()
-                                                        If (Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura Is Nothing) Then
+                                                        If (Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura Is Nothing) OrElse (Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura.arraySubtotalesIVA Is Nothing) Then
                                                             rspropiedad = "0"
                                                         Else
                                                             rspropiedad = (Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura.arraySubtotalesIVA.Length).ToString
@@ -1184,7 +1184,7 @@ Partial Public Class Factura
                                             Case "arrayOtrosTributos".ToUpper(), "items".ToUpper()
                                                 Select Case strCampo2.ToUpper()
                                                     Case "itemcantidad".ToUpper()
-                                                        If (Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura Is Nothing) Then
+                                                        If (Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura Is Nothing) OrElse (Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura.arrayOtrosTributos Is Nothing) Then
                                                             rspropiedad = "0"
                                                         Else
                                                             rspropiedad = (Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura.arrayOtrosTributos.Length).ToString
@@ -1733,7 +1733,7 @@ Partial Public Class Factura
                                 End Select
                             Case Else
 
-                                Dim t As Type = GetType(WSAFIPFEC.FECTest.ConsultarFacturasAgtDptoCltvReturnType)
+                                Dim t As Type = GetType(WSAFIPFEC.FECTest.ConsultarCuentasEnAgtDptoCltvReturnType)
                                 Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
                                 pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
@@ -1753,7 +1753,7 @@ Partial Public Class Factura
                         Select Case strpropiedad
                             ' Production account list, read from arrayCuentasEnAgente with nIndice
                             ' as the row.
-                            Case "arrayCtasComitente".ToUpper()
+                            Case "arrayCtasComitente".ToUpper(), "CuentasEnAgente".ToUpper()
                                 '// llenar propiedades
                                 Select Case strCampo
                                     Case "itemcantidad".ToUpper()
@@ -2140,7 +2140,7 @@ Partial Public Class Factura
             ' All these operations store into one reply field, so a read after any of them returns
             ' the result of the last operation run. IDCTACTE returns the whole idCtaCte.Item as
             ' text; any other single segment is a reply property.
-            Case "fecAceptarCtaCte".ToUpper(), "fecInformarCancelacionTotalFECred".ToUpper(), "fecRechazoaCte".ToUpper(), "fecAceptarCtaCte".ToUpper(), "fecAceptarFeCred".ToUpper(), " fecinformarFacturaAgtDptoCltv".ToUpper()
+            Case "fecAceptarCtaCte".ToUpper(), "fecInformarCancelacionTotalFECred".ToUpper(), "fecRechazoaCte".ToUpper(), "fecAceptarCtaCte".ToUpper(), "fecAceptarFeCred".ToUpper(), "fecinformarFacturaAgtDptoCltv".ToUpper()
                 If (Me.Modo = modoFiscal.Test) Then
                     Try
                         Select Case strpropiedad

@@ -101,6 +101,24 @@ Public Class FacturaFecredTests
     End Sub
 
     <Fact>
+    Public Sub fecconsultarCtasCte_FacturaSinMotivosDeRechazo_CuentaCero()
+        Assert.True(fe.fecconsultarCtasCte("1003"), fe.UltimoMensajeError)
+        Assert.Equal("0", fe.fecLeerPropiedad("fecconsultarCtaCte", "ctacte.factura.arrayMotivosRechazo.itemcantidad", "", 0, 0))
+        Assert.Equal(0, fe.UltimoNumeroError)
+    End Sub
+
+    <Fact>
+    Public Sub fecinformarFacturaAgtDptoCltv_SeLeeLaCuentaInformada()
+        Assert.True(fe.fecCargarPropiedad("LIMPIAR", "", 0, 0))
+        Assert.True(fe.fecCargarPropiedad("idctacte.codctacte", "1005", 0, 0), fe.UltimoMensajeError)
+        Assert.True(fe.fecCargarPropiedad("ctacomitente.cuitAgente", "30755555559", 0, 0), fe.UltimoMensajeError)
+        Assert.True(fe.fecCargarPropiedad("ctacomitente.idCuenta", "4455", 0, 0), fe.UltimoMensajeError)
+        Assert.True(fe.fecinformarFacturaAgtDptoCltv(), fe.UltimoMensajeError)
+        Assert.Equal(0, fe.fecErrorItemCantidad)
+        Assert.Equal("1005", fe.fecLeerPropiedad("fecinformarFacturaAgtDptoCltv", "idctacte", "", 0, 0))
+    End Sub
+
+    <Fact>
     Public Sub fecconsultarObligadoRecepcion_ConsultaLaCuitPedida()
         Assert.True(fe.fecconsultarObligadoRecepcion("30733333337"), fe.UltimoMensajeError)
         Assert.Equal("S", fe.fecLeerPropiedad("fecconsultarObligadoRecepcion", "respuesta", "", 0, 0))
