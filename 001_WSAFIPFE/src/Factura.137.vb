@@ -97,9 +97,9 @@ Partial Public Class Factura
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgLiqPorContratoConsReturnType))
-                        Dim writer As New StreamWriter(ArchivoXMLRecibido)
-                        serializer.Serialize(writer, respuestaTest)
-                        writer.Close()
+                        Using writer As New StreamWriter(ArchivoXMLRecibido)
+                            serializer.Serialize(writer, respuestaTest)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -165,9 +165,9 @@ Partial Public Class Factura
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgLiqPorContratoConsReturnType))
-                        Dim writer As New StreamWriter(ArchivoXMLRecibido)
-                        serializer.Serialize(writer, respuestaReal)
-                        writer.Close()
+                        Using writer As New StreamWriter(ArchivoXMLRecibido)
+                            serializer.Serialize(writer, respuestaReal)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
