@@ -168,7 +168,6 @@ Partial Public Class Factura
                             lpgxRespuesta.importeiva = xLiq.liquidaciones(0).autorizacion.importeIva
                         End If
 
-                    End If
                     If xLiq.liquidaciones(0).autorizacion.operacionConIvaSpecified Then
                         lpgxRespuesta.operacionConIva = xLiq.liquidaciones(0).autorizacion.operacionConIva
                     End If
@@ -178,6 +177,7 @@ Partial Public Class Factura
                     End If
                     If xLiq.liquidaciones(0).autorizacion.subtotalSpecified Then
                         lpgxRespuesta.subtotal = xLiq.liquidaciones(0).autorizacion.subtotal
+                    End If
                     End If
 
 
@@ -323,7 +323,6 @@ Partial Public Class Factura
                                 lpgxRespuesta.importeiva = xLiq.liquidaciones(0).autorizacion.importeIva
                             End If
 
-                        End If
                         If xLiq.liquidaciones(0).autorizacion.operacionConIvaSpecified Then
                             lpgxRespuesta.operacionConIva = xLiq.liquidaciones(0).autorizacion.operacionConIva
                         End If
@@ -333,6 +332,7 @@ Partial Public Class Factura
                         End If
                         If xLiq.liquidaciones(0).autorizacion.subtotalSpecified Then
                             lpgxRespuesta.subtotal = xLiq.liquidaciones(0).autorizacion.subtotal
+                        End If
                         End If
 
 
@@ -510,7 +510,9 @@ Partial Public Class Factura
                             lpgxRespuesta.coe = xAjuste.ajusteUnificado.coe
                         End If
                         lpgxRespuesta.numeroContrato = xAjuste.ajusteUnificado.nroContrato
+                        If Not xAjuste.ajusteUnificado.totalesUnificados Is Nothing Then
                         lpgxRespuesta.subtotal = xAjuste.ajusteUnificado.totalesUnificados.subTotalGeneral
+                        End If
 
                         ' The net amount is the debit total minus the credit total.
                         ' Convert.ToBoolean on a number is True only when it is nonzero, so a zero
@@ -534,10 +536,10 @@ Partial Public Class Factura
 
                         End If
 
-                        ' pagoSCondicion is set on the stored adjustment, falling back to 0 when
-                        ' the response has no totals.
+                        ' pagoSCondicion is set on the stored adjustment. A response without
+                        ' totals leaves the subtotal at 0.
                         If xAjuste.ajusteUnificado.totalesUnificados Is Nothing Then
-                            lpgRespuestaAjuste.totalesUnificados.pagoSCondicion = 0
+                            lpgxRespuesta.subtotal = 0
                         Else
 
                             lpgRespuestaAjuste.totalesUnificados.pagoSCondicion = xAjuste.ajusteUnificado.totalesUnificados.pagoSCondicion
@@ -661,8 +663,10 @@ Partial Public Class Factura
                             lpgxRespuesta.coe = xAjuste.ajusteUnificado.coe
                         End If
                         lpgxRespuesta.numeroContrato = xAjuste.ajusteUnificado.nroContrato
+                        If Not xAjuste.ajusteUnificado.totalesUnificados Is Nothing Then
                         lpgxRespuesta.subtotal = xAjuste.ajusteUnificado.totalesUnificados.subTotalGeneral
                         lpgxRespuesta.subtotal = xAjuste.ajusteUnificado.totalesUnificados.subTotalGeneral
+                        End If
                         lpgxRespuesta.totalNetoAPagar = 0
                         If xAjuste.ajusteUnificado.ajusteDebito Is Nothing Then
                         Else
@@ -682,7 +686,7 @@ Partial Public Class Factura
                         End If
 
                         If xAjuste.ajusteUnificado.totalesUnificados Is Nothing Then
-                            lpgRespuestaAjusteReal.totalesUnificados.pagoSCondicion = 0
+                            lpgxRespuesta.subtotal = 0
                         Else
 
                             lpgRespuestaAjusteReal.totalesUnificados.pagoSCondicion = xAjuste.ajusteUnificado.totalesUnificados.pagoSCondicion

@@ -430,9 +430,9 @@ Partial Public Class Factura
                         lpgxRespuesta.numeroContrato = ajusteret.ajusteContrato.nroContrato
                         lpgxRespuesta.codTipoOperacion = ajusteret.ajusteContrato.codTipoOperacion
                         lpgxRespuesta.estado = ajusteret.ajusteContrato.estado
-                        ' If totalesUnificados is Nothing, this throws and the method ends with
-                        ' error 7, with lpgRespuestaAjuste already set.
-                        lpgxRespuesta.subtotal = ajusteret.ajusteContrato.totalesUnificados.subTotalGeneral
+                        If ajusteret.ajusteContrato.totalesUnificados IsNot Nothing Then
+                            lpgxRespuesta.subtotal = ajusteret.ajusteContrato.totalesUnificados.subTotalGeneral
+                        End If
 
                     End If
 
@@ -804,8 +804,9 @@ Partial Public Class Factura
                         lpgxRespuesta.numeroContrato = ajusteret.ajusteContrato.nroContrato
                         lpgxRespuesta.codTipoOperacion = ajusteret.ajusteContrato.codTipoOperacion
                         lpgxRespuesta.estado = ajusteret.ajusteContrato.estado
-                        ' A missing totalesUnificados throws here and ends the call as error 7.
-                        lpgxRespuesta.subtotal = ajusteret.ajusteContrato.totalesUnificados.subTotalGeneral
+                        If ajusteret.ajusteContrato.totalesUnificados IsNot Nothing Then
+                            lpgxRespuesta.subtotal = ajusteret.ajusteContrato.totalesUnificados.subTotalGeneral
+                        End If
 
                     End If
 
