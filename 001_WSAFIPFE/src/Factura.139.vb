@@ -115,8 +115,10 @@ Partial Public Class Factura
                             End If
                             lpgxRespuesta.numeroContrato = lpgres.ajusteUnificado.nroContrato
 
-                            lpgxRespuesta.subtotal = lpgres.ajusteUnificado.totalesUnificados.subTotalGeneral
-                            lpgxRespuesta.subtotal = lpgres.ajusteUnificado.totalesUnificados.subTotalGeneral
+                            If lpgres.ajusteUnificado.totalesUnificados IsNot Nothing Then
+                                lpgxRespuesta.subtotal = lpgres.ajusteUnificado.totalesUnificados.subTotalGeneral
+                                lpgxRespuesta.subtotal = lpgres.ajusteUnificado.totalesUnificados.subTotalGeneral
+                            End If
 
                             ' The net amount is debit minus credit. For example, a debit of 1000
                             ' and a credit of 250 give 750. A credit alone of 250 gives -250.
@@ -134,7 +136,7 @@ Partial Public Class Factura
                                 End If
                             End If
                             If lpgres.ajusteUnificado.totalesUnificados Is Nothing Then
-                                lpgRespuestaAjuste.totalesUnificados.pagoSCondicion = 0
+                                lpgxRespuesta.subtotal = 0
                             Else
                                 lpgRespuestaAjuste.totalesUnificados.pagoSCondicion = lpgres.ajusteUnificado.totalesUnificados.pagoSCondicion
                             End If
@@ -243,8 +245,10 @@ Partial Public Class Factura
 
                             lpgxRespuesta.numeroContrato = lpgres.ajusteUnificado.nroContrato
 
-                            lpgxRespuesta.subtotal = lpgres.ajusteUnificado.totalesUnificados.subTotalGeneral
-                            lpgxRespuesta.subtotal = lpgres.ajusteUnificado.totalesUnificados.subTotalGeneral
+                            If lpgres.ajusteUnificado.totalesUnificados IsNot Nothing Then
+                                lpgxRespuesta.subtotal = lpgres.ajusteUnificado.totalesUnificados.subTotalGeneral
+                                lpgxRespuesta.subtotal = lpgres.ajusteUnificado.totalesUnificados.subTotalGeneral
+                            End If
 
                             lpgxRespuesta.totalNetoAPagar = 0
                             If Not lpgres.ajusteUnificado.ajusteDebito Is Nothing Then
@@ -258,7 +262,7 @@ Partial Public Class Factura
                                 End If
                             End If
                             If lpgres.ajusteUnificado.totalesUnificados Is Nothing Then
-                                lpgRespuestaAjusteReal.totalesUnificados.pagoSCondicion = 0
+                                lpgxRespuesta.subtotal = 0
                             Else
                                 lpgRespuestaAjusteReal.totalesUnificados.pagoSCondicion = lpgres.ajusteUnificado.totalesUnificados.pagoSCondicion
                             End If
@@ -406,8 +410,10 @@ Partial Public Class Factura
 
 
                             lpgxRespuesta.numeroContrato = lpgres.ajusteUnificado.nroContrato
-                            lpgxRespuesta.subtotal = lpgres.ajusteUnificado.totalesUnificados.subTotalGeneral
-                            lpgxRespuesta.subtotal = lpgres.ajusteUnificado.totalesUnificados.subTotalGeneral
+                            If lpgres.ajusteUnificado.totalesUnificados IsNot Nothing Then
+                                lpgxRespuesta.subtotal = lpgres.ajusteUnificado.totalesUnificados.subTotalGeneral
+                                lpgxRespuesta.subtotal = lpgres.ajusteUnificado.totalesUnificados.subTotalGeneral
+                            End If
 
                             ' Same debit minus credit rule as in the contract lookup. A zero
                             ' amount on either side is ignored.
@@ -423,7 +429,7 @@ Partial Public Class Factura
                                 End If
                             End If
                             If lpgres.ajusteUnificado.totalesUnificados Is Nothing Then
-                                lpgRespuestaAjuste.totalesUnificados.pagoSCondicion = 0
+                                lpgxRespuesta.subtotal = 0
                             Else
                                 lpgRespuestaAjuste.totalesUnificados.pagoSCondicion = lpgres.ajusteUnificado.totalesUnificados.pagoSCondicion
                             End If
@@ -549,8 +555,10 @@ Partial Public Class Factura
                             End If
                             lpgxRespuesta.numeroContrato = lpgres.ajusteUnificado.nroContrato
 
-                            lpgxRespuesta.subtotal = lpgres.ajusteUnificado.totalesUnificados.subTotalGeneral
-                            lpgxRespuesta.subtotal = lpgres.ajusteUnificado.totalesUnificados.subTotalGeneral
+                            If lpgres.ajusteUnificado.totalesUnificados IsNot Nothing Then
+                                lpgxRespuesta.subtotal = lpgres.ajusteUnificado.totalesUnificados.subTotalGeneral
+                                lpgxRespuesta.subtotal = lpgres.ajusteUnificado.totalesUnificados.subTotalGeneral
+                            End If
 
                             ' The net amount is debit minus credit, with zero amounts skipped. For
                             ' example, a debit of 0 and a credit of 300 give -300.
@@ -566,7 +574,7 @@ Partial Public Class Factura
                                 End If
                             End If
                             If lpgres.ajusteUnificado.totalesUnificados Is Nothing Then
-                                lpgRespuestaAjusteReal.totalesUnificados.pagoSCondicion = 0
+                                lpgxRespuesta.subtotal = 0
                             Else
                                 lpgRespuestaAjusteReal.totalesUnificados.pagoSCondicion = lpgres.ajusteUnificado.totalesUnificados.pagoSCondicion
                             End If
