@@ -143,9 +143,9 @@ Partial Public Class Factura
                     End If
 
 
-                    ' An absent or empty liquidaciones array throws here, and the result is
-                    ' reported as error 66.
-                    If Not xLiq.liquidaciones(0).autorizacion Is Nothing Then
+                    ' A reply without settlements, such as one that carries only errors, skips
+                    ' the blocks below.
+                    If Not xLiq.liquidaciones Is Nothing AndAlso Not xLiq.liquidaciones(0).autorizacion Is Nothing Then
 
                         lpgxRespuesta.codTipoAjuste = ""
                         lpgxRespuesta.codTipoOperacion = ""
@@ -181,7 +181,7 @@ Partial Public Class Factura
                     End If
 
 
-                    If Not xLiq.liquidaciones(0).liquidacion Is Nothing Then
+                    If Not xLiq.liquidaciones Is Nothing AndAlso Not xLiq.liquidaciones(0).liquidacion Is Nothing Then
 
                         lpgcodPuerto = xLiq.liquidaciones(0).liquidacion.codPuerto
                         lpgcuitComprador = xLiq.liquidaciones(0).liquidacion.cuitComprador.ToString
@@ -300,7 +300,7 @@ Partial Public Class Factura
                         End If
 
 
-                        If Not xLiq.liquidaciones(0).autorizacion Is Nothing Then
+                        If Not xLiq.liquidaciones Is Nothing AndAlso Not xLiq.liquidaciones(0).autorizacion Is Nothing Then
 
                             lpgxRespuesta.codTipoAjuste = ""
                             lpgxRespuesta.codTipoOperacion = ""
@@ -336,7 +336,7 @@ Partial Public Class Factura
                         End If
 
 
-                        If Not xLiq.liquidaciones(0).liquidacion Is Nothing Then
+                        If Not xLiq.liquidaciones Is Nothing AndAlso Not xLiq.liquidaciones(0).liquidacion Is Nothing Then
 
                             lpgcodPuerto = xLiq.liquidaciones(0).liquidacion.codPuerto
                             lpgcuitComprador = xLiq.liquidaciones(0).liquidacion.cuitComprador.ToString

@@ -352,12 +352,10 @@ Partial Public Class Factura
 
 
                     End If
-                    ' An adjustment sets lpgImputacion to 1 here too, but in production
-                    ' lpgTipoAjuste is set to an empty string instead of the response's
-                    ' tipoAjuste.
+                    ' An adjustment sets lpgImputacion to 1 and copies tipoAjuste here too.
                     If lsgConsRet.liquidaciones(0).ajuste IsNot Nothing Then
                         lpgImputacion = 1
-                        lpgTipoAjuste = ""
+                        lpgTipoAjuste = lsgConsRet.liquidaciones(0).ajuste.tipoAjuste
 
                     End If
                 Catch ex As Exception

@@ -165,7 +165,7 @@ Partial Public Class Factura
                         End If
 
                     End If
-                    If Not (itemLSG.liquidaciones(0).liquidacion Is Nothing) Then
+                    If Not (itemLSG.liquidaciones Is Nothing) AndAlso Not (itemLSG.liquidaciones(0).liquidacion Is Nothing) Then
                         ' The lpg* properties are not reset at the start of the call. Fields
                         ' guarded by a Specified flag, such as cuitCorredor and
                         ' nroIngBrutoCorredor, keep the value from an earlier query when this
@@ -190,7 +190,7 @@ Partial Public Class Factura
                         Me.lpgpesonetosincertificado = itemLSG.liquidaciones(0).liquidacion.pesoNetoEnTn
                         Me.lpgcampaniaPPal = itemLSG.liquidaciones(0).liquidacion.campania.ToString()
                     End If
-                    If itemLSG.liquidaciones(0).ajuste Is Nothing Then
+                    If itemLSG.liquidaciones Is Nothing OrElse itemLSG.liquidaciones(0).ajuste Is Nothing Then
 
                     Else
                         ' A reply with an adjustment sets lpgImputacion to 1 and clears the VAT
@@ -325,7 +325,7 @@ Salir:
                         End If
 
                     End If
-                    If Not (itemLSG.liquidaciones(0).liquidacion Is Nothing) Then
+                    If Not (itemLSG.liquidaciones Is Nothing) AndAlso Not (itemLSG.liquidaciones(0).liquidacion Is Nothing) Then
                         Me.lpgcuitComprador = itemLSG.liquidaciones(0).liquidacion.cuitComprador.ToString()
                         If (itemLSG.liquidaciones(0).liquidacion.cuitCorredorSpecified = True) Then
                             Me.lpgcuitCorredor = itemLSG.liquidaciones(0).liquidacion.cuitCorredor.ToString()
@@ -345,14 +345,14 @@ Salir:
                         Me.lpgpesonetosincertificado = itemLSG.liquidaciones(0).liquidacion.pesoNetoEnTn
                         Me.lpgcampaniaPPal = itemLSG.liquidaciones(0).liquidacion.campania.ToString()
                     End If
-                    If itemLSG.liquidaciones(0).ajuste Is Nothing Then
+                    If itemLSG.liquidaciones Is Nothing OrElse itemLSG.liquidaciones(0).ajuste Is Nothing Then
 
                     Else
                         Me.lpgImputacion = 1
                         Me.lpgconceptoImporteIva0 = 0
                         Me.lpgconceptoImporteIva105 = ""
                         Me.lpgconceptoImporteIva21 = ""
-                        Me.lpgTipoAjuste = ""
+                        Me.lpgTipoAjuste = itemLSG.liquidaciones(0).ajuste.tipoAjuste
                     End If
 
                     If lpgPDF = "" Or itemLSG.pdf Is Nothing Then

@@ -410,7 +410,7 @@ Partial Public Class Factura
                                 Me.lpgconceptoImporteIva21 = ""
                                 ' 06-09-2017 ---------------------------------------------------------------------
                                 ' TKT #6491 - Liquidacion primaria granos con ajuste primaria campaña
-                                Me.lpgTipoAjuste = "" 'no existe en datos en el ws real
+                                Me.lpgTipoAjuste = responseObject.liquidaciones(0).ajuste.tipoAjuste
                                 ' 06-09-2017 ---------------------------------------------------------------------
                             End If
 
