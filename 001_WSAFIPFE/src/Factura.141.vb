@@ -124,9 +124,9 @@ Partial Public Class Factura
                         lpgCargarErrores(lsgConsRet.erroresFormato, 1)
                     End If
 
-                    ' This assumes at least one settlement. A Nothing or empty liquidaciones array
-                    ' throws and is reported below as error 66.
-                    If lsgConsRet.liquidaciones(0).autorizacion IsNot Nothing Then
+                    ' A reply without settlements, such as one that carries only errors, skips
+                    ' the blocks below.
+                    If lsgConsRet.liquidaciones IsNot Nothing AndAlso lsgConsRet.liquidaciones(0).autorizacion IsNot Nothing Then
 
                         ' lpgxRespuesta was set to Nothing at the start, so writing its fields
                         ' here relies on lpgRespuesta being a value type.
@@ -162,7 +162,7 @@ Partial Public Class Factura
 
                     End If
 
-                    If lsgConsRet.liquidaciones(0).liquidacion IsNot Nothing Then
+                    If lsgConsRet.liquidaciones IsNot Nothing AndAlso lsgConsRet.liquidaciones(0).liquidacion IsNot Nothing Then
                         With lsgConsRet.liquidaciones(0).liquidacion
                             lpgcuitComprador = .cuitComprador.ToString
                             ' The corredor CUIT and gross-income number are copied only when
@@ -196,7 +196,7 @@ Partial Public Class Factura
                     End If
 
                     ' Any adjustment block sets lpgImputacion to 1 and copies tipoAjuste.
-                    If lsgConsRet.liquidaciones(0).ajuste IsNot Nothing Then
+                    If lsgConsRet.liquidaciones IsNot Nothing AndAlso lsgConsRet.liquidaciones(0).ajuste IsNot Nothing Then
                         lpgImputacion = 1
                         lpgTipoAjuste = lsgConsRet.liquidaciones(0).ajuste.tipoAjuste
 
@@ -293,7 +293,7 @@ Partial Public Class Factura
                     End If
 
 
-                    If lsgConsRet.liquidaciones(0).autorizacion IsNot Nothing Then
+                    If lsgConsRet.liquidaciones IsNot Nothing AndAlso lsgConsRet.liquidaciones(0).autorizacion IsNot Nothing Then
 
                         lpgxRespuesta.nroOrden = lsgConsRet.liquidaciones(0).autorizacion.nroOrden
                         lpgxRespuesta.ptoemision = lsgConsRet.liquidaciones(0).autorizacion.ptoEmision.ToString
@@ -324,7 +324,7 @@ Partial Public Class Factura
 
 
                     End If
-                    If lsgConsRet.liquidaciones(0).liquidacion IsNot Nothing Then
+                    If lsgConsRet.liquidaciones IsNot Nothing AndAlso lsgConsRet.liquidaciones(0).liquidacion IsNot Nothing Then
                         With lsgConsRet.liquidaciones(0).liquidacion
                             lpgcuitComprador = .cuitComprador.ToString
                             If .cuitCorredorSpecified Then
@@ -353,7 +353,7 @@ Partial Public Class Factura
 
                     End If
                     ' An adjustment sets lpgImputacion to 1 and copies tipoAjuste here too.
-                    If lsgConsRet.liquidaciones(0).ajuste IsNot Nothing Then
+                    If lsgConsRet.liquidaciones IsNot Nothing AndAlso lsgConsRet.liquidaciones(0).ajuste IsNot Nothing Then
                         lpgImputacion = 1
                         lpgTipoAjuste = lsgConsRet.liquidaciones(0).ajuste.tipoAjuste
 

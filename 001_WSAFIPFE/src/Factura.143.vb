@@ -176,7 +176,7 @@ Partial Public Class Factura
 
                         ' Every field read here is the first settlement only; any further
                         ' settlements in the list are ignored.
-                        If responseObject.liquidaciones(0).liquidacion Is Nothing Then
+                        If responseObject.liquidaciones Is Nothing OrElse responseObject.liquidaciones(0).liquidacion Is Nothing Then
                         Else
                             ' CUIT and gross income numbers are stored as text through ToString,
                             ' so their format is the default numeric string with no separators.
@@ -223,7 +223,7 @@ Partial Public Class Factura
                         ' Acciones valor 1
                         ' 08-01-2017
                         ' Si tiene ajuste
-                        If responseObject.liquidaciones(0).ajuste Is Nothing Then
+                        If responseObject.liquidaciones Is Nothing OrElse responseObject.liquidaciones(0).ajuste Is Nothing Then
                         Else
                             ' With an adjustment present, imputation is set to 1 and the three VAT
                             ' concept fields are cleared, so values left from an earlier
@@ -364,7 +364,7 @@ Partial Public Class Factura
                                 End If
                             End If
 
-                            If responseObject.liquidaciones(0).liquidacion Is Nothing Then
+                            If responseObject.liquidaciones Is Nothing OrElse responseObject.liquidaciones(0).liquidacion Is Nothing Then
                             Else
                                 Me.lpgcuitComprador = responseObject.liquidaciones(0).liquidacion.cuitComprador.ToString()
                                 If responseObject.liquidaciones(0).liquidacion.cuitCorredorSpecified Then
@@ -402,7 +402,7 @@ Partial Public Class Factura
                             ' Acciones valor 1
                             ' 06-09-2017
                             ' Si tiene ajuste
-                            If responseObject.liquidaciones(0).ajuste Is Nothing Then
+                            If responseObject.liquidaciones Is Nothing OrElse responseObject.liquidaciones(0).ajuste Is Nothing Then
                             Else
                                 Me.lpgImputacion = 1
                                 Me.lpgconceptoImporteIva0 = 0
@@ -510,7 +510,7 @@ Partial Public Class Factura
                     responseObject = responseService.cgConsultarXNroOrden(authRequest, CType(cptoEmision, Long), CType(cNumeroOrden, Long))
 
                     ' Aqui grabo el PDF en el archivo que corresponda
-                    If lpgPDF = "" Or responseObject.pdf Is Nothing Then
+                    If lpgPDF = "" OrElse responseObject Is Nothing OrElse responseObject.pdf Is Nothing Then
                     Else
                         System.IO.File.WriteAllBytes(lpgPDF, responseObject.pdf)
                     End If

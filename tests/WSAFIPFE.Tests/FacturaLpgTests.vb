@@ -195,6 +195,20 @@ Public Class FacturaLpgTests
     End Sub
 
     <Fact>
+    Public Sub lpgliquidacionXCOEConsultar_Version1_COEDesconocido_DevuelveElError()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+        fe.lpgVersion = 1
+        Try
+            Assert.True(fe.lpgliquidacionXCOEConsultar("999999999999"), fe.UltimoMensajeError)
+        Finally
+            fe.lpgVersion = 0
+        End Try
+        Assert.Equal(1, fe.lpgErrorItemCantidad)
+        fe.IndiceItem = 0
+        Assert.Equal("1300", fe.lpgErrorCodigo)
+    End Sub
+
+    <Fact>
     Public Sub lpgliquidacionXNroOrdenConsultar_Version1_NumeroDesconocido_DevuelveElError()
         Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
         fe.lpgVersion = 1
