@@ -20,9 +20,8 @@ Partial Public Class Factura
     ''' </summary>
     Public Function cpeConfirmacionDefinitiva() As Boolean
         ' Versions 1 and 21 go to the rail confirmations, and 20 and 220 to the CPE2 services.
-        ' Versions 221 and 240 return False before the error fields are reset, so the previous
-        ' code and message remain and the text goes to strUltimaRespuestaXML. Any other version
-        ' falls through to the body below.
+        ' Versions 221 and 240 return False with error code 0 and the notice in
+        ' strUltimoMensajeError. Any other version falls through to the body below.
         Select Case cpeVersion
             Case 1
                 Return cpeConfirmarArriboDefinitivoFerroviario()
@@ -33,10 +32,12 @@ Partial Public Class Factura
             Case 220
                 Return cpe2ConfirmacionDefinitivaDG()
             Case 221
-                strUltimaRespuestaXML = "no soprtado en este versión del instalador"
+                iUltimoNumeroError = 0
+                strUltimoMensajeError = "no soprtado en este versión del instalador"
                 Return False
             Case 240
-                strUltimaRespuestaXML = "no soprtado en este versión del instalador"
+                iUltimoNumeroError = 0
+                strUltimoMensajeError = "no soprtado en este versión del instalador"
                 Return False
         End Select
 
@@ -96,8 +97,8 @@ Partial Public Class Factura
                     ' The traffic capture brackets the call: False before it and True after, with
                     ' the upper-cased service and method names.
                     capturarTrafico("", "WSAFIPFEC.CPEtest.CpeService".ToUpper, "confirmacionDefinitivaCPEAutomotor".ToUpper, False)
-                    ' The flag is raised only around the call. If the call throws, the reset after
-                    ' it is skipped and intervenido stays True.
+                    ' The flag is raised only around the call. If the call throws, the Catch
+                    ' below lowers intervenido again.
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = True
                     ' A TimeOut of 0 keeps the proxy's default timeout, which is 100000 ms for a
                     ' SOAP client. Any other value is passed in milliseconds.
@@ -122,6 +123,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     ' Code 66 covers any exception from the call or from loading its errors,
                     ' including SOAP faults.
+                    If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
                     resultado = False
@@ -195,6 +197,7 @@ salir:
                         cpeRealCargarErrores(xcpeRealCartaPorteRespuesta.errores, 0)
                     End If
                 Catch ex As Exception
+                    If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
                     resultado = False
@@ -282,6 +285,7 @@ salir2:
                         cpe2CargarErrores(xcpe2CartaPorteRespuesta.errores, 0)
                     End If
                 Catch ex As Exception
+                    If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
                     resultado = False
@@ -359,6 +363,7 @@ salir:
                         cpe2RealCargarErrores(xcpe2RealCartaPorteRespuesta.errores, 0)
                     End If
                 Catch ex As Exception
+                    If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
                     resultado = False
@@ -430,7 +435,7 @@ salir2:
                     If Me.TimeOut <> 0 Then wsC.Timeout = Me.TimeOut
                     xcpe2CartaPorteRespuesta = wsC.confirmacionDefinitivaCPEAutomotorDG(t, xcpe2ConfirmacionAutomotorDGSolicitud)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
-                    capturarTrafico("", "WSAFIPFEC.CPE2test.CpeService".ToUpper, "confirmacionDefinitivaCPEAutomotor".ToUpper, True)
+                    capturarTrafico("", "WSAFIPFEC.CPE2test.CpeService".ToUpper, "confirmacionDefinitivaCPEAutomotorDG".ToUpper, True)
                     If xcpe2CartaPorteRespuesta Is Nothing Then
                         resultado = False
                         GoTo salir
@@ -441,6 +446,7 @@ salir2:
                         cpe2CargarErrores(xcpe2CartaPorteRespuesta.errores, 0)
                     End If
                 Catch ex As Exception
+                    If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
                     resultado = False
@@ -516,6 +522,7 @@ salir:
                         cpe2RealCargarErrores(xcpe2RealCartaPorteRespuesta.errores, 0)
                     End If
                 Catch ex As Exception
+                    If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
                     resultado = False

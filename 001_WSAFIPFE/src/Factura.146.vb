@@ -446,8 +446,8 @@ Partial Public Class Factura
     ''' <summary>
     ''' Arrival confirmation entry point. cpeVersion 20 and 21 go to the newer service. 220 and 221
     ''' are refused as not belonging to this service, and 240 is refused as unsupported. In those
-    ''' refused cases the method returns False with a message, without touching iUltimoNumeroError
-    ''' or the error list. Any other version, including 0, falls through to the older service below.
+    ''' refused cases the method returns False with a message and error number 0, without touching
+    ''' the error list. Any other version, including 0, falls through to the older service below.
     ''' </summary>
     Public Function cpeConfirmarArribo() As Boolean
         Select Case cpeVersion
@@ -456,9 +456,11 @@ Partial Public Class Factura
             Case 21
                 Return cpe2ConfirmarArribo()
             Case 220, 221
+                iUltimoNumeroError = 0
                 strUltimoMensajeError = "No corresponde a servicio WSCPE DG"
                 Return False
             Case 240
+                iUltimoNumeroError = 0
                 strUltimoMensajeError = "No soportado en esta versión del instalador"
                 Return False
         End Select

@@ -234,8 +234,8 @@ Partial Public Class Factura
                 cpeDescargadoDestino = cpeDescargadoDestinoEmision()
                 Exit Function
             Case 221, 240
-                ' The function value is still False here, so this returns False. The error number
-                ' is not reset and may still hold a value from an earlier call.
+                ' The function value is still False here, so this returns False.
+                iUltimoNumeroError = 0
                 strUltimoMensajeError = "No soportado en esta versión del instalador"
                 Exit Function
         End Select

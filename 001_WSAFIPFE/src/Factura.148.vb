@@ -174,8 +174,8 @@ Partial Public Class Factura
         Return facOk
     End Function
     ''' <summary>
-    ''' Dispatches on cpeVersion. Versions 1, 21, 20 and 220 go to their own methods. Versions 221
-    ''' and 2240 fail with a message but leave iUltimoNumeroError as it was. Any other value falls
+    ''' Dispatches on cpeVersion. Versions 1, 21, 20 and 220 go to their own methods. Version 221
+    ''' fails with a message and error number 0, 2240 with a message only. Any other value falls
     ''' through to the request below, which uses the CPE and CPETest clients.
     ''' </summary>
     Public Function cpeDesvio() As Boolean
@@ -189,6 +189,7 @@ Partial Public Class Factura
             Case 220
                 Return cpe2desvioCPEAutomotorDG()
             Case 221
+                iUltimoNumeroError = 0
                 strUltimoMensajeError = "No soportado en esta versión del instalador"
                 Return False
             Case 2240

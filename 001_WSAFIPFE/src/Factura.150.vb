@@ -44,9 +44,9 @@ Partial Public Class Factura
             Case 220
                 Return cpe2RegresarAOrigenDG() 'automotor DG
 
-            ' For these versions only the message is set and nothing is sent. The error number is
-            ' not touched, so it keeps whatever value it had before.
+            ' For these versions nothing is sent: the error number is 0 and the message says why.
             Case 221, 240
+                iUltimoNumeroError = 0
                 strUltimoMensajeError = "No soportado en esta versión del instalador"
                 Return False
 

@@ -23,6 +23,7 @@ Partial Public Class Factura
             Case 220
                 Return Me.cpe2NuevoDestinoDG()
             Case 21, 221, 240
+                iUltimoNumeroError = 0
                 strUltimoMensajeError = "No soportado en esta versión del instalador"
                 Return False
         End Select

@@ -223,17 +223,19 @@ Partial Public Class Factura
 
     Public Function cpeRechazar() As Boolean
         ' Versions 20 and 21 go to cpe2Rechazar and 220 goes to cpe2RechazarEmisionDG. Versions
-        ' 221 and 240 return False with only the message set. Every other version, such as 0 or 1,
-        ' continues to the older service below.
+        ' 221 and 240 return False with error number 0 and the message set. Every other version,
+        ' such as 0 or 1, continues to the older service below.
         Select Case cpeVersion
             Case 20, 21
                 Return cpe2Rechazar()
             Case 220
                 Return cpe2RechazarEmisionDG()
             Case 221
+                iUltimoNumeroError = 0
                 strUltimoMensajeError = "No soportado en este versión del insalador"
                 Return False
             Case 240
+                iUltimoNumeroError = 0
                 strUltimoMensajeError = "No soportado en este versión del insalador"
                 Return False
         End Select

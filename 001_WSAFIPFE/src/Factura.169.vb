@@ -41,6 +41,7 @@ Partial Public Class Factura
             Case 220
                 Return cpe2ConsultarDGPorCTG(cCuitSolicitante, cCTG)
             Case 221
+                iUltimoNumeroError = 0
                 strUltimoMensajeError = "No soportado en esta versión del instalador"
                 Return False
         End Select

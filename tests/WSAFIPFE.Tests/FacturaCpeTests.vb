@@ -200,6 +200,15 @@ Public Class FacturaCpeTests
     End Sub
 
     <Fact>
+    Public Sub cpeConfirmacionDefinitiva_Version221_DiceQueNoEstaSoportada()
+        Assert.False(fe.CPECargarPropiedad("cpeAutorizar", "cabecera.noExiste", "1", 0))
+        fe.cpeVersion = 221
+        Assert.False(fe.cpeConfirmacionDefinitiva())
+        Assert.Equal(0, fe.UltimoNumeroError)
+        Assert.StartsWith("no soprtado", fe.UltimoMensajeError)
+    End Sub
+
+    <Fact>
     Public Sub CPECargarPropiedad_CampoInexistente_DaError199()
         Assert.False(fe.CPECargarPropiedad("cpeAutorizar", "cabecera.noExiste", "1", 0))
         Assert.Equal(199, fe.UltimoNumeroError)
