@@ -124,6 +124,10 @@ Partial Public Class Factura
                     ' Error 66 covers any exception in this block, from the URL and proxy setup
                     ' through to the call itself. The response field then stays Nothing, because
                     ' of the reset at the start.
+                    If ArchivoSOAPEnviado = "" Then
+                    Else
+                        GetRawResponseSoapExtension.intervenido = False
+                    End If
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
                     blnOk = False
@@ -209,6 +213,10 @@ Partial Public Class Factura
                     End If
 
                 Catch ex As Exception
+                    If ArchivoSOAPEnviado = "" Then
+                    Else
+                        GetRawResponseSoapExtension.intervenido = False
+                    End If
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
                     blnOk = False
@@ -318,6 +326,10 @@ Partial Public Class Factura
                     End If
 
                 Catch ex As Exception
+                    If ArchivoSOAPEnviado = "" Then
+                    Else
+                        GetRawResponseSoapExtension.intervenido = False
+                    End If
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
                     blnOk = False
@@ -417,6 +429,10 @@ Partial Public Class Factura
                     End If
 
                 Catch ex As Exception
+                    If ArchivoSOAPEnviado = "" Then
+                    Else
+                        GetRawResponseSoapExtension.intervenido = False
+                    End If
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
                     blnOk = False

@@ -188,6 +188,9 @@ Partial Public Class Factura
                     cpe2NuevoDestinoDG = False
 
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 ' The parsed response is written only when one exists. On the exception paths the
                 ' raw reply has already been written to the same file.
@@ -357,6 +360,9 @@ Partial Public Class Factura
                     cpe2NuevoDestinoDG = False
 
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 If ArchivoXMLRecibido = "" Then
                 ElseIf xcpe2RealCartaPorteRespuesta Is Nothing Then
@@ -541,6 +547,9 @@ Partial Public Class Factura
                     cpeNuevoDestinoEmision = False
 
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 ' The parsed response is written only when one exists. On the exception paths the
                 ' raw reply has already been written to the same file.
@@ -706,6 +715,9 @@ Partial Public Class Factura
                     cpeNuevoDestinoEmision = False
 
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 If ArchivoXMLRecibido = "" Then
                 ElseIf xcpe2RealCartaPorteRespuesta Is Nothing Then

@@ -138,6 +138,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     resultado = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 ' This is outside the call's Try, so the response file is written even after a
                 ' failed call. In that case the response field is still Nothing.
@@ -242,6 +245,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     resultado = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
 
                 If ArchivoXMLRecibido <> "" Then
@@ -374,6 +380,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     resultado = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 ' The response file is written even after a failure. The field is then Nothing.
                 If ArchivoXMLRecibido <> "" Then
@@ -477,6 +486,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     resultado = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 If ArchivoXMLRecibido <> "" Then
                     Try

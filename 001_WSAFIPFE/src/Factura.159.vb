@@ -194,6 +194,9 @@ Partial Public Class Factura
                             Me.iUltimoNumeroError = 66
                             intervino = False
                         End Try
+                        If ArchivoSOAPEnviado <> "" Then
+                            GetRawResponseSoapExtension.intervenido = False
+                        End If
 ' Reached both after a normal return and through the jump above. The response object is written to
 ' ArchivoXMLRecibido only when one exists, so on 95 and 97 the raw reply already saved there stays
 ' in place.
@@ -333,6 +336,9 @@ intervenidoConError:
                             Me.iUltimoNumeroError = 66
                             intervino = False
                         End Try
+                        If ArchivoSOAPEnviado <> "" Then
+                            GetRawResponseSoapExtension.intervenido = False
+                        End If
 intervenidoConErrorR:
 
                         If Not Me.ArchivoXMLRecibido = "" Then
@@ -494,6 +500,9 @@ intervenidoConErrorR:
                     Me.iUltimoNumeroError = 66
                     intervino = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 intervenidoConError:
 
                 If Not Me.ArchivoXMLRecibido = "" Then
@@ -639,6 +648,9 @@ intervenidoConError:
                     Me.iUltimoNumeroError = 66
                     intervino = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 intervenidoConErrorR:
 
                 If Not Me.ArchivoXMLRecibido = "" Then

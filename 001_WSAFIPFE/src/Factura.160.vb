@@ -151,6 +151,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     blnRta = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 krn:
                 ' After a usable response, ArchivoXMLRecibido is overwritten with the response
                 ' object serialized again, not the raw SOAP text. The fault handlers above write
@@ -266,6 +269,9 @@ krn:
                     iUltimoNumeroError = 66
                     blnRta = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 ' Labels are scoped to the whole method in Visual Basic, so the production branch needs its own
 ' name (krn1) instead of reusing krn.
 krn1:
@@ -393,6 +399,9 @@ krn1:
                     iUltimoNumeroError = 66
                     blnRta = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 krn:
                 ' On success, the saved file is the response re-serialized, not the raw SOAP text.
                 If ArchivoXMLRecibido = "" Or xcpeCartaPorteRespuesta Is Nothing Then
@@ -495,6 +504,9 @@ krn:
                     iUltimoNumeroError = 66
                     blnRta = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 ' This label has its own name because krn is already used in this method.
 krn1:
                 If ArchivoXMLRecibido = "" Or xcpeRealCartaPorteRespuesta Is Nothing Then

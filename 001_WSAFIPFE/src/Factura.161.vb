@@ -166,6 +166,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     cpeEditarConfirmada = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
 
                 ' Runs only when a response was deserialized, so the raw text written in the catch
@@ -283,6 +286,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     cpeEditarConfirmada = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
 
                 If ArchivoXMLRecibido <> "" And xcpeRealCartaPorteRespuesta Is Nothing = False Then
@@ -412,6 +418,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     cpe2EditarConfirmada = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
 
                 If ArchivoXMLRecibido <> "" And xcpe2CartaPorteRespuesta Is Nothing = False Then
@@ -531,6 +540,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     cpe2EditarConfirmada = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
 
                 If ArchivoXMLRecibido <> "" And xcpe2RealCartaPorteRespuesta Is Nothing = False Then

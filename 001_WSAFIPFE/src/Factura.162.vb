@@ -181,6 +181,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     cpeEditarConfirmadaF = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
             End If
         Else
             'ejecutar web services de prueba
@@ -288,6 +291,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     cpeEditarConfirmadaF = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
             End If
         End If
 sinError:
@@ -470,6 +476,9 @@ sinError:
                     iUltimoNumeroError = 66
                     cpeAutorizar = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
             End If
         Else
             'ejecutar web services de prueba
@@ -577,6 +586,9 @@ sinError:
                     iUltimoNumeroError = 66
                     cpeAutorizar = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
             End If
         End If
 sinError:

@@ -148,6 +148,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     bandError = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 ' Overwrites ArchivoXMLRecibido with the deserialized response. It only runs when
                 ' a response object came back, so it never clobbers the raw text written by the
@@ -260,6 +263,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     bandError = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 If ArchivoXMLRecibido <> "" And Me.xcpe2RealDetalleAutomotorRespuesta IsNot Nothing Then
                     Try
@@ -388,6 +394,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     bandError = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 If ArchivoXMLRecibido <> "" And Me.xcpe2CartaPorteRespuesta IsNot Nothing Then
                     Try
@@ -492,6 +501,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     bandError = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 If ArchivoXMLRecibido <> "" And Me.xcpe2RealCartaPorteRespuesta IsNot Nothing Then
                     Try

@@ -198,6 +198,9 @@ Partial Public Class Factura
                             iUltimoNumeroError = 66
                             blnOK = False
                         End Try
+                        If ArchivoSOAPEnviado <> "" Then
+                            GetRawResponseSoapExtension.intervenido = False
+                        End If
 ' Reached by the jump from the empty-reply check; every handler above also falls through to here.
 fin:
                     End If
@@ -352,6 +355,9 @@ fin:
                             iUltimoNumeroError = 66
                             blnOK = False
                         End Try
+                        If ArchivoSOAPEnviado <> "" Then
+                            GetRawResponseSoapExtension.intervenido = False
+                        End If
 
 finReal:
                     End If
@@ -493,6 +499,9 @@ finReal:
                     iUltimoNumeroError = 66
                     blnOK = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
 fin:
             End If
@@ -647,6 +656,9 @@ fin:
                     iUltimoNumeroError = 66
                     blnOK = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
 finReal:
             End If

@@ -95,6 +95,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     aux = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
                 ' Only written when this call produced a reply. Because the response field was
                 ' cleared at the start, this never overwrites the raw XML saved by a catch block.
                 If Not (ArchivoXMLRecibido = "" Or xcpe2DetalleEmisionDestinoDGRespuesta Is Nothing) Then
@@ -189,6 +192,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     aux = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
                 If Not (ArchivoXMLRecibido = "" Or xcpe2RealDetalleEmisionDestinoDGRespuesta Is Nothing) Then
                     Try
                         Dim sr_ser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2.DetalleEmisionDestinoDGRespuesta))
@@ -299,6 +305,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     aux = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
                 If Not (ArchivoXMLRecibido = "" Or xcpeDetalleFerroviarioRespuesta Is Nothing) Then
                     Try
                         Dim sr_ser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPETest.DetalleFerroviariaRespuesta))
@@ -383,6 +392,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     aux = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
                 If Not (ArchivoXMLRecibido = "" Or xcpeRealDetalleFerroviarioRespuesta Is Nothing) Then
                     Try
                         Dim sr_ser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE.DetalleFerroviariaRespuesta))

@@ -155,6 +155,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     bOk = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 'guardo el XML de respuesta
                 If Not (ArchivoXMLRecibido = "") And Not (Me.xcpe2DetalleFerroviarioRespuesta Is Nothing) Then
@@ -275,6 +278,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     bOk = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
                 'guardo el XML de respuesta
                 If Not (ArchivoXMLRecibido = "") And Not (Me.xcpe2RealDetalleFerroviarioRespuesta Is Nothing) Then
                     Try
@@ -414,6 +420,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     bOk = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 'guardo el XML de respuesta
                 If Not (ArchivoXMLRecibido = "") And Not (Me.xcpe2DetalleFerroviarioRespuesta Is Nothing) Then
@@ -531,6 +540,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     bOk = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
                 'guardo el XML de respuesta
                 If Not (ArchivoXMLRecibido = "") And Not (Me.xcpe2RealDetalleFerroviarioRespuesta Is Nothing) Then
                     Try

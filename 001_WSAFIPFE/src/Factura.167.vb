@@ -154,6 +154,9 @@ Partial Public Class Factura
                             iUltimoNumeroError = 66
                             bOk = False
                         End Try
+                        If ArchivoSOAPEnviado <> "" Then
+                            GetRawResponseSoapExtension.intervenido = False
+                        End If
 
                         ' Overwrites the same file with the deserialized reply. It runs only when
                         ' a reply object exists, so after a caught fault the raw XML written above
@@ -258,6 +261,9 @@ Partial Public Class Factura
                             iUltimoNumeroError = 66
                             bOk = False
                         End Try
+                        If ArchivoSOAPEnviado <> "" Then
+                            GetRawResponseSoapExtension.intervenido = False
+                        End If
 
                         ' Overwrites the file only when a reply object exists, so after a caught
                         ' fault the raw XML written above is kept.
@@ -383,6 +389,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     bOk = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 ' Overwrites the raw XML file with the deserialized reply only when a reply object
                 ' exists.
@@ -486,6 +495,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     bOk = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 ' Overwrites the raw XML file only when a reply object exists.
                 If ArchivoXMLRecibido <> "" And Not respuesta Is Nothing Then

@@ -173,6 +173,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     blnOperacionOK = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 ' `And` evaluates both sides. That is harmless here, because neither side has side
                 ' effects.
@@ -299,6 +302,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     blnOperacionOK = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 If Not (ArchivoXMLRecibido = "") And Not (xcpeRealConsultarPlantasRespuesta Is Nothing) Then
                     Try
@@ -429,6 +435,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     blnOperacionOK = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 ' The response file is written only when a response object exists, so a failed
                 ' call leaves any earlier file at that path untouched.
@@ -526,6 +535,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     blnOperacionOK = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 ' The same rule applies as in test mode: nothing is saved without a response
                 ' object.

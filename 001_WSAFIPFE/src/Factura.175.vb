@@ -165,6 +165,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     bRet = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 ' On success the received file holds the re-serialized response object, not the
                 ' raw SOAP text. On the failure paths the response is Nothing, so the raw text
@@ -294,6 +297,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     bRet = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 ' On success this saves the re-serialized production response. On the failure
                 ' paths the raw text saved in the catch block is kept.
@@ -437,6 +443,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     bRet = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 ' Only a deserialized response is re-serialized here. The failure paths keep the
                 ' raw text already written.
@@ -563,6 +572,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     bRet = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 If ArchivoXMLRecibido <> "" And xcpe2RealConsultarPlantasDGRespuesta IsNot Nothing Then
                     Try

@@ -257,6 +257,9 @@ SalirRCodD:
                     iUltimoNumeroError = 66
                     lclBandera = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 SalirCodD:
                 If Me.ArchivoXMLRecibido <> "" Then
                     Try
