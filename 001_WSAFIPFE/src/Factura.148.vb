@@ -129,6 +129,8 @@ Partial Public Class Factura
                     Dim xCpeService As New WSAFIPFEC.CPE2.CpeService()
                     xCpeService.Url = cpe2DireccionServicioURL
                     If ProxyUserName = "" Then ' proxy
+                    Else
+                        xCpeService.Proxy = proxydatos()
                     End If
                     ' Grabar el archivo con los datos enviados
                     If ArchivoXMLEnviado <> "" Then
@@ -142,6 +144,7 @@ Partial Public Class Factura
                         End Try
                     End If
                     If TimeOut <> 0 Then
+                        xCpeService.Timeout = TimeOut
                     End If
                     xcpe2RealCartaPorteRespuesta = xCpeService.descargadoDestinoCPEEmisionDestinoDG(xAuth, xcpe2RealdescargadoDestinoCPEEmisionDestinoDGSolicitud)
                     ' Verify the Result from the service.
