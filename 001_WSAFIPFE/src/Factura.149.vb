@@ -368,6 +368,9 @@ fin2:           'verifico si debo guardar las salidas XML
                     End If
 
                 Catch ex As Exception
+                    If (Me.ArchivoSOAPEnviado <> "") Then
+                        GetRawResponseSoapExtension.intervenido = False
+                    End If
                     strUltimoMensajeError = ex.Message
                     ' 66 marks a failure while setting up or performing the call. Credential
                     ' failures use 55 instead.
@@ -469,6 +472,9 @@ fin:            'verifico si debo guardar las salidas XML
                         End If
                     End If
                 Catch ex As Exception
+                    If (Me.ArchivoSOAPEnviado <> "") Then
+                        GetRawResponseSoapExtension.intervenido = False
+                    End If
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
                     ok = False
@@ -544,7 +550,7 @@ fin2:           'verifico si debo guardar las salidas XML
                 Try
 
                     Dim serviceCPE As WSAFIPFEC.CPE2TEST.CpeService = New WSAFIPFEC.CPE2TEST.CpeService
-                    serviceCPE.Url = cpeDireccionServicioTestURL
+                    serviceCPE.Url = cpe2DireccionServicioTestURL
 
                     'verifico si se usar proxy
                     If Me.ProxyUserName = "" Then
@@ -602,6 +608,9 @@ fin2:           'verifico si debo guardar las salidas XML
                     End If
 
                 Catch ex As Exception
+                    If (Me.ArchivoSOAPEnviado <> "") Then
+                        GetRawResponseSoapExtension.intervenido = False
+                    End If
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
                     ok = False
@@ -716,6 +725,9 @@ fin:            'verifico si debo guardar las salidas XML
                         End If
                     End If
                 Catch ex As Exception
+                    If (Me.ArchivoSOAPEnviado <> "") Then
+                        GetRawResponseSoapExtension.intervenido = False
+                    End If
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
                     ok = False
