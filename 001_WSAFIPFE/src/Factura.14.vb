@@ -128,6 +128,7 @@ Partial Public Class Factura
                 Else
                     strUltimoMensajeError = ticket.lastErrorMensaje
                     iUltimoNumeroError = ticket.lastErrorNumero
+                    RestaurarTicketAcceso = False
                 End If
             Catch excepcionWsaa As Exception
                 strUltimoMensajeError = excepcionWsaa.Message
@@ -180,6 +181,7 @@ Partial Public Class Factura
                 Else
                     strUltimoMensajeError = ticket.lastErrorMensaje
                     iUltimoNumeroError = ticket.lastErrorNumero
+                    bRestaurarTicketAcceso = False
                 End If
             Catch excepcionWsaa As Exception
                 strUltimoMensajeError = excepcionWsaa.Message
@@ -232,6 +234,7 @@ Partial Public Class Factura
                 Else
                     strUltimoMensajeError = ticket.lastErrorMensaje
                     iUltimoNumeroError = ticket.lastErrorNumero
+                    xRestaurarTicketAcceso = False
                 End If
             Catch excepcionWsaa As Exception
                 strUltimoMensajeError = excepcionWsaa.Message
@@ -283,6 +286,7 @@ Partial Public Class Factura
             Else
                 strUltimoMensajeError = ticket.lastErrorMensaje
                 iUltimoNumeroError = ticket.lastErrorNumero
+                p1RestaurarTicketAcceso = False
             End If
         Catch excepcionWsaa As Exception
             strUltimoMensajeError = excepcionWsaa.Message
@@ -322,6 +326,7 @@ Partial Public Class Factura
             Else
                 strUltimoMensajeError = ticket.lastErrorMensaje
                 iUltimoNumeroError = ticket.lastErrorNumero
+                sriRestaurarTicketAcceso = False
             End If
         Catch excepcionWsaa As Exception
             strUltimoMensajeError = excepcionWsaa.Message
@@ -361,6 +366,7 @@ Partial Public Class Factura
             Else
                 strUltimoMensajeError = ticket.lastErrorMensaje
                 iUltimoNumeroError = ticket.lastErrorNumero
+                cpeRestaurarTicketAcceso = False
             End If
         Catch excepcionWsaa As Exception
             strUltimoMensajeError = excepcionWsaa.Message
@@ -400,6 +406,7 @@ Partial Public Class Factura
             Else
                 strUltimoMensajeError = ticket.lastErrorMensaje
                 iUltimoNumeroError = ticket.lastErrorNumero
+                f1RestaurarTicketAcceso = False
             End If
         Catch excepcionWsaa As Exception
             strUltimoMensajeError = excepcionWsaa.Message
@@ -442,6 +449,7 @@ Partial Public Class Factura
                 Else
                     strUltimoMensajeError = ticket.lastErrorMensaje
                     iUltimoNumeroError = ticket.lastErrorNumero
+                    rpRestaurarTicketAcceso = False
                 End If
             Catch excepcionWsaa As Exception
                 strUltimoMensajeError = excepcionWsaa.Message
@@ -495,6 +503,7 @@ Partial Public Class Factura
                 Else
                     strUltimoMensajeError = ticket.lastErrorMensaje
                     iUltimoNumeroError = ticket.lastErrorNumero
+                    fxRestaurarTicketAcceso = False
                 End If
             Catch excepcionWsaa As Exception
                 strUltimoMensajeError = excepcionWsaa.Message
@@ -547,6 +556,7 @@ Partial Public Class Factura
                 Else
                     strUltimoMensajeError = ticket.lastErrorMensaje
                     iUltimoNumeroError = ticket.lastErrorNumero
+                    gRestaurarTicketAcceso = False
                 End If
             Catch excepcionWsaa As Exception
                 strUltimoMensajeError = excepcionWsaa.Message
@@ -599,6 +609,7 @@ Partial Public Class Factura
                 Else
                     strUltimoMensajeError = ticket.lastErrorMensaje
                     iUltimoNumeroError = ticket.lastErrorNumero
+                    g1RestaurarTicketAcceso = False
                 End If
             Catch excepcionWsaa As Exception
                 strUltimoMensajeError = excepcionWsaa.Message
@@ -663,6 +674,7 @@ Partial Public Class Factura
                 Else
                     strUltimoMensajeError = ticket.lastErrorMensaje
                     iUltimoNumeroError = ticket.lastErrorNumero
+                    lpgRestaurarTicketAcceso = False
                 End If
             Catch excepcionWsaa As Exception
                 strUltimoMensajeError = excepcionWsaa.Message
@@ -715,6 +727,7 @@ Partial Public Class Factura
                 Else
                     strUltimoMensajeError = ticket.lastErrorMensaje
                     iUltimoNumeroError = ticket.lastErrorNumero
+                    lumRestaurarTicketAcceso = False
                 End If
             Catch excepcionWsaa As Exception
                 strUltimoMensajeError = excepcionWsaa.Message
@@ -793,6 +806,7 @@ Partial Public Class Factura
                 Else
                     strUltimoMensajeError = ticket.lastErrorMensaje
                     iUltimoNumeroError = ticket.lastErrorNumero
+                    lspRestaurarTicketAcceso = False
                 End If
             Catch excepcionWsaa As Exception
                 strUltimoMensajeError = excepcionWsaa.Message

@@ -12,8 +12,8 @@ Partial Public Class Factura
 
     ''' <summary>
     ''' Restores the access ticket for the t service from XML text produced by tGuardarTicketAcceso.
-    ''' It returns False on a licence failure or on any parsing error, and records the outcome in
-    ''' btTicketValido.
+    ''' It returns False on a licence failure, on any parsing error or on an error stored in the
+    ''' ticket, and records the outcome in btTicketValido.
     ''' </summary>
     Public Function tRestaurarTicketAcceso(ByVal strTicket As String) As Boolean
         ' The last request and response XML are cleared first, so they never show data from before
@@ -71,6 +71,7 @@ Partial Public Class Factura
                     ' The error saved with the ticket is passed on through the last-error fields.
                     strUltimoMensajeError = Ticket.lastErrorMensaje
                     iUltimoNumeroError = Ticket.lastErrorNumero
+                    bRet = False
                 End If
 
             Catch e2 As Exception
@@ -169,6 +170,7 @@ Partial Public Class Factura
                 Else
                     strUltimoMensajeError = Ticket.lastErrorMensaje
                     iUltimoNumeroError = Ticket.lastErrorNumero
+                    bRet = False
                 End If
 
             Catch e2 As Exception
@@ -237,6 +239,7 @@ Partial Public Class Factura
                 Else
                     strUltimoMensajeError = Ticket.lastErrorMensaje
                     iUltimoNumeroError = Ticket.lastErrorNumero
+                    bRet = False
                 End If
 
             Catch e2 As Exception
@@ -293,6 +296,7 @@ Partial Public Class Factura
                 Else
                     strUltimoMensajeError = Ticket.lastErrorMensaje
                     iUltimoNumeroError = Ticket.lastErrorNumero
+                    bRet = False
                 End If
 
             Catch e2 As Exception
@@ -352,6 +356,7 @@ Partial Public Class Factura
                 Else
                     strUltimoMensajeError = Ticket.lastErrorMensaje
                     iUltimoNumeroError = Ticket.lastErrorNumero
+                    bRet = False
                 End If
 
             Catch e2 As Exception

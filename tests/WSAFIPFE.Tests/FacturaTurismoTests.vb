@@ -112,4 +112,14 @@ Public Class FacturaTurismoTests
         Assert.Contains(Tipo.ToString, codigos)
     End Sub
 
+    <Fact>
+    Public Sub tRestaurarTicketAcceso_TicketGuardadoConError_DevuelveFalso()
+        Dim otra As New Factura
+        otra.iniciar(Factura.modoFiscal.Test, Certificados.Cuit, "", "")
+        Dim guardado As String = otra.tGuardarTicketAcceso().Replace("<lastErrorNumero>0<", "<lastErrorNumero>3<")
+
+        Assert.False(otra.tRestaurarTicketAcceso(guardado))
+        Assert.Equal(3, otra.UltimoNumeroError)
+    End Sub
+
 End Class
