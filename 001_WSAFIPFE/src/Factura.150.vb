@@ -177,6 +177,7 @@ Partial Public Class Factura
                     ' text was captured, the SOAP fault parsed from it becomes the message;
                     ' otherwise the exception text is used.
                     iUltimoNumeroError = 95
+                    blnTemporal = False
                     If xcpeinnerCpeService.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ioex.Message
                     Else
@@ -196,6 +197,7 @@ Partial Public Class Factura
                 Catch iex As System.Web.Services.Protocols.SoapHeaderException 'error de validacion o parseo del XML
                     ' Error 97 always takes its message from the captured SOAP fault text.
                     iUltimoNumeroError = 97
+                    blnTemporal = False
                     strUltimoMensajeError = leerxmlsoaperror(xcpeinnerCpeService.ultimoxmlrecibido)
                     If ArchivoXMLRecibido <> "" Then
                         Try
@@ -210,6 +212,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     blnTemporal = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
                 ' This runs only when a response object exists. After a handled exception, the raw
                 ' reply written in the handler above is kept. On success, the file holds the
                 ' serialized response instead.
@@ -238,6 +243,7 @@ Partial Public Class Factura
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
                 blnTemporal = False
+                Return False
             End Try
 
 
@@ -302,6 +308,7 @@ Partial Public Class Factura
 
             Catch ioex As System.InvalidOperationException 'este error se da cuando el retorno del XML no es el que se espera (error post 01/07/2013)
                 iUltimoNumeroError = 95
+                blnTemporal = False
                 If xcpeinnerRealCpeService.ultimoxmlrecibido = "" Then
                     strUltimoMensajeError = ioex.Message
                 Else
@@ -317,6 +324,7 @@ Partial Public Class Factura
                 End If
             Catch iex As System.Web.Services.Protocols.SoapHeaderException 'error de validacion o parseo del XML
                 iUltimoNumeroError = 97
+                blnTemporal = False
                 strUltimoMensajeError = leerxmlsoaperror(xcpeinnerRealCpeService.ultimoxmlrecibido)
                 If ArchivoXMLRecibido <> "" Then
                     Try
@@ -330,6 +338,9 @@ Partial Public Class Factura
                 iUltimoNumeroError = 66
                 blnTemporal = False
             End Try
+            If ArchivoSOAPEnviado <> "" Then
+                GetRawResponseSoapExtension.intervenido = False
+            End If
             If ArchivoXMLRecibido <> "" And Not xcpeRealCartaPorteRespuesta Is Nothing Then
                 Try
                     Dim writer2x As StreamWriter
@@ -443,6 +454,7 @@ Partial Public Class Factura
 
                 Catch ioex As System.InvalidOperationException 'este error se da cuando el retorno del XML no es el que se espera (error post 01/07/2013)
                     iUltimoNumeroError = 95
+                    blnTemporal = False
                     If xcpeinnerCpeService.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ioex.Message
                     Else
@@ -459,6 +471,7 @@ Partial Public Class Factura
 
                 Catch iex As System.Web.Services.Protocols.SoapHeaderException 'error de validacion o parseo del XML
                     iUltimoNumeroError = 97
+                    blnTemporal = False
                     strUltimoMensajeError = leerxmlsoaperror(xcpeinnerCpeService.ultimoxmlrecibido)
                     If ArchivoXMLRecibido <> "" Then
                         Try
@@ -472,6 +485,9 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     blnTemporal = False
                 End Try
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
                 ' This is written only when a response object exists, so on a handled exception
                 ' the raw reply text saved above stays in the file.
                 If ArchivoXMLRecibido <> "" And Not xcpe2CartaPorteRespuesta Is Nothing Then
@@ -509,6 +525,7 @@ Partial Public Class Factura
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
                 blnTemporal = False
+                Return False
             End Try
 
 
@@ -575,6 +592,7 @@ Partial Public Class Factura
 
             Catch ioex As System.InvalidOperationException 'este error se da cuando el retorno del XML no es el que se espera (error post 01/07/2013)
                 iUltimoNumeroError = 95
+                blnTemporal = False
                 If xcpeinnerRealCpeService.ultimoxmlrecibido = "" Then
                     strUltimoMensajeError = ioex.Message
                 Else
@@ -590,6 +608,7 @@ Partial Public Class Factura
                 End If
             Catch iex As System.Web.Services.Protocols.SoapHeaderException 'error de validacion o parseo del XML
                 iUltimoNumeroError = 97
+                blnTemporal = False
                 strUltimoMensajeError = leerxmlsoaperror(xcpeinnerRealCpeService.ultimoxmlrecibido)
                 If ArchivoXMLRecibido <> "" Then
                     Try
@@ -603,6 +622,9 @@ Partial Public Class Factura
                 iUltimoNumeroError = 66
                 blnTemporal = False
             End Try
+            If ArchivoSOAPEnviado <> "" Then
+                GetRawResponseSoapExtension.intervenido = False
+            End If
             If ArchivoXMLRecibido <> "" And Not xcpe2RealCartaPorteRespuesta Is Nothing Then
                 Try
                     Dim writer2x As StreamWriter

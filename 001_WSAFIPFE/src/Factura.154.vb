@@ -140,6 +140,7 @@ Partial Public Class Factura
 
                 Catch ex1 As InvalidOperationException
                     iUltimoNumeroError = 95
+                    cpe2NuevoDestinoDG = False
                     If wsFE.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex1.Message
                     Else
@@ -165,6 +166,7 @@ Partial Public Class Factura
                     ' Unlike the 95 case, the message is always parsed from the raw reply, even
                     ' when that reply is empty.
                     iUltimoNumeroError = 97
+                    cpe2NuevoDestinoDG = False
 
                     strUltimoMensajeError = leerxmlsoaperror(wsFE.ultimoxmlrecibido)
 
@@ -316,6 +318,7 @@ Partial Public Class Factura
 
                 Catch ex1 As InvalidOperationException
                     iUltimoNumeroError = 95
+                    cpe2NuevoDestinoDG = False
                     If wsFE.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex1.Message
                     Else
@@ -337,6 +340,7 @@ Partial Public Class Factura
                 Catch ex6 As SoapHeaderException
 
                     iUltimoNumeroError = 97
+                    cpe2NuevoDestinoDG = False
 
                     strUltimoMensajeError = leerxmlsoaperror(wsFE.ultimoxmlrecibido)
 
@@ -503,6 +507,7 @@ Partial Public Class Factura
 
                 Catch ex1 As InvalidOperationException
                     iUltimoNumeroError = 95
+                    cpeNuevoDestinoEmision = False
                     If wsFE.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex1.Message
                     Else
@@ -524,6 +529,7 @@ Partial Public Class Factura
                 Catch ex6 As SoapHeaderException
 
                     iUltimoNumeroError = 97
+                    cpeNuevoDestinoEmision = False
 
                     strUltimoMensajeError = leerxmlsoaperror(wsFE.ultimoxmlrecibido)
 
@@ -671,6 +677,7 @@ Partial Public Class Factura
 
                 Catch ex1 As InvalidOperationException
                     iUltimoNumeroError = 95
+                    cpeNuevoDestinoEmision = False
                     If wsFE.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex1.Message
                     Else
@@ -692,6 +699,7 @@ Partial Public Class Factura
                 Catch ex6 As SoapHeaderException
 
                     iUltimoNumeroError = 97
+                    cpeNuevoDestinoEmision = False
 
                     strUltimoMensajeError = leerxmlsoaperror(wsFE.ultimoxmlrecibido)
 

@@ -158,10 +158,10 @@ Partial Public Class Factura
 
 
                         Catch ex As System.InvalidOperationException
-                            ' intervino is not cleared here, so the function still returns True. A
-                            ' caller must also check iUltimoNumeroError, which is 95 when the
-                            ' client raised InvalidOperationException while handling the reply.
+                            ' 95 is set when the client raised InvalidOperationException while
+                            ' handling the reply.
                             Me.iUltimoNumeroError = 95
+                            intervino = False
                             If servicio.ultimoxmlrecibido = "" Then
                                 Me.strUltimoMensajeError = ex.Message
                             Else
@@ -175,9 +175,10 @@ Partial Public Class Factura
                                 End Try
                             End If
                         Catch ex As SoapHeaderException
-                            ' As with 95, intervino is not cleared, so a SOAP fault also returns
-                            ' True, with number 97 and the message parsed from the raw reply.
+                            ' A SOAP fault gives number 97 and the message parsed from the raw
+                            ' reply.
                             Me.iUltimoNumeroError = 97
+                            intervino = False
                             Me.strUltimoMensajeError = leerxmlsoaperror(servicio.ultimoxmlrecibido)
                             If Not Me.ArchivoXMLRecibido = "" Then
                                 Try
@@ -308,6 +309,7 @@ intervenidoConError:
 
                         Catch ex As System.InvalidOperationException
                             Me.iUltimoNumeroError = 95
+                            intervino = False
                             If servicio.ultimoxmlrecibido = "" Then
                                 Me.strUltimoMensajeError = ex.Message
                             Else
@@ -322,6 +324,7 @@ intervenidoConError:
                             End If
                         Catch ex As SoapHeaderException
                             Me.iUltimoNumeroError = 97
+                            intervino = False
                             Me.strUltimoMensajeError = leerxmlsoaperror(servicio.ultimoxmlrecibido)
                             If Not Me.ArchivoXMLRecibido = "" Then
                                 Try
@@ -472,6 +475,7 @@ intervenidoConErrorR:
 
                 Catch ex As System.InvalidOperationException
                     Me.iUltimoNumeroError = 95
+                    intervino = False
                     If servicio.ultimoxmlrecibido = "" Then
                         Me.strUltimoMensajeError = ex.Message
                     Else
@@ -486,6 +490,7 @@ intervenidoConErrorR:
                     End If
                 Catch ex As SoapHeaderException
                     Me.iUltimoNumeroError = 97
+                    intervino = False
                     Me.strUltimoMensajeError = leerxmlsoaperror(servicio.ultimoxmlrecibido)
                     If Not Me.ArchivoXMLRecibido = "" Then
                         Try
@@ -620,6 +625,7 @@ intervenidoConError:
 
                 Catch ex As System.InvalidOperationException
                     Me.iUltimoNumeroError = 95
+                    intervino = False
                     If servicio.ultimoxmlrecibido = "" Then
                         Me.strUltimoMensajeError = ex.Message
                     Else
@@ -634,6 +640,7 @@ intervenidoConError:
                     End If
                 Catch ex As SoapHeaderException
                     Me.iUltimoNumeroError = 97
+                    intervino = False
                     Me.strUltimoMensajeError = leerxmlsoaperror(servicio.ultimoxmlrecibido)
                     If Not Me.ArchivoXMLRecibido = "" Then
                         Try
@@ -675,8 +682,8 @@ intervenidoConErrorR:
             End If
         End If
 
-        ' True also covers the 95 and 97 cases and responses that carry errores; only credential
-        ' failures, a missing response, the license check and other exceptions return False.
+        ' True also covers responses that carry errores; credential failures, a missing response,
+        ' the license check, the 95 and 97 cases and other exceptions return False.
         Return intervino
 
     End Function

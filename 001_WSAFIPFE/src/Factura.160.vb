@@ -116,6 +116,7 @@ Partial Public Class Factura
                     ' cannot be turned into a CartaPorteRespuesta. This handler does not catch
                     ' SOAP faults, because SoapException does not derive from it.
                     iUltimoNumeroError = 95
+                    blnRta = False
                     If wsrcpeh.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exSoap.Message
                     Else
@@ -133,6 +134,7 @@ Partial Public Class Factura
                     End If
                 Catch soapex As SoapHeaderException
                     iUltimoNumeroError = 97
+                    blnRta = False
                     ' Unlike the handler above, this one always parses the raw reply, even when
                     ' nothing was captured.
                     strUltimoMensajeError = leerxmlsoaperror(wsrcpeh.ultimoxmlrecibido)
@@ -240,6 +242,7 @@ krn:
                     End If
                 Catch exSoap As InvalidOperationException
                     iUltimoNumeroError = 95
+                    blnRta = False
                     If wsrcpeh.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exSoap.Message
                     Else
@@ -255,6 +258,7 @@ krn:
                     End If
                 Catch soapex As SoapHeaderException
                     iUltimoNumeroError = 97
+                    blnRta = False
                     strUltimoMensajeError = leerxmlsoaperror(wsrcpeh.ultimoxmlrecibido)
                     If ArchivoXMLRecibido = "" Then
                     Else
@@ -370,6 +374,7 @@ krn1:
                     End If
                 Catch exSoap As InvalidOperationException
                     iUltimoNumeroError = 95
+                    blnRta = False
                     If wsrcpeh.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exSoap.Message
                     Else
@@ -385,6 +390,7 @@ krn1:
                     End If
                 Catch soapex As SoapHeaderException
                     iUltimoNumeroError = 97
+                    blnRta = False
                     strUltimoMensajeError = leerxmlsoaperror(wsrcpeh.ultimoxmlrecibido)
                     If ArchivoXMLRecibido = "" Then
                     Else
@@ -475,6 +481,7 @@ krn:
                     End If
                 Catch exSoap As InvalidOperationException
                     iUltimoNumeroError = 95
+                    blnRta = False
                     If wsrcpeh.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exSoap.Message
                     Else
@@ -490,6 +497,7 @@ krn:
                     End If
                 Catch soapex As SoapHeaderException
                     iUltimoNumeroError = 97
+                    blnRta = False
                     strUltimoMensajeError = leerxmlsoaperror(wsrcpeh.ultimoxmlrecibido)
                     If ArchivoXMLRecibido = "" Then
                     Else

@@ -132,6 +132,7 @@ Partial Public Class Factura
 
                 Catch exXml As InvalidOperationException
                     iUltimoNumeroError = 95
+                    cpeEditarConfirmada = False
 
                     If xcpeService.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exXml.Message
@@ -152,6 +153,7 @@ Partial Public Class Factura
                     ' A fault in the SOAP header. The message is taken from the raw reply, which
                     ' is expected to have been captured.
                     iUltimoNumeroError = 97
+                    cpeEditarConfirmada = False
                     strUltimoMensajeError = leerxmlsoaperror(xcpeService.ultimoxmlrecibido)
                     If ArchivoXMLRecibido <> "" Then
                         Try
@@ -256,6 +258,7 @@ Partial Public Class Factura
 
                 Catch exXml As InvalidOperationException
                     iUltimoNumeroError = 95
+                    cpeEditarConfirmada = False
 
                     If xcpeService.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exXml.Message
@@ -272,6 +275,7 @@ Partial Public Class Factura
 
                 Catch exSheader As SoapHeaderException
                     iUltimoNumeroError = 97
+                    cpeEditarConfirmada = False
                     strUltimoMensajeError = leerxmlsoaperror(xcpeService.ultimoxmlrecibido)
                     If ArchivoXMLRecibido <> "" Then
                         Try
@@ -388,6 +392,7 @@ Partial Public Class Factura
 
                 Catch exXml As InvalidOperationException
                     iUltimoNumeroError = 95
+                    cpe2EditarConfirmada = False
 
                     If xcpe2Service.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exXml.Message
@@ -404,6 +409,7 @@ Partial Public Class Factura
 
                 Catch exSheader As SoapHeaderException
                     iUltimoNumeroError = 97
+                    cpe2EditarConfirmada = False
                     strUltimoMensajeError = leerxmlsoaperror(xcpe2Service.ultimoxmlrecibido)
                     If ArchivoXMLRecibido <> "" Then
                         Try
@@ -510,6 +516,7 @@ Partial Public Class Factura
 
                 Catch exXml As InvalidOperationException
                     iUltimoNumeroError = 95
+                    cpe2EditarConfirmada = False
 
                     If xcpe2Service.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exXml.Message
@@ -526,6 +533,7 @@ Partial Public Class Factura
 
                 Catch exSheader As SoapHeaderException
                     iUltimoNumeroError = 97
+                    cpe2EditarConfirmada = False
                     strUltimoMensajeError = leerxmlsoaperror(xcpe2Service.ultimoxmlrecibido)
                     If ArchivoXMLRecibido <> "" Then
                         Try

@@ -147,6 +147,7 @@ Partial Public Class Factura
                     ' response is also written to the received-XML file, because no response
                     ' object exists to serialize.
                     iUltimoNumeroError = 95
+                    cpeEditarConfirmadaF = False
                     If cpeserv.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex.Message
                     Else
@@ -165,6 +166,7 @@ Partial Public Class Factura
                     ' This branch assumes some response text arrived and parses it as a SOAP
                     ' fault.
                     iUltimoNumeroError = 97
+                    cpeEditarConfirmadaF = False
                     strUltimoMensajeError = leerxmlsoaperror(cpeserv.ultimoxmlrecibido)
 
                     If Me.ArchivoXMLRecibido <> "" Then
@@ -262,6 +264,7 @@ Partial Public Class Factura
 
                 Catch ex As System.InvalidOperationException
                     iUltimoNumeroError = 95
+                    cpeEditarConfirmadaF = False
                     If cpeserv.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex.Message
                     Else
@@ -278,6 +281,7 @@ Partial Public Class Factura
 
                 Catch ex As System.Web.Services.Protocols.SoapHeaderException
                     iUltimoNumeroError = 97
+                    cpeEditarConfirmadaF = False
                     strUltimoMensajeError = leerxmlsoaperror(cpeserv.ultimoxmlrecibido)
                     If Me.ArchivoXMLRecibido <> "" Then
                         Try
@@ -444,6 +448,7 @@ sinError:
 
                 Catch ex As System.InvalidOperationException
                     iUltimoNumeroError = 95
+                    cpeAutorizar = False
                     If cpeserv.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex.Message
                     Else
@@ -460,6 +465,7 @@ sinError:
 
                 Catch ex As System.Web.Services.Protocols.SoapHeaderException
                     iUltimoNumeroError = 97
+                    cpeAutorizar = False
                     ' Here the exception message is appended after the parsed SOAP fault text. The
                     ' test branch reports only the parsed text.
                     strUltimoMensajeError = leerxmlsoaperror(cpeserv.ultimoxmlrecibido) & ex.Message
@@ -557,6 +563,7 @@ sinError:
 
                 Catch ex As System.InvalidOperationException
                     iUltimoNumeroError = 95
+                    cpeAutorizar = False
                     If cpeserv.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex.Message
                     Else
@@ -573,6 +580,7 @@ sinError:
 
                 Catch ex As System.Web.Services.Protocols.SoapHeaderException
                     iUltimoNumeroError = 97
+                    cpeAutorizar = False
                     strUltimoMensajeError = leerxmlsoaperror(cpeserv.ultimoxmlrecibido)
                     If Me.ArchivoXMLRecibido <> "" Then
                         Try

@@ -111,10 +111,8 @@ Partial Public Class Factura
                         End If
                     End If
                 Catch ex As System.InvalidOperationException
-                    ' This handler and the SoapHeaderException one set an error number but leave
-                    ' bandError True. The method can therefore return True with code 95 or 97 set,
-                    ' and callers must read iUltimoNumeroError as well as the result.
                     Me.iUltimoNumeroError = 95
+                    bandError = False
                     If cpe2cli.ultimoxmlrecibido = "" Then
                         Me.strUltimoMensajeError = ex.Message
                     Else
@@ -132,6 +130,7 @@ Partial Public Class Factura
                     End If
                 Catch ex As System.Web.Services.Protocols.SoapHeaderException
                     Me.iUltimoNumeroError = 97
+                    bandError = False
                     ' The fault text is read from the raw XML captured during the call.
                     Me.strUltimoMensajeError = leerxmlsoaperror(cpe2cli.ultimoxmlrecibido)
                     If ArchivoXMLRecibido <> "" Then
@@ -234,6 +233,7 @@ Partial Public Class Factura
                     End If
                 Catch ex As System.InvalidOperationException
                     Me.iUltimoNumeroError = 95
+                    bandError = False
                     If cpe2cli.ultimoxmlrecibido = "" Then
                         Me.strUltimoMensajeError = ex.Message
                     Else
@@ -248,6 +248,7 @@ Partial Public Class Factura
                     End If
                 Catch ex As System.Web.Services.Protocols.SoapHeaderException
                     Me.iUltimoNumeroError = 97
+                    bandError = False
                     ' Production appends ex.Message to the parsed fault text. The test branch uses
                     ' only the parsed text.
                     Me.strUltimoMensajeError = leerxmlsoaperror(cpe2cli.ultimoxmlrecibido) & ex.Message
@@ -367,6 +368,7 @@ Partial Public Class Factura
                     End If
                 Catch ex As System.InvalidOperationException
                     Me.iUltimoNumeroError = 95
+                    bandError = False
                     If cpe2cli.ultimoxmlrecibido = "" Then
                         Me.strUltimoMensajeError = ex.Message
                     Else
@@ -381,6 +383,7 @@ Partial Public Class Factura
                     End If
                 Catch ex As System.Web.Services.Protocols.SoapHeaderException
                     Me.iUltimoNumeroError = 97
+                    bandError = False
                     Me.strUltimoMensajeError = leerxmlsoaperror(cpe2cli.ultimoxmlrecibido)
                     If ArchivoXMLRecibido <> "" Then
                         Try
@@ -474,6 +477,7 @@ Partial Public Class Factura
                     End If
                 Catch ex As System.InvalidOperationException
                     Me.iUltimoNumeroError = 95
+                    bandError = False
                     If cpe2cli.ultimoxmlrecibido = "" Then
                         Me.strUltimoMensajeError = ex.Message
                     Else
@@ -488,6 +492,7 @@ Partial Public Class Factura
                     End If
                 Catch ex As System.Web.Services.Protocols.SoapHeaderException
                     Me.iUltimoNumeroError = 97
+                    bandError = False
                     Me.strUltimoMensajeError = leerxmlsoaperror(cpe2cli.ultimoxmlrecibido) & ex.Message
                     If ArchivoXMLRecibido <> "" Then
                         Try

@@ -158,6 +158,7 @@ Partial Public Class Factura
                             ' serializer raises when a reply cannot be read. The fault text parsed
                             ' from the received XML is preferred whenever raw XML was captured.
                             iUltimoNumeroError = 95
+                            blnOK = False
                             If cpeservice.ultimoxmlrecibido = "" Then
                                 strUltimoMensajeError = exMDH1.Message
                             Else
@@ -180,6 +181,7 @@ Partial Public Class Factura
                             ' Error 97 is a SOAP header fault. In test mode the message comes only
                             ' from the received XML.
                             iUltimoNumeroError = 97
+                            blnOK = False
                             strUltimoMensajeError = leerxmlsoaperror(cpeservice.ultimoxmlrecibido)
                             'Si Existe, crear archivo XMLRecibido con el contenido de soap recibido
                             '-----------------------------------------------------------------------
@@ -320,6 +322,7 @@ fin:
 
                         Catch exMDH1 As InvalidOperationException
                             iUltimoNumeroError = 95
+                            blnOK = False
                             If cpeservice.ultimoxmlrecibido = "" Then
                                 strUltimoMensajeError = exMDH1.Message
                             Else
@@ -338,6 +341,7 @@ fin:
                         Catch exMDH2 As SoapHeaderException
 
                             iUltimoNumeroError = 97
+                            blnOK = False
                             ' In production the fault text from the XML is followed by the
                             ' exception message.
                             strUltimoMensajeError = leerxmlsoaperror(cpeservice.ultimoxmlrecibido) & exMDH2.Message
@@ -621,6 +625,7 @@ fin:
                     ' In production a deserialization failure is error 95, and the raw XML is
                     ' written as in cpeAceptarEmisionDestino.
                     iUltimoNumeroError = 95
+                    blnOK = False
                     If cpeservice.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exMDH1.Message
                     Else
@@ -639,6 +644,7 @@ fin:
                 Catch exMDH2 As SoapHeaderException
 
                     iUltimoNumeroError = 97
+                    blnOK = False
                     ' As in the acceptance call, the production message appends the exception text
                     ' to the parsed fault.
                     strUltimoMensajeError = leerxmlsoaperror(cpeservice.ultimoxmlrecibido) & exMDH2.Message

@@ -162,6 +162,7 @@ Partial Public Class Factura
                     End If
                 Catch ex As InvalidOperationException
                     iUltimoNumeroError = 95
+                    aux = False
                     If wp.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex.Message
                     Else
@@ -179,6 +180,7 @@ Partial Public Class Factura
                 Catch ex As _
    System.Web.Services.Protocols.SoapHeaderException
                     iUltimoNumeroError = 97
+                    aux = False
                     strUltimoMensajeError = leerxmlsoaperror(wp.ultimoxmlrecibido) + ex.Message
                     If Not ArchivoXMLRecibido = "" Then
                         Try
@@ -276,6 +278,7 @@ Partial Public Class Factura
                     End If
                 Catch ex As InvalidOperationException
                     iUltimoNumeroError = 95
+                    aux = False
                     If wp.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex.Message
                     Else
@@ -291,6 +294,7 @@ Partial Public Class Factura
                 Catch ex As _
    System.Web.Services.Protocols.SoapHeaderException
                     iUltimoNumeroError = 97
+                    aux = False
                     ' Only the parsed SOAP fault is kept; the exception message is not appended.
                     strUltimoMensajeError = leerxmlsoaperror(wp.ultimoxmlrecibido)
                     If Not ArchivoXMLRecibido = "" Then
@@ -364,6 +368,7 @@ Partial Public Class Factura
                     End If
                 Catch ex As InvalidOperationException
                     iUltimoNumeroError = 95
+                    aux = False
                     If wp.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex.Message
                     Else
@@ -379,6 +384,7 @@ Partial Public Class Factura
                 Catch ex As _
    System.Web.Services.Protocols.SoapHeaderException
                     iUltimoNumeroError = 97
+                    aux = False
                     strUltimoMensajeError = leerxmlsoaperror(wp.ultimoxmlrecibido)
                     If Not ArchivoXMLRecibido = "" Then
                         Try

@@ -118,6 +118,7 @@ Partial Public Class Factura
                     ' Code 95 comes from the client failing to read the reply. This branch does
                     ' not change bOk, so the return value stays as it was before the call.
                     iUltimoNumeroError = 95
+                    bOk = False
                     ' The raw reply is cleared before each call, so an empty value here means
                     ' nothing was captured for this call and only the exception text is available.
                     If wsCpe.ultimoxmlrecibido = "" Then
@@ -138,6 +139,7 @@ Partial Public Class Factura
                     End If
                 Catch ex As System.Web.Services.Protocols.SoapHeaderException
                     iUltimoNumeroError = 97
+                    bOk = False
                     ' Code 97 always takes its message from the raw reply, even when that reply is
                     ' empty.
                     Me.strUltimoMensajeError = leerxmlsoaperror(wsCpe.ultimoxmlrecibido)
@@ -249,6 +251,7 @@ Partial Public Class Factura
                     End If
                 Catch ex As System.InvalidOperationException
                     iUltimoNumeroError = 95
+                    bOk = False
                     If wsCpe.ultimoxmlrecibido = "" Then
                         Me.strUltimoMensajeError = ex.Message
                     Else
@@ -264,6 +267,7 @@ Partial Public Class Factura
                     End If
                 Catch ex As System.Web.Services.Protocols.SoapHeaderException
                     iUltimoNumeroError = 97
+                    bOk = False
                     Me.strUltimoMensajeError = leerxmlsoaperror(wsCpe.ultimoxmlrecibido)
                     If ArchivoXMLRecibido = "" Then
                     Else
@@ -389,6 +393,7 @@ Partial Public Class Factura
                     ' Code 95 leaves bOk unchanged. An empty raw reply falls back to the exception
                     ' text.
                     iUltimoNumeroError = 95
+                    bOk = False
                     If wsCpe.ultimoxmlrecibido = "" Then
                         Me.strUltimoMensajeError = ex.Message
                     Else
@@ -405,6 +410,7 @@ Partial Public Class Factura
                 Catch ex As System.Web.Services.Protocols.SoapHeaderException
                     ' Code 97 takes its message from the raw reply.
                     iUltimoNumeroError = 97
+                    bOk = False
                     Me.strUltimoMensajeError = leerxmlsoaperror(wsCpe.ultimoxmlrecibido)
                     If ArchivoXMLRecibido = "" Then
                     Else
@@ -511,6 +517,7 @@ Partial Public Class Factura
                     End If
                 Catch ex As System.InvalidOperationException
                     iUltimoNumeroError = 95
+                    bOk = False
                     If wsCpe.ultimoxmlrecibido = "" Then
                         Me.strUltimoMensajeError = ex.Message
                     Else
@@ -526,6 +533,7 @@ Partial Public Class Factura
                     End If
                 Catch ex As System.Web.Services.Protocols.SoapHeaderException
                     iUltimoNumeroError = 97
+                    bOk = False
                     Me.strUltimoMensajeError = leerxmlsoaperror(wsCpe.ultimoxmlrecibido)
                     If ArchivoXMLRecibido = "" Then
                     Else

@@ -144,6 +144,7 @@ Partial Public Class Factura
 
                 Catch exsoapinval As System.InvalidOperationException
                     iUltimoNumeroError = 95
+                    blnOperacionOK = False
                     If consultarPlantasServicio.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exsoapinval.Message
                     Else
@@ -159,6 +160,7 @@ Partial Public Class Factura
 
                 Catch exsoaph As System.Web.Services.Protocols.SoapHeaderException
                     iUltimoNumeroError = 97
+                    blnOperacionOK = False
                     strUltimoMensajeError = leerxmlsoaperror(consultarPlantasServicio.ultimoxmlrecibido)
                     If ArchivoXMLRecibido <> "" Then
                         Try
@@ -273,6 +275,7 @@ Partial Public Class Factura
 
                 Catch exsoapinval As System.InvalidOperationException
                     iUltimoNumeroError = 95
+                    blnOperacionOK = False
                     If consultarPlantasServicio.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exsoapinval.Message
                     Else
@@ -288,6 +291,7 @@ Partial Public Class Factura
 
                 Catch exsoaph As System.Web.Services.Protocols.SoapHeaderException
                     iUltimoNumeroError = 97
+                    blnOperacionOK = False
                     strUltimoMensajeError = leerxmlsoaperror(consultarPlantasServicio.ultimoxmlrecibido)
                     If ArchivoXMLRecibido <> "" Then
                         Try

@@ -133,6 +133,7 @@ Partial Public Class Factura
                     ' was captured, the message is taken from it, and it is saved verbatim as the
                     ' received file.
                     iUltimoNumeroError = 95
+                    bRet = False
                     If CpeService.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex2.Message
                     Else
@@ -150,6 +151,7 @@ Partial Public Class Factura
                     ' Number 97 covers a SoapHeaderException, and the message always comes from
                     ' the captured raw reply.
                     iUltimoNumeroError = 97
+                    bRet = False
                     strUltimoMensajeError = leerxmlsoaperror(CpeService.ultimoxmlrecibido)
                     If ArchivoXMLRecibido <> "" Then
                         Try
@@ -268,6 +270,7 @@ Partial Public Class Factura
                     End If
                 Catch ex2 As InvalidOperationException
                     iUltimoNumeroError = 95
+                    bRet = False
                     If RealCpeService.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex2.Message
                     Else
@@ -283,6 +286,7 @@ Partial Public Class Factura
 
                 Catch ex1 As SoapHeaderException
                     iUltimoNumeroError = 97
+                    bRet = False
                     strUltimoMensajeError = leerxmlsoaperror(RealCpeService.ultimoxmlrecibido)
                     If ArchivoXMLRecibido <> "" Then
                         Try
@@ -414,6 +418,7 @@ Partial Public Class Factura
                     End If
                 Catch ex2 As InvalidOperationException
                     iUltimoNumeroError = 95
+                    bRet = False
                     If CpeService.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex2.Message
                     Else
@@ -429,6 +434,7 @@ Partial Public Class Factura
 
                 Catch ex1 As SoapHeaderException
                     iUltimoNumeroError = 97
+                    bRet = False
                     strUltimoMensajeError = leerxmlsoaperror(CpeService.ultimoxmlrecibido)
                     If ArchivoXMLRecibido <> "" Then
                         Try
@@ -543,6 +549,7 @@ Partial Public Class Factura
                     End If
                 Catch ex2 As InvalidOperationException
                     iUltimoNumeroError = 95
+                    bRet = False
                     If RealCpeService.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex2.Message
                     Else
@@ -558,6 +565,7 @@ Partial Public Class Factura
 
                 Catch ex1 As SoapHeaderException
                     iUltimoNumeroError = 97
+                    bRet = False
                     strUltimoMensajeError = leerxmlsoaperror(RealCpeService.ultimoxmlrecibido)
                     If ArchivoXMLRecibido <> "" Then
                         Try
