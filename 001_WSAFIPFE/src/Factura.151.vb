@@ -124,6 +124,7 @@ Partial Public Class Factura
                     ' call, and from the exception otherwise. The raw text is saved instead of a
                     ' serialized response because no response object exists on this path.
                     iUltimoNumeroError = 95 'Codigo generico de error no comtemplado.
+                    ok = False
                     If CPE2.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = invEx.Message
                     Else
@@ -142,6 +143,7 @@ Partial Public Class Factura
                     ' Header faults are reported from the captured raw XML. That raw text is also
                     ' saved as the received file when a path is set.
                     iUltimoNumeroError = 97 ' Tipo de error desconocido por la dll.
+                    ok = False
                     strUltimoMensajeError = leerxmlsoaperror(CPE2.ultimoxmlrecibido)
 
                     If ArchivoXMLRecibido <> "" Then
@@ -162,6 +164,9 @@ Partial Public Class Factura
                 End Try
 
 ging:
+                If ArchivoSOAPEnviado <> "" Then
+                    GetRawResponseSoapExtension.intervenido = False
+                End If
 
                 ' Runs on every path, including after an exception. It overwrites any raw text
                 ' written by the handlers only when a deserialized response exists.
@@ -204,6 +209,7 @@ ging:
                 iUltimoNumeroError = 55 'Tipo de error fuera del rango permitido. Error da appservidor
                 strUltimoMensajeError = ex.Message
                 ok = False
+                Return False
             End Try
 
             Dim cpe2 As New WSAFIPFEC.CPE2.CpeService
@@ -265,6 +271,7 @@ ging:
 
             Catch invEx As InvalidOperationException
                 iUltimoNumeroError = 95 'Codigo generico de error no comtemplado.
+                ok = False
                 If cpe2.ultimoxmlrecibido = "" Then
                     strUltimoMensajeError = invEx.Message
                 Else
@@ -281,6 +288,7 @@ ging:
 
             Catch sh As SoapHeaderException
                 iUltimoNumeroError = 97 ' Tipo de error desconocido por la dll.
+                ok = False
                 strUltimoMensajeError = leerxmlsoaperror(cpe2.ultimoxmlrecibido)
 
                 If ArchivoXMLRecibido <> "" Then
@@ -299,6 +307,9 @@ ging:
             End Try
 
 cont:
+            If ArchivoSOAPEnviado <> "" Then
+                GetRawResponseSoapExtension.intervenido = False
+            End If
 
             If ArchivoXMLRecibido <> "" And Not xcpe2RealCartaPorteRespuesta Is Nothing Then
                 Try
@@ -416,6 +427,7 @@ cont:
 
                         Catch invEx As InvalidOperationException
                             iUltimoNumeroError = 95 'Codigo generico de error no comtemplado.
+                            ok = False
                             If CPE2.ultimoxmlrecibido = "" Then
                                 strUltimoMensajeError = invEx.Message
                             Else
@@ -432,6 +444,7 @@ cont:
 
                         Catch sh As SoapHeaderException
                             iUltimoNumeroError = 97 ' Tipo de error desconocido por la dll.
+                            ok = False
                             strUltimoMensajeError = leerxmlsoaperror(CPE2.ultimoxmlrecibido)
 
                             If ArchivoXMLRecibido <> "" Then
@@ -450,6 +463,9 @@ cont:
                         End Try
 
 ging:
+                        If ArchivoSOAPEnviado <> "" Then
+                            GetRawResponseSoapExtension.intervenido = False
+                        End If
 
                         If ArchivoXMLRecibido <> "" And Not xcpe2CartaPorteRespuesta Is Nothing Then
                             Try
@@ -487,6 +503,7 @@ ging:
                         iUltimoNumeroError = 55 'Tipo de error fuera del rango permitido. Error da appservidor
                         strUltimoMensajeError = ex.Message
                         ok = False
+                        Return False
                     End Try
 
                     Dim cpe2 As New WSAFIPFEC.CPE2.CpeService
@@ -546,8 +563,15 @@ ging:
 
                     Catch invEx As InvalidOperationException
                         iUltimoNumeroError = 95 'Codigo generico de error no comtemplado.
+                        ok = False
+                        If cpe2.ultimoxmlrecibido = "" Then
+                            strUltimoMensajeError = invEx.Message
+                        Else
+                            strUltimoMensajeError = leerxmlsoaperror(cpe2.ultimoxmlrecibido)
+                        End If
                         If ArchivoXMLRecibido <> "" Then
                             Try
+                                File.WriteAllText(ArchivoXMLRecibido, cpe2.ultimoxmlrecibido)
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
                             End Try
@@ -555,8 +579,11 @@ ging:
 
                     Catch sh As SoapHeaderException
                         iUltimoNumeroError = 97 ' Tipo de error desconocido por la dll.
+                        ok = False
+                        strUltimoMensajeError = leerxmlsoaperror(cpe2.ultimoxmlrecibido)
                         If ArchivoXMLRecibido <> "" Then
                             Try
+                                File.WriteAllText(ArchivoXMLRecibido, cpe2.ultimoxmlrecibido)
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
                             End Try
@@ -569,6 +596,9 @@ ging:
                     End Try
 
 cont:
+                    If ArchivoSOAPEnviado <> "" Then
+                        GetRawResponseSoapExtension.intervenido = False
+                    End If
                     If ArchivoXMLRecibido <> "" And Not xcpe2RealCartaPorteRespuesta Is Nothing Then
                         Try
                             Dim writer As System.IO.StreamWriter
