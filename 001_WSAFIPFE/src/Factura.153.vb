@@ -125,6 +125,7 @@ Partial Public Class Factura
                     ' Error 95. If the service returned any raw text, the SOAP error parsed from
                     ' it is preferred over the exception message.
                     iUltimoNumeroError = 95
+                    resultado = False
                     If oCpeService.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exep1.Message
                     Else
@@ -145,6 +146,7 @@ Partial Public Class Factura
                     ' Error 97. The message always comes from the raw reply, even when that is
                     ' empty.
                     iUltimoNumeroError = 97
+                    resultado = False
                     strUltimoMensajeError = leerxmlsoaperror(oCpeService.ultimoxmlrecibido)
 
                     If Me.ArchivoXMLRecibido <> "" Then
@@ -161,6 +163,8 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     resultado = False
 
+                Finally
+                    If Me.ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                 End Try
 
 ' Reached both after a normal reply and by the jump for a Nothing reply.
@@ -247,6 +251,7 @@ a:
 
                 Catch exep1 As InvalidOperationException
                     iUltimoNumeroError = 95
+                    resultado = False
                     If oCpeService.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exep1.Message
                     Else
@@ -262,6 +267,7 @@ a:
                     End If
                 Catch exepH As SoapHeaderException
                     iUltimoNumeroError = 97
+                    resultado = False
                     strUltimoMensajeError = leerxmlsoaperror(oCpeService.ultimoxmlrecibido)
 
                     If Me.ArchivoXMLRecibido <> "" Then
@@ -277,6 +283,8 @@ a:
                     iUltimoNumeroError = 66
                     resultado = False
 
+                Finally
+                    If Me.ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                 End Try
 
 a2:
@@ -386,6 +394,7 @@ a2:
 
                 Catch exep1 As InvalidOperationException
                     iUltimoNumeroError = 95
+                    resultado = False
                     If oCpeService.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exep1.Message
                     Else
@@ -401,6 +410,7 @@ a2:
                     End If
                 Catch exepH As SoapHeaderException
                     iUltimoNumeroError = 97
+                    resultado = False
                     strUltimoMensajeError = leerxmlsoaperror(oCpeService.ultimoxmlrecibido)
 
                     If Me.ArchivoXMLRecibido <> "" Then
@@ -416,6 +426,8 @@ a2:
                     iUltimoNumeroError = 66
                     resultado = False
 
+                Finally
+                    If Me.ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                 End Try
 
 a:
@@ -506,6 +518,7 @@ a:
 
                 Catch exep1 As InvalidOperationException
                     iUltimoNumeroError = 95
+                    resultado = False
                     If oCpeService.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exep1.Message
                     Else
@@ -521,6 +534,7 @@ a:
                     End If
                 Catch exepH As SoapHeaderException
                     iUltimoNumeroError = 97
+                    resultado = False
                     strUltimoMensajeError = leerxmlsoaperror(oCpeService.ultimoxmlrecibido)
 
                     If Me.ArchivoXMLRecibido <> "" Then
@@ -536,6 +550,8 @@ a:
                     iUltimoNumeroError = 66
                     resultado = False
 
+                Finally
+                    If Me.ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                 End Try
 
 a2:
