@@ -215,7 +215,7 @@ Partial Public Class Factura
                 If Me.Modo = modoFiscal.Test Then
                     Try
                         Select Case cTextoMetodoPropiedad1
-                            ' Four names are accepted for the status array. itemcantidad gives its
+                            ' Five names are accepted for the status array. itemcantidad gives its
                             ' length, and any other second segment reads a property of the status
                             ' at nIndice.
                             Case Is = "estado".ToUpper(), "estados".ToUpper(), "arrayestado".ToUpper(), "arrayrestados".ToUpper(), "arrayestados".ToUpper()
