@@ -85,9 +85,9 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim xmlSerial = New XmlSerializer(GetType(WSAFIPFEC.CPETest.NuevoDestinoDestinatarioFerroviariaSolicitud))
-                            Dim writer2 = New StreamWriter(ArchivoXMLEnviado)
-                            xmlSerial.Serialize(writer2, xcpeNuevoDestinoDestinatarioFerroviariaSolicitud)
-                            writer2.Close()
+                            Using writer2 = New StreamWriter(ArchivoXMLEnviado)
+                                xmlSerial.Serialize(writer2, xcpeNuevoDestinoDestinatarioFerroviariaSolicitud)
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -126,9 +126,9 @@ Partial Public Class Factura
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim xmlSerial = New XmlSerializer(GetType(WSAFIPFEC.CPETest.CartaPorteRespuesta))
-                        Dim writer2 = New StreamWriter(ArchivoXMLRecibido)
-                        xmlSerial.Serialize(writer2, xcpeCartaPorteRespuesta)
-                        writer2.Close()
+                        Using writer2 = New StreamWriter(ArchivoXMLRecibido)
+                            xmlSerial.Serialize(writer2, xcpeCartaPorteRespuesta)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -170,9 +170,9 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim xmlSerial = New XmlSerializer(GetType(WSAFIPFEC.CPE.NuevoDestinoDestinatarioFerroviariaSolicitud))
-                            Dim writer2 = New StreamWriter(ArchivoXMLEnviado)
-                            xmlSerial.Serialize(writer2, xcpeRealNuevoDestinoDestinatarioFerroviariaSolicitud)
-                            writer2.Close()
+                            Using writer2 = New StreamWriter(ArchivoXMLEnviado)
+                                xmlSerial.Serialize(writer2, xcpeRealNuevoDestinoDestinatarioFerroviariaSolicitud)
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -206,9 +206,9 @@ Partial Public Class Factura
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim xmlSerial = New XmlSerializer(GetType(WSAFIPFEC.CPE.CartaPorteRespuesta))
-                        Dim writer2 = New StreamWriter(ArchivoXMLRecibido)
-                        xmlSerial.Serialize(writer2, xcpeRealCartaPorteRespuesta)
-                        writer2.Close()
+                        Using writer2 = New StreamWriter(ArchivoXMLRecibido)
+                            xmlSerial.Serialize(writer2, xcpeRealCartaPorteRespuesta)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -286,11 +286,11 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim xmlSerial = New XmlSerializer(GetType(WSAFIPFEC.CPETest.RechazoCPESolicitud))
-                            Dim writer2 = New StreamWriter(ArchivoXMLEnviado)
-                            ' The request must already be in xcpeRechazoCPESolicitud; the live
-                            ' branch reads xcpeRealRechazoCPESolicitud instead.
-                            xmlSerial.Serialize(writer2, xcpeRechazoCPESolicitud)
-                            writer2.Close()
+                            Using writer2 = New StreamWriter(ArchivoXMLEnviado)
+                                ' The request must already be in xcpeRechazoCPESolicitud; the live
+                                ' branch reads xcpeRealRechazoCPESolicitud instead.
+                                xmlSerial.Serialize(writer2, xcpeRechazoCPESolicitud)
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -324,9 +324,9 @@ Partial Public Class Factura
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim xmlSerial = New XmlSerializer(GetType(WSAFIPFEC.CPETest.CartaPorteRespuesta))
-                        Dim writer2 = New StreamWriter(ArchivoXMLRecibido)
-                        xmlSerial.Serialize(writer2, xcpeCartaPorteRespuesta)
-                        writer2.Close()
+                        Using writer2 = New StreamWriter(ArchivoXMLRecibido)
+                            xmlSerial.Serialize(writer2, xcpeCartaPorteRespuesta)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -366,9 +366,9 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim xmlSerial = New XmlSerializer(GetType(WSAFIPFEC.CPE.RechazoCPESolicitud))
-                            Dim writer2 = New StreamWriter(ArchivoXMLEnviado)
-                            xmlSerial.Serialize(writer2, xcpeRealRechazoCPESolicitud)
-                            writer2.Close()
+                            Using writer2 = New StreamWriter(ArchivoXMLEnviado)
+                                xmlSerial.Serialize(writer2, xcpeRealRechazoCPESolicitud)
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -402,9 +402,9 @@ Partial Public Class Factura
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim xmlSerial = New XmlSerializer(GetType(WSAFIPFEC.CPE.CartaPorteRespuesta))
-                        Dim writer2 = New StreamWriter(ArchivoXMLRecibido)
-                        xmlSerial.Serialize(writer2, xcpeRealCartaPorteRespuesta)
-                        writer2.Close()
+                        Using writer2 = New StreamWriter(ArchivoXMLRecibido)
+                            xmlSerial.Serialize(writer2, xcpeRealCartaPorteRespuesta)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -470,9 +470,9 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim xmlSerial = New XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.RechazarEmisionDGSolicitud))
-                            Dim writer2 = New StreamWriter(ArchivoXMLEnviado)
-                            xmlSerial.Serialize(writer2, xcpe2RechazarEmisionDG)
-                            writer2.Close()
+                            Using writer2 = New StreamWriter(ArchivoXMLEnviado)
+                                xmlSerial.Serialize(writer2, xcpe2RechazarEmisionDG)
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -506,9 +506,9 @@ Partial Public Class Factura
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim xmlSerial = New XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.CartaPorteRespuesta))
-                        Dim writer2 = New StreamWriter(ArchivoXMLRecibido)
-                        xmlSerial.Serialize(writer2, xcpe2CartaPorteRespuesta)
-                        writer2.Close()
+                        Using writer2 = New StreamWriter(ArchivoXMLRecibido)
+                            xmlSerial.Serialize(writer2, xcpe2CartaPorteRespuesta)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -558,9 +558,9 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim xmlSerial = New XmlSerializer(GetType(WSAFIPFEC.CPE2.RechazarEmisionDGSolicitud))
-                            Dim writer2 = New StreamWriter(ArchivoXMLEnviado)
-                            xmlSerial.Serialize(writer2, xcpe2RealRechazarEmisionDG)
-                            writer2.Close()
+                            Using writer2 = New StreamWriter(ArchivoXMLEnviado)
+                                xmlSerial.Serialize(writer2, xcpe2RealRechazarEmisionDG)
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -594,9 +594,9 @@ Partial Public Class Factura
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim xmlSerial = New XmlSerializer(GetType(WSAFIPFEC.CPE2.CartaPorteRespuesta))
-                        Dim writer2 = New StreamWriter(ArchivoXMLRecibido)
-                        xmlSerial.Serialize(writer2, xcpe2RealCartaPorteRespuesta)
-                        writer2.Close()
+                        Using writer2 = New StreamWriter(ArchivoXMLRecibido)
+                            xmlSerial.Serialize(writer2, xcpe2RealCartaPorteRespuesta)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
