@@ -444,6 +444,7 @@ Partial Public Class Factura
         If cpeVersion = 0 Or cpeVersion = 20 Or cpeVersion = 21 Then
             iUltimoNumeroError = 99
             strUltimoMensajeError = "Método no corresponde al servicio automotor"
+            Return False
         End If
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
