@@ -98,10 +98,10 @@ Partial Public Class Factura
                                 Try
                                     Dim serializador As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPETest.EditarActivaAutomotorSolicitud))
 
-                                    Dim writer As New StreamWriter(Me.ArchivoXMLEnviado)
+                                    Using writer As New StreamWriter(Me.ArchivoXMLEnviado)
 
-                                    serializador.Serialize(writer, Me.xcpeEditarActivaAutomotorSolicitud)
-                                    writer.Close()
+                                        serializador.Serialize(writer, Me.xcpeEditarActivaAutomotorSolicitud)
+                                    End Using
                                 Catch ex As Exception
                                     Me.strArchivoXMLError = ex.Message
                                 End Try
@@ -262,10 +262,10 @@ intervenidoConError:
                                 Try
                                     Dim serializador As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE.EditarActivaAutomotorSolicitud))
 
-                                    Dim writer As New StreamWriter(Me.ArchivoXMLEnviado)
+                                    Using writer As New StreamWriter(Me.ArchivoXMLEnviado)
 
-                                    serializador.Serialize(writer, Me.xcpeRealEditarActivaAutomotorSolicitud)
-                                    writer.Close()
+                                        serializador.Serialize(writer, Me.xcpeRealEditarActivaAutomotorSolicitud)
+                                    End Using
                                 Catch ex As Exception
                                     Me.strArchivoXMLError = ex.Message
                                 End Try
@@ -426,10 +426,10 @@ intervenidoConErrorR:
                         Try
                             Dim serializador As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.EditarActivaAutomotorSolicitud))
 
-                            Dim writer As New StreamWriter(Me.ArchivoXMLEnviado)
+                            Using writer As New StreamWriter(Me.ArchivoXMLEnviado)
 
-                            serializador.Serialize(writer, Me.xcpe2EditarActivaAutomotorSolicitud)
-                            writer.Close()
+                                serializador.Serialize(writer, Me.xcpe2EditarActivaAutomotorSolicitud)
+                            End Using
                         Catch ex As Exception
                             Me.strArchivoXMLError = ex.Message
                         End Try
@@ -576,10 +576,10 @@ intervenidoConError:
                         Try
                             Dim serializador As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2.EditarActivaAutomotorSolicitud))
 
-                            Dim writer As New StreamWriter(Me.ArchivoXMLEnviado)
+                            Using writer As New StreamWriter(Me.ArchivoXMLEnviado)
 
-                            serializador.Serialize(writer, Me.xcpe2RealEditarActivaAutomotorSolicitud)
-                            writer.Close()
+                                serializador.Serialize(writer, Me.xcpe2RealEditarActivaAutomotorSolicitud)
+                            End Using
                         Catch ex As Exception
                             Me.strArchivoXMLError = ex.Message
                         End Try
