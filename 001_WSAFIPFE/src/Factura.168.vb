@@ -71,8 +71,9 @@ Partial Public Class Factura
                 End If
                 ' A blank CUIT is replaced by "0" so that the implicit string-to-Long conversion
                 ' here yields 0 instead of failing on an empty string.
-                Dim lCuit As Long = cCuit
+                Dim lCuit As Long
                 Try
+                    lCuit = cCuit
                     Dim xProxy As New WSAFIPFEC.CPE2TEST.CpeService
                     xProxy.Url = Me.cpe2DireccionServicioTestURL
                     ' With no proxy user name the service proxy keeps its default settings.
@@ -156,8 +157,9 @@ finx:
                 End If
                 ' Same rule as in test mode: a blank CUIT becomes "0" before the conversion to
                 ' Long.
-                Dim lCuit As Long = cCuit
+                Dim lCuit As Long
                 Try
+                    lCuit = cCuit
                     Dim xProxy As New WSAFIPFEC.CPE2.CpeService
                     xProxy.Url = Me.cpe2DireccionServicioURL
                     If Me.ProxyUserName = "" Then
