@@ -108,9 +108,10 @@ Partial Public Class Factura
                     Else
                         Try
                             Dim xserie As New XmlSerializer(GetType(WSAFIPFEC.CPETest.ConsultarAutomotorSolicitud))
-                            Dim xarchivo As New StreamWriter(ArchivoXMLEnviado)
-                            xserie.Serialize(xarchivo, xentrada)
-                            xarchivo.Close()
+                            Using xarchivo As New StreamWriter(ArchivoXMLEnviado)
+                                xserie.Serialize(xarchivo, xentrada)
+                                xarchivo.Close()
+                            End Using
                         Catch e As Exception
                             strArchivoXMLError = e.Message
                         End Try
