@@ -290,8 +290,14 @@ fin2:
                 ' cDesde and cHasta must be exactly eight digits in yyyyMMdd form. For example,
                 ' "20240115" parses to 15 January 2024, while "2024-01-15" or "2024115" is
                 ' rejected by ParseExact.
-                oConsultarCPEPorDestino.fechaPartidaDesde = DateTime.ParseExact(cDesde, "yyyyMMdd", Nothing)
-                oConsultarCPEPorDestino.fechaPartidaHasta = DateTime.ParseExact(cHasta, "yyyyMMdd", Nothing)
+                Try
+                    oConsultarCPEPorDestino.fechaPartidaDesde = DateTime.ParseExact(cDesde, "yyyyMMdd", Nothing)
+                    oConsultarCPEPorDestino.fechaPartidaHasta = DateTime.ParseExact(cHasta, "yyyyMMdd", Nothing)
+                Catch ex As Exception
+                    iUltimoNumeroError = 55
+                    strUltimoMensajeError = ex.Message
+                    Return False
+                End Try
                 ' A zero nTipoCPE means no type filter. With tipoCartaPorteSpecified False,
                 ' XmlSerializer omits the tipoCartaPorte element, so the value of tipoCartaPorte
                 ' is ignored.
@@ -385,8 +391,14 @@ fin:
                 oConsultarCPEPorDestino.planta = CInt(CLng(cPlanta))
 
 
-                oConsultarCPEPorDestino.fechaPartidaDesde = DateTime.ParseExact(cDesde, "yyyyMMdd", Nothing)
-                oConsultarCPEPorDestino.fechaPartidaHasta = DateTime.ParseExact(cHasta, "yyyyMMdd", Nothing)
+                Try
+                    oConsultarCPEPorDestino.fechaPartidaDesde = DateTime.ParseExact(cDesde, "yyyyMMdd", Nothing)
+                    oConsultarCPEPorDestino.fechaPartidaHasta = DateTime.ParseExact(cHasta, "yyyyMMdd", Nothing)
+                Catch ex As Exception
+                    iUltimoNumeroError = 55
+                    strUltimoMensajeError = ex.Message
+                    Return False
+                End Try
                 If nTipoCPE = 0 Then
                     oConsultarCPEPorDestino.tipoCartaPorteSpecified = False
                 Else
