@@ -450,6 +450,7 @@ Salida2:
         If cpeVersion = 0 Then
             iUltimoNumeroError = 99
             strUltimoMensajeError = "Método no correspondoe a servicio automotor"
+            Return False
         End If
         Dim bOut As Boolean
 
