@@ -39,6 +39,7 @@ Partial Public Class Factura
 
         ' Cleared first so a failed call leaves Nothing here rather than the previous reply.
         xlspRespuestaconsultarProvincia = Nothing
+        xlspRespuestaRealconsultarProvincia = Nothing
 
         Dim iIntentos As Integer = 0
 
@@ -124,11 +125,12 @@ Partial Public Class Factura
                     ' is kept.
                     Try
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(lspAFIPTest.ConsultarProvinciasRespuesta))
-                        Dim w As New StreamWriter(ArchivoXMLRecibido)
+                        Using w As New StreamWriter(ArchivoXMLRecibido)
 
-                        x.Serialize(w, R)
+                            x.Serialize(w, R)
 
-                        w.Close()
+                            w.Close()
+                        End Using
                     Catch ex As Exception
                         ' A failed dump is recorded here only and leaves bReturn and the agency
                         ' error fields untouched.
@@ -515,7 +517,8 @@ Partial Public Class Factura
         Dim bReturn As Boolean = True
         lspErrorItemCantidad = 0
 
-        xlspRespuestaConsultarOperacion = Nothing
+        xlspRespuestaConsultaCaracteresParticipante = Nothing
+        xlspRespuestaRealConsultaCaracteresParticipante = Nothing
 
         Dim iIntentos As Integer = 0
 
