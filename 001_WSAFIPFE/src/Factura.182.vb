@@ -529,6 +529,7 @@ Partial Public Class Factura
         bSuccess = True
         lspErrorItemCantidad = 0
         xlspRespuestaLiquidacion = Nothing
+        xlspRespuestaRealLiquidacion = Nothing
 
 
         UBOUNDmsg = 0
