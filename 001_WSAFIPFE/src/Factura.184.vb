@@ -34,7 +34,7 @@ Partial Public Class Factura
         lspGenerarLiquidacion = True
         lspErrorItemCantidad = 0
         xlspRespuestaLiquidacion = Nothing
-        xlumRespuestaLiquidacionReal = Nothing
+        xlspRespuestaRealLiquidacion = Nothing
         Dim n As Integer = 0
             ' The test branch checks neither the ticket nor the license before calling.
             If Modo = modoFiscal.Test Then
@@ -232,7 +232,7 @@ Partial Public Class Factura
                                 miserv.Timeout = TimeOut
                             End If
                             ' The production response is kept in xlspRespuestaRealLiquidacion.
-                            ' That field is not cleared at the start of this function.
+                            ' That field is cleared at the start of this function.
                             lspRespuestaFE = miserv.generarLiquidacion(Auth, xlspGenerarRealLiquidacion)
 
                             xlspRespuestaRealLiquidacion = lspRespuestaFE
