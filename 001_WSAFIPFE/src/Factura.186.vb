@@ -25,7 +25,7 @@ Partial Public Class Factura
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
         xlpgRespuestaCGBuscarCTG = Nothing
-        xlpgRespuestaCGConsultarReal = Nothing
+        xlpgRespuestaCGBuscarCTGReal = Nothing
         Dim strSinCTG As String = ""
         Dim iSinCTG As Int32 = 0
 
@@ -400,6 +400,7 @@ Partial Public Class Factura
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
         xlpgRespuestaCgBuscarCertConSaldoDisponible = Nothing
+        xlpgRespuestaCgBuscarCertConSaldoDisponibleReal = Nothing
         Dim strSinCTG As String = ""
         Dim iSinCTG As Int32 = 0
 
