@@ -371,9 +371,9 @@ Partial Public Class Factura
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim xs As New XmlSerializer(GetType(lpgAFIPTest.LpgLiqConsReturnType))
-                        Dim writer1 As New StreamWriter(ArchivoXMLRecibido)
-                        xs.Serialize(writer1, myLsgReturn)
-                        writer1.Close()
+                        Using writer1 As New StreamWriter(ArchivoXMLRecibido)
+                            xs.Serialize(writer1, myLsgReturn)
+                        End Using
                     Catch Exception As System.Exception
                         strArchivoXMLError = Exception.Message
                     End Try
@@ -644,9 +644,9 @@ Partial Public Class Factura
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim xs As New XmlSerializer(GetType(lpgAFIP.LpgLiqConsReturnType))
-                        Dim writer1 As New StreamWriter(ArchivoXMLRecibido)
-                        xs.Serialize(writer1, myLsgReturn)
-                        writer1.Close()
+                        Using writer1 As New StreamWriter(ArchivoXMLRecibido)
+                            xs.Serialize(writer1, myLsgReturn)
+                        End Using
                     Catch Exception As System.Exception
                         strArchivoXMLError = Exception.Message
                     End Try
