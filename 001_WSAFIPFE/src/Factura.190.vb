@@ -102,6 +102,19 @@ Partial Public Class Factura
                     anulacion.nroOrden = cNumero
                     anulacion.puntoEmision = cPuntoEmision
 
+                    ' The request is written before the call, so the file exists even when the
+                    ' call fails. A failure writing it does not stop the call.
+                    If ArchivoXMLEnviado <> "" Then
+                        Try
+                            Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAnulacionBaseType))
+                            Dim file As New System.IO.StreamWriter(ArchivoXMLEnviado)
+                            writer.Serialize(file, anulacion)
+                            file.Close()
+                        Catch exp As Exception
+                            strArchivoXMLError = exp.Message
+                        End Try
+                    End If
+
                     ' Network and SOAP failures raise here and end in the catch with error 66. In
                     ' that case nothing after this line is filled.
                     Dim lRet As lpgAFIPTest.LpgLiqConsReturnType = Servicio.lpgAnularContraDocumento(Autorizacion, anulacion)
