@@ -64,6 +64,19 @@ Partial Public Class Factura
 					lpgxLiteral.nroOrden = cNumero
 					lpgxLiteral.puntoEmision = cPuntoEmision
 
+					If ArchivoXMLEnviado <> "" Then
+						Try
+							Dim Writer As StreamWriter
+							Dim x As System.Xml.Serialization.XmlSerializer
+							x = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAnulacionBaseType))
+							Writer = New StreamWriter(ArchivoXMLEnviado)
+							x.Serialize(Writer, lpgxLiteral)
+							Writer.Close()
+						Catch ex As Exception
+							strArchivoXMLError = ex.Message
+						End Try
+					End If
+
 					Dim lpgFCR As lpgAFIPTest.LpgLiqConsReturnType
 					lpgFCR = myLpgService.lsgAnularContraDocumento(lpgxAutorizacion, lpgxLiteral)
 
