@@ -152,6 +152,7 @@ Partial Public Class Factura
                     Try
                         Dim mySerializer As XmlSerializer = New XmlSerializer(GetType(lpgAFIPTest.LpgAjusteUnifBaseType))
                         Dim myWriter As StreamWriter = New StreamWriter(ArchivoXMLEnviado)
+                        myWriter.Close()
                         Dim arch As String
                         Dim pospunto As Integer = ArchivoXMLEnviado.LastIndexOf(".")
                         If pospunto < 0 Then
@@ -426,6 +427,7 @@ Partial Public Class Factura
                         Try
                             Dim mySerializer As XmlSerializer = New XmlSerializer(GetType(lpgAFIP.LpgAjusteUnifBaseType))
                             Dim myWriter As StreamWriter = New StreamWriter(ArchivoXMLEnviado)
+                            myWriter.Close()
                             Dim arch As String
                             Dim pospunto As Integer = ArchivoXMLEnviado.LastIndexOf(".")
                             If pospunto < 0 Then
