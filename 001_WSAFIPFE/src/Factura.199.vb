@@ -872,8 +872,11 @@ salir2:
                             ' object being written.
                             x = New XmlSerializer(GetType(lpgAFIP.LpgProvinciasReturnType))
                             fs = New StreamWriter(ArchivoXMLRecibido)
-                            x.Serialize(fs, objLpgProvinciasReturnType)
-                            fs.Close()
+                            Try
+                                x.Serialize(fs, objLpgProvinciasReturnType)
+                            Finally
+                                fs.Close()
+                            End Try
                         Catch e
                             ' A failure while saving goes only to strArchivoXMLError. The result
                             ' and iUltimoNumeroError are left untouched, and loading the list
