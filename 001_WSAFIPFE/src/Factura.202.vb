@@ -582,8 +582,6 @@ ConsultarComprobanteReal:
         iUltimoNumeroError = 0
         Dim lbRetorno As Boolean = True
         TErrorItemCantidad = 0
-        xtRespuestaConsultarCondicionesIVA = Nothing
-        xtRealRespuestaConsultarCondicionesIVA = Nothing
         ' Today's date is the fallback: cFecha must be exactly eight digits in year, month, day
         ' order. Any other value, Nothing included, is silently replaced by today rather than
         ' reported.
