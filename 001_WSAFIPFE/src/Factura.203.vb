@@ -119,12 +119,13 @@ Partial Public Class Factura
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarNovedadesReturnType))
                         ' A StreamWriter opened on a path overwrites an existing file, so
                         ' ArchivoXMLRecibido holds only the latest answer.
-                        Dim Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                        ' The serializer type must match this branch's response type. Passing a
-                        ' turismo object to a turismoTest serializer throws, and that would only
-                        ' surface through strArchivoXMLError.
-                        result.Serialize(Filestream, xtRespuesta)
-                        Filestream.Close()
+                        Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
+                            ' The serializer type must match this branch's response type. Passing a
+                            ' turismo object to a turismoTest serializer throws, and that would only
+                            ' surface through strArchivoXMLError.
+                            result.Serialize(Filestream, xtRespuesta)
+                            Filestream.Close()
+                        End Using
                         '************************************
                     Catch exc As Exception
                         strArchivoXMLError = exc.Message
@@ -196,9 +197,10 @@ Partial Public Class Factura
                     Try
                         'Versionado------------------------------------
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarNovedadesReturnType))
-                        Dim Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                        result.Serialize(Filestream, xtRespuesta)
-                        Filestream.Close()
+                        Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
+                            result.Serialize(Filestream, xtRespuesta)
+                            Filestream.Close()
+                        End Using
                         '************************************
                     Catch exc As Exception
                         strArchivoXMLError = exc.Message
@@ -291,9 +293,10 @@ Partial Public Class Factura
                     Try
                         'Versionado------------------------------------
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarPaisesReturnType))
-                        Dim Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                        result.Serialize(Filestream, xtRespuesta)
-                        Filestream.Close()
+                        Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
+                            result.Serialize(Filestream, xtRespuesta)
+                            Filestream.Close()
+                        End Using
                         '************************************
                     Catch exc As Exception
                         strArchivoXMLError = exc.Message
@@ -361,9 +364,10 @@ Partial Public Class Factura
                     Try
                         'Versionado------------------------------------
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarPaisesReturnType))
-                        Dim Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                        result.Serialize(Filestream, xtRespuesta)
-                        Filestream.Close()
+                        Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
+                            result.Serialize(Filestream, xtRespuesta)
+                            Filestream.Close()
+                        End Using
                         '************************************
                     Catch exc As Exception
                         strArchivoXMLError = exc.Message
@@ -457,9 +461,10 @@ Partial Public Class Factura
                     Try
                         'Versionado------------------------------------
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarRelacionEmisorReceptorReturnType))
-                        Dim Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                        result.Serialize(Filestream, xtRespuesta)
-                        Filestream.Close()
+                        Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
+                            result.Serialize(Filestream, xtRespuesta)
+                            Filestream.Close()
+                        End Using
                         '************************************
                     Catch exc As Exception
                         strArchivoXMLError = exc.Message
@@ -527,9 +532,10 @@ Partial Public Class Factura
                     Try
                         'Versionado------------------------------------
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarRelacionEmisorReceptorReturnType))
-                        Dim Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                        result.Serialize(Filestream, xtRespuesta)
-                        Filestream.Close()
+                        Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
+                            result.Serialize(Filestream, xtRespuesta)
+                            Filestream.Close()
+                        End Using
                         '************************************
                     Catch exc As Exception
                         strArchivoXMLError = exc.Message
@@ -621,9 +627,10 @@ Partial Public Class Factura
                     Try
                         'Versionado------------------------------------
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarTiposComprobantesReturnType))
-                        Dim Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                        result.Serialize(Filestream, xtRespuesta)
-                        Filestream.Close()
+                        Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
+                            result.Serialize(Filestream, xtRespuesta)
+                            Filestream.Close()
+                        End Using
                         '************************************
                     Catch exc As Exception
                         strArchivoXMLError = exc.Message
@@ -691,9 +698,10 @@ Partial Public Class Factura
                     Try
                         'Versionado------------------------------------
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarTiposComprobantesReturnType))
-                        Dim Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                        result.Serialize(Filestream, xtRespuesta)
-                        Filestream.Close()
+                        Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
+                            result.Serialize(Filestream, xtRespuesta)
+                            Filestream.Close()
+                        End Using
                         '************************************
                     Catch exc As Exception
                         strArchivoXMLError = exc.Message
@@ -788,9 +796,10 @@ Partial Public Class Factura
                     Try
                         'Versionado------------------------------------
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarTiposDocumentoReturnType))
-                        Dim Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                        result.Serialize(Filestream, xtRespuesta)
-                        Filestream.Close()
+                        Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
+                            result.Serialize(Filestream, xtRespuesta)
+                            Filestream.Close()
+                        End Using
                         '************************************
                     Catch exc As Exception
                         strArchivoXMLError = exc.Message
@@ -858,9 +867,10 @@ Partial Public Class Factura
                     Try
                         'Versionado------------------------------------
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarTiposDocumentoReturnType))
-                        Dim Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                        result.Serialize(Filestream, xtRespuesta)
-                        Filestream.Close()
+                        Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
+                            result.Serialize(Filestream, xtRespuesta)
+                            Filestream.Close()
+                        End Using
                         '************************************
                     Catch exc As Exception
                         strArchivoXMLError = exc.Message
