@@ -382,7 +382,13 @@ Partial Public Class Factura
                 If strCuit = "" Then
                     strCuit = "0"
                 End If
-                nCuit = CLng(strCuit)
+                Try
+                    nCuit = CLng(strCuit)
+                Catch ex As Exception
+                    iUltimoNumeroError = 55
+                    strUltimoMensajeError = ex.Message
+                    bReturn = False
+                End Try
 
                 If Modo = modoFiscal.Test Then
                     Dim AuthRequest As New rcAFIPTest.AuthRequestType
