@@ -43,7 +43,13 @@ Partial Public Class Factura
         ' An empty CUIT becomes "0", so the conversion gives 0 instead of failing on an empty
         ' string.
         If strCuit = "" Then strCuit = "0"
-        lCuit = CLng(strCuit)
+        Try
+            lCuit = CLng(strCuit)
+        Catch Exception As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = Exception.Message
+            Return False
+        End Try
 
         If Modo = modoFiscal.Test Then
 
@@ -254,7 +260,13 @@ Partial Public Class Factura
                 iCantOpcionales = 0
 
                 If strCuit = "" Then strCuit = "0"
-                lCuit = CLng(strCuit)
+                Try
+                    lCuit = CLng(strCuit)
+                Catch Exception As Exception
+                    iUltimoNumeroError = 55
+                    strUltimoMensajeError = Exception.Message
+                    Return False
+                End Try
 
                 If Modo = modoFiscal.Test Then
 
