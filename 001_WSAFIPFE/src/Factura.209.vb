@@ -243,7 +243,7 @@ rcConsultartipoContingencia_Exit1:
 
         xrhRespuestaConsultarTipoContingencia = Nothing
 
-        xrcRealRespuestaConsultarTipoContingencia = Nothing
+        xrhRealRespuestaConsultarTipoContingencia = Nothing
 
         rcPtoVta = 0
 
@@ -397,7 +397,7 @@ rhConsultartipoContingencia_Exit1:
 
         xraRespuestaConsultarTipoContingencia = Nothing
 
-        xrcRealRespuestaConsultarTipoContingencia = Nothing
+        xraRealRespuestaConsultarTipoContingencia = Nothing
 
         rcPtoVta = 0
 
