@@ -34,13 +34,16 @@ Partial Public Class Factura
 
 
     ''' <summary>
-    ''' Only rcVersion 1 is turned away here, so every other version value goes on to the meat
+    ''' rcVersion 1 and 2 are turned away here, so every other version value goes on to the meat
     ''' service. On that early return iUltimoNumeroError is not reset and keeps the value from the
     ''' previous call.
     ''' </summary>
     Function rcConsultarTipoCarne(ByVal cGrupo As String) As Boolean
         If rcVersion = 1 Then
             strUltimoMensajeError = "método no corresponde a remito harinero "
+            Return False
+        ElseIf rcVersion = 2 Then
+            strUltimoMensajeError = "método no soportado en el servidor azucarero"
             Return False
         End If
         strUltimoMensajeError = ""
@@ -471,8 +474,9 @@ Partial Public Class Factura
                 ' it.
                 If cIdCliente = "" Then cIdCliente = "0"
                 Dim cuenta As Int64
-                ' strCuit is not defaulted in this method. It must already hold a number, because
-                ' this conversion runs outside any Try.
+                ' An empty strCuit is defaulted to "0". Otherwise it must already hold a number,
+                ' because this conversion runs outside any Try.
+                If strCuit = "" Then strCuit = "0"
                 cuenta = CLng(strCuit)
 
                 If Modo = modoFiscal.Test Then
