@@ -57,7 +57,14 @@ Partial Public Class Factura
             cIdCliente = "0"
         End If
 
-        Dim nCuit As Long = CLng(strCuit)
+        Dim nCuit As Long = 0
+        Try
+            nCuit = CLng(strCuit)
+        Catch ex As System.Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
         ' Test and production use separate proxy classes and separate payload fields. The caller
         ' must fill xrcRemitoNoCat for Test and xrcRealRemitoNoCat otherwise, or the other field
         ' is sent.
@@ -259,7 +266,14 @@ Partial Public Class Factura
             cIdCliente = "0"
         End If
 
-        Dim nCuit As Long = CLng(strCuit)
+        Dim nCuit As Long = 0
+        Try
+            nCuit = CLng(strCuit)
+        Catch ex As System.Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
         If Modo = Factura.modoFiscal.Test Then
             Dim oAuth As New WSAFIPFE.rcAFIPTest.AuthRequestType
             Try
@@ -441,7 +455,14 @@ Partial Public Class Factura
         If cIdCliente = "" Then
             cIdCliente = "0"
         End If
-        Dim nCuit As Long = CLng(strCuit)
+        Dim nCuit As Long = 0
+        Try
+            nCuit = CLng(strCuit)
+        Catch ex As System.Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
         If Modo = Factura.modoFiscal.Test Then
             ' Error 55 if the header can't be built, and in that case nothing is sent.
             Dim oAuth As New WSAFIPFE.rhAFIPTest.AuthRequestType
