@@ -549,7 +549,7 @@ ySalida:
 
         ircErrorItemCantidad = 0
         xrhRespuestaRemito = Nothing
-        xrcRealRespuestaRemito = Nothing
+        xrhRealRespuestaRemito = Nothing
         Dim l_cuit As Long
         Dim i6 As Integer
         i6 = 0
