@@ -68,9 +68,9 @@ Partial Public Class Factura
                             ' COMENTARLO PARA USARLO EN PRODUCCION
                             Dim mySerializer As XmlSerializer = _
                                 New XmlSerializer(GetType(WSAFIPFE.raAFIPTest.EmitirRemitoType))
-                            Dim objStreamWriter As New StreamWriter(ArchivoXMLEnviado)
-                            mySerializer.Serialize(objStreamWriter, xraEmitirRemito)
-                            objStreamWriter.Close()
+                            Using objStreamWriter As New StreamWriter(ArchivoXMLEnviado)
+                                mySerializer.Serialize(objStreamWriter, xraEmitirRemito)
+                            End Using
                         Catch ex As Exception
                             ' SI LOS VALORES PUEDEN SER SERIALIZADOS DE FORMA NATIVA,
                             ' NO GENERAR EXCEPCIÓN EN ESTE CASO
@@ -115,9 +115,9 @@ Partial Public Class Factura
                         ' COMENTARLO PARA USARLO EN PRODUCCION
                         Dim mySerializer As XmlSerializer = _
                             New XmlSerializer(GetType(WSAFIPFE.raAFIPTest.RemitoReturnType))
-                        Dim objStreamWriter As New StreamWriter(ArchivoXMLRecibido)
-                        mySerializer.Serialize(objStreamWriter, oRes)
-                        objStreamWriter.Close()
+                        Using objStreamWriter As New StreamWriter(ArchivoXMLRecibido)
+                            mySerializer.Serialize(objStreamWriter, oRes)
+                        End Using
                     Catch ex As Exception
                         ' SI LOS VALORES PUEDEN SER SERIALIZADOS DE FORMA NATIVA,
                         ' NO GENERAR EXCEPCIÓN EN ESTE CASO
