@@ -200,6 +200,7 @@ Partial Public Class Factura
         rcAutorizarRemito = True
         ircErrorItemCantidad = 0
         xrcRespuestaAutorizar = Nothing
+        xrcRealRespuestaAutorizar = Nothing
 
         Dim cCuit As Long
         Dim cContador As Integer = 0
@@ -473,7 +474,7 @@ Partial Public Class Factura
         rhAnularRemito = True
         ircErrorItemCantidad = 0
         xrhRespuestaAnularRemito = Nothing
-        xrcRealRespuestaAnularRemito = Nothing
+        xrhRealRespuestaAnularRemito = Nothing
         Dim cCuit As Long
         Dim cContador As Integer = 0
         If cCodRemito = "" Then cCodRemito = "0"
