@@ -40,7 +40,7 @@ Partial Public Class Factura
         Dim bEstado As Boolean = True
         ircErrorItemCantidad = 0
         xrhRespuestaAnularRemito = Nothing
-        xrcRealRespuestaAnularRemito = Nothing
+        xrhRealRespuestaAnularRemito = Nothing
         Dim indicearray As Integer = 0
 
         ' CLng("") throws, so an empty code is sent as 0. Other non-numeric text still fails
@@ -279,7 +279,7 @@ guardarxml:
                         ' The state is matched case-insensitively, by number or by code: "2" and
                         ' "nac" both give NAC. Any other text must be integer text; it goes
                         ' through CInt and is cast to the enum without checking that it names a
-                        ' member. This conversion runs outside the Try block.
+                        ' member. A failed conversion is reported as error 66.
                         stCRSST = cEStado.ToUpper
                         Select Case stCRSST
                             Case "0", "ACE"
@@ -291,7 +291,14 @@ guardarxml:
                             Case "3", "PEN"
                                 xrcregistrarEstado = WSAFIPFE.rcAFIPTest.EstadoRecepcionSimpleType.PEN
                             Case Else
-                                xrcregistrarEstado = CType(CInt(cEStado), WSAFIPFE.rcAFIPTest.EstadoRecepcionSimpleType)
+                                Try
+                                    xrcregistrarEstado = CType(CInt(cEStado), WSAFIPFE.rcAFIPTest.EstadoRecepcionSimpleType)
+                                Catch ex As Exception
+                                    strUltimoMensajeError = ex.Message
+                                    iUltimoNumeroError = 66
+                                    bEstado = False
+                                    GoTo guardarxmlrc
+                                End Try
                         End Select
 
                         Try
@@ -390,7 +397,14 @@ guardarxmlrc:
                             Case "3", "PEN"
                                 xrcRealregistrarEstado = WSAFIPFE.rcAFIP.EstadoRecepcionSimpleType.PEN
                             Case Else
-                                xrcRealregistrarEstado = CType(CInt(cEStado), WSAFIPFE.rcAFIP.EstadoRecepcionSimpleType)
+                                Try
+                                    xrcRealregistrarEstado = CType(CInt(cEStado), WSAFIPFE.rcAFIP.EstadoRecepcionSimpleType)
+                                Catch ex As Exception
+                                    strUltimoMensajeError = ex.Message
+                                    iUltimoNumeroError = 66
+                                    bEstado = False
+                                    GoTo guardarxml
+                                End Try
                         End Select
 
                         Try
