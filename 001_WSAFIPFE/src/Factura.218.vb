@@ -71,15 +71,11 @@ Partial Public Class Factura
                         xraregistrarEstado = Nothing
                         ' A Nothing cEStado throws on ToUpper before any service call.
                         Select Case cEStado.ToUpper
-                            Case "0"
-                            Case "ACE"
-                            Case "SI"
-                            Case xraregistrarEstado = rhAFIPTest.SiNoSimpleType.S
+                            Case "0", "ACE", "SI"
+                                xraregistrarEstado = rhAFIPTest.SiNoSimpleType.S
                                 ' acepta la mercadería que está recibiendo
-                            Case "1"
-                            Case "REC"
-                            Case "NO"
-                            Case xraregistrarEstado = rhAFIPTest.SiNoSimpleType.N
+                            Case "1", "REC", "NO"
+                                xraregistrarEstado = rhAFIPTest.SiNoSimpleType.N
                                 ' NO acepta la mercadería que está recibiendo
                             Case Else
                                 ' Anything that matches no case goes through CInt. Non-numeric
@@ -189,15 +185,11 @@ finx:
                         'Recibe el resultado en la funcion anterior
                         xraRealregistrarEstado = Nothing
                         Select Case cEStado.ToUpper
-                            Case "0"
-                            Case "ACE"
-                            Case "SI"
-                            Case xraRealregistrarEstado = rhAFIP.SiNoSimpleType.S
+                            Case "0", "ACE", "SI"
+                                xraRealregistrarEstado = rhAFIP.SiNoSimpleType.S
                                 ' acepta la mercadería que está recibiendo
-                            Case "1"
-                            Case "REC"
-                            Case "NO"
-                            Case xraRealregistrarEstado = rhAFIP.SiNoSimpleType.N
+                            Case "1", "REC", "NO"
+                                xraRealregistrarEstado = rhAFIP.SiNoSimpleType.N
                                 ' NO acepta la mercadería que está recibiendo
                             Case Else
                                 xraRealregistrarEstado = CInt(cEStado)
