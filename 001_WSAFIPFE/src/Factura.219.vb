@@ -483,7 +483,7 @@ salida1:
 
         'inicializa el valor de la respuesta obtenida
         xrhRespuestaModificarViaje = Nothing
-        xrcRealRespuestaModificarViaje = Nothing
+        xrhRealRespuestaModificarViaje = Nothing
 
         Dim iTipoDebug As Integer
         iTipoDebug = 0
