@@ -35,7 +35,7 @@ Partial Public Class Factura
         strxServicio = xNombreServicio
         cxDireccionServicio = "https://wsaa.afip.gov.ar/ws/services/LoginCms?WSDL"
         cxDireccionServicioURL = "https://servicios1.afip.gov.ar/wsfex/service.asmx"
-        cxDireccionServicioTestURL = "https://servicios1.afip.gov.ar/wsfex/service.asmx"
+        cxDireccionServicioTestURL = "https://wswhomo.afip.gov.ar/wsfex/service.asmx"
         strxServicio1 = xNombreServicio1
         cxDireccionServicio1 = "https://wsaa.afip.gov.ar/ws/services/LoginCms?WSDL"
         cxDireccionServicioURL1 = "https://servicios1.afip.gov.ar/wsfexv1/service.asmx"
@@ -43,7 +43,7 @@ Partial Public Class Factura
         strsServicio = sNombreServicio
         csDireccionServicio = "https://wsaa.afip.gov.ar/ws/services/LoginCms?WSDL"
         csDireccionServicioURL = "https://servicios1.afip.gov.ar/wsseg/service.asmx"
-        csDireccionServicioTestURL = "https://wswhomo.afip.gov.ar/wsfe/service.asmx"
+        csDireccionServicioTestURL = "https://wswhomo.afip.gov.ar/wsseg/service.asmx"
         strServicio = f1NombreServicio
         cDireccionServicio = "https://wsaa.afip.gov.ar/ws/services/LoginCms?WSDL"
         cDireccionServicioURL = "https://servicios1.afip.gov.ar/wsfe/service.asmx"
@@ -75,8 +75,8 @@ Partial Public Class Factura
         cp4DireccionServicioTestURL = "https://awshomo.afip.gov.ar/sr-padron/webservices/personaServiceA4"
         strrpServicio = "wsrgiva"
         crpDireccionServicio = "https://wsaa.afip.gov.ar/ws/services/LoginCms?WSDL"
-        crpDireccionServicioURL = "https://fwshomo.afip.gov.ar/wsrgiva/services/RegimenPercepcionIVAService"
-        crpDireccionServicioTestURL = "https://serviciosjava.afip.gob.ar/wsrgiva/services/RegimenPercepcionIVAService"
+        crpDireccionServicioURL = "https://serviciosjava.afip.gob.ar/wsrgiva/services/RegimenPercepcionIVAService"
+        crpDireccionServicioTestURL = "https://fwshomo.afip.gov.ar/wsrgiva/services/RegimenPercepcionIVAService"
         strccServicio = ccNombreServicio
         cccDireccionServicio = "https://wsaa.afip.gov.ar/ws/services/LoginCms?WSDL"
         cccDireccionServicioURL = "https://servicios1.afip.gov.ar/WSCDC/service.asmx"
