@@ -64,6 +64,7 @@ Partial Public Class Factura
 
         ' Cleared so a failed test call leaves Nothing instead of the previous response.
         xrcRespuestaInformarContingencia = Nothing
+        xrcRealRespuestaInformarContingencia = Nothing
 
 
         Dim i As Integer = 0
