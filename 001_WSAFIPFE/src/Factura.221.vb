@@ -318,7 +318,7 @@ Partial Public Class Factura
         ircErrorItemCantidad = 0
 
         xrhrespuestaconsultarEstadoremito = Nothing 'Se declara fuera de la funcion porque se usa en los metodos para cargar los errores
-        xrcRealrespuestaconsultarEstadoremito = Nothing 'Se declara fuera de la funcion porque se usa en los metodos para cargar los errores
+        xrhRealrespuestaconsultarEstadoremito = Nothing 'Se declara fuera de la funcion porque se usa en los metodos para cargar los errores
 
         Dim iregistro As Integer = 0
 
