@@ -126,7 +126,7 @@ Partial Public Class Factura
                 End Try
 
                 If Not (Me.ArchivoXMLRecibido = "") Then
-                    Dim myWriter As StreamWriter
+                    Dim myWriter As StreamWriter = Nothing
                     Dim mySerializer As System.Xml.Serialization.XmlSerializer
                     Try
                         mySerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.raAFIPTest.ConsultarRemitoReturnType))
@@ -136,10 +136,11 @@ Partial Public Class Factura
                         ' failure is kept only in strArchivoXMLError and does not change the
                         ' returned result.
                         mySerializer.Serialize(myWriter, respuestaRaConsultarRemito)
-                        ' Closing the appropriate file.
-                        myWriter.Close()
                     Catch expec As Exception
                         strArchivoXMLError = expec.Message
+                    Finally
+                        ' Closing the appropriate file.
+                        If Not myWriter Is Nothing Then myWriter.Close()
                     End Try
                 End If
             End If
