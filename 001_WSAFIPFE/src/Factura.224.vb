@@ -40,7 +40,7 @@ Partial Public Class Factura
         bresultado = True
         ircErrorItemCantidad = 0
         xrhrespuestaconsultarremitoemisor = Nothing
-        xrcRealrespuestaconsultarremitoemisor = Nothing
+        xrhRealrespuestaconsultarremitoemisor = Nothing
         Dim iError As Integer
         iError = 0
 
