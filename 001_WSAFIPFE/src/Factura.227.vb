@@ -443,7 +443,7 @@ Partial Public Class Factura
                             If cvestado = "InformadaAgDpto".ToUpper Then
                                 myestadoExplicitado = 4
                             Else
-                                If cvestado = ".Modificable".ToUpper Then
+                                If cvestado = "Modificable".ToUpper Then
                                     myestadoExplicitado = 0
                                 Else
                                     If cvestado = "rechazada".ToUpper Then
@@ -645,7 +645,7 @@ Partial Public Class Factura
                             If cvestado = "InformadaAgDpto".ToUpper Then
                                 myestadoExplicitado = WSAFIPFE.afipFEC.EstadoCtaCteSimpleType.InformadaAgDpto
                             Else
-                                If cvestado = ".Modificable".ToUpper Then
+                                If cvestado = "Modificable".ToUpper Then
                                     myestadoExplicitado = WSAFIPFE.afipFEC.EstadoCtaCteSimpleType.Modificable
                                 Else
                                     If cvestado = "rechazada".ToUpper Then
