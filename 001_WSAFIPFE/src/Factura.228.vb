@@ -190,9 +190,10 @@ Partial Public Class Factura
                     Try
                         Dim xser As XmlSerializer
                         xser = New XmlSerializer(GetType(WSAFIPFEC.FECTest.ConsultarCtasCtesReturnType))
-                        Dim sw As New StreamWriter(ArchivoXMLRecibido)
-                        xser.Serialize(sw, xrespuesta)
-                        sw.Close()
+                        Using sw As New StreamWriter(ArchivoXMLRecibido)
+                            xser.Serialize(sw, xrespuesta)
+                            sw.Close()
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -335,9 +336,10 @@ Partial Public Class Factura
                     Try
                         Dim xser As XmlSerializer
                         xser = New XmlSerializer(GetType(WSAFIPFE.afipFEC.ConsultarCtasCtesReturnType))
-                        Dim sw As New StreamWriter(ArchivoXMLRecibido)
-                        xser.Serialize(sw, xrespuesta)
-                        sw.Close()
+                        Using sw As New StreamWriter(ArchivoXMLRecibido)
+                            xser.Serialize(sw, xrespuesta)
+                            sw.Close()
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
