@@ -69,8 +69,10 @@ Partial Public Class Factura
                         Try
                             Dim ser As New System.Xml.Serialization.XmlSerializer(GetType(xAceptarCtaCte))
                             objStreamWriterEnviado = New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            ser.Serialize(objStreamWriterEnviado, xfecAceptarCtaCte)
-                            objStreamWriterEnviado.Close()
+                            Using objStreamWriterEnviado
+                                ser.Serialize(objStreamWriterEnviado, xfecAceptarCtaCte)
+                                objStreamWriterEnviado.Close()
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -118,8 +120,10 @@ Partial Public Class Factura
                     Try
                         Dim ser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FECTest.RechazarNotaDCReturnType))
                         objStreamWriterRecibido = New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        ser.Serialize(objStreamWriterRecibido, wsip)
-                        objStreamWriterRecibido.Close()
+                        Using objStreamWriterRecibido
+                            ser.Serialize(objStreamWriterRecibido, wsip)
+                            objStreamWriterRecibido.Close()
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
