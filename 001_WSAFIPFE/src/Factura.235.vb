@@ -39,6 +39,8 @@ Partial Public Class Factura
             IsResponseCPETest = False
             IsResponseCPE2Test = False
             IsResponseGeneral = False
+            IsResponseRAzucarTest = False
+            RAZUCARTestLLamador = Nothing
             sriLLamador = Nothing
             miOrigen = ""
 
@@ -600,8 +602,9 @@ Partial Public Class Factura
                     ' Cleared before copying so a later call does not copy the same message again.
                     IntervenidoYRecibido = False
                     ' Raw pass-through for messages no branch rewrote. Bytes are copied from
-                    ' chainedstream's current position, 1001 bytes at a time.
+                    ' the start of chainedstream, 1001 bytes at a time.
                     If hablanoXml Then
+                        chainedstream.Position = 0
                         ix = chainedstream.Read(Buffer, 0, Buffer.Length)
                         While ix > 0
                             savedstream.Write(Buffer, 0, ix)
