@@ -69,7 +69,7 @@ Partial Public Class Factura
                     End Try
                 End If
 
-                Dim cx As Byte() = System.Text.Encoding.ASCII.GetBytes(xml)
+                Dim cx As Byte() = System.Text.Encoding.UTF8.GetBytes(xml)
                 Dim flujoRespuesta As New System.IO.MemoryStream(cx)
                 Return flujoRespuesta
 
