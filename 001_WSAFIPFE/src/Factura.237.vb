@@ -565,7 +565,7 @@ Partial Public Class Factura
         Kg = 1
         Mt = 2
         M2 = 3
-        M3 = 3
+        M3 = 4
         L = 5
         KW = 6
         U = 7
