@@ -202,6 +202,8 @@ GoTo salir:
                 End If
 
             End If
+        Else
+            fOK = False
         End If
 salir:
         Return fOK
@@ -608,9 +610,9 @@ salir:
         Dim i As Integer
         Dim ii As Integer = 0
         i = 0
-        ' The counter cleared here is if1TiposCbteItemCantidad. The activity count is set only
+        ' The counter cleared here is if1TiposActividadItemCantidad. The activity count is set again only
         ' further down, once a reply with code 0 arrives.
-        if1TiposCbteItemCantidad = 0
+        if1TiposActividadItemCantidad = 0
         If xTicketValido Then ' Tengo Ticket  - Puedo Conectar a la Aplicación
             ' Tengo Ticket - COnecto
 
