@@ -267,7 +267,7 @@ Partial Public Class Factura
         IndiceItem = 0
         Dim CAIsItemCantidad As Integer = 0
         Dim ix As Integer = 0
-        ixIdiomaItemCantidad = 0
+        ixIncoTermsItemCantidad = 0
         If xTicketValido Then
             If Modo = modoFiscal.Test Then
                 Dim xClaveAcceso As New xAFIPTest.ClsFEXAuthRequest
@@ -375,7 +375,7 @@ Partial Public Class Factura
         IndiceItem = 0
         Dim CAIsItemCantidad As Integer = 0
         Dim ix As Integer = 0
-        ixIdiomaItemCantidad = 0
+        ixIncoTermsItemCantidad = 0
         If xTicketValido Then
             If Modo = modoFiscal.Test Then
                 Dim xClaveAcceso As New xAFIP1.ClsFEXAuthRequest
@@ -608,7 +608,8 @@ Partial Public Class Factura
                                     axPais(ix).codigo = xFEXResult.FEXResultGet(ix).DST_Codigo
                                     axPais(ix).ds = xFEXResult.FEXResultGet(ix).DST_Ds
                                 Catch err As Exception
-                                    ixPaisItemCantidad = ix - 1
+                                    ixPaisItemCantidad = ix
+                                    Exit For
                                 End Try
                             Next ix
                         Else
