@@ -141,16 +141,16 @@ Partial Public Class Factura
 
                             'loop para tomar los datos
                             For ixPaisItemActual = 0 To ixPaisItemCantidad - 1
-                                ' In production each item is copied under its own Try. VB
-                                ' evaluates the For limit once at loop entry, so a failing item
-                                ' lowers ixPaisItemCantidad but the loop still visits the
-                                ' remaining items. For example, a failure at index 4 sets the
-                                ' count to 3.
+                                ' In production each item is copied under its own Try. A
+                                ' failing item ends the copy and the count keeps the items
+                                ' copied before it. For example, a failure at index 4 sets the
+                                ' count to 4.
                                 Try
                                     axPais(ixPaisItemActual).codigo = fxres.FEXResultGet(ixPaisItemActual).DST_Codigo
                                     axPais(ixPaisItemActual).ds = fxres.FEXResultGet(ixPaisItemActual).DST_Ds
                                 Catch ex As Exception
-                                    ixPaisItemCantidad = ixPaisItemActual - 1
+                                    ixPaisItemCantidad = ixPaisItemActual
+                                    Exit For
                                 End Try
                             Next ixPaisItemActual
                         Else
