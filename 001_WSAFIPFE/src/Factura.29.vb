@@ -303,9 +303,10 @@ Partial Public Class Factura
                             Try
                                 ' Se crea el serializador para el formato de los datos
                                 Dim formatter As New XmlSerializer(GetType(WSAFIPFE.bAFIPTest1.BFEResponse_Tipo_Cbte))
-                                Dim file As New StreamWriter(Me.ArchivoXMLRecibido)
-                                formatter.Serialize(file, oRes)
-                                file.Close()
+                                Using file As New StreamWriter(Me.ArchivoXMLRecibido)
+                                    formatter.Serialize(file, oRes)
+                                    file.Close()
+                                End Using
                             Catch exc As Exception
                                 ' A write failure is only recorded in strArchivoXMLError. The
                                 ' table is still loaded and the return value does not change.
