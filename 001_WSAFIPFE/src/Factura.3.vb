@@ -826,7 +826,7 @@ Partial Public Class Factura
         Get
             ' This returns "" when anItemErrorCantidad is 0 or less.
             If Me.anItemErrorCantidad > 0 Then
-                Return Me.aanErrores(1).cerror
+                Return Me.aanErrores(0).cerror
             End If
             Return ""
         End Get
@@ -835,7 +835,7 @@ Partial Public Class Factura
     Public ReadOnly Property anErrorD1() As String
         Get
             If Me.anItemErrorCantidad > 0 Then
-                Return Me.aanErrores(1).derror
+                Return Me.aanErrores(0).derror
             End If
             Return ""
         End Get
