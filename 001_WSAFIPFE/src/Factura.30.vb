@@ -492,6 +492,7 @@ Partial Public Class Factura
                         Else
                             Service.Proxy = proxydatos()
                         End If
+                        Service.Url = bDireccionServicioURL1
                         Dim BFEResponse_CondicionIvaReceptor As bAFIP1.BFEResponse_CondicionIvaReceptor = Service.BFEGetPARAM_CondicionIvaReceptor(bAuthRequest, cclase)
 
                         iberrcode = BFEResponse_CondicionIvaReceptor.BFEErr.ErrCode
