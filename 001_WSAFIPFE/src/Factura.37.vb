@@ -47,6 +47,8 @@ Partial Public Class Factura
         strBEventMsg = ""
         ibRespuestaCbte_numero = 0
         strArchivoQRError = ""
+        strbRespuestaCUIT = ""
+        strArchivoXMLError = ""
 
 
         If Modo = modoFiscal.Test Then
@@ -435,10 +437,10 @@ Partial Public Class Factura
                         strbRespuestaReProceso = oResp.BFEResultAuth.Reproceso
                         strbRespuestaResultado = oResp.BFEResultAuth.Resultado
                         ibRespuestaId = oResp.BFEResultAuth.Id
-                        ' In production the response fields are stored and the QR is generated
-                        ' even when the voucher was not approved. The test branch generates the QR
-                        ' only on approval.
-                        If Not bQrArchivo = "" Then
+                        ' In production the response fields are stored even when the voucher was
+                        ' not approved. As in the test branch, the QR is generated only on
+                        ' approval.
+                        If bretorno AndAlso Not bQrArchivo = "" Then
                             f1qrGenerar(100)
                         End If
                     End If
