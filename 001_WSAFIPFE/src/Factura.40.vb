@@ -241,9 +241,10 @@ Partial Public Class Factura
                         If ArchivoXMLRecibido <> "" Then
                             Try
                                 Dim oSerializadorTest As New XmlSerializer(GetType(xAFIPTest.FEXGetCMPResponse))
-                                Dim oEscritorTest As New StreamWriter(ArchivoXMLRecibido)
-                                oSerializadorTest.Serialize(oEscritorTest, oRespuestaTest)
-                                oEscritorTest.Close()
+                                Using oEscritorTest As New StreamWriter(ArchivoXMLRecibido)
+                                    oSerializadorTest.Serialize(oEscritorTest, oRespuestaTest)
+                                    oEscritorTest.Close()
+                                End Using
                             Catch exXml As Exception
                                 ' Only the message is kept. The caller still gets the lookup
                                 ' result.
@@ -420,9 +421,10 @@ Partial Public Class Factura
                     If ArchivoXMLRecibido <> "" Then
                         Try
                             Dim oSerializador As New XmlSerializer(GetType(xAFIP.FEXGetCMPResponse))
-                            Dim oEscritor As New StreamWriter(ArchivoXMLRecibido)
-                            oSerializador.Serialize(oEscritor, oRespuesta)
-                            oEscritor.Close()
+                            Using oEscritor As New StreamWriter(ArchivoXMLRecibido)
+                                oSerializador.Serialize(oEscritor, oRespuesta)
+                                oEscritor.Close()
+                            End Using
                         Catch exXml As Exception
                             strArchivoXMLError = exXml.Message
                         End Try
