@@ -164,8 +164,8 @@ Partial Public Class Factura
                                             ' Only entries with a non-Nothing Pro_codigo are
                                             ' counted, and an element that throws on access is
                                             ' skipped by the empty Catch. With three entries where
-                                            ' one has no code, the count is 2. The count, not the
-                                            ' array length, bounds the loop below.
+                                            ' one has no code, the count is 2. The count sizes the
+                                            ' array below.
                                             If (oResp.FEXResultGet.Items(j).Pro_codigo Is Nothing) Then
 
                                             Else
@@ -184,8 +184,11 @@ Partial Public Class Factura
                                 ' With n = 0 this is ReDim axItems(-1), which gives an empty
                                 ' array. With n = 3 the array holds indices 0 to 2.
                                 ReDim axItems(n - 1)
-                                For j = 0 To xItemCantidad - 1
-                                    xIndiceItem = j
+                                n = 0
+                                For j = 0 To oResp.FEXResultGet.Items.Length - 1
+                                    If oResp.FEXResultGet.Items(j) Is Nothing OrElse oResp.FEXResultGet.Items(j).Pro_codigo Is Nothing Then Continue For
+                                    xIndiceItem = n
+                                    n = n + 1
                                     xITEMPro_codigo = oResp.FEXResultGet.Items(j).Pro_codigo
                                     xITEMPro_ds = oResp.FEXResultGet.Items(j).Pro_ds
                                     xITEMPro_precio_uni = oResp.FEXResultGet.Items(j).Pro_precio_uni
@@ -203,8 +206,8 @@ Partial Public Class Factura
                                     For j = 0 To oResp.FEXResultGet.Permisos.Length - 1
                                         Try
                                             ' Permits are counted like items. Only entries with a
-                                            ' non-Nothing Id_permiso count, and that count bounds
-                                            ' the loop below.
+                                            ' non-Nothing Id_permiso count, and that count sizes
+                                            ' the array below.
                                             If (oResp.FEXResultGet.Permisos(j).Id_permiso Is Nothing) Then
 
                                             Else
@@ -222,8 +225,11 @@ Partial Public Class Factura
                                 n2 = xPermisoCantidad
                                 ' With no permits counted this gives an empty array.
                                 ReDim axPermisos(n2 - 1)
-                                For j = 0 To xPermisoCantidad - 1
-                                    xIndiceItem = j
+                                n2 = 0
+                                For j = 0 To If(xPermisoCantidad = 0, -1, oResp.FEXResultGet.Permisos.Length - 1)
+                                    If oResp.FEXResultGet.Permisos(j) Is Nothing OrElse oResp.FEXResultGet.Permisos(j).Id_permiso Is Nothing Then Continue For
+                                    xIndiceItem = n2
+                                    n2 = n2 + 1
                                     xPERMISO_id_permiso = oResp.FEXResultGet.Permisos(j).Id_permiso
                                     xPERMISO_dst_merc = oResp.FEXResultGet.Permisos(j).Dst_merc
                                 Next
@@ -259,8 +265,11 @@ Partial Public Class Factura
                                 Dim n3 As Integer
                                 n3 = xCmps_asocCantidad
                                 ReDim axCmps_asocs(n3 - 1)
-                                For j = 0 To xCmps_asocCantidad - 1
-                                    xIndiceItem = j
+                                n3 = 0
+                                For j = 0 To If(xCmps_asocCantidad = 0, -1, oResp.FEXResultGet.Cmps_asoc.Length - 1)
+                                    If oResp.FEXResultGet.Cmps_asoc(j) Is Nothing Then Continue For
+                                    xIndiceItem = n3
+                                    n3 = n3 + 1
                                     ' Cbte_nro is stored as text through ToString.
                                     xCMPS_ASOC_cbte_nroS = oResp.FEXResultGet.Cmps_asoc(j).Cbte_nro.ToString
                                     xCMPS_ASOC_cbte_punto_venta = oResp.FEXResultGet.Cmps_asoc(j).Cbte_punto_vta
@@ -424,8 +433,11 @@ Partial Public Class Factura
                                 n = xItemCantidad
                                 ' n = 0 gives an empty array.
                                 ReDim axItems(n - 1)
-                                For j = 0 To xItemCantidad - 1
-                                    xIndiceItem = j
+                                n = 0
+                                For j = 0 To oResp.FEXResultGet.Items.Length - 1
+                                    If oResp.FEXResultGet.Items(j) Is Nothing OrElse oResp.FEXResultGet.Items(j).Pro_codigo Is Nothing Then Continue For
+                                    xIndiceItem = n
+                                    n = n + 1
                                     xITEMPro_codigo = oResp.FEXResultGet.Items(j).Pro_codigo
                                     xITEMPro_ds = oResp.FEXResultGet.Items(j).Pro_ds
                                     xITEMPro_precio_uni = oResp.FEXResultGet.Items(j).Pro_precio_uni
@@ -459,8 +471,11 @@ Partial Public Class Factura
                                 Dim n2 As Integer
                                 n2 = xPermisoCantidad
                                 ReDim axPermisos(n2 - 1)
-                                For j = 0 To xPermisoCantidad - 1
-                                    xIndiceItem = j
+                                n2 = 0
+                                For j = 0 To If(xPermisoCantidad = 0, -1, oResp.FEXResultGet.Permisos.Length - 1)
+                                    If oResp.FEXResultGet.Permisos(j) Is Nothing OrElse oResp.FEXResultGet.Permisos(j).Id_permiso Is Nothing Then Continue For
+                                    xIndiceItem = n2
+                                    n2 = n2 + 1
                                     xPERMISO_id_permiso = oResp.FEXResultGet.Permisos(j).Id_permiso
                                     xPERMISO_dst_merc = oResp.FEXResultGet.Permisos(j).Dst_merc
                                 Next
@@ -491,8 +506,11 @@ Partial Public Class Factura
                                 Dim n3 As Integer
                                 n3 = xCmps_asocCantidad
                                 ReDim axCmps_asocs(n3 - 1)
-                                For j = 0 To xCmps_asocCantidad - 1
-                                    xIndiceItem = j
+                                n3 = 0
+                                For j = 0 To If(xCmps_asocCantidad = 0, -1, oResp.FEXResultGet.Cmps_asoc.Length - 1)
+                                    If oResp.FEXResultGet.Cmps_asoc(j) Is Nothing Then Continue For
+                                    xIndiceItem = n3
+                                    n3 = n3 + 1
                                     xCMPS_ASOC_cbte_nroS = oResp.FEXResultGet.Cmps_asoc(j).Cbte_nro.ToString
                                     xCMPS_ASOC_cbte_punto_venta = oResp.FEXResultGet.Cmps_asoc(j).Cbte_punto_vta
                                     xCMPS_ASOC_cbte_tipo = oResp.FEXResultGet.Cmps_asoc(j).Cbte_tipo
