@@ -178,10 +178,13 @@ Partial Public Class Factura
                                 ' ReDim(2). A count of 0 gives ReDim(-1), which is an empty array.
                                 ReDim Me.axItems(iDimension - 1)
 
-                                ' Reads response positions 0 to count - 1 by index. xIndiceItem is
-                                ' set first on each pass, before that item's fields.
-                                For i = 0 To xItemCantidad - 1
-                                    Me.xIndiceItem = i
+                                ' Walks every response position and skips entries without a product
+                                ' code. xIndiceItem is set first on each kept entry, before its fields.
+                                Dim j As Integer = 0
+                                For i = 0 To eRespuesta.FEXResultGet.Items.Length - 1
+                                    If eRespuesta.FEXResultGet.Items(i) Is Nothing OrElse eRespuesta.FEXResultGet.Items(i).Pro_codigo Is Nothing Then Continue For
+                                    Me.xIndiceItem = j
+                                    j = j + 1
                                     Me.xITEMPro_codigo = eRespuesta.FEXResultGet.Items(i).Pro_codigo
                                     Me.xITEMPro_ds = eRespuesta.FEXResultGet.Items(i).Pro_ds
                                     Me.xITEMPro_precio_uni = Convert.ToDouble(eRespuesta.FEXResultGet.Items(i).Pro_precio_uni)
@@ -219,11 +222,14 @@ Partial Public Class Factura
                                 ReDim Me.axPermisos(iDimension - 1)
 
 
-                                For i = 0 To xPermisoCantidad - 1
+                                j = 0
+                                For i = 0 To If(eRespuesta.FEXResultGet.Permisos Is Nothing, -1, eRespuesta.FEXResultGet.Permisos.Length - 1)
+                                    If eRespuesta.FEXResultGet.Permisos(i) Is Nothing OrElse eRespuesta.FEXResultGet.Permisos(i).Id_permiso Is Nothing Then Continue For
                                     ' The same xIndiceItem cursor serves items, permits and linked
                                     ' receipts, so after this method it points at the last entry
                                     ' written.
-                                    Me.xIndiceItem = i
+                                    Me.xIndiceItem = j
+                                    j = j + 1
                                     Me.xPERMISO_id_permiso = eRespuesta.FEXResultGet.Permisos(i).Id_permiso
                                     Me.xPERMISO_dst_merc = eRespuesta.FEXResultGet.Permisos(i).Dst_merc
 
@@ -446,8 +452,11 @@ Partial Public Class Factura
                                 ' ReDim(2).
                                 ReDim Me.axItems(iDimension - 1)
 
-                                For i = 0 To xItemCantidad - 1
-                                    Me.xIndiceItem = i
+                                Dim j As Integer = 0
+                                For i = 0 To eRespuesta.FEXResultGet.Items.Length - 1
+                                    If eRespuesta.FEXResultGet.Items(i) Is Nothing OrElse eRespuesta.FEXResultGet.Items(i).Pro_codigo Is Nothing Then Continue For
+                                    Me.xIndiceItem = j
+                                    j = j + 1
                                     Me.xITEMPro_codigo = eRespuesta.FEXResultGet.Items(i).Pro_codigo
                                     Me.xITEMPro_ds = eRespuesta.FEXResultGet.Items(i).Pro_ds
                                     Me.xITEMPro_precio_uni = Convert.ToDouble(eRespuesta.FEXResultGet.Items(i).Pro_precio_uni)
@@ -484,8 +493,11 @@ Partial Public Class Factura
                                 ReDim Me.axPermisos(iDimension - 1)
 
 
-                                For i = 0 To xPermisoCantidad - 1
-                                    Me.xIndiceItem = i
+                                j = 0
+                                For i = 0 To If(eRespuesta.FEXResultGet.Permisos Is Nothing, -1, eRespuesta.FEXResultGet.Permisos.Length - 1)
+                                    If eRespuesta.FEXResultGet.Permisos(i) Is Nothing OrElse eRespuesta.FEXResultGet.Permisos(i).Id_permiso Is Nothing Then Continue For
+                                    Me.xIndiceItem = j
+                                    j = j + 1
                                     Me.xPERMISO_id_permiso = eRespuesta.FEXResultGet.Permisos(i).Id_permiso
                                     Me.xPERMISO_dst_merc = eRespuesta.FEXResultGet.Permisos(i).Dst_merc
 
