@@ -171,7 +171,7 @@ Partial Public Class Factura
                         End If
                         SEGResultGet = wService.SEGGetLast_ID(auth)
                         iserrcode = SEGResultGet.SEGErr.ErrCode
-                        strberrmsg = SEGResultGet.SEGErr.ErrMsg
+                        strserrmsg = SEGResultGet.SEGErr.ErrMsg
                         ' The id is assigned before the events are read. A response without
                         ' SEGEvents therefore returns the id while also recording 517.
                         Id = SEGResultGet.SEGResultGet.Id.ToString
@@ -204,7 +204,7 @@ Partial Public Class Factura
                         End If
                         SEGResultGet1 = wService1.SEGGetLast_ID(auth1)
                         iserrcode = SEGResultGet1.SEGErr.ErrCode
-                        strberrmsg = SEGResultGet1.SEGErr.ErrMsg
+                        strserrmsg = SEGResultGet1.SEGErr.ErrMsg
                         Id = SEGResultGet1.SEGResultGet.Id.ToString
                         isEventCode = SEGResultGet1.SEGEvents.EventCode
                         strsEventMsg = SEGResultGet1.SEGEvents.EventMsg
