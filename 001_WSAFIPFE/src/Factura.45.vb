@@ -487,9 +487,9 @@ Partial Public Class Factura
         End If
         Dim blState As Boolean = True
         '
-        strRespuestaDummyDbServer = ""
-        strRespuestaDummyAuthServer = ""
-        strRespuestaDummyDbServer = ""
+        strbRespuestaDummyDbServer = ""
+        strbRespuestaDummyAuthServer = ""
+        strbRespuestaDummyAppServer = ""
         '
         If Me.Modo = modoFiscal.Test Then
             If blState Then
@@ -580,9 +580,9 @@ Partial Public Class Factura
         ' bDireccionServicioURL1.
         Dim blState As Boolean = True
         '
-        strRespuestaDummyDbServer = ""
-        strRespuestaDummyAuthServer = ""
-        strRespuestaDummyDbServer = ""
+        strbRespuestaDummyDbServer = ""
+        strbRespuestaDummyAuthServer = ""
+        strbRespuestaDummyAppServer = ""
         '
         If Me.Modo = modoFiscal.Test Then
             If blState Then
