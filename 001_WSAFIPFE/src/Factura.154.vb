@@ -617,6 +617,7 @@ Partial Public Class Factura
 
                     If ProxyUserName = "" Then
                     Else
+                        wsFE.Proxy = proxydatos()
                     End If
 
                     If ArchivoXMLEnviado = "" Then
