@@ -30,6 +30,7 @@ Partial Public Class Factura
             ' callers must also check the message.
             iUltimoNumeroError = 99
             strUltimoMensajeError = "Método no corresponde al servicio automotor"
+            Return False
         End If
 
         ' Clears the error state left by earlier calls so the error properties describe only this
@@ -274,12 +275,14 @@ Partial Public Class Factura
         If cpeVersion = 0 Or cpeVersion = 1 Or cpeVersion = 20 Or cpeVersion = 21 Then
             iUltimoNumeroError = 99
             strUltimoMensajeError = "Método no corresponde al servicio CPE"
+            Return False
         End If
 
 
         If cpeVersion = 210 Or cpeVersion = 220 Or cpeVersion = 240 Then
             iUltimoNumeroError = 99
             strUltimoMensajeError = "Método no soportado el instalador"
+            Return False
         End If
 
         ' Clears the error state left by earlier calls so the error properties describe only this
