@@ -209,6 +209,17 @@ Public Class FacturaCpeTests
     End Sub
 
     <Fact>
+    Public Sub cpeContingencia_VersionQueNoCorresponde_DaError99()
+        Assert.False(fe.cpeInformarContingencia())
+        Assert.Equal(99, fe.UltimoNumeroError)
+        Assert.False(fe.cpeCerrarContingencia())
+        Assert.Equal(99, fe.UltimoNumeroError)
+        fe.cpeVersion = 220
+        Assert.False(fe.cpeCerrarEmisionContingencia())
+        Assert.Equal(99, fe.UltimoNumeroError)
+    End Sub
+
+    <Fact>
     Public Sub CPECargarPropiedad_CampoInexistente_DaError199()
         Assert.False(fe.CPECargarPropiedad("cpeAutorizar", "cabecera.noExiste", "1", 0))
         Assert.Equal(199, fe.UltimoNumeroError)
