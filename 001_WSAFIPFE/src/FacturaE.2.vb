@@ -499,12 +499,11 @@ Partial Public Class Factura
                     cCuit = "0"
                 End If
 
-                ' CLng sits outside the Try, so a non-numeric cCuit throws to the caller rather
-                ' than setting error 66.
-                Dim cpeCuit As Long = CLng(cCuit)
+                Dim cpeCuit As Long
 
                 ' Only the response is saved for this query; ArchivoXMLEnviado is not used.
                 Try
+                    cpeCuit = CLng(cCuit)
                     Dim soapClient As New CPETest.CpeService
                     soapClient.Url = cpeDireccionServicioTestURL
                     If ProxyUserName = "" Then
@@ -565,9 +564,10 @@ Partial Public Class Factura
                 If cCuit.Trim = "" Then
                     cCuit = "0"
                 End If
-                Dim cpeCuit As Long = CLng(cCuit)
+                Dim cpeCuit As Long
 
                 Try
+                    cpeCuit = CLng(cCuit)
                     Dim soapClient As New CPE.CpeService
                     soapClient.Url = cpeDireccionServicioURL
                     If ProxyUserName = "" Then
