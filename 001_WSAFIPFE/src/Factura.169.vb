@@ -197,9 +197,10 @@ Partial Public Class Factura
                     Else
                         Try
                             Dim xserie As New XmlSerializer(GetType(WSAFIPFEC.CPE.ConsultarAutomotorSolicitud))
-                            Dim xarchivo As New StreamWriter(ArchivoXMLEnviado)
-                            xserie.Serialize(xarchivo, xentrada)
-                            xarchivo.Close()
+                            Using xarchivo As New StreamWriter(ArchivoXMLEnviado)
+                                xserie.Serialize(xarchivo, xentrada)
+                                xarchivo.Close()
+                            End Using
                         Catch e As Exception
                             strArchivoXMLError = e.Message
                         End Try
@@ -302,9 +303,10 @@ Partial Public Class Factura
                     Else
                         Try
                             Dim xserie As New XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.ConsultarAutomotorSolicitud))
-                            Dim xarchivo As New StreamWriter(ArchivoXMLEnviado)
-                            xserie.Serialize(xarchivo, xentrada)
-                            xarchivo.Close()
+                            Using xarchivo As New StreamWriter(ArchivoXMLEnviado)
+                                xserie.Serialize(xarchivo, xentrada)
+                                xarchivo.Close()
+                            End Using
                         Catch e As Exception
                             strArchivoXMLError = e.Message
                         End Try
@@ -384,9 +386,10 @@ Partial Public Class Factura
                     Else
                         Try
                             Dim xserie As New XmlSerializer(GetType(WSAFIPFEC.CPE2.ConsultarAutomotorSolicitud))
-                            Dim xarchivo As New StreamWriter(ArchivoXMLEnviado)
-                            xserie.Serialize(xarchivo, xentrada)
-                            xarchivo.Close()
+                            Using xarchivo As New StreamWriter(ArchivoXMLEnviado)
+                                xserie.Serialize(xarchivo, xentrada)
+                                xarchivo.Close()
+                            End Using
                         Catch e As Exception
                             strArchivoXMLError = e.Message
                         End Try
