@@ -345,10 +345,16 @@ Partial Public Class Factura
                     End If
                     xR.planta = CLng(cPlanta)
                     ' Dates must be exactly eight digits, year then month then day with no
-                    ' separators, for example yyyyMMdd. Any other form throws FormatException to
-                    ' the caller before the service is contacted.
-                    xR.fechaPartidaDesde = Date.ParseExact(cDesde, "yyyyMMdd", Nothing)
-                    xR.fechaPartidaHasta = Date.ParseExact(cHasta, "yyyyMMdd", Nothing)
+                    ' separators, for example yyyyMMdd. Any other form ends in error 55 before the
+                    ' service is contacted.
+                    Try
+                        xR.fechaPartidaDesde = Date.ParseExact(cDesde, "yyyyMMdd", Nothing)
+                        xR.fechaPartidaHasta = Date.ParseExact(cHasta, "yyyyMMdd", Nothing)
+                    Catch ex As Exception
+                        iUltimoNumeroError = 55
+                        strUltimoMensajeError = ex.Message
+                        Return False
+                    End Try
                     ' With 0, the type element is omitted from the request and pending waybills of
                     ' every type are returned.
                     If nTipoCPE = 0 Then
@@ -455,8 +461,14 @@ Partial Public Class Factura
                         cPlanta = "0"
                     End If
                     xR.planta = CLng(cPlanta)
-                    xR.fechaPartidaDesde = Date.ParseExact(cDesde, "yyyyMMdd", Nothing)
-                    xR.fechaPartidaHasta = Date.ParseExact(cHasta, "yyyyMMdd", Nothing)
+                    Try
+                        xR.fechaPartidaDesde = Date.ParseExact(cDesde, "yyyyMMdd", Nothing)
+                        xR.fechaPartidaHasta = Date.ParseExact(cHasta, "yyyyMMdd", Nothing)
+                    Catch ex As Exception
+                        iUltimoNumeroError = 55
+                        strUltimoMensajeError = ex.Message
+                        Return False
+                    End Try
                     If nTipoCPE = 0 Then
                         xR.tipoCartaPorteSpecified = False
 
