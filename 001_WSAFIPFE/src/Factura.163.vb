@@ -82,7 +82,7 @@ Partial Public Class Factura
                     If ArchivoSOAPEnviado = "" Then
                     Else
                         ' The flag is raised only for the duration of the call and is lowered
-                        ' again after a normal return.
+                        ' again when the call ends, whether it returns or throws.
                         GetRawResponseSoapExtension.intervenido = True
                     End If
                     ' A TimeOut of 0 leaves the client's default timeout in place.
