@@ -110,7 +110,7 @@ Partial Public Class Factura
                     If ArchivoSOAPEnviado = "" Then
                     Else
                         ' The flag is raised only when ArchivoSOAPEnviado is set, and lowered
-                        ' after a call that returns normally.
+                        ' after the call, whether it returns or throws.
                         GetRawResponseSoapExtension.intervenido = True
                     End If
                     ' A TimeOut of 0 leaves the proxy's own default timeout in place.
@@ -392,6 +392,7 @@ Partial Public Class Factura
                             Dim XmlSerial As System.Xml.Serialization.XmlSerializer
                             XmlSerial = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.ConsultarDerivadosGranariosRespuesta))
                             writer2 = New System.IO.StreamWriter(ArchivoXMLEnviado)
+                            XmlSerial.Serialize(writer2, New WSAFIPFEC.CPE2TEST.ConsultarDerivadosGranariosRespuesta)
                             writer2.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
