@@ -83,8 +83,8 @@ Partial Public Class Factura
                     capturarTrafico("", "WSAFIPFEC.cpe2test.CpeService".ToUpper, "autorizarCPEFerroviaria".ToUpper, False)
                     If Me.ArchivoSOAPEnviado = "" Then
                     Else
-                        ' This flag goes back to False only after a call that returns. If the call
-                        ' throws, the reset below is skipped.
+                        ' This flag goes back to False when the call ends, whether it returns or
+                        ' throws.
                         GetRawResponseSoapExtension.intervenido = True
                     End If
                     ' A TimeOut of 0 keeps the client's default timeout. Any other value is passed
@@ -115,8 +115,7 @@ Partial Public Class Factura
 
 
                 Catch ex As System.InvalidOperationException
-                    ' Code 95 comes from the client failing to read the reply. This branch does
-                    ' not change bOk, so the return value stays as it was before the call.
+                    ' Code 95 comes from the client failing to read the reply.
                     iUltimoNumeroError = 95
                     bOk = False
                     ' The raw reply is cleared before each call, so an empty value here means
@@ -152,7 +151,7 @@ Partial Public Class Factura
                         End Try
                     End If
                 Catch ex As Exception
-                    ' Only this generic handler sets bOk to False. Its code is 66.
+                    ' Any other failure gets code 66.
                     Me.strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
                     bOk = False
@@ -390,8 +389,7 @@ Partial Public Class Factura
 
 
                 Catch ex As System.InvalidOperationException
-                    ' Code 95 leaves bOk unchanged. An empty raw reply falls back to the exception
-                    ' text.
+                    ' For code 95 an empty raw reply falls back to the exception text.
                     iUltimoNumeroError = 95
                     bOk = False
                     If wsCpe.ultimoxmlrecibido = "" Then
@@ -421,7 +419,6 @@ Partial Public Class Factura
                         End Try
                     End If
                 Catch ex As Exception
-                    ' Only this generic handler sets bOk to False.
                     Me.strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
                     bOk = False
