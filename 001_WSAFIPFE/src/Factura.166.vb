@@ -352,6 +352,7 @@ Partial Public Class Factura
                             Dim writer As StreamWriter
                             Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.AutorizarFerroviariaDGSolicitud))
                             writer = New StreamWriter(ArchivoXMLEnviado)
+                            serializer.Serialize(writer, Me.xcpe2AutorizarferroviarioGSolicitud)
                             writer.Close()
                         Catch ex As Exception
                             Me.strArchivoXMLError = ex.Message
@@ -428,12 +429,12 @@ Partial Public Class Factura
                 End If
 
                 'guardo el XML de respuesta
-                If Not (ArchivoXMLRecibido = "") And Not (Me.xcpe2DetalleFerroviarioRespuesta Is Nothing) Then
+                If Not (ArchivoXMLRecibido = "") And Not (Me.xcpe2DetalleferroviarioDGRespuesta Is Nothing) Then
                     Try
                         Dim writer As StreamWriter
                         Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.DetalleFerroviariaDGRespuesta))
                         writer = New StreamWriter(ArchivoXMLRecibido)
-                        serializer.Serialize(writer, Me.xcpe2DetalleFerroviarioRespuesta)
+                        serializer.Serialize(writer, Me.xcpe2DetalleferroviarioDGRespuesta)
                         writer.Close()
                     Catch ex As Exception
                         Me.strArchivoXMLError = ex.Message
@@ -479,7 +480,7 @@ Partial Public Class Factura
                             Dim writer As StreamWriter
                             Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2.AutorizarFerroviariaDGSolicitud))
                             writer = New StreamWriter(ArchivoXMLEnviado)
-                            serializer.Serialize(writer, Me.xcpe2RealAutorizarFerroviarioSolicitud)
+                            serializer.Serialize(writer, Me.xcpe2RealAutorizarFerroviarioDGSolicitud)
                             writer.Close()
                         Catch ex As Exception
                             Me.strArchivoXMLError = ex.Message
@@ -503,14 +504,14 @@ Partial Public Class Factura
                     End If
 
                     '--------------------------------------------------------------------
-                    If Me.xcpe2RealDetalleFerroviarioRespuesta Is Nothing Then
+                    If Me.xcpe2RealDetalleFerroviarioDGRespuesta Is Nothing Then
                         bOk = False
                         Exit Try
                     End If
                     bOk = True
                     'catch de errores
-                    If Not Me.xcpe2RealDetalleFerroviarioRespuesta.errores Is Nothing Then
-                        Me.cpe2RealCargarErrores(Me.xcpe2RealDetalleFerroviarioRespuesta.errores, 0)
+                    If Not Me.xcpe2RealDetalleFerroviarioDGRespuesta.errores Is Nothing Then
+                        Me.cpe2RealCargarErrores(Me.xcpe2RealDetalleFerroviarioDGRespuesta.errores, 0)
                     End If
                 Catch ex As System.InvalidOperationException
                     iUltimoNumeroError = 95
@@ -549,9 +550,11 @@ Partial Public Class Factura
                     GetRawResponseSoapExtension.intervenido = False
                 End If
                 'guardo el XML de respuesta
-                If Not (ArchivoXMLRecibido = "") And Not (Me.xcpe2RealDetalleFerroviarioRespuesta Is Nothing) Then
+                If Not (ArchivoXMLRecibido = "") And Not (Me.xcpe2RealDetalleFerroviarioDGRespuesta Is Nothing) Then
                     Try
+                        Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2.DetalleFerroviariaDGRespuesta))
                         Dim writer As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
+                        serializer.Serialize(writer, Me.xcpe2RealDetalleFerroviarioDGRespuesta)
                         writer.Close()
                     Catch ex As Exception
                         Me.strArchivoXMLError = ex.Message
