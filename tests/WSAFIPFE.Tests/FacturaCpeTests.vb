@@ -1,8 +1,8 @@
 Imports WSAFIPFE
 
 ' Electronic waybill (wscpe, truck) through the real Factura class against the stand-in: authorize,
-' query, confirm arrival and definitively (first generation and cpeVersion 20), divert, annul and
-' the province list.
+' query, confirm arrival and definitively (first generation and cpeVersion 20), divert, annul,
+' the province list, the address query and the rail query by operative number.
 Public Class FacturaCpeTests
     Implements IClassFixture(Of FacturaCpeTests.Sesion)
 
@@ -206,6 +206,31 @@ Public Class FacturaCpeTests
         Assert.False(fe.cpeConfirmacionDefinitiva())
         Assert.Equal(0, fe.UltimoNumeroError)
         Assert.StartsWith("no soprtado", fe.UltimoMensajeError)
+    End Sub
+
+    <Theory, InlineData(0), InlineData(20)>
+    Public Sub cpeConsultarDomicilioPorCUIT_ConGuiones_DaError66SinExcepcion(version As Integer)
+        fe.cpeVersion = version
+        Assert.True(fe.cpeConsultarDomicilioPorCUIT(Cuit), fe.UltimoMensajeError)
+        Assert.False(fe.cpeConsultarDomicilioPorCUIT("20-11111111-2"))
+        Assert.Equal(66, fe.UltimoNumeroError)
+    End Sub
+
+    <Theory, InlineData(0), InlineData(20)>
+    Public Sub cpeconsultarPorDestino_FechaConGuiones_DaError55SinExcepcion(version As Integer)
+        fe.cpeVersion = version
+        Assert.False(fe.cpeconsultarPorDestino("1", "2024-01-15", "2024-01-16"))
+        Assert.Equal(55, fe.UltimoNumeroError)
+    End Sub
+
+    <Fact>
+    Public Sub cpeconsultaCPEFerroviariaPorNroOperativo_Version0_DaError99SinConsultar()
+        Assert.False(fe.cpeconsultaCPEFerroviariaPorNroOperativo("1"))
+        Assert.Equal(99, fe.UltimoNumeroError)
+
+        fe.cpeVersion = 1
+        Assert.True(fe.cpeconsultaCPEFerroviariaPorNroOperativo("1"), fe.UltimoMensajeError)
+        Assert.Equal("2000", PrimerError())
     End Sub
 
     <Fact>
