@@ -206,11 +206,12 @@ Partial Public Class Factura
                         ' The serializer type must match the production reply class, or Serialize
                         ' throws and only strArchivoXMLError records it.
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(lspAFIP.ConsultarProvinciasRespuesta))
-                        Dim w As New StreamWriter(ArchivoXMLRecibido)
+                        Using w As New StreamWriter(ArchivoXMLRecibido)
 
-                        x.Serialize(w, R)
+                            x.Serialize(w, R)
 
-                        w.Close()
+                            w.Close()
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -311,11 +312,12 @@ Partial Public Class Factura
                         ' The serializer type must match ConsultarConceptosAvicolaRespuesta, the
                         ' type of R.
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(lspAFIPTest.ConsultarConceptosAvicolaRespuesta))
-                        Dim w As New StreamWriter(ArchivoXMLRecibido)
+                        Using w As New StreamWriter(ArchivoXMLRecibido)
 
-                        x.Serialize(w, R)
+                            x.Serialize(w, R)
 
-                        w.Close()
+                            w.Close()
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -415,11 +417,12 @@ Partial Public Class Factura
                 If Not ArchivoXMLRecibido = "" Then
                     Try
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(lspAFIPTest.ConsultarOperacionesRespuesta))
-                        Dim w As New StreamWriter(ArchivoXMLRecibido)
+                        Using w As New StreamWriter(ArchivoXMLRecibido)
 
-                        x.Serialize(w, R)
+                            x.Serialize(w, R)
 
-                        w.Close()
+                            w.Close()
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -490,11 +493,12 @@ Partial Public Class Factura
                 If Not ArchivoXMLRecibido = "" Then
                     Try
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(lspAFIP.ConsultarOperacionesRespuesta))
-                        Dim w As New StreamWriter(ArchivoXMLRecibido)
+                        Using w As New StreamWriter(ArchivoXMLRecibido)
 
-                        x.Serialize(w, R)
+                            x.Serialize(w, R)
 
-                        w.Close()
+                            w.Close()
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -591,11 +595,12 @@ Partial Public Class Factura
                 If Not ArchivoXMLRecibido = "" Then
                     Try
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(lspAFIPTest.ConsultarCaracteresParticipanteRespuesta))
-                        Dim w As New StreamWriter(ArchivoXMLRecibido)
+                        Using w As New StreamWriter(ArchivoXMLRecibido)
 
-                        x.Serialize(w, R)
+                            x.Serialize(w, R)
 
-                        w.Close()
+                            w.Close()
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -664,11 +669,12 @@ Partial Public Class Factura
                 If Not ArchivoXMLRecibido = "" Then
                     Try
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(lspAFIP.ConsultarCaracteresParticipanteRespuesta))
-                        Dim w As New StreamWriter(ArchivoXMLRecibido)
+                        Using w As New StreamWriter(ArchivoXMLRecibido)
 
-                        x.Serialize(w, R)
+                            x.Serialize(w, R)
 
-                        w.Close()
+                            w.Close()
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -778,11 +784,12 @@ Partial Public Class Factura
                     ' StreamWriter replaces any existing file at this path.
                     Try
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(lumAFIPTest.ConsultarLocalidadesPorProvinciaRespuesta))
-                        Dim w As New StreamWriter(ArchivoXMLRecibido)
+                        Using w As New StreamWriter(ArchivoXMLRecibido)
 
-                        x.Serialize(w, R)
+                            x.Serialize(w, R)
 
-                        w.Close()
+                            w.Close()
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -857,11 +864,12 @@ Partial Public Class Factura
                     ' The serializer type must match the production reply class, or Serialize
                     ' throws and only strArchivoXMLError records it.
                     Dim x As New System.Xml.Serialization.XmlSerializer(GetType(lumAFIP.ConsultarLocalidadesPorProvinciaRespuesta))
-                    Dim w As New StreamWriter(ArchivoXMLRecibido)
+                    Using w As New StreamWriter(ArchivoXMLRecibido)
 
-                    x.Serialize(w, R)
+                        x.Serialize(w, R)
 
-                    w.Close()
+                        w.Close()
+                    End Using
                 Catch ex As Exception
                     strArchivoXMLError = ex.Message
                 End Try
