@@ -347,8 +347,9 @@ Partial Public Class Factura
         Dim bReturn As Boolean = True
         lspErrorItemCantidad = 0
 
-        ' Cleared first so a failed test call leaves Nothing rather than the previous reply.
+        ' Cleared first so a failed call leaves Nothing rather than the previous reply.
         xlspRespuestaConsultarOperacion = Nothing
+        xlspRespuestaRealConsultarOperacion = Nothing
 
         Dim iIntentos As Integer = 0
 
