@@ -36,6 +36,7 @@ Partial Public Class Factura
         ' This is cleared before the mode test, so after a production query this test field reads
         ' Nothing.
         xlspRespuestaConsultarLocalidad = Nothing
+        xlspRespuestaRealConsultarLocalidad = Nothing
         Dim ItemError As Integer = 0
         ' Any Modo other than Test takes the production branch, which uses
         ' lspDireccionServicioURL.
@@ -201,6 +202,7 @@ Partial Public Class Factura
 
         ' This is cleared in both modes, so it reads Nothing after a production query.
         xlspRespuestaConsultaTipoComprobante = Nothing
+        xlspRespuestaRealConsultaTipoComprobante = Nothing
         Dim ItemError As Integer = 0
         If Modo = modoFiscal.Test Then
 
@@ -346,9 +348,9 @@ Partial Public Class Factura
         Dim bResult As Boolean = True
         lspErrorItemCantidad = 0
 
-        ' This is cleared in both modes, while the production field is only assigned after a call
-        ' returns.
+        ' Both replies are cleared in both modes before the branch.
         xlspRespuestaConsultaTipoLiquidacion = Nothing
+        xlspRespuestaRealConsultaTipoLiquidacion = Nothing
         Dim ItemError As Integer = 0
         If Modo = modoFiscal.Test Then
 
@@ -488,8 +490,9 @@ Partial Public Class Factura
         Dim bResult As Boolean = True
         lspErrorItemCantidad = 0
 
-        ' This is cleared in both modes before the branch.
+        ' These are cleared in both modes before the branch.
         xlspRespuestaConsultaCategoriasRespuesta = Nothing
+        xlspRespuestaRealConsultaCategoriasRespuesta = Nothing
         Dim ItemError As Integer = 0
         If Modo = modoFiscal.Test Then
 
@@ -629,8 +632,9 @@ Partial Public Class Factura
         Dim bResult As Boolean = True
         lspErrorItemCantidad = 0
 
-        ' This is cleared in both modes before the branch.
+        ' These are cleared in both modes before the branch.
         xlspRespuestaConsultaMotivosRespuesta = Nothing
+        xlspRespuestaRealConsultaMotivosRespuesta = Nothing
         Dim ItemError As Integer = 0
         If Modo = modoFiscal.Test Then
 
