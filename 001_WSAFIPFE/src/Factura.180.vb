@@ -31,6 +31,7 @@ Partial Public Class Factura
         ' fails before a reply arrives.
         lspErrorItemCantidad = 0
         xlspRespuestaConsultaRazasRespuesta = Nothing
+        xlspRespuestaRealConsultaRazasRespuesta = Nothing
 
         Dim iIntentos As Integer = 0
 
@@ -220,6 +221,7 @@ Partial Public Class Factura
 
         lspErrorItemCantidad = 0
         xlspRespuestaConsultaCortesRespuesta = Nothing
+        xlspRespuestaRealConsultaCortesRespuesta = Nothing
 
         Dim iIntentos As Integer = 0
 
@@ -379,6 +381,7 @@ Partial Public Class Factura
 
         lspErrorItemCantidad = 0
         xlspRespuestaConsultaGastosRespuesta = Nothing
+        xlspRespuestaRealConsultaGastosRespuesta = Nothing
         Dim iIntentos As Integer = 0
 
         If Modo = modoFiscal.Test Then
@@ -536,6 +539,7 @@ Partial Public Class Factura
 
         lspErrorItemCantidad = 0
         xlspRespuestaConsultaTributoRespuesta = Nothing
+        xlspRespuestaRealConsultaTributoRespuesta = Nothing
 
         Dim iIntentos As Integer = 0
 
