@@ -16,10 +16,8 @@ Partial Public Class Factura
         Dim Resultado As Boolean = True
         lspErrorItemCantidad = 0
 
-        ' Only the Test-mode fields are cleared here. xlspRespuestaLiquidacionRealAvicola keeps
-        ' its earlier value until a production call assigns it.
-        xlspRespuestaLiquidacion = Nothing
         xlspRespuestaLiquidacionAvicola = Nothing
+        xlspRespuestaLiquidacionRealAvicola = Nothing
 
         Dim lResultado As Integer = 0
         ' Modo chooses between two parallel branches. They differ only in proxy namespace
