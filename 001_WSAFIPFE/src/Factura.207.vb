@@ -32,12 +32,17 @@ Partial Public Class Factura
 
         Dim laCuit As Long
         i = 0
-        ' An empty CUIT is sent as 0. Any other non-numeric text makes CLng throw here, outside
-        ' every Try, so the exception reaches the caller and no error number is recorded.
+        ' An empty CUIT is sent as 0. Any other non-numeric text is error 55 and sends nothing.
         If strCuit = "" Then
             strCuit = "0"
         End If
-        laCuit = CLng(strCuit)
+        Try
+            laCuit = CLng(strCuit)
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            lclBandera = False
+        End Try
         If Modo = modoFiscal.Test Then
 
             Dim rhreqConsultarCodigoDomicilio As WSAFIPFE.rhAFIPTest.AuthRequestType
@@ -199,7 +204,13 @@ SalirRCodD:
         If strCuit = "" Then
             strCuit = "0"
         End If
-        laCuit = CLng(strCuit)
+        Try
+            laCuit = CLng(strCuit)
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            lclBandera = False
+        End Try
         If Modo = modoFiscal.Test Then
 
             Dim raAFIPreqConsultarCodigoDomicilio As WSAFIPFE.raAFIPTest.AuthRequestType
