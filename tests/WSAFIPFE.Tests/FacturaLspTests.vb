@@ -203,6 +203,21 @@ Public Class FacturaLspTests
     End Sub
 
     <Fact>
+    Public Sub lspConsultas_NoBorranLaRespuestaDeOtraConsulta()
+        Assert.True(s.TicketObtenido, s.Fe.UltimoMensajeError)
+        Generar()
+        Dim cae As String = Leer("lspGenerarLiquidacion", "cabecera.cae")
+        Assert.True(s.Fe.lspConsultarOperacion(), s.Fe.UltimoMensajeError)
+        Dim operaciones As String = Leer("lspConsultarOperacion", "itemcantidad")
+        Assert.NotEqual("0", operaciones)
+
+        Assert.True(s.Fe.lspConsultarCaracteresParticipante(), s.Fe.UltimoMensajeError)
+        Assert.True(s.Fe.lspconsultarLiquidacionPorNroComprobanteAvicola(PtoVta, 192, "999999"), s.Fe.UltimoMensajeError)
+        Assert.Equal(operaciones, Leer("lspConsultarOperacion", "itemcantidad"))
+        Assert.Equal(cae, Leer("lspGenerarLiquidacion", "cabecera.cae"))
+    End Sub
+
+    <Fact>
     Public Sub lspconsultarUltimoNro_TicketDeOtroServicio_DaErrorDeAutenticacion()
         Dim fe As Factura = Certificados.FacturaEnTest()
         Assert.True(fe.lumObtenerTicketAcceso(), fe.UltimoMensajeError)
