@@ -113,6 +113,17 @@ Public Class FacturaTurismoTests
     End Sub
 
     <Fact>
+    Public Sub tConsultarCotizacion_NoBorraLasCondicionesDeIVA()
+        Assert.True(s.TicketObtenido, s.Fe.UltimoMensajeError)
+        Assert.True(s.Fe.tConsultarCondicionesIVA(), s.Fe.UltimoMensajeError)
+        Dim condiciones As String = Leer("tConsultarCondicionesIVA", "itemcantidad")
+        Assert.NotEqual("0", condiciones)
+
+        Assert.Equal(1025.5D, CDec(s.Fe.tConsultarCotizacion("DOL", Date.Today.ToString("yyyyMMdd"))))
+        Assert.Equal(condiciones, Leer("tConsultarCondicionesIVA", "itemcantidad"))
+    End Sub
+
+    <Fact>
     Public Sub tRestaurarTicketAcceso_TicketGuardadoConError_DevuelveFalso()
         Dim otra As New Factura
         otra.iniciar(Factura.modoFiscal.Test, Certificados.Cuit, "", "")
