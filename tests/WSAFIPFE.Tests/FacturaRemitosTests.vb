@@ -223,6 +223,17 @@ Public Class FacturaRemitosTests
     End Sub
 
     <Fact>
+    Public Sub rcConsultarCodigoDomicilio_CuitConGuiones_DaError55EnLasTresVersiones()
+        Dim otra As New Factura
+        otra.iniciar(Factura.modoFiscal.Test, Certificados.Cuit, "", "")
+        For Each version As Integer In {Carne, Harina, Azucar}
+            otra.rcVersion = version
+            Assert.False(otra.rcConsultarCodigoDomicilio("20-22222222-3"))
+            Assert.Equal(55, otra.UltimoNumeroError)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub RemitoCarne_ConsultarEstado_LeeElRemitoYSusEstados()
         CargarRemitoCarne(17, Hoy)
         Assert.True(fe.rcGenerarRemito(""), fe.UltimoMensajeError)
