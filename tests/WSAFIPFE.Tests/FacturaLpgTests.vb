@@ -184,6 +184,36 @@ Public Class FacturaLpgTests
         Assert.Equal("1301", fe.lpgErrorCodigo)
     End Sub
 
+    ' Version 0 annuls a primary settlement, version 1 a secondary one; each saves the request sent.
+    <Fact>
+    Public Sub lpgAnularPorContradocumento_AnulaYGuardaLaSolicitudEnviada()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+        Dim enviado As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xml")
+        Try
+            For Each version As Integer In {0, 1}
+                fe.lpgVersion = version
+                Dim ultimo As Integer = fe.lpgliquidacionUltimoNroOrdenConsultar(PtoEmision)
+                CargarLiquidacion(ultimo + 1)
+                If version = 1 Then
+                    fe.lpgprecioOperacion = 260000
+                    fe.lpgpesonetoFactor = 1000
+                End If
+                Assert.True(fe.lpgliquidacionAutorizar(), fe.UltimoMensajeError)
+                Dim coe As String = fe.lpgRespuestaCoe
+
+                fe.ArchivoXMLEnviado = enviado
+                Assert.True(fe.lpgAnularPorContradocumento(coe, PtoEmision, (ultimo + 2).ToString()), fe.UltimoMensajeError)
+                fe.ArchivoXMLEnviado = ""
+                Assert.Equal(0, fe.lpgErrorItemCantidad)
+                Assert.Contains("<coeAnular>" & coe & "</coeAnular>", File.ReadAllText(enviado))
+                File.Delete(enviado)
+            Next
+        Finally
+            fe.ArchivoXMLEnviado = ""
+            fe.lpgVersion = 0
+        End Try
+    End Sub
+
     <Fact>
     Public Sub lpgliquidacionXCOEConsultar_COEDesconocido_DevuelveElError()
         Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
