@@ -193,17 +193,18 @@ Partial Public Class Factura
                 ' Written only when the credentials were set. A failed write affects
                 ' strArchivoXMLError alone, not the result.
                 If Not (Me.ArchivoXMLRecibido = "") Then
-                    Dim myWriter As StreamWriter
+                    Dim myWriter As StreamWriter = Nothing
                     Dim mySerializer As System.Xml.Serialization.XmlSerializer
                     Try
                         mySerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.raAFIP.ConsultarRemitoReturnType))
                         ' To write to a file, create a StreamWriter object.
                         myWriter = New StreamWriter(Me.ArchivoXMLRecibido)
                         mySerializer.Serialize(myWriter, respuestaRaConsultarRemito)
-                        ' Closing the appropriate file.
-                        myWriter.Close()
                     Catch expec As Exception
                         strArchivoXMLError = expec.Message
+                    Finally
+                        ' Closing the appropriate file.
+                        If Not myWriter Is Nothing Then myWriter.Close()
                     End Try
                 End If
             End If
