@@ -152,9 +152,9 @@ Partial Public Class Factura
                             ' COMENTARLO PARA USARLO EN PRODUCCION
                             Dim mySerializer As XmlSerializer = _
                                 New XmlSerializer(GetType(WSAFIPFE.raAFIP.EmitirRemitoType))
-                            Dim objStreamWriter As New StreamWriter(ArchivoXMLEnviado)
-                            mySerializer.Serialize(objStreamWriter, xraRealEmitirRemito)
-                            objStreamWriter.Close()
+                            Using objStreamWriter As New StreamWriter(ArchivoXMLEnviado)
+                                mySerializer.Serialize(objStreamWriter, xraRealEmitirRemito)
+                            End Using
                         Catch ex As Exception
                             ' SI LOS VALORES PUEDEN SER SERIALIZADOS DE FORMA NATIVA,
                             ' NO GENERAR EXCEPCIÓN EN ESTE CASO
@@ -188,9 +188,9 @@ Partial Public Class Factura
                         ' COMENTARLO PARA USARLO EN PRODUCCION
                         Dim mySerializer As XmlSerializer = _
                             New XmlSerializer(GetType(WSAFIPFE.raAFIP.RemitoReturnType))
-                        Dim objStreamWriter As New StreamWriter(ArchivoXMLRecibido)
-                        mySerializer.Serialize(objStreamWriter, oRes)
-                        objStreamWriter.Close()
+                        Using objStreamWriter As New StreamWriter(ArchivoXMLRecibido)
+                            mySerializer.Serialize(objStreamWriter, oRes)
+                        End Using
                     Catch ex As Exception
                         ' SI LOS VALORES PUEDEN SER SERIALIZADOS DE FORMA NATIVA,
                         ' NO GENERAR EXCEPCIÓN EN ESTE CASO
