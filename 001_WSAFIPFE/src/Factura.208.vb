@@ -442,7 +442,13 @@ Partial Public Class Factura
         iCantOpcionales = 0
 
         If strCuit = "" Then strCuit = "0"
-        lCuit = CLng(strCuit)
+        Try
+            lCuit = CLng(strCuit)
+        Catch Exception As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = Exception.Message
+            Return False
+        End Try
 
         If Modo = modoFiscal.Test Then
 
@@ -621,7 +627,13 @@ Partial Public Class Factura
         iCantOpcionales = 0
 
         If strCuit = "" Then strCuit = "0"
-        lCuit = CLng(strCuit)
+        Try
+            lCuit = CLng(strCuit)
+        Catch Exception As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = Exception.Message
+            Return False
+        End Try
 
         If Modo = modoFiscal.Test Then
 
