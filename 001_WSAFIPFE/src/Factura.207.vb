@@ -375,11 +375,17 @@ SalirRCodD:
                 i = 0
                 ' This reads and may write the field strCuit, not a parameter, so an empty field
                 ' is left as "0" after the call. consultarPuntosEmision takes only the auth
-                ' request, but a non-numeric field still throws here, outside any Try.
+                ' request; a non-numeric field gives error 55.
                 If strCuit = "" Then
                     strCuit = "0"
                 End If
-                laCuit = CLng(strCuit)
+                Try
+                    laCuit = CLng(strCuit)
+                Catch ex As Exception
+                    iUltimoNumeroError = 55
+                    strUltimoMensajeError = ex.Message
+                    Return False
+                End Try
                 If Modo = modoFiscal.Test Then
 
                     Dim rcreqConsultarPuntoEmision As WSAFIPFE.rcAFIPTest.AuthRequestType
@@ -525,7 +531,13 @@ SalirRCodD:
         If strCuit = "" Then
             strCuit = "0"
         End If
-        laCuit = CLng(strCuit)
+        Try
+            laCuit = CLng(strCuit)
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
         If Modo = modoFiscal.Test Then
 
             Dim rhreqConsultarPuntoEmision As WSAFIPFE.rhAFIPTest.AuthRequestType
