@@ -474,10 +474,15 @@ Partial Public Class Factura
                 ' it.
                 If cIdCliente = "" Then cIdCliente = "0"
                 Dim cuenta As Int64
-                ' An empty strCuit is defaulted to "0". Otherwise it must already hold a number,
-                ' because this conversion runs outside any Try.
+                ' An empty strCuit is defaulted to "0"; one that is not a number gives error 55.
                 If strCuit = "" Then strCuit = "0"
-                cuenta = CLng(strCuit)
+                Try
+                    cuenta = CLng(strCuit)
+                Catch ex As Exception
+                    iUltimoNumeroError = 55
+                    strUltimoMensajeError = ex.Message
+                    Return False
+                End Try
 
                 If Modo = modoFiscal.Test Then
                     Dim rcAuth As New rcAFIPTest.AuthRequestType
