@@ -43,9 +43,14 @@ Partial Public Class Factura
             cIdCliente = "0"
         End If
 
-        ' This is an implicit String-to-Long conversion outside any Try. A value that does not
-        ' convert throws to the caller instead of setting the error fields.
-        l_cuit = strCuit
+        ' An implicit String-to-Long conversion. A value that does not convert gives error 55.
+        Try
+            l_cuit = strCuit
+        Catch ex As Exception
+            Me.iUltimoNumeroError = 55
+            Me.strUltimoMensajeError = ex.Message
+            Return False
+        End Try
 
 
         ' The test and production branches differ only in the generated proxy namespace and the
