@@ -532,9 +532,9 @@ raConsultartipoContingencia_Exit1:
 
 
     ''' <summary>
-    ''' Asks the meat service for issuer categories. rcVersion 1 is rejected before any state is
-    ''' reset: it returns False with a message and leaves iUltimoNumeroError as it was. Every other
-    ''' rcVersion value queries RemCarneService.
+    ''' Asks the meat service for issuer categories. rcVersion 1 and 2 are rejected before any state
+    ''' is reset: they return False with a message and leave iUltimoNumeroError as it was. Every
+    ''' other rcVersion value queries RemCarneService.
     ''' </summary>
     Public Function rcConsultarCategoriaEmisor() As Boolean
 
@@ -546,6 +546,9 @@ raConsultartipoContingencia_Exit1:
         Select Case rcVersion
             Case 1
                 strUltimoMensajeError = "método no corresponde a remito harinero "
+                Return False
+            Case 2
+                strUltimoMensajeError = "método no soportado en el servidor azucarero"
                 Return False
         End Select
 
