@@ -17,6 +17,9 @@ Partial Public Class Factura
         If Me.rcVersion = 1 Then
             Me.strUltimoMensajeError = "método no corresponde a remito harinero "
             Return False
+        ElseIf Me.rcVersion = 2 Then
+            Me.strUltimoMensajeError = "método no soportado en el servidor azucarero"
+            Return False
         End If
         Me.strUltimoMensajeError = ""
         Me.iUltimoNumeroError = 0
@@ -534,6 +537,9 @@ Partial Public Class Factura
         ' values.
         If Me.rcVersion = 1 Then
             Me.strUltimoMensajeError = "método no corresponde a remito harinero "
+            Return False
+        ElseIf Me.rcVersion = 2 Then
+            Me.strUltimoMensajeError = "método no soportado en el servidor azucarero"
             Return False
         End If
         Me.strUltimoMensajeError = ""
