@@ -79,9 +79,15 @@ Partial Public Class Factura
                                 ' NO acepta la mercadería que está recibiendo
                             Case Else
                                 ' Anything that matches no case goes through CInt. Non-numeric
-                                ' text throws here, outside the Try below, so the exception
-                                ' reaches the caller instead of being turned into code 66.
-                                xraregistrarEstado = CInt(cEStado)
+                                ' text is reported as code 66 and nothing is sent.
+                                Try
+                                    xraregistrarEstado = CInt(cEStado)
+                                Catch ex As Exception
+                                    strUltimoMensajeError = ex.Message
+                                    iUltimoNumeroError = 66
+                                    bEstado = False
+                                    GoTo finx
+                                End Try
                         End Select
 
                         ' The test call reads xraRemito.comentarios. If xraRemito is Nothing, the
@@ -192,7 +198,14 @@ finx:
                                 xraRealregistrarEstado = rhAFIP.SiNoSimpleType.N
                                 ' NO acepta la mercadería que está recibiendo
                             Case Else
-                                xraRealregistrarEstado = CInt(cEStado)
+                                Try
+                                    xraRealregistrarEstado = CInt(cEStado)
+                                Catch ex As Exception
+                                    strUltimoMensajeError = ex.Message
+                                    iUltimoNumeroError = 66
+                                    bEstado = False
+                                    GoTo fin
+                                End Try
                         End Select
 
                         ' Unlike the test branch, production sends an empty string as the comment,
