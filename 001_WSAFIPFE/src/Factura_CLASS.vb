@@ -75,9 +75,15 @@ Partial Public Class Factura
                         xrhregistrarEstado = rhAFIPTest.EstadoRecepcionSimpleType.PEN
                     Case Else
                         ' Any other text goes through late-bound conversion to the enum, so it
-                        ' must be a numeric string. Anything else throws here, before any request
-                        ' is made.
-                        xrhregistrarEstado = cEStado
+                        ' must be a numeric string. Anything else gives error 66, before any
+                        ' request is made.
+                        Try
+                            xrhregistrarEstado = cEStado
+                        Catch ex As Exception
+                            strUltimoMensajeError = ex.Message
+                            iUltimoNumeroError = 66
+                            Return False
+                        End Try
                 End Select
                 Try
                     Dim oETicketTest As New rhAFIPTest.RemHarinaService
@@ -175,7 +181,13 @@ Partial Public Class Factura
                     Case "3", "PEN"
                         xrhRealregistrarEstado = rhAFIP.EstadoRecepcionSimpleType.PEN
                     Case Else
-                        xrhRealregistrarEstado = cEStado
+                        Try
+                            xrhRealregistrarEstado = cEStado
+                        Catch ex As Exception
+                            strUltimoMensajeError = ex.Message
+                            iUltimoNumeroError = 66
+                            Return False
+                        End Try
                 End Select
                 Try
                     Dim oETicket As New rhAFIP.RemHarinaService
@@ -298,8 +310,14 @@ Partial Public Class Factura
                         xraregistrarEstado = rhAFIPTest.SiNoSimpleType.N
                     Case Else
                         ' Other text must be a numeric string for the late-bound enum conversion.
-                        ' Anything else throws before the request.
-                        xraregistrarEstado = cEStado
+                        ' Anything else gives error 66 before the request.
+                        Try
+                            xraregistrarEstado = cEStado
+                        Catch ex As Exception
+                            strUltimoMensajeError = ex.Message
+                            iUltimoNumeroError = 66
+                            Return False
+                        End Try
                 End Select
                 Try
                     Dim oETicketTest As New raAFIPTest.RemAzucarService
@@ -387,7 +405,13 @@ Partial Public Class Factura
                     Case "1", "REC", "NO"
                         xraRealregistrarEstado = rhAFIP.SiNoSimpleType.N
                     Case Else
-                        xraRealregistrarEstado = cEStado
+                        Try
+                            xraRealregistrarEstado = cEStado
+                        Catch ex As Exception
+                            strUltimoMensajeError = ex.Message
+                            iUltimoNumeroError = 66
+                            Return False
+                        End Try
                 End Select
                 Try
                     Dim oETicket As New raAFIP.RemAzucarService
