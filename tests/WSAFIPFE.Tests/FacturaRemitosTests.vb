@@ -314,4 +314,56 @@ Public Class FacturaRemitosTests
         Assert.Equal(0, fe.rcErrorItemCantidad)
     End Sub
 
+    <Fact>
+    Public Sub RemitoAzucar_ExportacionNoAceptada_QuedaRechazado()
+        CargarRemitoAzucar(33)
+        Cargar("receptor.cuitPaisReceptor", "55000002126")
+        Cargar("receptor.item.receptorextranjero.denominacionReceptor", "Importadora del Pacifico")
+        Assert.True(fe.rcGenerarRemito("3301"), fe.UltimoMensajeError)
+        Dim codigo As String = Leer("rcGenerarRemito", "remitoDatosAutorizacion.codigoRemito")
+        Cargar("emitirremito.codigoRemito", codigo)
+        Cargar("emitirremito.fechaInicioViaje", Hoy)
+        Cargar("emitirremito.fechaInicioViajeSpecified", "V")
+        Assert.True(fe.rcEmitirRemito(codigo), fe.UltimoMensajeError)
+
+        Assert.True(fe.rcconfirmarExportacionMercaderia("NO", codigo, "24001EC01000123A"), fe.UltimoMensajeError)
+        Assert.Equal(0, fe.rcErrorItemCantidad)
+        Assert.True(fe.rcConsultarRemito(codigo, "", "", "", "", ""), fe.UltimoMensajeError)
+        Assert.Equal("RECHAZADO", Leer("rcConsultarRemito", "remito.estado"))
+    End Sub
+
+    ' ---- All three ------------------------------------------------------------------------
+
+    ' A CUIT written with its dashes is no number: each kind's voucher-type query ends with error
+    ' 55. With no CUIT at all, generating a meat note ends with False. Neither throws.
+    <Fact>
+    Public Sub Remitos_CuitConGuionesOVacio_DevuelveFalseSinExcepcion()
+        Dim otra As New Factura()
+        otra.iniciar(Factura.modoFiscal.Test, "20-12345678-6", "", "")
+        For Each version As Integer In {Carne, Harina, Azucar}
+            otra.rcVersion = version
+            Assert.False(otra.rcConsultartipoComprobante())
+            Assert.Equal(55, otra.UltimoNumeroError)
+        Next
+
+        otra.iniciar(Factura.modoFiscal.Test, "", "", "")
+        otra.rcVersion = Carne
+        Assert.False(otra.rcGenerarRemito(""))
+    End Sub
+
+    ' A reception or export state that is neither a known code nor a number ends with error 66
+    ' before anything is sent.
+    <Fact>
+    Public Sub Remitos_EstadoDesconocido_DaError66()
+        Dim otra As New Factura()
+        otra.iniciar(Factura.modoFiscal.Test, Certificados.Cuit, "", "")
+        For Each version As Integer In {Carne, Harina, Azucar}
+            otra.rcVersion = version
+            Assert.False(otra.rcRegistrarRecepcion("RECIBIDO", "1", "1"))
+            Assert.Equal(66, otra.UltimoNumeroError)
+        Next
+        Assert.False(otra.rcconfirmarExportacionMercaderia("RECIBIDO", "1", "1"))
+        Assert.Equal(66, otra.UltimoNumeroError)
+    End Sub
+
 End Class
