@@ -100,7 +100,7 @@ Partial Public Class Factura
                     End Try
                 End If
 
-                Dim cx As Byte() = System.Text.Encoding.ASCII.GetBytes(xml)
+                Dim cx As Byte() = System.Text.Encoding.UTF8.GetBytes(xml)
                 Dim flujoRespuesta As New System.IO.MemoryStream(cx)
                 Return flujoRespuesta
 
@@ -131,7 +131,7 @@ Partial Public Class Factura
                 End If
 
 
-                Dim cx As Byte() = System.Text.Encoding.ASCII.GetBytes(xml)
+                Dim cx As Byte() = System.Text.Encoding.UTF8.GetBytes(xml)
                 Dim flujoRespuesta As New System.IO.MemoryStream(cx)
                 Return flujoRespuesta
 
@@ -161,7 +161,7 @@ Partial Public Class Factura
                 End If
 
 
-                Dim cx As Byte() = System.Text.Encoding.ASCII.GetBytes(xml)
+                Dim cx As Byte() = System.Text.Encoding.UTF8.GetBytes(xml)
                 Dim flujoRespuesta As New System.IO.MemoryStream(cx)
                 Return flujoRespuesta
 
@@ -193,7 +193,7 @@ Partial Public Class Factura
                     End Try
                 End If
 
-                Dim cx As Byte() = System.Text.Encoding.ASCII.GetBytes(xml)
+                Dim cx As Byte() = System.Text.Encoding.UTF8.GetBytes(xml)
                 Dim flujoRespuesta As New System.IO.MemoryStream(cx)
                 Return flujoRespuesta
 
@@ -224,7 +224,7 @@ Partial Public Class Factura
                     End Try
                 End If
 
-                Dim cx As Byte() = System.Text.Encoding.ASCII.GetBytes(xml)
+                Dim cx As Byte() = System.Text.Encoding.UTF8.GetBytes(xml)
                 Dim flujoRespuesta As New System.IO.MemoryStream(cx)
                 Return flujoRespuesta
 
@@ -235,7 +235,7 @@ Partial Public Class Factura
                 Dim xml As String
                 xml = cs.ReadToEnd
 
-                Dim cx As Byte() = System.Text.Encoding.ASCII.GetBytes(xml)
+                Dim cx As Byte() = System.Text.Encoding.UTF8.GetBytes(xml)
                 Dim flujoRespuesta As New System.IO.MemoryStream(cx)
                 Return flujoRespuesta
 
@@ -266,7 +266,7 @@ Partial Public Class Factura
                     End Try
                 End If
 
-                Dim cx As Byte() = System.Text.Encoding.ASCII.GetBytes(xml)
+                Dim cx As Byte() = System.Text.Encoding.UTF8.GetBytes(xml)
                 Dim flujoRespuesta As New System.IO.MemoryStream(cx)
                 Return flujoRespuesta
 
