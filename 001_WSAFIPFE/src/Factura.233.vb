@@ -168,8 +168,10 @@ Partial Public Class Factura
                             Try
                                 Dim ser As New System.Xml.Serialization.XmlSerializer(GetType(xRealAceptarCtaCte))
                                 objStreamWriterEnviado = New System.IO.StreamWriter(ArchivoXMLEnviado)
-                                ser.Serialize(objStreamWriterEnviado, xfecRealAceptarCtaCte)
-                                objStreamWriterEnviado.Close()
+                                Using objStreamWriterEnviado
+                                    ser.Serialize(objStreamWriterEnviado, xfecRealAceptarCtaCte)
+                                    objStreamWriterEnviado.Close()
+                                End Using
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
                             End Try
@@ -209,8 +211,10 @@ Partial Public Class Factura
                         Try
                             Dim ser As New System.Xml.Serialization.XmlSerializer(GetType(afipFEC.RechazarNotaDCReturnType))
                             objStreamWriterRecibido = New System.IO.StreamWriter(ArchivoXMLRecibido)
-                            ser.Serialize(objStreamWriterRecibido, wsip)
-                            objStreamWriterRecibido.Close()
+                            Using objStreamWriterRecibido
+                                ser.Serialize(objStreamWriterRecibido, wsip)
+                                objStreamWriterRecibido.Close()
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
