@@ -553,10 +553,11 @@ Partial Public Class Factura
                         Dim myXmlSerializer As _
                             New XmlSerializer(GetType(WSAFIPFEC.FECTest.ConsultarCtasCtesReturnType))
 
-                        Dim myStreamWriter As _
+                        Using myStreamWriter As _
                            New StreamWriter(Me.ArchivoXMLRecibido)
-                        myXmlSerializer.Serialize(myStreamWriter, myRespuesta)
-                        myStreamWriter.Close()
+                            myXmlSerializer.Serialize(myStreamWriter, myRespuesta)
+                            myStreamWriter.Close()
+                        End Using
                     Catch eexml As Exception
                         strArchivoXMLError = eexml.Message
                     End Try
@@ -734,10 +735,11 @@ Partial Public Class Factura
                         Dim myXmlSerializer As _
                             New XmlSerializer(GetType(WSAFIPFE.afipFEC.ConsultarCtasCtesReturnType))
 
-                        Dim myStreamWriter As _
+                        Using myStreamWriter As _
                            New StreamWriter(Me.ArchivoXMLRecibido)
-                        myXmlSerializer.Serialize(myStreamWriter, myRespuesta)
-                        myStreamWriter.Close()
+                            myXmlSerializer.Serialize(myStreamWriter, myRespuesta)
+                            myStreamWriter.Close()
+                        End Using
                     Catch eexml As Exception
                         strArchivoXMLError = eexml.Message
                     End Try
