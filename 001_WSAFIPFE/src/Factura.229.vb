@@ -204,8 +204,10 @@ Partial Public Class Factura
                         xml_serializer_writer = New XmlSerializer(GetType(WSAFIPFEC.FECTest.ConsultarCtasCtesReturnType))
                         ' StreamWriter replaces any existing file with this name.
                         xml_serial_writer = New StreamWriter(ArchivoXMLRecibido)
-                        xml_serializer_writer.Serialize(xml_serial_writer, vrespuestafe)
-                        xml_serial_writer.Close()
+                        Using xml_serial_writer
+                            xml_serializer_writer.Serialize(xml_serial_writer, vrespuestafe)
+                            xml_serial_writer.Close()
+                        End Using
 
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -362,8 +364,10 @@ Partial Public Class Factura
                         Dim xml_serial_writer As StreamWriter
                         xml_serializer_writer = New XmlSerializer(GetType(WSAFIPFE.afipFEC.ConsultarCtasCtesReturnType))
                         xml_serial_writer = New StreamWriter(ArchivoXMLRecibido)
-                        xml_serializer_writer.Serialize(xml_serial_writer, vrespuestafe)
-                        xml_serial_writer.Close()
+                        Using xml_serial_writer
+                            xml_serializer_writer.Serialize(xml_serial_writer, vrespuestafe)
+                            xml_serial_writer.Close()
+                        End Using
 
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
