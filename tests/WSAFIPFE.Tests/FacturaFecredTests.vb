@@ -153,6 +153,18 @@ Public Class FacturaFecredTests
     End Sub
 
     <Fact>
+    Public Sub fecconsultarCtasCtes_EstadoModificable_SoloLasModificables()
+        ' Of the two accounts this CUIT issued, 1004 stays Modificable; 1005 is past its
+        ' acceptance deadline.
+        Dim desde As String = Date.Today.AddDays(-60).ToString("yyyyMMdd")
+        Dim hasta As String = Date.Today.ToString("yyyyMMdd")
+        Assert.True(fe.fecconsultarCtasCtes("Emisor", "", "Emision", desde, hasta, "Modificable"), fe.UltimoMensajeError)
+
+        Assert.Equal("1", fe.fecLeerPropiedad("fecconsultarCtasCtes", "arrayInfosCtaCte.itemcantidad", "", 0, 0))
+        Assert.Equal("1004", fe.fecLeerPropiedad("fecconsultarCtasCtes", "arrayInfosCtaCte.codCtaCte", "", 0, 0))
+    End Sub
+
+    <Fact>
     Public Sub fecconsultarTiposMotivosRechazo_DevuelveLaLista()
         Assert.True(fe.fecconsultarTiposMotivosRechazo(), fe.UltimoMensajeError)
         Assert.Equal("4", fe.fecLeerPropiedad("fecconsultarTiposMotivosRechazo", "itemcantidad", "", 0, 0))
