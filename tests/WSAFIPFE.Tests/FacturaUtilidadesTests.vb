@@ -126,6 +126,31 @@ Public Class FacturaUtilidadesTests
         AppDomain.CurrentDomain.SetData("capturadoAlApagar", File.Exists(archivo))
     End Sub
 
+    ' Under capture the response reaches the client through the extension's copy of it: accented
+    ' text of the service must come back whole.
+    <Fact>
+    Public Sub registrarTrafico_LaRespuestaCapturadaConservaLosAcentos()
+        Dim dominio As AppDomain = AppDomain.CreateDomain("acentos", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        dominio.SetData("archivo", Temporal(".xml"))
+        dominio.DoCallBack(AddressOf CapturarTiposCbte)
+
+        Assert.Contains("Nota de Débito A", CType(dominio.GetData("descripciones"), String()))
+    End Sub
+
+    Private Shared Sub CapturarTiposCbte()
+        Dim fe As Factura = Certificados.FacturaEnTest()
+        fe.f1ObtenerTicketAcceso()
+        fe.capturarTrafico(AppDomain.CurrentDomain.GetData("archivo"), "TODOS", "TODOS", False)
+        fe.registrarTrafico(True)
+        fe.f1ParamGetTiposCbte()
+        Dim descripciones As New List(Of String)
+        For i As Integer = 0 To fe.f1TiposCbteItemCantidad - 1
+            fe.f1IndiceItem = i
+            descripciones.Add(fe.f1TiposCbte_Desc)
+        Next
+        AppDomain.CurrentDomain.SetData("descripciones", descripciones.ToArray())
+    End Sub
+
     <Fact>
     Public Sub GenerarClaveYArmarClave_ClaveDeOchoDeLasPosicionesPotenciaDeDos()
         Dim seg As Object = Seguridad()
