@@ -150,13 +150,14 @@ GoTo salir:
                 Dim res1 As bAFIP1.BFEResponse_Opc
                 If fOK Then
                     Try
-                        ' Production runs the same sequence against the bAFIP1 proxy and also sets
-                        ' no Url or Timeout.
+                        ' Production runs the same sequence against the bAFIP1 proxy at
+                        ' bDireccionServicioURL1 and sets no Timeout.
                         Dim serv1 = New bAFIP1.Service
                         If Me.ProxyUserName = "" Then
                         Else
                             serv1.Proxy() = proxydatos()
                         End If
+                        serv1.Url = bDireccionServicioURL1
 
                         res1 = serv1.BFEGetPARAM_Tipo_Opc(auth1)
 
@@ -593,8 +594,8 @@ salir:
     End Function
 
     ''' <summary>
-    ''' Fills af1TiposActividad from the version 1 export service. Both modes use WSFEX1 proxies,
-    ''' and neither sets Url or Timeout, so the proxy defaults apply.
+    ''' Fills af1TiposActividad from the version 1 export service. Both modes use WSFEX1 proxies
+    ''' and set no Timeout; production sends to xDireccionServicioURL1.
     ''' </summary>
     Public Function xFEXGetPARAMActividades() As Boolean
         ' Version 0 of the export service has no activities call. The method fails at once with a
@@ -711,13 +712,14 @@ salir:
                 Dim res1 As xAFIP1.FEXResponse_Actividades
                 If fOK Then
                     Try
-                        ' The production branch repeats the test steps with the xAFIP1 proxy and
-                        ' keeps its default endpoint and timeout.
+                        ' The production branch repeats the test steps with the xAFIP1 proxy at
+                        ' xDireccionServicioURL1 and keeps its default timeout.
                         Dim serv1 = New xAFIP1.Service
                         If Me.ProxyUserName = "" Then
                         Else
                             serv1.Proxy() = proxydatos()
                         End If
+                        serv1.Url = xDireccionServicioURL1
 
                         res1 = serv1.FEXGetPARAM_Actividades(auth1)
 
