@@ -10,7 +10,7 @@ Partial Public Class Factura
         If bVersion = 1 Then Return bRegistrarConNumero1(nPuntoVenta, nTipoComprobante, cIdentificador, nNumero)
 
         ' All response fields are cleared before any exit, so a failed call never leaves
-        ' values from an earlier invoice. strbRespuestaCUIT is not among them.
+        ' values from an earlier invoice.
         iPaso = 0
         iberrcode = 0
         strberrmsg = ""
@@ -29,6 +29,8 @@ Partial Public Class Factura
         iBEventCode = 0
         strBEventMsg = ""
         ibRespuestaCbte_numero = 0
+        strbRespuestaCUIT = ""
+        strArchivoXMLError = ""
 
         If Modo = modoFiscal.Test Then
             ' Test
