@@ -157,8 +157,8 @@ Partial Public Class Factura
                         ibRespuestaId = beResponseAuthorize.BFEResultAuth.Id
 
                         ' Genero el archivo PNG con el QrCode
-                        If bQrArchivo <> "" Then
-                            ' This runs for any non-null reply, approved or not.
+                        If fRetorno AndAlso bQrArchivo <> "" Then
+                            ' Only an approved invoice gets a QR.
                             f1qrGenerar(100)
                         End If
 
@@ -306,7 +306,7 @@ Partial Public Class Factura
                     ibRespuestaId = beResponseAuthorize.BFEResultAuth.Id
 
                     ' Genero el archivo PNG con el QrCode
-                    If bQrArchivo <> "" Then
+                    If fRetorno AndAlso bQrArchivo <> "" Then
                         f1qrGenerar(100)
                     End If
 
