@@ -164,10 +164,13 @@ Partial Public Class Factura
                                 ' gives an empty array rather than an error. With three coded
                                 ' items it is ReDim axItems(2), slots 0 to 2.
                                 ReDim axItems(iTope - 1)
-                                For i = 0 To xItemCantidad - 1
-                                    ' xIndiceItem is set to i before entry i's fields are copied
-                                    ' into the item properties.
-                                    xIndiceItem = i
+                                iTope = 0
+                                For i = 0 To oRespuestaTest.FEXResultGet.Items.Length - 1
+                                    If oRespuestaTest.FEXResultGet.Items(i) Is Nothing OrElse oRespuestaTest.FEXResultGet.Items(i).Pro_codigo Is Nothing Then Continue For
+                                    ' xIndiceItem is set to the next slot before the entry's fields
+                                    ' are copied into the item properties.
+                                    xIndiceItem = iTope
+                                    iTope = iTope + 1
                                     xITEMPro_codigo = oRespuestaTest.FEXResultGet.Items(i).Pro_codigo
                                     xITEMPro_ds = oRespuestaTest.FEXResultGet.Items(i).Pro_ds
                                     xITEMPro_precio_uni = oRespuestaTest.FEXResultGet.Items(i).Pro_precio_uni
@@ -191,9 +194,12 @@ Partial Public Class Factura
                                 iTope = xPermisoCantidad
                                 ' With no permits this is ReDim axPermisos(-1), an empty array.
                                 ReDim axPermisos(iTope - 1)
-                                For i = 0 To xPermisoCantidad - 1
-                                    ' xIndiceItem is set to i before permit i is copied.
-                                    xIndiceItem = i
+                                iTope = 0
+                                For i = 0 To If(xPermisoCantidad = 0, -1, oRespuestaTest.FEXResultGet.Permisos.Length - 1)
+                                    If oRespuestaTest.FEXResultGet.Permisos(i) Is Nothing OrElse oRespuestaTest.FEXResultGet.Permisos(i).Id_permiso Is Nothing Then Continue For
+                                    ' xIndiceItem is set to the next slot before the permit is copied.
+                                    xIndiceItem = iTope
+                                    iTope = iTope + 1
                                     xPERMISO_id_permiso = oRespuestaTest.FEXResultGet.Permisos(i).Id_permiso
                                     xPERMISO_dst_merc = oRespuestaTest.FEXResultGet.Permisos(i).Dst_merc
                                 Next
@@ -220,10 +226,13 @@ Partial Public Class Factura
                                 ' With no linked vouchers this is ReDim axCmps_asocs(-1), an empty
                                 ' array, and the loop below does not run.
                                 ReDim axCmps_asocs(iTope - 1)
-                                For i = 0 To xCmps_asocCantidad - 1
-                                    ' xIndiceItem is set to i before linked voucher i is copied.
-                                    ' The voucher number is kept as text.
-                                    xIndiceItem = i
+                                iTope = 0
+                                For i = 0 To If(xCmps_asocCantidad = 0, -1, oRespuestaTest.FEXResultGet.Cmps_asoc.Length - 1)
+                                    If oRespuestaTest.FEXResultGet.Cmps_asoc(i) Is Nothing Then Continue For
+                                    ' xIndiceItem is set to the next slot before the linked voucher
+                                    ' is copied. The voucher number is kept as text.
+                                    xIndiceItem = iTope
+                                    iTope = iTope + 1
                                     xCMPS_ASOC_cbte_nroS = oRespuestaTest.FEXResultGet.Cmps_asoc(i).Cbte_nro.ToString()
                                     xCMPS_ASOC_cbte_punto_venta = oRespuestaTest.FEXResultGet.Cmps_asoc(i).Cbte_punto_vta
                                     xCMPS_ASOC_cbte_tipo = oRespuestaTest.FEXResultGet.Cmps_asoc(i).CBte_tipo
@@ -361,8 +370,11 @@ Partial Public Class Factura
                             ' Same sizing rule as the test branch: a count of 0 gives ReDim
                             ' axItems(-1), a zero-length array.
                             ReDim axItems(iTope - 1)
-                            For i = 0 To xItemCantidad - 1
-                                xIndiceItem = i
+                            iTope = 0
+                            For i = 0 To oRespuesta.FEXResultGet.Items.Length - 1
+                                If oRespuesta.FEXResultGet.Items(i) Is Nothing OrElse oRespuesta.FEXResultGet.Items(i).Pro_codigo Is Nothing Then Continue For
+                                xIndiceItem = iTope
+                                iTope = iTope + 1
                                 xITEMPro_codigo = oRespuesta.FEXResultGet.Items(i).Pro_codigo
                                 xITEMPro_ds = oRespuesta.FEXResultGet.Items(i).Pro_ds
                                 xITEMPro_precio_uni = oRespuesta.FEXResultGet.Items(i).Pro_precio_uni
@@ -385,8 +397,11 @@ Partial Public Class Factura
                             xPermisoCantidad = iCantidad
                             iTope = xPermisoCantidad
                             ReDim axPermisos(iTope - 1)
-                            For i = 0 To xPermisoCantidad - 1
-                                xIndiceItem = i
+                            iTope = 0
+                            For i = 0 To If(xPermisoCantidad = 0, -1, oRespuesta.FEXResultGet.Permisos.Length - 1)
+                                If oRespuesta.FEXResultGet.Permisos(i) Is Nothing OrElse oRespuesta.FEXResultGet.Permisos(i).Id_permiso Is Nothing Then Continue For
+                                xIndiceItem = iTope
+                                iTope = iTope + 1
                                 xPERMISO_id_permiso = oRespuesta.FEXResultGet.Permisos(i).Id_permiso
                                 xPERMISO_dst_merc = oRespuesta.FEXResultGet.Permisos(i).Dst_merc
                             Next
@@ -408,8 +423,11 @@ Partial Public Class Factura
                             xCmps_asocCantidad = iCantidad
                             iTope = xCmps_asocCantidad
                             ReDim axCmps_asocs(iTope - 1)
-                            For i = 0 To xCmps_asocCantidad - 1
-                                xIndiceItem = i
+                            iTope = 0
+                            For i = 0 To If(xCmps_asocCantidad = 0, -1, oRespuesta.FEXResultGet.Cmps_asoc.Length - 1)
+                                If oRespuesta.FEXResultGet.Cmps_asoc(i) Is Nothing Then Continue For
+                                xIndiceItem = iTope
+                                iTope = iTope + 1
                                 xCMPS_ASOC_cbte_nroS = oRespuesta.FEXResultGet.Cmps_asoc(i).Cbte_nro.ToString()
                                 xCMPS_ASOC_cbte_punto_venta = oRespuesta.FEXResultGet.Cmps_asoc(i).Cbte_punto_vta
                                 xCMPS_ASOC_cbte_tipo = oRespuesta.FEXResultGet.Cmps_asoc(i).CBte_tipo
