@@ -262,8 +262,11 @@ Partial Public Class Factura
                                 ReDim Me.axCmps_asocs(iDimension - 1)
 
 
-                                For i = 0 To xCmps_asocCantidad - 1
-                                    Me.xIndiceItem = i
+                                j = 0
+                                For i = 0 To If(xCmps_asocCantidad = 0, -1, eRespuesta.FEXResultGet.Cmps_asoc.Length - 1)
+                                    If eRespuesta.FEXResultGet.Cmps_asoc(i) Is Nothing Then Continue For
+                                    Me.xIndiceItem = j
+                                    j = j + 1
                                     ' The linked receipt number is kept as text.
                                     Me.xCMPS_ASOC_cbte_nroS = eRespuesta.FEXResultGet.Cmps_asoc(i).Cbte_nro.ToString
                                     Me.xCMPS_ASOC_cbte_punto_venta = eRespuesta.FEXResultGet.Cmps_asoc(i).Cbte_punto_vta
@@ -529,8 +532,11 @@ Partial Public Class Factura
                                 ReDim Me.axCmps_asocs(iDimension - 1)
 
 
-                                For i = 0 To xCmps_asocCantidad - 1
-                                    Me.xIndiceItem = i
+                                j = 0
+                                For i = 0 To If(xCmps_asocCantidad = 0, -1, eRespuesta.FEXResultGet.Cmps_asoc.Length - 1)
+                                    If eRespuesta.FEXResultGet.Cmps_asoc(i) Is Nothing Then Continue For
+                                    Me.xIndiceItem = j
+                                    j = j + 1
                                     Me.xCMPS_ASOC_cbte_nroS = eRespuesta.FEXResultGet.Cmps_asoc(i).Cbte_nro.ToString
                                     Me.xCMPS_ASOC_cbte_punto_venta = eRespuesta.FEXResultGet.Cmps_asoc(i).Cbte_punto_vta
                                     Me.xCMPS_ASOC_cbte_tipo = eRespuesta.FEXResultGet.Cmps_asoc(i).Cbte_tipo
