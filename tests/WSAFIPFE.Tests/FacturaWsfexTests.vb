@@ -89,6 +89,36 @@ Public Class FacturaWsfexTests
         Assert.True(f.xFEGetCMPS(PuntoVenta, FacturaE, CStr(ultimo + 1)), f.xerrcode & " " & f.xerrmsg)
     End Sub
 
+    ' The first item goes without a product code; reading the voucher back keeps the coded one.
+    <Theory>
+    <InlineData(0)>
+    <InlineData(1)>
+    Public Sub xFEGetCMP_ItemSinCodigo_LeeElItemConCodigo(version As Integer)
+        Dim f As Factura = Fe(version)
+        Dim ultimo As Integer = f.xFEGetLastCMP(PuntoVenta, FacturaE)
+        CargarFactura(f)
+        f.xItemCantidad = 2
+        For i As Integer = 0 To 1
+            f.xIndiceItem = i
+            f.xITEMPro_ds = "Vino tinto, caja de 6"
+            f.xITEMPro_qty = 1
+            f.xITEMPro_umed = 7
+            f.xITEMPro_precio_uni = 500
+            f.xITEMPro_precio_item = 500
+        Next
+        f.xITEMPro_codigo = "P-02"
+        Assert.True(f.xRegistrar(PuntoVenta, FacturaE, (CLng(f.xFEGetLast_ID()) + 1).ToString()), f.xerrcode & " " & f.xerrmsg & " " & f.UltimoMensajeError)
+
+        Assert.True(f.xFEGetCMP(PuntoVenta, FacturaE, ultimo + 1), f.xerrcode & " " & f.xerrmsg)
+        Assert.Equal(1, f.xItemCantidad)
+        f.xIndiceItem = 0
+        Assert.Equal("P-02", f.xITEMPro_codigo)
+        Assert.True(f.xFEGetCMPS(PuntoVenta, FacturaE, CStr(ultimo + 1)), f.xerrcode & " " & f.xerrmsg)
+        Assert.Equal(1, f.xItemCantidad)
+        f.xIndiceItem = 0
+        Assert.Equal("P-02", f.xITEMPro_codigo)
+    End Sub
+
     <Theory>
     <InlineData(0)>
     <InlineData(1)>
@@ -141,6 +171,17 @@ Public Class FacturaWsfexTests
         Assert.Equal(1050.5, f.xFEGetPARAM_CTZS("DOL"))
         Assert.Equal(0, f.xFEGetPARAM_CTZ("XXX"))
         Assert.NotEqual(0, f.xerrcode)
+    End Sub
+
+    <Theory>
+    <InlineData(0)>
+    <InlineData(1)>
+    Public Sub xFEGetPARAM_IncoTerms_DejaLaListaDeIdiomas(version As Integer)
+        Dim f As Factura = Fe(version)
+
+        Assert.True(f.xFEGetPARAM_Idiomas(), f.xerrmsg & f.UltimoMensajeError)
+        Assert.True(f.xFEGetPARAM_IncoTerms(), f.xerrmsg & f.UltimoMensajeError)
+        Assert.Equal(3, f.xIdiomaItemCantidad)
     End Sub
 
     <Fact>
