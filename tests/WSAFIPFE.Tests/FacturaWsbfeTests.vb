@@ -119,6 +119,13 @@ Public Class FacturaWsbfeTests
     End Sub
 
     <Fact>
+    Public Sub BFEgetpararmopcionales_SinTicket_DevuelveFalse()
+        Dim fe As New Factura
+        fe.iniciar(Factura.modoFiscal.Test, Certificados.Cuit, "", "")
+        Assert.False(fe.BFEgetpararmopcionales())
+    End Sub
+
+    <Fact>
     Public Sub BFEGetLastCMP_ConTokenAjeno_DevuelveCeroYElErrorDelServicio()
         Assert.True(s.TicketObtenido, s.Fe.UltimoMensajeError)
         Dim token As String = s.Fe.btoken

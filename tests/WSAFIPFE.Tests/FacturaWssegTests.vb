@@ -103,6 +103,21 @@ Public Class FacturaWssegTests
     End Sub
 
     <Fact>
+    Public Sub SEGGetLastId_ConTokenAjeno_DejaElErrorEnserrmsg()
+        Assert.True(s.TicketObtenido, s.Fe.UltimoMensajeError)
+        Assert.True(s.Fe.SEGGetPARAM_MON(), s.Fe.serrmsg)
+        Dim token As String = s.Fe.stoken
+        Try
+            s.Fe.stoken = Convert.ToBase64String(New Byte(95) {})
+            s.Fe.SEGGetLastId()
+            Assert.Equal(1000, s.Fe.serrcode)
+            Assert.StartsWith("ValidacionDeToken", s.Fe.serrmsg)
+        Finally
+            s.Fe.stoken = token
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SEGGetPARAM_ListasDelServicio()
         Assert.True(s.TicketObtenido, s.Fe.UltimoMensajeError)
 
