@@ -641,9 +641,8 @@ Partial Public Class Factura
                 strArchivoCertificadoVto = MiSolicitudAcceso.vto
 
                 If MiSolicitudAcceso.lastErrorNumero = 0 Then
-                    ' Token and sign always land in rctoken and rcSign whatever the version, so a
-                    ' ticket for one version replaces the one held for another. Only the times are
-                    ' kept apart, in the trh, tra and trc fields.
+                    ' rctoken and rcSign store by rcVersion, so each version keeps its own ticket.
+                    ' The times are kept apart too, in the trh, tra and trc fields.
                     Select Case rcVersion
                         Case 1
                             Identificador = MiSolicitudAcceso.UniqueId.ToString
@@ -693,8 +692,8 @@ Partial Public Class Factura
             rcObtenerTicket = False
             strUltimoMensajeError = getLicenciaMal()
         End If
-        ' Only the flag of the chosen version is written. The other two keep their values, even
-        ' though rctoken may now belong to a different service.
+        ' Only the flag of the chosen version is written. The other two keep their values, with
+        ' their own tickets.
         Select Case rcVersion
             Case 1
                 brhTicketValido = rcObtenerTicket
