@@ -386,8 +386,8 @@ Partial Public Class Factura
                 'Modificable = 0,
                 'Aceptada = 1,
                 'Rechazada = 2,
-                'CanceladaTotal = 3,
-                'InformadaAgDpto = 4
+                'InformadaAgDpto = 3,
+                'CanceladaTotal = 4
                 Dim bsoloPendientes As Boolean = True
                 ' Starts True; an empty represented CUIT turns it off below.
                 Dim bestadoExplicitadoEspecificado As Boolean = True
@@ -438,10 +438,10 @@ Partial Public Class Factura
                         myestadoExplicitado = 1
                     Else
                         If cvestado = "canceladatotal".ToUpper Then
-                            myestadoExplicitado = 3
+                            myestadoExplicitado = 4
                         Else
                             If cvestado = "InformadaAgDpto".ToUpper Then
-                                myestadoExplicitado = 4
+                                myestadoExplicitado = 3
                             Else
                                 If cvestado = "Modificable".ToUpper Then
                                     myestadoExplicitado = 0
@@ -595,8 +595,8 @@ Partial Public Class Factura
                 'Modificable = 0,
                 'Aceptada = 1,
                 'Rechazada = 2,
-                'CanceladaTotal = 3,
-                'InformadaAgDpto = 4
+                'InformadaAgDpto = 3,
+                'CanceladaTotal = 4
                 Dim bsoloPendientes As Boolean = True
                 Dim bestadoExplicitadoEspecificado As Boolean = True
                 Dim myRespuesta As WSAFIPFE.afipFEC.ConsultarCtasCtesReturnType = Nothing

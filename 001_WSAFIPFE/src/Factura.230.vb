@@ -131,9 +131,9 @@ Partial Public Class Factura
                     Case "aceptada".ToUpper
                         cestadoctacte = 1
                     Case "canceladatotal".ToUpper
-                        cestadoctacte = 3
-                    Case "InformadaAgDpto".ToUpper
                         cestadoctacte = 4
+                    Case "InformadaAgDpto".ToUpper
+                        cestadoctacte = 3
                     Case "Modificable".ToUpper
                         cestadoctacte = 0
                     Case "rechazada".ToUpper
