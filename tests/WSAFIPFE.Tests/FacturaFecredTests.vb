@@ -116,6 +116,10 @@ Public Class FacturaFecredTests
         Assert.True(fe.fecinformarFacturaAgtDptoCltv(), fe.UltimoMensajeError)
         Assert.Equal(0, fe.fecErrorItemCantidad)
         Assert.Equal("1005", fe.fecLeerPropiedad("fecinformarFacturaAgtDptoCltv", "idctacte", "", 0, 0))
+
+        ' The informed account is found by its state.
+        Assert.True(fe.fecconsultarCtasCtes("Emisor", "", "Emision", Date.Today.AddDays(-60).ToString("yyyyMMdd"), Date.Today.ToString("yyyyMMdd"), "InformadaAgDpto"), fe.UltimoMensajeError)
+        Assert.Equal("1005", fe.fecLeerPropiedad("fecconsultarCtasCtes", "arrayInfosCtaCte.codCtaCte", "", 0, 0))
     End Sub
 
     <Fact>
