@@ -51,10 +51,15 @@ Partial Public Class Factura
             strCuit = "0"
         End If
 
-        ' CLng is outside any Try here. A non-numeric strCuit raises to the caller instead of
-        ' being recorded as the last error. An empty value was turned into "0" just above, so that
-        ' case converts to 0.
-        Tx = CLng(strCuit)
+        ' A non-numeric strCuit is recorded as error 55. An empty value was turned into "0" just
+        ' above, so that case converts to 0.
+        Try
+            Tx = CLng(strCuit)
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
         If Me.Modo = modoFiscal.Test Then
 
             ' Auth is built separately in each branch because the test and production

@@ -81,7 +81,13 @@ Partial Public Class Factura
         If strCuit = "" Then
             strCuit = "0"
         End If
-        lngCuit = CLng(strCuit)
+        Try
+            lngCuit = CLng(strCuit)
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
 
         ' Test mode uses the test proxy types and rcDireccionServicioTestURL. Every other mode
         ' uses the production types and rcDireccionServicioURL.
@@ -251,7 +257,13 @@ rcConsultartipoContingencia_Exit1:
         If strCuit = "" Then
             strCuit = "0"
         End If
-        lngCuit = CLng(strCuit)
+        Try
+            lngCuit = CLng(strCuit)
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
 
         If Modo = modoFiscal.Test Then
 
@@ -405,7 +417,13 @@ rhConsultartipoContingencia_Exit1:
         If strCuit = "" Then
             strCuit = "0"
         End If
-        lngCuit = CLng(strCuit)
+        Try
+            lngCuit = CLng(strCuit)
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
 
         If Modo = modoFiscal.Test Then
 
@@ -569,7 +587,13 @@ raConsultartipoContingencia_Exit1:
         If strCuit = "" Then
             strCuit = "0"
         End If
-        lngCuit = CLng(strCuit)
+        Try
+            lngCuit = CLng(strCuit)
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
 
         If Modo = modoFiscal.Test Then
 

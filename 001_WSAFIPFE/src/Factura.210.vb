@@ -34,7 +34,13 @@ Partial Public Class Factura
         Dim iCantidadMaxElementosItems As Integer = 0
 
         If strCuit = "" Then strCuit = "0"
-        lcuit = CLng(strCuit)
+        Try
+            lcuit = CLng(strCuit)
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
 
         ' Any mode other than Test takes the production branch, with the rhAFIP types and
         ' rcDireccionServicioURL.
@@ -220,7 +226,13 @@ Partial Public Class Factura
         Dim iCantidadMaxElementosItems As Integer = 0
 
         If strCuit = "" Then strCuit = "0"
-        lcuit = CLng(strCuit)
+        Try
+            lcuit = CLng(strCuit)
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
 
         If Modo = Factura.modoFiscal.Test Then
 
@@ -403,7 +415,13 @@ Partial Public Class Factura
         Dim iCantidadMaxElementosItems As Integer = 0
 
         If strCuit = "" Then strCuit = "0"
-        lcuit = CLng(strCuit)
+        Try
+            lcuit = CLng(strCuit)
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
 
         If Modo = Factura.modoFiscal.Test Then
 
@@ -568,7 +586,13 @@ Partial Public Class Factura
         Dim iCantidadMaxElementosItems As Integer = 0
 
         If strCuit = "" Then strCuit = "0"
-        lcuit = CLng(strCuit)
+        Try
+            lcuit = CLng(strCuit)
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
 
         If Modo = Factura.modoFiscal.Test Then
 

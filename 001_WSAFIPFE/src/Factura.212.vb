@@ -55,11 +55,16 @@ Partial Public Class Factura
         Dim cTipoDocumento As Int32
         cTipoDocumento = 0
         ' The empty CUIT is replaced with "0" in the field itself, so later calls also see "0". A
-        ' non-numeric CUIT still makes CLng throw, and since this runs outside any Try the
-        ' exception reaches the caller instead of setting an error code.
+        ' non-numeric CUIT gives error 55.
         If strCuit = "" Then strCuit = "0"
         Dim cIdCliente As Int64
-        cIdCliente = CLng(strCuit)
+        Try
+            cIdCliente = CLng(strCuit)
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
 
         If Modo = modoFiscal.Test Then
             Dim rcAuth As New rcAFIPTest.AuthRequestType
@@ -216,7 +221,13 @@ Partial Public Class Factura
         cTipoDocumento = 0
         If strCuit = "" Then strCuit = "0"
         Dim cIdCliente As Int64
-        cIdCliente = CLng(strCuit)
+        Try
+            cIdCliente = CLng(strCuit)
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
         If Modo = modoFiscal.Test Then
             Dim rhAuth As New rhAFIPTest.AuthRequestType
             Try
@@ -330,7 +341,13 @@ Partial Public Class Factura
         cTipoDocumento = 0
         If strCuit = "" Then strCuit = "0"
         Dim cIdCliente As Int64
-        cIdCliente = CLng(strCuit)
+        Try
+            cIdCliente = CLng(strCuit)
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
         ' This is the sugar variant. It follows the same rules as the flour one: shared rc
         ' credentials and URLs, Nothing reply gives False without a code, and only format errors
         ' are loaded.

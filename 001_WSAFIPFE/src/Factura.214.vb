@@ -326,7 +326,13 @@ ySalida:
             cCodRemito = "0"
         End If
 
-        l_cuit = strCuit
+        Try
+            l_cuit = strCuit
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
 
 
         If Me.Modo = modoFiscal.Test Then
@@ -565,7 +571,13 @@ ySalida:
             cCodRemito = "0"
         End If
 
-        l_cuit = strCuit
+        Try
+            l_cuit = strCuit
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
 
 
         If Me.Modo = modoFiscal.Test Then

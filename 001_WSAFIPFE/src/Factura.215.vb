@@ -27,10 +27,14 @@ Partial Public Class Factura
         If cCodRemito = "" Then
             cCodRemito = "0"
         End If
-        ' strCuit must hold digits only. This implicit String-to-Long conversion is outside any
-        ' Try, so an empty or non-numeric value raises to the caller instead of setting an error
-        ' number.
-        lid = strCuit
+        ' strCuit must hold digits only. An empty or non-numeric value gives error 55.
+        Try
+            lid = strCuit
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
         ' Any Modo other than Test uses the production proxy types, URL and reply fields.
         If Me.Modo = modoFiscal.Test Then
             ' CARGAR EL INICIO DE LA AUTENTICACION CONTRA AFIP
@@ -233,7 +237,13 @@ Partial Public Class Factura
                 If cCodRemito = "" Then
                     cCodRemito = "0"
                 End If
-                lid = strCuit
+                Try
+                    lid = strCuit
+                Catch ex As Exception
+                    iUltimoNumeroError = 55
+                    strUltimoMensajeError = ex.Message
+                    Return False
+                End Try
                 If Me.Modo = modoFiscal.Test Then
                     ' CARGAR EL INICIO DE LA AUTENTICACION CONTRA AFIP
                     Dim oAuth As New rcAFIPTest.AuthRequestType
@@ -411,7 +421,13 @@ Partial Public Class Factura
         If cCodRemito = "" Then
             cCodRemito = "0"
         End If
-        lid = strCuit
+        Try
+            lid = strCuit
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
         If Me.Modo = modoFiscal.Test Then
             ' CARGAR EL INICIO DE LA AUTENTICACION CONTRA AFIP
             Dim oAuth As New rhAFIPTest.AuthRequestType

@@ -36,9 +36,14 @@ Partial Public Class Factura
         ' An empty code is sent as "0" rather than as an empty string.
         If cCodRemito = "" Then cCodRemito = "0"
 
-        ' strCuit must convert to a Long. The conversion runs outside any Try, so a non-numeric
-        ' value throws straight to the caller.
-        cCuit = strCuit
+        ' strCuit must convert to a Long. A non-numeric value gives error 55.
+        Try
+            cCuit = strCuit
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
         If Modo = modoFiscal.Test Then
             ' test
             Dim cAuth As raAFIPTest.AuthRequestType
@@ -206,7 +211,13 @@ Partial Public Class Factura
         Dim cContador As Integer = 0
         If cCodRemito = "" Then cCodRemito = "0"
 
-        cCuit = strCuit
+        Try
+            cCuit = strCuit
+        Catch ex As Exception
+            iUltimoNumeroError = 55
+            strUltimoMensajeError = ex.Message
+            Return False
+        End Try
         If Modo = modoFiscal.Test Then
             ' test
             Dim cAuth As rcAFIPTest.AuthRequestType
