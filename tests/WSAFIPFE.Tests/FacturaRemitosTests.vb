@@ -344,6 +344,10 @@ Public Class FacturaRemitosTests
             otra.rcVersion = version
             Assert.False(otra.rcConsultartipoComprobante())
             Assert.Equal(55, otra.UltimoNumeroError)
+            Assert.False(otra.rcConsultartipoContingencia())
+            Assert.Equal(55, otra.UltimoNumeroError)
+            Assert.False(otra.rcEmitirRemito("1"))
+            Assert.Equal(55, otra.UltimoNumeroError)
         Next
 
         otra.iniciar(Factura.modoFiscal.Test, "", "", "")
