@@ -30,12 +30,16 @@ Partial Public Class Factura
     ''' iUltimoNumeroError and strUltimoMensajeError.
     ''' </summary>
     Function rcgenerarRemitoRecNoCateg(ByVal cIdCliente As String) As Boolean
-        ' Version 1 rejects the call with error 33. This happens before the error state is reset,
-        ' so the previous call's message is replaced and no response fields are touched.
+        ' Versions 1 and 2 reject the call with error 33. This happens before the error state is
+        ' reset, so the previous call's message is replaced and no response fields are touched.
         Select Case rcVersion
             Case 1
                 iUltimoNumeroError = 33
                 strUltimoMensajeError = "método no soportado por el servidor harinero"
+                Return False
+            Case 2
+                iUltimoNumeroError = 33
+                strUltimoMensajeError = "método no soportado en el servidor azucarero"
                 Return False
         End Select
 
@@ -244,11 +248,15 @@ Partial Public Class Factura
     ''' xrcRemitoImporte in Test mode and from xrcRealRemitoImporte otherwise.
     ''' </summary>
     Function rcgenerarRemitoImporte(ByVal cIdCliente As String) As Boolean
-        ' Version 1 rejects this method with error 33 before any state is reset.
+        ' Versions 1 and 2 reject this method with error 33 before any state is reset.
         Select Case rcVersion
             Case 1
                 iUltimoNumeroError = 33
                 strUltimoMensajeError = "método no soportado por el servidor harinero"
+                Return False
+            Case 2
+                iUltimoNumeroError = 33
+                strUltimoMensajeError = "método no soportado en el servidor azucarero"
                 Return False
         End Select
 
