@@ -212,7 +212,6 @@ Partial Public Class Factura
                             Dim lpgSerializador1 As New XmlSerializer(GetType(lpgAFIPTest.LpgAutorizarAnticipoType))
                             Using lpgFileStream1 As New System.IO.StreamWriter(ArchivoXMLEnviado)
                                 lpgSerializador1.Serialize(lpgFileStream1, lpgActiAnt)
-                                lpgFileStream1.Close()
                             End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -338,7 +337,6 @@ Partial Public Class Factura
                             Dim lpgSerializador2 As New XmlSerializer(GetType(lpgAFIPTest.LpgLiqReturnType))
                             Using lpgFileStream2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
                                 lpgSerializador2.Serialize(lpgFileStream2, lpgResLiq)
-                                lpgFileStream2.Close()
                             End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -498,7 +496,6 @@ Partial Public Class Factura
                             Dim lpgSerializador1 As New XmlSerializer(GetType(lpgAFIP.LpgAutorizarAnticipoType))
                             Using lpgFileStream1 As New System.IO.StreamWriter(ArchivoXMLEnviado)
                                 lpgSerializador1.Serialize(lpgFileStream1, lpgActiAnt)
-                                lpgFileStream1.Close()
                             End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -609,7 +606,6 @@ Partial Public Class Factura
                             Dim lpgSerializador2 As New XmlSerializer(GetType(lpgAFIP.LpgLiqReturnType))
                             Using lpgFileStream2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
                                 lpgSerializador2.Serialize(lpgFileStream2, lpgResLiq)
-                                lpgFileStream2.Close()
                             End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message

@@ -110,7 +110,6 @@ Partial Public Class Factura
                             Dim xserie As New XmlSerializer(GetType(WSAFIPFEC.CPETest.ConsultarAutomotorSolicitud))
                             Using xarchivo As New StreamWriter(ArchivoXMLEnviado)
                                 xserie.Serialize(xarchivo, xentrada)
-                                xarchivo.Close()
                             End Using
                         Catch e As Exception
                             strArchivoXMLError = e.Message
@@ -199,7 +198,6 @@ Partial Public Class Factura
                             Dim xserie As New XmlSerializer(GetType(WSAFIPFEC.CPE.ConsultarAutomotorSolicitud))
                             Using xarchivo As New StreamWriter(ArchivoXMLEnviado)
                                 xserie.Serialize(xarchivo, xentrada)
-                                xarchivo.Close()
                             End Using
                         Catch e As Exception
                             strArchivoXMLError = e.Message
@@ -305,7 +303,6 @@ Partial Public Class Factura
                             Dim xserie As New XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.ConsultarAutomotorSolicitud))
                             Using xarchivo As New StreamWriter(ArchivoXMLEnviado)
                                 xserie.Serialize(xarchivo, xentrada)
-                                xarchivo.Close()
                             End Using
                         Catch e As Exception
                             strArchivoXMLError = e.Message
@@ -388,7 +385,6 @@ Partial Public Class Factura
                             Dim xserie As New XmlSerializer(GetType(WSAFIPFEC.CPE2.ConsultarAutomotorSolicitud))
                             Using xarchivo As New StreamWriter(ArchivoXMLEnviado)
                                 xserie.Serialize(xarchivo, xentrada)
-                                xarchivo.Close()
                             End Using
                         Catch e As Exception
                             strArchivoXMLError = e.Message

@@ -129,7 +129,6 @@ Partial Public Class Factura
 
                             x.Serialize(w, R)
 
-                            w.Close()
                         End Using
                     Catch ex As Exception
                         ' A failed dump is recorded here only and leaves bReturn and the agency
@@ -210,7 +209,6 @@ Partial Public Class Factura
 
                             x.Serialize(w, R)
 
-                            w.Close()
                         End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -316,7 +314,6 @@ Partial Public Class Factura
 
                             x.Serialize(w, R)
 
-                            w.Close()
                         End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -422,7 +419,6 @@ Partial Public Class Factura
 
                             x.Serialize(w, R)
 
-                            w.Close()
                         End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -498,7 +494,6 @@ Partial Public Class Factura
 
                             x.Serialize(w, R)
 
-                            w.Close()
                         End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -600,7 +595,6 @@ Partial Public Class Factura
 
                             x.Serialize(w, R)
 
-                            w.Close()
                         End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -674,7 +668,6 @@ Partial Public Class Factura
 
                             x.Serialize(w, R)
 
-                            w.Close()
                         End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -789,7 +782,6 @@ Partial Public Class Factura
 
                             x.Serialize(w, R)
 
-                            w.Close()
                         End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -869,7 +861,6 @@ Partial Public Class Factura
 
                         x.Serialize(w, R)
 
-                        w.Close()
                     End Using
                 Catch ex As Exception
                     strArchivoXMLError = ex.Message

@@ -124,7 +124,6 @@ Partial Public Class Factura
                             ' turismo object to a turismoTest serializer throws, and that would only
                             ' surface through strArchivoXMLError.
                             result.Serialize(Filestream, xtRespuesta)
-                            Filestream.Close()
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -199,7 +198,6 @@ Partial Public Class Factura
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarNovedadesReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
                             result.Serialize(Filestream, xtRespuesta)
-                            Filestream.Close()
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -295,7 +293,6 @@ Partial Public Class Factura
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarPaisesReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
                             result.Serialize(Filestream, xtRespuesta)
-                            Filestream.Close()
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -366,7 +363,6 @@ Partial Public Class Factura
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarPaisesReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
                             result.Serialize(Filestream, xtRespuesta)
-                            Filestream.Close()
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -463,7 +459,6 @@ Partial Public Class Factura
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarRelacionEmisorReceptorReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
                             result.Serialize(Filestream, xtRespuesta)
-                            Filestream.Close()
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -534,7 +529,6 @@ Partial Public Class Factura
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarRelacionEmisorReceptorReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
                             result.Serialize(Filestream, xtRespuesta)
-                            Filestream.Close()
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -629,7 +623,6 @@ Partial Public Class Factura
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarTiposComprobantesReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
                             result.Serialize(Filestream, xtRespuesta)
-                            Filestream.Close()
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -700,7 +693,6 @@ Partial Public Class Factura
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarTiposComprobantesReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
                             result.Serialize(Filestream, xtRespuesta)
-                            Filestream.Close()
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -798,7 +790,6 @@ Partial Public Class Factura
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarTiposDocumentoReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
                             result.Serialize(Filestream, xtRespuesta)
-                            Filestream.Close()
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -869,7 +860,6 @@ Partial Public Class Factura
                         Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarTiposDocumentoReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
                             result.Serialize(Filestream, xtRespuesta)
-                            Filestream.Close()
                         End Using
                         '************************************
                     Catch exc As Exception

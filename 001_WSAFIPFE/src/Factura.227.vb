@@ -556,7 +556,6 @@ Partial Public Class Factura
                         Using myStreamWriter As _
                            New StreamWriter(Me.ArchivoXMLRecibido)
                             myXmlSerializer.Serialize(myStreamWriter, myRespuesta)
-                            myStreamWriter.Close()
                         End Using
                     Catch eexml As Exception
                         strArchivoXMLError = eexml.Message
@@ -738,7 +737,6 @@ Partial Public Class Factura
                         Using myStreamWriter As _
                            New StreamWriter(Me.ArchivoXMLRecibido)
                             myXmlSerializer.Serialize(myStreamWriter, myRespuesta)
-                            myStreamWriter.Close()
                         End Using
                     Catch eexml As Exception
                         strArchivoXMLError = eexml.Message

@@ -192,7 +192,6 @@ Partial Public Class Factura
                         xser = New XmlSerializer(GetType(WSAFIPFEC.FECTest.ConsultarCtasCtesReturnType))
                         Using sw As New StreamWriter(ArchivoXMLRecibido)
                             xser.Serialize(sw, xrespuesta)
-                            sw.Close()
                         End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -338,7 +337,6 @@ Partial Public Class Factura
                         xser = New XmlSerializer(GetType(WSAFIPFE.afipFEC.ConsultarCtasCtesReturnType))
                         Using sw As New StreamWriter(ArchivoXMLRecibido)
                             xser.Serialize(sw, xrespuesta)
-                            sw.Close()
                         End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message

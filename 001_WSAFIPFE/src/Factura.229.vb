@@ -206,7 +206,6 @@ Partial Public Class Factura
                         xml_serial_writer = New StreamWriter(ArchivoXMLRecibido)
                         Using xml_serial_writer
                             xml_serializer_writer.Serialize(xml_serial_writer, vrespuestafe)
-                            xml_serial_writer.Close()
                         End Using
 
                     Catch ex As Exception
@@ -366,7 +365,6 @@ Partial Public Class Factura
                         xml_serial_writer = New StreamWriter(ArchivoXMLRecibido)
                         Using xml_serial_writer
                             xml_serializer_writer.Serialize(xml_serial_writer, vrespuestafe)
-                            xml_serial_writer.Close()
                         End Using
 
                     Catch ex As Exception

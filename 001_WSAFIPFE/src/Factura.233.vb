@@ -71,7 +71,6 @@ Partial Public Class Factura
                             objStreamWriterEnviado = New System.IO.StreamWriter(ArchivoXMLEnviado)
                             Using objStreamWriterEnviado
                                 ser.Serialize(objStreamWriterEnviado, xfecAceptarCtaCte)
-                                objStreamWriterEnviado.Close()
                             End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -122,7 +121,6 @@ Partial Public Class Factura
                         objStreamWriterRecibido = New System.IO.StreamWriter(ArchivoXMLRecibido)
                         Using objStreamWriterRecibido
                             ser.Serialize(objStreamWriterRecibido, wsip)
-                            objStreamWriterRecibido.Close()
                         End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -170,7 +168,6 @@ Partial Public Class Factura
                                 objStreamWriterEnviado = New System.IO.StreamWriter(ArchivoXMLEnviado)
                                 Using objStreamWriterEnviado
                                     ser.Serialize(objStreamWriterEnviado, xfecRealAceptarCtaCte)
-                                    objStreamWriterEnviado.Close()
                                 End Using
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
@@ -213,7 +210,6 @@ Partial Public Class Factura
                             objStreamWriterRecibido = New System.IO.StreamWriter(ArchivoXMLRecibido)
                             Using objStreamWriterRecibido
                                 ser.Serialize(objStreamWriterRecibido, wsip)
-                                objStreamWriterRecibido.Close()
                             End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message

@@ -305,7 +305,6 @@ Partial Public Class Factura
                                 Dim formatter As New XmlSerializer(GetType(WSAFIPFE.bAFIPTest1.BFEResponse_Tipo_Cbte))
                                 Using file As New StreamWriter(Me.ArchivoXMLRecibido)
                                     formatter.Serialize(file, oRes)
-                                    file.Close()
                                 End Using
                             Catch exc As Exception
                                 ' A write failure is only recorded in strArchivoXMLError. The

@@ -252,7 +252,6 @@ Partial Public Class Factura
                                 Dim oSerializadorTest As New XmlSerializer(GetType(xAFIPTest.FEXGetCMPResponse))
                                 Using oEscritorTest As New StreamWriter(ArchivoXMLRecibido)
                                     oSerializadorTest.Serialize(oEscritorTest, oRespuestaTest)
-                                    oEscritorTest.Close()
                                 End Using
                             Catch exXml As Exception
                                 ' Only the message is kept. The caller still gets the lookup
@@ -441,7 +440,6 @@ Partial Public Class Factura
                             Dim oSerializador As New XmlSerializer(GetType(xAFIP.FEXGetCMPResponse))
                             Using oEscritor As New StreamWriter(ArchivoXMLRecibido)
                                 oSerializador.Serialize(oEscritor, oRespuesta)
-                                oEscritor.Close()
                             End Using
                         Catch exXml As Exception
                             strArchivoXMLError = exXml.Message
