@@ -29,6 +29,8 @@ Partial Public Class Factura
         g1strRespuestaCTGFechaEmision = ""
         g1strRespuestaCTGVigenciaDesde = ""
         g1strRespuestaCTGVigenciaHasta = ""
+        g1nRespuestaCTGtarifaReferencia = 0
+        g1strRespuestaCTGObservacion = ""
         g1iRespuestaCTGControlItemCantidad = 0
         g1iRespuestaCTGErrorItemCantidad = 0
         ' After any call the arrays hold at least one element. Callers must use the ItemCantidad
@@ -182,7 +184,9 @@ Partial Public Class Factura
 
                         ' Errors come from the top-level reply, outside datosSolicitarCTGResponse,
                         ' so they are read even when no response data came back.
-                        g1iRespuestaCTGErrorItemCantidad = gRegistroOficialTest.arrayErrores.Length
+                        If gRegistroOficialTest.arrayErrores IsNot Nothing Then
+                            g1iRespuestaCTGErrorItemCantidad = gRegistroOficialTest.arrayErrores.Length
+                        End If
                         g1strRespuestaCTGObservacion = gRegistroOficialTest.observacion
 
                         Dim i, n As Integer
@@ -216,14 +220,6 @@ Partial Public Class Factura
                     gstrErrorMensaje = ex.Message
                     gstrErrorCodigo = ex.Code.ToString
                     strUltimoMensajeError = ex.Message
-                    Try
-                        Dim Reader1 As New XmlSerializer(ex.GetType)
-                        Dim WriteToXml1 As New StreamWriter("d:\e.xml")
-                        Reader1.Serialize(WriteToXml1, ex)
-                        WriteToXml1.Close()
-                    Catch exTP As Exception
-                        MsgBox(exTP.Message)
-                    End Try
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     ' Error 7 covers any failure other than a SOAP fault while building, sending
@@ -354,7 +350,9 @@ Partial Public Class Factura
 
                         End If
 
-                        g1iRespuestaCTGErrorItemCantidad = gRegistroOficial.arrayErrores.Length
+                        If gRegistroOficial.arrayErrores IsNot Nothing Then
+                            g1iRespuestaCTGErrorItemCantidad = gRegistroOficial.arrayErrores.Length
+                        End If
                         g1strRespuestaCTGObservacion = gRegistroOficial.observacion
 
                         Dim i, n As Integer
