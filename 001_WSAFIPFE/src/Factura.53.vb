@@ -179,7 +179,9 @@ Partial Public Class Factura
                             Me.g1iRespuestaCTGControlItemCantidad = CInt(soapSolicitarCTGRespuesta.datosSolicitarCTGResponse.arrayControles.Length)
                         End If
                     End If
-                    Me.g1iRespuestaCTGErrorItemCantidad = CInt(soapSolicitarCTGRespuesta.arrayErrores.Length)
+                    If soapSolicitarCTGRespuesta.arrayErrores IsNot Nothing Then
+                        Me.g1iRespuestaCTGErrorItemCantidad = CInt(soapSolicitarCTGRespuesta.arrayErrores.Length)
+                    End If
                     Me.g1strRespuestaCTGObservacion = soapSolicitarCTGRespuesta.observacion
 
                     ' Resize only when items exist. For example, 3 controls give ReDim(2), which
@@ -206,15 +208,6 @@ Partial Public Class Factura
                     Me.gstrErrorMensaje = spe.Message
                     Me.gstrErrorCodigo = spe.Code.ToString
                     Me.strUltimoMensajeError = spe.Message
-
-                    Try
-                        Dim objetoserializador4 As New XmlSerializer(spe.GetType())
-                        Dim objetosreader4 As New StreamWriter("d:\e.xml")
-                        objetoserializador4.Serialize(objetosreader4, spe)
-                        objetosreader4.Close()
-                    Catch exc As Exception
-                        MsgBox(exc.Message)
-                    End Try
                 Catch err As Exception
                     ' Every other failure, including conversion errors in the request fields, is
                     ' reported as error 7 with the exception text.
@@ -340,7 +333,9 @@ Partial Public Class Factura
                             Me.g1iRespuestaCTGControlItemCantidad = CInt(soapSolicitarCTGRespuesta.datosSolicitarCTGResponse.arrayControles.Length)
                         End If
                     End If
-                    Me.g1iRespuestaCTGErrorItemCantidad = CInt(soapSolicitarCTGRespuesta.arrayErrores.Length)
+                    If soapSolicitarCTGRespuesta.arrayErrores IsNot Nothing Then
+                        Me.g1iRespuestaCTGErrorItemCantidad = CInt(soapSolicitarCTGRespuesta.arrayErrores.Length)
+                    End If
                     Me.g1strRespuestaCTGObservacion = soapSolicitarCTGRespuesta.observacion
 
                     If (Me.g1iRespuestaCTGControlItemCantidad - 1) >= 0 Then
