@@ -186,7 +186,7 @@ Partial Public Class Factura
 
                         End If
 
-                        g1iRespuestaCTGErrorItemCantidad = oRet4.arrayErrores.Length
+                        If oRet4.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = oRet4.arrayErrores.Length
 
                         g1strRespuestaCTGObservacion = oRet4.observacion
 
@@ -343,7 +343,7 @@ Partial Public Class Factura
 
                         End If
 
-                        g1iRespuestaCTGErrorItemCantidad = oRet5.arrayErrores.Length
+                        If oRet5.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = oRet5.arrayErrores.Length
 
                         g1strRespuestaCTGObservacion = oRet5.observacion
 
