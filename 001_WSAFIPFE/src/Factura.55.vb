@@ -193,10 +193,11 @@ Partial Public Class Factura
                     End If
 
 
-                    ' arrayErrores is read without a Nothing check. A reply that lacks it ends in
-                    ' the general handler with code 7, and the method returns False even though a
-                    ' reply arrived.
-                    g1iRespuestaCTGErrorItemCantidad = serv_rep_T.arrayErrores.Length
+                    ' arrayErrores is read only when present. A reply that lacks it leaves the
+                    ' error count at 0.
+                    If serv_rep_T.arrayErrores IsNot Nothing Then
+                        g1iRespuestaCTGErrorItemCantidad = serv_rep_T.arrayErrores.Length
+                    End If
                     g1strRespuestaCTGObservacion = serv_rep_T.observacion
 
 
@@ -370,7 +371,9 @@ salidaSolicitarCAE:
 
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = serv_rep.arrayErrores.Length
+                    If serv_rep.arrayErrores IsNot Nothing Then
+                        g1iRespuestaCTGErrorItemCantidad = serv_rep.arrayErrores.Length
+                    End If
                     g1strRespuestaCTGObservacion = serv_rep.observacion
 
 
