@@ -557,7 +557,7 @@ ExitWithReturnValue:
 
                     If ArchivoXMLEnviado <> "" Then
                         Try
-                            Dim xmlSerializerRequest As New XmlSerializer(GetType(g1AFIPTest.confirmarArriboRequestType))
+                            Dim xmlSerializerRequest As New XmlSerializer(GetType(g1AFIP.confirmarArriboRequestType))
                             Dim objStreamWriterRequest As New StreamWriter(ArchivoXMLEnviado)
 
                             xmlSerializerRequest.Serialize(objStreamWriterRequest, g1oConfirmarArriboRequestType)
