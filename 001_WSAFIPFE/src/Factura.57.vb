@@ -57,6 +57,8 @@ Partial Public Class Factura
       iUltimoNumeroError = 0
 
       g1lRespuestaCTGCartaPorte = 0
+      g1lRespuestaCTGCodigoOperacion = 0
+      g1strRespuestaCTGFecha = ""
       g1lRespuestaCTG = 0
       g1strRespuestaCTGFechaEmision = ""
       g1strRespuestaCTGVigenciaDesde = ""
@@ -368,6 +370,8 @@ Partial Public Class Factura
       iUltimoNumeroError = 0
 
       g1lRespuestaCTGCartaPorte = 0
+      g1lRespuestaCTGCodigoOperacion = 0
+      g1strRespuestaCTGFecha = ""
       g1lRespuestaCTG = 0
       g1strRespuestaCTGFechaEmision = ""
       g1strRespuestaCTGVigenciaDesde = ""
