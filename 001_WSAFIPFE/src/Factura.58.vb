@@ -154,10 +154,8 @@ Partial Public Class Factura
 
                         End If
 
-                        ' A reply without arrayErrores ends in the general catch with error 7 and
-                        ' a False result. Any datosResponse values already copied above stay in
-                        ' the fields.
-                        g1iRespuestaCTGErrorItemCantidad = objResult.arrayErrores.Length
+                        ' A reply without arrayErrores keeps the error count at 0 from the reset.
+                        If objResult.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objResult.arrayErrores.Length
 
                         ' This is the same as count > 0. Example: 3 errors give ReDim (2), slots 0
                         ' to 2. With no errors the one-slot array from the reset stays and the
@@ -285,7 +283,7 @@ Partial Public Class Factura
 
                         End If
 
-                        g1iRespuestaCTGErrorItemCantidad = objResult.arrayErrores.Length
+                        If objResult.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objResult.arrayErrores.Length
 
                         If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                             ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
