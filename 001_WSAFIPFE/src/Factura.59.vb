@@ -128,9 +128,8 @@ Partial Public Class Factura
                         g1strRespuestaCTGFecha = CStr(g2respAFIP.datosResponse.fechaHora)
                     End If
 
-                    ' If arrayErrores is Nothing, reading Length throws and the general handler
-                    ' reports error 7.
-                    g1iRespuestaCTGErrorItemCantidad = g2respAFIP.arrayErrores.Length
+                    ' If arrayErrores is Nothing, the error count stays at 0.
+                    If g2respAFIP.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g2respAFIP.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ' Sized to the exact count: for 3 errors the array gets indices 0 to 2.
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
@@ -231,7 +230,7 @@ Partial Public Class Factura
                         g1strRespuestaCTGFecha = CStr(g2respAFIP.datosResponse.fechaHora)
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = g2respAFIP.arrayErrores.Length
+                    If g2respAFIP.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g2respAFIP.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         Dim i As Integer
@@ -367,9 +366,8 @@ Partial Public Class Factura
                         g1strRespuestaCTGFecha = CStr(g4respAFIP.datosResponse.fechaHora)
                     End If
 
-                    ' If arrayErrores is Nothing, Length throws and the general handler reports
-                    ' error 7.
-                    g1iRespuestaCTGErrorItemCantidad = g4respAFIP.arrayErrores.Length
+                    ' If arrayErrores is Nothing, the error count stays at 0.
+                    If g4respAFIP.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g4respAFIP.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         Dim i As Integer
@@ -472,7 +470,7 @@ Partial Public Class Factura
                         g1strRespuestaCTGFecha = CStr(g4respAFIP.datosResponse.fechaHora)
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = g4respAFIP.arrayErrores.Length
+                    If g4respAFIP.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g4respAFIP.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ' Example: 2 errors give indices 0 and 1.
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
