@@ -161,9 +161,8 @@ Partial Public Class Factura
 
                     End If
 
-                    ' If the response has no error array, Length throws and the general catch
-                    ' records error 7 with a False result.
-                    g1iRespuestaCTGErrorItemCantidad = w5.arrayErrores.Length
+                    ' If the response has no error array, the error count stays 0.
+                    If w5.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = w5.arrayErrores.Length
 
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ' The upper bound is count minus 1. For example, 3 errors give indices
@@ -443,7 +442,7 @@ NoDefinido1:
 
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = w5.arrayErrores.Length
+                    If w5.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = w5.arrayErrores.Length
 
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
