@@ -170,7 +170,7 @@ Partial Public Class Factura
 
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = or2.arrayErrores.Length
+                    If or2.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = or2.arrayErrores.Length
                     ' This is the same as a count above zero. With no errors the array keeps the
                     ' single blank element left by the reset, so callers must read the count, not
                     ' the array length. ReDim without Preserve discards that blank element.
@@ -290,7 +290,7 @@ Partial Public Class Factura
                         g1strRespuestaCTGFecha = [or].datosResponse.fechaHora
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = [or].arrayErrores.Length
+                    If [or].arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = [or].arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
@@ -459,7 +459,7 @@ Partial Public Class Factura
 
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = or2.arrayErrores.Length
+                    If or2.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = or2.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
@@ -572,7 +572,7 @@ Partial Public Class Factura
                         g1strRespuestaCTGFecha = [or].datosResponse.fechaHora
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = [or].arrayErrores.Length
+                    If [or].arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = [or].arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
