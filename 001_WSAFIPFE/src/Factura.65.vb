@@ -146,12 +146,13 @@ Partial Public Class Factura
                         Dim objStreamWriter As StreamWriter
                         Dim x As Type
                         Try
-                            x = GetType(WSAFIPFE.g2AFIPTest.operacionCTGReturnType)
+                            x = GetType(WSAFIPFE.g2AFIPTest.confirmarDefinitivoReturnType)
                             Dim s As New System.Xml.Serialization.XmlSerializer(x)
                             objStreamWriter = New StreamWriter(ArchivoXMLRecibido)
                             s.Serialize(objStreamWriter, confirmarDefinitivoReturn)
                             objStreamWriter.Close()
                         Catch ex As Exception
+                            If objStreamWriter IsNot Nothing Then objStreamWriter.Close()
                             strArchivoXMLError = ex.Message
                         End Try
                     End If
@@ -277,12 +278,13 @@ o2:
                         Dim objStreamWriter As StreamWriter
                         Dim x As Type
                         Try
-                            x = GetType(WSAFIPFE.g2AFIP.operacionCTGReturnType)
+                            x = GetType(WSAFIPFE.g2AFIP.confirmarDefinitivoReturnType)
                             Dim s As New System.Xml.Serialization.XmlSerializer(x)
                             objStreamWriter = New StreamWriter(ArchivoXMLRecibido)
                             s.Serialize(objStreamWriter, confirmarDefinitivoReturn)
                             objStreamWriter.Close()
                         Catch ex As Exception
+                            If objStreamWriter IsNot Nothing Then objStreamWriter.Close()
                             strArchivoXMLError = ex.Message
                         End Try
                     End If
@@ -436,12 +438,13 @@ o1:
                         Dim objStreamWriter As StreamWriter
                         Dim x As Type
                         Try
-                            x = GetType(WSAFIPFEC.G4Test.operacionCTGReturnType)
+                            x = GetType(WSAFIPFEC.G4Test.confirmarDefinitivoReturnType)
                             Dim s As New System.Xml.Serialization.XmlSerializer(x)
                             objStreamWriter = New StreamWriter(ArchivoXMLRecibido)
                             s.Serialize(objStreamWriter, confirmarDefinitivoReturn)
                             objStreamWriter.Close()
                         Catch ex As Exception
+                            If objStreamWriter IsNot Nothing Then objStreamWriter.Close()
                             strArchivoXMLError = ex.Message
                         End Try
                     End If
@@ -557,12 +560,13 @@ o2:
                         Dim objStreamWriter As StreamWriter
                         Dim x As Type
                         Try
-                            x = GetType(WSAFIPFE.g4AFIP.operacionCTGReturnType)
+                            x = GetType(WSAFIPFE.g4AFIP.confirmarDefinitivoReturnType)
                             Dim s As New System.Xml.Serialization.XmlSerializer(x)
                             objStreamWriter = New StreamWriter(ArchivoXMLRecibido)
                             s.Serialize(objStreamWriter, confirmarDefinitivoReturn)
                             objStreamWriter.Close()
                         Catch ex As Exception
+                            If objStreamWriter IsNot Nothing Then objStreamWriter.Close()
                             strArchivoXMLError = ex.Message
                         End Try
                     End If
