@@ -157,9 +157,8 @@ Partial Public Class Factura
                     End If
 
 
-                    ' If arrayErrores is Nothing, reading Length throws, and the generic Catch
-                    ' turns the result into error 7 and False, even when datosResponse was read.
-                    g1iRespuestaCTGErrorItemCantidad = reponseTest.arrayErrores.Length
+                    ' If arrayErrores is Nothing, the count keeps its reset value of 0.
+                    If reponseTest.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = reponseTest.arrayErrores.Length
                     ' With no errors the array keeps the single element left by the reset, and the
                     ' count stays 0, so callers must go by the count. For example, 3 errors give
                     ' ReDim(2) with indexes 0 to 2.
@@ -267,7 +266,7 @@ errorControlado:
                     End If
 
 
-                    g1iRespuestaCTGErrorItemCantidad = reponseTest.arrayErrores.Length
+                    If reponseTest.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = reponseTest.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i As Integer = 0 To Me.g1iRespuestaCTGErrorItemCantidad - 1
@@ -414,7 +413,7 @@ errorControladoProduccion:
 
                     ' Errors are copied into the g1 array shared with the other method, so a
                     ' caller reads results the same way whichever version ran.
-                    g1iRespuestaCTGErrorItemCantidad = reponseTest.arrayErrores.Length
+                    If reponseTest.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = reponseTest.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i As Integer = 0 To Me.g1iRespuestaCTGErrorItemCantidad - 1
@@ -521,7 +520,7 @@ errorControlado:
                     End If
 
 
-                    g1iRespuestaCTGErrorItemCantidad = reponseTest.arrayErrores.Length
+                    If reponseTest.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = reponseTest.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i As Integer = 0 To Me.g1iRespuestaCTGErrorItemCantidad - 1
