@@ -89,9 +89,10 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(afipw4.cambiarDestinoDestinatarioCTGRechazadoRequestType))
-                            Dim writer As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            serializer.Serialize(writer, request)
-                            writer.Close()
+                            Using writer As New System.IO.StreamWriter(ArchivoXMLEnviado)
+                                serializer.Serialize(writer, request)
+                                writer.Close()
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -328,9 +329,10 @@ Partial Public Class Factura
                         If ArchivoXMLEnviado <> "" Then
                             Try
                                 Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(afipw1Test.consultarCTGRequestType))
-                                Dim writer As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                                serializer.Serialize(writer, request)
-                                writer.Close()
+                                Using writer As New System.IO.StreamWriter(ArchivoXMLEnviado)
+                                    serializer.Serialize(writer, request)
+                                    writer.Close()
+                                End Using
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
                             End Try
