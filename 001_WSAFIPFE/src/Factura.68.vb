@@ -197,7 +197,7 @@ Partial Public Class Factura
                     End If
 
                     ' se calculan la cantidad de errores
-                    g1iRespuestaCTGErrorItemCantidad = gc1consultaResponseConsult.arrayErrores.Length
+                    g1iRespuestaCTGErrorItemCantidad = If(gc1consultaResponseConsult.arrayErrores Is Nothing, 0, gc1consultaResponseConsult.arrayErrores.Length)
                     ' se declara una clase que almacena los errores
                     i = g1iRespuestaCTGErrorItemCantidad - 1
                     ' With no errors, i is -1 and the one-element array from the start is
@@ -350,7 +350,7 @@ Partial Public Class Factura
                     End If
 
                     ' se calculan la cantidad de errores
-                    g1iRespuestaCTGErrorItemCantidad = gc1RespuestaCTG.arrayErrores.Length
+                    g1iRespuestaCTGErrorItemCantidad = If(gc1RespuestaCTG.arrayErrores Is Nothing, 0, gc1RespuestaCTG.arrayErrores.Length)
                     ' se declara una clase que almacena los errores
                     i = g1iRespuestaCTGErrorItemCantidad - 1
                     If i >= 0 Then
@@ -541,7 +541,7 @@ Partial Public Class Factura
                     End If
 
                     ' se calculan la cantidad de errores
-                    g1iRespuestaCTGErrorItemCantidad = gc1consultaResponseConsult.arrayErrores.Length
+                    g1iRespuestaCTGErrorItemCantidad = If(gc1consultaResponseConsult.arrayErrores Is Nothing, 0, gc1consultaResponseConsult.arrayErrores.Length)
                     ' se declara una clase que almacena los errores
                     i = g1iRespuestaCTGErrorItemCantidad - 1
                     If i >= 0 Then
@@ -682,7 +682,7 @@ Partial Public Class Factura
                     End If
 
                     ' se calculan la cantidad de errores
-                    g1iRespuestaCTGErrorItemCantidad = gc1RespuestaCTG.arrayErrores.Length
+                    g1iRespuestaCTGErrorItemCantidad = If(gc1RespuestaCTG.arrayErrores Is Nothing, 0, gc1RespuestaCTG.arrayErrores.Length)
                     ' se declara una clase que almacena los errores
                     i = g1iRespuestaCTGErrorItemCantidad - 1
                     If i >= 0 Then
