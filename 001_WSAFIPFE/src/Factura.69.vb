@@ -143,8 +143,8 @@ Partial Public Class Factura
                             ag1Consulta(zz + i).estado = "otorgado"
                             ag1Consulta(zz + i).cartaporte = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).cartaPorte
                             ag1Consulta(zz + i).ctg = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).ctg
-                            ag1Consulta(zz + i).detalle = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).destino
-                            ag1Consulta(zz + i).destino = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).fechaEmision
+                            ag1Consulta(zz + i).destino = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).destino
+                            ag1Consulta(zz + i).fechaemision = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).fechaEmision
                         Next
                         ' Adding the granted count moves the offset past both earlier groups, so
                         ' rejected entries follow them without overlap.
@@ -260,8 +260,8 @@ Partial Public Class Factura
                             ag1Consulta(zz + i).estado = "otorgado"
                             ag1Consulta(zz + i).cartaporte = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).cartaPorte
                             ag1Consulta(zz + i).ctg = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).ctg
-                            ag1Consulta(zz + i).detalle = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).destino
-                            ag1Consulta(zz + i).destino = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).fechaEmision
+                            ag1Consulta(zz + i).destino = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).destino
+                            ag1Consulta(zz + i).fechaemision = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).fechaEmision
                         Next
                         zz = zz + respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver.Length
                         For i = 0 To respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver.Length - 1
