@@ -142,8 +142,8 @@ Partial Public Class Factura
                                 ag1Consulta(ix + i).estado = "otorgado"
                                 ag1Consulta(ix + i).cartaporte = respuesta.arrayCTGsOtorgadosAResolver(i).cartaPorte
                                 ag1Consulta(ix + i).ctg = respuesta.arrayCTGsOtorgadosAResolver(i).ctg
-                                ag1Consulta(ix + i).detalle = respuesta.arrayCTGsOtorgadosAResolver(i).destino
-                                ag1Consulta(ix + i).destino = respuesta.arrayCTGsOtorgadosAResolver(i).fechaEmision
+                                ag1Consulta(ix + i).destino = respuesta.arrayCTGsOtorgadosAResolver(i).destino
+                                ag1Consulta(ix + i).fechaemision = respuesta.arrayCTGsOtorgadosAResolver(i).fechaEmision
                             Next i
 
                             ' This offset adds to ix rather than replacing it, so the rejected
@@ -262,8 +262,8 @@ Partial Public Class Factura
                                 ag1Consulta(ix + i).estado = "otorgado"
                                 ag1Consulta(ix + i).cartaporte = respuesta.arrayCTGsOtorgadosAResolver(i).cartaPorte
                                 ag1Consulta(ix + i).ctg = respuesta.arrayCTGsOtorgadosAResolver(i).ctg
-                                ag1Consulta(ix + i).detalle = respuesta.arrayCTGsOtorgadosAResolver(i).destino
-                                ag1Consulta(ix + i).destino = respuesta.arrayCTGsOtorgadosAResolver(i).fechaEmision
+                                ag1Consulta(ix + i).destino = respuesta.arrayCTGsOtorgadosAResolver(i).destino
+                                ag1Consulta(ix + i).fechaemision = respuesta.arrayCTGsOtorgadosAResolver(i).fechaEmision
                             Next i
 
                             ix = ix + respuesta.arrayCTGsOtorgadosAResolver.Length
