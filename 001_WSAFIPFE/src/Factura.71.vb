@@ -135,9 +135,10 @@ Partial Public Class Factura
                             Dim abArchivo() As Byte = Convert.FromBase64String(objRespuesta.archivo)
                             ' FileMode.Create replaces an existing file at strRutaArchivo instead
                             ' of failing.
-                            Dim objArchivo As FileStream = File.Open(strRutaArchivo, FileMode.Create, FileAccess.ReadWrite)
-                            objArchivo.Write(abArchivo, 0, abArchivo.Length)
-                            objArchivo.Close()
+                            Using objArchivo As FileStream = File.Open(strRutaArchivo, FileMode.Create, FileAccess.ReadWrite)
+                                objArchivo.Write(abArchivo, 0, abArchivo.Length)
+                                objArchivo.Close()
+                            End Using
                         Catch exArchivo As Exception
                             strUltimoMensajeError = exArchivo.Message
                             bResultado = False
@@ -146,7 +147,7 @@ Partial Public Class Factura
                     ' The service's error list is copied whether or not the file was saved. The
                     ' result can be True and still carry error items, or be False with the reason
                     ' only here.
-                    g1iRespuestaCTGErrorItemCantidad = objRespuesta.arrayErrores.Length
+                    If objRespuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objRespuesta.arrayErrores.Length
                     iTope = g1iRespuestaCTGErrorItemCantidad - 1
                     If iTope >= 0 Then
                         ' The array is resized only when there is at least one item. With none it
@@ -243,15 +244,16 @@ Partial Public Class Factura
                     Else
                         Try
                             Dim abArchivo() As Byte = Convert.FromBase64String(objRespuesta.archivo)
-                            Dim objArchivo As FileStream = File.Open(strRutaArchivo, FileMode.Create, FileAccess.ReadWrite)
-                            objArchivo.Write(abArchivo, 0, abArchivo.Length)
-                            objArchivo.Close()
+                            Using objArchivo As FileStream = File.Open(strRutaArchivo, FileMode.Create, FileAccess.ReadWrite)
+                                objArchivo.Write(abArchivo, 0, abArchivo.Length)
+                                objArchivo.Close()
+                            End Using
                         Catch exArchivo As Exception
                             strUltimoMensajeError = exArchivo.Message
                             bResultado = False
                         End Try
                     End If
-                    g1iRespuestaCTGErrorItemCantidad = objRespuesta.arrayErrores.Length
+                    If objRespuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objRespuesta.arrayErrores.Length
                     iTope = g1iRespuestaCTGErrorItemCantidad - 1
                     If iTope >= 0 Then
                         ReDim ag1RespuestaCTGErrores(iTope)
@@ -374,9 +376,10 @@ Partial Public Class Factura
                             ' Decoding comes before opening the file, so a bad payload does not
                             ' truncate an existing file.
                             Dim abArchivo() As Byte = Convert.FromBase64String(objRespuesta.archivo)
-                            Dim objArchivo As FileStream = File.Open(strRutaArchivo, FileMode.Create, FileAccess.ReadWrite)
-                            objArchivo.Write(abArchivo, 0, abArchivo.Length)
-                            objArchivo.Close()
+                            Using objArchivo As FileStream = File.Open(strRutaArchivo, FileMode.Create, FileAccess.ReadWrite)
+                                objArchivo.Write(abArchivo, 0, abArchivo.Length)
+                                objArchivo.Close()
+                            End Using
                         Catch exArchivo As Exception
                             strUltimoMensajeError = exArchivo.Message
                             bResultado = False
@@ -384,7 +387,7 @@ Partial Public Class Factura
                     End If
                     ' Errors are copied even after a successful save, and with no items the array
                     ' keeps its reset slot.
-                    g1iRespuestaCTGErrorItemCantidad = objRespuesta.arrayErrores.Length
+                    If objRespuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objRespuesta.arrayErrores.Length
                     iTope = g1iRespuestaCTGErrorItemCantidad - 1
                     If iTope >= 0 Then
                         ReDim ag1RespuestaCTGErrores(iTope)
@@ -473,15 +476,16 @@ Partial Public Class Factura
                     Else
                         Try
                             Dim abArchivo() As Byte = Convert.FromBase64String(objRespuesta.archivo)
-                            Dim objArchivo As FileStream = File.Open(strRutaArchivo, FileMode.Create, FileAccess.ReadWrite)
-                            objArchivo.Write(abArchivo, 0, abArchivo.Length)
-                            objArchivo.Close()
+                            Using objArchivo As FileStream = File.Open(strRutaArchivo, FileMode.Create, FileAccess.ReadWrite)
+                                objArchivo.Write(abArchivo, 0, abArchivo.Length)
+                                objArchivo.Close()
+                            End Using
                         Catch exArchivo As Exception
                             strUltimoMensajeError = exArchivo.Message
                             bResultado = False
                         End Try
                     End If
-                    g1iRespuestaCTGErrorItemCantidad = objRespuesta.arrayErrores.Length
+                    If objRespuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objRespuesta.arrayErrores.Length
                     iTope = g1iRespuestaCTGErrorItemCantidad - 1
                     If iTope >= 0 Then
                         ReDim ag1RespuestaCTGErrores(iTope)
