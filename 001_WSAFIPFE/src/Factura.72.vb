@@ -171,7 +171,7 @@ Partial Public Class Factura
                     ' as the result.
                     Dim errores As Integer
 
-                    g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
+                    If respuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
                     errores = g1iRespuestaCTGErrorItemCantidad - 1
                     If errores >= 0 Then
                         ' With 3 errors the count is 3 and ReDim (2) gives indexes 0 to 2. With
@@ -306,7 +306,7 @@ Partial Public Class Factura
 
                     Dim errores As Integer
 
-                    g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
+                    If respuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
                     errores = g1iRespuestaCTGErrorItemCantidad - 1
                     If errores >= 0 Then
                         ReDim ag1RespuestaCTGErrores(errores)
@@ -474,7 +474,7 @@ Partial Public Class Factura
 
                     ' The PDF result can still be True while errors are listed. Zero errors leaves
                     ' the one-element array from the reset.
-                    g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
+                    If respuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
                     errores = g1iRespuestaCTGErrorItemCantidad - 1
                     If errores >= 0 Then
                         ReDim ag1RespuestaCTGErrores(errores)
@@ -589,7 +589,7 @@ Partial Public Class Factura
 
                     Dim errores As Integer
 
-                    g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
+                    If respuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
                     errores = g1iRespuestaCTGErrorItemCantidad - 1
                     If errores >= 0 Then
                         ReDim ag1RespuestaCTGErrores(errores)
