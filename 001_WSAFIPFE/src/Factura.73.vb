@@ -147,10 +147,11 @@ Partial Public Class Factura
                             ' decode comes before the open.
                             bits = Convert.FromBase64String(objRecer.archivo)
                             ' FileMode.Create overwrites an existing file at this path.
-                            Dim fstr As System.IO.FileStream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create _
+                            Using fstr As System.IO.FileStream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create _
                                                                                         , System.IO.FileAccess.ReadWrite)
-                            fstr.Write(bits, 0, bits.Length)
-                            fstr.Close()
+                                fstr.Write(bits, 0, bits.Length)
+                                fstr.Close()
+                            End Using
                         Catch ex As Exception
                             strUltimoMensajeError = ex.Message
                             g2ConsultarConstanciaCTGPDF = False
@@ -159,7 +160,7 @@ Partial Public Class Factura
 
                     ' The error list is read after the PDF is written. If a failure happens from
                     ' here on, the file can stay on disk while the function returns False.
-                    g1iRespuestaCTGErrorItemCantidad = objRecer.arrayErrores.Length
+                    If objRecer.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objRecer.arrayErrores.Length
                     ' True only when there is at least one error. With none, the blank
                     ' single-element array from the reset stays.
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
@@ -265,7 +266,7 @@ Partial Public Class Factura
                         End Try
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = objRecer.arrayErrores.Length
+                    If objRecer.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objRecer.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i = 0 To g1iRespuestaCTGErrorItemCantidad - 1
@@ -406,7 +407,7 @@ Partial Public Class Factura
 
                     ' Read after the PDF is written, so a failure here can leave the file on disk
                     ' while the function returns False.
-                    g1iRespuestaCTGErrorItemCantidad = objRecer.arrayErrores.Length
+                    If objRecer.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objRecer.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i = 0 To g1iRespuestaCTGErrorItemCantidad - 1
@@ -506,7 +507,7 @@ Partial Public Class Factura
                         End Try
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = objRecer.arrayErrores.Length
+                    If objRecer.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objRecer.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i = 0 To g1iRespuestaCTGErrorItemCantidad - 1
