@@ -138,7 +138,7 @@ Partial Public Class Factura
                         End If
 
                         ' Array
-                        g1iRespuestaCTGErrorItemCantidad = g4ConsultarCTGRechazadosReturnType.arrayErrores.Length
+                        g1iRespuestaCTGErrorItemCantidad = If(g4ConsultarCTGRechazadosReturnType.arrayErrores Is Nothing, 0, g4ConsultarCTGRechazadosReturnType.arrayErrores.Length)
                         k = g1iRespuestaCTGErrorItemCantidad - 1
                         ' With no errors k is -1 and the array keeps the single empty slot from
                         ' the reset at the top. Callers must rely on
@@ -248,7 +248,7 @@ Partial Public Class Factura
                         End If
 
                         ' Array
-                        g1iRespuestaCTGErrorItemCantidad = g4ConsultarCTGRechazadosReturnType.arrayErrores.Length
+                        g1iRespuestaCTGErrorItemCantidad = If(g4ConsultarCTGRechazadosReturnType.arrayErrores Is Nothing, 0, g4ConsultarCTGRechazadosReturnType.arrayErrores.Length)
                         k = g1iRespuestaCTGErrorItemCantidad - 1
                         If k >= 0 Then
                             ReDim ag1RespuestaCTGErrores(k)
@@ -406,7 +406,7 @@ Partial Public Class Factura
                         End If
 
                         ' Array
-                        g1iRespuestaCTGErrorItemCantidad = g1ConsultarCTGActivosPorPatenteReturnType.arrayErrores.Length
+                        g1iRespuestaCTGErrorItemCantidad = If(g1ConsultarCTGActivosPorPatenteReturnType.arrayErrores Is Nothing, 0, g1ConsultarCTGActivosPorPatenteReturnType.arrayErrores.Length)
                         ' With no errors the error array keeps the single slot from the reset, so
                         ' the count is the value to trust.
                         k = g1iRespuestaCTGErrorItemCantidad - 1
@@ -516,7 +516,7 @@ Partial Public Class Factura
                         End If
 
                         ' Array
-                        g1iRespuestaCTGErrorItemCantidad = g1ConsultarCTGActivosPorPatenteReturnType.arrayErrores.Length
+                        g1iRespuestaCTGErrorItemCantidad = If(g1ConsultarCTGActivosPorPatenteReturnType.arrayErrores Is Nothing, 0, g1ConsultarCTGActivosPorPatenteReturnType.arrayErrores.Length)
                         k = g1iRespuestaCTGErrorItemCantidad - 1
                         If k >= 0 Then
                             ReDim ag1RespuestaCTGErrores(k)
