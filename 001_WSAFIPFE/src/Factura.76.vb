@@ -133,7 +133,7 @@ Partial Public Class Factura
                         ' Errors are copied even when permits were returned, so a True result can
                         ' still carry service errors. Callers should check
                         ' g1iRespuestaCTGErrorItemCantidad too.
-                        g1iRespuestaCTGErrorItemCantidad = g2ConsultarPorPatenteReturnTypeTest.arrayErrores.Length
+                        g1iRespuestaCTGErrorItemCantidad = If(g2ConsultarPorPatenteReturnTypeTest.arrayErrores Is Nothing, 0, g2ConsultarPorPatenteReturnTypeTest.arrayErrores.Length)
                         c = g1iRespuestaCTGErrorItemCantidad - 1
                         ' With no errors, c is -1, and the array keeps the single empty element
                         ' from the reset at the top.
@@ -236,7 +236,7 @@ Partial Public Class Factura
                                 ag1Consulta(i).usuariosolicitante = g2ConsultarPorPatenteReturnTypeProduccion.arrayConsultarCTGActivosPorPatenteResponse(i).usuarioSolicitante
                             Next
                         End If
-                        g1iRespuestaCTGErrorItemCantidad = g2ConsultarPorPatenteReturnTypeProduccion.arrayErrores.Length
+                        g1iRespuestaCTGErrorItemCantidad = If(g2ConsultarPorPatenteReturnTypeProduccion.arrayErrores Is Nothing, 0, g2ConsultarPorPatenteReturnTypeProduccion.arrayErrores.Length)
                         c = g1iRespuestaCTGErrorItemCantidad - 1
                         If c >= 0 Then
                             ReDim ag1RespuestaCTGErrores(c)
@@ -382,7 +382,7 @@ Partial Public Class Factura
                         End If
                         ' Errors are kept even when the result stays True. Callers need to check
                         ' the error count as well as the return value.
-                        g1iRespuestaCTGErrorItemCantidad = g4ConsultarPorPatenteReturnTypeTest.arrayErrores.Length
+                        g1iRespuestaCTGErrorItemCantidad = If(g4ConsultarPorPatenteReturnTypeTest.arrayErrores Is Nothing, 0, g4ConsultarPorPatenteReturnTypeTest.arrayErrores.Length)
                         c = g1iRespuestaCTGErrorItemCantidad - 1
                         ' With no errors, the single empty element from the reset is left in
                         ' place.
@@ -483,7 +483,7 @@ Partial Public Class Factura
                                 ag1Consulta(i).usuariosolicitante = g4ConsultarPorPatenteReturnTypeProduccion.arrayConsultarCTGActivosPorPatenteResponse(i).usuarioSolicitante
                             Next
                         End If
-                        g1iRespuestaCTGErrorItemCantidad = g4ConsultarPorPatenteReturnTypeProduccion.arrayErrores.Length
+                        g1iRespuestaCTGErrorItemCantidad = If(g4ConsultarPorPatenteReturnTypeProduccion.arrayErrores Is Nothing, 0, g4ConsultarPorPatenteReturnTypeProduccion.arrayErrores.Length)
                         c = g1iRespuestaCTGErrorItemCantidad - 1
                         If c >= 0 Then
                             ReDim ag1RespuestaCTGErrores(c)
