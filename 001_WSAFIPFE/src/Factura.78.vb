@@ -207,7 +207,7 @@ Partial Public Class Factura
                     ' Errors are copied even when detail data arrived. In that case the function
                     ' still returns True, so callers must check g1iRespuestaCTGErrorItemCantidad
                     ' as well as the result.
-                    g1iRespuestaCTGErrorItemCantidad = adatosresp.arrayErrores.Length
+                    If adatosresp.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = adatosresp.arrayErrores.Length
 
                     iREG = g1iRespuestaCTGErrorItemCantidad - 1
                     ' With no errors, iREG is -1 and the single placeholder element from the
@@ -368,7 +368,7 @@ Partial Public Class Factura
 
                     ' Errors are copied regardless of whether detail data arrived, so True can
                     ' come with errors.
-                    g1iRespuestaCTGErrorItemCantidad = adatosresp.arrayErrores.Length
+                    If adatosresp.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = adatosresp.arrayErrores.Length
 
                     iREG = g1iRespuestaCTGErrorItemCantidad - 1
                     If iREG >= 0 Then
