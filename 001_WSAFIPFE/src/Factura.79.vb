@@ -37,8 +37,9 @@ Partial Public Class Factura
 
     ''' <summary>
     ''' Queries the details of one CTG for the represented CUIT. Returns True on success; on failure
-    ''' it returns False and sets the last error number and message. All result fields are reset
-    ''' first, so data from an earlier call never survives a failed one.
+    ''' it returns False and sets the last error number and message, except that a SOAP fault, as
+    ''' in the other versions, sets the message and gstrErrorCodigo and leaves the number at 0. All
+    ''' result fields are reset first, so data from an earlier call never survives a failed one.
     ''' </summary>
     Friend Function g4ConsultarDetalleCTG(ByVal strCUITRepresentado As String, ByVal strCTG As String) As Boolean
 
@@ -229,7 +230,7 @@ Partial Public Class Factura
 
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = g4lrs.arrayErrores.Length
+                    If g4lrs.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g4lrs.arrayErrores.Length
 
                     Dim gi4 As Integer = g1iRespuestaCTGErrorItemCantidad - 1
                     ' With no errors gi4 is -1 and the array keeps the single blank slot from the
@@ -402,7 +403,7 @@ eg4ConsultarDetalleCTG:
 
 
                     End If
-                    g1iRespuestaCTGErrorItemCantidad = g4lrs.arrayErrores.Length
+                    If g4lrs.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g4lrs.arrayErrores.Length
                     Dim gi4 As Integer = g1iRespuestaCTGErrorItemCantidad - 1
                     If gi4 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(gi4)
