@@ -239,7 +239,7 @@ Partial Public Class Factura
                 End Try
             End If
             Try
-                resultadoLocal = "E"
+                If resultadoLocal Is Nothing OrElse resultadoLocal.Trim = "" Then resultadoLocal = "E"
             Catch ex As Exception
 
             End Try
