@@ -86,12 +86,12 @@ Partial Public Class Factura
                         If ArchivoXMLRecibido <> "" Then
                             Try
                                 Dim oSerial As New XmlSerializer(GetType(rpAFIPTest.ConstanciaType))
-                                Dim oStream As New StreamWriter(Me.ArchivoXMLRecibido)
-                                ' Only the first ConstanciaType of the reply is written. An empty
-                                ' reply array throws here, which lands in strArchivoXMLError and
-                                ' does not make the call fail.
-                                oSerial.Serialize(oStream, oFEAuthResponse1(0))
-                                oStream.Close()
+                                Using oStream As New StreamWriter(Me.ArchivoXMLRecibido)
+                                    ' Only the first ConstanciaType of the reply is written. An
+                                    ' empty reply array throws here, which lands in
+                                    ' strArchivoXMLError and does not make the call fail.
+                                    oSerial.Serialize(oStream, oFEAuthResponse1(0))
+                                End Using
                             Catch ex As Exception
                                 Me.strArchivoXMLError = ex.Message
                             End Try
