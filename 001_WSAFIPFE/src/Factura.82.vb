@@ -503,6 +503,76 @@ Partial Public Class Factura
                         f1ParamGetTiposPaises = False
                     End Try
                 End If
+            Else
+                Dim xFEAuthRequest As New f1AFIPTest.FEAuthRequest
+                Dim xResponse As f1AFIPTest.FEPaisResponse
+                Dim xService As f1AFIPTest.Service
+
+                Try
+                    xFEAuthRequest.Cuit = Me.cuit
+                    xFEAuthRequest.Token = Me.f1token
+                    xFEAuthRequest.Sign = Me.f1sign
+                Catch ex As Exception
+                    Me.iUltimoNumeroError = 55
+                    Me.strUltimoMensajeError = ex.Message
+                    f1ParamGetTiposPaises = False
+
+                End Try
+
+                If f1ParamGetTiposPaises = True Then
+
+                    Try
+                        xService = New f1AFIPTest.Service
+                        If Me.ProxyUserName = "" Then
+                        Else
+                            xService.Proxy = proxydatos()
+                        End If
+                        xService.Url = Me.f1DireccionServicioURL
+                        xResponse = xService.FEParamGetTiposPaises(xFEAuthRequest)
+                        If xResponse.Errors Is Nothing Then
+                            Me.if1ErrorItemCantidad = 0
+                            iItemCount = f1ErrorItemCantidad
+                            ReDim Me.af1Error(iItemCount - 1)
+                        Else
+                            Me.if1ErrorItemCantidad = xResponse.Errors.Length
+                            iItemCount = f1ErrorItemCantidad
+                            ReDim Me.af1Error(iItemCount - 1)
+                            For l = 0 To Me.f1ErrorItemCantidad - 1
+                                Me.af1Error(l).code = xResponse.Errors(l).Code
+                                Me.af1Error(l).msg = xResponse.Errors(l).Msg
+                            Next
+                        End If
+                        If xResponse.Events Is Nothing Then
+                            Me.if1EventItemCantidad = 0
+                            iItemCount = f1EventItemCantidad
+                            ReDim Me.af1Event(iItemCount - 1)
+                        Else
+                            Me.if1EventItemCantidad = xResponse.Events.Length
+                            iItemCount = f1EventItemCantidad
+                            ReDim Me.af1Event(iItemCount - 1)
+                            For l = 0 To Me.f1EventItemCantidad - 1
+                                Me.af1Event(l).code = xResponse.Events(l).Code
+                                Me.af1Event(l).msg = xResponse.Events(l).Msg
+                            Next
+                        End If
+
+                        Me.strUltimoMensajeError = Me.f1ErrorMsg1
+                        Me.iUltimoNumeroError = Me.f1ErrorCode1
+                        Me.if1TiposOpcionalItemCantidad = xResponse.ResultGet.Length
+                        iItemCount = f1TiposOpcionalItemCantidad
+                        ReDim Me.af1TiposOpcional(iItemCount - 1)
+
+                        For l = 0 To Me.f1TiposOpcionalItemCantidad - 1
+
+                            Me.af1TiposOpcional(l).id = xResponse.ResultGet(l).Id
+                            Me.af1TiposOpcional(l).desc = xResponse.ResultGet(l).Desc
+                        Next l
+                    Catch ex As Exception
+                        Me.strUltimoMensajeError = ex.Message
+                        Me.iUltimoNumeroError = 516
+                        f1ParamGetTiposPaises = False
+                    End Try
+                End If
             End If
         Else
             ' As in the other functions, a missing ticket gives False and leaves the counts at
