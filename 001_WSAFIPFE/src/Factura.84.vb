@@ -203,7 +203,7 @@ Partial Public Class Factura
                         d.Concepto = F1DetalleConcepto
 
                         If F1DetalleDocNro = "" Then
-                            d.DocNro = CLng("")
+                            d.DocNro = 0
                         Else
                             d.DocNro = F1DetalleDocNro
                         End If
@@ -237,9 +237,7 @@ Partial Public Class Factura
 
                         d.MonId = F1DetalleMonId
 
-                        ' PeriodoAsoc is created only when FchDesde is given. FchHasta below is
-                        ' written into that object, so FchHasta must only be set together with
-                        ' FchDesde.
+                        ' PeriodoAsoc is created when FchDesde or FchHasta is given.
                         If F1DetallePeriodoAsocFchDesde = "" Then
                         Else
                             d.PeriodoAsoc = New f1AFIPTest.Periodo
@@ -247,6 +245,7 @@ Partial Public Class Factura
                         End If
                         If F1DetallePeriodoAsocFchHasta = "" Then
                         Else
+                            If d.PeriodoAsoc Is Nothing Then d.PeriodoAsoc = New f1AFIPTest.Periodo
                             d.PeriodoAsoc.FchHasta = F1DetallePeriodoAsocFchHasta
 
                         End If
@@ -610,7 +609,7 @@ Partial Public Class Factura
                     d.Concepto = F1DetalleConcepto
 
                     If F1DetalleDocNro = "" Then
-                        d.DocNro = CLng("")
+                        d.DocNro = 0
                     Else
                         d.DocNro = F1DetalleDocNro
                     End If
@@ -652,10 +651,11 @@ Partial Public Class Factura
                         d.PeriodoAsoc = New f1AFIPTest.Periodo
                         d.PeriodoAsoc.FchDesde = F1DetallePeriodoAsocFchDesde
                     End If
-                    ' As in the test branch, FchHasta depends on the PeriodoAsoc object created
-                    ' for a non-empty FchDesde.
+                    ' As in the test branch, FchHasta creates the PeriodoAsoc object when an
+                    ' empty FchDesde left it unset.
                     If F1DetallePeriodoAsocFchHasta = "" Then
                     Else
+                        If d.PeriodoAsoc Is Nothing Then d.PeriodoAsoc = New f1AFIPTest.Periodo
                         d.PeriodoAsoc.FchHasta = F1DetallePeriodoAsocFchHasta
 
                     End If
@@ -785,8 +785,9 @@ Partial Public Class Factura
                             bd = b(i)
 
                             aF1RespuestaDetalle(i).CAE = bd.CAE
-                            ' In this branch only the literal "NULL" sets res to False.
-                            If bd.CAE = "NULL" Then
+                            ' As in the test branch, both the literal "NULL" and an empty CAE
+                            ' count as a failed record.
+                            If bd.CAE = "NULL" Or bd.CAE = "" Then
                                 res = False
 
                             End If
