@@ -464,7 +464,7 @@ Partial Public Class Factura
 
 
                                 F1DetalleCbteDesde = ResultGet.CbteDesde
-                                F1DetalleCbteDesde = ResultGet.CbteHasta
+                                F1DetalleCbteHasta = ResultGet.CbteHasta
                                 ' The settings are restored and f1Indice is put back to 0 before
                                 ' f1qrGenerar(0), so the QR is built for the only record this
                                 ' query returns.
@@ -693,7 +693,7 @@ Partial Public Class Factura
                                     Else
                                         iUltimaObs = F1RespuestaDetalleObservacionItemCantidad - 1
                                         For idx As Integer = 0 To F1RespuestaDetalleObservacionItemCantidad - 1
-                                            If idx + 1 >= F1LimiteLote Then
+                                            If idx + 1 > F1LimiteLote Then
                                                 Exit For
                                             End If
                                             aF1RespuestaDetalleObs(i, idx).code = ResultGet.Observaciones(idx).Code
@@ -860,7 +860,7 @@ Partial Public Class Factura
 
 
                                 F1DetalleCbteDesde = ResultGet.CbteDesde
-                                F1DetalleCbteDesde = ResultGet.CbteHasta
+                                F1DetalleCbteHasta = ResultGet.CbteHasta
                                 ' The QR settings read at the start are restored and f1Indice is
                                 ' put back to 0 before f1qrGenerar(0).
                                 F1DetalleQRArchivo = strDetalleQR
