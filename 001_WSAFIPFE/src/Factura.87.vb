@@ -446,8 +446,8 @@ Partial Public Class Factura
                             ' row.
                             f1Indice = 0
                         End If
+                        strUltimoMensajeError = f1ErrorMsg1
                     End If
-                    strUltimoMensajeError = f1ErrorMsg1
                 End If
             Else
                 ' Error 15 means the access ticket is not valid, and nothing is sent.
@@ -808,8 +808,8 @@ Partial Public Class Factura
                         Next 'i
                         f1Indice = 0
                     End If
+                    strUltimoMensajeError = f1ErrorMsg1
                 End If
-                strUltimoMensajeError = f1ErrorMsg1
             End If
         Else
             ' Every case that reaches here returns False. A message is set only for a valid ticket
