@@ -307,6 +307,7 @@ Partial Public Class Factura
                         origenf1.Proxy = proxydatos()
                     End If
 
+                    origenf1.Url = f1DireccionServicioTestURL
 
                     Dim reciboResponsef1 As WSAFIPFE.f1AFIPTest.FERecuperaLastCbteResponse
                     ' Connection failures are caught here and turned into a Nothing response, so
@@ -582,11 +583,9 @@ Partial Public Class Factura
                     GetRawResponseSoapExtension.intervenido = False
                     capturarTrafico("", "WSAFIPFEC.SRITEST.C2005SOAPSERVICE", "EMITIR", True)
 
-                    ' blnError is set back to True here even when a Catch above recorded code 95
-                    ' or 99. So sriEmitir returns True whenever the ticket is valid, and only
-                    ' returns False for code 15. Callers must read iUltimoNumeroError to learn
-                    ' whether emitir succeeded.
-                    blnError = True
+                    ' blnError is set from iUltimoNumeroError, so sriEmitir returns False when a
+                    ' Catch above recorded code 95 or 99, as it does for code 15.
+                    blnError = (iUltimoNumeroError = 0)
 
 
 
@@ -665,9 +664,8 @@ Partial Public Class Factura
                     GetRawResponseSoapExtension.intervenido = False
                     capturarTrafico("", "WSAFIPFEC.SRI.C2005SOAPSERVICE", "EMITIR", True)
 
-                    ' As in the test branch, this forces True after any caught exception, so the
-                    ' return value does not reflect the outcome of emitir.
-                    blnError = True
+                    ' As in the test branch, the return value reflects the outcome of emitir.
+                    blnError = (iUltimoNumeroError = 0)
 
 
 
