@@ -16,7 +16,7 @@ Partial Public Class Factura
 
     ''' <summary>
     ''' Cancels the voucher identified by cCodigoSeguridad, using the test service when Modo is Test
-    ''' and the production service otherwise. In production the result is True only when anular
+    ''' and the production service otherwise. The result is True only when anular
     ''' returns without throwing. Otherwise iUltimoNumeroError and strUltimoMensajeError describe
     ''' the failure.
     ''' </summary>
@@ -104,7 +104,7 @@ Partial Public Class Factura
 
             capturarTrafico("", "WSAFIPFEC.SRITEST.C2005SOAPSERVICE", "ANULAR", True)
 
-            bEstado = True
+            bEstado = (iUltimoNumeroError = 0)
 
             IndiceItem = 0
 
