@@ -138,13 +138,15 @@ Partial Public Class Factura
                     ' Runs after the SOAP fault handler, so what is set here is what remains in
                     ' afxError.
                     If objResultado Is Nothing Then
-                        ifxErrorItemCantidad = 0
-                        ReDim afxError(0)
+                        If blnOk Then
+                            ifxErrorItemCantidad = 0
+                            ReDim afxError(0)
+                        End If
 
                     Else
                         'Else de no nothing 1
-                        ifxErrorItemCantidad = 1
-                        ' Only the first entry of objResultado is copied, whatever its length.
+                        ifxErrorItemCantidad = objResultado.Length
+                        ' Every entry of objResultado is copied.
                         ReDim afxError(fxErrorItemCantidad - 1)
                         For i As Integer = 0 To fxErrorItemCantidad - 1
                             afxError(i).code = objResultado(i).codigo
@@ -257,12 +259,14 @@ Partial Public Class Factura
                     End If
 
                     If objResultado Is Nothing Then
-                        ifxErrorItemCantidad = 0
-                        ReDim afxError(0)
+                        If blnOk Then
+                            ifxErrorItemCantidad = 0
+                            ReDim afxError(0)
+                        End If
 
                     Else
                         'Else de no nothing 1
-                        ifxErrorItemCantidad = 1
+                        ifxErrorItemCantidad = objResultado.Length
                         ReDim afxError(fxErrorItemCantidad - 1)
                         For i As Integer = 0 To fxErrorItemCantidad - 1
                             afxError(i).code = objResultado(i).codigo
