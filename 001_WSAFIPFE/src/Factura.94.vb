@@ -161,8 +161,10 @@ Partial Public Class Factura
                     ' with error 100.
                     If fxCbteEncabezado Is Nothing Then
                         fxConsultarComprobante = False
-                        iUltimoNumeroError = 100
-                        strUltimoMensajeError = "Sin respuesta"
+                        If iUltimoNumeroError = 0 Then
+                            iUltimoNumeroError = 100
+                            strUltimoMensajeError = "Sin respuesta"
+                        End If
                     Else
                         If fxCbteEncabezado Is Nothing Then
                             strfxRespuestaResultado = ""
@@ -512,8 +514,10 @@ Partial Public Class Factura
                     ' A call that returned no voucher sets error 100, as in test mode.
                     If fxCbteEncabezado Is Nothing Then
                         fxConsultarComprobante = False
-                        iUltimoNumeroError = 100
-                        strUltimoMensajeError = "Sin respuesta"
+                        If iUltimoNumeroError = 0 Then
+                            iUltimoNumeroError = 100
+                            strUltimoMensajeError = "Sin respuesta"
+                        End If
                     Else
                         If fxCbteEncabezado Is Nothing Then
                             strfxRespuestaResultado = ""
@@ -727,15 +731,11 @@ Partial Public Class Factura
                                     fxItemImporteIvaNO = Not cit.importeIVASpecified
                                     fxItemPrecioUnitarioNO = Not cit.precioUnitarioSpecified()
                                     fxItemUnidadesMtxNO = Not cit.unidadesMtxSpecified()
-                                    ' In production, f1qrGenerar runs inside the item loop, once
-                                    ' per item, with that item's fields current. It never runs
-                                    ' when the voucher has no items. In test mode it runs once,
-                                    ' after all items.
-                                    If fxQrArchivo <> "" Then
-                                        f1qrGenerar(10)
-                                    End If
-
                                 Next
+                                ' As in test mode, f1qrGenerar runs once, after all items.
+                                If fxQrArchivo <> "" Then
+                                    f1qrGenerar(10)
+                                End If
                                 ' Reached only once the header, lists and items are all copied.
                                 fxConsultarComprobante = True
                             End If
