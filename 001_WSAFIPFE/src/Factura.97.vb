@@ -181,8 +181,16 @@ Partial Public Class Factura
                                     Try
                                         Dim writer As System.IO.StreamWriter
                                         Dim x As XmlSerializer = New XmlSerializer(GetType(FXTEST.CodigoDescripcionType()))
+                                        Dim oRespuesta As Object = salida
+                                        If moneda IsNot Nothing Then
+                                            x = New XmlSerializer(GetType(FXTEST.CodigoDescripcionStringType()))
+                                            oRespuesta = moneda
+                                        ElseIf optAdi IsNot Nothing Then
+                                            x = New XmlSerializer(GetType(FXTEST.PuntoVentaType()))
+                                            oRespuesta = optAdi
+                                        End If
                                         writer = New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                                        x.Serialize(writer, salida)
+                                        x.Serialize(writer, oRespuesta)
                                         writer.Close()
                                     Catch ex As Exception
                                         strArchivoXMLError = ex.Message
@@ -260,6 +268,16 @@ Partial Public Class Factura
                             For i = 0 To fxListaItemCantidad - 1
                                 afxLista(i).codigo = salida(i).codigo
                                 afxLista(i).descripcion = salida(i).descripcion
+                            Next
+                        End If
+
+                        If oActividad IsNot Nothing Then
+                            ifxListaItemCantidad = oActividad.Length
+                            iAUX = fxListaItemCantidad
+                            ReDim afxLista(iAUX - 1)
+                            For i = 0 To fxListaItemCantidad - 1
+                                afxLista(i).codigo = oActividad(i).codigo
+                                afxLista(i).descripcion = oActividad(i).descripcion
                             Next
                         End If
 
@@ -417,6 +435,16 @@ Partial Public Class Factura
                             For i = 0 To fxListaItemCantidad - 1
                                 afxLista(i).codigo = salida(i).codigo
                                 afxLista(i).descripcion = salida(i).descripcion
+                            Next
+                        End If
+
+                        If oActividad IsNot Nothing Then
+                            ifxListaItemCantidad = oActividad.Length
+                            iAUX = fxListaItemCantidad
+                            ReDim afxLista(iAUX - 1)
+                            For i = 0 To fxListaItemCantidad - 1
+                                afxLista(i).codigo = oActividad(i).codigo
+                                afxLista(i).descripcion = oActividad(i).descripcion
                             Next
                         End If
 
