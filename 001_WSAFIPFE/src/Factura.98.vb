@@ -38,6 +38,7 @@ Partial Public Class Factura
 		' no CAEA or the call throws. Details are left in the error, event and CAEA fields.
 		Dim bResultado As Boolean
 		Dim bReproceso As Boolean
+		Static bReintentandoCAEA As Boolean
 
 		' The counts and last error are reset on every call, so a failure never reports the
 		' previous call's errors.
@@ -209,11 +210,16 @@ Partial Public Class Factura
 						End If
 
 						'Si el intento da error 15008, se reintenta.
-						If fxErrorCode1 = 15008 Then
+						If fxErrorCode1 = 15008 AndAlso Not bReintentandoCAEA Then
 							' The retry calls the whole method again. That resets all state,
 							' rewrites the XML files and replaces this attempt's result, including
 							' a CAEA already stored.
-							bReproceso = fxSolicitarCAEA(iPeriodo, iOrden)
+							bReintentandoCAEA = True
+							Try
+								bReproceso = fxSolicitarCAEA(iPeriodo, iOrden)
+							Finally
+								bReintentandoCAEA = False
+							End Try
 							Return bReproceso
 						End If
 
@@ -378,8 +384,13 @@ Partial Public Class Factura
 						End If
 
 						'Si el intento da error 15008, se reintenta.
-						If fxErrorCode1 = 15008 Then
-							bReproceso = fxSolicitarCAEA(iPeriodo, iOrden)
+						If fxErrorCode1 = 15008 AndAlso Not bReintentandoCAEA Then
+							bReintentandoCAEA = True
+							Try
+								bReproceso = fxSolicitarCAEA(iPeriodo, iOrden)
+							Finally
+								bReintentandoCAEA = False
+							End Try
 							Return bReproceso
 						End If
 
