@@ -278,9 +278,9 @@ Partial Public Class Factura
                             ' at that path.
                             Try
                                 Dim serializerT As New XmlSerializer(GetType(FXTEST.ComprobanteType))
-                                Dim writerEnviadoT As New StreamWriter(ArchivoXMLEnviado)
-                                serializerT.Serialize(writerEnviadoT, FEFacturaT)
-                                writerEnviadoT.Close()
+                                Using writerEnviadoT As New StreamWriter(ArchivoXMLEnviado)
+                                    serializerT.Serialize(writerEnviadoT, FEFacturaT)
+                                End Using
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
                             End Try
@@ -296,9 +296,9 @@ Partial Public Class Factura
                             ' sets strArchivoXMLError.
                             Try
                                 Dim serializerRecibidoT As New XmlSerializer(GetType(FXTEST.ComprobanteCAEResponseType))
-                                Dim writerRRecibidoT As New StreamWriter(ArchivoXMLRecibido)
-                                serializerRecibidoT.Serialize(writerRRecibidoT, resultadoT)
-                                writerRRecibidoT.Close()
+                                Using writerRRecibidoT As New StreamWriter(ArchivoXMLRecibido)
+                                    serializerRecibidoT.Serialize(writerRRecibidoT, resultadoT)
+                                End Using
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
                             End Try
@@ -613,9 +613,9 @@ Partial Public Class Factura
                         If ArchivoXMLEnviado <> "" Then
                             Try
                                 Dim serializer As New XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteType))
-                                Dim writer As New StreamWriter(ArchivoXMLEnviado)
-                                serializer.Serialize(writer, FEFactura)
-                                writer.Close()
+                                Using writer As New StreamWriter(ArchivoXMLEnviado)
+                                    serializer.Serialize(writer, FEFactura)
+                                End Using
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
                             End Try
@@ -628,9 +628,9 @@ Partial Public Class Factura
                         If ArchivoXMLRecibido <> "" Then
                             Try
                                 Dim serializerRecibido As New XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteCAEResponseType))
-                                Dim writerRRecibido As New StreamWriter(ArchivoXMLRecibido)
-                                serializerRecibido.Serialize(writerRRecibido, resultado)
-                                writerRRecibido.Close()
+                                Using writerRRecibido As New StreamWriter(ArchivoXMLRecibido)
+                                    serializerRecibido.Serialize(writerRRecibido, resultado)
+                                End Using
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
                             End Try
