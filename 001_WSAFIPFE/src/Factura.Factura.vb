@@ -30,6 +30,7 @@ Partial Public Class Factura
         ifxListaItemCantidad = 0
         ifxErrorItemCantidad = 0
         ifxEventItemCantidad = 0
+        ifxObervacionItemCantidad = 0
 
         lfxRespuestaCAE = 0
         ifxRespuestaNumeroPuntoVenta = 0
