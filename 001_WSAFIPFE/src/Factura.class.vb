@@ -154,9 +154,9 @@ Partial Public Class Factura
                             g1lRespuestaCTGCodigoOperacion = CType(oReq85.datosResponse.codigoOperacion.ToString, Long)
                             g1strRespuestaCTGFecha = oReq85.datosResponse.fechaHora
                         End If
-                        ' If the reply has no error list, Length throws. That goes to the general
-                        ' handler as error 7, after any response data has already been stored.
-                        g1iRespuestaCTGErrorItemCantidad = oReq85.arrayErrores.Length
+                        ' If the reply has no error list, the error count is set to 0 and the
+                        ' result is left as it is.
+                        g1iRespuestaCTGErrorItemCantidad = If(oReq85.arrayErrores Is Nothing, 0, oReq85.arrayErrores.Length)
                         ' The array is resized only when there is at least one error. For example,
                         ' 3 errors give ReDim(2), which fills indices 0 to 2. With no errors the
                         ' single empty slot from the reset stays.
@@ -259,8 +259,8 @@ Partial Public Class Factura
                             g1lRespuestaCTGCodigoOperacion = CType(oReq85.datosResponse.codigoOperacion.ToString, Long)
                             g1strRespuestaCTGFecha = oReq85.datosResponse.fechaHora
                         End If
-                        ' A missing error list falls into the general handler as error 7.
-                        g1iRespuestaCTGErrorItemCantidad = oReq85.arrayErrores.Length
+                        ' A missing error list gives an error count of 0.
+                        g1iRespuestaCTGErrorItemCantidad = If(oReq85.arrayErrores Is Nothing, 0, oReq85.arrayErrores.Length)
                         If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
 
                             ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
@@ -393,8 +393,8 @@ Partial Public Class Factura
                             g1lRespuestaCTGCodigoOperacion = CType(oReq85.datosResponse.codigoOperacion.ToString, Long)
                             g1strRespuestaCTGFecha = oReq85.datosResponse.fechaHora
                         End If
-                        ' A missing error list makes Length throw, which ends as error 7.
-                        g1iRespuestaCTGErrorItemCantidad = oReq85.arrayErrores.Length
+                        ' A missing error list gives an error count of 0.
+                        g1iRespuestaCTGErrorItemCantidad = If(oReq85.arrayErrores Is Nothing, 0, oReq85.arrayErrores.Length)
                         If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
 
                             ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
@@ -490,7 +490,7 @@ Partial Public Class Factura
                             g1lRespuestaCTGCodigoOperacion = CType(oReq85.datosResponse.codigoOperacion.ToString, Long)
                             g1strRespuestaCTGFecha = oReq85.datosResponse.fechaHora
                         End If
-                        g1iRespuestaCTGErrorItemCantidad = oReq85.arrayErrores.Length
+                        g1iRespuestaCTGErrorItemCantidad = If(oReq85.arrayErrores Is Nothing, 0, oReq85.arrayErrores.Length)
                         If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
 
                             ' For example, 2 errors give ReDim(1), which fills indices 0 and 1.
