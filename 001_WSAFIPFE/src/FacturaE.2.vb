@@ -131,9 +131,9 @@ Partial Public Class Factura
                     ' the saved field is Nothing. A failed save only reaches strArchivoXMLError.
                     Try
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(CPE2TEST.DetalleAutomotorRespuesta))
-                        Dim writer As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        x.Serialize(writer, xcpe2DetalleAutomotorRespuesta)
-                        writer.Close()
+                        Using writer As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                            x.Serialize(writer, xcpe2DetalleAutomotorRespuesta)
+                        End Using
                     Catch ex As System.Exception
                         strArchivoXMLError = ex.Message
                     End Try
