@@ -225,7 +225,7 @@ Partial Public Class Factura
                     End If
                 End If
 
-                g1iRespuestaCTGErrorItemCantidad = TEST1Obj_solicitarCTGInicialReturnType.arrayErrores.Length
+                If Not TEST1Obj_solicitarCTGInicialReturnType.arrayErrores Is Nothing Then g1iRespuestaCTGErrorItemCantidad = TEST1Obj_solicitarCTGInicialReturnType.arrayErrores.Length
                 g1strRespuestaCTGObservacion = TEST1Obj_solicitarCTGInicialReturnType.observacion
 
                 Dim li_i As Integer
@@ -382,7 +382,7 @@ Partial Public Class Factura
                     End If
                 End If
 
-                g1iRespuestaCTGErrorItemCantidad = OBJ1_solicitarCTGInicialReturnType.arrayErrores.Length
+                If Not OBJ1_solicitarCTGInicialReturnType.arrayErrores Is Nothing Then g1iRespuestaCTGErrorItemCantidad = OBJ1_solicitarCTGInicialReturnType.arrayErrores.Length
                 g1strRespuestaCTGObservacion = OBJ1_solicitarCTGInicialReturnType.observacion
 
                 Dim li_i As Integer
