@@ -111,9 +111,9 @@ Partial Public Class Factura
                 If Me.ArchivoXMLRecibido <> "" Then
                     Try
                         Dim x1 As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarCondicionesIVAReturnType))
-                        Dim sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                        x1.Serialize(sw1, xtRespuesta)
-                        sw1.Close()
+                        Using sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
+                            x1.Serialize(sw1, xtRespuesta)
+                        End Using
                     Catch ex As Exception
                         ' A save failure is recorded only here; the return value still reflects
                         ' the query.
@@ -177,9 +177,9 @@ Partial Public Class Factura
                 If Me.ArchivoXMLRecibido <> "" Then
                     Try
                         Dim x1 As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarCondicionesIVAReturnType))
-                        Dim sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                        x1.Serialize(sw1, xtRespuesta)
-                        sw1.Close()
+                        Using sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
+                            x1.Serialize(sw1, xtRespuesta)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
