@@ -754,7 +754,7 @@ Partial Public Class Factura
                                     Dim luremito(CInt(cValor) - 1) As Int64
                                     xlumGenerarLiquidacion.remito = luremito
                                     For i As Integer = 0 To CInt(cValor) - 1
-                                        xlumGenerarLiquidacion.remito(nIndice) = 0
+                                        xlumGenerarLiquidacion.remito(i) = 0
                                     Next
                                 End If
 
@@ -1393,7 +1393,7 @@ Partial Public Class Factura
                                     Dim luremito(CInt(cValor) - 1) As Int64
                                     xlumGenerarLiquidacionReal.remito = luremito
                                     For i As Integer = 0 To CInt(cValor) - 1
-                                        xlumGenerarLiquidacionReal.remito(nIndice) = 0
+                                        xlumGenerarLiquidacionReal.remito(i) = 0
                                     Next
                                 End If
 
