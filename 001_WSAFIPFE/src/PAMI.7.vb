@@ -70,6 +70,7 @@ Partial Public Class pami
 
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
+                        If xmlwrite IsNot Nothing Then xmlwrite.Close()
                     End Try
                 End If
 
@@ -94,6 +95,7 @@ Partial Public Class pami
 
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
+                        If xmlwrite IsNot Nothing Then xmlwrite.Close()
                     End Try
                 End If
 
@@ -140,11 +142,9 @@ Partial Public Class pami
                     Else
                         sTransaccionItemCantidad = Respuesta.return.list.Length
 
-                        ' Results are written in place over asTransacciones without resizing it,
-                        ' so the array must already hold at least list.Length elements. Otherwise
-                        ' the IndexOutOfRangeException reaches the outer Catch and the call
-                        ' returns False with zero items. Element 0, the query, is overwritten by
-                        ' the first result.
+                        ' Setting sTransaccionItemCantidad has just sized asTransacciones to
+                        ' list.Length and cleared it, so the query in element 0 is replaced by the
+                        ' first result.
                         For i = 0 To Respuesta.return.list.Length - 1
                             asTransacciones(i).apellidoNombres = nvl(Respuesta.return.list(i).apellidoNombres)
                             ' A missing cantidad is stored as zero, not left at its previous
@@ -215,8 +215,8 @@ Partial Public Class pami
 
 
             Catch ex As Exception
-                ' Any exception, including a failed CLng or an array that is too short, makes the
-                ' whole call fail with no items, even if some elements were already overwritten.
+                ' Any exception, including a failed CLng, makes the whole call fail with no items,
+                ' even if some elements were already overwritten.
                 bGetDatosOK = False
                 iUltimoNumeroError = 1
                 strUltimoMensajeError = ex.Message
@@ -433,6 +433,7 @@ Partial Public Class pami
 
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
+                        If xmlwrite IsNot Nothing Then xmlwrite.Close()
                     End Try
                 End If
 
