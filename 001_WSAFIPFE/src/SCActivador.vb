@@ -122,6 +122,10 @@ Partial Public Class SCActivador
 
             Dim Retorno As Boolean = True
 
+            If Me.Lote Is Nothing Then
+                Return Retorno
+            End If
+
             Dim resultFeed As AtomFeed = Me.GoogleFeedCelda.Service.Batch(Me.Lote, New Uri(Me.GoogleFeedCelda.Batch))
 
             For Each Entry As CellEntry In resultFeed.Entries
