@@ -611,6 +611,9 @@ salir:
         Catch ex As Exception
             bRetFunction = False
         End Try
+        If sData = "" Then
+            Return 0
+        End If
         LeerDatoDecimal = CDec(CDbl(sData))
     End Function
 
@@ -641,6 +644,9 @@ salir:
         Catch ex As Exception
             bRetFunction = False
         End Try
+        If sData = "" Then
+            Return Nothing
+        End If
         LeerDatoFecha = DateTime.ParseExact(sData, "yyyyMMdd", Nothing)
     End Function
 
