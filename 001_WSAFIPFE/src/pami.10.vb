@@ -101,9 +101,9 @@ Partial Public Class pami
                         Dim aTypes(0) As Type
                         aTypes(0) = GetType(WSAFIPFE.anmatTest.medicamentosDTO)
                         Dim serializer As New XmlSerializer(GetType(WSAFIPFE.anmatTest.medicamentosDTO))
-                        Dim writer As New StreamWriter(ArchivoXMLEnviado)
-                        serializer.Serialize(writer, aPAR(0))
-                        writer.Close()
+                        Using writer As New StreamWriter(ArchivoXMLEnviado)
+                            serializer.Serialize(writer, aPAR(0))
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -244,9 +244,9 @@ Partial Public Class pami
                             Dim aTypes(0) As Type
                             aTypes(0) = GetType(WSAFIPFE.anmat.medicamentosDTO)
                             Dim serializer As New XmlSerializer(GetType(WSAFIPFE.anmat.medicamentosDTO))
-                            Dim writer As New StreamWriter(ArchivoXMLEnviado)
-                            serializer.Serialize(writer, aPA(0))
-                            writer.Close()
+                            Using writer As New StreamWriter(ArchivoXMLEnviado)
+                                serializer.Serialize(writer, aPA(0))
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
