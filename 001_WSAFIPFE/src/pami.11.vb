@@ -313,7 +313,7 @@ Partial Public Class pami
                 Try
 
                     Select Case cItem
-                        Case "LIST"
+                        Case "LSTPRODUCTOS"
                             Select Case cSubItem1
                                 Case "CANTIDAD"
                                     cResultado = apRespuestaCatalogoByGTIN.return.lstProductos.Length.ToString
