@@ -77,13 +77,13 @@ Partial Public Class pami
                         Dim sxml As New Xml.Serialization.XmlSerializer(GetType(anmatTest.confirmacionTransaccionDTO))
                         ' StreamWriter(path) creates or overwrites the file, so each call keeps
                         ' only the last request.
-                        Dim sw As New System.IO.StreamWriter(ArchivoXMLEnviado)
+                        Using sw As New System.IO.StreamWriter(ArchivoXMLEnviado)
 
                         ' Only the first DTO goes to the sent-XML file, even when several are
                         ' sent. With a count of zero, confTrans(0) throws here; this is recorded
                         ' in strArchivoXMLError and the call still goes ahead.
                         sxml.Serialize(sw, confTrans(0))
-                        sw.Close()
+                        End Using
                     Catch ex As Exception
                         ' File errors only set strArchivoXMLError. They don't change Resultado or
                         ' iUltimoNumeroError, so a failed save never stops the web call.
@@ -209,12 +209,12 @@ Partial Public Class pami
                             types(0) = GetType(anmat.confirmacionTransaccionDTO)
 
                             Dim sxml As New Xml.Serialization.XmlSerializer(GetType(anmat.confirmacionTransaccionDTO))
-                            Dim sw As New System.IO.StreamWriter(ArchivoXMLEnviado)
+                            Using sw As New System.IO.StreamWriter(ArchivoXMLEnviado)
 
                             ' As in test mode, only the first DTO is saved, and a save failure
                             ' does not stop the send.
                             sxml.Serialize(sw, confTrans(0))
-                            sw.Close()
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
