@@ -55,14 +55,14 @@ Partial Public Class pami
                     Exit Function
                 End If
                 If objTransaccion.return.cantPaginasSpecified Then
-                    ipqCantPaginas = 0
-                Else
                     ipqCantPaginas = objTransaccion.return.cantPaginas
+                Else
+                    ipqCantPaginas = 0
                 End If
                 If objTransaccion.return.hay_errorSpecified Then
-                    ipqHayError = False
-                Else
                     ipqHayError = objTransaccion.return.hay_error
+                Else
+                    ipqHayError = False
                 End If
                 If objTransaccion.return.errores Is Nothing Then
                     ipqErrorItemCantidad = 0
@@ -89,12 +89,14 @@ Partial Public Class pami
                         apqTransacciones(iFor1).fecha_mod = objTransaccion.return.list(iFor1).fecha_mod
                         apqTransacciones(iFor1).gln_origen = objTransaccion.return.list(iFor1).gln
                         apqTransacciones(iFor1).unidad_de_medida = objTransaccion.return.list(iFor1).unidad_de_medida
-                        ReDim apqTransacciones(iFor1).sustancias(objTransaccion.return.list(iFor1).sustancias.Length - 1)
-                        For iFor2 = 0 To objTransaccion.return.list(iFor1).sustancias.Length - 1
-                            apqTransacciones(iFor1).sustancias(iFor2).c_sustancia = objTransaccion.return.list(iFor1).sustancias(iFor2).c_sustancia
-                            apqTransacciones(iFor1).sustancias(iFor2).d_sustancia = objTransaccion.return.list(iFor1).sustancias(iFor2).d_sustancia
-                            apqTransacciones(iFor1).sustancias(iFor2).porcentaje = objTransaccion.return.list(iFor1).sustancias(iFor2).porcentaje
-                        Next
+                        If objTransaccion.return.list(iFor1).sustancias IsNot Nothing Then
+                            ReDim apqTransacciones(iFor1).sustancias(objTransaccion.return.list(iFor1).sustancias.Length - 1)
+                            For iFor2 = 0 To objTransaccion.return.list(iFor1).sustancias.Length - 1
+                                apqTransacciones(iFor1).sustancias(iFor2).c_sustancia = objTransaccion.return.list(iFor1).sustancias(iFor2).c_sustancia
+                                apqTransacciones(iFor1).sustancias(iFor2).d_sustancia = objTransaccion.return.list(iFor1).sustancias(iFor2).d_sustancia
+                                apqTransacciones(iFor1).sustancias(iFor2).porcentaje = objTransaccion.return.list(iFor1).sustancias(iFor2).porcentaje
+                            Next
+                        End If
                     Next
                 End If
 
@@ -131,14 +133,14 @@ Partial Public Class pami
                     Exit Function
                 End If
                 If objTransaccion.return.cantPaginasSpecified Then
-                    ipqCantPaginas = 0
-                Else
                     ipqCantPaginas = objTransaccion.return.cantPaginas
+                Else
+                    ipqCantPaginas = 0
                 End If
                 If objTransaccion.return.hay_errorSpecified Then
-                    ipqHayError = False
-                Else
                     ipqHayError = objTransaccion.return.hay_error
+                Else
+                    ipqHayError = False
                 End If
                 If objTransaccion.return.errores Is Nothing Then
                     ipqErrorItemCantidad = 0
@@ -323,7 +325,7 @@ Partial Public Class pami
                 respuesta = cliente.getCatalogoElectronicoByGTIN(request)
 
             Catch ex As Exception
-
+                Throw
             End Try
             Return respuesta
         End Function
@@ -336,8 +338,10 @@ Partial Public Class pami
             Dim factory As sPamiTest.IWebServiceSDRNPortType = ChannelFactory(Of sPamiTest.IWebServiceSDRNPortType).CreateChannel(binding, endpoint)
 
             ServicePointManager.ServerCertificateValidationCallback = AddressOf customXertificateValidation
-            ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls
+            ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls Or SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls12
             Dim oFactoryObject As New ChannelFactory(Of sPamiTest.IWebServiceSDRNPortType)(binding, EndPointAddr)
+            oFactoryObject.Abort()
+            CType(factory, IClientChannel).Abort()
             Dim factory2 As ChannelFactory(Of WSAFIPFE.sPamiTest.IWebServiceSDRNPortType) = Nothing
             Dim cliente As sPamiTest.IWebServiceSDRNPortType = Nothing
             factory2 = New ChannelFactory(Of WSAFIPFE.sPamiTest.IWebServiceSDRNPortType)(binding, endpoint)
@@ -417,7 +421,7 @@ Partial Public Class pami
                 respuesta = cliente.sendCancelaTransac(request)
 
             Catch ex As Exception
-
+                Throw
             End Try
             Return respuesta
         End Function
@@ -454,12 +458,12 @@ Partial Public Class pami
             objRequest.arg2 = transacciones.gln_origen
             objRequest.arg3 = transacciones.cuit
             objRequest.arg4 = transacciones.razonsocial
-            If transacciones.idprovincia.Trim() = "" Then
+            If transacciones.idprovincia Is Nothing OrElse transacciones.idprovincia.Trim() = "" Then
                 objRequest.arg5 = 0
             Else
                 objRequest.arg5 = CLng(transacciones.idprovincia)
             End If
-            If transacciones.idtipoagente.Trim() = "" Then
+            If transacciones.idtipoagente Is Nothing OrElse transacciones.idtipoagente.Trim() = "" Then
                 objRequest.arg6 = 0
             Else
                 objRequest.arg6 = CLng(transacciones.idtipoagente)
@@ -546,7 +550,7 @@ Partial Public Class pami
                 respuesta = cliente.getTransaccionesWs(objRequestWS)
 
             Catch ex As Exception
-
+                Throw
             End Try
 
             Return respuesta
@@ -559,8 +563,10 @@ Partial Public Class pami
             Dim factory As sPami.IWebServiceSDRNPortType = ChannelFactory(Of sPami.IWebServiceSDRNPortType).CreateChannel(binding, endpoint)
 
             ServicePointManager.ServerCertificateValidationCallback = AddressOf customXertificateValidation
-            ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls
+            ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls Or SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls12
             Dim oFactoryObject As New ChannelFactory(Of sPamiTest.IWebServiceSDRNPortType)(binding, EndPointAddr)
+            oFactoryObject.Abort()
+            CType(factory, IClientChannel).Abort()
             Dim factory2 As ChannelFactory(Of WSAFIPFE.sPami.IWebServiceSDRNPortType) = Nothing
             Dim cliente As sPami.IWebServiceSDRNPortType = Nothing
             factory2 = New ChannelFactory(Of WSAFIPFE.sPami.IWebServiceSDRNPortType)(binding, endpoint)
