@@ -72,10 +72,10 @@ Partial Public Class pami
         Public Function sendAlertaTransacc(ByVal cId As String, ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmatTest.sendAlertaTransaccResponse
             Dim idTransaccion As String = cId
             Dim usuario As String = usr
-            ' The same id goes out twice, once as the text idTransaccion and once as the only
-            ' element of a one-item Long array.
+            ' The id goes out after the user and password, as the only element of a one-item
+            ' Long array.
             Dim ids As Int64() = {CLng(cId)}
-            Dim request As anmatTest.sendAlertaTransacc = New anmatTest.sendAlertaTransacc(idTransaccion, usuario, ids)
+            Dim request As anmatTest.sendAlertaTransacc = New anmatTest.sendAlertaTransacc(usr, pass, ids)
             Dim service As anmatTest.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
             Dim response As anmatTest.sendAlertaTransaccResponse = service.sendAlertaTransacc(request)
             Return response
@@ -392,10 +392,10 @@ Partial Public Class pami
         Public Function sendAlertaTransacc(ByVal cId As String, ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmat.sendAlertaTransaccResponse
             Dim idTransaccion As String = cId
             Dim usuario As String = usr
-            ' The same id goes out twice, once as text and once as the only element of a one-item
+            ' The id goes out after the user and password, as the only element of a one-item
             ' Long array.
             Dim ids As Int64() = {CLng(cId)}
-            Dim request As anmat.sendAlertaTransacc = New anmat.sendAlertaTransacc(idTransaccion, usuario, ids)
+            Dim request As anmat.sendAlertaTransacc = New anmat.sendAlertaTransacc(usr, pass, ids)
             Dim service As anmat.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
             Dim response As anmat.sendAlertaTransaccResponse = service.sendAlertaTransacc(request)
             Return response
