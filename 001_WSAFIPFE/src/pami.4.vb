@@ -117,6 +117,10 @@ Partial Public Class pami
                     ' Save overwrites qrArchivo, and the file name's extension is not derived from
                     ' formato. Any failure in generating or saving sets error 8.
                     qrImagen.Save(xSenasa2022.qrArchivo, formato)
+                    qrImagen.Dispose()
+                    qrCode.Dispose()
+                    qrCodeData.Dispose()
+                    qrGenerator.Dispose()
 
                 Catch ex As Exception
                     iUltimoNumeroError = 8
@@ -238,10 +242,9 @@ Partial Public Class pami
 
                     If ok Then
                         Try
-                            ' String.Format treats the joined URL as a format string, so a "{" or
-                            ' "}" anywhere in cURL, cURLmetodo or the parameters throws here. The
-                            ' catch then sets ok to False without an error number or message.
-                            direccion = New Uri(String.Format(cURL + strBuilderUrl.ToString))
+                            ' The joined URL is passed to Uri as is. If it is not a valid URI, the
+                            ' catch sets ok to False without an error number or message.
+                            direccion = New Uri(cURL + strBuilderUrl.ToString)
                         Catch ex As Exception
                             ok = False
                         End Try
@@ -281,6 +284,7 @@ Partial Public Class pami
 
                         request.Accept = "application/json"
 
+                        Try
                         '''''''  POST
                         If xSenasa2022.cTipoMetodo = "POST" And Not xSenasa2022.datos Is Nothing Then
                             '''' parametros
@@ -309,7 +313,6 @@ Partial Public Class pami
                             End Using
                         End If
 
-                        Try
                             response = request.GetResponse()
 
                         Catch wbex As Net.WebException
@@ -391,6 +394,7 @@ Partial Public Class pami
 
                             End If
                         End If
+                        If response IsNot Nothing Then response.Close()
                     End If
                 End If
 
@@ -514,6 +518,7 @@ Partial Public Class pami
 
                     Else
 
+                        request.Method = xSenasa2022.cTipoMetodo
                         Dim toBytes As Byte()
                         Dim mensajeArmado As String = ""
 
@@ -576,6 +581,7 @@ Partial Public Class pami
                         End Try
                     End If
                 End If
+                If response IsNot Nothing Then response.Close()
 
 
                 If ok Then
@@ -739,9 +745,9 @@ Partial Public Class pami
                     If (xSenasa2022.cTipoMetodo = "POST" Or xSenasa2022.cTipoMetodo = "PUT") And Not xSenasa2022.datos Is Nothing Then
                         Dim js As System.Web.Script.Serialization.JavaScriptSerializer = New System.Web.Script.Serialization.JavaScriptSerializer()
                         Dim mensajeArmado As String = js.Serialize(xSenasa2022.datos)
-                        ' The JSON text is sent as ASCII bytes. ContentLength must match the byte
+                        ' The JSON text is sent as UTF-8 bytes. ContentLength must match the byte
                         ' count and be set before GetRequestStream.
-                        Dim toBytes As Byte() = System.Text.Encoding.ASCII.GetBytes(mensajeArmado)
+                        Dim toBytes As Byte() = System.Text.Encoding.UTF8.GetBytes(mensajeArmado)
                         request.ContentLength = toBytes.Length
                         Using newStream As System.IO.Stream = request.GetRequestStream()
                             newStream.Write(toBytes, 0, toBytes.Length)
@@ -816,6 +822,7 @@ Partial Public Class pami
                         End If
 
                     End If
+                    If response IsNot Nothing Then response.Close()
 
                 End If
 
