@@ -327,12 +327,12 @@ Partial Public Class pami
                         Dim typeArray(0) As Type
                         typeArray(0) = GetType(Long)
                         Dim serializer As New Xml.Serialization.XmlSerializer(GetType(Long))
-                        Dim myStreamWriterReq As New StreamWriter(ArchivoXMLEnviado)
+                        Using myStreamWriterReq As New StreamWriter(ArchivoXMLEnviado)
                         ' Only the first id is written to the request file, not the whole
                         ' ids_transac array. With zero items this index throws, which the inner
                         ' Catch absorbs by setting only strArchivoXMLError.
                         serializer.Serialize(myStreamWriterReq, ids_transac(0))
-                        myStreamWriterReq.Close()
+                        End Using
                     Catch exc_file As Exception
                         strArchivoXMLError = exc_file.Message
                     End Try
@@ -405,11 +405,11 @@ Partial Public Class pami
                         Dim typeArray(0) As Type
                         typeArray(0) = GetType(Long)
                         Dim serializer As New Xml.Serialization.XmlSerializer(GetType(Long))
-                        Dim myStreamWriterReq As New StreamWriter(ArchivoXMLEnviado)
+                        Using myStreamWriterReq As New StreamWriter(ArchivoXMLEnviado)
                         ' Only the first id is saved here. With no items the index throws into the
                         ' inner Catch.
                         serializer.Serialize(myStreamWriterReq, ids_transac(0))
-                        myStreamWriterReq.Close()
+                        End Using
                     Catch exc_file As Exception
                         strArchivoXMLError = exc_file.Message
                     End Try
@@ -495,11 +495,11 @@ Partial Public Class pami
                         Dim typeArray(0) As Type
                         typeArray(0) = GetType(Long)
                         Dim serializer As New Xml.Serialization.XmlSerializer(GetType(Long))
-                        Dim myStreamWriterReq As New StreamWriter(ArchivoXMLEnviado)
+                        Using myStreamWriterReq As New StreamWriter(ArchivoXMLEnviado)
                         ' Only the first id is saved here. With no items the index throws into the
                         ' inner Catch.
                         serializer.Serialize(myStreamWriterReq, ids_transac(0))
-                        myStreamWriterReq.Close()
+                        End Using
                     Catch exc_file As Exception
                         strArchivoXMLError = exc_file.Message
                     End Try
@@ -566,11 +566,11 @@ Partial Public Class pami
                         Dim typeArray(0) As Type
                         typeArray(0) = GetType(Long)
                         Dim serializer As New Xml.Serialization.XmlSerializer(GetType(Long))
-                        Dim myStreamWriterReq As New StreamWriter(ArchivoXMLEnviado)
+                        Using myStreamWriterReq As New StreamWriter(ArchivoXMLEnviado)
                         ' Only the first id is saved here. With no items the index throws into the
                         ' inner Catch.
                         serializer.Serialize(myStreamWriterReq, ids_transac(0))
-                        myStreamWriterReq.Close()
+                        End Using
                     Catch exc_file As Exception
                         strArchivoXMLError = exc_file.Message
                     End Try
