@@ -71,11 +71,11 @@ Partial Public Class pami
             ssSerialArray(0) = GetType(ssenasatest.transaccionSenasaDTO)
 
             Dim ssSerialTran As New System.Xml.Serialization.XmlSerializer(GetType(ssenasatest.confirmacionTransaccionSenasaDTO))
-            Dim ssStreamTran As New System.IO.StreamWriter(Me.ArchivoXMLEnviado)
-            ' Only the first confirmation is written to the file. With zero items this index
-            ' throws, the message goes to strArchivoXMLError and the send still goes ahead.
-            ssSerialTran.Serialize(ssStreamTran, ssArrayTran(0))
-            ssStreamTran.Close()
+            Using ssStreamTran As New System.IO.StreamWriter(Me.ArchivoXMLEnviado)
+              ' Only the first confirmation is written to the file. With zero items this index
+              ' throws, the message goes to strArchivoXMLError and the send still goes ahead.
+              ssSerialTran.Serialize(ssStreamTran, ssArrayTran(0))
+            End Using
           Catch Exip As Exception
             ' A failure saving the XML file never stops the send. It is kept apart from
             ' iUltimoNumeroError and strUltimoMensajeError.
@@ -185,11 +185,11 @@ Partial Public Class pami
               ssSerialArray(0) = GetType(ssenasa.transaccionSenasaDTO)
 
               Dim ssSerialTran As New System.Xml.Serialization.XmlSerializer(GetType(ssenasa.confirmacionTransaccionSenasaDTO))
-              Dim ssStreamTran As New System.IO.StreamWriter(Me.ArchivoXMLEnviado)
-              ' As in the test branch, only the first item is written, and zero items ends in
-              ' strArchivoXMLError.
-              ssSerialTran.Serialize(ssStreamTran, ssArrayTran(0))
-              ssStreamTran.Close()
+              Using ssStreamTran As New System.IO.StreamWriter(Me.ArchivoXMLEnviado)
+                ' As in the test branch, only the first item is written, and zero items ends in
+                ' strArchivoXMLError.
+                ssSerialTran.Serialize(ssStreamTran, ssArrayTran(0))
+              End Using
             Catch Exip As Exception
               strArchivoXMLError = Exip.Message
             End Try
@@ -287,11 +287,11 @@ Partial Public Class pami
             vsSerialArray(0) = GetType(vsenasatest.transaccionSenasaDTO)
 
             Dim vsSerialTran As New System.Xml.Serialization.XmlSerializer(GetType(vsenasatest.confirmacionTransaccionSenasaDTO))
-            Dim vsStreamTran As New System.IO.StreamWriter(Me.ArchivoXMLEnviado)
-            ' Only the first item is saved. With zero items this throws and the message goes to
-            ' strArchivoXMLError.
-            vsSerialTran.Serialize(vsStreamTran, vsArrayTran(0))
-            vsStreamTran.Close()
+            Using vsStreamTran As New System.IO.StreamWriter(Me.ArchivoXMLEnviado)
+              ' Only the first item is saved. With zero items this throws and the message goes to
+              ' strArchivoXMLError.
+              vsSerialTran.Serialize(vsStreamTran, vsArrayTran(0))
+            End Using
           Catch Exip As Exception
             strArchivoXMLError = Exip.Message
           End Try
@@ -384,10 +384,10 @@ Partial Public Class pami
               vsSerialArray(0) = GetType(vsenasa.transaccionSenasaDTO)
 
               Dim vsSerialTran As New System.Xml.Serialization.XmlSerializer(GetType(vsenasa.confirmacionTransaccionSenasaDTO))
-              Dim vsStreamTran As New System.IO.StreamWriter(Me.ArchivoXMLEnviado)
-              ' Only the first confirmation goes to the saved file.
-              vsSerialTran.Serialize(vsStreamTran, vsArrayTran(0))
-              vsStreamTran.Close()
+              Using vsStreamTran As New System.IO.StreamWriter(Me.ArchivoXMLEnviado)
+                ' Only the first confirmation goes to the saved file.
+                vsSerialTran.Serialize(vsStreamTran, vsArrayTran(0))
+              End Using
             Catch Exip As Exception
               strArchivoXMLError = Exip.Message
             End Try
