@@ -160,7 +160,7 @@ Partial Public Class Factura
                     End If
 
                     REM para los errores siempre poblar las matrices g4XXXXXXXXXX, el resto de arrays se deben poblar solo en caso bRet = true
-                    g1iRespuestaCTGErrorItemCantidad = myResponse.arrayErrores.Length
+                    If myResponse.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = myResponse.arrayErrores.Length
                     ' With zero errors the array keeps the single empty slot from the ReDim(0) at
                     ' the start while the count stays 0, so callers must loop on the count, not on
                     ' the array bounds.
@@ -275,7 +275,7 @@ Partial Public Class Factura
                     End If
 
                     REM para los errores siempre poblar las matrices g4XXXXXXXXXX, el resto de arrays se deben poblar solo en caso bRet = true
-                    g1iRespuestaCTGErrorItemCantidad = myResponse.arrayErrores.Length
+                    If myResponse.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = myResponse.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For x As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
@@ -435,7 +435,7 @@ Partial Public Class Factura
                     End If
 
                     REM para los errores siempre poblar las matrices g1XXXXXXXXXX, el resto de arrays se deben poblar solo en caso bRet = true
-                    g1iRespuestaCTGErrorItemCantidad = myResponse.arrayErrores.Length
+                    If myResponse.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = myResponse.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For x As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
@@ -543,7 +543,7 @@ Partial Public Class Factura
                     End If
 
                     REM para los errores siempre poblar las matrices g1XXXXXXXXXX, el resto de arrays se deben poblar solo en caso bRet = true
-                    g1iRespuestaCTGErrorItemCantidad = myResponse.arrayErrores.Length
+                    If myResponse.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = myResponse.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For x As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1

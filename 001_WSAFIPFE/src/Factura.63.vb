@@ -117,7 +117,7 @@ Partial Public Class Factura
                             End If
                             ' The error list is copied whether or not datosResponse came back, so
                             ' a reply may carry both data and errors.
-                            g1iRespuestaCTGErrorItemCantidad = oRD.arrayErrores.Length
+                            If oRD.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = oRD.arrayErrores.Length
                             ' The upper bound is the count minus one: 3 errors give ReDim (2),
                             ' indices 0 to 2. With no errors i1 is -1 and the one-element array
                             ' from the reset stays.
@@ -208,7 +208,7 @@ Partial Public Class Factura
                                 g1lRespuestaCTGCodigoOperacion = CLng(oRD.datosResponse.codigoOperacion.ToString)
                                 g1strRespuestaCTGFecha = oRD.datosResponse.fechaHora
                             End If
-                            g1iRespuestaCTGErrorItemCantidad = oRD.arrayErrores.Length
+                            If oRD.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = oRD.arrayErrores.Length
                             Dim i1 = g1iRespuestaCTGErrorItemCantidad - 1
                             If i1 >= 0 Then
                                 ReDim ag1RespuestaCTGErrores(i1)
@@ -325,7 +325,7 @@ Partial Public Class Factura
                             g1lRespuestaCTGCodigoOperacion = CLng(oRD.datosResponse.codigoOperacion.ToString)
                             g1strRespuestaCTGFecha = oRD.datosResponse.fechaHora
                         End If
-                        g1iRespuestaCTGErrorItemCantidad = oRD.arrayErrores.Length
+                        If oRD.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = oRD.arrayErrores.Length
                         Dim i1 = g1iRespuestaCTGErrorItemCantidad - 1
                         If i1 >= 0 Then
                             ReDim ag1RespuestaCTGErrores(i1)
@@ -410,7 +410,7 @@ Partial Public Class Factura
                             g1lRespuestaCTGCodigoOperacion = CLng(oRD.datosResponse.codigoOperacion.ToString)
                             g1strRespuestaCTGFecha = oRD.datosResponse.fechaHora
                         End If
-                        g1iRespuestaCTGErrorItemCantidad = oRD.arrayErrores.Length
+                        If oRD.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = oRD.arrayErrores.Length
                         Dim i1 = g1iRespuestaCTGErrorItemCantidad - 1
                         If i1 >= 0 Then
                             ReDim ag1RespuestaCTGErrores(i1)

@@ -170,7 +170,7 @@ Partial Public Class Factura
                             ' the Vigencia fields stay empty after these operations.
                             g1strRespuestaCTGFecha = oRet.datosResponse.fechaHora
                         End If
-                        g1iRespuestaCTGErrorItemCantidad = oRet.arrayErrores.Length
+                        If oRet.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = oRet.arrayErrores.Length
                         ' The array is resized only when errors arrived. For example, 3 errors
                         ' give indexes 0 to 2. With 0 errors it keeps the single slot from the
                         ' reset, so loop on the count field, never on the array length.
@@ -276,7 +276,7 @@ Partial Public Class Factura
                             g1lRespuestaCTGCodigoOperacion = oRet.datosResponse.codigoOperacion.ToString
                             g1strRespuestaCTGFecha = oRet.datosResponse.fechaHora
                         End If
-                        g1iRespuestaCTGErrorItemCantidad = oRet.arrayErrores.Length
+                        If oRet.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = oRet.arrayErrores.Length
                         If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                             ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                             For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
@@ -416,7 +416,7 @@ Partial Public Class Factura
                             g1lRespuestaCTGCodigoOperacion = oRet.datosResponse.codigoOperacion.ToString
                             g1strRespuestaCTGFecha = oRet.datosResponse.fechaHora
                         End If
-                        g1iRespuestaCTGErrorItemCantidad = oRet.arrayErrores.Length
+                        If oRet.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = oRet.arrayErrores.Length
                         If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                             ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                             For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
@@ -508,7 +508,7 @@ Partial Public Class Factura
                             g1lRespuestaCTGCodigoOperacion = oRet.datosResponse.codigoOperacion.ToString
                             g1strRespuestaCTGFecha = oRet.datosResponse.fechaHora
                         End If
-                        g1iRespuestaCTGErrorItemCantidad = oRet.arrayErrores.Length
+                        If oRet.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = oRet.arrayErrores.Length
                         If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                             ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                             For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1

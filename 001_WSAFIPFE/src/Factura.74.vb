@@ -146,10 +146,8 @@ Partial Public Class Factura
                             Next
                         End If
 
-                        ' If arrayErrores is Nothing, Length throws. Control then moves to the
-                        ' general handler (error 7) after the items were already stored, so the
-                        ' result is False with the item fields filled.
-                        g1iRespuestaCTGErrorItemCantidad = oRespuestaCTGT.arrayErrores.Length
+                        ' If arrayErrores is Nothing, the count keeps its reset value of 0.
+                        If oRespuestaCTGT.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = oRespuestaCTGT.arrayErrores.Length
                         iIndice2 = g1iRespuestaCTGErrorItemCantidad - 1
                         ' With no errors iIndice2 is -1, and the one-element array left by the
                         ' reset is kept.
@@ -247,7 +245,7 @@ Partial Public Class Factura
                             Next
                         End If
 
-                        g1iRespuestaCTGErrorItemCantidad = oRespuestaCTG1.arrayErrores.Length
+                        If oRespuestaCTG1.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = oRespuestaCTG1.arrayErrores.Length
                         iIndice2 = g1iRespuestaCTGErrorItemCantidad - 1
                         If iIndice2 >= 0 Then
                             ReDim ag1RespuestaCTGErrores(iIndice2)
@@ -372,7 +370,7 @@ Partial Public Class Factura
                         Next
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = oRespuestaCTGT.arrayErrores.Length
+                    If oRespuestaCTGT.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = oRespuestaCTGT.arrayErrores.Length
                     iIndice2 = g1iRespuestaCTGErrorItemCantidad - 1
                     If iIndice2 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(iIndice2)
@@ -462,7 +460,7 @@ Partial Public Class Factura
                         Next
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = oRespuestaCTG1.arrayErrores.Length
+                    If oRespuestaCTG1.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = oRespuestaCTG1.arrayErrores.Length
                     iIndice2 = g1iRespuestaCTGErrorItemCantidad - 1
                     If iIndice2 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(iIndice2)

@@ -249,7 +249,7 @@ Partial Public Class Factura
 
                         ' With 3 errors, j is 2 and indices 0 to 2 are filled. With none, j is -1
                         ' and the array stays as the one empty element from the reset above.
-                        g1iRespuestaCTGErrorItemCantidad = respuestaCTGTest.arrayErrores.Length
+                        If respuestaCTGTest.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuestaCTGTest.arrayErrores.Length
                         j = g1iRespuestaCTGErrorItemCantidad - 1
                         If j >= 0 Then
                             ReDim ag1RespuestaCTGErrores(j)
@@ -399,7 +399,7 @@ Partial Public Class Factura
 
 
 
-                        g1iRespuestaCTGErrorItemCantidad = respuestaCTG.arrayErrores.Length
+                        If respuestaCTG.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuestaCTG.arrayErrores.Length
                         j = g1iRespuestaCTGErrorItemCantidad - 1
                         If j >= 0 Then
                             ReDim ag1RespuestaCTGErrores(j)
