@@ -38,6 +38,8 @@ Partial Public Class Factura
         g1strRespuestaCTGFechaEmision = ""
         g1strRespuestaCTGVigenciaDesde = ""
         g1strRespuestaCTGVigenciaHasta = ""
+        g1nRespuestaCTGtarifaReferencia = 0
+        g1strRespuestaCTGObservacion = ""
         g1iRespuestaCTGControlItemCantidad = 0
         g1iRespuestaCTGErrorItemCantidad = 0
         ' ReDim(0) leaves one element, not zero.
