@@ -50,6 +50,7 @@ Partial Public Class Factura
         g1strRespuestaCTGFechaEmision = ""
         g1strRespuestaCTGVigenciaDesde = ""
         g1strRespuestaCTGVigenciaHasta = ""
+        g1strRespuestaCTGObservacion = ""
 
         g1iRespuestaCTGControlItemCantidad = 0
         g1iRespuestaCTGErrorItemCantidad = 0
