@@ -23,14 +23,14 @@ Partial Public Class Factura
         iUltimoNumeroError = 0
 
 
-        ' These values are reset so a failed call does not return data from the previous one. The
-        ' tariff and the observation are not reset here, so they keep their earlier values unless
-        ' this reply overwrites them.
+        ' These values are reset so a failed call does not return data from the previous one.
         g1lRespuestaCTGCartaPorte = 0
         g1lRespuestaCTG = 0
         g1strRespuestaCTGFechaEmision = ""
         g1strRespuestaCTGVigenciaDesde = ""
         g1strRespuestaCTGVigenciaHasta = ""
+        g1nRespuestaCTGtarifaReferencia = 0
+        g1strRespuestaCTGObservacion = ""
         g1iRespuestaCTGControlItemCantidad = 0
         g1iRespuestaCTGErrorItemCantidad = 0
         ' Each array is left with one empty placeholder, so it is never Nothing. Callers must read
@@ -175,7 +175,7 @@ Partial Public Class Factura
                             g1strRespuestaCTGVigenciaDesde = serv_rep_T.datosSolicitarCTGResponse.datosSolicitarCTG.fechaVigenciaDesde
                             g1strRespuestaCTGVigenciaHasta = serv_rep_T.datosSolicitarCTGResponse.datosSolicitarCTG.fechaVigenciaHasta
                             ' The tariff is copied only when the service marks it as present.
-                            ' Otherwise the field keeps whatever value it already had.
+                            ' Otherwise the field keeps the 0 from the reset.
                             If serv_rep_T.datosSolicitarCTGResponse.datosSolicitarCTG.tarifaReferenciaSpecified = True Then
                                 g1nRespuestaCTGtarifaReferencia = serv_rep_T.datosSolicitarCTGResponse.datosSolicitarCTG.tarifaReferencia
                             End If
