@@ -160,7 +160,7 @@ Partial Public Class Factura
 
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = g4oSolicitarCTGReturnTypeTest.arrayErrores.Length
+                    If g4oSolicitarCTGReturnTypeTest.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g4oSolicitarCTGReturnTypeTest.arrayErrores.Length
                     g1strRespuestaCTGObservacion = g4oSolicitarCTGReturnTypeTest.observacion
 
                     ' nE is the last index to allocate. Example: 3 controls give nE = 2 and an
@@ -309,7 +309,7 @@ Partial Public Class Factura
 
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = g4oSolicitarCTGReturnType.arrayErrores.Length
+                    If g4oSolicitarCTGReturnType.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g4oSolicitarCTGReturnType.arrayErrores.Length
                     g1strRespuestaCTGObservacion = g4oSolicitarCTGReturnType.observacion
 
                     nE = g1iRespuestaCTGControlItemCantidad - 1
@@ -483,7 +483,7 @@ ExitWithReturnValue:
                         g1strRespuestaCTGFecha = g1oCTGReturnTypeTest.datosResponse.fechaHora
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = g1oCTGReturnTypeTest.arrayErrores.Length
+                    If g1oCTGReturnTypeTest.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g1oCTGReturnTypeTest.arrayErrores.Length
 
                     ' nE is the last error index. Example: 2 errors give nE = 1 and an array 0..1.
                     ' With none, nE = -1 and the reset array stays.
@@ -604,7 +604,7 @@ ExitWithReturnValue:
                         g1strRespuestaCTGFecha = g1oCTGReturnType.datosResponse.fechaHora
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = g1oCTGReturnType.arrayErrores.Length
+                    If g1oCTGReturnType.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g1oCTGReturnType.arrayErrores.Length
 
                     nE = g1iRespuestaCTGErrorItemCantidad - 1
                     If nE >= 0 Then
