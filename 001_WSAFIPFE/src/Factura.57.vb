@@ -199,7 +199,7 @@ Partial Public Class Factura
 
                ' The count always reflects the reply, but the array is resized only when there is
                ' at least one error.
-               g1iRespuestaCTGErrorItemCantidad = g2confirmarArriboReplyTypeTest.arrayErrores.Length
+               If g2confirmarArriboReplyTypeTest.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g2confirmarArriboReplyTypeTest.arrayErrores.Length
                ' Example: 3 error texts give n = 2 and indices 0 to 2. With 0 texts n = -1, and
                ' the one-slot array from the reset is kept.
                n = g1iRespuestaCTGErrorItemCantidad - 1
@@ -305,7 +305,7 @@ Partial Public Class Factura
 
                End If
 
-               g1iRespuestaCTGErrorItemCantidad = g2confirmarArriboReplyTypeProd.arrayErrores.Length
+               If g2confirmarArriboReplyTypeProd.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g2confirmarArriboReplyTypeProd.arrayErrores.Length
                ' n is the last valid index. A negative n means no errors, and the reset one-slot
                ' array is kept.
                n = g1iRespuestaCTGErrorItemCantidad - 1
@@ -495,7 +495,7 @@ Partial Public Class Factura
 
                End If
 
-               g1iRespuestaCTGErrorItemCantidad = g4confirmarArriboReplyTypeTest.arrayErrores.Length
+               If g4confirmarArriboReplyTypeTest.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g4confirmarArriboReplyTypeTest.arrayErrores.Length
                ' Example: 2 error texts give n = 1 and indices 0 to 1. None keeps the reset
                ' one-slot array.
                n = g1iRespuestaCTGErrorItemCantidad - 1
@@ -593,7 +593,7 @@ Partial Public Class Factura
 
                End If
 
-               g1iRespuestaCTGErrorItemCantidad = g4confirmarArriboReplyTypeProd.arrayErrores.Length
+               If g4confirmarArriboReplyTypeProd.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g4confirmarArriboReplyTypeProd.arrayErrores.Length
                ' A negative n means an empty error list, so the array is not resized.
                n = g1iRespuestaCTGErrorItemCantidad - 1
 
