@@ -455,7 +455,7 @@ continuar:
 
                         End If
 
-                        g1iRespuestaCTGErrorItemCantidad = objResult.arrayErrores.Length
+                        If objResult.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objResult.arrayErrores.Length
 
                         If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                             ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
@@ -575,7 +575,7 @@ continuar:
 
                         End If
 
-                        g1iRespuestaCTGErrorItemCantidad = objResult.arrayErrores.Length
+                        If objResult.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objResult.arrayErrores.Length
 
                         If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                             ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
