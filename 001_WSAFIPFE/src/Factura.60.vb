@@ -286,7 +286,7 @@ NoDefinido:
 
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = w5.arrayErrores.Length
+                    If w5.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = w5.arrayErrores.Length
 
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
@@ -559,7 +559,7 @@ NoDefinido:
 
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = w5.arrayErrores.Length
+                    If w5.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = w5.arrayErrores.Length
 
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
