@@ -30,6 +30,8 @@ Partial Public Class Factura
         g1strRespuestaCTGFechaEmision = ""
         g1strRespuestaCTGVigenciaDesde = ""
         g1strRespuestaCTGVigenciaHasta = ""
+        g1nRespuestaCTGtarifaReferencia = 0
+        g1strRespuestaCTGObservacion = ""
         g1iRespuestaCTGControlItemCantidad = 0
         g1iRespuestaCTGErrorItemCantidad = 0
         ' ReDim (0) leaves one empty element, so the arrays have length 1 even when there are no
@@ -147,7 +149,7 @@ Partial Public Class Factura
                             g1strRespuestaCTGVigenciaDesde = g4oSolicitarCTGReturnTypeTest.datosSolicitarCTGResponse.datosSolicitarCTG.fechaVigenciaDesde
                             g1strRespuestaCTGVigenciaHasta = g4oSolicitarCTGReturnTypeTest.datosSolicitarCTGResponse.datosSolicitarCTG.fechaVigenciaHasta
                             ' tarifaReferencia is copied only when the service marks it as
-                            ' specified; otherwise the field keeps whatever it held before.
+                            ' specified; otherwise the field keeps the 0 from the reset.
                             If g4oSolicitarCTGReturnTypeTest.datosSolicitarCTGResponse.datosSolicitarCTG.tarifaReferenciaSpecified Then
                                 g1nRespuestaCTGtarifaReferencia = Convert.ToDouble(g4oSolicitarCTGReturnTypeTest.datosSolicitarCTGResponse.datosSolicitarCTG.tarifaReferencia)
                             End If
@@ -370,6 +372,8 @@ ExitWithReturnValue:
         ' The response fields are cleared as in g4SolicitarCTGDatoPendiente. The code below never
         ' fills the controls, so this call always leaves g1iRespuestaCTGControlItemCantidad at 0.
         g1lRespuestaCTGCartaPorte = 0
+        g1lRespuestaCTGCodigoOperacion = 0
+        g1strRespuestaCTGFecha = ""
         g1lRespuestaCTG = 0
         g1strRespuestaCTGFechaEmision = ""
         g1strRespuestaCTGVigenciaDesde = ""
