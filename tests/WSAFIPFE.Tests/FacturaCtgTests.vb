@@ -278,4 +278,29 @@ Public Class FacturaCtgTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub g1ConfirmarArribo_RechazoTrasUnArribo_NoDejaElCodigoNiLaFechaAnteriores()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+        Try
+            For Each version As Integer In {0, 1, 4}
+                fe.g1Version = 0
+                Dim cartaPorte As String = Solicitar()
+                fe.g1CTG = fe.g1CTGRespuesta
+                fe.g1CTGCartaPorte = cartaPorte
+                fe.g1CTGCantKilosCartaPore = "29950"
+                fe.g1CTGEstablecimientoNO = True
+                fe.g1Version = version
+                Assert.True(fe.g1ConfirmarArribo(), version & " " & fe.UltimoMensajeError)
+                Assert.NotEqual("0", fe.g1CTGRespuestaCodigoOperacion)
+
+                fe.g1ConfirmarArribo()
+                Assert.Contains("solo se confirma el arribo", fe.g1CTGRespuestaError1)
+                Assert.Equal("0", fe.g1CTGRespuestaCodigoOperacion)
+                Assert.Equal("", fe.g1CTGRespuestaFecha)
+            Next
+        Finally
+            fe.g1Version = 0
+        End Try
+    End Sub
+
 End Class
