@@ -167,7 +167,7 @@ Partial Public Class Factura
                     ' ReDim(2) and indices 0 to 2. With no errors the test 0 - 1 >= 0 fails
                     ' and the one empty element from the reset stays, so readers must go by
                     ' g1iRespuestaCTGErrorItemCantidad, not the array length.
-                    g1iRespuestaCTGErrorItemCantidad = confirmarDefinitivoReturn.arrayErrores.Length
+                    If confirmarDefinitivoReturn.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = confirmarDefinitivoReturn.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ' ReDim without Preserve drops the placeholder element before the
                         ' descriptions are copied in.
@@ -295,7 +295,7 @@ o2:
                     Else
                         g1strRespuestaCTGObservacion = confirmarDefinitivoReturn.detalle
                     End If
-                    g1iRespuestaCTGErrorItemCantidad = confirmarDefinitivoReturn.arrayErrores.Length
+                    If confirmarDefinitivoReturn.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = confirmarDefinitivoReturn.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         Dim i As Integer
@@ -456,7 +456,7 @@ o1:
                     End If
                     ' Same sizing as version 3: the count field, not the array length, gives
                     ' the number of errors.
-                    g1iRespuestaCTGErrorItemCantidad = confirmarDefinitivoReturn.arrayErrores.Length
+                    If confirmarDefinitivoReturn.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = confirmarDefinitivoReturn.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         Dim i As Integer
@@ -579,7 +579,7 @@ o2:
                     End If
                     ' Same sizing as the test branch; with no errors the one empty placeholder
                     ' stays.
-                    g1iRespuestaCTGErrorItemCantidad = confirmarDefinitivoReturn.arrayErrores.Length
+                    If confirmarDefinitivoReturn.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = confirmarDefinitivoReturn.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         Dim i As Integer
