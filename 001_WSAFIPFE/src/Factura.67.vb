@@ -136,9 +136,8 @@ Partial Public Class Factura
                     End If
 
 
-                    ' A response whose arrayErrores is Nothing raises here and also ends as error
-                    ' 7 with a False result.
-                    g1iRespuestaCTGErrorItemCantidad = response.arrayErrores.Length
+                    ' A response without arrayErrores keeps the count at its reset value of 0.
+                    If response.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = response.arrayErrores.Length
                     ' The array is resized only when there is at least one error. With none, the
                     ' single cleared element from the reset stays and the count is 0. Example: 3
                     ' errors gives ReDim (2), indexes 0 to 2.
@@ -232,7 +231,7 @@ Partial Public Class Factura
 
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = response.arrayErrores.Length
+                    If response.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = response.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i = 0 To g1iRespuestaCTGErrorItemCantidad - 1
@@ -379,7 +378,7 @@ Partial Public Class Factura
                                 ag1Consulta(i).imprimeconstante = response.arrayDatosConsultarCTG(i).imprimeConstancia
                             Next i
                         End If
-                        g1iRespuestaCTGErrorItemCantidad = response.arrayErrores.Length
+                        If response.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = response.arrayErrores.Length
                         If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                             ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                             For i = 0 To g1iRespuestaCTGErrorItemCantidad - 1
@@ -473,7 +472,7 @@ Partial Public Class Factura
                                 ag1Consulta(i).imprimeconstante = response.arrayDatosConsultarCTG(i).imprimeConstancia
                             Next i
                         End If
-                        g1iRespuestaCTGErrorItemCantidad = response.arrayErrores.Length
+                        If response.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = response.arrayErrores.Length
                         If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                             ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                             For i = 0 To g1iRespuestaCTGErrorItemCantidad - 1
