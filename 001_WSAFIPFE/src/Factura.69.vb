@@ -163,7 +163,7 @@ Partial Public Class Factura
                     ' The error array is resized only when the service sent at least one message.
                     ' With none, it keeps the single empty element from the reset while the count
                     ' stays 0.
-                    g1iRespuestaCTGErrorItemCantidad = respuestaCTGPendientesRes.arrayErrores.Length
+                    If respuestaCTGPendientesRes.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuestaCTGPendientesRes.arrayErrores.Length
                     z = g1iRespuestaCTGErrorItemCantidad - 1
                     If z >= 0 Then
                         ReDim ag1RespuestaCTGErrores(z)
@@ -275,7 +275,7 @@ Partial Public Class Factura
                         Next
                     End If
 
-                    g1iRespuestaCTGErrorItemCantidad = respuestaCTGPendientesRes.arrayErrores.Length
+                    If respuestaCTGPendientesRes.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuestaCTGPendientesRes.arrayErrores.Length
                     z = g1iRespuestaCTGErrorItemCantidad - 1
                     If z >= 0 Then
                         ReDim ag1RespuestaCTGErrores(z)
