@@ -161,9 +161,8 @@ Partial Public Class Factura
                             Next i
                         End If
 
-                        ' If arrayErrores is Nothing, .Length throws and the call ends with error
-                        ' 7, even though the trip list above is already filled.
-                        g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
+                        ' If arrayErrores is Nothing, the count keeps its reset value of 0.
+                        If respuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
                         limite = g1iRespuestaCTGErrorItemCantidad - 1
 
                         ' The array is resized only when the reply carries at least one error.
@@ -279,7 +278,7 @@ Partial Public Class Factura
                             Next i
                         End If
 
-                        g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
+                        If respuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
                         limite = g1iRespuestaCTGErrorItemCantidad - 1
 
                         If limite >= 0 Then
