@@ -112,9 +112,10 @@ Partial Public Class Factura
                     If ArchivoXMLRecibido <> "" Then
                         Try
                             Dim serializer2 As New System.Xml.Serialization.XmlSerializer(GetType(afipw4.operacionCTGReturnType))
-                            Dim writer2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                            serializer2.Serialize(writer2, response)
-                            writer2.Close()
+                            Using writer2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                                serializer2.Serialize(writer2, response)
+                                writer2.Close()
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -193,9 +194,10 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(afipws4.cambiarDestinoDestinatarioCTGRechazadoRequestType))
-                            Dim writer As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            serializer.Serialize(writer, request)
-                            writer.Close()
+                            Using writer As New System.IO.StreamWriter(ArchivoXMLEnviado)
+                                serializer.Serialize(writer, request)
+                                writer.Close()
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -211,9 +213,10 @@ Partial Public Class Factura
                     If ArchivoXMLRecibido <> "" Then
                         Try
                             Dim serializer2 As New System.Xml.Serialization.XmlSerializer(GetType(afipws4.operacionCTGReturnType))
-                            Dim writer2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                            serializer2.Serialize(writer2, response)
-                            writer2.Close()
+                            Using writer2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                                serializer2.Serialize(writer2, response)
+                                writer2.Close()
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -351,9 +354,10 @@ Partial Public Class Factura
                         If ArchivoXMLRecibido <> "" Then
                             Try
                                 Dim serializer2 As New System.Xml.Serialization.XmlSerializer(GetType(afipw1Test.consultarCTGReturnType))
-                                Dim writer2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                                serializer2.Serialize(writer2, response)
-                                writer2.Close()
+                                Using writer2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                                    serializer2.Serialize(writer2, response)
+                                    writer2.Close()
+                                End Using
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
                             End Try
@@ -433,9 +437,10 @@ Partial Public Class Factura
                         If ArchivoXMLEnviado <> "" Then
                             Try
                                 Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(afipw1.consultarCTGRequestType))
-                                Dim writer As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                                serializer.Serialize(writer, request)
-                                writer.Close()
+                                Using writer As New System.IO.StreamWriter(ArchivoXMLEnviado)
+                                    serializer.Serialize(writer, request)
+                                    writer.Close()
+                                End Using
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
                             End Try
@@ -451,9 +456,10 @@ Partial Public Class Factura
                         If ArchivoXMLRecibido <> "" Then
                             Try
                                 Dim serializer2 As New System.Xml.Serialization.XmlSerializer(GetType(afipw1.consultarCTGReturnType))
-                                Dim writer2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                                serializer2.Serialize(writer2, response)
-                                writer2.Close()
+                                Using writer2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                                    serializer2.Serialize(writer2, response)
+                                    writer2.Close()
+                                End Using
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
                             End Try
