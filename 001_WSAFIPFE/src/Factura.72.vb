@@ -152,14 +152,14 @@ Partial Public Class Factura
                     Else
                         Try
                             Dim returnValue() As Byte
-                            Dim Bstream As System.IO.FileStream
                             ' FromBase64String throws on malformed text. The catch keeps the
                             ' message, and the number stays 0.
                             returnValue = Convert.FromBase64String(respuesta.archivo)
                             ' FileMode.Create replaces any existing file at this path.
-                            Bstream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create, System.IO.FileAccess.ReadWrite)
-                            Bstream.Write(returnValue, 0, returnValue.Length)
-                            Bstream.Close()
+                            Using Bstream As System.IO.FileStream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create, System.IO.FileAccess.ReadWrite)
+                                Bstream.Write(returnValue, 0, returnValue.Length)
+                                Bstream.Close()
+                            End Using
                         Catch excepcion As Exception
                             strUltimoMensajeError = excepcion.Message
                             g4ConsultarCTGExcel = False
@@ -293,11 +293,11 @@ Partial Public Class Factura
                     Else
                         Try
                             Dim returnValue() As Byte
-                            Dim Bstream As System.IO.FileStream
                             returnValue = Convert.FromBase64String(respuesta.archivo)
-                            Bstream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create, System.IO.FileAccess.ReadWrite)
-                            Bstream.Write(returnValue, 0, returnValue.Length)
-                            Bstream.Close()
+                            Using Bstream As System.IO.FileStream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create, System.IO.FileAccess.ReadWrite)
+                                Bstream.Write(returnValue, 0, returnValue.Length)
+                                Bstream.Close()
+                            End Using
                         Catch excepcion As Exception
                             strUltimoMensajeError = excepcion.Message
                             g4ConsultarCTGExcel = False
@@ -458,12 +458,12 @@ Partial Public Class Factura
                     Else
                         Try
                             Dim returnValue() As Byte
-                            Dim Bstream As System.IO.FileStream
                             returnValue = Convert.FromBase64String(respuesta.archivo)
                             ' FileMode.Create replaces any existing PDF at this path.
-                            Bstream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create, System.IO.FileAccess.ReadWrite)
-                            Bstream.Write(returnValue, 0, returnValue.Length)
-                            Bstream.Close()
+                            Using Bstream As System.IO.FileStream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create, System.IO.FileAccess.ReadWrite)
+                                Bstream.Write(returnValue, 0, returnValue.Length)
+                                Bstream.Close()
+                            End Using
                         Catch excepcion As Exception
                             strUltimoMensajeError = excepcion.Message
                             g1ConsultarConstanciaCTGPDF = False
@@ -576,11 +576,11 @@ Partial Public Class Factura
                     Else
                         Try
                             Dim returnValue() As Byte
-                            Dim Bstream As System.IO.FileStream
                             returnValue = Convert.FromBase64String(respuesta.archivo)
-                            Bstream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create, System.IO.FileAccess.ReadWrite)
-                            Bstream.Write(returnValue, 0, returnValue.Length)
-                            Bstream.Close()
+                            Using Bstream As System.IO.FileStream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create, System.IO.FileAccess.ReadWrite)
+                                Bstream.Write(returnValue, 0, returnValue.Length)
+                                Bstream.Close()
+                            End Using
                         Catch excepcion As Exception
                             strUltimoMensajeError = excepcion.Message
                             g1ConsultarConstanciaCTGPDF = False
