@@ -256,10 +256,11 @@ Partial Public Class Factura
                         Dim bits() As Byte
                         Try
                             bits = Convert.FromBase64String(objRecer.archivo)
-                            Dim fstr As System.IO.FileStream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create _
+                            Using fstr As System.IO.FileStream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create _
                                                                                         , System.IO.FileAccess.ReadWrite)
-                            fstr.Write(bits, 0, bits.Length)
-                            fstr.Close()
+                                fstr.Write(bits, 0, bits.Length)
+                                fstr.Close()
+                            End Using
                         Catch ex As Exception
                             strUltimoMensajeError = ex.Message
                             g2ConsultarConstanciaCTGPDF = False
@@ -395,10 +396,11 @@ Partial Public Class Factura
                         Dim bits() As Byte
                         Try
                             bits = Convert.FromBase64String(objRecer.archivo)
-                            Dim fstr As System.IO.FileStream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create _
+                            Using fstr As System.IO.FileStream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create _
                                                                                         , System.IO.FileAccess.ReadWrite)
-                            fstr.Write(bits, 0, bits.Length)
-                            fstr.Close()
+                                fstr.Write(bits, 0, bits.Length)
+                                fstr.Close()
+                            End Using
                         Catch ex As Exception
                             strUltimoMensajeError = ex.Message
                             g4ConsultarConstanciaCTGPDF = False
@@ -497,10 +499,11 @@ Partial Public Class Factura
                         Dim bits() As Byte
                         Try
                             bits = Convert.FromBase64String(objRecer.archivo)
-                            Dim fstr As System.IO.FileStream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create _
+                            Using fstr As System.IO.FileStream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create _
                                                                                         , System.IO.FileAccess.ReadWrite)
-                            fstr.Write(bits, 0, bits.Length)
-                            fstr.Close()
+                                fstr.Write(bits, 0, bits.Length)
+                                fstr.Close()
+                            End Using
                         Catch ex As Exception
                             strUltimoMensajeError = ex.Message
                             g4ConsultarConstanciaCTGPDF = False
