@@ -129,6 +129,56 @@ Public Class FacturaCtgTests
     End Sub
 
     <Fact>
+    Public Sub g1ConfirmarDefinitivo_Versiones1y4_GuardanLaRespuestaRecibida()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+        Dim recibido As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xml")
+        Try
+            For Each version As Integer In {1, 4}
+                fe.g1Version = 0
+                Dim cartaPorte As String = Solicitar()
+                Dim ctg As String = fe.g1CTGRespuesta
+                fe.g1CTG = ctg
+                fe.g1CTGCartaPorte = cartaPorte
+                fe.g1CTGEstablecimientoNO = True
+                Assert.True(fe.g1ConfirmarArribo(), fe.UltimoMensajeError)
+
+                fe.g1Version = version
+                fe.ArchivoXMLRecibido = recibido
+                Assert.True(fe.g1ConfirmarDefinitivo(Cuit, cartaPorte, ctg), fe.UltimoMensajeError)
+                fe.ArchivoXMLRecibido = ""
+                Assert.Contains("<confirmarDefinitivoReturnType", File.ReadAllText(recibido))
+                File.Delete(recibido)
+            Next
+        Finally
+            fe.ArchivoXMLRecibido = ""
+            fe.g1Version = 0
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub g2yg4ConsultarCTGPendientesResolucion_DanDestinoYFechaDeEmisionDeLosOtorgados()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+        Solicitar()
+        Dim ctg As String = fe.g1CTGRespuesta
+
+        For Each consultar As Func(Of Boolean) In {New Func(Of Boolean)(AddressOf fe.g2ConsultarCTGPendientesResolucion),
+                                                   New Func(Of Boolean)(AddressOf fe.g4ConsultarCTGPendientesResolucion)}
+            Assert.True(consultar(), fe.UltimoMensajeError)
+            Dim hallado As Boolean = False
+            For i As Integer = 0 To fe.g1CTGConsultaItemCantidad - 1
+                fe.g1IndiceItem = i
+                If fe.g1CTGConsultaCTG = ctg Then
+                    hallado = True
+                    Assert.Equal("otorgado", fe.g1CTGConsultaEstado)
+                    Assert.Equal(Cuit, fe.g1CTGConsultaDestino)
+                    Assert.Matches("^\d{2}/\d{2}/\d{4}", fe.g1CTGConsultaFechaEmision)
+                End If
+            Next
+            Assert.True(hallado)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub g1AnularCTG_LoAnulaYLuegoNoSeConfirmaNiSeAnulaOtraVez()
         Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
         Dim cartaPorte As String = Solicitar()
