@@ -122,6 +122,7 @@ Public Class FacturaCotTests
         Assert.True(fe.rtPresentar(Carpeta), fe.UltimoMensajeError)
         Assert.Equal("10", fe.rtErrorCodigo1)
         Assert.Equal("Usuario o clave incorrectos", fe.rtErrorDescripcion1)
+        Assert.Equal("SEGURIDAD", fe.rtErrorTipo1)
         Assert.Equal("", fe.rtCOT)
         Assert.Equal("", Leer(fe, "numeroComprobante"))
         Assert.Equal(199, fe.UltimoNumeroError)
