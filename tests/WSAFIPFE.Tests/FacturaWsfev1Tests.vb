@@ -132,6 +132,21 @@ Public Class FacturaWsfev1Tests
         Assert.Equal(12, fe.F1DetalleIvaItemCantidad)
     End Sub
 
+    <Fact>
+    Public Sub F1CAESolicitar_PeriodoAsocSoloConFechaHasta_LaEnvia()
+        Dim enviado As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xml")
+        CargarFactura(15, fe.F1CompUltimoAutorizado(15, 6) + 1)
+        fe.F1DetallePeriodoAsocFchHasta = Hoy
+        fe.ArchivoXMLEnviado = enviado
+        Try
+            fe.F1CAESolicitar()
+            Assert.Matches("<PeriodoAsoc>\s*<FchHasta>" & Hoy & "</FchHasta>\s*</PeriodoAsoc>", File.ReadAllText(enviado))
+        Finally
+            fe.ArchivoXMLEnviado = ""
+            fe.F1DetallePeriodoAsocFchHasta = ""
+        End Try
+    End Sub
+
     ' ---- Lists, exchange rate and service check ----------------------------------------------
 
     <Fact>
