@@ -375,15 +375,17 @@ Partial Public Class Factura
                     End If
 
 
-                    ' This step also runs after either Catch, and it replaces afxError with
-                    ' whatever fxEvento holds.
+                    ' This step also runs after either Catch. It replaces afxError with
+                    ' whatever fxEvento holds, except the SOAP fault entry.
                     If fxEvento Is Nothing Then
-                        Me.ifxErrorItemCantidad = 0
-                        ReDim Me.afxError(Me.fxErrorItemCantidad)
+                        If Me.iUltimoNumeroError <> 13 Then
+                            Me.ifxErrorItemCantidad = 0
+                            ReDim Me.afxError(Me.fxErrorItemCantidad)
+                        End If
                     Else
-                        ' The count is fixed at 1, so only fxEvento(0) is copied, whatever the
-                        ' length of the array.
-                        Me.ifxErrorItemCantidad = 1
+                        ' The count follows the length of the array, so every entry is
+                        ' copied.
+                        Me.ifxErrorItemCantidad = fxEvento.Length
                         ReDim Me.afxError(Me.fxErrorItemCantidad - 1)
 
                         For i As Integer = 0 To Me.fxErrorItemCantidad - 1
@@ -404,10 +406,9 @@ Partial Public Class Factura
 
                     End If
 
-                    ' This runs on every path that reached the request, so it replaces the
-                    ' message set in the SOAP Catch. After any other failure (516) the exception
-                    ' text stays.
-                    If Me.iUltimoNumeroError <> 516 Then Me.strUltimoMensajeError = fxErrorMsg1
+                    ' This runs only when nothing failed, so the messages set in the Catch
+                    ' blocks stay. iUltimoNumeroError keeps 13 or 516.
+                    If lError Then Me.strUltimoMensajeError = fxErrorMsg1
 
                 End If
 
@@ -496,10 +497,12 @@ Partial Public Class Factura
 
                     'Chequemos si tenemos errores para informar
                     If fxEvento Is Nothing Then
-                        Me.ifxErrorItemCantidad = 0
-                        ReDim Me.afxError(Me.fxErrorItemCantidad)
+                        If Me.iUltimoNumeroError <> 13 Then
+                            Me.ifxErrorItemCantidad = 0
+                            ReDim Me.afxError(Me.fxErrorItemCantidad)
+                        End If
                     Else
-                        Me.ifxErrorItemCantidad = 1
+                        Me.ifxErrorItemCantidad = fxEvento.Length
                         ReDim Me.afxError(Me.fxErrorItemCantidad - 1)
 
                         For i As Integer = 0 To Me.fxErrorItemCantidad - 1
@@ -520,8 +523,8 @@ Partial Public Class Factura
 
                     End If
 
-                    ' As in test mode, this replaces the message set by the SOAP Catch.
-                    If Me.iUltimoNumeroError <> 516 Then Me.strUltimoMensajeError = fxErrorMsg1
+                    ' As in test mode, this keeps any message set by the Catch blocks.
+                    If lError Then Me.strUltimoMensajeError = fxErrorMsg1
 
 
                 End If
@@ -631,10 +634,12 @@ Partial Public Class Factura
 
 
                     If fxEvento Is Nothing Then
-                        Me.ifxErrorItemCantidad = 0
-                        ReDim Me.afxError(Me.fxErrorItemCantidad)
+                        If Me.iUltimoNumeroError <> 13 Then
+                            Me.ifxErrorItemCantidad = 0
+                            ReDim Me.afxError(Me.fxErrorItemCantidad)
+                        End If
                     Else
-                        Me.ifxErrorItemCantidad = 1
+                        Me.ifxErrorItemCantidad = fxEvento.Length
                         ReDim Me.afxError(Me.fxErrorItemCantidad - 1)
 
                         For i As Integer = 0 To Me.fxErrorItemCantidad - 1
@@ -653,9 +658,9 @@ Partial Public Class Factura
 
                     End If
 
-                    ' As in the Integer version, this overwrites the SOAP Catch message while
-                    ' keeping the error number.
-                    If Me.iUltimoNumeroError <> 516 Then Me.strUltimoMensajeError = fxErrorMsg1
+                    ' As in the Integer version, this keeps the Catch messages and the
+                    ' error number.
+                    If lError Then Me.strUltimoMensajeError = fxErrorMsg1
 
                 End If
 
@@ -740,10 +745,12 @@ Partial Public Class Factura
 
                     'Chequemos si tenemos errores para informar
                     If fxEvento Is Nothing Then
-                        Me.ifxErrorItemCantidad = 0
-                        ReDim Me.afxError(Me.fxErrorItemCantidad)
+                        If Me.iUltimoNumeroError <> 13 Then
+                            Me.ifxErrorItemCantidad = 0
+                            ReDim Me.afxError(Me.fxErrorItemCantidad)
+                        End If
                     Else
-                        Me.ifxErrorItemCantidad = 1
+                        Me.ifxErrorItemCantidad = fxEvento.Length
                         ReDim Me.afxError(Me.fxErrorItemCantidad - 1)
 
                         For i As Integer = 0 To Me.fxErrorItemCantidad - 1
@@ -762,9 +769,9 @@ Partial Public Class Factura
 
                     End If
 
-                    ' As in the Integer version, this overwrites the SOAP Catch message while
-                    ' keeping the error number.
-                    If Me.iUltimoNumeroError <> 516 Then Me.strUltimoMensajeError = fxErrorMsg1
+                    ' As in the Integer version, this keeps the Catch messages and the
+                    ' error number.
+                    If lError Then Me.strUltimoMensajeError = fxErrorMsg1
 
 
                 End If
