@@ -421,13 +421,10 @@ Partial Public Class Factura
                                         j = F1RespuestaDetalleObservacionItemCantidad - 1
                                     End If
                                     For j = 0 To renglon.Observaciones.Length - 1
-                                        ' The cap differs between the branches. Here a row keeps
-                                        ' at most F1LimiteLote - 1 observations, while the
-                                        ' production branch keeps F1LimiteLote. With F1LimiteLote
-                                        ' = 5 that is items 0 to 3 here and 0 to 4 there.
-                                        ' ObservacionItemCantidad above still holds the full
-                                        ' length the service sent.
-                                        If j + 1 >= F1LimiteLote Then
+                                        ' As in the production branch, a row keeps at most
+                                        ' F1LimiteLote observations. ObservacionItemCantidad
+                                        ' above still holds the full length the service sent.
+                                        If j + 1 > F1LimiteLote Then
                                             Exit For
                                         End If
                                         aF1RespuestaDetalleObs(i, j).code = renglon.Observaciones(j).Code
