@@ -68,6 +68,7 @@ Public Class FacturaWsfev1Tests
         Assert.Equal("CAE", fe.F1RespuestaDetalleEmisionTipo)
         Assert.Equal("E", fe.F1Detalleqrtipocodigo)
         Assert.Equal(numero, fe.F1RespuestaDetalleCbteDesde)
+        Assert.Equal(numero, fe.F1DetalleCbteHasta)
         Assert.Equal(121.0, fe.F1DetalleImpTotal)
         Assert.Equal(1, fe.F1DetalleIvaItemCantidad)
         fe.f1IndiceItem = 0
