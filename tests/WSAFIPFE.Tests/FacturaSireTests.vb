@@ -81,7 +81,7 @@ Public Class FacturaSireTests
         Assert.Equal(numero, s.Fe.sriLeerPropiedad("sriAnular", "", "", 0, 0))
 
         CargarAnulacion(numero)
-        s.Fe.sriAnular(CodigoSeguridad)
+        Assert.False(s.Fe.sriAnular(CodigoSeguridad))
         Assert.Equal(99, s.Fe.UltimoNumeroError)
         Assert.Contains("[303]", s.Fe.UltimoMensajeError)
         Assert.Equal("", s.Fe.sriLeerPropiedad("anular", "", "", 0, 0))
@@ -103,8 +103,7 @@ Public Class FacturaSireTests
         Assert.True(s.TicketObtenido, s.Fe.UltimoMensajeError)
         CargarCertificado("7000")
 
-        ' sriEmitir answers True whenever the ticket is valid; the refusal is in the error code.
-        Assert.True(s.Fe.sriEmitir(CodigoSeguridad))
+        Assert.False(s.Fe.sriEmitir(CodigoSeguridad))
         Assert.Equal(99, s.Fe.UltimoNumeroError)
         Assert.Contains("[219]", s.Fe.UltimoMensajeError)
         Assert.Equal("", s.Fe.sriLeerPropiedad("sriEmitir", "", "", 0, 0))
