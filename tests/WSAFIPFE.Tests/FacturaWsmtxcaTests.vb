@@ -160,6 +160,23 @@ Public Class FacturaWsmtxcaTests
             fe.fxtoken = "no es un token"
             Assert.Equal(0, fe.fxConsultarUltimoComprobanteAutorizado(PtoCAE, FacturaA))
             Assert.Equal(13, fe.UltimoNumeroError)
+            Assert.Equal(1, fe.fxErrorItemCantidad)
+        Finally
+            fe.fxtoken = token
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub fxConsultarComprobanteYCotizacion_TicketAjeno_ConservanElErrorSOAP()
+        Dim token As String = fe.fxtoken
+        Try
+            fe.fxtoken = "no es un token"
+            Assert.False(fe.fxConsultarComprobante(PtoCAE, FacturaA, 1))
+            Assert.Equal(13, fe.UltimoNumeroError)
+
+            Assert.Equal("0", fe.fxConsultarCotizacion("DOL", Date.Today.ToString("yyyyMMdd")))
+            Assert.Equal(13, fe.UltimoNumeroError)
+            Assert.Equal(1, fe.fxErrorItemCantidad)
         Finally
             fe.fxtoken = token
         End Try
@@ -300,7 +317,7 @@ Public Class FacturaWsmtxcaTests
 
     <Fact>
     Public Sub fxConsultarTipoActividad_GuardaLasActividadesEnElArchivoRecibido()
-        ' The activities are handed on only through the received XML file.
+        ' The activities come back in the list and in the received XML file.
         Dim archivo As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xml")
         fe.ArchivoXMLRecibido = archivo
         Try
@@ -309,6 +326,9 @@ Public Class FacturaWsmtxcaTests
             fe.ArchivoXMLRecibido = ""
         End Try
         Assert.Contains("<codigo>620100</codigo>", File.ReadAllText(archivo))
+        Assert.True(fe.fxListaItemCantidad > 0)
+        fe.fxIndiceItem = 0
+        Assert.Equal(620100, fe.fxListaCodigo)
     End Sub
 
     <Fact>
