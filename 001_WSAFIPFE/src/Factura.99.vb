@@ -23,6 +23,7 @@ Partial Public Class Factura
         ifxListaItemCantidad = 0
         ifxErrorItemCantidad = 0
         ifxEventItemCantidad = 0
+        ifxObervacionItemCantidad = 0
         ' The response fields are cleared first, so a call that fails or returns no result never
         ' leaves an earlier authorization code or its dates readable.
         lfxRespuestaCAE = 0L
