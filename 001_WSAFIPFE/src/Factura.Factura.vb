@@ -408,9 +408,9 @@ Partial Public Class Factura
                             Try
 
                                 Dim fXMLser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteType))
-                                Dim fSWr2 As New StreamWriter(ArchivoXMLEnviado)
-                                fXMLser.Serialize(fSWr2, objFactura)
-                                fSWr2.Close()
+                                Using fSWr2 As New StreamWriter(ArchivoXMLEnviado)
+                                    fXMLser.Serialize(fSWr2, objFactura)
+                                End Using
 
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
@@ -439,9 +439,9 @@ Partial Public Class Factura
 
                             Try
                                 Dim fXMLser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteCAEAResponseType))
-                                Dim fSWr1 As New StreamWriter(ArchivoXMLRecibido)
-                                fXMLser.Serialize(fSWr1, rtaNOFE1)
-                                fSWr1.Close()
+                                Using fSWr1 As New StreamWriter(ArchivoXMLRecibido)
+                                    fXMLser.Serialize(fSWr1, rtaNOFE1)
+                                End Using
 
                                 Dim fxcodigositemAConvertir As WSAFIPFEC.FXTEST.CodigoDescripcionType
                                 Dim laux1 As String
@@ -469,9 +469,9 @@ Partial Public Class Factura
 
 
                                 fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.CodigoDescripcionType))
-                                fSWr1 = New StreamWriter(laux1)
-                                fXMLser.Serialize(fSWr1, fxcodigositemAConvertir)
-                                fSWr1.Close()
+                                Using fSWr1 As New StreamWriter(laux1)
+                                    fXMLser.Serialize(fSWr1, fxcodigositemAConvertir)
+                                End Using
 
 
                                 If fxobservaciones Is Nothing Then
@@ -489,9 +489,9 @@ Partial Public Class Factura
                                 End If
 
                                 fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.CodigoDescripcionType))
-                                fSWr1 = New StreamWriter(laux1)
-                                fXMLser.Serialize(fSWr1, fxcodigositemAConvertir)
-                                fSWr1.Close()
+                                Using fSWr1 As New StreamWriter(laux1)
+                                    fXMLser.Serialize(fSWr1, fxcodigositemAConvertir)
+                                End Using
 
                                 posPunto = ArchivoXMLRecibido.LastIndexOf(".")
 
@@ -502,9 +502,9 @@ Partial Public Class Factura
                                 End If
 
                                 fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.ResultadoSimpleType))
-                                fSWr1 = New StreamWriter(laux1)
-                                fXMLser.Serialize(fSWr1, rta2)
-                                fSWr1.Close()
+                                Using fSWr1 As New StreamWriter(laux1)
+                                    fXMLser.Serialize(fSWr1, rta2)
+                                End Using
 
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
@@ -974,9 +974,9 @@ Partial Public Class Factura
                             Try
 
                                 Dim fXMLser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteType))
-                                Dim fSWr2 As New StreamWriter(ArchivoXMLEnviado)
-                                fXMLser.Serialize(fSWr2, objFactura)
-                                fSWr2.Close()
+                                Using fSWr2 As New StreamWriter(ArchivoXMLEnviado)
+                                    fXMLser.Serialize(fSWr2, objFactura)
+                                End Using
 
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
@@ -994,9 +994,9 @@ Partial Public Class Factura
 
                             Try
                                 Dim fXMLser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteCAEAResponseType))
-                                Dim fSWr1 As New StreamWriter(ArchivoXMLRecibido)
-                                fXMLser.Serialize(fSWr1, rtaNOFE1)
-                                fSWr1.Close()
+                                Using fSWr1 As New StreamWriter(ArchivoXMLRecibido)
+                                    fXMLser.Serialize(fSWr1, rtaNOFE1)
+                                End Using
 
                                 Dim fxcodigositemAConvertir As WSAFIPFEC.FXTEST.CodigoDescripcionType
                                 Dim laux1 As String
@@ -1020,9 +1020,9 @@ Partial Public Class Factura
                                 End If
 
                                 fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.CodigoDescripcionType))
-                                fSWr1 = New StreamWriter(laux1)
-                                fXMLser.Serialize(fSWr1, fxcodigositemAConvertir)
-                                fSWr1.Close()
+                                Using fSWr1 As New StreamWriter(laux1)
+                                    fXMLser.Serialize(fSWr1, fxcodigositemAConvertir)
+                                End Using
 
                                 If fxobservaciones Is Nothing Then
                                     fxcodigositemAConvertir = Nothing
@@ -1039,9 +1039,9 @@ Partial Public Class Factura
                                 End If
 
                                 fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.CodigoDescripcionType))
-                                fSWr1 = New StreamWriter(laux1)
-                                fXMLser.Serialize(fSWr1, fxcodigositemAConvertir)
-                                fSWr1.Close()
+                                Using fSWr1 As New StreamWriter(laux1)
+                                    fXMLser.Serialize(fSWr1, fxcodigositemAConvertir)
+                                End Using
 
                                 posPunto = ArchivoXMLRecibido.LastIndexOf(".")
 
@@ -1052,9 +1052,9 @@ Partial Public Class Factura
                                 End If
 
                                 fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.ResultadoSimpleType))
-                                fSWr1 = New StreamWriter(laux1)
-                                fXMLser.Serialize(fSWr1, rta2)
-                                fSWr1.Close()
+                                Using fSWr1 As New StreamWriter(laux1)
+                                    fXMLser.Serialize(fSWr1, rta2)
+                                End Using
 
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
