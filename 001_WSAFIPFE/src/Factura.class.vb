@@ -114,9 +114,9 @@ Partial Public Class Factura
                             Dim g1X1 As New XmlSerializer(GetType(WSAFIPFE.g1AFIPTest.anularCTGRequestType))
                             ' StreamWriter with a path replaces any existing file, so each call
                             ' keeps only the latest request.
-                            Dim TW As New StreamWriter(ArchivoXMLEnviado)
-                            g1X1.Serialize(TW, g1DT)
-                            TW.Close()
+                            Using TW As New StreamWriter(ArchivoXMLEnviado)
+                                g1X1.Serialize(TW, g1DT)
+                            End Using
                         Catch exarchivo As Exception
                             strArchivoXMLError = exarchivo.Message
                         End Try
@@ -134,9 +134,9 @@ Partial Public Class Factura
                         If ArchivoXMLRecibido <> "" Then
                             Try
                                 Dim g1X1 As New XmlSerializer(GetType(WSAFIPFE.g1AFIPTest.operacionCTGReturnType))
-                                Dim TW As New StreamWriter(ArchivoXMLRecibido)
-                                g1X1.Serialize(TW, oReq85)
-                                TW.Close()
+                                Using TW As New StreamWriter(ArchivoXMLRecibido)
+                                    g1X1.Serialize(TW, oReq85)
+                                End Using
                             Catch exarchivo As Exception
                                 strArchivoXMLError = exarchivo.Message
                             End Try
@@ -222,9 +222,9 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim g1X1 As New XmlSerializer(GetType(WSAFIPFE.g1AFIP.anularCTGRequestType))
-                            Dim TW As New StreamWriter(ArchivoXMLEnviado)
-                            g1X1.Serialize(TW, g1DT)
-                            TW.Close()
+                            Using TW As New StreamWriter(ArchivoXMLEnviado)
+                                g1X1.Serialize(TW, g1DT)
+                            End Using
                         Catch exarchivo As Exception
                             strArchivoXMLError = exarchivo.Message
                         End Try
@@ -242,9 +242,9 @@ Partial Public Class Factura
                         If ArchivoXMLRecibido <> "" Then
                             Try
                                 Dim g1X1 As New XmlSerializer(GetType(WSAFIPFE.g1AFIP.operacionCTGReturnType))
-                                Dim TW As New StreamWriter(ArchivoXMLRecibido)
-                                g1X1.Serialize(TW, oReq85)
-                                TW.Close()
+                                Using TW As New StreamWriter(ArchivoXMLRecibido)
+                                    g1X1.Serialize(TW, oReq85)
+                                End Using
                             Catch exarchivo As Exception
                                 strArchivoXMLError = exarchivo.Message
                             End Try
@@ -356,9 +356,9 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim g2X1 As New XmlSerializer(GetType(WSAFIPFE.g2AFIPTest.anularCTGRequestType))
-                            Dim TW As New StreamWriter(ArchivoXMLEnviado)
-                            g2X1.Serialize(TW, g2DT)
-                            TW.Close()
+                            Using TW As New StreamWriter(ArchivoXMLEnviado)
+                                g2X1.Serialize(TW, g2DT)
+                            End Using
                         Catch exarchivo As Exception
                             strArchivoXMLError = exarchivo.Message
                         End Try
@@ -376,9 +376,9 @@ Partial Public Class Factura
                         If ArchivoXMLRecibido <> "" Then
                             Try
                                 Dim g2X1 As New XmlSerializer(GetType(WSAFIPFE.g2AFIPTest.operacionCTGReturnType))
-                                Dim TW As New StreamWriter(ArchivoXMLRecibido)
-                                g2X1.Serialize(TW, oReq85)
-                                TW.Close()
+                                Using TW As New StreamWriter(ArchivoXMLRecibido)
+                                    g2X1.Serialize(TW, oReq85)
+                                End Using
                             Catch exarchivo As Exception
                                 strArchivoXMLError = exarchivo.Message
                             End Try
@@ -453,9 +453,9 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim g2X1 As New XmlSerializer(GetType(WSAFIPFE.g2AFIP.anularCTGRequestType))
-                            Dim TW As New StreamWriter(ArchivoXMLEnviado)
-                            g2X1.Serialize(TW, g2DT)
-                            TW.Close()
+                            Using TW As New StreamWriter(ArchivoXMLEnviado)
+                                g2X1.Serialize(TW, g2DT)
+                            End Using
                         Catch exarchivo As Exception
                             strArchivoXMLError = exarchivo.Message
                         End Try
@@ -473,9 +473,9 @@ Partial Public Class Factura
                         If ArchivoXMLRecibido <> "" Then
                             Try
                                 Dim g2X1 As New XmlSerializer(GetType(WSAFIPFE.g2AFIP.operacionCTGReturnType))
-                                Dim TW As New StreamWriter(ArchivoXMLRecibido)
-                                g2X1.Serialize(TW, oReq85)
-                                TW.Close()
+                                Using TW As New StreamWriter(ArchivoXMLRecibido)
+                                    g2X1.Serialize(TW, oReq85)
+                                End Using
                             Catch exarchivo As Exception
                                 strArchivoXMLError = exarchivo.Message
                             End Try
