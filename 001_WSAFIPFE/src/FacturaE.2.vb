@@ -89,9 +89,9 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim x As New System.Xml.Serialization.XmlSerializer(GetType(CPE2TEST.ConsultarAutomotorSolicitud))
-                            Dim writer As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            x.Serialize(writer, solicitudConsultarAutomotor)
-                            writer.Close()
+                            Using writer As New System.IO.StreamWriter(ArchivoXMLEnviado)
+                                x.Serialize(writer, solicitudConsultarAutomotor)
+                            End Using
                         Catch ex As System.Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -183,9 +183,9 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim x As New System.Xml.Serialization.XmlSerializer(GetType(CPE2.ConsultarAutomotorSolicitud))
-                            Dim writer As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            x.Serialize(writer, solicitudConsultarAutomotor)
-                            writer.Close()
+                            Using writer As New System.IO.StreamWriter(ArchivoXMLEnviado)
+                                x.Serialize(writer, solicitudConsultarAutomotor)
+                            End Using
                         Catch ex As System.Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -218,9 +218,9 @@ Partial Public Class Factura
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(CPE2.DetalleAutomotorRespuesta))
-                        Dim writer As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        x.Serialize(writer, xcpe2RealDetalleAutomotorRespuesta)
-                        writer.Close()
+                        Using writer As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                            x.Serialize(writer, xcpe2RealDetalleAutomotorRespuesta)
+                        End Using
                     Catch ex As System.Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -297,9 +297,9 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim x As New System.Xml.Serialization.XmlSerializer(GetType(CPE2TEST.ConsultarAutomotorDGSolicitud))
-                            Dim writer As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            x.Serialize(writer, solicitudConsultarAutomotor)
-                            writer.Close()
+                            Using writer As New System.IO.StreamWriter(ArchivoXMLEnviado)
+                                x.Serialize(writer, solicitudConsultarAutomotor)
+                            End Using
                         Catch ex As System.Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -330,9 +330,9 @@ Partial Public Class Factura
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(CPE2TEST.DetalleAutomotorDGRespuesta))
-                        Dim writer As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        x.Serialize(writer, xcpe2DetalleAutomotorDGRespuesta)
-                        writer.Close()
+                        Using writer As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                            x.Serialize(writer, xcpe2DetalleAutomotorDGRespuesta)
+                        End Using
                     Catch ex As System.Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -382,9 +382,9 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim x As New System.Xml.Serialization.XmlSerializer(GetType(CPE2.ConsultarAutomotorDGSolicitud))
-                            Dim writer As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            x.Serialize(writer, solicitudConsultarAutomotor)
-                            writer.Close()
+                            Using writer As New System.IO.StreamWriter(ArchivoXMLEnviado)
+                                x.Serialize(writer, solicitudConsultarAutomotor)
+                            End Using
                         Catch ex As System.Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -415,9 +415,9 @@ Partial Public Class Factura
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(CPE2.DetalleAutomotorDGRespuesta))
-                        Dim writer As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        x.Serialize(writer, xcpe2RealDetalleautomotorDGRespuesta)
-                        writer.Close()
+                        Using writer As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                            x.Serialize(writer, xcpe2RealDetalleautomotorDGRespuesta)
+                        End Using
                     Catch ex As System.Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -536,9 +536,9 @@ Partial Public Class Factura
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(CPETest.ConsultarDomiciliosPorCUITRespuesta))
-                        Dim writer As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        x.Serialize(writer, xcpeConsultarDomiciliosPorCUITRespuesta)
-                        writer.Close()
+                        Using writer As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                            x.Serialize(writer, xcpeConsultarDomiciliosPorCUITRespuesta)
+                        End Using
                     Catch ex As System.Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -600,9 +600,9 @@ Partial Public Class Factura
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(CPE.ConsultarDomiciliosPorCUITRespuesta))
-                        Dim writer As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        x.Serialize(writer, xcpeRealConsultarDomiciliosPorCUITRespuesta)
-                        writer.Close()
+                        Using writer As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                            x.Serialize(writer, xcpeRealConsultarDomiciliosPorCUITRespuesta)
+                        End Using
                     Catch ex As System.Exception
                         strArchivoXMLError = ex.Message
                     End Try
