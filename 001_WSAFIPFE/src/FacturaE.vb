@@ -158,11 +158,11 @@ Partial Public Class Factura
                         Dim mySerializer As New System.Xml.Serialization.XmlSerializer(GetType(g1AFIPTest.solicitarCTGInicialRequestType))
 
                         ' Create a StreamWriter object to write a file with
-                        Dim myWriter As New System.IO.StreamWriter(ArchivoXMLEnviado)
+                        Using myWriter As New System.IO.StreamWriter(ArchivoXMLEnviado)
 
-                        ' write the request to the file
-                        mySerializer.Serialize(myWriter, TEST1Obj_solicitarCTGInicialRequestType)
-                        myWriter.Close()
+                            ' write the request to the file
+                            mySerializer.Serialize(myWriter, TEST1Obj_solicitarCTGInicialRequestType)
+                        End Using
                     Catch Excp As Exception
                         strArchivoXMLError = Excp.Message
                     End Try
@@ -190,11 +190,11 @@ Partial Public Class Factura
                         Dim mySerializer As New System.Xml.Serialization.XmlSerializer(GetType(g1AFIPTest.solicitarCTGReturnType))
 
                         ' Create a StreamWriter object to write a file with
-                        Dim myWriter As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                        Using myWriter As New System.IO.StreamWriter(ArchivoXMLRecibido)
 
-                        ' write the response to the file
-                        mySerializer.Serialize(myWriter, TEST1Obj_solicitarCTGInicialReturnType)
-                        myWriter.Close()
+                            ' write the response to the file
+                            mySerializer.Serialize(myWriter, TEST1Obj_solicitarCTGInicialReturnType)
+                        End Using
                     Catch Excp As Exception
                         strArchivoXMLError = Excp.Message
                     End Try
@@ -324,11 +324,11 @@ Partial Public Class Factura
                         Dim mySerializer As New System.Xml.Serialization.XmlSerializer(GetType(g1AFIP.solicitarCTGInicialRequestType))
 
                         ' Create a StreamWriter object to write a file with
-                        Dim myWriter As New System.IO.StreamWriter(ArchivoXMLEnviado)
+                        Using myWriter As New System.IO.StreamWriter(ArchivoXMLEnviado)
 
-                        ' write the request to the file
-                        mySerializer.Serialize(myWriter, OBJ1_solicitarCTGInicialRequestType)
-                        myWriter.Close()
+                            ' write the request to the file
+                            mySerializer.Serialize(myWriter, OBJ1_solicitarCTGInicialRequestType)
+                        End Using
                     Catch Excp As Exception
                         strArchivoXMLError = Excp.Message
                     End Try
@@ -354,11 +354,11 @@ Partial Public Class Factura
                         Dim mySerializer As New System.Xml.Serialization.XmlSerializer(GetType(g1AFIP.solicitarCTGReturnType))
 
                         ' Create a StreamWriter object to write a file with
-                        Dim myWriter As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                        Using myWriter As New System.IO.StreamWriter(ArchivoXMLRecibido)
 
-                        ' write the response to the file
-                        mySerializer.Serialize(myWriter, OBJ1_solicitarCTGInicialReturnType)
-                        myWriter.Close()
+                            ' write the response to the file
+                            mySerializer.Serialize(myWriter, OBJ1_solicitarCTGInicialReturnType)
+                        End Using
                     Catch Excp As Exception
                         strArchivoXMLError = Excp.Message
                     End Try
