@@ -260,9 +260,9 @@ Partial Public Class Factura
                 If Me.ArchivoXMLRecibido <> "" Then
                     Try
                         Dim x1 As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarCodigosItemTurismoReturnType))
-                        Dim sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                        x1.Serialize(sw1, xtRespuesta)
-                        sw1.Close()
+                        Using sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
+                            x1.Serialize(sw1, xtRespuesta)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -318,9 +318,9 @@ Partial Public Class Factura
                 If Me.ArchivoXMLRecibido <> "" Then
                     Try
                         Dim x1 As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarCodigosItemTurismoReturnType))
-                        Dim sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                        x1.Serialize(sw1, xtRespuesta)
-                        sw1.Close()
+                        Using sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
+                            x1.Serialize(sw1, xtRespuesta)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -400,9 +400,9 @@ Partial Public Class Factura
                 If Me.ArchivoXMLRecibido <> "" Then
                     Try
                         Dim x1 As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarCuitPaisesReturnType))
-                        Dim sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                        x1.Serialize(sw1, xtRespuesta)
-                        sw1.Close()
+                        Using sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
+                            x1.Serialize(sw1, xtRespuesta)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -457,9 +457,9 @@ Partial Public Class Factura
                 If Me.ArchivoXMLRecibido <> "" Then
                     Try
                         Dim x1 As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarCuitPaisesReturnType))
-                        Dim sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                        x1.Serialize(sw1, xtRespuesta)
-                        sw1.Close()
+                        Using sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
+                            x1.Serialize(sw1, xtRespuesta)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -539,9 +539,9 @@ Partial Public Class Factura
                 If Me.ArchivoXMLRecibido <> "" Then
                     Try
                         Dim x1 As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarFormasPagoReturnType))
-                        Dim sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                        x1.Serialize(sw1, xtRespuesta)
-                        sw1.Close()
+                        Using sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
+                            x1.Serialize(sw1, xtRespuesta)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -596,9 +596,9 @@ Partial Public Class Factura
                 If Me.ArchivoXMLRecibido <> "" Then
                     Try
                         Dim x1 As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarFormasPagoReturnType))
-                        Dim sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                        x1.Serialize(sw1, xtRespuesta)
-                        sw1.Close()
+                        Using sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
+                            x1.Serialize(sw1, xtRespuesta)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -678,9 +678,9 @@ Partial Public Class Factura
                 If Me.ArchivoXMLRecibido <> "" Then
                     Try
                         Dim x1 As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarMonedasReturnType))
-                        Dim sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                        x1.Serialize(sw1, xtRespuesta)
-                        sw1.Close()
+                        Using sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
+                            x1.Serialize(sw1, xtRespuesta)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -736,9 +736,9 @@ Partial Public Class Factura
                 If Me.ArchivoXMLRecibido <> "" Then
                     Try
                         Dim x1 As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarMonedasReturnType))
-                        Dim sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                        x1.Serialize(sw1, xtRespuesta)
-                        sw1.Close()
+                        Using sw1 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
+                            x1.Serialize(sw1, xtRespuesta)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
