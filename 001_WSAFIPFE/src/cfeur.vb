@@ -629,6 +629,9 @@ salir:
         Catch ex As Exception
             bRetFunction = False
         End Try
+        If sData = "" Then
+            Return 0
+        End If
         LeerDatoEntero = CInt(sData)
     End Function
 
