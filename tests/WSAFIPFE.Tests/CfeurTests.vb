@@ -23,4 +23,14 @@ Public Class CfeurTests
         Assert.False(File.Exists(licencia))
     End Sub
 
+    <Fact>
+    Public Sub LeerDatoDecimalEnteroYFecha_CampoNoCargado_DanCeroYFechaVacia()
+        Dim c As New WSAFIPFE.cfeur()
+        Assert.True(c.CargarDato("Serie", "A"))
+
+        Assert.Equal(0D, c.LeerDatoDecimal("NA"))
+        Assert.Equal(0, c.LeerDatoEntero("TCFE"))
+        Assert.Equal(Date.MinValue, c.LeerDatoFecha("FA"))
+    End Sub
+
 End Class
