@@ -123,4 +123,13 @@ Public Class FacturaLumTests
         Assert.Contains("Cordoba", provincias)
     End Sub
 
+    ' The remito count sent with an index that is not below it, as a caller looping over its
+    ' remitos may send it.
+    <Fact>
+    Public Sub lumCargarPropiedad_CantidadDeRemitosConIndiceFuera_LaToma()
+        Cargar("LIMPIAR", "")
+        Cargar("remito.itemcantidad", "1", 1)
+        Cargar("remito.nro", "4501", 0)
+    End Sub
+
 End Class
