@@ -481,8 +481,9 @@ Partial Public Class Factura
                             ws.Proxy = proxydatos()
                         End If
 
-                        ' Only this method points the test Service at f1DireccionServicioTestURL.
-                        ' The other test calls use the Service's own address.
+                        ' This method points the test Service at f1DireccionServicioTestURL, as
+                        ' F1ParamGetCotizacion2 and F1CompUltimoAutorizado do. The other test calls use the
+                        ' Service's own address.
                         ws.Url = Me.f1DireccionServicioTestURL
 
                         Dim serviceResponse As f1AFIPTest.CondicionIvaReceptorResponse
