@@ -250,6 +250,7 @@ Partial Public Class pami
 
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
+                        If xmlwrite IsNot Nothing Then xmlwrite.Close()
                     End Try
                 End If
 
@@ -269,6 +270,7 @@ Partial Public Class pami
 
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
+                        If xmlwrite IsNot Nothing Then xmlwrite.Close()
                     End Try
                 End If
 
