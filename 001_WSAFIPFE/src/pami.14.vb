@@ -236,9 +236,9 @@ Partial Public Class pami
                             Dim types(0) As Type
                             types(0) = GetType(anmatTest.medicamentosDTO)
                             Dim serializer As XmlSerializer = New XmlSerializer(GetType(anmat.medicamentosDTOFraccion))
-                            Dim writer As TextWriter = New StreamWriter(ArchivoXMLEnviado)
-                            serializer.Serialize(writer, xaTransacciones(0))
-                            writer.Close()
+                            Using writer As TextWriter = New StreamWriter(ArchivoXMLEnviado)
+                                serializer.Serialize(writer, xaTransacciones(0))
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -378,9 +378,9 @@ Partial Public Class pami
                         Dim types(0) As Type
                         types(0) = GetType(anmatTest.medicamentosDTO)
                         Dim serializer As XmlSerializer = New XmlSerializer(GetType(anmatTest.medicamentosDTODHSerie))
-                        Dim writer As TextWriter = New StreamWriter(ArchivoXMLEnviado)
-                        serializer.Serialize(writer, xaTransacciones(0))
-                        writer.Close()
+                        Using writer As TextWriter = New StreamWriter(ArchivoXMLEnviado)
+                            serializer.Serialize(writer, xaTransacciones(0))
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
