@@ -243,7 +243,7 @@ Partial Public Class pami
                 respuesta = cliente.sendCancelaTransac(request)
 
             Catch ex As Exception
-
+                Throw
             End Try
             Return respuesta
         End Function
@@ -265,7 +265,7 @@ Partial Public Class pami
                 respuesta = cliente.getOperadores(request)
 
             Catch ex As Exception
-
+                Throw
             End Try
             Return respuesta
         End Function
@@ -301,7 +301,7 @@ Partial Public Class pami
                 respuesta = cliente.getCatalogoElectronicoByGLN(request)
 
             Catch ex As Exception
-
+                Throw
             End Try
             Return respuesta
         End Function
