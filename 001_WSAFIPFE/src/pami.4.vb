@@ -490,7 +490,7 @@ Partial Public Class pami
 
                 If ok Then
                     Try
-                        direccion = New Uri(String.Format(cURL + strBuilderUrl.ToString))
+                        direccion = New Uri(cURL + strBuilderUrl.ToString)
                     Catch ex As Exception
                         ok = False
                     End Try
@@ -514,6 +514,7 @@ Partial Public Class pami
                     cresp = Convert.ToBase64String(System.Text.Encoding.Default.GetBytes(cresp))
                     request.Headers.Add("Authorization: Basic " + cresp)
 
+                    Try
                     If xSenasa2022.datos Is Nothing Then
 
                     Else
@@ -524,7 +525,7 @@ Partial Public Class pami
 
                         Dim js As System.Web.Script.Serialization.JavaScriptSerializer = New System.Web.Script.Serialization.JavaScriptSerializer()
                         mensajeArmado = js.Serialize(xSenasa2022.datos)
-                        toBytes = System.Text.Encoding.ASCII.GetBytes(mensajeArmado)
+                        toBytes = System.Text.Encoding.UTF8.GetBytes(mensajeArmado)
                         request.ContentLength = toBytes.Length
 
                         Using newStream As System.IO.Stream = request.GetRequestStream()
@@ -532,7 +533,6 @@ Partial Public Class pami
                         End Using
                     End If
 
-                    Try
                         response = request.GetResponse()
 
                     Catch wbex As Net.WebException
@@ -677,7 +677,7 @@ Partial Public Class pami
 
                 If ok Then
                     Try
-                        direccion = New Uri(String.Format(cURL + strBuilderUrl.ToString))
+                        direccion = New Uri(cURL + strBuilderUrl.ToString)
                     Catch ex As Exception
                         ok = False
                     End Try
@@ -741,6 +741,9 @@ Partial Public Class pami
                     End Select
 
 
+                    ' This checks ok again so that an authorization failure above skips the call.
+                    If ok Then
+                        Try
                     'authorizacion
                     If (xSenasa2022.cTipoMetodo = "POST" Or xSenasa2022.cTipoMetodo = "PUT") And Not xSenasa2022.datos Is Nothing Then
                         Dim js As System.Web.Script.Serialization.JavaScriptSerializer = New System.Web.Script.Serialization.JavaScriptSerializer()
@@ -754,9 +757,6 @@ Partial Public Class pami
                         End Using
                     End If
 
-                    ' This checks ok again so that an authorization failure above skips the call.
-                    If ok Then
-                        Try
                             response = request.GetResponse()
 
                         Catch wbex As Net.WebException
