@@ -80,12 +80,10 @@ public sealed class Trazabilidad : IStandInService
 
         string name = op.Name.LocalName;
         bool producto = op.Name.Namespace == P;
-        // sendAlertaTransacc carries the agent in arg1 and no password (see aanmatTest.sendAlertaTransacc).
         var (usr, pass) = producto ? (Soap.Text(op, "usuario"), Soap.Text(op, "password"))
-            : name == "sendAlertaTransacc" ? (Soap.Text(op, "arg1"), (string?)null)
-            : name is "sendConfirmaTransacc" or "getTransaccionesNoConfirmadas" or "getEnviosPropiosAlertados" ? (Soap.Text(op, "arg0"), Soap.Text(op, "arg1"))
+            : name is "sendConfirmaTransacc" or "sendAlertaTransacc" or "getTransaccionesNoConfirmadas" or "getEnviosPropiosAlertados" ? (Soap.Text(op, "arg0"), Soap.Text(op, "arg1"))
             : (Soap.Text(op, "arg1"), Soap.Text(op, "arg2"));
-        var agente = Agentes().FirstOrDefault(a => a.Usuario == usr && (pass == null || a.Clave == pass));
+        var agente = Agentes().FirstOrDefault(a => a.Usuario == usr && a.Clave == pass);
         XElement result;
         lock (Gate)
         {
