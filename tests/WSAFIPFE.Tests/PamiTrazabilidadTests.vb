@@ -278,4 +278,42 @@ Public Class PamiTrazabilidadTests
         Assert.Contains("dos", p.UltimoMensajeError)
     End Sub
 
+    <Fact>
+    Public Sub aEnviarAlertaTransacc_ElDestinoAlertaElPendiente()
+        Dim p = EnTest()
+        p.aTransaccionItemCantidad = 1
+        Medicamento(p, 0, "07795368000121", Guid.NewGuid().ToString("N"), "1")
+        Assert.True(p.aEnviarMedicamento(), p.UltimoMensajeError)
+
+        Dim destino = EnTest(Farmacia, "2222")
+        destino.aTransaccionItemCantidad = 1
+        destino.IndiceItem = 0
+        destino.aidglobal = p.aRespuestaCodigoTransaccion
+        Assert.True(destino.agetTransaccionesNoConfirmadas(), destino.UltimoMensajeError)
+        destino.IndiceItem = 0
+
+        Assert.True(destino.aEnviarAlertaTransacc(destino.aIdTransaccion), destino.UltimoMensajeError)
+        Assert.True(destino.aRespuestaResultado)
+        Assert.Equal(0, destino.aErrorItemCantidad)
+    End Sub
+
+    <Fact>
+    Public Sub pqgetCatalogoElectronicoByGTIN_DaLasPaginasYUnFalloDelServicioDaError1()
+        Dim p = EnTest()
+        p.pqTransaccionItemCantidad = 1
+        p.IndiceItem = 0
+        p.pqGTIN = "7790001000011"
+        Assert.True(p.pqgetCatalogoElectronicoByGTIN(), p.UltimoMensajeError)
+        Assert.Equal(1, p.pqTransaccionItemCantidad)
+        Assert.Equal(1, p.pqCantPaginas)
+
+        p.TPassword = "otra"
+        p.pqTransaccionItemCantidad = 1
+        p.IndiceItem = 0
+        p.pqGTIN = "7790001000011"
+        Assert.False(p.pqgetCatalogoElectronicoByGTIN())
+        Assert.Equal(1, p.UltimoNumeroError)
+        Assert.StartsWith("Error de autenticacion", p.UltimoMensajeError)
+    End Sub
+
 End Class
