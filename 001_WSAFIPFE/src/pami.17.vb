@@ -335,13 +335,8 @@ Partial Public Class pami
             Dim binding As CustomBinding = CType(CreateMultiFactorAuthenticationBinding(), CustomBinding)
             Dim endpoint As EndpointAddress = New EndpointAddress(EndPointAddr)
 
-            Dim factory As sPamiTest.IWebServiceSDRNPortType = ChannelFactory(Of sPamiTest.IWebServiceSDRNPortType).CreateChannel(binding, endpoint)
-
             ServicePointManager.ServerCertificateValidationCallback = AddressOf customXertificateValidation
             ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls Or SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls12
-            Dim oFactoryObject As New ChannelFactory(Of sPamiTest.IWebServiceSDRNPortType)(binding, EndPointAddr)
-            oFactoryObject.Abort()
-            CType(factory, IClientChannel).Abort()
             Dim factory2 As ChannelFactory(Of WSAFIPFE.sPamiTest.IWebServiceSDRNPortType) = Nothing
             Dim cliente As sPamiTest.IWebServiceSDRNPortType = Nothing
             factory2 = New ChannelFactory(Of WSAFIPFE.sPamiTest.IWebServiceSDRNPortType)(binding, endpoint)
@@ -560,13 +555,8 @@ Partial Public Class pami
             Dim binding As CustomBinding = CType(CreateMultiFactorAuthenticationBinding(), CustomBinding)
             Dim endpoint As EndpointAddress = New EndpointAddress(EndPointAddr)
 
-            Dim factory As sPami.IWebServiceSDRNPortType = ChannelFactory(Of sPami.IWebServiceSDRNPortType).CreateChannel(binding, endpoint)
-
             ServicePointManager.ServerCertificateValidationCallback = AddressOf customXertificateValidation
             ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls Or SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls12
-            Dim oFactoryObject As New ChannelFactory(Of sPamiTest.IWebServiceSDRNPortType)(binding, EndPointAddr)
-            oFactoryObject.Abort()
-            CType(factory, IClientChannel).Abort()
             Dim factory2 As ChannelFactory(Of WSAFIPFE.sPami.IWebServiceSDRNPortType) = Nothing
             Dim cliente As sPami.IWebServiceSDRNPortType = Nothing
             factory2 = New ChannelFactory(Of WSAFIPFE.sPami.IWebServiceSDRNPortType)(binding, endpoint)

@@ -70,8 +70,6 @@ Partial Public Class pami
         End Function
 
         Public Function sendAlertaTransacc(ByVal cId As String, ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmatTest.sendAlertaTransaccResponse
-            Dim idTransaccion As String = cId
-            Dim usuario As String = usr
             ' The id goes out after the user and password, as the only element of a one-item
             ' Long array.
             Dim ids As Int64() = {CLng(cId)}
@@ -390,8 +388,6 @@ Partial Public Class pami
         End Function
 
         Public Function sendAlertaTransacc(ByVal cId As String, ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmat.sendAlertaTransaccResponse
-            Dim idTransaccion As String = cId
-            Dim usuario As String = usr
             ' The id goes out after the user and password, as the only element of a one-item
             ' Long array.
             Dim ids As Int64() = {CLng(cId)}
