@@ -63,10 +63,10 @@ Partial Public Class pami
                         'Instantiate a new XmlSerializer and pass it the Type object. 
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(pami.sTransaccion))
                         'Instantiate a TextWriter to write to a file.
-                        Dim writer As New StreamWriter(Me.ArchivoXMLEnviado)
-                        'Serialize the object, and close the TextWriter
-                        x.Serialize(writer, asTransacciones(0))
-                        writer.Close()
+                        Using writer As New StreamWriter(Me.ArchivoXMLEnviado)
+                            'Serialize the object, and close the TextWriter
+                            x.Serialize(writer, asTransacciones(0))
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -87,10 +87,10 @@ Partial Public Class pami
                         'Instantiate a new XmlSerializer and pass it the Type object. 
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.vsenasatest.getTransaccionesResponse))
                         'Instantiate a TextWriter to write to a file.
-                        Dim writer As New StreamWriter(Me.ArchivoXMLRecibido)
-                        'Serialize the object, and close the TextWriter
-                        x.Serialize(writer, varResponse)
-                        writer.Close()
+                        Using writer As New StreamWriter(Me.ArchivoXMLRecibido)
+                            'Serialize the object, and close the TextWriter
+                            x.Serialize(writer, varResponse)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -141,11 +141,8 @@ Partial Public Class pami
                     Else
                         'El array si tiene datos'
                         sTransaccionItemCantidad = varResponse.[return].list.Length
-                        ' The array is not resized here, so asTransacciones must already hold at
-                        ' least as many elements as the returned list. Otherwise the index error
-                        ' lands in the outer Catch and the method returns False with error 1.
-                        ' Element 0, which held the request, is overwritten by the first returned
-                        ' item.
+                        ' Setting the count sizes asTransacciones to the returned list (its setter
+                        ' runs ReDim, which also clears the request held in element 0).
                         For i = 0 To varResponse.[return].list.Length - 1
 
                             ' nvl turns Nothing into "", so the string fields copied through it
@@ -236,10 +233,10 @@ Partial Public Class pami
                         'Instantiate a new XmlSerializer and pass it the Type object. 
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(pami.sTransaccion))
                         'Instantiate a TextWriter to write to a file.
-                        Dim writer As New StreamWriter(Me.ArchivoXMLEnviado)
-                        'Serialize the object, and close the TextWriter
-                        x.Serialize(writer, asTransacciones(0))
-                        writer.Close()
+                        Using writer As New StreamWriter(Me.ArchivoXMLEnviado)
+                            'Serialize the object, and close the TextWriter
+                            x.Serialize(writer, asTransacciones(0))
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -255,10 +252,10 @@ Partial Public Class pami
                         'Instantiate a new XmlSerializer and pass it the Type object. 
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.vsenasa.getTransaccionesResponse))
                         'Instantiate a TextWriter to write to a file.
-                        Dim writer As New StreamWriter(Me.ArchivoXMLRecibido)
-                        'Serialize the object, and close the TextWriter
-                        x.Serialize(writer, varResponse)
-                        writer.Close()
+                        Using writer As New StreamWriter(Me.ArchivoXMLRecibido)
+                            'Serialize the object, and close the TextWriter
+                            x.Serialize(writer, varResponse)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -423,10 +420,10 @@ Partial Public Class pami
                         'Instantiate a new XmlSerializer and pass it the Type object. 
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(pami.sTransaccion))
                         'Instantiate a TextWriter to write to a file.
-                        Dim writer As New StreamWriter(Me.ArchivoXMLEnviado)
-                        'Serialize the object, and close the TextWriter
-                        x.Serialize(writer, asTransacciones(0))
-                        writer.Close()
+                        Using writer As New StreamWriter(Me.ArchivoXMLEnviado)
+                            'Serialize the object, and close the TextWriter
+                            x.Serialize(writer, asTransacciones(0))
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -444,10 +441,10 @@ Partial Public Class pami
                         Dim x As New System.Xml.Serialization.XmlSerializer(
                             GetType(WSAFIPFE.ssenasatest.getTransaccionesResponse))
                         'Instantiate a TextWriter to write to a file.
-                        Dim writer As New StreamWriter(Me.ArchivoXMLRecibido)
-                        'Serialize the object, and close the TextWriter
-                        x.Serialize(writer, varResponse)
-                        writer.Close()
+                        Using writer As New StreamWriter(Me.ArchivoXMLRecibido)
+                            'Serialize the object, and close the TextWriter
+                            x.Serialize(writer, varResponse)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -488,8 +485,7 @@ Partial Public Class pami
                     Else
                         'El array si tiene datos'
                         sTransaccionItemCantidad = varResponse.[return].list.Length
-                        ' As in vGetTransacciones, the array is not resized here and must already
-                        ' hold at least list.Length elements.
+                        ' As in vGetTransacciones, setting the count sizes the array to the list.
                         For i = 0 To varResponse.[return].list.Length - 1
 
                             asTransacciones(i).apellidoNombres = nvl(varResponse.[return].list(i).apellidoNombres)
@@ -556,6 +552,7 @@ Partial Public Class pami
                 sGetTransaccionesManual = False
                 iUltimoNumeroError = 1
                 strUltimoMensajeError = ex.Message
+                sTransaccionItemCantidad = 0
             End Try
 
         Else
@@ -571,10 +568,10 @@ Partial Public Class pami
                         'Instantiate a new XmlSerializer and pass it the Type object. 
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(pami.sTransaccion))
                         'Instantiate a TextWriter to write to a file.
-                        Dim writer As New StreamWriter(Me.ArchivoXMLEnviado)
-                        'Serialize the object, and close the TextWriter
-                        x.Serialize(writer, asTransacciones(0))
-                        writer.Close()
+                        Using writer As New StreamWriter(Me.ArchivoXMLEnviado)
+                            'Serialize the object, and close the TextWriter
+                            x.Serialize(writer, asTransacciones(0))
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -592,10 +589,10 @@ Partial Public Class pami
                         'Instantiate a new XmlSerializer and pass it the Type object. 
                         Dim x As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.ssenasa.getTransaccionesResponse))
                         'Instantiate a TextWriter to write to a file.
-                        Dim writer As New StreamWriter(Me.ArchivoXMLRecibido)
-                        'Serialize the object, and close the TextWriter
-                        x.Serialize(writer, varResponse)
-                        writer.Close()
+                        Using writer As New StreamWriter(Me.ArchivoXMLRecibido)
+                            'Serialize the object, and close the TextWriter
+                            x.Serialize(writer, varResponse)
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -698,6 +695,7 @@ Partial Public Class pami
                 sGetTransaccionesManual = False
                 iUltimoNumeroError = 1
                 strUltimoMensajeError = ex.Message
+                sTransaccionItemCantidad = 0
             End Try
 
         End If
