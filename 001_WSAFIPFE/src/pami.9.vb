@@ -90,12 +90,12 @@ Partial Public Class pami
                         Dim stA(0) As System.Type
                         stA(0) = GetType(vsenasatest.transaccionSenasaDTO)
                         Dim MyXmlSerializer As XmlSerializer = New XmlSerializer(GetType(vsenasatest.transaccionSenasaDTO))
-                        Dim MyWS As New StreamWriter(ArchivoXMLEnviado)
-                        ' Only the first row is written, not the whole batch. With zero rows this
-                        ' throws; the message lands in strArchivoXMLError and the send still goes
-                        ' ahead.
-                        MyXmlSerializer.Serialize(MyWS, aWSTransacciones(0))
-                        MyWS.Close()
+                        Using MyWS As New StreamWriter(ArchivoXMLEnviado)
+                            ' Only the first row is written, not the whole batch. With zero rows
+                            ' this throws; the message lands in strArchivoXMLError and the send
+                            ' still goes ahead.
+                            MyXmlSerializer.Serialize(MyWS, aWSTransacciones(0))
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -229,9 +229,9 @@ Partial Public Class pami
                             Dim stA(0) As System.Type
                             stA(0) = GetType(vsenasa.transaccionSenasaDTO)
                             Dim MyXmlSerializer As XmlSerializer = New XmlSerializer(GetType(vsenasa.transaccionSenasaDTO))
-                            Dim MyWS As New StreamWriter(ArchivoXMLEnviado)
-                            MyXmlSerializer.Serialize(MyWS, aWSTransacciones(0))
-                            MyWS.Close()
+                            Using MyWS As New StreamWriter(ArchivoXMLEnviado)
+                                MyXmlSerializer.Serialize(MyWS, aWSTransacciones(0))
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -389,11 +389,11 @@ Partial Public Class pami
                         Dim stA(0) As System.Type
                         stA(0) = GetType(panmatTest.transaccionDTO)
                         Dim MyXmlSerializer As XmlSerializer = New XmlSerializer(GetType(panmatTest.transaccionDTO))
-                        Dim MyWS As New StreamWriter(ArchivoXMLEnviado)
-                        ' Only the first row is written; with zero rows the error goes to
-                        ' strArchivoXMLError and the send continues.
-                        MyXmlSerializer.Serialize(MyWS, aWSTransacciones(0))
-                        MyWS.Close()
+                        Using MyWS As New StreamWriter(ArchivoXMLEnviado)
+                            ' Only the first row is written; with zero rows the error goes to
+                            ' strArchivoXMLError and the send continues.
+                            MyXmlSerializer.Serialize(MyWS, aWSTransacciones(0))
+                        End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -534,11 +534,11 @@ Partial Public Class pami
                             Dim stA(0) As System.Type
                             stA(0) = GetType(panmatTest.transaccionDTO)
                             Dim MyXmlSerializer As XmlSerializer = New XmlSerializer(GetType(panmat.transaccionDTO))
-                            Dim MyWS As New StreamWriter(ArchivoXMLEnviado)
-                            ' Only the first row is written; a failure here does not stop the
-                            ' send.
-                            MyXmlSerializer.Serialize(MyWS, aWSTransacciones(0))
-                            MyWS.Close()
+                            Using MyWS As New StreamWriter(ArchivoXMLEnviado)
+                                ' Only the first row is written; a failure here does not stop the
+                                ' send.
+                                MyXmlSerializer.Serialize(MyWS, aWSTransacciones(0))
+                            End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try

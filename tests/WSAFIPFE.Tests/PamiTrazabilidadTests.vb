@@ -97,6 +97,18 @@ Public Class PamiTrazabilidadTests
     End Sub
 
     <Fact>
+    Public Sub pInformarProducto_SinFilas_RechazadoYElArchivoEnviadoQuedaLibre()
+        Dim p = EnTest()
+        p.ArchivoXMLEnviado = Temporal(".xml")
+        p.aTransaccionItemCantidad = 0
+
+        Assert.True(p.pInformarProducto(), p.UltimoMensajeError)
+        Assert.Equal("3001", p.aErrorCodigo1)
+        File.WriteAllText(p.ArchivoXMLEnviado, "")
+        File.Delete(p.ArchivoXMLEnviado)
+    End Sub
+
+    <Fact>
     Public Sub pqEnviarTransaccion_Precursor_DaCodigoYElRegistroSeConsulta()
         Dim p = EnTest()
         p.pqTransaccionItemCantidad = 1
