@@ -172,7 +172,7 @@ Partial Public Class valrolio
 
                         Case 4
                             cLlave = cSeek4
-                            cLlaveSiguiente = ""
+                            cLlaveSiguiente = cSeek5
 
                         Case 5
                             cLlave = cSeek5

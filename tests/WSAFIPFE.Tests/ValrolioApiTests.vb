@@ -275,4 +275,12 @@ Public Class ValrolioApiTests
         Assert.Equal("ETH", v.crptResuestaListaValor1)
     End Sub
 
+    <Fact>
+    Public Sub apiLeerPropiedad_CuentaUnaListaEnLaCuartaPosicion()
+        Dim v As New WSAFIPFE.valrolio()
+        Dim json As String = "{""r"":{""a"":[{""b"":""x""},{""b"":""y""}]}}"
+
+        Assert.Equal("2", v.apiLeerPropiedad(json, "DICCIONARIO.r.a.LISTA.ITEMCANTIDAD", "", 0, 0))
+    End Sub
+
 End Class
