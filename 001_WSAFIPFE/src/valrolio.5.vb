@@ -156,6 +156,8 @@ Partial Public Class valrolio
 
                                     End If
                                 End If
+                                If lector IsNot Nothing Then lector.Close()
+                                loRespuesta.Close()
 
                             End If
                         End If
@@ -289,6 +291,8 @@ Partial Public Class valrolio
                                                     End If
 
                                                 End If
+                                                If lector IsNot Nothing Then lector.Close()
+                                                loRespuesta.Close()
                                             End If
 
                                         End If
@@ -425,6 +429,8 @@ Partial Public Class valrolio
 
                                     End If
                                 End If
+                                If lector IsNot Nothing Then lector.Close()
+                                loRespuesta.Close()
 
                             End If
                         End If
