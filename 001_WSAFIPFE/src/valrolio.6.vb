@@ -257,14 +257,14 @@ Partial Public Class valrolio
                    "orta", "mier", "anal", "anos", "coje", "coji", "porn", "asex"}
 
         cadena = "abcdefghijklmnopqrsutwz"
-        Aleat2 = New Random
+        Aleat2 = New Random(Guid.NewGuid().GetHashCode())
         iNumeroRandom = Aleat2.Next(0, 10000)
 
-        Aleat3 = New Random
-        indice2 = Aleat3.Next(1, cadena.Length)
-        indice3 = Aleat3.Next(1, cadena.Length)
-        indice4 = Aleat3.Next(1, cadena.Length)
-        indice5 = Aleat3.Next(1, cadena.Length)
+        Aleat3 = New Random(Guid.NewGuid().GetHashCode())
+        indice2 = Aleat3.Next(0, cadena.Length)
+        indice3 = Aleat3.Next(0, cadena.Length)
+        indice4 = Aleat3.Next(0, cadena.Length)
+        indice5 = Aleat3.Next(0, cadena.Length)
 
 
         cadenaok = ""
@@ -272,10 +272,10 @@ Partial Public Class valrolio
             cadenaok = cadena.Substring(indice2, 1) & cadena.Substring(indice3, 1) & cadena.Substring(indice4, 1) & cadena.Substring(indice5, 1)
             If Array.IndexOf(palabras, cadenaok) >= 0 Then
                 cadenaok = ""
-                indice2 = Aleat3.Next(1, cadena.Length)
-                indice3 = Aleat3.Next(1, cadena.Length)
-                indice4 = Aleat3.Next(1, cadena.Length)
-                indice5 = Aleat3.Next(1, cadena.Length)
+                indice2 = Aleat3.Next(0, cadena.Length)
+                indice3 = Aleat3.Next(0, cadena.Length)
+                indice4 = Aleat3.Next(0, cadena.Length)
+                indice5 = Aleat3.Next(0, cadena.Length)
             End If
         End While
         Return cadenaok & iNumeroRandom.ToString.PadLeft(4, "0")
@@ -359,17 +359,17 @@ Partial Public Class valrolio
 
         If mdAbrirConexion() = True Then
             cConsulta = "INSERT listactacte (identificador, userid, fecha, fecha2, comprobante, referencia, detalle, total) values (@identificador,@userid,@fecha, @fecha2, @comprobante, @referencia,@detalle,@total)"
-            Dim command As MySqlCommand = New MySqlCommand(cConsulta, mdConexion)
-            command.Parameters.AddWithValue("@identificador", cIdentificador)
-            command.Parameters.AddWithValue("@userid", CInt(nUserId))
-            command.Parameters.AddWithValue("@fecha", dFechaLocal)
-            command.Parameters.AddWithValue("@fecha2", dFechaOrigenLocal)
-            command.Parameters.AddWithValue("@comprobante", cComprobante)
-            command.Parameters.AddWithValue("@referencia", cReferencia)
-            command.Parameters.AddWithValue("@detalle", cDetalle)
-            command.Parameters.AddWithValue("@total", CDbl(mTotal))
-
             Try
+                Dim command As MySqlCommand = New MySqlCommand(cConsulta, mdConexion)
+                command.Parameters.AddWithValue("@identificador", cIdentificador)
+                command.Parameters.AddWithValue("@userid", CInt(nUserId))
+                command.Parameters.AddWithValue("@fecha", dFechaLocal)
+                command.Parameters.AddWithValue("@fecha2", dFechaOrigenLocal)
+                command.Parameters.AddWithValue("@comprobante", cComprobante)
+                command.Parameters.AddWithValue("@referencia", cReferencia)
+                command.Parameters.AddWithValue("@detalle", cDetalle)
+                command.Parameters.AddWithValue("@total", CDbl(mTotal))
+
                 command.ExecuteNonQuery()
                 bExito = True
             Catch ex As Exception

@@ -160,6 +160,14 @@ Public Class ValrolioMySqlTests
     End Sub
 
     <Fact>
+    Public Sub mdListaCtaCte_UsuarioNoNumericoDaError102()
+        Dim v As WSAFIPFE.valrolio = Conectado()
+
+        Assert.False(v.mdListaCtaCteInsertar("x", "siete", "", "", "FC A 1", "r", "venta", "1"))
+        Assert.Equal("102", v.UltimoNumeroError)
+    End Sub
+
+    <Fact>
     Public Sub mdListaCtaCteInsertarArchivo_GuardaElArchivoEnBase64()
         Dim v As WSAFIPFE.valrolio = Conectado()
         Dim cliente As String = Guid.NewGuid().ToString("N")
@@ -194,7 +202,7 @@ Public Class ValrolioMySqlTests
         Dim v As New WSAFIPFE.valrolio()
         For i As Integer = 1 To 200
             Dim codigo As String = v.cazar()
-            Assert.Matches("^[b-z]{4}[0-9]{4}$", codigo)
+            Assert.Matches("^[a-z]{4}[0-9]{4}$", codigo)
             Assert.DoesNotContain(codigo.Substring(0, 4), {"puto", "culo", "orto", "pene", "sexo", "pedo", "pito", "porn"})
         Next
     End Sub
