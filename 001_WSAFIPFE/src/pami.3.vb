@@ -486,7 +486,6 @@ Partial Public Class pami
                             textoActual = paso1
                             ' resultadopaso looks one segment ahead, so "LISTA.ItemCantidad"
                             ' returns the count of the list itself instead of indexing into it.
-                            ' The lookahead only covers the first three steps.
                             resultadopaso = paso2
                         Case 2
                             textoActual = paso2
@@ -496,7 +495,7 @@ Partial Public Class pami
                             resultadopaso = paso4
                         Case 4
                             textoActual = paso4
-                            resultadopaso = ""
+                            resultadopaso = paso5
                         Case 5
                             textoActual = paso5
                             resultadopaso = ""

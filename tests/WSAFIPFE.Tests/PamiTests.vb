@@ -14,4 +14,12 @@ Public Class PamiTests
         Assert.Equal(99, p.UltimoNumeroError)
     End Sub
 
+    <Fact>
+    Public Sub senasaLeerPropiedad_CuentaUnaListaEnLaCuartaPosicion()
+        Dim p As New WSAFIPFE.pami()
+        Dim json As String = "{""r"":{""a"":[{""b"":""x""},{""b"":""y""}]}}"
+
+        Assert.Equal("2", p.senasaLeerPropiedad(json, "DICCIONARIO.r.a.LISTA.ITEMCANTIDAD", "", 0, 0))
+    End Sub
+
 End Class
