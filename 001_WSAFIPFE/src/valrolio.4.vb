@@ -267,6 +267,8 @@ Partial Public Class valrolio
                         iultimonumeroerror = 113
                         strUltimoMensajeError = ex.Message
                      End Try
+                     streamReader.Close()
+                     httpResponse.Close()
 
                      ' If the read failed, respuesta is still "", so the next check replaces
                      ' the message with "respuesta vacia" while error 113 stays. An empty body
@@ -295,8 +297,7 @@ Partial Public Class valrolio
                            If cerror = "" Then
 
                               ' The token object exists before its fields are read. A 223
-                              ' failure therefore leaves a partly filled, non-Nothing token
-                              ' that later calls will accept.
+                              ' failure sets it back to Nothing.
                               xvalroliotoken = New valroliotoken
 
                               Try
@@ -311,6 +312,7 @@ Partial Public Class valrolio
                                  xvalroliotoken.sello = DateTime.ParseExact(sello, "yyyy-MM-ddTHH:mm:ss", CultureInfo.InvariantCulture, DateTimeStyles.AssumeUniversal)
 
                               Catch ex As Exception
+                                 xvalroliotoken = Nothing
                                  iultimonumeroerror = 223
                                  strUltimoMensajeError = "respuesta datos erroneo" & ex.Message
                                  ok = False
@@ -540,9 +542,15 @@ Partial Public Class valrolio
                ' ContentLength must equal the byte count written.
                Dim byteDATA As Byte() = System.Text.Encoding.ASCII.GetBytes(parametrosjson)
                httpWebRequest.ContentLength = byteDATA.Length
-               Using stream As Stream = httpWebRequest.GetRequestStream()
-                  stream.Write(byteDATA, 0, byteDATA.Length)
-               End Using
+               Try
+                  Using stream As Stream = httpWebRequest.GetRequestStream()
+                     stream.Write(byteDATA, 0, byteDATA.Length)
+                  End Using
+               Catch ex As Exception
+                  ok = False
+                  iultimonumeroerror = 113
+                  strUltimoMensajeError = ex.Message
+               End Try
 
                If ok Then
                   Try
@@ -597,6 +605,8 @@ Partial Public Class valrolio
                         strUltimoMensajeError = ex.Message
                      End Try
 
+                     streamReader.Close()
+                     httpResponse.Close()
                      xApiRespuesta.resultado = respuesta
 
                      If xApiRespuesta.resultado = "" Then
@@ -835,7 +845,7 @@ Partial Public Class valrolio
                Dim byteDATA As Byte() = System.Text.Encoding.ASCII.GetBytes(cadenaarchivo)
                httpWebRequest.ContentLength = byteDATA.Length
 
-               ' Unlike VALROLIO, a failure while writing the body is caught here as error 113.
+               ' A failure while writing the body is caught here as error 113.
                Try
                   Using stream As Stream = httpWebRequest.GetRequestStream()
                      stream.Write(byteDATA, 0, byteDATA.Length)
@@ -997,7 +1007,6 @@ Partial Public Class valrolio
             request.ContentType = "application/json"
             request.Method = "POST"
             request.Accept = "application/json"
-            Dim postReqWriter = New StreamWriter(request.GetRequestStream)
             Dim datoslogin As Dictionary(Of String, String)
             datoslogin = New Dictionary(Of String, String)
             datoslogin.Add("usernamme", xApiEnvio.telepromusuario)
@@ -1007,18 +1016,17 @@ Partial Public Class valrolio
             js = New JavaScriptSerializer()
             Dim json As String = js.Serialize(datoslogin)
 
-            ' The user and password are inserted unescaped between double quotes, so they must
-            ' not contain a double quote or a backslash.
+            ' The user and password are inserted JavaScript-escaped between double quotes.
             json = "{'username': ""marcador1"", 'password': ""marcador2""}"
-            json = json.Replace("marcador1", xApiEnvio.telepromusuario)
-            json = json.Replace("marcador2", xApiEnvio.teleprompassord)
+            json = json.Replace("marcador1", HttpUtility.JavaScriptStringEncode(xApiEnvio.telepromusuario))
+            json = json.Replace("marcador2", HttpUtility.JavaScriptStringEncode(xApiEnvio.teleprompassord))
 
-
-            postReqWriter.Write(json)
-
-            postReqWriter.Close()
 
             Try
+               Dim postReqWriter = New StreamWriter(request.GetRequestStream)
+               postReqWriter.Write(json)
+               postReqWriter.Close()
+
                Dim response As HttpWebResponse
                response = request.GetResponse()
                Dim streamReader As StreamReader
@@ -1026,6 +1034,8 @@ Partial Public Class valrolio
                streamReader = New StreamReader(response.GetResponseStream)
 
                respuesta = streamReader.ReadToEnd
+               streamReader.Close()
+               response.Close()
 
                ' The JSON reply must map onto telepromtoken. It is re-serialized as XML and
                ' overwrites telepromarchivotoken, which leerticket and the SMS case read back.
@@ -1135,21 +1145,20 @@ Partial Public Class valrolio
                request.Accept = "application/json"
                request.Headers.Add("authorization", "Bearer " & xApiEnvio.teleprom.token)
 
-               Dim postReqWriter = New StreamWriter(request.GetRequestStream)
-
-               ' The template uses single-quoted JSON. id, phone and text are inserted
-               ' unescaped, so none may contain a single quote or a backslash.
+               ' The template uses single-quoted JSON. id and phone are inserted unescaped, so
+               ' neither may contain a single quote or a backslash; the text is JavaScript-escaped.
                Dim json As String = "{'origen':'SMS_CORTO', 'mensajes':[{'identificador':'xxxxid','telefono':'xxxxnumero','mensaje':'xxxxmensaje'}]}"
 
 
                json = json.Replace("xxxxid", xApiEnvio.telepromid)
                json = json.Replace("xxxxnumero", xApiEnvio.telepromnumero)
-               json = json.Replace("xxxxmensaje", xApiEnvio.telepromtexto)
-
-               postReqWriter.Write(json)
-               postReqWriter.Close()
+               json = json.Replace("xxxxmensaje", HttpUtility.JavaScriptStringEncode(xApiEnvio.telepromtexto))
 
                Try
+                  Dim postReqWriter = New StreamWriter(request.GetRequestStream)
+                  postReqWriter.Write(json)
+                  postReqWriter.Close()
+
                   Dim response As HttpWebResponse
                   response = request.GetResponse()
 
@@ -1157,6 +1166,8 @@ Partial Public Class valrolio
 
                   streamReader = New StreamReader(response.GetResponseStream)
                   xApiRespuesta.resultado = streamReader.ReadToEnd
+                  streamReader.Close()
+                  response.Close()
 
                Catch ex As Exception
                   strUltimoMensajeError = ex.Message
@@ -1490,9 +1501,15 @@ Partial Public Class valrolio
 
                   Dim byteDATA As Byte() = System.Text.Encoding.ASCII.GetBytes(json2)
                   httpWebRequest.ContentLength = byteDATA.Length
-                  Using stream As Stream = httpWebRequest.GetRequestStream()
-                     stream.Write(byteDATA, 0, byteDATA.Length)
-                  End Using
+                  Try
+                     Using stream As Stream = httpWebRequest.GetRequestStream()
+                        stream.Write(byteDATA, 0, byteDATA.Length)
+                     End Using
+                  Catch ex As Exception
+                     ok = False
+                     iultimonumeroerror = 113
+                     strUltimoMensajeError = ex.Message
+                  End Try
                End If
 
                If ok Then
