@@ -61,6 +61,17 @@ Public Class ValrolioApiTests
     End Sub
 
     <Fact>
+    Public Sub apiEjecutar_TiendaInalcanzableDaError113()
+        Dim v As New WSAFIPFE.valrolio()
+        CargarTienda(v, "products", "POST", ClaveTienda)
+        Assert.True(v.apiCargarPropiedad("woocommerce.URL", "https://localhost:1/wp-json/wc/v3/", 0, 0))
+        Assert.True(v.apiCargarPropiedad("woocommerce.datos.name", "Yerba", 0, 0))
+
+        Assert.False(v.apiEjecutar("woocommerce"))
+        Assert.Equal("113", v.UltimoNumeroError)
+    End Sub
+
+    <Fact>
     Public Sub apiEjecutar_TiendaRespuesta400SeLeeComoJson()
         Dim v As New WSAFIPFE.valrolio()
         Dim sku As String = "SKU-" & Guid.NewGuid().ToString("N")
@@ -101,6 +112,25 @@ Public Class ValrolioApiTests
         Assert.True(v.apiEjecutar("teleprom"), v.UltimoMensajeError)
         Assert.Equal("ACEPTADO", v.apiLeerPropiedad("", "DICCIONARIO.mensajes.LISTA.estado", "", 0, 0))
         Assert.Equal("42", v.apiLeerPropiedad("", "DICCIONARIO.mensajes.LISTA.identificador", "", 0, 0))
+    End Sub
+
+    <Fact>
+    Public Sub apiEjecutar_MensajeriaEscapaClaveYTexto()
+        Dim v As New WSAFIPFE.valrolio()
+        Dim archivoToken As String = Temporal(".xml")
+        v.ArchivoXMLRecibido = Temporal(".json")
+
+        CargarMensajeria(v, "http://servicio.example/", "login", archivoToken)
+        Assert.True(v.apiCargarPropiedad("teleprom.USUARIO", "comillas", 0, 0))
+        Assert.True(v.apiCargarPropiedad("teleprom.PASSWORD", "cla""ve\2", 0, 0))
+        Assert.True(v.apiEjecutar("teleprom"), v.UltimoMensajeError)
+
+        CargarMensajeria(v, "http://servicio.example/api/", "mensajes", archivoToken)
+        Assert.True(v.apiCargarPropiedad("teleprom.ID", "43", 0, 0))
+        Assert.True(v.apiCargarPropiedad("teleprom.numero", "5491155550000", 0, 0))
+        Assert.True(v.apiCargarPropiedad("teleprom.texto", "D'Angelo:" & vbLf & "su factura", 0, 0))
+        Assert.True(v.apiEjecutar("teleprom"), v.UltimoMensajeError)
+        Assert.Equal("ACEPTADO", v.apiLeerPropiedad("", "DICCIONARIO.mensajes.LISTA.estado", "", 0, 0))
     End Sub
 
     <Fact>
