@@ -909,6 +909,8 @@ Partial Public Class valrolio
                         strUltimoMensajeError = ex.Message
                      End Try
 
+                     streamReader.Close()
+                     httpResponse.Close()
                      xApiRespuesta.resultado = respuesta
 
                      If xApiRespuesta.resultado = "" Then
@@ -1340,6 +1342,8 @@ Partial Public Class valrolio
                         iultimonumeroerror = 113
                         strUltimoMensajeError = ex.Message
                      End Try
+                     streamReader.Close()
+                     httpResponse.Close()
 
                      ' The reply is returned raw and not parsed, so an empty or error body
                      ' still leaves ok True.
@@ -1563,6 +1567,8 @@ Partial Public Class valrolio
                         iultimonumeroerror = 113
                         strUltimoMensajeError = ex.Message
                      End Try
+                     streamReader.Close()
+                     httpResponse.Close()
 
                      ' As in the case above, the reply is not parsed, so only transport errors
                      ' make the call fail.
@@ -1758,6 +1764,8 @@ Partial Public Class valrolio
                            iultimonumeroerror = 113
                            strUltimoMensajeError = ex.Message
                         End Try
+                        streamReader.Close()
+                        httpResponse.Close()
 
                         xApiRespuesta.resultado = respuesta
                         If ArchivoXMLEnviado = "" Then
