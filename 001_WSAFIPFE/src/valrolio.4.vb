@@ -1290,9 +1290,15 @@ Partial Public Class valrolio
 
                   Dim byteDATA As Byte() = System.Text.Encoding.ASCII.GetBytes(datosTxt)
                   httpWebRequest.ContentLength = byteDATA.Length
-                  Using stream As Stream = httpWebRequest.GetRequestStream()
-                     stream.Write(byteDATA, 0, byteDATA.Length)
-                  End Using
+                  Try
+                     Using stream As Stream = httpWebRequest.GetRequestStream()
+                        stream.Write(byteDATA, 0, byteDATA.Length)
+                     End Using
+                  Catch ex As Exception
+                     ok = False
+                     iultimonumeroerror = 113
+                     strUltimoMensajeError = ex.Message
+                  End Try
                End If
 
                If ok Then
@@ -1708,9 +1714,15 @@ Partial Public Class valrolio
                      ' any non-ASCII text into "?".
                      Dim byteDATA As Byte() = System.Text.Encoding.ASCII.GetBytes(json2)
                      httpWebRequest.ContentLength = byteDATA.Length
-                     Using stream As Stream = httpWebRequest.GetRequestStream()
-                        stream.Write(byteDATA, 0, byteDATA.Length)
-                     End Using
+                     Try
+                        Using stream As Stream = httpWebRequest.GetRequestStream()
+                           stream.Write(byteDATA, 0, byteDATA.Length)
+                        End Using
+                     Catch ex As Exception
+                        ok = False
+                        iultimonumeroerror = 113
+                        strUltimoMensajeError = ex.Message
+                     End Try
                   End If
 
                   If ok Then
