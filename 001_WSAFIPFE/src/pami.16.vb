@@ -87,12 +87,11 @@ Partial Public Class pami
                         '  Serializing an object to XML
                         Dim xmlSerializer As New XmlSerializer(GetType(WSAFIPFE.sPamiTest.transaccionDTO))
                         ' StreamWriter(path) overwrites any existing file at that path.
-                        Dim writer As New StreamWriter(ArchivoXMLEnviado)
-
-                        ' Only DTO(0), the first movement, is written to the sent file. With no
-                        ' items this throws, and the message goes to strArchivoXMLError.
-                        xmlSerializer.Serialize(writer, DTO(0))
-                        writer.Close()
+                        Using writer As New StreamWriter(ArchivoXMLEnviado)
+                            ' Only DTO(0), the first movement, is written to the sent file. With no
+                            ' items this throws, and the message goes to strArchivoXMLError.
+                            xmlSerializer.Serialize(writer, DTO(0))
+                        End Using
                     Catch ex As Exception
                         ' File errors are kept apart from strUltimoMensajeError, so a failed dump
                         ' is not reported as a failed send.
