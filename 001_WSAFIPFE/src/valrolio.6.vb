@@ -318,10 +318,10 @@ Partial Public Class valrolio
         strUltimoMensajeError = ""
         If mdAbrirConexion() = True Then
             cQuery = "UPDATE sms SET estado = @estado where id = @id"
-            Dim command As MySqlCommand = New MySqlCommand(cQuery, mdConexion)
-            command.Parameters.AddWithValue("@estado", nnuevoestado)
-            command.Parameters.AddWithValue("@id", CInt(cid))
             Try
+                Dim command As MySqlCommand = New MySqlCommand(cQuery, mdConexion)
+                command.Parameters.AddWithValue("@estado", nnuevoestado)
+                command.Parameters.AddWithValue("@id", CInt(cid))
                 command.ExecuteNonQuery()
                 bExito = True
             Catch ex As Exception
@@ -407,18 +407,18 @@ Partial Public Class valrolio
 
         If mdAbrirConexion() = True Then
             cConsulta = "INSERT listactacte (identificador, userid, fecha, fecha2, comprobante, referencia, detalle, total, empresa) values (@identificador,@userid,@fecha, @fecha2, @comprobante, @referencia,@detalle,@total,@empresa)"
-            Dim command As MySqlCommand = New MySqlCommand(cConsulta, mdConexion)
-            command.Parameters.AddWithValue("@identificador", cIdentificador)
-            command.Parameters.AddWithValue("@userid", CInt(nUserId))
-            command.Parameters.AddWithValue("@fecha", dFechaLocal)
-            command.Parameters.AddWithValue("@fecha2", dFechaOrigenLocal)
-            command.Parameters.AddWithValue("@comprobante", cComprobante)
-            command.Parameters.AddWithValue("@referencia", cReferencia)
-            command.Parameters.AddWithValue("@detalle", cDetalle)
-            command.Parameters.AddWithValue("@total", CDbl(mTotal))
-            command.Parameters.AddWithValue("@empresa", CInt(nEmpresa))
-
             Try
+                Dim command As MySqlCommand = New MySqlCommand(cConsulta, mdConexion)
+                command.Parameters.AddWithValue("@identificador", cIdentificador)
+                command.Parameters.AddWithValue("@userid", CInt(nUserId))
+                command.Parameters.AddWithValue("@fecha", dFechaLocal)
+                command.Parameters.AddWithValue("@fecha2", dFechaOrigenLocal)
+                command.Parameters.AddWithValue("@comprobante", cComprobante)
+                command.Parameters.AddWithValue("@referencia", cReferencia)
+                command.Parameters.AddWithValue("@detalle", cDetalle)
+                command.Parameters.AddWithValue("@total", CDbl(mTotal))
+                command.Parameters.AddWithValue("@empresa", CInt(nEmpresa))
+
                 command.ExecuteNonQuery()
                 bExito = True
             Catch ex As Exception
@@ -457,13 +457,13 @@ Partial Public Class valrolio
 
         If bExito And mdAbrirConexion() = True Then
             cConsulta = "INSERT archivo (userid, identificador, empresa, archivo) values (@userid,@identificador,@empresa,@archivo)"
-            Dim command As MySqlCommand = New MySqlCommand(cConsulta, mdConexion)
-            command.Parameters.AddWithValue("@identificador", cIdentificador)
-            command.Parameters.AddWithValue("@userid", CInt(nUserId))
-            command.Parameters.AddWithValue("@empresa", CInt(nEmpresa))
-            command.Parameters.AddWithValue("@archivo", Convert.ToBase64String(newarchivo))
-
             Try
+                Dim command As MySqlCommand = New MySqlCommand(cConsulta, mdConexion)
+                command.Parameters.AddWithValue("@identificador", cIdentificador)
+                command.Parameters.AddWithValue("@userid", CInt(nUserId))
+                command.Parameters.AddWithValue("@empresa", CInt(nEmpresa))
+                command.Parameters.AddWithValue("@archivo", Convert.ToBase64String(newarchivo))
+
                 command.ExecuteNonQuery()
                 bExito = True
             Catch ex As Exception
@@ -502,17 +502,17 @@ Partial Public Class valrolio
         If mdAbrirConexion() = True Then
             If mdListaCtaCteBorrar(cIdentificador, nUserId) Then
                 cConsulta = "INSERT listactacte (identificador, userid, fecha, fecha2, comprobante, referencia, detalle, total) values (@identificador,@userid,@fecha, @fecha2, @comprobante, @referencia,@detalle,@total)"
-                Dim command As MySqlCommand = New MySqlCommand(cConsulta, mdConexion)
-                command.Parameters.AddWithValue("@identificador", cIdentificador)
-                command.Parameters.AddWithValue("@userid", CInt(nUserId))
-                command.Parameters.AddWithValue("@fecha", dFechaLocal)
-                command.Parameters.AddWithValue("@fecha2", dFechaOrigenLocal)
-                command.Parameters.AddWithValue("@comprobante", cComprobante)
-                command.Parameters.AddWithValue("@referencia", cReferencia)
-                command.Parameters.AddWithValue("@detalle", cDetalle)
-                command.Parameters.AddWithValue("@total", CDbl(mTotal))
-
                 Try
+                    Dim command As MySqlCommand = New MySqlCommand(cConsulta, mdConexion)
+                    command.Parameters.AddWithValue("@identificador", cIdentificador)
+                    command.Parameters.AddWithValue("@userid", CInt(nUserId))
+                    command.Parameters.AddWithValue("@fecha", dFechaLocal)
+                    command.Parameters.AddWithValue("@fecha2", dFechaOrigenLocal)
+                    command.Parameters.AddWithValue("@comprobante", cComprobante)
+                    command.Parameters.AddWithValue("@referencia", cReferencia)
+                    command.Parameters.AddWithValue("@detalle", cDetalle)
+                    command.Parameters.AddWithValue("@total", CDbl(mTotal))
+
                     command.ExecuteNonQuery()
                     bExito = True
                 Catch ex As Exception
@@ -551,18 +551,18 @@ Partial Public Class valrolio
         If mdAbrirConexion() = True Then
             If mdListaCtaCteBorrarv2(cIdentificador, nUserId, nEmpresa) Then
                 cConsulta = "INSERT listactacte (identificador, userid, fecha, fecha2, comprobante, referencia, detalle, total, empresa) values (@identificador,@userid,@fecha, @fecha2, @comprobante, @referencia,@detalle,@total,@empresa)"
-                Dim command As MySqlCommand = New MySqlCommand(cConsulta, mdConexion)
-                command.Parameters.AddWithValue("@identificador", cIdentificador)
-                command.Parameters.AddWithValue("@userid", CInt(nUserId))
-                command.Parameters.AddWithValue("@fecha", dFechaLocal)
-                command.Parameters.AddWithValue("@fecha2", dFechaOrigenLocal)
-                command.Parameters.AddWithValue("@comprobante", cComprobante)
-                command.Parameters.AddWithValue("@referencia", cReferencia)
-                command.Parameters.AddWithValue("@detalle", cDetalle)
-                command.Parameters.AddWithValue("@total", CDbl(mTotal))
-                command.Parameters.AddWithValue("@empresa", CInt(nEmpresa))
-
                 Try
+                    Dim command As MySqlCommand = New MySqlCommand(cConsulta, mdConexion)
+                    command.Parameters.AddWithValue("@identificador", cIdentificador)
+                    command.Parameters.AddWithValue("@userid", CInt(nUserId))
+                    command.Parameters.AddWithValue("@fecha", dFechaLocal)
+                    command.Parameters.AddWithValue("@fecha2", dFechaOrigenLocal)
+                    command.Parameters.AddWithValue("@comprobante", cComprobante)
+                    command.Parameters.AddWithValue("@referencia", cReferencia)
+                    command.Parameters.AddWithValue("@detalle", cDetalle)
+                    command.Parameters.AddWithValue("@total", CDbl(mTotal))
+                    command.Parameters.AddWithValue("@empresa", CInt(nEmpresa))
+
                     command.ExecuteNonQuery()
                     bExito = True
                 Catch ex As Exception

@@ -40,10 +40,10 @@ Partial Public Class valrolio
     ''' mdListaCtaCteActualizar can insert them again. A failure gives error 102.
     ''' </summary>
     Friend Function mdListaCtaCteBorrar(ByVal cIdentificador As String, ByVal nUserId As String) As Boolean
-        Dim command As New MySqlCommand("DELETE FROM listactacte WHERE identificador = @identificador AND userid = @userid", mdConexion)
-        command.Parameters.AddWithValue("@identificador", cIdentificador)
-        command.Parameters.AddWithValue("@userid", CInt(nUserId))
         Try
+            Dim command As New MySqlCommand("DELETE FROM listactacte WHERE identificador = @identificador AND userid = @userid", mdConexion)
+            command.Parameters.AddWithValue("@identificador", cIdentificador)
+            command.Parameters.AddWithValue("@userid", CInt(nUserId))
             command.ExecuteNonQuery()
             Return True
         Catch ex As Exception
@@ -54,11 +54,11 @@ Partial Public Class valrolio
     End Function
 
     Friend Function mdListaCtaCteBorrarv2(ByVal cIdentificador As String, ByVal nUserId As String, ByVal nEmpresa As String) As Boolean
-        Dim command As New MySqlCommand("DELETE FROM listactacte WHERE identificador = @identificador AND userid = @userid AND empresa = @empresa", mdConexion)
-        command.Parameters.AddWithValue("@identificador", cIdentificador)
-        command.Parameters.AddWithValue("@userid", CInt(nUserId))
-        command.Parameters.AddWithValue("@empresa", CInt(nEmpresa))
         Try
+            Dim command As New MySqlCommand("DELETE FROM listactacte WHERE identificador = @identificador AND userid = @userid AND empresa = @empresa", mdConexion)
+            command.Parameters.AddWithValue("@identificador", cIdentificador)
+            command.Parameters.AddWithValue("@userid", CInt(nUserId))
+            command.Parameters.AddWithValue("@empresa", CInt(nEmpresa))
             command.ExecuteNonQuery()
             Return True
         Catch ex As Exception

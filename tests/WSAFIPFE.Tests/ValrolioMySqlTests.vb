@@ -165,6 +165,8 @@ Public Class ValrolioMySqlTests
 
         Assert.False(v.mdListaCtaCteInsertar("x", "siete", "", "", "FC A 1", "r", "venta", "1"))
         Assert.Equal("102", v.UltimoNumeroError)
+        Assert.False(v.mdListaCtaCteActualizar("x", "siete", "", "", "FC A 1", "r", "venta", "1"))
+        Assert.Equal("102", v.UltimoNumeroError)
     End Sub
 
     <Fact>
