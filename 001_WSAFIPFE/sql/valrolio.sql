@@ -1,5 +1,5 @@
 -- Tables of the valrolio MySQL store, with the columns that the md* jobs of valrolio
--- (valrolio.6.vb, valrolioConexion.vb) read and write. Load into an empty database.
+-- (valrolio.mdListaCtaCte.vb, valrolioConexion.vb) read and write. Load into an empty database.
 
 CREATE TABLE sms (
   id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,

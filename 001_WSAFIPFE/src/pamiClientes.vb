@@ -12,13 +12,15 @@ End Enum
 
 ''' <summary>
 ''' Clients of the SENASA (ssenasa, vsenasa) and PAMI drug (panmat) services that the pami jobs
-''' call. Each one is built like aanmatTest in pami.18: a channel over the username-over-transport
-''' binding, TUsuario and TPassword in the WS-Security header, usr and pass in the body.
+''' call. Each one is built like aanmatTest in pami.aanmatClientes.vb: a channel over the
+''' username-over-transport binding, TUsuario and TPassword in the WS-Security header, usr and pass
+''' in the body.
 ''' </summary>
 Partial Public Class pami
 
-    ' pami.17/pami.18 name the PAMI hosts; the SENASA services of the same provider live beside
-    ' them under the name their contract namespace gives (business.WebServiceSenasa).
+    ' pami.pqClientes.vb and pami.aanmatClientes.vb name the PAMI hosts; the SENASA services of the
+    ' same provider live beside them under the name their contract namespace gives
+    ' (business.WebServiceSenasa).
     Friend Shared ReadOnly Property ssDireccionServicioTest As String
         Get
             Return My.Settings.WSAFIPFE_ssenasatest_WebServiceSenasa

@@ -1,5 +1,5 @@
 // Stand-in for SENASA's agrochemical traceability REST API (AGROTRAZA) that pami.senasaEjecutar
-// calls in test mode (001_WSAFIPFE/src/pami.4.vb: the test address test.senasa.gov.ar/agrotraza/src/api
+// calls in test mode (001_WSAFIPFE/src/pami.senasaEjecutar.vb: the test address test.senasa.gov.ar/agrotraza/src/api
 // plus URLMETODO, the PARAMETROS in the query, the DATOS of a POST form-encoded, JSON back). Every
 // call carries the query parameters authUser and authPass of a user of the "agrotraza" part of
 // stubs/data/trazabilidad.json (else 401) and userTaxId, the CUIT that user acts for (else 403).

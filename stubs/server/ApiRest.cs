@@ -1,5 +1,5 @@
 // Stand-in for the outside REST services that valrolio.apiEjecutar calls (001_WSAFIPFE/src/
-// valrolio.4.vb), answering the calls those cases make:
+// valrolio.apiEjecutar.vb), answering the calls those cases make:
 // - an online store's REST API (case WOOCOMMERCE; the caller sets its address): products under
 //   /wp-json/wc/v3/products, listed, read, created, updated and deleted. Every call must carry
 //   Basic authentication with a consumer key and secret listed in stubs/data/apirest.json; the

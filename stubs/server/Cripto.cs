@@ -1,5 +1,5 @@
 // Stand-in for the crypto exchange's REST API at api.binance.com (mapped to 127.0.0.1 by
-// stubs/start), answering the GET calls valrolio.crptMetodo makes (001_WSAFIPFE/src/valrolio.5.vb):
+// stubs/start), answering the GET calls valrolio.crptMetodo makes (001_WSAFIPFE/src/valrolio.crptMetodoEpson.vb):
 // - /api/v3/ticker/price?symbol=XY: the last price of a symbol (public);
 // - /api/v3/exchangeInfo: the symbols traded, with their base and quote assets (public);
 // - /api/v3/account?timestamp=..&signature=..: the balances of the account whose API key comes in

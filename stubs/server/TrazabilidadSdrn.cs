@@ -1,6 +1,6 @@
 // Stand-in for PAMI's chemical precursor traceability service (trazamed.WebServiceSDRN, namespace
 // http://business.WebServiceSDRN.inssjp.com/, SOAP 1.1 wrapped, children unqualified) that pami's
-// pq* jobs reach through the WCF client of 001_WSAFIPFE/src/sPamiTest (pami.17's pamiTest):
+// pq* jobs reach through the WCF client of 001_WSAFIPFE/src/sPamiTest (pamiTest in pami.pqClientes.vb):
 // saveTransacciones, sendCancelaTransac, getOperadores, getCatalogoElectronicoByGLN and
 // getCatalogoElectronicoByGTIN. The header's WS-Security user and the body's agent are checked as in
 // Trazabilidad.cs (getOperadores carries no agent). Saved movements are kept in memory, each with a
