@@ -1,6 +1,6 @@
 // Stand-in for the tax authority's invoice check service wscdc (ServiceSoap binding, namespace
 // http://servicios1.afip.gob.ar/wscdc/, document/literal wrapped): the operations that the client
-// 001_WSAFIPFE/src/ccAFIP/Reference.2.vb (ccTest.Service) calls. Each call but the dummy must carry
+// 001_WSAFIPFE/src/ccAFIP/Reference.TestService.vb (ccTest.Service) calls. Each call but the dummy must carry
 // in Auth a token and sign issued by the stand-in login service for "wscdc" and the CUIT of that
 // certificate. ComprobanteConstatar checks a voucher against those the stand-in invoice services
 // (wsfev1, wsmtxca) issued in this process; the authorization modes come from

@@ -8,7 +8,7 @@ Imports System.Web.Services
 Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
 ' Types of the wsfecred test client in Reference.vb (namespace http://ar.gob.afip.wsfecred/FECredService/)
-' that Types.2.vb does not hold, written as those of afipFEC/Types.vb, and the completion
+' that Types.ReturnTypes.vb does not hold, written as those of afipFEC/Types.vb, and the completion
 ' delegates and event arguments of the client's asynchronous calls.
 
 Namespace afipTestFEC

@@ -8,7 +8,7 @@ Imports System.Web.Services
 Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
 ' Completion delegates of the asynchronous calls of the wscdc clients: ccAFIP.Service in
-' Reference.vb and ccTest.Service in Reference.2.vb.
+' Reference.vb and ccTest.Service in Reference.TestService.vb.
 
 Namespace ccAFIP
     

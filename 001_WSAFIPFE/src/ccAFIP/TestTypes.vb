@@ -1,6 +1,6 @@
-' Types of the wscdc test client (namespace ccTest, in Reference.2.vb) that its file does not hold. The
-' service and its XML are the same as those of ccAFIP, whose generated types these repeat for
-' this client's own namespace.
+' Types of the wscdc test client (namespace ccTest, in Reference.TestService.vb) that its file does
+' not hold. The service and its XML are the same as those of ccAFIP, whose generated types these
+' repeat for this client's own namespace.
 Option Strict Off
 Option Explicit On
 

@@ -9,7 +9,7 @@ Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
 
 ' Completion delegates that CTService_v11's ...Completed events name and no other file of g1AFIP declares
-' (Reference.5.vb holds these for g1AFIPTest only). Written from the events of the service class.
+' (Reference.Delegates.vb holds these for g1AFIPTest only). Written from the events of the service class.
 
 Namespace g1AFIP
     

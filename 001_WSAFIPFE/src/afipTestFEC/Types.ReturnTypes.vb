@@ -1,6 +1,6 @@
 ' Types of the wsfecred test client in Reference.vb that Reference.vb does not hold. The service and
-' its XML are the same as those of afipFEC, whose generated types (Reference.2.vb, Reference.3.vb)
-' these repeat for this client's own namespace.
+' its XML are the same as those of afipFEC, whose generated types (Reference.ReturnTypes.vb,
+' Reference.ComprobanteType.vb) these repeat for this client's own namespace.
 Option Strict Off
 Option Explicit On
 
