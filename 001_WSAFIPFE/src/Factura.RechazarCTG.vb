@@ -125,7 +125,7 @@ Partial Public Class Factura
                         ' number within Long range throws and is reported as error 7.
                         g1lRespuestaCTG = CLng(g2respAFIP.datosResponse.ctg.ToString)
                         g1lRespuestaCTGCodigoOperacion = CLng(g2respAFIP.datosResponse.codigoOperacion.ToString)
-                        g1strRespuestaCTGFecha = CStr(g2respAFIP.datosResponse.fechaHora)
+                        g1strRespuestaCTGFecha = g2respAFIP.datosResponse.fechaHora
                     End If
 
                     ' If arrayErrores is Nothing, the error count stays at 0.
@@ -227,7 +227,7 @@ Partial Public Class Factura
                         g1lRespuestaCTGCartaPorte = CLng(g2respAFIP.datosResponse.cartaPorte.ToString)
                         g1lRespuestaCTG = CLng(g2respAFIP.datosResponse.ctg.ToString)
                         g1lRespuestaCTGCodigoOperacion = CLng(g2respAFIP.datosResponse.codigoOperacion.ToString)
-                        g1strRespuestaCTGFecha = CStr(g2respAFIP.datosResponse.fechaHora)
+                        g1strRespuestaCTGFecha = g2respAFIP.datosResponse.fechaHora
                     End If
 
                     If g2respAFIP.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g2respAFIP.arrayErrores.Length
@@ -363,7 +363,7 @@ Partial Public Class Factura
                         ' A value that does not convert to Long throws and is reported as error 7.
                         g1lRespuestaCTG = CLng(g4respAFIP.datosResponse.ctg.ToString)
                         g1lRespuestaCTGCodigoOperacion = CLng(g4respAFIP.datosResponse.codigoOperacion.ToString)
-                        g1strRespuestaCTGFecha = CStr(g4respAFIP.datosResponse.fechaHora)
+                        g1strRespuestaCTGFecha = g4respAFIP.datosResponse.fechaHora
                     End If
 
                     ' If arrayErrores is Nothing, the error count stays at 0.
@@ -467,7 +467,7 @@ Partial Public Class Factura
                         g1lRespuestaCTGCartaPorte = CLng(g4respAFIP.datosResponse.cartaPorte.ToString)
                         g1lRespuestaCTG = CLng(g4respAFIP.datosResponse.ctg.ToString)
                         g1lRespuestaCTGCodigoOperacion = CLng(g4respAFIP.datosResponse.codigoOperacion.ToString)
-                        g1strRespuestaCTGFecha = CStr(g4respAFIP.datosResponse.fechaHora)
+                        g1strRespuestaCTGFecha = g4respAFIP.datosResponse.fechaHora
                     End If
 
                     If g4respAFIP.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g4respAFIP.arrayErrores.Length
