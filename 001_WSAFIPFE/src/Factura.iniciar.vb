@@ -382,7 +382,7 @@ Partial Public Class Factura
     Public Function iniciar2(ByVal iModoFiscal As Integer, ByVal cuitTexto As String, ByVal textoRutaArchivoCertificado As String, ByVal textoRutaArchivoLicencia As String) As Boolean
 
         Dim modoFiscalTemporal As modoFiscal
-        If iModoFiscal = 0 Then
+        If iModoFiscal = modoFiscal.Test Then
             modoFiscalTemporal = modoFiscal.Test
         Else
             modoFiscalTemporal = modoFiscal.Fiscal
