@@ -451,8 +451,7 @@ Partial Public Class Factura
     ''' </summary>
     Public Function bRegistrar(ByVal nPuntoVenta As Integer, ByVal nTipoComprobante As Integer, ByVal cIdentificador As String) As Boolean
         Dim bExito As Boolean = True
-        Dim nNumero As Integer = BFEGetLastCMP(nPuntoVenta, nTipoComprobante) + 1
-        Return bRegistrarConNumero(nPuntoVenta, nTipoComprobante, cIdentificador, nNumero)
+        Return bRegistrarConNumero(nPuntoVenta, nTipoComprobante, cIdentificador, BFEGetLastCMP(nPuntoVenta, nTipoComprobante) + 1)
     End Function
 
     ''' <summary>
@@ -460,8 +459,7 @@ Partial Public Class Factura
     ''' </summary>
     Public Function xRegistrar(ByVal nPuntoVenta As Integer, ByVal nTipoComprobante As Integer, ByVal cIdentificador As String) As Boolean
         Dim bExito As Boolean = True
-        Dim nNumero As Integer = xFEGetLastCMP(nPuntoVenta, nTipoComprobante) + 1
-        Return xRegistrarConNumero(nPuntoVenta, nTipoComprobante, cIdentificador, nNumero)
+        Return xRegistrarConNumero(nPuntoVenta, nTipoComprobante, cIdentificador, xFEGetLastCMP(nPuntoVenta, nTipoComprobante) + 1)
     End Function
 
     ''' <summary>
@@ -469,8 +467,7 @@ Partial Public Class Factura
     ''' </summary>
     Public Function sRegistrar(ByVal nPuntoVenta As Integer, ByVal nTipoComprobante As Integer, ByVal cIdentificador As String) As Boolean
         Dim bExito As Boolean = True
-        Dim nNumero As Integer = SEGGetLastCMP(nPuntoVenta, nTipoComprobante) + 1
-        Return sRegistrarConNumero(nPuntoVenta, nTipoComprobante, cIdentificador, nNumero)
+        Return sRegistrarConNumero(nPuntoVenta, nTipoComprobante, cIdentificador, SEGGetLastCMP(nPuntoVenta, nTipoComprobante) + 1)
     End Function
 
 End Class

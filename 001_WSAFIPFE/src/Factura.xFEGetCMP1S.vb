@@ -595,8 +595,7 @@ Partial Public Class Factura
 
         ' The number is converted before the call, so a non-numeric number throws here, outside
         ' either lookup.
-        Dim xcbte_nroT As Long = CLng(cNumeroComprobante)
-        Return xFEGetCMP(nPuntoVenta, nTipoComprobante, xcbte_nroT)
+        Return xFEGetCMP(nPuntoVenta, nTipoComprobante, CLng(cNumeroComprobante))
         '-----------------------------------------------------------------------'
     End Function
 
