@@ -381,13 +381,11 @@ Partial Public Class Factura
         Dim objOpGetTest As bAFIPTest.ClsBFEGetCMP
         Dim objResponseTest As bAFIPTest.BFEGetCMPResponse
         Dim objserviceTest As bAFIPTest.Service
-        Dim resultGetDataTest As Integer
         'Modo Prod
         Dim objRequestProd As bAFIP.ClsBFEAuthRequest
         Dim objOpGetProd As bAFIP.ClsBFEGetCMP
         Dim objResponseProd As bAFIP.BFEGetCMPResponse
         Dim objserviceProd As bAFIP.Service
-        Dim resultGetDataProd As Integer
         iberrcode = 0 'Deja vacia la propiedad de error de AFIP - genera el tag si hay error.
         strberrmsg = "" 'Deja vacia la propiedad de error de AFIP - genera el tag si hay error.
 
@@ -503,8 +501,7 @@ Partial Public Class Factura
                                 ' Items(0) to Items(2).
                                 bItemCantidad = objResponseTest.BFEResultGet.Items.Length
 
-                                resultGetDataTest = bItemCantidad
-                                ReDim abProductoItem(resultGetDataTest - 1)
+                                ReDim abProductoItem(bItemCantidad - 1)
                                 For j = 0 To bItemCantidad - 1
                                     ' IndiceItem must be set before the bITEM* properties so each
                                     ' value goes to the current item.
@@ -651,8 +648,7 @@ Partial Public Class Factura
                                 ' The same count rule as in test mode: the item array length.
                                 bItemCantidad = objResponseProd.BFEResultGet.Items.Length
 
-                                resultGetDataProd = bItemCantidad
-                                ReDim abProductoItem(resultGetDataProd - 1)
+                                ReDim abProductoItem(bItemCantidad - 1)
                                 For j = 0 To bItemCantidad - 1
                                     IndiceItem = j
                                     bITEMimp_bonif = objResponseProd.BFEResultGet.Items(j).Imp_bonif

@@ -55,7 +55,6 @@ Partial Public Class Factura
             Dim oCAX() As xAFIP1.Cmp_asoc
             Dim oRFEX As xAFIP1.FEXResponseAuthorize
             Dim oFE As xAFIP1.Service
-            Dim k As Integer
             ' A ticket rejected here sets only the message and returns False, with no error
             ' number.
             If ticketvalido Or xTicketValido Then
@@ -162,8 +161,7 @@ Partial Public Class Factura
                         If F1DetalleActividadItemCantidad = 0 Then
                             oAX = Nothing
                         Else
-                            k = F1DetalleActividadItemCantidad
-                            ReDim oAX(k - 1)
+                            ReDim oAX(F1DetalleActividadItemCantidad - 1)
                             For i = 0 To F1DetalleActividadItemCantidad - 1
                                 oAC = New xAFIP1.Actividad
                                 IndiceItem = i
