@@ -25,9 +25,9 @@ Partial Public Class Factura
         Dim bsalir As Boolean = True 'ok si inicia
         IndiceItem = 0 '
         'setear linkeo al servidor
-        Dim yi, ytmCantidad, ytmCantidadPedida As Integer
+        Dim ixIndiceFor, ytmCantidadPedida As Integer
         ytmCantidadPedida = 0
-        yi = 0
+        ixIndiceFor = 0
         ' Cleared before anything else, so after any failure readers see zero currencies, even
         ' though axMoneda still holds the previous download.
         ixMonedaItemCantidad = 0
@@ -35,13 +35,13 @@ Partial Public Class Factura
         ' caller only gets False.
         If xTicketValido = True Then
             If Modo = modoFiscal.Test Then
-                Dim yFR1R As New xAFIP1.ClsFEXAuthRequest
+                Dim FEXAuthRequest As New xAFIP1.ClsFEXAuthRequest
                 ' Any exception while filling the auth request is recorded as 55 and the web call
                 ' is skipped.
                 Try
-                    yFR1R.Cuit = cuit
-                    yFR1R.Token = xtoken ' ""
-                    yFR1R.Sign = xsign ' ""
+                    FEXAuthRequest.Cuit = cuit
+                    FEXAuthRequest.Token = xtoken ' ""
+                    FEXAuthRequest.Sign = xsign ' ""
                 Catch exi As Exception
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = exi.Message
@@ -49,35 +49,35 @@ Partial Public Class Factura
                 End Try
                 If bsalir = True Then
 
-                    Dim yFR1 As xAFIP1.FEXResponse_Mon
+                    Dim FEXResul2 As xAFIP1.FEXResponse_Mon
                     Try
                         ' In test mode the proxy keeps its built-in Url and Timeout; only the
                         ' production branch sets them.
-                        Dim yws As New xAFIP1.Service
+                        Dim Wsfexh As New xAFIP1.Service
                         'cliente
                         If ProxyUserName = "" Then
                             '  si usuario proxy vacio no se usa el proxy
                         Else
                             'con proxy
-                            yws.Proxy = proxydatos()
+                            Wsfexh.Proxy = proxydatos()
                         End If
                         ' If ErrCode is 0 but FEXResultGet is Nothing, .Length raises
                         ' NullReferenceException, which is recorded as 516. The same happens for a
                         ' Nothing entry in the list, because entries here are read without a
                         ' check.
-                        yFR1 = yws.FEXGetPARAM_MON(yFR1R)
-                        ixerrcode = yFR1.FEXErr.ErrCode
-                        strxerrmsg = yFR1.FEXErr.ErrMsg
+                        FEXResul2 = Wsfexh.FEXGetPARAM_MON(FEXAuthRequest)
+                        ixerrcode = FEXResul2.FEXErr.ErrCode
+                        strxerrmsg = FEXResul2.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
-                            ixMonedaItemCantidad = yFR1.FEXResultGet.Length
+                            ixMonedaItemCantidad = FEXResul2.FEXResultGet.Length
                             ytmCantidadPedida = xMonedaItemCantidad
                             ReDim axMoneda(ytmCantidadPedida - 1)
-                            For yi = 0 To ixMonedaItemCantidad - 1
-                                axMoneda(yi).id = yFR1.FEXResultGet(yi).Mon_Id
-                                axMoneda(yi).ds = yFR1.FEXResultGet(yi).Mon_Ds
-                                axMoneda(yi).Vig_Desde = yFR1.FEXResultGet(yi).Mon_vig_desde
-                                axMoneda(yi).Vig_hasta = yFR1.FEXResultGet(yi).Mon_vig_hasta
-                            Next yi
+                            For ixIndiceFor = 0 To ixMonedaItemCantidad - 1
+                                axMoneda(ixIndiceFor).id = FEXResul2.FEXResultGet(ixIndiceFor).Mon_Id
+                                axMoneda(ixIndiceFor).ds = FEXResul2.FEXResultGet(ixIndiceFor).Mon_Ds
+                                axMoneda(ixIndiceFor).Vig_Desde = FEXResul2.FEXResultGet(ixIndiceFor).Mon_vig_desde
+                                axMoneda(ixIndiceFor).Vig_hasta = FEXResul2.FEXResultGet(ixIndiceFor).Mon_vig_hasta
+                            Next ixIndiceFor
 
                         Else
                             ' A service error leaves iUltimoNumeroError and strUltimoMensajeError
@@ -92,11 +92,11 @@ Partial Public Class Factura
                 End If
             Else '//modo produccion
                 '//cargar parametros de la conexion /objeto principal de esta rutina
-                Dim yFR1R As New WSAFIPFE.xAFIP1.ClsFEXAuthRequest
+                Dim FEXAuthRequest As New WSAFIPFE.xAFIP1.ClsFEXAuthRequest
                 Try
-                    yFR1R.Cuit = cuit
-                    yFR1R.Token = xtoken ' ""
-                    yFR1R.Sign = xsign ' ""
+                    FEXAuthRequest.Cuit = cuit
+                    FEXAuthRequest.Token = xtoken ' ""
+                    FEXAuthRequest.Sign = xsign ' ""
                 Catch exi As Exception
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = exi.Message
@@ -104,39 +104,39 @@ Partial Public Class Factura
                 End Try
                 If bsalir = True Then
 
-                    Dim yFR1 As WSAFIPFE.xAFIP1.FEXResponse_Mon
+                    Dim FEXResul2 As WSAFIPFE.xAFIP1.FEXResponse_Mon
                     Try
-                        Dim yws As New WSAFIPFE.xAFIP1.Service
+                        Dim Wsfexm As New WSAFIPFE.xAFIP1.Service
                         'cliente
                         If ProxyUserName = "" Then
                             '  si usuario proxy vacio no se usa el proxy
                         Else
                             'con proxy
-                            yws.Proxy = proxydatos()
+                            Wsfexm.Proxy = proxydatos()
                         End If
                         ' Version 1 production calls go to xDireccionServicioURL1, while the
                         ' version 0 production loaders use xDireccionServicioURL.
-                        yws.Url = xDireccionServicioURL1
+                        Wsfexm.Url = xDireccionServicioURL1
                         ' A value of 0 keeps the client's default; any other value is passed on as
                         ' the SOAP client timeout, in milliseconds.
                         If TimeOut = 0 Then
                         Else
                             'tiempotimeout
-                            yws.Timeout = TimeOut
+                            Wsfexm.Timeout = TimeOut
                         End If
-                        yFR1 = yws.FEXGetPARAM_MON(yFR1R)
-                        ixerrcode = yFR1.FEXErr.ErrCode
-                        strxerrmsg = yFR1.FEXErr.ErrMsg
+                        FEXResul2 = Wsfexm.FEXGetPARAM_MON(FEXAuthRequest)
+                        ixerrcode = FEXResul2.FEXErr.ErrCode
+                        strxerrmsg = FEXResul2.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
-                            ixMonedaItemCantidad = yFR1.FEXResultGet.Length
+                            ixMonedaItemCantidad = FEXResul2.FEXResultGet.Length
                             ytmCantidadPedida = xMonedaItemCantidad
                             ReDim axMoneda(ytmCantidadPedida - 1)
-                            For yi = 0 To ixMonedaItemCantidad - 1
-                                axMoneda(yi).id = yFR1.FEXResultGet(yi).Mon_Id
-                                axMoneda(yi).ds = yFR1.FEXResultGet(yi).Mon_Ds
-                                axMoneda(yi).Vig_Desde = yFR1.FEXResultGet(yi).Mon_vig_desde
-                                axMoneda(yi).Vig_hasta = yFR1.FEXResultGet(yi).Mon_vig_hasta
-                            Next yi
+                            For ixIndiceFor = 0 To ixMonedaItemCantidad - 1
+                                axMoneda(ixIndiceFor).id = FEXResul2.FEXResultGet(ixIndiceFor).Mon_Id
+                                axMoneda(ixIndiceFor).ds = FEXResul2.FEXResultGet(ixIndiceFor).Mon_Ds
+                                axMoneda(ixIndiceFor).Vig_Desde = FEXResul2.FEXResultGet(ixIndiceFor).Mon_vig_desde
+                                axMoneda(ixIndiceFor).Vig_hasta = FEXResul2.FEXResultGet(ixIndiceFor).Mon_vig_hasta
+                            Next ixIndiceFor
 
                         Else
                             bsalir = False
@@ -167,19 +167,19 @@ Partial Public Class Factura
         Dim bsalir As Boolean = True 'ok si inicia
         IndiceItem = 0 '
         'setear linkeo al servidor
-        Dim yi, ytmCantidad, ytmCantidadPedida As Integer
+        Dim ixIndiceFor, ytmCantidadPedida As Integer
         ytmCantidadPedida = 0
-        yi = 0
+        ixIndiceFor = 0
         'obtener TIPOCBTE
         ixTipo_CbteItemCantidad = 0
         If xTicketValido = True Then
             If Modo = modoFiscal.Test Then
-                Dim yFR2R As New WSAFIPFE.xAFIPTest.ClsFEXAuthRequest
-                Dim yFR1 As WSAFIPFE.xAFIPTest.FEXResponse_Tipo_Cbte
+                Dim FEXAuthRequest As New WSAFIPFE.xAFIPTest.ClsFEXAuthRequest
+                Dim FEXResul2 As WSAFIPFE.xAFIPTest.FEXResponse_Tipo_Cbte
                 Try
-                    yFR2R.Cuit = cuit
-                    yFR2R.Token = xtoken ' ""
-                    yFR2R.Sign = xsign ' ""
+                    FEXAuthRequest.Cuit = cuit
+                    FEXAuthRequest.Token = xtoken ' ""
+                    FEXAuthRequest.Sign = xsign ' ""
                 Catch exi As Exception
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = exi.Message
@@ -187,27 +187,27 @@ Partial Public Class Factura
                 End Try
                 If bsalir = True Then
                     Try
-                        Dim yws1 As New WSAFIPFE.xAFIPTest.Service
+                        Dim Wsfexh As New WSAFIPFE.xAFIPTest.Service
                         'cliente
                         If ProxyUserName = "" Then
                             '  si usuario proxy vacio no se usa el proxy
                         Else
                             'con proxy
-                            yws1.Proxy = proxydatos()
+                            Wsfexh.Proxy = proxydatos()
                         End If
-                        yFR1 = yws1.FEXGetPARAM_Tipo_Cbte(yFR2R)
-                        ixerrcode = yFR1.FEXErr.ErrCode
-                        strxerrmsg = yFR1.FEXErr.ErrMsg
+                        FEXResul2 = Wsfexh.FEXGetPARAM_Tipo_Cbte(FEXAuthRequest)
+                        ixerrcode = FEXResul2.FEXErr.ErrCode
+                        strxerrmsg = FEXResul2.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
-                            ixTipo_CbteItemCantidad = yFR1.FEXResultGet.Length
+                            ixTipo_CbteItemCantidad = FEXResul2.FEXResultGet.Length
                             ytmCantidadPedida = xTipo_CbteItemCantidad
                             ReDim axTipo_cbte(ytmCantidadPedida - 1)
-                            For yi = 0 To ixTipo_CbteItemCantidad - 1
-                                axTipo_cbte(yi).id = yFR1.FEXResultGet(yi).Cbte_Id
-                                axTipo_cbte(yi).ds = yFR1.FEXResultGet(yi).Cbte_Ds
-                                axTipo_cbte(yi).Vig_Desde = yFR1.FEXResultGet(yi).Cbte_vig_desde
-                                axTipo_cbte(yi).Vig_hasta = yFR1.FEXResultGet(yi).Cbte_vig_hasta
-                            Next yi
+                            For ixIndiceFor = 0 To ixTipo_CbteItemCantidad - 1
+                                axTipo_cbte(ixIndiceFor).id = FEXResul2.FEXResultGet(ixIndiceFor).Cbte_Id
+                                axTipo_cbte(ixIndiceFor).ds = FEXResul2.FEXResultGet(ixIndiceFor).Cbte_Ds
+                                axTipo_cbte(ixIndiceFor).Vig_Desde = FEXResul2.FEXResultGet(ixIndiceFor).Cbte_vig_desde
+                                axTipo_cbte(ixIndiceFor).Vig_hasta = FEXResul2.FEXResultGet(ixIndiceFor).Cbte_vig_hasta
+                            Next ixIndiceFor
 
                         Else
                             bsalir = False
@@ -219,12 +219,12 @@ Partial Public Class Factura
                     End Try
                 End If
             Else '//modo produccion
-                Dim yFR2R As New WSAFIPFE.xAFIP.ClsFEXAuthRequest
-                Dim yFR1 As WSAFIPFE.xAFIP.FEXResponse_Tipo_Cbte
+                Dim FEXAuthRequest As New WSAFIPFE.xAFIP.ClsFEXAuthRequest
+                Dim FEXResul2 As WSAFIPFE.xAFIP.FEXResponse_Tipo_Cbte
                 Try
-                    yFR2R.Cuit = cuit
-                    yFR2R.Token = xtoken ' ""
-                    yFR2R.Sign = xsign ' ""
+                    FEXAuthRequest.Cuit = cuit
+                    FEXAuthRequest.Token = xtoken ' ""
+                    FEXAuthRequest.Sign = xsign ' ""
                 Catch exi As Exception
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = exi.Message
@@ -232,35 +232,35 @@ Partial Public Class Factura
                 End Try
                 If bsalir = True Then
                     Try
-                        Dim yws1 As New WSAFIPFE.xAFIP.Service
+                        Dim Wsfexm As New WSAFIPFE.xAFIP.Service
                         'cliente
                         If ProxyUserName = "" Then
                             '  si usuario proxy vacio no se usa el proxy
                         Else
                             'con proxy
-                            yws1.Proxy = proxydatos()
+                            Wsfexm.Proxy = proxydatos()
                         End If
                         ' This version 0 path uses xDireccionServicioURL, not the URL1 address
                         ' used by the version 1 loaders.
-                        yws1.Url = xDireccionServicioURL
+                        Wsfexm.Url = xDireccionServicioURL
                         If TimeOut = 0 Then
                         Else
                             'tiempotimeout
-                            yws1.Timeout = TimeOut
+                            Wsfexm.Timeout = TimeOut
                         End If
-                        yFR1 = yws1.FEXGetPARAM_Tipo_Cbte(yFR2R)
-                        ixerrcode = yFR1.FEXErr.ErrCode
-                        strxerrmsg = yFR1.FEXErr.ErrMsg
+                        FEXResul2 = Wsfexm.FEXGetPARAM_Tipo_Cbte(FEXAuthRequest)
+                        ixerrcode = FEXResul2.FEXErr.ErrCode
+                        strxerrmsg = FEXResul2.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
-                            ixTipo_CbteItemCantidad = yFR1.FEXResultGet.Length
+                            ixTipo_CbteItemCantidad = FEXResul2.FEXResultGet.Length
                             ytmCantidadPedida = xTipo_CbteItemCantidad
                             ReDim axTipo_cbte(ytmCantidadPedida - 1)
-                            For yi = 0 To ixTipo_CbteItemCantidad - 1
-                                axTipo_cbte(yi).id = yFR1.FEXResultGet(yi).Cbte_Id
-                                axTipo_cbte(yi).ds = yFR1.FEXResultGet(yi).Cbte_Ds
-                                axTipo_cbte(yi).Vig_Desde = yFR1.FEXResultGet(yi).Cbte_vig_desde
-                                axTipo_cbte(yi).Vig_hasta = yFR1.FEXResultGet(yi).Cbte_vig_hasta
-                            Next yi
+                            For ixIndiceFor = 0 To ixTipo_CbteItemCantidad - 1
+                                axTipo_cbte(ixIndiceFor).id = FEXResul2.FEXResultGet(ixIndiceFor).Cbte_Id
+                                axTipo_cbte(ixIndiceFor).ds = FEXResul2.FEXResultGet(ixIndiceFor).Cbte_Ds
+                                axTipo_cbte(ixIndiceFor).Vig_Desde = FEXResul2.FEXResultGet(ixIndiceFor).Cbte_vig_desde
+                                axTipo_cbte(ixIndiceFor).Vig_hasta = FEXResul2.FEXResultGet(ixIndiceFor).Cbte_vig_hasta
+                            Next ixIndiceFor
 
                         Else
                             bsalir = False
@@ -284,46 +284,46 @@ Partial Public Class Factura
     Friend Function xFEGetPARAM_tipo_cbte1() As Boolean
         Dim bsalir As Boolean = True 'ok si inicia
         IndiceItem = 0
-        Dim yi, ytmCantidad, ytmCantidadPedida As Integer
+        Dim ixIndiceFor, ytmCantidadPedida As Integer
         ytmCantidadPedida = 0
-        yi = 0
+        ixIndiceFor = 0
         'obtener TIPOCBTE
         ixTipo_CbteItemCantidad = 0
         If xTicketValido = True Then
             If Modo = modoFiscal.Test Then
-                Dim yFR2R As New xAFIP1.ClsFEXAuthRequest
+                Dim FEXAuthRequest As New xAFIP1.ClsFEXAuthRequest
                 Try
-                    yFR2R.Cuit = cuit
-                    yFR2R.Token = xtoken ' ""
-                    yFR2R.Sign = xsign ' ""
+                    FEXAuthRequest.Cuit = cuit
+                    FEXAuthRequest.Token = xtoken ' ""
+                    FEXAuthRequest.Sign = xsign ' ""
                 Catch exi As Exception
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = exi.Message
                     bsalir = False
                 End Try
                 If bsalir = True Then
-                    Dim yFR1 As xAFIP1.FEXResponse_Cbte_Tipo
+                    Dim FEXResul2 As xAFIP1.FEXResponse_Cbte_Tipo
                     Try
-                        Dim yws1 As New xAFIP1.Service
+                        Dim Wsfexh As New xAFIP1.Service
                         If ProxyUserName = "" Then
                             '  si usuario proxy vacio no se usa el proxy
                         Else
                             'con proxy
-                            yws1.Proxy = proxydatos()
+                            Wsfexh.Proxy = proxydatos()
                         End If
-                        yFR1 = yws1.FEXGetPARAM_Cbte_Tipo(yFR2R)
-                        ixerrcode = yFR1.FEXErr.ErrCode
-                        strxerrmsg = yFR1.FEXErr.ErrMsg
+                        FEXResul2 = Wsfexh.FEXGetPARAM_Cbte_Tipo(FEXAuthRequest)
+                        ixerrcode = FEXResul2.FEXErr.ErrCode
+                        strxerrmsg = FEXResul2.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
-                            ixTipo_CbteItemCantidad = yFR1.FEXResultGet.Length
+                            ixTipo_CbteItemCantidad = FEXResul2.FEXResultGet.Length
                             ytmCantidadPedida = xTipo_CbteItemCantidad
                             ReDim axTipo_cbte(ytmCantidadPedida - 1)
-                            For yi = 0 To ixTipo_CbteItemCantidad - 1
-                                axTipo_cbte(yi).id = yFR1.FEXResultGet(yi).Cbte_Id
-                                axTipo_cbte(yi).ds = yFR1.FEXResultGet(yi).Cbte_Ds
-                                axTipo_cbte(yi).Vig_Desde = yFR1.FEXResultGet(yi).Cbte_vig_desde
-                                axTipo_cbte(yi).Vig_hasta = yFR1.FEXResultGet(yi).Cbte_vig_hasta
-                            Next yi
+                            For ixIndiceFor = 0 To ixTipo_CbteItemCantidad - 1
+                                axTipo_cbte(ixIndiceFor).id = FEXResul2.FEXResultGet(ixIndiceFor).Cbte_Id
+                                axTipo_cbte(ixIndiceFor).ds = FEXResul2.FEXResultGet(ixIndiceFor).Cbte_Ds
+                                axTipo_cbte(ixIndiceFor).Vig_Desde = FEXResul2.FEXResultGet(ixIndiceFor).Cbte_vig_desde
+                                axTipo_cbte(ixIndiceFor).Vig_hasta = FEXResul2.FEXResultGet(ixIndiceFor).Cbte_vig_hasta
+                            Next ixIndiceFor
 
                         Else
                             bsalir = False
@@ -336,46 +336,46 @@ Partial Public Class Factura
                 End If
             Else '//modo produccion
                 '//cargar parametros de la conexion /objeto principal de esta rutina
-                Dim yFR2R As New WSAFIPFE.xAFIP1.ClsFEXAuthRequest
+                Dim FEXAuthRequest As New WSAFIPFE.xAFIP1.ClsFEXAuthRequest
                 Try
-                    yFR2R.Cuit = cuit
-                    yFR2R.Token = xtoken ' ""
-                    yFR2R.Sign = xsign ' ""
+                    FEXAuthRequest.Cuit = cuit
+                    FEXAuthRequest.Token = xtoken ' ""
+                    FEXAuthRequest.Sign = xsign ' ""
                 Catch exi As Exception
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = exi.Message
                     bsalir = False
                 End Try
                 If bsalir = True Then
-                    Dim yFR1 As WSAFIPFE.xAFIP1.FEXResponse_Cbte_Tipo
+                    Dim FEXResul2 As WSAFIPFE.xAFIP1.FEXResponse_Cbte_Tipo
                     Try
-                        Dim yws1 As New WSAFIPFE.xAFIP1.Service
+                        Dim Wsfexm As New WSAFIPFE.xAFIP1.Service
                         'cliente
                         If ProxyUserName = "" Then
                             '  si usuario proxy vacio no se usa el proxy
                         Else
                             'con proxy
-                            yws1.Proxy = proxydatos()
+                            Wsfexm.Proxy = proxydatos()
                         End If
-                        yws1.Url = xDireccionServicioURL1
+                        Wsfexm.Url = xDireccionServicioURL1
                         If TimeOut = 0 Then
                         Else
                             'tiempotimeout
-                            yws1.Timeout = TimeOut
+                            Wsfexm.Timeout = TimeOut
                         End If
-                        yFR1 = yws1.FEXGetPARAM_Cbte_Tipo(yFR2R)
-                        ixerrcode = yFR1.FEXErr.ErrCode
-                        strxerrmsg = yFR1.FEXErr.ErrMsg
+                        FEXResul2 = Wsfexm.FEXGetPARAM_Cbte_Tipo(FEXAuthRequest)
+                        ixerrcode = FEXResul2.FEXErr.ErrCode
+                        strxerrmsg = FEXResul2.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
-                            ixTipo_CbteItemCantidad = yFR1.FEXResultGet.Length
+                            ixTipo_CbteItemCantidad = FEXResul2.FEXResultGet.Length
                             ytmCantidadPedida = xTipo_CbteItemCantidad
                             ReDim axTipo_cbte(ytmCantidadPedida - 1)
-                            For yi = 0 To ixTipo_CbteItemCantidad - 1
-                                axTipo_cbte(yi).id = yFR1.FEXResultGet(yi).Cbte_Id
-                                axTipo_cbte(yi).ds = yFR1.FEXResultGet(yi).Cbte_Ds
-                                axTipo_cbte(yi).Vig_Desde = yFR1.FEXResultGet(yi).Cbte_vig_desde
-                                axTipo_cbte(yi).Vig_hasta = yFR1.FEXResultGet(yi).Cbte_vig_hasta
-                            Next yi
+                            For ixIndiceFor = 0 To ixTipo_CbteItemCantidad - 1
+                                axTipo_cbte(ixIndiceFor).id = FEXResul2.FEXResultGet(ixIndiceFor).Cbte_Id
+                                axTipo_cbte(ixIndiceFor).ds = FEXResul2.FEXResultGet(ixIndiceFor).Cbte_Ds
+                                axTipo_cbte(ixIndiceFor).Vig_Desde = FEXResul2.FEXResultGet(ixIndiceFor).Cbte_vig_desde
+                                axTipo_cbte(ixIndiceFor).Vig_hasta = FEXResul2.FEXResultGet(ixIndiceFor).Cbte_vig_hasta
+                            Next ixIndiceFor
 
                         Else
                             bsalir = False
@@ -407,49 +407,49 @@ Partial Public Class Factura
             Dim bsalir As Boolean = True 'ok si inicia
             IndiceItem = 0 '
             'setear linkeo al servidor
-            Dim yi, ytmCantidad, ytmCantidadPedida As Integer
+            Dim ixIndiceFor, ytmCantidadPedida As Integer
             ytmCantidadPedida = 0
-            yi = 0
+            ixIndiceFor = 0
             ' Activities share the count and array used for voucher types, so this call replaces
             ' any voucher types loaded before.
             ixTipo_CbteItemCantidad = 0
             If xTicketValido = True Then
                 If Modo = modoFiscal.Test Then
-                    Dim yFR2R As New xAFIP1.ClsFEXAuthRequest
+                    Dim FEXAuthRequest As New xAFIP1.ClsFEXAuthRequest
                     Try
-                        yFR2R.Cuit = cuit
-                        yFR2R.Token = xtoken ' ""
-                        yFR2R.Sign = xsign ' ""
+                        FEXAuthRequest.Cuit = cuit
+                        FEXAuthRequest.Token = xtoken ' ""
+                        FEXAuthRequest.Sign = xsign ' ""
                     Catch exi As Exception
                         iUltimoNumeroError = 55
                         strUltimoMensajeError = exi.Message
                         bsalir = False
                     End Try
                     If bsalir = True Then
-                        Dim yFR1 As xAFIP1.FEXResponse_Actividades
+                        Dim FEXResul2 As xAFIP1.FEXResponse_Actividades
                         Try
-                            Dim yws1 As New xAFIP1.Service
+                            Dim Wsfexh As New xAFIP1.Service
                             'cliente
                             If ProxyUserName = "" Then
                                 '  si usuario proxy vacio no se usa el proxy
                             Else
                                 'con proxy
-                                yws1.Proxy = proxydatos()
+                                Wsfexh.Proxy = proxydatos()
                             End If
-                            yFR1 = yws1.FEXGetPARAM_Actividades(yFR2R)
-                            ixerrcode = yFR1.FEXErr.ErrCode
-                            strxerrmsg = yFR1.FEXErr.ErrMsg
+                            FEXResul2 = Wsfexh.FEXGetPARAM_Actividades(FEXAuthRequest)
+                            ixerrcode = FEXResul2.FEXErr.ErrCode
+                            strxerrmsg = FEXResul2.FEXErr.ErrMsg
                             If ixerrcode = 0 Then
-                                ixTipo_CbteItemCantidad = yFR1.FEXResultGet.Length
+                                ixTipo_CbteItemCantidad = FEXResul2.FEXResultGet.Length
                                 ytmCantidadPedida = xTipo_CbteItemCantidad
                                 ReDim axTipo_cbte(ytmCantidadPedida - 1)
-                                For yi = 0 To ixTipo_CbteItemCantidad - 1
-                                    axTipo_cbte(yi).id = yFR1.FEXResultGet(yi).Id
-                                    axTipo_cbte(yi).ds = yFR1.FEXResultGet(yi).Desc
+                                For ixIndiceFor = 0 To ixTipo_CbteItemCantidad - 1
+                                    axTipo_cbte(ixIndiceFor).id = FEXResul2.FEXResultGet(ixIndiceFor).Id
+                                    axTipo_cbte(ixIndiceFor).ds = FEXResul2.FEXResultGet(ixIndiceFor).Desc
                                     ' Vig_Desde and Vig_hasta are not filled for activities and
                                     ' keep the defaults left by ReDim.
-                                    axTipo_cbte(yi).orden = yFR1.FEXResultGet(yi).Orden
-                                Next yi
+                                    axTipo_cbte(ixIndiceFor).orden = FEXResul2.FEXResultGet(ixIndiceFor).Orden
+                                Next ixIndiceFor
 
                             Else
                                 bsalir = False
@@ -485,58 +485,58 @@ Partial Public Class Factura
         Dim bsalir As Boolean = True 'ok si inicia
         IndiceItem = 0 '
         'setear linkeo al servidor
-        Dim yi, ytmCantidad, ytmCantidadPedida As Integer
+        Dim ixIndiceFor, ytmCantidadPedida As Integer
         ytmCantidadPedida = 0
-        yi = 0
+        ixIndiceFor = 0
         'obtener UMED
         ixUMedItemCantidad = 0
         If xTicketValido = True Then
             If Modo = modoFiscal.Test Then
-                Dim yFR2R As New WSAFIPFE.xAFIPTest.ClsFEXAuthRequest
+                Dim FEXAuthRequest As New WSAFIPFE.xAFIPTest.ClsFEXAuthRequest
                 Try
-                    yFR2R.Cuit = cuit
-                    yFR2R.Token = xtoken ' ""
-                    yFR2R.Sign = xsign ' ""
+                    FEXAuthRequest.Cuit = cuit
+                    FEXAuthRequest.Token = xtoken ' ""
+                    FEXAuthRequest.Sign = xsign ' ""
                 Catch exi As Exception
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = exi.Message
                     bsalir = False
                 End Try
                 If bsalir = True Then
-                    Dim yFR1 As WSAFIPFE.xAFIPTest.FEXResponse_Umed
+                    Dim FEXResul2 As WSAFIPFE.xAFIPTest.FEXResponse_Umed
                     Try
-                        Dim yws1 As New WSAFIPFE.xAFIPTest.Service
+                        Dim Wsfexh As New WSAFIPFE.xAFIPTest.Service
                         'cliente
 
                         If ProxyUserName = "" Then
                             '  si usuario proxy vacio no se usa el proxy
                         Else
                             'con proxy
-                            yws1.Proxy = proxydatos()
+                            Wsfexh.Proxy = proxydatos()
                         End If
-                        yFR1 = yws1.FEXGetPARAM_UMed(yFR2R)
-                        ixerrcode = yFR1.FEXErr.ErrCode
-                        strxerrmsg = yFR1.FEXErr.ErrMsg
+                        FEXResul2 = Wsfexh.FEXGetPARAM_UMed(FEXAuthRequest)
+                        ixerrcode = FEXResul2.FEXErr.ErrCode
+                        strxerrmsg = FEXResul2.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
-                            ixUMedItemCantidad = yFR1.FEXResultGet.Length
+                            ixUMedItemCantidad = FEXResul2.FEXResultGet.Length
                             ytmCantidadPedida = xUMedItemCantidad
                             ReDim axUMed(ytmCantidadPedida - 1)
-                            For yi = 0 To ixUMedItemCantidad - 1
+                            For ixIndiceFor = 0 To ixUMedItemCantidad - 1
                                 ' A Nothing entry becomes id 0 with empty strings. That keeps one
                                 ' slot per returned position, so ixUMedItemCantidad still matches
                                 ' the length of the reply.
-                                If yFR1.FEXResultGet(yi) Is Nothing Then
-                                    axUMed(yi).id = 0
-                                    axUMed(yi).ds = ""
-                                    axUMed(yi).Vig_Desde = ""
-                                    axUMed(yi).Vig_hasta = ""
+                                If FEXResul2.FEXResultGet(ixIndiceFor) Is Nothing Then
+                                    axUMed(ixIndiceFor).id = 0
+                                    axUMed(ixIndiceFor).ds = ""
+                                    axUMed(ixIndiceFor).Vig_Desde = ""
+                                    axUMed(ixIndiceFor).Vig_hasta = ""
                                 Else
-                                    axUMed(yi).id = yFR1.FEXResultGet(yi).Umed_Id
-                                    axUMed(yi).ds = yFR1.FEXResultGet(yi).Umed_Ds
-                                    axUMed(yi).Vig_Desde = yFR1.FEXResultGet(yi).Umed_vig_desde
-                                    axUMed(yi).Vig_hasta = yFR1.FEXResultGet(yi).Umed_vig_hasta
+                                    axUMed(ixIndiceFor).id = FEXResul2.FEXResultGet(ixIndiceFor).Umed_Id
+                                    axUMed(ixIndiceFor).ds = FEXResul2.FEXResultGet(ixIndiceFor).Umed_Ds
+                                    axUMed(ixIndiceFor).Vig_Desde = FEXResul2.FEXResultGet(ixIndiceFor).Umed_vig_desde
+                                    axUMed(ixIndiceFor).Vig_hasta = FEXResul2.FEXResultGet(ixIndiceFor).Umed_vig_hasta
                                 End If
-                            Next yi
+                            Next ixIndiceFor
 
                         Else
                             bsalir = False
@@ -549,55 +549,55 @@ Partial Public Class Factura
                 End If
             Else '//modo produccion
                 '//cargar parametros de la conexion /objeto principal de esta rutina
-                Dim yFR2R As New WSAFIPFE.xAFIP.ClsFEXAuthRequest
+                Dim FEXAuthRequest As New WSAFIPFE.xAFIP.ClsFEXAuthRequest
                 Try
-                    yFR2R.Cuit = cuit
-                    yFR2R.Token = xtoken ' ""
-                    yFR2R.Sign = xsign ' ""
+                    FEXAuthRequest.Cuit = cuit
+                    FEXAuthRequest.Token = xtoken ' ""
+                    FEXAuthRequest.Sign = xsign ' ""
                 Catch exi As Exception
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = exi.Message
                     bsalir = False
                 End Try
                 If bsalir = True Then
-                    Dim yFR1 As WSAFIPFE.xAFIP.FEXResponse_Umed
+                    Dim FEXResul2 As WSAFIPFE.xAFIP.FEXResponse_Umed
                     Try
-                        Dim yws1 As New WSAFIPFE.xAFIP.Service
+                        Dim Wsfexm As New WSAFIPFE.xAFIP.Service
                         'cliente
                         If ProxyUserName = "" Then
                             '  si usuario proxy vacio no se usa el proxy
                         Else
                             'con proxy
-                            yws1.Proxy = proxydatos()
+                            Wsfexm.Proxy = proxydatos()
                         End If
                         ' This production call uses xDireccionServicioURL, the same address as the
                         ' version 0 voucher type loader.
-                        yws1.Url = xDireccionServicioURL
+                        Wsfexm.Url = xDireccionServicioURL
                         If TimeOut = 0 Then
                         Else
                             'tiempotimeout
-                            yws1.Timeout = TimeOut
+                            Wsfexm.Timeout = TimeOut
                         End If
-                        yFR1 = yws1.FEXGetPARAM_UMed(yFR2R)
-                        ixerrcode = yFR1.FEXErr.ErrCode
-                        strxerrmsg = yFR1.FEXErr.ErrMsg
+                        FEXResul2 = Wsfexm.FEXGetPARAM_UMed(FEXAuthRequest)
+                        ixerrcode = FEXResul2.FEXErr.ErrCode
+                        strxerrmsg = FEXResul2.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
-                            ixUMedItemCantidad = yFR1.FEXResultGet.Length
+                            ixUMedItemCantidad = FEXResul2.FEXResultGet.Length
                             ytmCantidadPedida = xUMedItemCantidad
                             ReDim axUMed(ytmCantidadPedida - 1)
-                            For yi = 0 To ixUMedItemCantidad - 1
-                                If yFR1.FEXResultGet(yi) Is Nothing Then
-                                    axUMed(yi).id = 0
-                                    axUMed(yi).ds = ""
-                                    axUMed(yi).Vig_Desde = ""
-                                    axUMed(yi).Vig_hasta = ""
+                            For ixIndiceFor = 0 To ixUMedItemCantidad - 1
+                                If FEXResul2.FEXResultGet(ixIndiceFor) Is Nothing Then
+                                    axUMed(ixIndiceFor).id = 0
+                                    axUMed(ixIndiceFor).ds = ""
+                                    axUMed(ixIndiceFor).Vig_Desde = ""
+                                    axUMed(ixIndiceFor).Vig_hasta = ""
                                 Else
-                                    axUMed(yi).id = yFR1.FEXResultGet(yi).Umed_Id
-                                    axUMed(yi).ds = yFR1.FEXResultGet(yi).Umed_Ds
-                                    axUMed(yi).Vig_Desde = yFR1.FEXResultGet(yi).Umed_vig_desde
-                                    axUMed(yi).Vig_hasta = yFR1.FEXResultGet(yi).Umed_vig_hasta
+                                    axUMed(ixIndiceFor).id = FEXResul2.FEXResultGet(ixIndiceFor).Umed_Id
+                                    axUMed(ixIndiceFor).ds = FEXResul2.FEXResultGet(ixIndiceFor).Umed_Ds
+                                    axUMed(ixIndiceFor).Vig_Desde = FEXResul2.FEXResultGet(ixIndiceFor).Umed_vig_desde
+                                    axUMed(ixIndiceFor).Vig_hasta = FEXResul2.FEXResultGet(ixIndiceFor).Umed_vig_hasta
                                 End If
-                            Next yi
+                            Next ixIndiceFor
 
                         Else
                             bsalir = False
