@@ -99,14 +99,14 @@ Partial Public Class Factura
 
                     If ArchivoXMLEnviado <> "" Then
                         Try
-                            Dim x9 As XmlSerializer
-                            x9 = New XmlSerializer(GetType(WSAFIPFEC.G4Test.regresarAOrigenCTGRechazadoRequestType))
-                            Dim y9 As StreamWriter
-                            y9 = New StreamWriter(ArchivoXMLEnviado)
+                            Dim serializer As XmlSerializer
+                            serializer = New XmlSerializer(GetType(WSAFIPFEC.G4Test.regresarAOrigenCTGRechazadoRequestType))
+                            Dim writer As StreamWriter
+                            writer = New StreamWriter(ArchivoXMLEnviado)
                             ' The sent file is written before the service call, so it exists even
                             ' when the call fails. Each call overwrites it.
-                            x9.Serialize(y9, context)
-                            y9.Close()
+                            serializer.Serialize(writer, context)
+                            writer.Close()
                         Catch ex As Exception
                             ' A failure to save the XML is recorded only here and does not stop
                             ' the call. This field is not reset at the start of the call, so an
@@ -130,14 +130,14 @@ Partial Public Class Factura
 
                     If ArchivoXMLRecibido <> "" Then
                         Try
-                            Dim x9 As XmlSerializer
+                            Dim serializer As XmlSerializer
                             ' The received file is written only when a response object came back,
                             ' and before its contents are checked.
-                            x9 = New XmlSerializer(GetType(WSAFIPFEC.G4Test.operacionCTGReturnType))
-                            Dim y9 As StreamWriter
-                            y9 = New StreamWriter(ArchivoXMLRecibido)
-                            x9.Serialize(y9, myResponse)
-                            y9.Close()
+                            serializer = New XmlSerializer(GetType(WSAFIPFEC.G4Test.operacionCTGReturnType))
+                            Dim writer As StreamWriter
+                            writer = New StreamWriter(ArchivoXMLRecibido)
+                            serializer.Serialize(writer, myResponse)
+                            writer.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -230,12 +230,12 @@ Partial Public Class Factura
 
                     If ArchivoXMLEnviado <> "" Then
                         Try
-                            Dim x9 As XmlSerializer
-                            x9 = New XmlSerializer(GetType(g4AFIP.regresarAOrigenCTGRechazadoRequestType))
-                            Dim y9 As StreamWriter
-                            y9 = New StreamWriter(ArchivoXMLEnviado)
-                            x9.Serialize(y9, context)
-                            y9.Close()
+                            Dim serializer As XmlSerializer
+                            serializer = New XmlSerializer(GetType(g4AFIP.regresarAOrigenCTGRechazadoRequestType))
+                            Dim writer As StreamWriter
+                            writer = New StreamWriter(ArchivoXMLEnviado)
+                            serializer.Serialize(writer, context)
+                            writer.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -252,12 +252,12 @@ Partial Public Class Factura
 
                     If ArchivoXMLRecibido <> "" Then
                         Try
-                            Dim x9 As XmlSerializer
-                            x9 = New XmlSerializer(GetType(g4AFIP.operacionCTGReturnType))
-                            Dim y9 As StreamWriter
-                            y9 = New StreamWriter(ArchivoXMLRecibido)
-                            x9.Serialize(y9, myResponse)
-                            y9.Close()
+                            Dim serializer As XmlSerializer
+                            serializer = New XmlSerializer(GetType(g4AFIP.operacionCTGReturnType))
+                            Dim writer As StreamWriter
+                            writer = New StreamWriter(ArchivoXMLRecibido)
+                            serializer.Serialize(writer, myResponse)
+                            writer.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -390,12 +390,12 @@ Partial Public Class Factura
 
                     If ArchivoXMLEnviado <> "" Then
                         Try
-                            Dim x9 As XmlSerializer
-                            x9 = New XmlSerializer(GetType(g1AFIPTest.desviarCTGAOtroDestinoRequestType))
-                            Dim y9 As StreamWriter
-                            y9 = New StreamWriter(ArchivoXMLEnviado)
-                            x9.Serialize(y9, context)
-                            y9.Close()
+                            Dim serializer As XmlSerializer
+                            serializer = New XmlSerializer(GetType(g1AFIPTest.desviarCTGAOtroDestinoRequestType))
+                            Dim writer As StreamWriter
+                            writer = New StreamWriter(ArchivoXMLEnviado)
+                            serializer.Serialize(writer, context)
+                            writer.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -412,12 +412,12 @@ Partial Public Class Factura
 
                     If ArchivoXMLRecibido <> "" Then
                         Try
-                            Dim x9 As XmlSerializer
-                            x9 = New XmlSerializer(GetType(g1AFIPTest.operacionCTGReturnType))
-                            Dim y9 As StreamWriter
-                            y9 = New StreamWriter(ArchivoXMLRecibido)
-                            x9.Serialize(y9, myResponse)
-                            y9.Close()
+                            Dim serializer As XmlSerializer
+                            serializer = New XmlSerializer(GetType(g1AFIPTest.operacionCTGReturnType))
+                            Dim writer As StreamWriter
+                            writer = New StreamWriter(ArchivoXMLRecibido)
+                            serializer.Serialize(writer, myResponse)
+                            writer.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -498,12 +498,12 @@ Partial Public Class Factura
 
                     If ArchivoXMLEnviado <> "" Then
                         Try
-                            Dim x9 As XmlSerializer
-                            x9 = New XmlSerializer(GetType(g1AFIP.desviarCTGAOtroDestinoRequestType))
-                            Dim y9 As StreamWriter
-                            y9 = New StreamWriter(ArchivoXMLEnviado)
-                            x9.Serialize(y9, context)
-                            y9.Close()
+                            Dim serializer As XmlSerializer
+                            serializer = New XmlSerializer(GetType(g1AFIP.desviarCTGAOtroDestinoRequestType))
+                            Dim writer As StreamWriter
+                            writer = New StreamWriter(ArchivoXMLEnviado)
+                            serializer.Serialize(writer, context)
+                            writer.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -520,12 +520,12 @@ Partial Public Class Factura
 
                     If ArchivoXMLRecibido <> "" Then
                         Try
-                            Dim x9 As XmlSerializer
-                            x9 = New XmlSerializer(GetType(g1AFIP.operacionCTGReturnType))
-                            Dim y9 As StreamWriter
-                            y9 = New StreamWriter(ArchivoXMLRecibido)
-                            x9.Serialize(y9, myResponse)
-                            y9.Close()
+                            Dim serializer As XmlSerializer
+                            serializer = New XmlSerializer(GetType(g1AFIP.operacionCTGReturnType))
+                            Dim writer As StreamWriter
+                            writer = New StreamWriter(ArchivoXMLRecibido)
+                            serializer.Serialize(writer, myResponse)
+                            writer.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
