@@ -91,7 +91,7 @@ Partial Public Class Factura
             If blnRet Then
 
                 Try
-                    Dim design As New WSAFIPFEC.G4Test.desviarCTGAOtroEstablecimientoRequestType
+                    Dim oDesviarRequest As New WSAFIPFEC.G4Test.desviarCTGAOtroEstablecimientoRequestType
                     Dim oDatosDesviarCTG As New WSAFIPFEC.G4Test.datosDesviarCTGType
 
                     Dim service As New WSAFIPFEC.G4Test.CTGService_v40
@@ -104,16 +104,16 @@ Partial Public Class Factura
                         service.Proxy = proxydatos()
                     End If
 
-                    design.auth = oAuth
+                    oDesviarRequest.auth = oAuth
 
-                    design.establecimiento = strCodigoEstablecimiento
+                    oDesviarRequest.establecimiento = strCodigoEstablecimiento
                     oDatosDesviarCTG.codigoLocalidadDestino = nCodigoLocalidad
                     oDatosDesviarCTG.cartaPorte = strCartaPorte
                     oDatosDesviarCTG.ctg = strCTG
                     oDatosDesviarCTG.kmARecorrer = nKmARecorrer
                     oDatosDesviarCTG.turno = cturno
 
-                    design.datosDesviarCTG = oDatosDesviarCTG
+                    oDesviarRequest.datosDesviarCTG = oDatosDesviarCTG
 
                     ' The request is written to file before the service call, so the file exists
                     ' even if the call then fails. A write failure only goes to strArchivoXMLError
@@ -126,7 +126,7 @@ Partial Public Class Factura
                             ' envelope sent on the wire.
                             Dim xsEnviado As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.G4Test.desviarCTGAOtroEstablecimientoRequestType))
                             archXMLEnviado = New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            xsEnviado.Serialize(archXMLEnviado, design)   'Serializamos silencio
+                            xsEnviado.Serialize(archXMLEnviado, oDesviarRequest)   'Serializamos silencio
                             archXMLEnviado.Close()                        'Cerramos el archivo en donde se guardó el XML de Envio.
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -135,7 +135,7 @@ Partial Public Class Factura
 
                     Dim oRet As WSAFIPFEC.G4Test.operacionCTGReturnType
 
-                    oRet = service.desviarCTGAOtroEstablecimiento(design)
+                    oRet = service.desviarCTGAOtroEstablecimiento(oDesviarRequest)
                     ' Error 101 marks a null response that came without an exception.
                     If oRet Is Nothing Then
                         blnRet = False
@@ -216,7 +216,7 @@ Partial Public Class Factura
 
             If blnRet Then
                 Try
-                    Dim design As New g4AFIP.desviarCTGAOtroEstablecimientoRequestType
+                    Dim oDesviarRequest As New g4AFIP.desviarCTGAOtroEstablecimientoRequestType
                     Dim oDatosDesviarCTG As New g4AFIP.datosDesviarCTGType
 
                     Dim service As New g4AFIP.CTGService_v40
@@ -227,22 +227,22 @@ Partial Public Class Factura
                         service.Proxy = proxydatos()
                     End If
 
-                    design.auth = oAuth
-                    design.establecimiento = strCodigoEstablecimiento
+                    oDesviarRequest.auth = oAuth
+                    oDesviarRequest.establecimiento = strCodigoEstablecimiento
                     oDatosDesviarCTG.codigoLocalidadDestino = nCodigoLocalidad
                     oDatosDesviarCTG.cartaPorte = strCartaPorte
                     oDatosDesviarCTG.ctg = strCTG
                     oDatosDesviarCTG.kmARecorrer = nKmARecorrer
                     oDatosDesviarCTG.turno = cturno
 
-                    design.datosDesviarCTG = oDatosDesviarCTG
+                    oDesviarRequest.datosDesviarCTG = oDatosDesviarCTG
 
                     If Not ArchivoXMLEnviado = "" Then
                         Dim archXMLEnviado As System.IO.StreamWriter
                         Try
                             Dim xsEnviado As New System.Xml.Serialization.XmlSerializer(GetType(g4AFIP.desviarCTGAOtroEstablecimientoRequestType))
                             archXMLEnviado = New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            xsEnviado.Serialize(archXMLEnviado, design)   'Serializamos silencio
+                            xsEnviado.Serialize(archXMLEnviado, oDesviarRequest)   'Serializamos silencio
                             archXMLEnviado.Close()                        'Cerramos el archivo en donde se guardó el XML de Envio.
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -251,7 +251,7 @@ Partial Public Class Factura
 
                     Dim oRet As g4AFIP.operacionCTGReturnType
 
-                    oRet = service.desviarCTGAOtroEstablecimiento(design)
+                    oRet = service.desviarCTGAOtroEstablecimiento(oDesviarRequest)
                     If oRet Is Nothing Then
                         blnRet = False
                         iUltimoNumeroError = 101
