@@ -129,34 +129,34 @@ Partial Public Class Factura
                         ' rather than an error.
                         z = g1CTGConsultaItemCantidad - 1
                         ReDim ag1Consulta(z)
-                        Dim zz As Integer
-                        zz = 0
+                        Dim iDesplazamiento As Integer
+                        iDesplazamiento = 0
                         For i = 0 To respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver.Length - 1
-                            ag1Consulta(zz + i).estado = "confirmado"
-                            ag1Consulta(zz + i).cartaporte = respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver(i).cartaPorte
-                            ag1Consulta(zz + i).ctg = respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver(i).ctg
-                            ag1Consulta(zz + i).fechaemision = respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver(i).fechaConfirmacionArribo
+                            ag1Consulta(iDesplazamiento + i).estado = "confirmado"
+                            ag1Consulta(iDesplazamiento + i).cartaporte = respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver(i).cartaPorte
+                            ag1Consulta(iDesplazamiento + i).ctg = respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver(i).ctg
+                            ag1Consulta(iDesplazamiento + i).fechaemision = respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver(i).fechaConfirmacionArribo
                         Next
                         ' Granted entries start right after the last confirmed one.
-                        zz = respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver.Length
+                        iDesplazamiento = respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver.Length
                         For i = 0 To respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver.Length - 1
-                            ag1Consulta(zz + i).estado = "otorgado"
-                            ag1Consulta(zz + i).cartaporte = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).cartaPorte
-                            ag1Consulta(zz + i).ctg = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).ctg
-                            ag1Consulta(zz + i).destino = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).destino
-                            ag1Consulta(zz + i).fechaemision = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).fechaEmision
+                            ag1Consulta(iDesplazamiento + i).estado = "otorgado"
+                            ag1Consulta(iDesplazamiento + i).cartaporte = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).cartaPorte
+                            ag1Consulta(iDesplazamiento + i).ctg = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).ctg
+                            ag1Consulta(iDesplazamiento + i).destino = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).destino
+                            ag1Consulta(iDesplazamiento + i).fechaemision = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).fechaEmision
                         Next
                         ' Adding the granted count moves the offset past both earlier groups, so
                         ' rejected entries follow them without overlap.
-                        zz = zz + respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver.Length
+                        iDesplazamiento = iDesplazamiento + respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver.Length
                         For i = 0 To respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver.Length - 1
-                            ag1Consulta(zz + i).estado = "rechazado"
-                            ag1Consulta(zz + i).cartaporte = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).cartaPorte
-                            ag1Consulta(zz + i).ctg = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).ctg
-                            ag1Consulta(zz + i).destintario = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).destinatario
-                            ag1Consulta(zz + i).destino = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).destino
-                            ag1Consulta(zz + i).fecharechazo = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).fechaRechazo
-                            ag1Consulta(zz + i).observaciones = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).observaciones
+                            ag1Consulta(iDesplazamiento + i).estado = "rechazado"
+                            ag1Consulta(iDesplazamiento + i).cartaporte = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).cartaPorte
+                            ag1Consulta(iDesplazamiento + i).ctg = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).ctg
+                            ag1Consulta(iDesplazamiento + i).destintario = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).destinatario
+                            ag1Consulta(iDesplazamiento + i).destino = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).destino
+                            ag1Consulta(iDesplazamiento + i).fecharechazo = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).fechaRechazo
+                            ag1Consulta(iDesplazamiento + i).observaciones = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).observaciones
                         Next
                     End If
 
@@ -247,31 +247,31 @@ Partial Public Class Factura
 
                         z = g1CTGConsultaItemCantidad - 1
                         ReDim ag1Consulta(z)
-                        Dim zz As Integer
-                        zz = 0
+                        Dim iDesplazamiento As Integer
+                        iDesplazamiento = 0
                         For i = 0 To respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver.Length - 1
-                            ag1Consulta(zz + i).estado = "confirmado"
-                            ag1Consulta(zz + i).cartaporte = respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver(i).cartaPorte
-                            ag1Consulta(zz + i).ctg = respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver(i).ctg
-                            ag1Consulta(zz + i).fechaemision = respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver(i).fechaConfirmacionArribo
+                            ag1Consulta(iDesplazamiento + i).estado = "confirmado"
+                            ag1Consulta(iDesplazamiento + i).cartaporte = respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver(i).cartaPorte
+                            ag1Consulta(iDesplazamiento + i).ctg = respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver(i).ctg
+                            ag1Consulta(iDesplazamiento + i).fechaemision = respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver(i).fechaConfirmacionArribo
                         Next
-                        zz = respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver.Length
+                        iDesplazamiento = respuestaCTGPendientesRes.arrayCTGsConfirmadosAResolver.Length
                         For i = 0 To respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver.Length - 1
-                            ag1Consulta(zz + i).estado = "otorgado"
-                            ag1Consulta(zz + i).cartaporte = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).cartaPorte
-                            ag1Consulta(zz + i).ctg = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).ctg
-                            ag1Consulta(zz + i).destino = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).destino
-                            ag1Consulta(zz + i).fechaemision = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).fechaEmision
+                            ag1Consulta(iDesplazamiento + i).estado = "otorgado"
+                            ag1Consulta(iDesplazamiento + i).cartaporte = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).cartaPorte
+                            ag1Consulta(iDesplazamiento + i).ctg = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).ctg
+                            ag1Consulta(iDesplazamiento + i).destino = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).destino
+                            ag1Consulta(iDesplazamiento + i).fechaemision = respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver(i).fechaEmision
                         Next
-                        zz = zz + respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver.Length
+                        iDesplazamiento = iDesplazamiento + respuestaCTGPendientesRes.arrayCTGsOtorgadosAResolver.Length
                         For i = 0 To respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver.Length - 1
-                            ag1Consulta(zz + i).estado = "rechazado"
-                            ag1Consulta(zz + i).cartaporte = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).cartaPorte
-                            ag1Consulta(zz + i).ctg = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).ctg
-                            ag1Consulta(zz + i).destintario = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).destinatario
-                            ag1Consulta(zz + i).destino = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).destino
-                            ag1Consulta(zz + i).fecharechazo = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).fechaRechazo
-                            ag1Consulta(zz + i).observaciones = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).observaciones
+                            ag1Consulta(iDesplazamiento + i).estado = "rechazado"
+                            ag1Consulta(iDesplazamiento + i).cartaporte = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).cartaPorte
+                            ag1Consulta(iDesplazamiento + i).ctg = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).ctg
+                            ag1Consulta(iDesplazamiento + i).destintario = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).destinatario
+                            ag1Consulta(iDesplazamiento + i).destino = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).destino
+                            ag1Consulta(iDesplazamiento + i).fecharechazo = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).fechaRechazo
+                            ag1Consulta(iDesplazamiento + i).observaciones = respuestaCTGPendientesRes.arrayCTGsRechazadosAResolver(i).observaciones
                         Next
                     End If
 
