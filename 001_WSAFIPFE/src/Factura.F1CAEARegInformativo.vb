@@ -286,12 +286,12 @@ Partial Public Class Factura
                     feCAEARequest.FeCabReq = FeCabReq
                     feCAEARequest.FeDetReq = FeDetReq
 
-                    Dim SricesF02 As f1AFIPTest.Service
-                    SricesF02 = New f1AFIPTest.Service
+                    Dim servicio As f1AFIPTest.Service
+                    servicio = New f1AFIPTest.Service
                     ' A proxy is used only when a proxy user name is set.
                     If ProxyUserName = "" Then
                     Else
-                        SricesF02.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
                     ' guarda los valores enviados en archvo XML
                     If Not ArchivoXMLEnviado = "" Then
@@ -313,12 +313,12 @@ Partial Public Class Factura
                     ' seconds.
                     If TimeOut = 0 Then ' no se definió el tiempo de espera del WS
                     Else
-                        SricesF02.Timeout = TimeOut
+                        servicio.Timeout = TimeOut
                     End If
                     Dim F1RespuestaServidor As f1AFIPTest.FECAEAResponse
                     ' Exceptions from the call itself, such as a SOAP fault or a timeout, are not
                     ' caught here and reach the caller.
-                    F1RespuestaServidor = SricesF02.FECAEARegInformativo(feAuth, feCAEARequest)
+                    F1RespuestaServidor = servicio.FECAEARegInformativo(feAuth, feCAEARequest)
                     ' guarda los valores recibidos en un xml
                     If Not ArchivoXMLRecibido = "" Then
                         Try
@@ -671,15 +671,15 @@ Partial Public Class Factura
                 F1Solicitud.FeCabReq = FeCabReq
                 F1Solicitud.FeDetReq = FeDetReq
 
-                Dim SricesF02 As f1AFIPTest.Service
-                SricesF02 = New f1AFIPTest.Service
+                Dim servicio As f1AFIPTest.Service
+                servicio = New f1AFIPTest.Service
                 If ProxyUserName = "" Then
                 Else
-                    SricesF02.Proxy = proxydatos()
+                    servicio.Proxy = proxydatos()
                 End If
                 ' Only this branch overrides the service URL; the test branch uses the address its
                 ' proxy was built with.
-                SricesF02.Url = f1DireccionServicioURL
+                servicio.Url = f1DireccionServicioURL
                 ' guarda los valores enviados en archvo XML
                 If Not ArchivoXMLEnviado = "" Then
                     Try
@@ -694,10 +694,10 @@ Partial Public Class Factura
                 End If
                 If TimeOut = 0 Then ' no se definió el tiempo de espera del WS
                 Else
-                    SricesF02.Timeout = TimeOut
+                    servicio.Timeout = TimeOut
                 End If
                 Dim F1RespuestaServidor As f1AFIPTest.FECAEAResponse
-                F1RespuestaServidor = SricesF02.FECAEARegInformativo(feAuthAfip, F1Solicitud)
+                F1RespuestaServidor = servicio.FECAEARegInformativo(feAuthAfip, F1Solicitud)
                 ' guarda los valores recibidos en un xml
                 If Not ArchivoXMLRecibido = "" Then
                     Try
