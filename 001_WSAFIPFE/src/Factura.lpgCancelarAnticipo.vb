@@ -67,7 +67,7 @@ Partial Public Class Factura
 
                     ' If lpgcoeAjustado can't be converted to Int64, the exception falls into the
                     ' Catch below with code 66.
-                    Dim elcoeaju As Int64 = CType(lpgcoeAjustado, Int64)
+                    Dim nCoeAjustado As Int64 = CType(lpgcoeAjustado, Int64)
 
                     Dim liquidor As lpgAFIPTest.LpgLiqConsReturnType
 
@@ -89,7 +89,7 @@ Partial Public Class Factura
                     lpgptoem = lpgptoEmision
                     ' Argument order for the service: auth, adjusted COE, emission point, order
                     ' number, PDF flag.
-                    liquidor = xlpg.lpgCancelarAnticipo(xlpgt, elcoeaju, lpgptoem, lpgnroord, lpgSiNO)
+                    liquidor = xlpg.lpgCancelarAnticipo(xlpgt, nCoeAjustado, lpgptoem, lpgnroord, lpgSiNO)
                     ' A reply of Nothing sets no error number or message. Both stay as cleared at
                     ' the start.
                     If (liquidor Is Nothing) Then
@@ -284,7 +284,7 @@ Partial Public Class Factura
                     Else
                         xlpg.Proxy = Me.proxydatos
                     End If
-                    Dim elcoeaju As Int64 = CType(lpgcoeAjustado, Int64)
+                    Dim nCoeAjustado As Int64 = CType(lpgcoeAjustado, Int64)
 
                     Dim liquidor As lpgAFIP.LpgLiqConsReturnType
 
@@ -302,7 +302,7 @@ Partial Public Class Factura
                     Dim lpgnroord As Int64
                     lpgnroord = lpgnroOrden
                     lpgptoem = lpgptoEmision
-                    liquidor = xlpg.lpgCancelarAnticipo(xlpgr, elcoeaju, lpgptoem, lpgnroord, lpgSiNO)
+                    liquidor = xlpg.lpgCancelarAnticipo(xlpgr, nCoeAjustado, lpgptoem, lpgnroord, lpgSiNO)
                     If (liquidor Is Nothing) Then
                         lb_Ok = False
                     Else
