@@ -76,7 +76,7 @@ Partial Public Class Factura
                             iTotal = Me.f1ErrorItemCantidad
                             ReDim af1Error(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1ErrorItemCantidad - 1)
+                            Do While n <= Me.f1ErrorItemCantidad - 1
                                 af1Error(n).code = wsFEParamGetTiposIva.Errors(n).Code
                                 af1Error(n).msg = wsFEParamGetTiposIva.Errors(n).Msg
                                 n = n + 1
@@ -88,7 +88,7 @@ Partial Public Class Factura
                             iTotal = Me.f1ErrorItemCantidad
                             ReDim af1Error(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1ErrorItemCantidad - 1)
+                            Do While n <= Me.f1ErrorItemCantidad - 1
                                 af1Error(n).code = wsFEParamGetTiposIva.Errors(n).Code
                                 af1Error(n).msg = wsFEParamGetTiposIva.Errors(n).Msg
                                 n = n + 1
@@ -100,7 +100,7 @@ Partial Public Class Factura
                             iTotal = Me.f1EventItemCantidad
                             ReDim af1Event(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1EventItemCantidad - 1)
+                            Do While n <= Me.f1EventItemCantidad - 1
                                 af1Event(n).code = wsFEParamGetTiposIva.Events(n).Code
                                 af1Event(n).msg = wsFEParamGetTiposIva.Events(n).Msg
                                 n = n + 1
@@ -110,7 +110,7 @@ Partial Public Class Factura
                             iTotal = Me.f1EventItemCantidad
                             ReDim af1Event(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1EventItemCantidad - 1)
+                            Do While n <= Me.f1EventItemCantidad - 1
                                 af1Event(n).code = wsFEParamGetTiposIva.Events(n).Code
                                 af1Event(n).msg = wsFEParamGetTiposIva.Events(n).Msg
                                 n = n + 1
@@ -129,7 +129,7 @@ Partial Public Class Factura
                         ' upper bound -1, which is an empty array.
                         ReDim af1TiposIva(iTotal - 1)
                         n = 0
-                        Do While n <= CInt(Me.f1TiposIvaItemCantidad - 1)
+                        Do While n <= Me.f1TiposIvaItemCantidad - 1
                             af1TiposIva(n).id = CInt(wsFEParamGetTiposIva.ResultGet(n).Id)
                             af1TiposIva(n).desc = wsFEParamGetTiposIva.ResultGet(n).Desc
                             af1TiposIva(n).fchDesde = wsFEParamGetTiposIva.ResultGet(n).FchDesde
@@ -181,7 +181,7 @@ Partial Public Class Factura
                             iTotal = Me.f1ErrorItemCantidad
                             ReDim af1Error(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1ErrorItemCantidad - 1)
+                            Do While n <= Me.f1ErrorItemCantidad - 1
                                 af1Error(n).code = wsFEParamGetTiposIva.Errors(n).Code
                                 af1Error(n).msg = wsFEParamGetTiposIva.Errors(n).Msg
                                 n = n + 1
@@ -191,7 +191,7 @@ Partial Public Class Factura
                             iTotal = Me.f1ErrorItemCantidad
                             ReDim af1Error(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1ErrorItemCantidad - 1)
+                            Do While n <= Me.f1ErrorItemCantidad - 1
                                 af1Error(n).code = wsFEParamGetTiposIva.Errors(n).Code
                                 af1Error(n).msg = wsFEParamGetTiposIva.Errors(n).Msg
                                 n = n + 1
@@ -203,7 +203,7 @@ Partial Public Class Factura
                             iTotal = Me.f1EventItemCantidad
                             ReDim af1Event(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1EventItemCantidad - 1)
+                            Do While n <= Me.f1EventItemCantidad - 1
                                 af1Event(n).code = wsFEParamGetTiposIva.Events(n).Code
                                 af1Event(n).msg = wsFEParamGetTiposIva.Events(n).Msg
                                 n = n + 1
@@ -213,7 +213,7 @@ Partial Public Class Factura
                             iTotal = Me.f1EventItemCantidad
                             ReDim af1Event(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1EventItemCantidad - 1)
+                            Do While n <= Me.f1EventItemCantidad - 1
                                 af1Event(n).code = wsFEParamGetTiposIva.Events(n).Code
                                 af1Event(n).msg = wsFEParamGetTiposIva.Events(n).Msg
                                 n = n + 1
@@ -226,7 +226,7 @@ Partial Public Class Factura
                         iTotal = Me.f1TiposIvaItemCantidad
                         ReDim af1TiposIva(iTotal - 1)
                         n = 0
-                        Do While n <= CInt(Me.f1TiposIvaItemCantidad - 1)
+                        Do While n <= Me.f1TiposIvaItemCantidad - 1
                             af1TiposIva(n).id = CInt(wsFEParamGetTiposIva.ResultGet(n).Id)
                             af1TiposIva(n).desc = wsFEParamGetTiposIva.ResultGet(n).Desc
                             af1TiposIva(n).fchDesde = wsFEParamGetTiposIva.ResultGet(n).FchDesde
@@ -301,7 +301,7 @@ Partial Public Class Factura
                             iTotal = Me.f1ErrorItemCantidad
                             ReDim af1Error(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1ErrorItemCantidad - 1)
+                            Do While n <= Me.f1ErrorItemCantidad - 1
                                 af1Error(n).code = wsFEParamGetTiposDoc.Errors(n).Code
                                 af1Error(n).msg = wsFEParamGetTiposDoc.Errors(n).Msg
                                 n = n + 1
@@ -311,7 +311,7 @@ Partial Public Class Factura
                             iTotal = Me.f1ErrorItemCantidad
                             ReDim af1Error(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1ErrorItemCantidad - 1)
+                            Do While n <= Me.f1ErrorItemCantidad - 1
                                 af1Error(n).code = wsFEParamGetTiposDoc.Errors(n).Code
                                 af1Error(n).msg = wsFEParamGetTiposDoc.Errors(n).Msg
                                 n = n + 1
@@ -323,7 +323,7 @@ Partial Public Class Factura
                             iTotal = Me.f1EventItemCantidad
                             ReDim af1Event(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1EventItemCantidad - 1)
+                            Do While n <= Me.f1EventItemCantidad - 1
                                 af1Event(n).code = wsFEParamGetTiposDoc.Events(n).Code
                                 af1Event(n).msg = wsFEParamGetTiposDoc.Events(n).Msg
                                 n = n + 1
@@ -333,7 +333,7 @@ Partial Public Class Factura
                             iTotal = Me.f1EventItemCantidad
                             ReDim af1Event(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1EventItemCantidad - 1)
+                            Do While n <= Me.f1EventItemCantidad - 1
                                 af1Event(n).code = wsFEParamGetTiposDoc.Events(n).Code
                                 af1Event(n).msg = wsFEParamGetTiposDoc.Events(n).Msg
                                 n = n + 1
@@ -348,7 +348,7 @@ Partial Public Class Factura
                         iTotal = Me.f1TiposDocItemCantidad
                         ReDim af1TiposDoc(iTotal - 1)
                         n = 0
-                        Do While n <= CInt(Me.f1TiposDocItemCantidad - 1)
+                        Do While n <= Me.f1TiposDocItemCantidad - 1
                             af1TiposDoc(n).id = wsFEParamGetTiposDoc.ResultGet(n).Id
                             af1TiposDoc(n).desc = wsFEParamGetTiposDoc.ResultGet(n).Desc
                             af1TiposDoc(n).fchDesde = wsFEParamGetTiposDoc.ResultGet(n).FchDesde
@@ -403,7 +403,7 @@ Partial Public Class Factura
                             iTotal = Me.f1ErrorItemCantidad
                             ReDim af1Error(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1ErrorItemCantidad - 1)
+                            Do While n <= Me.f1ErrorItemCantidad - 1
                                 af1Error(n).code = wsFEParamGetTiposDoc.Errors(n).Code
                                 af1Error(n).msg = wsFEParamGetTiposDoc.Errors(n).Msg
                                 n = n + 1
@@ -413,7 +413,7 @@ Partial Public Class Factura
                             iTotal = Me.f1ErrorItemCantidad
                             ReDim af1Error(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1ErrorItemCantidad - 1)
+                            Do While n <= Me.f1ErrorItemCantidad - 1
                                 af1Error(n).code = wsFEParamGetTiposDoc.Errors(n).Code
                                 af1Error(n).msg = wsFEParamGetTiposDoc.Errors(n).Msg
                                 n = n + 1
@@ -425,7 +425,7 @@ Partial Public Class Factura
                             iTotal = Me.f1EventItemCantidad
                             ReDim af1Event(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1EventItemCantidad - 1)
+                            Do While n <= Me.f1EventItemCantidad - 1
                                 af1Event(n).code = wsFEParamGetTiposDoc.Events(n).Code
                                 af1Event(n).msg = wsFEParamGetTiposDoc.Events(n).Msg
                                 n = n + 1
@@ -435,7 +435,7 @@ Partial Public Class Factura
                             iTotal = Me.f1EventItemCantidad
                             ReDim af1Event(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1EventItemCantidad - 1)
+                            Do While n <= Me.f1EventItemCantidad - 1
                                 af1Event(n).code = wsFEParamGetTiposDoc.Events(n).Code
                                 af1Event(n).msg = wsFEParamGetTiposDoc.Events(n).Msg
                                 n = n + 1
@@ -449,7 +449,7 @@ Partial Public Class Factura
                         iTotal = Me.f1TiposDocItemCantidad
                         ReDim af1TiposDoc(iTotal - 1)
                         n = 0
-                        Do While n <= CInt(Me.f1TiposDocItemCantidad - 1)
+                        Do While n <= Me.f1TiposDocItemCantidad - 1
                             af1TiposDoc(n).id = wsFEParamGetTiposDoc.ResultGet(n).Id
                             af1TiposDoc(n).desc = wsFEParamGetTiposDoc.ResultGet(n).Desc
                             af1TiposDoc(n).fchDesde = wsFEParamGetTiposDoc.ResultGet(n).FchDesde
@@ -523,7 +523,7 @@ Partial Public Class Factura
                             iTotal = Me.f1ErrorItemCantidad
                             ReDim af1Error(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1ErrorItemCantidad - 1)
+                            Do While n <= Me.f1ErrorItemCantidad - 1
                                 af1Error(n).code = wsFEParamGetTiposConcepto.Errors(n).Code
                                 af1Error(n).msg = wsFEParamGetTiposConcepto.Errors(n).Msg
                                 n = n + 1
@@ -533,7 +533,7 @@ Partial Public Class Factura
                             iTotal = Me.f1ErrorItemCantidad
                             ReDim af1Error(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1ErrorItemCantidad - 1)
+                            Do While n <= Me.f1ErrorItemCantidad - 1
                                 af1Error(n).code = wsFEParamGetTiposConcepto.Errors(n).Code
                                 af1Error(n).msg = wsFEParamGetTiposConcepto.Errors(n).Msg
                                 n = n + 1
@@ -545,7 +545,7 @@ Partial Public Class Factura
                             iTotal = Me.f1EventItemCantidad
                             ReDim af1Event(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1EventItemCantidad - 1)
+                            Do While n <= Me.f1EventItemCantidad - 1
                                 af1Event(n).code = wsFEParamGetTiposConcepto.Events(n).Code
                                 af1Event(n).msg = wsFEParamGetTiposConcepto.Events(n).Msg
                                 n = n + 1
@@ -555,7 +555,7 @@ Partial Public Class Factura
                             iTotal = Me.f1EventItemCantidad
                             ReDim af1Event(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1EventItemCantidad - 1)
+                            Do While n <= Me.f1EventItemCantidad - 1
                                 af1Event(n).code = wsFEParamGetTiposConcepto.Events(n).Code
                                 af1Event(n).msg = wsFEParamGetTiposConcepto.Events(n).Msg
                                 n = n + 1
@@ -570,7 +570,7 @@ Partial Public Class Factura
                         iTotal = Me.f1TiposConceptoItemCantidad
                         ReDim af1TiposConcepto(iTotal - 1)
                         n = 0
-                        Do While n <= CInt(Me.f1TiposConceptoItemCantidad - 1)
+                        Do While n <= Me.f1TiposConceptoItemCantidad - 1
                             af1TiposConcepto(n).id = wsFEParamGetTiposConcepto.ResultGet(n).Id
                             af1TiposConcepto(n).desc = wsFEParamGetTiposConcepto.ResultGet(n).Desc
                             af1TiposConcepto(n).fchDesde = wsFEParamGetTiposConcepto.ResultGet(n).FchDesde
@@ -619,7 +619,7 @@ Partial Public Class Factura
                             iTotal = Me.f1ErrorItemCantidad
                             ReDim af1Error(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1ErrorItemCantidad - 1)
+                            Do While n <= Me.f1ErrorItemCantidad - 1
                                 af1Error(n).code = wsFEParamGetTiposConcepto.Errors(n).Code
                                 af1Error(n).msg = wsFEParamGetTiposConcepto.Errors(n).Msg
                                 n = n + 1
@@ -629,7 +629,7 @@ Partial Public Class Factura
                             iTotal = Me.f1ErrorItemCantidad
                             ReDim af1Error(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1ErrorItemCantidad - 1)
+                            Do While n <= Me.f1ErrorItemCantidad - 1
                                 af1Error(n).code = wsFEParamGetTiposConcepto.Errors(n).Code
                                 af1Error(n).msg = wsFEParamGetTiposConcepto.Errors(n).Msg
                                 n = n + 1
@@ -641,7 +641,7 @@ Partial Public Class Factura
                             iTotal = Me.f1EventItemCantidad
                             ReDim af1Event(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1EventItemCantidad - 1)
+                            Do While n <= Me.f1EventItemCantidad - 1
                                 af1Event(n).code = wsFEParamGetTiposConcepto.Events(n).Code
                                 af1Event(n).msg = wsFEParamGetTiposConcepto.Events(n).Msg
                                 n = n + 1
@@ -651,7 +651,7 @@ Partial Public Class Factura
                             iTotal = Me.f1EventItemCantidad
                             ReDim af1Event(iTotal - 1)
                             n = 0
-                            Do While n <= CInt(Me.f1EventItemCantidad - 1)
+                            Do While n <= Me.f1EventItemCantidad - 1
                                 af1Event(n).code = wsFEParamGetTiposConcepto.Events(n).Code
                                 af1Event(n).msg = wsFEParamGetTiposConcepto.Events(n).Msg
                                 n = n + 1
@@ -664,7 +664,7 @@ Partial Public Class Factura
                         iTotal = Me.f1TiposConceptoItemCantidad
                         ReDim af1TiposConcepto(iTotal - 1)
                         n = 0
-                        Do While n <= CInt(Me.f1TiposConceptoItemCantidad - 1)
+                        Do While n <= Me.f1TiposConceptoItemCantidad - 1
                             af1TiposConcepto(n).id = wsFEParamGetTiposConcepto.ResultGet(n).Id
                             af1TiposConcepto(n).desc = wsFEParamGetTiposConcepto.ResultGet(n).Desc
                             af1TiposConcepto(n).fchDesde = wsFEParamGetTiposConcepto.ResultGet(n).FchDesde
