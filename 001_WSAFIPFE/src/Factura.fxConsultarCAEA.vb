@@ -167,7 +167,7 @@ Partial Public Class Factura
                         ' The index used here must stay within the single slot created by the
                         ' ReDim at the start.
                         aFxCAEAs(fxIndiceItem).strFxRespuestaCAEA = CStr(miResultadoGet3.caea)
-                        aFxCAEAs(fxIndiceItem).iFxRespuestaCAEAPeriodo = CInt(miResultadoGet3.periodo)
+                        aFxCAEAs(fxIndiceItem).iFxRespuestaCAEAPeriodo = miResultadoGet3.periodo
                         aFxCAEAs(fxIndiceItem).iFxRespuestaCAEAOrden = CInt(miResultadoGet3.orden)
                         aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaHasta = CDate(miResultadoGet3.fechaHasta)
                         aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaDesde = CDate(miResultadoGet3.fechaDesde)
@@ -308,7 +308,7 @@ Partial Public Class Factura
                         ' The index used here must stay within the single slot created by the
                         ' ReDim at the start.
                         aFxCAEAs(fxIndiceItem).strFxRespuestaCAEA = CStr(miResultadoGet3.caea)
-                        aFxCAEAs(fxIndiceItem).iFxRespuestaCAEAPeriodo = CInt(miResultadoGet3.periodo)
+                        aFxCAEAs(fxIndiceItem).iFxRespuestaCAEAPeriodo = miResultadoGet3.periodo
                         aFxCAEAs(fxIndiceItem).iFxRespuestaCAEAOrden = CInt(miResultadoGet3.orden)
                         aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaHasta = CDate(miResultadoGet3.fechaHasta)
                         aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaDesde = CDate(miResultadoGet3.fechaDesde)
