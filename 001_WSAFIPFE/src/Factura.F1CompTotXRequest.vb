@@ -714,34 +714,24 @@ Partial Public Class Factura
     ''' returns its result unchanged.
     ''' </summary>
     Public Function fxConsultarTiposComprobante() As Boolean
-        Dim bRegistroEncontrado As Boolean
-        bRegistroEncontrado = fxConsultarLista("TIPOSCOMPROBANTE", 0)
-        Return bRegistroEncontrado
+        Return fxConsultarLista("TIPOSCOMPROBANTE", 0)
     End Function
 
     Public Function fxConsultarTiposDatosAdicionales() As Boolean
-        Dim bRegistroEncontrado As Boolean
-        bRegistroEncontrado = fxConsultarLista("TIPOSDATOSADICIONALES", 0)
-        Return bRegistroEncontrado
+        Return fxConsultarLista("TIPOSDATOSADICIONALES", 0)
     End Function
 
 
     Public Function fxConsultarTiposDocumento() As Boolean
-        Dim bRegistroEncontrado As Boolean
-        bRegistroEncontrado = fxConsultarLista("TIPOSDOCUMENTO", 0)
-        Return bRegistroEncontrado
+        Return fxConsultarLista("TIPOSDOCUMENTO", 0)
     End Function
 
     Public Function fxConsultarAlicutasIva() As Boolean
-        Dim bRegistroEncontrado As Boolean
-        bRegistroEncontrado = fxConsultarLista("ALICUOTASIVA", 0)
-        Return bRegistroEncontrado
+        Return fxConsultarLista("ALICUOTASIVA", 0)
     End Function
 
     Public Function fxConsultarCondicionesIva() As Boolean
-        Dim bRegistroEncontrado As Boolean
-        bRegistroEncontrado = fxConsultarLista("CONDICIONESIVA", 0)
-        Return bRegistroEncontrado
+        Return fxConsultarLista("CONDICIONESIVA", 0)
     End Function
 
 
