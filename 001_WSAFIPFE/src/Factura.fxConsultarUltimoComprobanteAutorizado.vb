@@ -11,49 +11,41 @@ Partial Public Class Factura
 #End Region
 
     Public Function fxConsultarUnidadesMedida() As Boolean
-        Dim bRetorno As Boolean = Me.fxConsultarLista("UNIDADESMEDIDA", CStr(0))
-        Return bRetorno
+        Return Me.fxConsultarLista("UNIDADESMEDIDA", CStr(0))
     End Function
 
     Public Function fxConsultarPuntosVenta() As Boolean
-        Dim bRetorno As Boolean = Me.fxConsultarLista("PUNTOSVENTA", CStr(0))
-        Return bRetorno
+        Return Me.fxConsultarLista("PUNTOSVENTA", CStr(0))
     End Function
 
     Public Function fxConsultarPuntosVentaCAE() As Boolean
-        Dim bRetorno As Boolean = Me.fxConsultarLista("PUNTOSVENTACAE", CStr(0))
-        Return bRetorno
+        Return Me.fxConsultarLista("PUNTOSVENTACAE", CStr(0))
     End Function
 
     Public Function fxConsultarPuntosVentaCAEA() As Boolean
-        Dim bRetorno As Boolean = Me.fxConsultarLista("PUNTOSVENTACAEA", CStr(0))
-        Return bRetorno
+        Return Me.fxConsultarLista("PUNTOSVENTACAEA", CStr(0))
     End Function
 
 
     Public Function fxConsultarMonedas() As Boolean
-        Dim bRetorno As Boolean = Me.fxConsultarLista("MONEDAS", CStr(0))
-        Return bRetorno
+        Return Me.fxConsultarLista("MONEDAS", CStr(0))
     End Function
 
     Public Function fxConsultarTiposTributo() As Boolean
-        Dim bRetorno As Boolean = Me.fxConsultarLista("TIPOSTRIBUTO", CStr(0))
-        Return bRetorno
+        Return Me.fxConsultarLista("TIPOSTRIBUTO", CStr(0))
     End Function
 
 
     Public Function fxConsultarTipoActividad() As Boolean
 
-        Dim bRetorno As Boolean = Me.fxConsultarLista("TIPOACTIVIDADES", CStr(0))
-        Return bRetorno
+        Return Me.fxConsultarLista("TIPOACTIVIDADES", CStr(0))
     End Function
 
     Public Function fxConsultarCondicionIvaReceptor(ByVal nTipoComprobante As Integer) As Boolean
 
         ' This is the only list query that sends a real parameter: the voucher type as text, so 6
         ' becomes "6". The other queries send CStr(0), which is "0".
-        Dim bRetorno As Boolean = Me.fxConsultarLista("CONDICIONIVARECEPTOR", nTipoComprobante.ToString)
-        Return bRetorno
+        Return Me.fxConsultarLista("CONDICIONIVARECEPTOR", nTipoComprobante.ToString)
     End Function
 
 #Region " NoEspecificar "
