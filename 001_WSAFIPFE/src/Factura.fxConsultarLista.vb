@@ -475,13 +475,11 @@ Partial Public Class Factura
     ''' </summary>
     Public Function fxSolicitarCAEAS(ByVal strPeriodo As String, ByVal strOrden As String) As Boolean
 
-        Dim objret As Boolean
         ' Implicit conversion accepts numeric text with a decimal part and rounds it to even.
         ' For example, "2.5" becomes 2.
         Dim _periodo As Integer = strPeriodo
         Dim _orden As Integer = strOrden
-        objret = fxSolicitarCAEA(_periodo, _orden)
-        Return objret
+        Return fxSolicitarCAEA(_periodo, _orden)
 
     End Function
 
