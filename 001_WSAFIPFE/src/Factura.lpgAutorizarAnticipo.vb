@@ -239,14 +239,13 @@ Partial Public Class Factura
                             lpgConn = False
                         Else
                             lpgConn = True
-                            ' Service errors and format errors are loaded separately, and the
-                            ' second argument, 0 or 1, tells them apart. Loading them does not
-                            ' change the return value.
+                            ' Service errors and format errors are loaded separately. Loading them
+                            ' does not change the return value.
                             If Not lpgResLiq.errores Is Nothing Then
-                                lpgCargarErrores(lpgResLiq.errores, 0)
+                                lpgCargarErrores(lpgResLiq.errores, TipoError.Errores)
                             End If
                             If Not lpgResLiq.erroresFormato Is Nothing Then
-                                lpgCargarErrores(lpgResLiq.erroresFormato, 1)
+                                lpgCargarErrores(lpgResLiq.erroresFormato, TipoError.ErroresFormato)
                             End If
 
                             If Not lpgResLiq.autorizacion Is Nothing Then
@@ -523,12 +522,11 @@ Partial Public Class Factura
                             lpgConn = True
 
                             If Not lpgResLiq.errores Is Nothing Then
-                                ' The production error arrays go to lpgCargarErroresReal; 0 marks
-                                ' service errors and 1 format errors.
-                                lpgCargarErroresReal(lpgResLiq.errores, 0)
+                                ' The production error arrays go to lpgCargarErroresReal.
+                                lpgCargarErroresReal(lpgResLiq.errores, TipoError.Errores)
                             End If
                             If Not lpgResLiq.erroresFormato Is Nothing Then
-                                lpgCargarErroresReal(lpgResLiq.erroresFormato, 1)
+                                lpgCargarErroresReal(lpgResLiq.erroresFormato, TipoError.ErroresFormato)
                             End If
 
                             If Not lpgResLiq.autorizacion Is Nothing Then

@@ -98,12 +98,10 @@ Partial Public Class Factura
                         lb_Ok = True
 
                         If (Not liquidor.errores Is Nothing) Then
-                            ' The second argument tells the list apart: 0 for business errors, 1
-                            ' for format errors.
-                            lpgCargarErrores(liquidor.errores, 0)
+                            lpgCargarErrores(liquidor.errores, TipoError.Errores)
                         End If
                         If (Not liquidor.erroresFormato Is Nothing) Then
-                            lpgCargarErrores(liquidor.erroresFormato, 1)
+                            lpgCargarErrores(liquidor.erroresFormato, TipoError.ErroresFormato)
                         End If
                         ' The PDF is written before the authorization is copied. If the write
                         ' throws, the outer Catch sets code 66, and the copying and the XML save
@@ -311,10 +309,10 @@ Partial Public Class Factura
                         If (Not liquidor.errores Is Nothing) Then
                             ' Production uses lpgCargarErroresReal because the error arrays here
                             ' are of the lpgAFIP proxy types, not the test ones.
-                            lpgCargarErroresReal(liquidor.errores, 0)
+                            lpgCargarErroresReal(liquidor.errores, TipoError.Errores)
                         End If
                         If (Not liquidor.erroresFormato Is Nothing) Then
-                            lpgCargarErroresReal(liquidor.erroresFormato, 1)
+                            lpgCargarErroresReal(liquidor.erroresFormato, TipoError.ErroresFormato)
                         End If
                         If lpgPDF = "" Or liquidor.pdf Is Nothing Then
                         Else

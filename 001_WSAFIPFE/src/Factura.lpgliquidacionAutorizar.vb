@@ -353,14 +353,14 @@ Partial Public Class Factura
                             bUsoAFIP = False
                         Else
                             ' True here only means the service answered, not that the liquidation
-                            ' was authorized. errores are loaded with 0 and erroresFormato with 1,
-                            ' and autorizacion may still be Nothing.
+                            ' was authorized. errores and erroresFormato are loaded, and
+                            ' autorizacion may still be Nothing.
                             bUsoAFIP = True
                             If Not xliquidacionRetornoTest.errores Is Nothing Then
-                                lpgCargarErrores(xliquidacionRetornoTest.errores, 0)
+                                lpgCargarErrores(xliquidacionRetornoTest.errores, TipoError.Errores)
                             End If
                             If Not xliquidacionRetornoTest.erroresFormato Is Nothing Then
-                                lpgCargarErrores(xliquidacionRetornoTest.erroresFormato, 1)
+                                lpgCargarErrores(xliquidacionRetornoTest.erroresFormato, TipoError.ErroresFormato)
                             End If
 
                             ''''''' despues de esta linea se actualizan los datos de la estrutura de salida
@@ -826,10 +826,10 @@ Partial Public Class Factura
                         Else
                             bUsoAFIP = True
                             If Not xliquidacionRetorno.errores Is Nothing Then
-                                lpgCargarErroresReal(xliquidacionRetorno.errores, 0)
+                                lpgCargarErroresReal(xliquidacionRetorno.errores, TipoError.Errores)
                             End If
                             If Not xliquidacionRetorno.erroresFormato Is Nothing Then
-                                lpgCargarErroresReal(xliquidacionRetorno.erroresFormato, 1)
+                                lpgCargarErroresReal(xliquidacionRetorno.erroresFormato, TipoError.ErroresFormato)
                             End If
 
                             ''''''' despues de esta linea se actualizan los datos de la estrutura de salida

@@ -220,12 +220,10 @@ Partial Public Class Factura
 
                             ' CABECERA errores
                             If Not pObjResponse.errores Is Nothing Then
-                                ' Errors are loaded with 0 and format errors with 1, so the two
-                                ' lists stay apart.
-                                lpgCargarErrores(pObjResponse.errores, 0)
+                                lpgCargarErrores(pObjResponse.errores, TipoError.Errores)
                             End If
                             If Not pObjResponse.erroresFormato Is Nothing Then
-                                lpgCargarErrores(pObjResponse.erroresFormato, 1)
+                                lpgCargarErrores(pObjResponse.erroresFormato, TipoError.ErroresFormato)
                             End If
 
                             If Not pObjResponse.autorizacion Is Nothing Then
@@ -464,10 +462,10 @@ Partial Public Class Factura
                             If Not pObjResponse.errores Is Nothing Then
                                 ' The production reply has its own error types, so it needs
                                 ' lpgCargarErroresReal rather than lpgCargarErrores.
-                                lpgCargarErroresReal(pObjResponse.errores, 0)
+                                lpgCargarErroresReal(pObjResponse.errores, TipoError.Errores)
                             End If
                             If Not pObjResponse.erroresFormato Is Nothing Then
-                                lpgCargarErroresReal(pObjResponse.erroresFormato, 1)
+                                lpgCargarErroresReal(pObjResponse.erroresFormato, TipoError.ErroresFormato)
                             End If
 
                             If Not pObjResponse.autorizacion Is Nothing Then

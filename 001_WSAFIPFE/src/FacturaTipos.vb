@@ -4,8 +4,7 @@ Partial Public Class Factura
 
     ''' <summary>
     ''' Second argument of the lpg error loaders (lpgCargarErrores, lpgCargarErroresReal): the
-    ''' list a service error came from. The other callers pass the same values as literals, 0 for
-    ''' errores and 1 for erroresFormato.
+    ''' list a service error came from.
     ''' </summary>
     Friend Enum TipoError
         Errores = 0
