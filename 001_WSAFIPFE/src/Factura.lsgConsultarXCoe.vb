@@ -13,7 +13,7 @@ Partial Public Class Factura
 #Region "Métodos para liquidaciones granos"
 
     ' 30-08-2017 ---------------------------------------------------------------------
-    ' TKT #4865 - Liquidaciones 2do tipo
+    ' Liquidaciones 2do tipo
 
     ''' <summary>
     ''' Consulta una liquidación con cae emitido
@@ -127,7 +127,7 @@ Partial Public Class Factura
 
                         ' Cargando los errores
                         ' 08-03-2017 ---------------------------------------------------------------
-                        ' TKL #4878 - Parche rápido luego de cambio de 
+                        ' Parche rápido luego de cambio de 
                         ' servidores de la AFIP (Errores de formato)
                         If responseObject.errores Is Nothing Then
                         Else
@@ -192,12 +192,12 @@ Partial Public Class Factura
                             Me.lpgdatosadicionales = responseObject.liquidaciones(0).liquidacion.datosAdicionales
 
                             ' 16-10-2017 ---------------------------------------------------------------------
-                            ' TKT #6887 - Liquidacion primaria granos con fecha precio operacion
+                            ' Liquidacion primaria granos con fecha precio operacion
                             Me.lpgfechaPrecioOperacion = responseObject.liquidaciones(0).liquidacion.fechaPrecioOperacion.ToString("yyyyMMdd")
                             ' 16-10-2017 ---------------------------------------------------------------------
 
                             ' 16-10-2017 ---------------------------------------------------------------------
-                            ' TKT #6887 - Liquidacion primaria granos con liquida corredor
+                            ' Liquidacion primaria granos con liquida corredor
                             Me.lpgliquidaCorredor = responseObject.liquidaciones(0).liquidacion.liquidaCorredor.ToString()
                             ' 16-10-2017 ---------------------------------------------------------------------
 
@@ -213,7 +213,7 @@ Partial Public Class Factura
                             Me.lpgprecioFleteTn = Convert.ToDouble(responseObject.liquidaciones(0).liquidacion.precioOperacionTn)
                             Me.lpgprecioRefTn = Convert.ToDouble(responseObject.liquidaciones(0).liquidacion.precioReferenciaTn)
                             ' 30-08-2017 ---------------------------------------------------------------------
-                            ' TKT #4865 - Liquidaciones 2do tipo
+                            ' Liquidaciones 2do tipo
                             Me.lpgpesonetosincertificado = responseObject.liquidaciones(0).liquidacion.pesoNetoEnTn
                             ' 30-08-2017 ---------------------------------------------------------------------
                             Me.lpgcampaniaPPal = responseObject.liquidaciones(0).liquidacion.campania.ToString()
@@ -233,7 +233,7 @@ Partial Public Class Factura
                             Me.lpgconceptoImporteIva105 = ""
                             Me.lpgconceptoImporteIva21 = ""
                             ' 06-09-2017 ---------------------------------------------------------------------
-                            ' TKT #6491 - Liquidacion primaria granos con ajuste primaria campaña
+                            ' Liquidacion primaria granos con ajuste primaria campaña
                             Me.lpgTipoAjuste = responseObject.liquidaciones(0).ajuste.tipoAjuste
                             ' ------
                         End If
@@ -321,7 +321,7 @@ Partial Public Class Factura
 
                             ' Cargando los errores
                             ' 08-03-2017 ---------------------------------------------------------------
-                            ' TKL #4878 - Parche rápido luego de cambio de 
+                            ' Parche rápido luego de cambio de 
                             ' servidores de la AFIP (Errores de formato)
                             If responseObject.errores Is Nothing Then
                             Else
@@ -374,12 +374,12 @@ Partial Public Class Factura
                                 Me.lpgdatosadicionales = responseObject.liquidaciones(0).liquidacion.datosAdicionales
 
                                 ' 16-10-2017 ---------------------------------------------------------------------
-                                ' TKT #6887 - Liquidacion primaria granos con fecha precio operacion
+                                ' Liquidacion primaria granos con fecha precio operacion
                                 Me.lpgfechaPrecioOperacion = responseObject.liquidaciones(0).liquidacion.fechaPrecioOperacion.ToString("yyyyMMdd")
                                 ' 16-10-2017 ---------------------------------------------------------------------
 
                                 ' 16-10-2017 ---------------------------------------------------------------------
-                                ' TKT #6887 - Liquidacion primaria granos con liquida corredor
+                                ' Liquidacion primaria granos con liquida corredor
                                 Me.lpgliquidaCorredor = responseObject.liquidaciones(0).liquidacion.liquidaCorredor.ToString()
                                 ' 16-10-2017 ---------------------------------------------------------------------
 
@@ -392,7 +392,7 @@ Partial Public Class Factura
                                 Me.lpgprecioFleteTn = Convert.ToDouble(responseObject.liquidaciones(0).liquidacion.precioOperacionTn)
                                 Me.lpgprecioRefTn = Convert.ToDouble(responseObject.liquidaciones(0).liquidacion.precioReferenciaTn)
                                 ' 30-08-2017 ---------------------------------------------------------------------
-                                ' TKT #4865 - Liquidaciones 2do tipo
+                                ' Liquidaciones 2do tipo
                                 Me.lpgpesonetosincertificado = responseObject.liquidaciones(0).liquidacion.pesoNetoEnTn
                                 ' 30-08-2017 ---------------------------------------------------------------------
                                 Me.lpgcampaniaPPal = responseObject.liquidaciones(0).liquidacion.campania.ToString()
@@ -409,7 +409,7 @@ Partial Public Class Factura
                                 Me.lpgconceptoImporteIva105 = ""
                                 Me.lpgconceptoImporteIva21 = ""
                                 ' 06-09-2017 ---------------------------------------------------------------------
-                                ' TKT #6491 - Liquidacion primaria granos con ajuste primaria campaña
+                                ' Liquidacion primaria granos con ajuste primaria campaña
                                 Me.lpgTipoAjuste = responseObject.liquidaciones(0).ajuste.tipoAjuste
                                 ' 06-09-2017 ---------------------------------------------------------------------
                             End If
@@ -449,7 +449,7 @@ Partial Public Class Factura
 
 
     ' 06-09-2017 ---------------------------------------------------------------------
-    ' TKT #5579 - Liquidaciones primarias granos
+    ' Liquidaciones primarias granos
     ''' <summary>
     ''' Consulta una liquidación con cae emitido por punto de emisión y número de orden
     ''' </summary>
@@ -526,7 +526,7 @@ Partial Public Class Factura
 
                         ' Cargando los errores
                         ' 08-03-2017 ---------------------------------------------------------------
-                        ' TKL #4878 - Parche rápido luego de cambio de 
+                        ' Parche rápido luego de cambio de 
                         ' servidores de la AFIP (Errores de formato)
                         If responseObject.errores Is Nothing Then
                         Else
@@ -614,7 +614,7 @@ Partial Public Class Factura
 
                         ' Cargando los errores
                         ' 08-03-2017 ---------------------------------------------------------------
-                        ' TKL #4878 - Parche rápido luego de cambio de 
+                        ' Parche rápido luego de cambio de 
                         ' servidores de la AFIP (Errores de formato)
                         If responseObject.errores Is Nothing Then
                         Else
