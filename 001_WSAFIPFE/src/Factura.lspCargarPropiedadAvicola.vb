@@ -131,8 +131,8 @@ Partial Public Class Factura
                                         Else
                                             ' VB array bounds are upper indexes, so a count of 3
                                             ' declares (2) and gives slots 0, 1 and 2.
-                                            Dim CodigoDeptnNodos(CInt(cValor) - 1) As lspAFIPTest.CondicionVentaSolicitud
-                                            xlspGenerarLiquidacionAvicola.datosLiquidacion.condicionVenta = CodigoDeptnNodos
+                                            Dim aItems(CInt(cValor) - 1) As lspAFIPTest.CondicionVentaSolicitud
+                                            xlspGenerarLiquidacionAvicola.datosLiquidacion.condicionVenta = aItems
                                             ' Each slot gets its own new instance, so items filled
                                             ' by index never share state.
                                             For j As Integer = 0 To CInt(cValor) - 1
@@ -160,28 +160,28 @@ Partial Public Class Factura
                                                 cValor = "T"
                                             End If
                                         End If
-                                        Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
+                                        Dim infoPropiedad As System.Reflection.PropertyInfo
                                         ' GetProperty returns Nothing for a name the type does not
                                         ' have. Reading PropertyType on the next line then throws,
                                         ' and the call ends as error 199. This is how an unknown
                                         ' or misspelt name is reported.
-                                        propiedadLegajoDeptoNA = GetType(lspAFIPTest.CondicionVentaSolicitud).GetProperty(cTipoBase, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        infoPropiedad = GetType(lspAFIPTest.CondicionVentaSolicitud).GetProperty(cTipoBase, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         ' The conversion is chosen by the exact type name.
                                         ' Nullable and enum properties have other full names and
                                         ' fall to Case Else. There the raw string is passed, and
                                         ' SetValue rejects it unless the property is a String.
-                                        Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                        Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                             Case "SYSTEM.INT64"
                                                 ' nIndice picks the condition. It must be below the
                                                 ' count last sent; otherwise the index is out of
                                                 ' range and the call ends as error 199.
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.condicionVenta(nIndice), CLng(cValor), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.condicionVenta(nIndice), CLng(cValor), Nothing)
                                             Case "SYSTEM.INT32"
                                                 ' CInt and CLng parse with the current culture and
                                                 ' round halves to even: "2.5" gives 2 and "3.5"
                                                 ' gives 4. A value outside the type's range throws
                                                 ' OverflowException and ends as error 199.
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.condicionVenta(nIndice), CInt(cValor), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.condicionVenta(nIndice), CInt(cValor), Nothing)
                                             Case "SYSTEM.DECIMAL"
                                                 ' Decimals are parsed with the en-US number format,
                                                 ' so the decimal separator is always a period
@@ -189,13 +189,13 @@ Partial Public Class Factura
                                                 ' 1234.50. A comma is read as a group separator, so
                                                 ' "1234,50" gives 123450 rather than failing.
                                                 Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.condicionVenta(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.condicionVenta(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                             Case "SYSTEM.DATETIME"
 
                                                 ' Dates must be exactly eight digits, year then
                                                 ' month then day. Separators or a time part make the
                                                 ' parse throw and give error 199.
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.condicionVenta(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.condicionVenta(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                             Case "SYSTEM.BOOLEAN"
                                                 ' Only VERDADERO, V, T and 1 (letters in any case)
                                                 ' count as true. FALSO, F, 0 and every other text,
@@ -204,11 +204,11 @@ Partial Public Class Factura
                                                 If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                                     lValor = True
                                                 End If
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.condicionVenta(nIndice), lValor, Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.condicionVenta(nIndice), lValor, Nothing)
                                             ' Strings are stored exactly as received, with no
                                             ' trimming or length check.
                                             Case Else
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.condicionVenta(nIndice), cValor, Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.condicionVenta(nIndice), cValor, Nothing)
                                         End Select
                                 End Select
                             ' The farm is a single object, so nIndice is ignored here and the
@@ -232,29 +232,29 @@ Partial Public Class Factura
                                         cValor = "T"
                                     End If
                                 End If
-                                Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                propiedadLegajoDeptoNA = GetType(lspAFIPTest.DatosGranjaAvicola).GetProperty(cTipoBase, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                Dim infoPropiedad As System.Reflection.PropertyInfo
+                                infoPropiedad = GetType(lspAFIPTest.DatosGranjaAvicola).GetProperty(cTipoBase, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                     Case "SYSTEM.INT64"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.granja, CLng(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.granja, CLng(cValor), Nothing)
                                     Case "SYSTEM.INT32"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.granja, CInt(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.granja, CInt(cValor), Nothing)
                                     Case "SYSTEM.INT16"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.granja, CShort(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.granja, CShort(cValor), Nothing)
                                     Case "SYSTEM.DECIMAL"
                                         Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.granja, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.granja, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                     Case "SYSTEM.DATETIME"
 
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.granja, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.granja, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                     Case "SYSTEM.BOOLEAN"
                                         Dim lValor As Boolean = False
                                         If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                             lValor = True
                                         End If
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.granja, lValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.granja, lValor, Nothing)
                                     Case Else
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.granja, cValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion.granja, cValor, Nothing)
                                 End Select
                             ' Any other subsection names a property directly on datosLiquidacion,
                             ' taken from the second segment, as in "DATOSLIQUIDACION.<property>".
@@ -270,29 +270,29 @@ Partial Public Class Factura
                                         cValor = "T"
                                     End If
                                 End If
-                                Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                propiedadLegajoDeptoNA = GetType(lspAFIPTest.DatosLiquidacionAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                Dim infoPropiedad As System.Reflection.PropertyInfo
+                                infoPropiedad = GetType(lspAFIPTest.DatosLiquidacionAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                     Case "SYSTEM.INT64"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion, CLng(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion, CLng(cValor), Nothing)
                                     Case "SYSTEM.INT32"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion, CInt(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion, CInt(cValor), Nothing)
                                     Case "SYSTEM.INT16"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion, CShort(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion, CShort(cValor), Nothing)
                                     Case "SYSTEM.DECIMAL"
                                         Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                     Case "SYSTEM.DATETIME"
 
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                     Case "SYSTEM.BOOLEAN"
                                         Dim lValor As Boolean = False
                                         If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                             lValor = True
                                         End If
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion, lValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion, lValor, Nothing)
                                     Case Else
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion, cValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.datosLiquidacion, cValor, Nothing)
                                 End Select
                         End Select
 
@@ -309,8 +309,8 @@ Partial Public Class Factura
                                 If CInt(cValor) = 0 Then
                                     xlspGenerarLiquidacionAvicola.dte = Nothing
                                 Else
-                                    Dim CodigoDeptnNodos(CInt(cValor) - 1) As lspAFIPTest.DTEAvicolaSolicitud
-                                    xlspGenerarLiquidacionAvicola.dte = CodigoDeptnNodos
+                                    Dim aItems(CInt(cValor) - 1) As lspAFIPTest.DTEAvicolaSolicitud
+                                    xlspGenerarLiquidacionAvicola.dte = aItems
                                     For j As Integer = 0 To CInt(cValor) - 1
                                         xlspGenerarLiquidacionAvicola.dte(j) = New lspAFIPTest.DTEAvicolaSolicitud()
                                     Next
@@ -347,27 +347,27 @@ Partial Public Class Factura
                                         cValor = "T"
                                     End If
                                 End If
-                                Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                propiedadLegajoDeptoNA = GetType(lspAFIPTest.DTEAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                Dim infoPropiedad As System.Reflection.PropertyInfo
+                                infoPropiedad = GetType(lspAFIPTest.DTEAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                     Case "SYSTEM.INT64"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.dte(nIndice), CLng(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.dte(nIndice), CLng(cValor), Nothing)
                                     Case "SYSTEM.INT32"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.dte(nIndice), CInt(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.dte(nIndice), CInt(cValor), Nothing)
                                     Case "SYSTEM.DECIMAL"
                                         Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.dte(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.dte(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                     Case "SYSTEM.DATETIME"
 
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.dte(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.dte(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                     Case "SYSTEM.BOOLEAN"
                                         Dim lValor As Boolean = False
                                         If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                             lValor = True
                                         End If
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.dte(nIndice), lValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.dte(nIndice), lValor, Nothing)
                                     Case Else
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.dte(nIndice), cValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.dte(nIndice), cValor, Nothing)
                                 End Select
                         End Select
                     ' Send REMITO.ITEMCANTIDAD before any remito property; until then the only
@@ -382,8 +382,8 @@ Partial Public Class Factura
                                 If CInt(cValor) = 0 Then
                                     xlspGenerarLiquidacionAvicola.remito = Nothing
                                 Else
-                                    Dim CodigoDeptnNodos(CInt(cValor) - 1) As lspAFIPTest.RemitoSolicitud
-                                    xlspGenerarLiquidacionAvicola.remito = CodigoDeptnNodos
+                                    Dim aItems(CInt(cValor) - 1) As lspAFIPTest.RemitoSolicitud
+                                    xlspGenerarLiquidacionAvicola.remito = aItems
                                     For j As Integer = 0 To CInt(cValor) - 1
                                         xlspGenerarLiquidacionAvicola.remito(j) = New lspAFIPTest.RemitoSolicitud()
                                     Next
@@ -398,27 +398,27 @@ Partial Public Class Factura
                                         cValor = "T"
                                     End If
                                 End If
-                                Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                propiedadLegajoDeptoNA = GetType(lspAFIPTest.RemitoSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                Dim infoPropiedad As System.Reflection.PropertyInfo
+                                infoPropiedad = GetType(lspAFIPTest.RemitoSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                     Case "SYSTEM.INT64"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.remito(nIndice), CLng(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.remito(nIndice), CLng(cValor), Nothing)
                                     Case "SYSTEM.INT32"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.remito(nIndice), CInt(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.remito(nIndice), CInt(cValor), Nothing)
                                     Case "SYSTEM.DECIMAL"
                                         Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.remito(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.remito(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                     Case "SYSTEM.DATETIME"
 
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.remito(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.remito(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                     Case "SYSTEM.BOOLEAN"
                                         Dim lValor As Boolean = False
                                         If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                             lValor = True
                                         End If
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.remito(nIndice), lValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.remito(nIndice), lValor, Nothing)
                                     Case Else
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.remito(nIndice), cValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.remito(nIndice), cValor, Nothing)
                                 End Select
                         End Select
 
@@ -434,8 +434,8 @@ Partial Public Class Factura
                                 If CInt(cValor) = 0 Then
                                     xlspGenerarLiquidacionAvicola.tributo = Nothing
                                 Else
-                                    Dim CodigoDeptnNodos(CInt(cValor) - 1) As lspAFIPTest.TributoSolicitud
-                                    xlspGenerarLiquidacionAvicola.tributo = CodigoDeptnNodos
+                                    Dim aItems(CInt(cValor) - 1) As lspAFIPTest.TributoSolicitud
+                                    xlspGenerarLiquidacionAvicola.tributo = aItems
                                     For j As Integer = 0 To CInt(cValor) - 1
                                         xlspGenerarLiquidacionAvicola.tributo(j) = New lspAFIPTest.TributoSolicitud()
                                     Next
@@ -450,29 +450,29 @@ Partial Public Class Factura
                                         cValor = "T"
                                     End If
                                 End If
-                                Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                propiedadLegajoDeptoNA = GetType(lspAFIPTest.TributoSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                Dim infoPropiedad As System.Reflection.PropertyInfo
+                                infoPropiedad = GetType(lspAFIPTest.TributoSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                     Case "SYSTEM.INT64"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.tributo(nIndice), CLng(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.tributo(nIndice), CLng(cValor), Nothing)
                                     Case "SYSTEM.INT32"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.tributo(nIndice), CInt(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.tributo(nIndice), CInt(cValor), Nothing)
                                     Case "SYSTEM.INT16"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.tributo(nIndice), CShort(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.tributo(nIndice), CShort(cValor), Nothing)
                                     Case "SYSTEM.DECIMAL"
                                         Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.tributo(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.tributo(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                     Case "SYSTEM.DATETIME"
 
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.tributo(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.tributo(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                     Case "SYSTEM.BOOLEAN"
                                         Dim lValor As Boolean = False
                                         If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                             lValor = True
                                         End If
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.tributo(nIndice), lValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.tributo(nIndice), lValor, Nothing)
                                     Case Else
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.tributo(nIndice), cValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.tributo(nIndice), cValor, Nothing)
                                 End Select
                         End Select
 
@@ -492,29 +492,29 @@ Partial Public Class Factura
                                 cValor = "T"
                             End If
                         End If
-                        Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                        propiedadLegajoDeptoNA = GetType(lspAFIPTest.EmisorAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                        Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                        Dim infoPropiedad As System.Reflection.PropertyInfo
+                        infoPropiedad = GetType(lspAFIPTest.EmisorAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                        Select Case infoPropiedad.PropertyType.FullName.ToUpper
                             Case "SYSTEM.INT64"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.emisor, CLng(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.emisor, CLng(cValor), Nothing)
                             Case "SYSTEM.INT32"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.emisor, CInt(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.emisor, CInt(cValor), Nothing)
                             Case "SYSTEM.INT16"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.emisor, CShort(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.emisor, CShort(cValor), Nothing)
                             Case "SYSTEM.DECIMAL"
                                 Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.emisor, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.emisor, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                             Case "SYSTEM.DATETIME"
 
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.emisor, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.emisor, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                             Case "SYSTEM.BOOLEAN"
                                 Dim lValor As Boolean = False
                                 If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                     lValor = True
                                 End If
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.emisor, lValor, Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.emisor, lValor, Nothing)
                             Case Else
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.emisor, cValor, Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.emisor, cValor, Nothing)
                         End Select
 
                     ' Send GASTO.ITEMCANTIDAD before any gasto property, including TIPOIVANULO,
@@ -529,8 +529,8 @@ Partial Public Class Factura
                                 If CInt(cValor) = 0 Then
                                     xlspGenerarLiquidacionAvicola.gasto = Nothing
                                 Else
-                                    Dim CodigoDeptnNodos(CInt(cValor) - 1) As lspAFIPTest.GastoSolicitud
-                                    xlspGenerarLiquidacionAvicola.gasto = CodigoDeptnNodos
+                                    Dim aItems(CInt(cValor) - 1) As lspAFIPTest.GastoSolicitud
+                                    xlspGenerarLiquidacionAvicola.gasto = aItems
                                     For j As Integer = 0 To CInt(cValor) - 1
                                         xlspGenerarLiquidacionAvicola.gasto(j) = New lspAFIPTest.GastoSolicitud()
                                     Next
@@ -564,29 +564,29 @@ Partial Public Class Factura
                                         cValor = "T"
                                     End If
                                 End If
-                                Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                propiedadLegajoDeptoNA = GetType(lspAFIPTest.GastoSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                Dim infoPropiedad As System.Reflection.PropertyInfo
+                                infoPropiedad = GetType(lspAFIPTest.GastoSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                     Case "SYSTEM.INT64"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.gasto(nIndice), CLng(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.gasto(nIndice), CLng(cValor), Nothing)
                                     Case "SYSTEM.INT32"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.gasto(nIndice), CInt(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.gasto(nIndice), CInt(cValor), Nothing)
                                     Case "SYSTEM.INT16"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.gasto(nIndice), CShort(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.gasto(nIndice), CShort(cValor), Nothing)
                                     Case "SYSTEM.DECIMAL"
                                         Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.gasto(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.gasto(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                     Case "SYSTEM.DATETIME"
 
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.gasto(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.gasto(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                     Case "SYSTEM.BOOLEAN"
                                         Dim lValor As Boolean = False
                                         If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                             lValor = True
                                         End If
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.gasto(nIndice), lValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.gasto(nIndice), lValor, Nothing)
                                     Case Else
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.gasto(nIndice), cValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.gasto(nIndice), cValor, Nothing)
                                 End Select
                         End Select
 
@@ -602,8 +602,8 @@ Partial Public Class Factura
                                 If CInt(cValor) = 0 Then
                                     xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones = Nothing
                                 Else
-                                    Dim CodigoDeptnNodos(CInt(cValor) - 1) As lspAFIPTest.BonificacionPenalizacionAvicola
-                                    xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones = CodigoDeptnNodos
+                                    Dim aItems(CInt(cValor) - 1) As lspAFIPTest.BonificacionPenalizacionAvicola
+                                    xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones = aItems
                                     For j As Integer = 0 To CInt(cValor) - 1
                                         xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones(j) = New lspAFIPTest.BonificacionPenalizacionAvicola()
                                     Next
@@ -618,29 +618,29 @@ Partial Public Class Factura
                                         cValor = "T"
                                     End If
                                 End If
-                                Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                propiedadLegajoDeptoNA = GetType(lspAFIPTest.BonificacionPenalizacionAvicola).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                Dim infoPropiedad As System.Reflection.PropertyInfo
+                                infoPropiedad = GetType(lspAFIPTest.BonificacionPenalizacionAvicola).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                     Case "SYSTEM.INT64"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones(nIndice), CLng(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones(nIndice), CLng(cValor), Nothing)
                                     Case "SYSTEM.INT32"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones(nIndice), CInt(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones(nIndice), CInt(cValor), Nothing)
                                     Case "SYSTEM.INT16"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones(nIndice), CShort(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones(nIndice), CShort(cValor), Nothing)
                                     Case "SYSTEM.DECIMAL"
                                         Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                     Case "SYSTEM.DATETIME"
 
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                     Case "SYSTEM.BOOLEAN"
                                         Dim lValor As Boolean = False
                                         If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                             lValor = True
                                         End If
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones(nIndice), lValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones(nIndice), lValor, Nothing)
                                     Case Else
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones(nIndice), cValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.bonificacionesPenalizaciones(nIndice), cValor, Nothing)
                                 End Select
                         End Select
 
@@ -657,8 +657,8 @@ Partial Public Class Factura
                                 If CInt(cValor) = 0 Then
                                     xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion = Nothing
                                 Else
-                                    Dim CodigoDeptnNodos(CInt(cValor) - 1) As lspAFIPTest.ItemDetalleLiquidacionAvicolaSolicitud
-                                    xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion = CodigoDeptnNodos
+                                    Dim aItems(CInt(cValor) - 1) As lspAFIPTest.ItemDetalleLiquidacionAvicolaSolicitud
+                                    xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion = aItems
                                     For j As Integer = 0 To CInt(cValor) - 1
                                         xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(j) = New lspAFIPTest.ItemDetalleLiquidacionAvicolaSolicitud()
                                     Next
@@ -680,8 +680,8 @@ Partial Public Class Factura
                                         If CInt(cValor) = 0 Then
                                             xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada = Nothing
                                         Else
-                                            Dim CodigoDeptnNodos(CInt(cValor) - 1) As lspAFIPTest.LiquidacionCompraAsociada
-                                            xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada = CodigoDeptnNodos
+                                            Dim aItems(CInt(cValor) - 1) As lspAFIPTest.LiquidacionCompraAsociada
+                                            xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada = aItems
                                             For j As Integer = 0 To CInt(cValor) - 1
                                                 xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(j) = New lspAFIPTest.LiquidacionCompraAsociada()
                                             Next
@@ -696,31 +696,31 @@ Partial Public Class Factura
                                                 cValor = "T"
                                             End If
                                         End If
-                                        Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                        propiedadLegajoDeptoNA = GetType(lspAFIPTest.LiquidacionCompraAsociada).GetProperty(cTipoBase, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                        Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                        Dim infoPropiedad As System.Reflection.PropertyInfo
+                                        infoPropiedad = GetType(lspAFIPTest.LiquidacionCompraAsociada).GetProperty(cTipoBase, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                             Case "SYSTEM.INT64"
                                                 ' This nested list is the only place nSubIndice is
                                                 ' read. It must be below the nested count sent for
                                                 ' the same nIndice.
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), CLng(cValor), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), CLng(cValor), Nothing)
                                             Case "SYSTEM.INT32"
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), CInt(cValor), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), CInt(cValor), Nothing)
                                             Case "SYSTEM.INT16"
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), CShort(cValor), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), CShort(cValor), Nothing)
                                             Case "SYSTEM.DECIMAL"
                                                 Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                             Case "SYSTEM.DATETIME"
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                             Case "SYSTEM.BOOLEAN"
                                                 Dim lValor As Boolean = False
                                                 If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                                     lValor = True
                                                 End If
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), lValor, Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), lValor, Nothing)
                                             Case Else
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), cValor, Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), cValor, Nothing)
                                         End Select
                                 End Select
                             ' Properties of the detail item itself, named by the second segment.
@@ -734,29 +734,29 @@ Partial Public Class Factura
                                         cValor = "T"
                                     End If
                                 End If
-                                Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                propiedadLegajoDeptoNA = GetType(lspAFIPTest.ItemDetalleLiquidacionAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                Dim infoPropiedad As System.Reflection.PropertyInfo
+                                infoPropiedad = GetType(lspAFIPTest.ItemDetalleLiquidacionAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                     Case "SYSTEM.INT64"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice), CLng(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice), CLng(cValor), Nothing)
                                     Case "SYSTEM.INT32"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice), CInt(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice), CInt(cValor), Nothing)
                                     Case "SYSTEM.INT16"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice), CShort(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice), CShort(cValor), Nothing)
                                     Case "SYSTEM.DECIMAL"
                                         Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                     Case "SYSTEM.DATETIME"
 
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                     Case "SYSTEM.BOOLEAN"
                                         Dim lValor As Boolean = False
                                         If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                             lValor = True
                                         End If
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice), lValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice), lValor, Nothing)
                                     Case Else
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice), cValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.itemDetalleLiquidacion(nIndice), cValor, Nothing)
                                 End Select
                         End Select
 
@@ -776,29 +776,29 @@ Partial Public Class Factura
                                 cValor = "T"
                             End If
                         End If
-                        Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                        propiedadLegajoDeptoNA = GetType(lspAFIPTest.ReceptorAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                        Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                        Dim infoPropiedad As System.Reflection.PropertyInfo
+                        infoPropiedad = GetType(lspAFIPTest.ReceptorAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                        Select Case infoPropiedad.PropertyType.FullName.ToUpper
                             Case "SYSTEM.INT64"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.receptor, CLng(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.receptor, CLng(cValor), Nothing)
                             Case "SYSTEM.INT32"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.receptor, CInt(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.receptor, CInt(cValor), Nothing)
                             Case "SYSTEM.INT16"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.receptor, CShort(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.receptor, CShort(cValor), Nothing)
                             Case "SYSTEM.DECIMAL"
                                 Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.receptor, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.receptor, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                             Case "SYSTEM.DATETIME"
 
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.receptor, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.receptor, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                             Case "SYSTEM.BOOLEAN"
                                 Dim lValor As Boolean = False
                                 If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                     lValor = True
                                 End If
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.receptor, lValor, Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.receptor, lValor, Nothing)
                             Case Else
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.receptor, cValor, Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.receptor, cValor, Nothing)
                         End Select
 
                     ' A single object like the issuer. The property name is the second segment,
@@ -817,29 +817,29 @@ Partial Public Class Factura
                                 cValor = "T"
                             End If
                         End If
-                        Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                        propiedadLegajoDeptoNA = GetType(lspAFIPTest.ResultadoProductivoAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                        Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                        Dim infoPropiedad As System.Reflection.PropertyInfo
+                        infoPropiedad = GetType(lspAFIPTest.ResultadoProductivoAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                        Select Case infoPropiedad.PropertyType.FullName.ToUpper
                             Case "SYSTEM.INT64"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.resultadoProductivo, CLng(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.resultadoProductivo, CLng(cValor), Nothing)
                             Case "SYSTEM.INT32"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.resultadoProductivo, CInt(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.resultadoProductivo, CInt(cValor), Nothing)
                             Case "SYSTEM.INT16"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.resultadoProductivo, CShort(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.resultadoProductivo, CShort(cValor), Nothing)
                             Case "SYSTEM.DECIMAL"
                                 Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.resultadoProductivo, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.resultadoProductivo, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                             Case "SYSTEM.DATETIME"
 
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.resultadoProductivo, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.resultadoProductivo, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                             Case "SYSTEM.BOOLEAN"
                                 Dim lValor As Boolean = False
                                 If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                     lValor = True
                                 End If
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.resultadoProductivo, lValor, Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.resultadoProductivo, lValor, Nothing)
                             Case Else
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola.resultadoProductivo, cValor, Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola.resultadoProductivo, cValor, Nothing)
                         End Select
 
                     ' A one-segment path names a property of the request itself. Any further
@@ -856,32 +856,32 @@ Partial Public Class Factura
                                 cValor = "T"
                             End If
                         End If
-                        Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
+                        Dim infoPropiedad As System.Reflection.PropertyInfo
                         ' A property of the request that holds a list or an object is not
                         ' converted here. A string passed to it makes SetValue throw, which gives
                         ' error 199.
-                        propiedadLegajoDeptoNA = GetType(lspAFIPTest.GenerarLiquidacionAvicolaSolicitud).GetProperty(cSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                        Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                        infoPropiedad = GetType(lspAFIPTest.GenerarLiquidacionAvicolaSolicitud).GetProperty(cSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                        Select Case infoPropiedad.PropertyType.FullName.ToUpper
                             Case "SYSTEM.INT64"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola, CLng(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola, CLng(cValor), Nothing)
                             Case "SYSTEM.INT32"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola, CInt(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola, CInt(cValor), Nothing)
                             Case "SYSTEM.INT16"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola, CShort(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola, CShort(cValor), Nothing)
                             Case "SYSTEM.DECIMAL"
                                 Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                             Case "SYSTEM.DATETIME"
 
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                             Case "SYSTEM.BOOLEAN"
                                 Dim lValor As Boolean = False
                                 If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                     lValor = True
                                 End If
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola, lValor, Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola, lValor, Nothing)
                             Case Else
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionAvicola, cValor, Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionAvicola, cValor, Nothing)
                         End Select
                 End Select
             Catch ex As Exception
@@ -921,8 +921,8 @@ Partial Public Class Factura
                                         If CInt(cValor) = 0 Then
                                             xlspGenerarLiquidacionRealAvicola.datosLiquidacion.condicionVenta = Nothing
                                         Else
-                                            Dim CodigoDeptnNodos(CInt(cValor) - 1) As lspAFIP.CondicionVentaSolicitud
-                                            xlspGenerarLiquidacionRealAvicola.datosLiquidacion.condicionVenta = CodigoDeptnNodos
+                                            Dim aItems(CInt(cValor) - 1) As lspAFIP.CondicionVentaSolicitud
+                                            xlspGenerarLiquidacionRealAvicola.datosLiquidacion.condicionVenta = aItems
                                             For j As Integer = 0 To CInt(cValor) - 1
                                                 xlspGenerarLiquidacionRealAvicola.datosLiquidacion.condicionVenta(j) = New lspAFIP.CondicionVentaSolicitud()
                                             Next
@@ -940,31 +940,31 @@ Partial Public Class Factura
                                                 cValor = "T"
                                             End If
                                         End If
-                                        Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
+                                        Dim infoPropiedad As System.Reflection.PropertyInfo
                                         ' An unknown condition property name gives Nothing here
                                         ' and error 199 on the next line.
-                                        propiedadLegajoDeptoNA = GetType(lspAFIP.CondicionVentaSolicitud).GetProperty(cTipoBase, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                        Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                        infoPropiedad = GetType(lspAFIP.CondicionVentaSolicitud).GetProperty(cTipoBase, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                             Case "SYSTEM.INT64"
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.condicionVenta(nIndice), CLng(cValor), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.condicionVenta(nIndice), CLng(cValor), Nothing)
                                             Case "SYSTEM.INT32"
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.condicionVenta(nIndice), CInt(cValor), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.condicionVenta(nIndice), CInt(cValor), Nothing)
                                             Case "SYSTEM.DECIMAL"
                                                 Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
                                                 ' Parsed with the en-US format, so "0.5" means one
                                                 ' half on any server culture.
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.condicionVenta(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.condicionVenta(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                             Case "SYSTEM.DATETIME"
 
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.condicionVenta(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.condicionVenta(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                             Case "SYSTEM.BOOLEAN"
                                                 Dim lValor As Boolean = False
                                                 If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                                     lValor = True
                                                 End If
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.condicionVenta(nIndice), lValor, Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.condicionVenta(nIndice), lValor, Nothing)
                                             Case Else
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.condicionVenta(nIndice), cValor, Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.condicionVenta(nIndice), cValor, Nothing)
                                         End Select
                                 End Select
                             Case "granja".ToUpper
@@ -983,29 +983,29 @@ Partial Public Class Factura
                                         cValor = "T"
                                     End If
                                 End If
-                                Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                propiedadLegajoDeptoNA = GetType(lspAFIP.DatosGranjaAvicola).GetProperty(cTipoBase, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                Dim infoPropiedad As System.Reflection.PropertyInfo
+                                infoPropiedad = GetType(lspAFIP.DatosGranjaAvicola).GetProperty(cTipoBase, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                     Case "SYSTEM.INT64"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.granja, CLng(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.granja, CLng(cValor), Nothing)
                                     Case "SYSTEM.INT32"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.granja, CInt(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.granja, CInt(cValor), Nothing)
                                     Case "SYSTEM.INT16"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.granja, CShort(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.granja, CShort(cValor), Nothing)
                                     Case "SYSTEM.DECIMAL"
                                         Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.granja, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.granja, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                     Case "SYSTEM.DATETIME"
 
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.granja, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.granja, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                     Case "SYSTEM.BOOLEAN"
                                         Dim lValor As Boolean = False
                                         If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                             lValor = True
                                         End If
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.granja, lValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.granja, lValor, Nothing)
                                     Case Else
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.granja, cValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion.granja, cValor, Nothing)
                                 End Select
                             Case Else
                                 ' Applies the destination-code exemption to a property named
@@ -1019,29 +1019,29 @@ Partial Public Class Factura
                                         cValor = "T"
                                     End If
                                 End If
-                                Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                propiedadLegajoDeptoNA = GetType(lspAFIP.DatosLiquidacionAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                Dim infoPropiedad As System.Reflection.PropertyInfo
+                                infoPropiedad = GetType(lspAFIP.DatosLiquidacionAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                     Case "SYSTEM.INT64"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion, CLng(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion, CLng(cValor), Nothing)
                                     Case "SYSTEM.INT32"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion, CInt(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion, CInt(cValor), Nothing)
                                     Case "SYSTEM.INT16"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion, CShort(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion, CShort(cValor), Nothing)
                                     Case "SYSTEM.DECIMAL"
                                         Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                     Case "SYSTEM.DATETIME"
 
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                     Case "SYSTEM.BOOLEAN"
                                         Dim lValor As Boolean = False
                                         If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                             lValor = True
                                         End If
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion, lValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion, lValor, Nothing)
                                     Case Else
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion, cValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.datosLiquidacion, cValor, Nothing)
                                 End Select
                         End Select
 
@@ -1056,8 +1056,8 @@ Partial Public Class Factura
                                 If CInt(cValor) = 0 Then
                                     xlspGenerarLiquidacionRealAvicola.dte = Nothing
                                 Else
-                                    Dim CodigoDeptnNodos(CInt(cValor) - 1) As lspAFIP.DTEAvicolaSolicitud
-                                    xlspGenerarLiquidacionRealAvicola.dte = CodigoDeptnNodos
+                                    Dim aItems(CInt(cValor) - 1) As lspAFIP.DTEAvicolaSolicitud
+                                    xlspGenerarLiquidacionRealAvicola.dte = aItems
                                     For j As Integer = 0 To CInt(cValor) - 1
                                         xlspGenerarLiquidacionRealAvicola.dte(j) = New lspAFIP.DTEAvicolaSolicitud()
                                     Next
@@ -1087,27 +1087,27 @@ Partial Public Class Factura
                                         cValor = "T"
                                     End If
                                 End If
-                                Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                propiedadLegajoDeptoNA = GetType(lspAFIP.DTEAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                Dim infoPropiedad As System.Reflection.PropertyInfo
+                                infoPropiedad = GetType(lspAFIP.DTEAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                     Case "SYSTEM.INT64"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.dte(nIndice), CLng(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.dte(nIndice), CLng(cValor), Nothing)
                                     Case "SYSTEM.INT32"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.dte(nIndice), CInt(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.dte(nIndice), CInt(cValor), Nothing)
                                     Case "SYSTEM.DECIMAL"
                                         Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.dte(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.dte(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                     Case "SYSTEM.DATETIME"
 
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.dte(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.dte(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                     Case "SYSTEM.BOOLEAN"
                                         Dim lValor As Boolean = False
                                         If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                             lValor = True
                                         End If
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.dte(nIndice), lValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.dte(nIndice), lValor, Nothing)
                                     Case Else
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.dte(nIndice), cValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.dte(nIndice), cValor, Nothing)
                                 End Select
                         End Select
                     Case "remito".ToUpper
@@ -1122,8 +1122,8 @@ Partial Public Class Factura
                                 If CInt(cValor) = 0 Then
                                     xlspGenerarLiquidacionRealAvicola.remito = Nothing
                                 Else
-                                    Dim CodigoDeptnNodos(CInt(cValor) - 1) As lspAFIP.RemitoSolicitud
-                                    xlspGenerarLiquidacionRealAvicola.remito = CodigoDeptnNodos
+                                    Dim aItems(CInt(cValor) - 1) As lspAFIP.RemitoSolicitud
+                                    xlspGenerarLiquidacionRealAvicola.remito = aItems
                                     For j As Integer = 0 To CInt(cValor) - 1
                                         xlspGenerarLiquidacionRealAvicola.remito(j) = New lspAFIP.RemitoSolicitud()
                                     Next
@@ -1138,27 +1138,27 @@ Partial Public Class Factura
                                         cValor = "T"
                                     End If
                                 End If
-                                Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                propiedadLegajoDeptoNA = GetType(lspAFIP.RemitoSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                Dim infoPropiedad As System.Reflection.PropertyInfo
+                                infoPropiedad = GetType(lspAFIP.RemitoSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                     Case "SYSTEM.INT64"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.remito(nIndice), CLng(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.remito(nIndice), CLng(cValor), Nothing)
                                     Case "SYSTEM.INT32"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.remito(nIndice), CInt(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.remito(nIndice), CInt(cValor), Nothing)
                                     Case "SYSTEM.DECIMAL"
                                         Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.remito(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.remito(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                     Case "SYSTEM.DATETIME"
 
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.remito(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.remito(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                     Case "SYSTEM.BOOLEAN"
                                         Dim lValor As Boolean = False
                                         If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                             lValor = True
                                         End If
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.remito(nIndice), lValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.remito(nIndice), lValor, Nothing)
                                     Case Else
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.remito(nIndice), cValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.remito(nIndice), cValor, Nothing)
                                 End Select
                         End Select
 
@@ -1174,8 +1174,8 @@ Partial Public Class Factura
                                 If CInt(cValor) = 0 Then
                                     xlspGenerarLiquidacionRealAvicola.tributo = Nothing
                                 Else
-                                    Dim CodigoDeptnNodos(CInt(cValor) - 1) As lspAFIP.TributoSolicitud
-                                    xlspGenerarLiquidacionRealAvicola.tributo = CodigoDeptnNodos
+                                    Dim aItems(CInt(cValor) - 1) As lspAFIP.TributoSolicitud
+                                    xlspGenerarLiquidacionRealAvicola.tributo = aItems
                                     For j As Integer = 0 To CInt(cValor) - 1
                                         xlspGenerarLiquidacionRealAvicola.tributo(j) = New lspAFIP.TributoSolicitud()
                                     Next
@@ -1190,29 +1190,29 @@ Partial Public Class Factura
                                         cValor = "T"
                                     End If
                                 End If
-                                Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                propiedadLegajoDeptoNA = GetType(lspAFIP.TributoSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                Dim infoPropiedad As System.Reflection.PropertyInfo
+                                infoPropiedad = GetType(lspAFIP.TributoSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                     Case "SYSTEM.INT64"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.tributo(nIndice), CLng(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.tributo(nIndice), CLng(cValor), Nothing)
                                     Case "SYSTEM.INT32"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.tributo(nIndice), CInt(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.tributo(nIndice), CInt(cValor), Nothing)
                                     Case "SYSTEM.INT16"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.tributo(nIndice), CShort(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.tributo(nIndice), CShort(cValor), Nothing)
                                     Case "SYSTEM.DECIMAL"
                                         Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.tributo(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.tributo(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                     Case "SYSTEM.DATETIME"
 
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.tributo(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.tributo(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                     Case "SYSTEM.BOOLEAN"
                                         Dim lValor As Boolean = False
                                         If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                             lValor = True
                                         End If
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.tributo(nIndice), lValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.tributo(nIndice), lValor, Nothing)
                                     Case Else
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.tributo(nIndice), cValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.tributo(nIndice), cValor, Nothing)
                                 End Select
                         End Select
 
@@ -1230,29 +1230,29 @@ Partial Public Class Factura
                                 cValor = "T"
                             End If
                         End If
-                        Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                        propiedadLegajoDeptoNA = GetType(lspAFIP.EmisorAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                        Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                        Dim infoPropiedad As System.Reflection.PropertyInfo
+                        infoPropiedad = GetType(lspAFIP.EmisorAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                        Select Case infoPropiedad.PropertyType.FullName.ToUpper
                             Case "SYSTEM.INT64"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.emisor, CLng(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.emisor, CLng(cValor), Nothing)
                             Case "SYSTEM.INT32"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.emisor, CInt(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.emisor, CInt(cValor), Nothing)
                             Case "SYSTEM.INT16"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.emisor, CShort(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.emisor, CShort(cValor), Nothing)
                             Case "SYSTEM.DECIMAL"
                                 Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.emisor, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.emisor, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                             Case "SYSTEM.DATETIME"
 
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.emisor, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.emisor, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                             Case "SYSTEM.BOOLEAN"
                                 Dim lValor As Boolean = False
                                 If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                     lValor = True
                                 End If
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.emisor, lValor, Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.emisor, lValor, Nothing)
                             Case Else
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.emisor, cValor, Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.emisor, cValor, Nothing)
                         End Select
 
                     Case "gasto".ToUpper
@@ -1267,8 +1267,8 @@ Partial Public Class Factura
                                 If CInt(cValor) = 0 Then
                                     xlspGenerarLiquidacionRealAvicola.gasto = Nothing
                                 Else
-                                    Dim CodigoDeptnNodos(CInt(cValor) - 1) As lspAFIP.GastoSolicitud
-                                    xlspGenerarLiquidacionRealAvicola.gasto = CodigoDeptnNodos
+                                    Dim aItems(CInt(cValor) - 1) As lspAFIP.GastoSolicitud
+                                    xlspGenerarLiquidacionRealAvicola.gasto = aItems
                                     For j As Integer = 0 To CInt(cValor) - 1
                                         xlspGenerarLiquidacionRealAvicola.gasto(j) = New lspAFIP.GastoSolicitud()
                                     Next
@@ -1298,29 +1298,29 @@ Partial Public Class Factura
                                         cValor = "T"
                                     End If
                                 End If
-                                Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                propiedadLegajoDeptoNA = GetType(lspAFIP.GastoSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                Dim infoPropiedad As System.Reflection.PropertyInfo
+                                infoPropiedad = GetType(lspAFIP.GastoSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                     Case "SYSTEM.INT64"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.gasto(nIndice), CLng(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.gasto(nIndice), CLng(cValor), Nothing)
                                     Case "SYSTEM.INT32"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.gasto(nIndice), CInt(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.gasto(nIndice), CInt(cValor), Nothing)
                                     Case "SYSTEM.INT16"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.gasto(nIndice), CShort(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.gasto(nIndice), CShort(cValor), Nothing)
                                     Case "SYSTEM.DECIMAL"
                                         Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.gasto(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.gasto(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                     Case "SYSTEM.DATETIME"
 
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.gasto(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.gasto(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                     Case "SYSTEM.BOOLEAN"
                                         Dim lValor As Boolean = False
                                         If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                             lValor = True
                                         End If
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.gasto(nIndice), lValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.gasto(nIndice), lValor, Nothing)
                                     Case Else
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.gasto(nIndice), cValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.gasto(nIndice), cValor, Nothing)
                                 End Select
                         End Select
 
@@ -1336,8 +1336,8 @@ Partial Public Class Factura
                                 If CInt(cValor) = 0 Then
                                     xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones = Nothing
                                 Else
-                                    Dim CodigoDeptnNodos(CInt(cValor) - 1) As lspAFIP.BonificacionPenalizacionAvicola
-                                    xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones = CodigoDeptnNodos
+                                    Dim aItems(CInt(cValor) - 1) As lspAFIP.BonificacionPenalizacionAvicola
+                                    xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones = aItems
                                     For j As Integer = 0 To CInt(cValor) - 1
                                         xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones(j) = New lspAFIP.BonificacionPenalizacionAvicola()
                                     Next
@@ -1352,29 +1352,29 @@ Partial Public Class Factura
                                         cValor = "T"
                                     End If
                                 End If
-                                Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                propiedadLegajoDeptoNA = GetType(lspAFIP.BonificacionPenalizacionAvicola).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                Dim infoPropiedad As System.Reflection.PropertyInfo
+                                infoPropiedad = GetType(lspAFIP.BonificacionPenalizacionAvicola).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                     Case "SYSTEM.INT64"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones(nIndice), CLng(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones(nIndice), CLng(cValor), Nothing)
                                     Case "SYSTEM.INT32"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones(nIndice), CInt(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones(nIndice), CInt(cValor), Nothing)
                                     Case "SYSTEM.INT16"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones(nIndice), CShort(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones(nIndice), CShort(cValor), Nothing)
                                     Case "SYSTEM.DECIMAL"
                                         Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                     Case "SYSTEM.DATETIME"
 
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                     Case "SYSTEM.BOOLEAN"
                                         Dim lValor As Boolean = False
                                         If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                             lValor = True
                                         End If
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones(nIndice), lValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones(nIndice), lValor, Nothing)
                                     Case Else
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones(nIndice), cValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.bonificacionesPenalizaciones(nIndice), cValor, Nothing)
                                 End Select
                         End Select
 
@@ -1391,8 +1391,8 @@ Partial Public Class Factura
                                 If CInt(cValor) = 0 Then
                                     xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion = Nothing
                                 Else
-                                    Dim CodigoDeptnNodos(CInt(cValor) - 1) As lspAFIP.ItemDetalleLiquidacionAvicolaSolicitud
-                                    xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion = CodigoDeptnNodos
+                                    Dim aItems(CInt(cValor) - 1) As lspAFIP.ItemDetalleLiquidacionAvicolaSolicitud
+                                    xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion = aItems
                                     For j As Integer = 0 To CInt(cValor) - 1
                                         xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(j) = New lspAFIP.ItemDetalleLiquidacionAvicolaSolicitud()
                                     Next
@@ -1406,8 +1406,8 @@ Partial Public Class Factura
                                         If CInt(cValor) = 0 Then
                                             xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada = Nothing
                                         Else
-                                            Dim CodigoDeptnNodos(CInt(cValor) - 1) As lspAFIP.LiquidacionCompraAsociada
-                                            xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada = CodigoDeptnNodos
+                                            Dim aItems(CInt(cValor) - 1) As lspAFIP.LiquidacionCompraAsociada
+                                            xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada = aItems
                                             For j As Integer = 0 To CInt(cValor) - 1
                                                 xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(j) = New lspAFIP.LiquidacionCompraAsociada()
                                             Next
@@ -1422,31 +1422,31 @@ Partial Public Class Factura
                                                 cValor = "T"
                                             End If
                                         End If
-                                        Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                        propiedadLegajoDeptoNA = GetType(lspAFIP.LiquidacionCompraAsociada).GetProperty(cTipoBase, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                        Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                        Dim infoPropiedad As System.Reflection.PropertyInfo
+                                        infoPropiedad = GetType(lspAFIP.LiquidacionCompraAsociada).GetProperty(cTipoBase, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                        Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                             Case "SYSTEM.INT64"
                                                 ' nSubIndice must be below the nested count sent for
                                                 ' this nIndice; otherwise the call ends as error
                                                 ' 199.
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), CLng(cValor), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), CLng(cValor), Nothing)
                                             Case "SYSTEM.INT32"
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), CInt(cValor), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), CInt(cValor), Nothing)
                                             Case "SYSTEM.INT16"
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), CShort(cValor), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), CShort(cValor), Nothing)
                                             Case "SYSTEM.DECIMAL"
                                                 Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                             Case "SYSTEM.DATETIME"
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                             Case "SYSTEM.BOOLEAN"
                                                 Dim lValor As Boolean = False
                                                 If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                                     lValor = True
                                                 End If
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), lValor, Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), lValor, Nothing)
                                             Case Else
-                                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), cValor, Nothing)
+                                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice).liquidacionCompraAsociada(nSubIndice), cValor, Nothing)
                                         End Select
                                 End Select
                             Case Else
@@ -1459,29 +1459,29 @@ Partial Public Class Factura
                                         cValor = "T"
                                     End If
                                 End If
-                                Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                                propiedadLegajoDeptoNA = GetType(lspAFIP.ItemDetalleLiquidacionAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                                Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                                Dim infoPropiedad As System.Reflection.PropertyInfo
+                                infoPropiedad = GetType(lspAFIP.ItemDetalleLiquidacionAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                                Select Case infoPropiedad.PropertyType.FullName.ToUpper
                                     Case "SYSTEM.INT64"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice), CLng(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice), CLng(cValor), Nothing)
                                     Case "SYSTEM.INT32"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice), CInt(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice), CInt(cValor), Nothing)
                                     Case "SYSTEM.INT16"
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice), CShort(cValor), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice), CShort(cValor), Nothing)
                                     Case "SYSTEM.DECIMAL"
                                         Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice), System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                                     Case "SYSTEM.DATETIME"
 
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                     Case "SYSTEM.BOOLEAN"
                                         Dim lValor As Boolean = False
                                         If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                             lValor = True
                                         End If
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice), lValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice), lValor, Nothing)
                                     Case Else
-                                        propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice), cValor, Nothing)
+                                        infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.itemDetalleLiquidacion(nIndice), cValor, Nothing)
                                 End Select
                         End Select
 
@@ -1499,29 +1499,29 @@ Partial Public Class Factura
                                 cValor = "T"
                             End If
                         End If
-                        Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                        propiedadLegajoDeptoNA = GetType(lspAFIP.ReceptorAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                        Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                        Dim infoPropiedad As System.Reflection.PropertyInfo
+                        infoPropiedad = GetType(lspAFIP.ReceptorAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                        Select Case infoPropiedad.PropertyType.FullName.ToUpper
                             Case "SYSTEM.INT64"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.receptor, CLng(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.receptor, CLng(cValor), Nothing)
                             Case "SYSTEM.INT32"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.receptor, CInt(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.receptor, CInt(cValor), Nothing)
                             Case "SYSTEM.INT16"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.receptor, CShort(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.receptor, CShort(cValor), Nothing)
                             Case "SYSTEM.DECIMAL"
                                 Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.receptor, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.receptor, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                             Case "SYSTEM.DATETIME"
 
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.receptor, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.receptor, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                             Case "SYSTEM.BOOLEAN"
                                 Dim lValor As Boolean = False
                                 If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                     lValor = True
                                 End If
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.receptor, lValor, Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.receptor, lValor, Nothing)
                             Case Else
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.receptor, cValor, Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.receptor, cValor, Nothing)
                         End Select
 
                     Case "resultadoProductivo".ToUpper
@@ -1538,29 +1538,29 @@ Partial Public Class Factura
                                 cValor = "T"
                             End If
                         End If
-                        Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
-                        propiedadLegajoDeptoNA = GetType(lspAFIP.ResultadoProductivoAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                        Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                        Dim infoPropiedad As System.Reflection.PropertyInfo
+                        infoPropiedad = GetType(lspAFIP.ResultadoProductivoAvicolaSolicitud).GetProperty(cSubSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                        Select Case infoPropiedad.PropertyType.FullName.ToUpper
                             Case "SYSTEM.INT64"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.resultadoProductivo, CLng(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.resultadoProductivo, CLng(cValor), Nothing)
                             Case "SYSTEM.INT32"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.resultadoProductivo, CInt(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.resultadoProductivo, CInt(cValor), Nothing)
                             Case "SYSTEM.INT16"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.resultadoProductivo, CShort(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.resultadoProductivo, CShort(cValor), Nothing)
                             Case "SYSTEM.DECIMAL"
                                 Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.resultadoProductivo, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.resultadoProductivo, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                             Case "SYSTEM.DATETIME"
 
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.resultadoProductivo, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.resultadoProductivo, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                             Case "SYSTEM.BOOLEAN"
                                 Dim lValor As Boolean = False
                                 If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                     lValor = True
                                 End If
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.resultadoProductivo, lValor, Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.resultadoProductivo, lValor, Nothing)
                             Case Else
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola.resultadoProductivo, cValor, Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola.resultadoProductivo, cValor, Nothing)
                         End Select
 
                     Case Else
@@ -1575,31 +1575,31 @@ Partial Public Class Factura
                                 cValor = "T"
                             End If
                         End If
-                        Dim propiedadLegajoDeptoNA As System.Reflection.PropertyInfo
+                        Dim infoPropiedad As System.Reflection.PropertyInfo
                         ' A section that names no property of the request gives Nothing here and
                         ' error 199 when its type is read.
-                        propiedadLegajoDeptoNA = GetType(lspAFIP.GenerarLiquidacionAvicolaSolicitud).GetProperty(cSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
-                        Select Case propiedadLegajoDeptoNA.PropertyType.FullName.ToUpper
+                        infoPropiedad = GetType(lspAFIP.GenerarLiquidacionAvicolaSolicitud).GetProperty(cSeccion, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+                        Select Case infoPropiedad.PropertyType.FullName.ToUpper
                             Case "SYSTEM.INT64"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola, CLng(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola, CLng(cValor), Nothing)
                             Case "SYSTEM.INT32"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola, CInt(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola, CInt(cValor), Nothing)
                             Case "SYSTEM.INT16"
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola, CShort(cValor), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola, CShort(cValor), Nothing)
                             Case "SYSTEM.DECIMAL"
                                 Dim formatoEN As IFormatProvider = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola, System.Convert.ToDecimal(cValor, formatoEN), Nothing)
                             Case "SYSTEM.DATETIME"
 
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                             Case "SYSTEM.BOOLEAN"
                                 Dim lValor As Boolean = False
                                 If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then
                                     lValor = True
                                 End If
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola, lValor, Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola, lValor, Nothing)
                             Case Else
-                                propiedadLegajoDeptoNA.SetValue(xlspGenerarLiquidacionRealAvicola, cValor, Nothing)
+                                infoPropiedad.SetValue(xlspGenerarLiquidacionRealAvicola, cValor, Nothing)
                         End Select
                 End Select
             Catch ex As Exception
