@@ -13,11 +13,11 @@ Partial Public Class Factura
         ' mapping fail, or when the service returns nothing.
         If lpgVersion = 1 Then Return lsgconsultaxcoe(strCOE)
         If lpgVersion = 2 Then Return cgConsultarXCOE(strCOE)
-        Dim satz As Boolean
+        Dim bResultado As Boolean
         ' Error state and item counts are reset so a caller sees only this call's outcome.
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        satz = True
+        bResultado = True
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
         ' Fresh response and settlement objects are made on every call, so nothing from an earlier
@@ -57,11 +57,11 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                satz = False
+                bResultado = False
             End Try
             ' When the credentials fail with code 55, the query and the XML save are both skipped
             ' and the method returns False.
-            If satz Then
+            If bResultado Then
                 Dim XLpgRet As lpgAFIPTest.LpgLiqConsReturnType
                 XLpgRet = Nothing
                 'Consulta Real
@@ -94,17 +94,17 @@ Partial Public Class Factura
 
                     XLpgRet = oLiquidacionPrimariaGrano.liquidacionXCoeConsultar(lpgAuth, strCOE, pdf, Not noPDF)
 
-                    ' A Nothing response skips all mapping and jumps to the XML save with satz
+                    ' A Nothing response skips all mapping and jumps to the XML save with bResultado
                     ' False. No error number or message is set in this case, so iUltimoNumeroError
                     ' stays 0.
                     If XLpgRet Is Nothing Then
-                        satz = False
+                        bResultado = False
                         GoTo salto
                     End If
                     ' True here means only that the service answered. Rejections reported in
-                    ' errores or erroresFormato are loaded below but leave satz True, so callers
+                    ' errores or erroresFormato are loaded below but leave bResultado True, so callers
                     ' must check the loaded errors as well as the return value.
-                    satz = True
+                    bResultado = True
                     If lpgPDF = "" Or XLpgRet.pdf Is Nothing Then
                         'no genera archivo
                     Else
@@ -283,7 +283,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
-                    satz = False
+                    bResultado = False
                 End Try
 ' Reached after a normal pass, after an exception, and by the jump on a Nothing response. So the
 ' received XML is saved whether or not the query worked.
@@ -295,7 +295,7 @@ salto:
                         ' XLpgRet is declared with the test type here.
                         Dim xmlSerial As New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgLiqConsReturnType))
                         ' A StreamWriter opened with only a path replaces an existing file. A save
-                        ' failure sets only strArchivoXMLError and leaves satz and the error
+                        ' failure sets only strArchivoXMLError and leaves bResultado and the error
                         ' number as they were.
                         Dim writeFileStream As New System.IO.StreamWriter(ArchivoXMLRecibido)
                         xmlSerial.Serialize(writeFileStream, XLpgRet)
@@ -316,11 +316,11 @@ salto:
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                satz = False
+                bResultado = False
             End Try
             ' Production branch. Its rules match the test branch: a credential failure returns
             ' False with code 55 and skips the query and the XML save.
-            If satz Then
+            If bResultado Then
                 Dim XLpgRet As lpgAFIP.LpgLiqConsReturnType
                 XLpgRet = Nothing
                 'Consulta Real
@@ -351,15 +351,15 @@ salto:
                     ' As in test mode, the fourth argument is True exactly when the PDF flag is S.
                     XLpgRet = oLiquidacionPrimariaGrano.liquidacionXCoeConsultar(lpgAuth, strCOE, pdf, Not NoPDF)
 
-                    ' As in test mode, a Nothing response jumps to the XML save with satz False
+                    ' As in test mode, a Nothing response jumps to the XML save with bResultado False
                     ' and no error number.
                     If XLpgRet Is Nothing Then
-                        satz = False
+                        bResultado = False
                         GoTo salto1
                     End If
                     ' True only means the service answered. Errors loaded just below do not change
                     ' it.
-                    satz = True
+                    bResultado = True
                     If lpgPDF = "" Or XLpgRet.pdf Is Nothing Then
                         'no genera archivo
                     Else
@@ -509,7 +509,7 @@ salto:
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
-                    satz = False
+                    bResultado = False
                 End Try
 ' Reached on success, on exception and on a Nothing response, so the received XML is saved in
 ' every case after the credentials pass.
@@ -524,7 +524,7 @@ salto1:
                         xmlSerial.Serialize(writeFileStream, XLpgRet)
                         writeFileStream.Close()
                     Catch ex As Exception
-                        ' Only strArchivoXMLError records a save failure; satz is unchanged.
+                        ' Only strArchivoXMLError records a save failure; bResultado is unchanged.
                         strArchivoXMLError = ex.Message
                     End Try
                 End If
@@ -532,7 +532,7 @@ salto1:
         End If
         ' The result is False for a credential failure, a Nothing response or any exception during
         ' the query and mapping.
-        Return satz
+        Return bResultado
     End Function
 
 End Class
