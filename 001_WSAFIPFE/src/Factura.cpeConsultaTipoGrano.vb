@@ -59,16 +59,16 @@ Partial Public Class Factura
         If Modo = modoFiscal.Test Then
 
             '50
-            Dim xArp As New WSAFIPFEC.CPETest.Auth()
+            Dim xAuth As New WSAFIPFEC.CPETest.Auth()
 
             '51
             Try
                 ' Long holds values above Integer's limit of 2,147,483,647, such as an 11-digit
                 ' number. A non-numeric or empty cuit throws here and is reported as error 55
                 ' without contacting the service.
-                xArp.cuitRepresentada = CLng(cuit)
-                xArp.token = cpetoken
-                xArp.sign = cpesign
+                xAuth.cuitRepresentada = CLng(cuit)
+                xAuth.token = cpetoken
+                xAuth.sign = cpesign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -82,15 +82,15 @@ Partial Public Class Factura
                 Dim RT As WSAFIPFEC.CPETest.ConsultarTiposGranoRespuesta = Nothing
                 '61
                 Try
-                    Dim xWsaa_service As New WSAFIPFEC.CPETest.CpeService()
-                    xWsaa_service.Url = cpeDireccionServicioTestURL
+                    Dim xCpeService As New WSAFIPFEC.CPETest.CpeService()
+                    xCpeService.Url = cpeDireccionServicioTestURL
                     ' The proxy is set only when a user name is given; otherwise the client keeps
                     ' its default proxy settings.
                     If ProxyUserName = "" Then
                     Else
-                        xWsaa_service.Proxy = proxydatos()
+                        xCpeService.Proxy = proxydatos()
                     End If
-                    RT = xWsaa_service.consultarTiposGrano(xArp)
+                    RT = xCpeService.consultarTiposGrano(xAuth)
                     'El valor de retorno se debe guardar en una variable global
                     xcpeConsultarTiposGranoRespuesta = RT
 
@@ -143,13 +143,13 @@ Partial Public Class Factura
         Else
 
             '80
-            Dim xArp As New WSAFIPFEC.CPE.Auth()
+            Dim xAuth As New WSAFIPFEC.CPE.Auth()
 
             '81
             Try
-                xArp.cuitRepresentada = CLng(cuit)
-                xArp.token = cpetoken
-                xArp.sign = cpesign
+                xAuth.cuitRepresentada = CLng(cuit)
+                xAuth.token = cpetoken
+                xAuth.sign = cpesign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -164,15 +164,15 @@ Partial Public Class Factura
                 '91
                 Try
 
-                    Dim xWsaa_service As New WSAFIPFEC.CPE.CpeService()
+                    Dim xCpeService As New WSAFIPFEC.CPE.CpeService()
                     ' Live mode uses cpeDireccionServicioURL with the live namespace types, and
                     ' its errors go through cpeRealCargarErrores instead of cpeCargarErrores.
-                    xWsaa_service.Url = cpeDireccionServicioURL
+                    xCpeService.Url = cpeDireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        xWsaa_service.Proxy = proxydatos()
+                        xCpeService.Proxy = proxydatos()
                     End If
-                    RT = xWsaa_service.consultarTiposGrano(xArp)
+                    RT = xCpeService.consultarTiposGrano(xAuth)
                     xcpeRealConsultarTiposGranoRespuesta = RT
 
                     If RT Is Nothing Then
@@ -236,14 +236,14 @@ Partial Public Class Factura
         If Modo = modoFiscal.Test Then
 
             '50
-            Dim xArp As New WSAFIPFEC.CPE2TEST.Auth()
+            Dim xAuth As New WSAFIPFEC.CPE2TEST.Auth()
 
             '51
             Try
-                xArp.cuitRepresentada = CLng(cuit)
+                xAuth.cuitRepresentada = CLng(cuit)
                 ' Version two authenticates with cpe2token and cpe2sign, not the version one pair.
-                xArp.token = cpe2token
-                xArp.sign = cpe2sign
+                xAuth.token = cpe2token
+                xAuth.sign = cpe2sign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -257,14 +257,14 @@ Partial Public Class Factura
                 Dim RT As WSAFIPFEC.CPE2TEST.ConsultarTiposGranoRespuesta = Nothing
                 '61
                 Try
-                    Dim xWsaa_service As New WSAFIPFEC.CPE2TEST.CpeService()
+                    Dim xCpeService As New WSAFIPFEC.CPE2TEST.CpeService()
                     ' The version two test address is separate from the version one test address.
-                    xWsaa_service.Url = cpe2DireccionServicioTestURL
+                    xCpeService.Url = cpe2DireccionServicioTestURL
                     If ProxyUserName = "" Then
                     Else
-                        xWsaa_service.Proxy = proxydatos()
+                        xCpeService.Proxy = proxydatos()
                     End If
-                    RT = xWsaa_service.consultarTiposGrano(xArp)
+                    RT = xCpeService.consultarTiposGrano(xAuth)
                     'El valor de retorno se debe guardar en una variable global
                     xcpe2ConsultarTiposGranoRespuesta = RT
 
@@ -309,13 +309,13 @@ Partial Public Class Factura
         Else
 
             '80
-            Dim xArp As New WSAFIPFEC.CPE2.Auth()
+            Dim xAuth As New WSAFIPFEC.CPE2.Auth()
 
             '81
             Try
-                xArp.cuitRepresentada = CLng(cuit)
-                xArp.token = cpe2token
-                xArp.sign = cpe2sign
+                xAuth.cuitRepresentada = CLng(cuit)
+                xAuth.token = cpe2token
+                xAuth.sign = cpe2sign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -330,13 +330,13 @@ Partial Public Class Factura
                 '91
                 Try
 
-                    Dim xWsaa_service As New WSAFIPFEC.CPE2.CpeService()
-                    xWsaa_service.Url = cpe2DireccionServicioURL
+                    Dim xCpeService As New WSAFIPFEC.CPE2.CpeService()
+                    xCpeService.Url = cpe2DireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        xWsaa_service.Proxy = proxydatos()
+                        xCpeService.Proxy = proxydatos()
                     End If
-                    RT = xWsaa_service.consultarTiposGrano(xArp)
+                    RT = xCpeService.consultarTiposGrano(xAuth)
                     xcpe2RealConsultarTiposGranoRespuesta = RT
 
                     If RT Is Nothing Then
@@ -416,13 +416,13 @@ Partial Public Class Factura
         If Modo = modoFiscal.Test Then
 
             '50
-            Dim xArp As New WSAFIPFEC.CPETest.Auth()
+            Dim xAuth As New WSAFIPFEC.CPETest.Auth()
 
             '51
             Try
-                xArp.cuitRepresentada = CLng(cuit)
-                xArp.token = cpetoken
-                xArp.sign = cpesign
+                xAuth.cuitRepresentada = CLng(cuit)
+                xAuth.token = cpetoken
+                xAuth.sign = cpesign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -436,15 +436,15 @@ Partial Public Class Factura
                 Dim RT As WSAFIPFEC.CPETest.ConsultarUnidadesMedidaRespuesta = Nothing
                 '61
                 Try
-                    Dim xWsaa_service As New WSAFIPFEC.CPETest.CpeService()
+                    Dim xCpeService As New WSAFIPFEC.CPETest.CpeService()
                     ' Test mode posts to cpeDireccionServicioTestURL, and a saved reply takes the
                     ' XML shape of the test namespace type.
-                    xWsaa_service.Url = cpeDireccionServicioTestURL
+                    xCpeService.Url = cpeDireccionServicioTestURL
                     If ProxyUserName = "" Then
                     Else
-                        xWsaa_service.Proxy = proxydatos()
+                        xCpeService.Proxy = proxydatos()
                     End If
-                    RT = xWsaa_service.consultarUnidadesMedida(xArp)
+                    RT = xCpeService.consultarUnidadesMedida(xAuth)
                     'El valor de retorno se debe guardar en una variable global
                     xcpeConsultarUnidadesMedidaRespuesta = RT
 
@@ -487,13 +487,13 @@ Partial Public Class Factura
         Else
 
             '80
-            Dim xArp As New WSAFIPFEC.CPE.Auth()
+            Dim xAuth As New WSAFIPFEC.CPE.Auth()
 
             '81
             Try
-                xArp.cuitRepresentada = CLng(cuit)
-                xArp.token = cpetoken
-                xArp.sign = cpesign
+                xAuth.cuitRepresentada = CLng(cuit)
+                xAuth.token = cpetoken
+                xAuth.sign = cpesign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -508,13 +508,13 @@ Partial Public Class Factura
                 '91
                 Try
 
-                    Dim xWsaa_service As New WSAFIPFEC.CPE.CpeService()
-                    xWsaa_service.Url = cpeDireccionServicioURL
+                    Dim xCpeService As New WSAFIPFEC.CPE.CpeService()
+                    xCpeService.Url = cpeDireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        xWsaa_service.Proxy = proxydatos()
+                        xCpeService.Proxy = proxydatos()
                     End If
-                    RT = xWsaa_service.consultarUnidadesMedida(xArp)
+                    RT = xCpeService.consultarUnidadesMedida(xAuth)
                     xcpeRealConsultarUnidadesMedidaRespuesta = RT
 
                     If RT Is Nothing Then
@@ -578,13 +578,13 @@ Partial Public Class Factura
         If Modo = modoFiscal.Test Then
 
             '50
-            Dim xArp As New WSAFIPFEC.CPE2TEST.Auth()
+            Dim xAuth As New WSAFIPFEC.CPE2TEST.Auth()
 
             '51
             Try
-                xArp.cuitRepresentada = CLng(cuit)
-                xArp.token = cpetoken
-                xArp.sign = cpesign
+                xAuth.cuitRepresentada = CLng(cuit)
+                xAuth.token = cpetoken
+                xAuth.sign = cpesign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -598,13 +598,13 @@ Partial Public Class Factura
                 Dim RT As WSAFIPFEC.CPE2TEST.ConsultarUnidadesMedidaRespuesta = Nothing
                 '61
                 Try
-                    Dim xWsaa_service As New WSAFIPFEC.CPE2TEST.CpeService()
-                    xWsaa_service.Url = cpe2DireccionServicioTestURL
+                    Dim xCpeService As New WSAFIPFEC.CPE2TEST.CpeService()
+                    xCpeService.Url = cpe2DireccionServicioTestURL
                     If ProxyUserName = "" Then
                     Else
-                        xWsaa_service.Proxy = proxydatos()
+                        xCpeService.Proxy = proxydatos()
                     End If
-                    RT = xWsaa_service.consultarUnidadesMedida(xArp)
+                    RT = xCpeService.consultarUnidadesMedida(xAuth)
                     'El valor de retorno se debe guardar en una variable global
                     xcpe2ConsultarUnidadesMedidaRespuesta = RT
 
@@ -647,13 +647,13 @@ Partial Public Class Factura
         Else
 
             '80
-            Dim xArp As New WSAFIPFEC.CPE2.Auth()
+            Dim xAuth As New WSAFIPFEC.CPE2.Auth()
 
             '81
             Try
-                xArp.cuitRepresentada = CLng(cuit)
-                xArp.token = cpetoken
-                xArp.sign = cpesign
+                xAuth.cuitRepresentada = CLng(cuit)
+                xAuth.token = cpetoken
+                xAuth.sign = cpesign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -668,13 +668,13 @@ Partial Public Class Factura
                 '91
                 Try
 
-                    Dim xWsaa_service As New WSAFIPFEC.CPE2.CpeService()
-                    xWsaa_service.Url = cpe2DireccionServicioURL
+                    Dim xCpeService As New WSAFIPFEC.CPE2.CpeService()
+                    xCpeService.Url = cpe2DireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        xWsaa_service.Proxy = proxydatos()
+                        xCpeService.Proxy = proxydatos()
                     End If
-                    RT = xWsaa_service.consultarUnidadesMedida(xArp)
+                    RT = xCpeService.consultarUnidadesMedida(xAuth)
                     xcpe2RealConsultarUnidadesMedidaRespuesta = RT
 
                     If RT Is Nothing Then
