@@ -98,13 +98,13 @@ Partial Public Class Factura
                     ' This runs whether the call succeeded or not, so it also runs when xlspRes is
                     ' still Nothing.
                     Try
-                        Dim reader As StreamWriter
+                        Dim writer As StreamWriter
                         Dim xs1 As New XmlSerializer(GetType(lspAFIPTest.ConsultarLocalidadesPorProvinciaRespuesta))
                         ' A StreamWriter opened with only a path overwrites an existing file. Only
                         ' the response of the latest query is kept.
-                        reader = New StreamWriter(ArchivoXMLRecibido)
-                        xs1.Serialize(reader, xlspRes)
-                        reader.Close()
+                        writer = New StreamWriter(ArchivoXMLRecibido)
+                        xs1.Serialize(writer, xlspRes)
+                        writer.Close()
                     Catch exc As System.Exception
                         ' File errors are kept apart from the query error, so bResult,
                         ' strUltimoMensajeError and iUltimoNumeroError are unaffected.
@@ -164,11 +164,11 @@ Partial Public Class Factura
                 'Si se indico archivo, guardar la respuesta recibida
                 If Not (ArchivoXMLRecibido = "") Then
                     Try
-                        Dim reader As StreamWriter
+                        Dim writer As StreamWriter
                         Dim xs1 As New XmlSerializer(GetType(lspAFIP.ConsultarLocalidadesPorProvinciaRespuesta))
-                        reader = New StreamWriter(ArchivoXMLRecibido)
-                        xs1.Serialize(reader, xlspRes)
-                        reader.Close()
+                        writer = New StreamWriter(ArchivoXMLRecibido)
+                        xs1.Serialize(writer, xlspRes)
+                        writer.Close()
                     Catch exc As System.Exception
                         strArchivoXMLError = exc.Message
                     End Try
@@ -253,11 +253,11 @@ Partial Public Class Factura
                     ' Every query writes to the same ArchivoXMLRecibido path, so this overwrites
                     ' the file written by any earlier query.
                     Try
-                        Dim reader As StreamWriter
+                        Dim writer As StreamWriter
                         Dim xs1 As New XmlSerializer(GetType(lspAFIPTest.ConsultarTiposComprobanteRespuesta))
-                        reader = New StreamWriter(ArchivoXMLRecibido)
-                        xs1.Serialize(reader, xlspRes)
-                        reader.Close()
+                        writer = New StreamWriter(ArchivoXMLRecibido)
+                        xs1.Serialize(writer, xlspRes)
+                        writer.Close()
                     Catch exc As System.Exception
                         ' A failed save is recorded only in strArchivoXMLError. The method still
                         ' returns the result of the call.
@@ -315,11 +315,11 @@ Partial Public Class Factura
                 'Si se indico archivo, guardar la respuesta recibida
                 If Not (ArchivoXMLRecibido = "") Then
                     Try
-                        Dim reader As StreamWriter
+                        Dim writer As StreamWriter
                         Dim xs1 As New XmlSerializer(GetType(lspAFIP.ConsultarTiposComprobanteRespuesta))
-                        reader = New StreamWriter(ArchivoXMLRecibido)
-                        xs1.Serialize(reader, xlspRes)
-                        reader.Close()
+                        writer = New StreamWriter(ArchivoXMLRecibido)
+                        xs1.Serialize(writer, xlspRes)
+                        writer.Close()
                     Catch exc As System.Exception
                         strArchivoXMLError = exc.Message
                     End Try
@@ -401,11 +401,11 @@ Partial Public Class Factura
                     ' This file is written even after the call threw, as long as the header was
                     ' built.
                     Try
-                        Dim reader As StreamWriter
+                        Dim writer As StreamWriter
                         Dim xs1 As New XmlSerializer(GetType(lspAFIPTest.ConsultarTiposLiquidacionRespuesta))
-                        reader = New StreamWriter(ArchivoXMLRecibido)
-                        xs1.Serialize(reader, xlspRes)
-                        reader.Close()
+                        writer = New StreamWriter(ArchivoXMLRecibido)
+                        xs1.Serialize(writer, xlspRes)
+                        writer.Close()
                     Catch exc As System.Exception
                         strArchivoXMLError = exc.Message
                     End Try
@@ -457,11 +457,11 @@ Partial Public Class Factura
                 'Si se indico archivo, guardar la respuesta recibida
                 If Not (ArchivoXMLRecibido = "") Then
                     Try
-                        Dim reader As StreamWriter
+                        Dim writer As StreamWriter
                         Dim xs1 As New XmlSerializer(GetType(lspAFIP.ConsultarTiposLiquidacionRespuesta))
-                        reader = New StreamWriter(ArchivoXMLRecibido)
-                        xs1.Serialize(reader, xlspRes)
-                        reader.Close()
+                        writer = New StreamWriter(ArchivoXMLRecibido)
+                        xs1.Serialize(writer, xlspRes)
+                        writer.Close()
                     Catch exc As System.Exception
                         strArchivoXMLError = exc.Message
                     End Try
@@ -543,11 +543,11 @@ Partial Public Class Factura
                     ' This shares ArchivoXMLRecibido with every other query and replaces whatever
                     ' file it held.
                     Try
-                        Dim reader As StreamWriter
+                        Dim writer As StreamWriter
                         Dim xs1 As New XmlSerializer(GetType(lspAFIPTest.ConsultarCategoriasRespuesta))
-                        reader = New StreamWriter(ArchivoXMLRecibido)
-                        xs1.Serialize(reader, xlspRes)
-                        reader.Close()
+                        writer = New StreamWriter(ArchivoXMLRecibido)
+                        xs1.Serialize(writer, xlspRes)
+                        writer.Close()
                     Catch exc As System.Exception
                         strArchivoXMLError = exc.Message
                     End Try
@@ -599,11 +599,11 @@ Partial Public Class Factura
                 'Si se indico archivo, guardar la respuesta recibida
                 If Not (ArchivoXMLRecibido = "") Then
                     Try
-                        Dim reader As StreamWriter
+                        Dim writer As StreamWriter
                         Dim xs1 As New XmlSerializer(GetType(lspAFIP.ConsultarCategoriasRespuesta))
-                        reader = New StreamWriter(ArchivoXMLRecibido)
-                        xs1.Serialize(reader, xlspRes)
-                        reader.Close()
+                        writer = New StreamWriter(ArchivoXMLRecibido)
+                        xs1.Serialize(writer, xlspRes)
+                        writer.Close()
                     Catch exc As System.Exception
                         strArchivoXMLError = exc.Message
                     End Try
@@ -686,11 +686,11 @@ Partial Public Class Factura
                     ' The save runs even after a failed call, so the file may hold a Nothing
                     ' response.
                     Try
-                        Dim reader As StreamWriter
+                        Dim writer As StreamWriter
                         Dim xs1 As New XmlSerializer(GetType(lspAFIPTest.ConsultarMotivosRespuesta))
-                        reader = New StreamWriter(ArchivoXMLRecibido)
-                        xs1.Serialize(reader, xlspRes)
-                        reader.Close()
+                        writer = New StreamWriter(ArchivoXMLRecibido)
+                        xs1.Serialize(writer, xlspRes)
+                        writer.Close()
                     Catch exc As System.Exception
                         strArchivoXMLError = exc.Message
                     End Try
@@ -742,11 +742,11 @@ Partial Public Class Factura
                 'Si se indico archivo, guardar la respuesta recibida
                 If Not (ArchivoXMLRecibido = "") Then
                     Try
-                        Dim reader As StreamWriter
+                        Dim writer As StreamWriter
                         Dim xs1 As New XmlSerializer(GetType(lspAFIP.ConsultarMotivosRespuesta))
-                        reader = New StreamWriter(ArchivoXMLRecibido)
-                        xs1.Serialize(reader, xlspRes)
-                        reader.Close()
+                        writer = New StreamWriter(ArchivoXMLRecibido)
+                        xs1.Serialize(writer, xlspRes)
+                        writer.Close()
                     Catch exc As System.Exception
                         ' A save failure does not affect the return value or the last error
                         ' number.
