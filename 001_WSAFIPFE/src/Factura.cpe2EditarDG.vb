@@ -42,25 +42,25 @@ Partial Public Class Factura
         ' must be the one filled.
         If Modo = modoFiscal.Test Then
 
-            Dim ptaVtaAuth As New WSAFIPFEC.CPE2TEST.Auth
+            Dim cpeAuth As New WSAFIPFEC.CPE2TEST.Auth
             Try
                 ' CLng throws on a non-numeric cuit or one beyond the Long range. That is reported
                 ' as error 55, and no request is sent.
-                ptaVtaAuth.cuitRepresentada = CLng(Me.cuit)
-                ptaVtaAuth.token = Me.cpe2token
-                ptaVtaAuth.sign = Me.cpe2sign
+                cpeAuth.cuitRepresentada = CLng(Me.cuit)
+                cpeAuth.token = Me.cpe2token
+                cpeAuth.sign = Me.cpe2sign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
                 blnRta = False
             End Try
             If blnRta Then
-                Dim wsrcpeh As New WSAFIPFEC.CPE2TEST.CpeService
-                wsrcpeh.Url = Me.cpe2DireccionServicioTestURL
+                Dim cpeServicio As New WSAFIPFEC.CPE2TEST.CpeService
+                cpeServicio.Url = Me.cpe2DireccionServicioTestURL
                 Try
                     If ProxyUserName = "" Then
                     Else
-                        wsrcpeh.Proxy = proxydatos()
+                        cpeServicio.Proxy = proxydatos()
                     End If
                     ' The request is saved before the call, so the file exists even when the call
                     ' fails. A write failure only sets strArchivoXMLError and does not stop the
@@ -77,7 +77,7 @@ Partial Public Class Factura
                     End If
                     ' This is cleared before each call so the fault handlers read only this call's
                     ' raw reply. When it is still empty, they fall back to the exception message.
-                    wsrcpeh.ultimoxmlrecibido = ""
+                    cpeServicio.ultimoxmlrecibido = ""
                     ' The False call before the request and the True call after it bracket the
                     ' request with the same service and method names.
                     capturarTrafico("", "WSAFIPFEC.CPE2test.CpeService".ToUpper, "editarCPEDGAutomotor".ToUpper, False)
@@ -91,9 +91,9 @@ Partial Public Class Factura
                     ' SoapHttpClientProtocol is 100000 ms.
                     If TimeOut = 0 Then
                     Else
-                        wsrcpeh.Timeout = TimeOut
+                        cpeServicio.Timeout = TimeOut
                     End If
-                    xcpe2CartaPorteRespuesta = wsrcpeh.editarCPEDGAutomotor(ptaVtaAuth, xcpe2EditarActivaDGAutomotorSolicitud)
+                    xcpe2CartaPorteRespuesta = cpeServicio.editarCPEDGAutomotor(cpeAuth, xcpe2EditarActivaDGAutomotorSolicitud)
                     If ArchivoSOAPEnviado = "" Then
                     Else
                         GetRawResponseSoapExtension.intervenido = False
@@ -117,17 +117,17 @@ Partial Public Class Factura
                     ' SOAP faults, because SoapException does not derive from it.
                     iUltimoNumeroError = 95
                     blnRta = False
-                    If wsrcpeh.ultimoxmlrecibido = "" Then
+                    If cpeServicio.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exSoap.Message
                     Else
-                        strUltimoMensajeError = leerxmlsoaperror(wsrcpeh.ultimoxmlrecibido)
+                        strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido)
                     End If
                     If ArchivoXMLRecibido = "" Then
                     Else
                         Try
                             ' This stores the raw body exactly as received. If nothing was
                             ' captured, that is an empty file.
-                            System.IO.File.WriteAllText(ArchivoXMLRecibido, wsrcpeh.ultimoxmlrecibido)
+                            System.IO.File.WriteAllText(ArchivoXMLRecibido, cpeServicio.ultimoxmlrecibido)
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -137,11 +137,11 @@ Partial Public Class Factura
                     blnRta = False
                     ' Unlike the handler above, this one always parses the raw reply, even when
                     ' nothing was captured.
-                    strUltimoMensajeError = leerxmlsoaperror(wsrcpeh.ultimoxmlrecibido)
+                    strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido)
                     If ArchivoXMLRecibido = "" Then
                     Else
                         Try
-                            System.IO.File.WriteAllText(ArchivoXMLRecibido, wsrcpeh.ultimoxmlrecibido)
+                            System.IO.File.WriteAllText(ArchivoXMLRecibido, cpeServicio.ultimoxmlrecibido)
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -182,11 +182,11 @@ krn:
                 Return False
             End If
 
-            Dim ptaVtaAuth As New WSAFIPFEC.CPE2.Auth
+            Dim cpeAuth As New WSAFIPFEC.CPE2.Auth
             Try
-                ptaVtaAuth.cuitRepresentada = CLng(Me.cuit)
-                ptaVtaAuth.token = Me.cpe2token
-                ptaVtaAuth.sign = Me.cpe2sign
+                cpeAuth.cuitRepresentada = CLng(Me.cuit)
+                cpeAuth.token = Me.cpe2token
+                cpeAuth.sign = Me.cpe2sign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -195,12 +195,12 @@ krn:
             ' From here on, the production branch mirrors the test branch line for line. Any
             ' change to one should be repeated in the other.
             If blnRta Then
-                Dim wsrcpeh As New WSAFIPFEC.CPE2.CpeService
-                wsrcpeh.Url = Me.cpe2DireccionServicioURL
+                Dim cpeServicio As New WSAFIPFEC.CPE2.CpeService
+                cpeServicio.Url = Me.cpe2DireccionServicioURL
                 Try
                     If ProxyUserName = "" Then
                     Else
-                        wsrcpeh.Proxy = proxydatos()
+                        cpeServicio.Proxy = proxydatos()
                     End If
                     If ArchivoXMLEnviado <> "" Then
                         Try
@@ -212,7 +212,7 @@ krn:
                             strArchivoXMLError = ex.Message
                         End Try
                     End If
-                    wsrcpeh.ultimoxmlrecibido = ""
+                    cpeServicio.ultimoxmlrecibido = ""
                     capturarTrafico("", "WSAFIPFEC.CPE2.CpeService".ToUpper, "editarCPEDGAutomotor".ToUpper, False)
                     If ArchivoSOAPEnviado = "" Then
                     Else
@@ -220,9 +220,9 @@ krn:
                     End If
                     If TimeOut = 0 Then
                     Else
-                        wsrcpeh.Timeout = TimeOut
+                        cpeServicio.Timeout = TimeOut
                     End If
-                    xcpe2RealCartaPorteRespuesta = wsrcpeh.editarCPEDGAutomotor(ptaVtaAuth, xcpe2RealEditarActivaDGAutomotorSolicitud)
+                    xcpe2RealCartaPorteRespuesta = cpeServicio.editarCPEDGAutomotor(cpeAuth, xcpe2RealEditarActivaDGAutomotorSolicitud)
                     If ArchivoSOAPEnviado = "" Then
                     Else
                         GetRawResponseSoapExtension.intervenido = False
@@ -243,15 +243,15 @@ krn:
                 Catch exSoap As InvalidOperationException
                     iUltimoNumeroError = 95
                     blnRta = False
-                    If wsrcpeh.ultimoxmlrecibido = "" Then
+                    If cpeServicio.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exSoap.Message
                     Else
-                        strUltimoMensajeError = leerxmlsoaperror(wsrcpeh.ultimoxmlrecibido)
+                        strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido)
                     End If
                     If ArchivoXMLRecibido = "" Then
                     Else
                         Try
-                            System.IO.File.WriteAllText(ArchivoXMLRecibido, wsrcpeh.ultimoxmlrecibido)
+                            System.IO.File.WriteAllText(ArchivoXMLRecibido, cpeServicio.ultimoxmlrecibido)
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -259,11 +259,11 @@ krn:
                 Catch soapex As SoapHeaderException
                     iUltimoNumeroError = 97
                     blnRta = False
-                    strUltimoMensajeError = leerxmlsoaperror(wsrcpeh.ultimoxmlrecibido)
+                    strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido)
                     If ArchivoXMLRecibido = "" Then
                     Else
                         Try
-                            System.IO.File.WriteAllText(ArchivoXMLRecibido, wsrcpeh.ultimoxmlrecibido)
+                            System.IO.File.WriteAllText(ArchivoXMLRecibido, cpeServicio.ultimoxmlrecibido)
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -314,23 +314,23 @@ krn1:
 
         If Modo = modoFiscal.Test Then
 
-            Dim ptaVtaAuth As New WSAFIPFEC.CPETest.Auth
+            Dim cpeAuth As New WSAFIPFEC.CPETest.Auth
             Try
-                ptaVtaAuth.cuitRepresentada = CLng(Me.cuit)
-                ptaVtaAuth.token = Me.cpetoken
-                ptaVtaAuth.sign = Me.cpesign
+                cpeAuth.cuitRepresentada = CLng(Me.cuit)
+                cpeAuth.token = Me.cpetoken
+                cpeAuth.sign = Me.cpesign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
                 blnRta = False
             End Try
             If blnRta Then
-                Dim wsrcpeh As New WSAFIPFEC.CPETest.CpeService
-                wsrcpeh.Url = Me.cpeDireccionServicioTestURL
+                Dim cpeServicio As New WSAFIPFEC.CPETest.CpeService
+                cpeServicio.Url = Me.cpeDireccionServicioTestURL
                 Try
                     If ProxyUserName = "" Then
                     Else
-                        wsrcpeh.Proxy = proxydatos()
+                        cpeServicio.Proxy = proxydatos()
                     End If
                     If ArchivoXMLEnviado <> "" Then
                         Try
@@ -342,7 +342,7 @@ krn1:
                             strArchivoXMLError = ex.Message
                         End Try
                     End If
-                    wsrcpeh.ultimoxmlrecibido = ""
+                    cpeServicio.ultimoxmlrecibido = ""
                     capturarTrafico("", "WSAFIPFEC.CPEtest.CpeService".ToUpper, "editarCPEFerroviaria".ToUpper, False)
                     If ArchivoSOAPEnviado = "" Then
                     Else
@@ -350,9 +350,9 @@ krn1:
                     End If
                     If TimeOut = 0 Then
                     Else
-                        wsrcpeh.Timeout = TimeOut
+                        cpeServicio.Timeout = TimeOut
                     End If
-                    xcpeCartaPorteRespuesta = wsrcpeh.editarCPEFerroviaria(ptaVtaAuth, xcpeEditarActivaFerroviariaSolicitud)
+                    xcpeCartaPorteRespuesta = cpeServicio.editarCPEFerroviaria(cpeAuth, xcpeEditarActivaFerroviariaSolicitud)
                     If ArchivoSOAPEnviado = "" Then
                     Else
                         GetRawResponseSoapExtension.intervenido = False
@@ -375,15 +375,15 @@ krn1:
                 Catch exSoap As InvalidOperationException
                     iUltimoNumeroError = 95
                     blnRta = False
-                    If wsrcpeh.ultimoxmlrecibido = "" Then
+                    If cpeServicio.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exSoap.Message
                     Else
-                        strUltimoMensajeError = leerxmlsoaperror(wsrcpeh.ultimoxmlrecibido)
+                        strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido)
                     End If
                     If ArchivoXMLRecibido = "" Then
                     Else
                         Try
-                            System.IO.File.WriteAllText(ArchivoXMLRecibido, wsrcpeh.ultimoxmlrecibido)
+                            System.IO.File.WriteAllText(ArchivoXMLRecibido, cpeServicio.ultimoxmlrecibido)
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -391,11 +391,11 @@ krn1:
                 Catch soapex As SoapHeaderException
                     iUltimoNumeroError = 97
                     blnRta = False
-                    strUltimoMensajeError = leerxmlsoaperror(wsrcpeh.ultimoxmlrecibido)
+                    strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido)
                     If ArchivoXMLRecibido = "" Then
                     Else
                         Try
-                            System.IO.File.WriteAllText(ArchivoXMLRecibido, wsrcpeh.ultimoxmlrecibido)
+                            System.IO.File.WriteAllText(ArchivoXMLRecibido, cpeServicio.ultimoxmlrecibido)
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -423,23 +423,23 @@ krn:
                 End If
             End If
         Else '---Modo Real
-            Dim ptaVtaAuth As New WSAFIPFEC.CPE.Auth
+            Dim cpeAuth As New WSAFIPFEC.CPE.Auth
             Try
-                ptaVtaAuth.cuitRepresentada = CLng(Me.cuit)
-                ptaVtaAuth.token = Me.cpetoken
-                ptaVtaAuth.sign = Me.cpesign
+                cpeAuth.cuitRepresentada = CLng(Me.cuit)
+                cpeAuth.token = Me.cpetoken
+                cpeAuth.sign = Me.cpesign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
                 blnRta = False
             End Try
             If blnRta Then
-                Dim wsrcpeh As New WSAFIPFEC.CPE.CpeService
-                wsrcpeh.Url = Me.cpeDireccionServicioURL
+                Dim cpeServicio As New WSAFIPFEC.CPE.CpeService
+                cpeServicio.Url = Me.cpeDireccionServicioURL
                 Try
                     If ProxyUserName = "" Then
                     Else
-                        wsrcpeh.Proxy = proxydatos()
+                        cpeServicio.Proxy = proxydatos()
                     End If
                     If ArchivoXMLEnviado <> "" Then
                         Try
@@ -451,7 +451,7 @@ krn:
                             strArchivoXMLError = ex.Message
                         End Try
                     End If
-                    wsrcpeh.ultimoxmlrecibido = ""
+                    cpeServicio.ultimoxmlrecibido = ""
                     capturarTrafico("", "WSAFIPFEC.CPE.CpeService".ToUpper, "editarCPEFerroviaria".ToUpper, False)
                     If ArchivoSOAPEnviado = "" Then
                     Else
@@ -459,9 +459,9 @@ krn:
                     End If
                     If TimeOut = 0 Then
                     Else
-                        wsrcpeh.Timeout = TimeOut
+                        cpeServicio.Timeout = TimeOut
                     End If
-                    xcpeRealCartaPorteRespuesta = wsrcpeh.editarCPEFerroviaria(ptaVtaAuth, xcpeRealEditarActivaFerroviariaSolicitud)
+                    xcpeRealCartaPorteRespuesta = cpeServicio.editarCPEFerroviaria(cpeAuth, xcpeRealEditarActivaFerroviariaSolicitud)
                     If ArchivoSOAPEnviado = "" Then
                     Else
                         GetRawResponseSoapExtension.intervenido = False
@@ -482,15 +482,15 @@ krn:
                 Catch exSoap As InvalidOperationException
                     iUltimoNumeroError = 95
                     blnRta = False
-                    If wsrcpeh.ultimoxmlrecibido = "" Then
+                    If cpeServicio.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = exSoap.Message
                     Else
-                        strUltimoMensajeError = leerxmlsoaperror(wsrcpeh.ultimoxmlrecibido)
+                        strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido)
                     End If
                     If ArchivoXMLRecibido = "" Then
                     Else
                         Try
-                            System.IO.File.WriteAllText(ArchivoXMLRecibido, wsrcpeh.ultimoxmlrecibido)
+                            System.IO.File.WriteAllText(ArchivoXMLRecibido, cpeServicio.ultimoxmlrecibido)
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -498,11 +498,11 @@ krn:
                 Catch soapex As SoapHeaderException
                     iUltimoNumeroError = 97
                     blnRta = False
-                    strUltimoMensajeError = leerxmlsoaperror(wsrcpeh.ultimoxmlrecibido)
+                    strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido)
                     If ArchivoXMLRecibido = "" Then
                     Else
                         Try
-                            System.IO.File.WriteAllText(ArchivoXMLRecibido, wsrcpeh.ultimoxmlrecibido)
+                            System.IO.File.WriteAllText(ArchivoXMLRecibido, cpeServicio.ultimoxmlrecibido)
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
