@@ -59,12 +59,12 @@ Partial Public Class Factura
         ' is queried only when lsgLicenciaValida is True. If it is not, nothing is queried and the
         ' function returns True with only the reset state.
         If Modo = modoFiscal.Test Then
-            Dim ar As New lpgAFIPTest.LpgAuthType
+            Dim lpgAuth As New lpgAFIPTest.LpgAuthType
             Try
                 ' A failure filling the credentials gives error 55 and skips the service call.
-                ar.cuit = cuit
-                ar.token = lpgtoken
-                ar.sign = lpgSign
+                lpgAuth.cuit = cuit
+                lpgAuth.token = lpgtoken
+                lpgAuth.sign = lpgSign
             Catch ex As Exception
 
                 iUltimoNumeroError = 55 'error de token/sign		
@@ -97,7 +97,7 @@ Partial Public Class Factura
                         LSgpdfVacio = False
                     End If
 
-                    lsgConsRet = oService1.lsgConsultarXCoe(ar, strCOE, XsiNo, Not LSgpdfVacio)
+                    lsgConsRet = oService1.lsgConsultarXCoe(lpgAuth, strCOE, XsiNo, Not LSgpdfVacio)
                     ' This is stored before the Nothing check, so the field holds the raw test
                     ' response even when it is Nothing. lsgRespuestaConsultaReal stays Nothing in
                     ' test mode.
@@ -229,11 +229,11 @@ Partial Public Class Factura
         ElseIf lsgLicenciaValida = True Then
 
 
-            Dim ar As New lpgAFIP.LpgAuthType
+            Dim lpgAuth As New lpgAFIP.LpgAuthType
             Try
-                ar.cuit = cuit
-                ar.token = lpgtoken
-                ar.sign = lpgSign
+                lpgAuth.cuit = cuit
+                lpgAuth.token = lpgtoken
+                lpgAuth.sign = lpgSign
             Catch ex As Exception
 
                 iUltimoNumeroError = 55 'error de token/sign		
@@ -267,7 +267,7 @@ Partial Public Class Factura
                         XsiNo = lpgAFIP.LpgSiNoType.S
                         LSgpdfVacio = False
                     End If
-                    lsgConsRet = oService1.lsgConsultarXCoe(ar, strCOE, XsiNo, Not LSgpdfVacio)
+                    lsgConsRet = oService1.lsgConsultarXCoe(lpgAuth, strCOE, XsiNo, Not LSgpdfVacio)
                     ' This is stored before the Nothing check. lsgRespuestaConsulta stays Nothing
                     ' in production mode.
                     lsgRespuestaConsultaReal = lsgConsRet
