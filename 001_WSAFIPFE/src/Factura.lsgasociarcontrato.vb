@@ -103,9 +103,9 @@ Partial Public Class Factura
                         silaquidacorredor = True
                     End If
 
-                    Dim xlngcuocomprador As Long
-                    Dim xlngcuocorredor As Long
-                    Dim xlngcuovendedor As Long
+                    Dim xlngcuitcomprador As Long
+                    Dim xlngcuitcorredor As Long
+                    Dim xlngcuitvendedor As Long
                     Dim xlngcoe As Long
 
                     ' With Option Strict Off these are implicit String-to-Long conversions. Empty
@@ -113,13 +113,13 @@ Partial Public Class Factura
                     ' records as error 66 before any request is sent. Long is needed because an
                     ' 11-digit CUIT can reach 99,999,999,999, far above the Integer limit of
                     ' 2,147,483,647.
-                    xlngcuocomprador = cuitComprador
-                    xlngcuovendedor = cuitVendedor
-                    xlngcuocorredor = cuitCorredor
+                    xlngcuitcomprador = cuitComprador
+                    xlngcuitvendedor = cuitVendedor
+                    xlngcuitcorredor = cuitCorredor
 
                     xlngcoe = cCoe
 
-                    xLiq = xlpgSalidaTest.lsgAsociarAContrato(xlpgAuth, xlngcoe, cnroContrato, xlngcuocomprador, xlngcuovendedor, xlngcuocorredor, silaquidacorredor, codGrano)
+                    xLiq = xlpgSalidaTest.lsgAsociarAContrato(xlpgAuth, xlngcoe, cnroContrato, xlngcuitcomprador, xlngcuitvendedor, xlngcuitcorredor, silaquidacorredor, codGrano)
                     ' A Nothing response returns False but leaves the error number at 0 and the
                     ' message empty. Callers cannot tell it apart from a failure that has no
                     ' message.
@@ -271,18 +271,18 @@ Partial Public Class Factura
                             silaquidacorredor = True
                         End If
 
-                        Dim xlngcuocomprador As Long
-                        Dim xlngcuocorredor As Long
-                        Dim xlngcuovendedor As Long
+                        Dim xlngcuitcomprador As Long
+                        Dim xlngcuitcorredor As Long
+                        Dim xlngcuitvendedor As Long
                         Dim xlngcoe As Long
 
-                        xlngcuocomprador = cuitComprador
-                        xlngcuovendedor = cuitVendedor
-                        xlngcuocorredor = cuitCorredor
+                        xlngcuitcomprador = cuitComprador
+                        xlngcuitvendedor = cuitVendedor
+                        xlngcuitcorredor = cuitCorredor
 
                         xlngcoe = cCoe
 
-                        xLiq = xlpgSalidaTest.lsgAsociarAContrato(xlpgAuth, xlngcoe, cnroContrato, xlngcuocomprador, xlngcuovendedor, xlngcuocorredor, silaquidacorredor, codGrano)
+                        xLiq = xlpgSalidaTest.lsgAsociarAContrato(xlpgAuth, xlngcoe, cnroContrato, xlngcuitcomprador, xlngcuitvendedor, xlngcuitcorredor, silaquidacorredor, codGrano)
                         If xLiq Is Nothing Then
                             bRetorno = False
 
