@@ -147,7 +147,6 @@ Partial Public Class Factura
                                                 ' being read, because GetValue checks the target
                                                 ' against the property's declaring type.
                                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.ItemType)
-                                                Dim n As String = strCampo1
                                                 Dim pi As PropertyInfo
                                                 ' IgnoreCase lets the uppercased segment find the
                                                 ' mixed-case property. A name that matches no public
@@ -157,7 +156,7 @@ Partial Public Class Factura
                                                 ' held two properties whose names differ only by
                                                 ' case, GetProperty would throw
                                                 ' AmbiguousMatchException and end the same way.
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 ' A row whose type differs from the one passed to
                                                 ' GetProperty makes GetValue throw TargetException.
@@ -187,10 +186,9 @@ Partial Public Class Factura
                                                 End If
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.SubtotalIVAType)
-                                                Dim n As String = strCampo1
 
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarComprobante.arrayComprobantes(nIndice).arraySubtotalesIVA(nSubIndice), Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -208,10 +206,9 @@ Partial Public Class Factura
                                                 End If
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.OtroTributoType)
-                                                Dim n As String = strCampo1
 
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarComprobante.arrayComprobantes(nIndice).arrayOtrosTributos(nSubIndice), Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -229,9 +226,8 @@ Partial Public Class Factura
                                                 End If
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.MotivoRechazoType)
-                                                Dim n As String = strCampo1
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarComprobante.arrayComprobantes(nIndice).arrayMotivosRechazo(nSubIndice), Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -254,9 +250,8 @@ Partial Public Class Factura
                                     Case "estado".ToUpper()
 
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.EstadoCmpType)
-                                        Dim n As String = strCampo1
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarComprobante.arrayComprobantes(nIndice).estado, Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -265,9 +260,8 @@ Partial Public Class Factura
                                     ' comes from the third segment, and nSubIndice is ignored.
                                     Case "idComprobanteAsociado".ToUpper()
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.IdComprobanteType)
-                                        Dim n As String = strCampo1
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarComprobante.arrayComprobantes(nIndice).idComprobanteAsociado, Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -276,9 +270,8 @@ Partial Public Class Factura
                                     ' nIndice.
                                     Case Else
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.ComprobanteType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarComprobante.arrayComprobantes(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -299,9 +292,8 @@ Partial Public Class Factura
                                     Case Else
 
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.CodigoDescripcionType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarComprobante.arrayObservaciones(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -311,9 +303,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.ConsultarCmpReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarComprobante, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -355,9 +346,8 @@ Partial Public Class Factura
                                                 ' FECTest type here would make GetValue throw
                                                 ' TargetException on every row.
                                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.ItemType)
-                                                Dim n As String = strCampo1
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarComprobante.arrayComprobantes(nIndice).arrayItems(nSubIndice), Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -375,10 +365,9 @@ Partial Public Class Factura
                                                 End If
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.SubtotalIVAType)
-                                                Dim n As String = strCampo1
 
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarComprobante.arrayComprobantes(nIndice).arraySubtotalesIVA(nSubIndice), Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -394,10 +383,9 @@ Partial Public Class Factura
                                                 End If
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.OtroTributoType)
-                                                Dim n As String = strCampo1
 
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarComprobante.arrayComprobantes(nIndice).arrayOtrosTributos(nSubIndice), Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -413,9 +401,8 @@ Partial Public Class Factura
                                                 End If
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.MotivoRechazoType)
-                                                Dim n As String = strCampo1
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarComprobante.arrayComprobantes(nIndice).arrayMotivosRechazo(nSubIndice), Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -433,18 +420,16 @@ Partial Public Class Factura
                                     Case "estado".ToUpper()
 
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.EstadoCmpType)
-                                        Dim n As String = strCampo1
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarComprobante.arrayComprobantes(nIndice).estado, Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
 
                                     Case "idComprobanteAsociado".ToUpper()
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.IdComprobanteType)
-                                        Dim n As String = strCampo1
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarComprobante.arrayComprobantes(nIndice).idComprobanteAsociado, Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -481,9 +466,8 @@ Partial Public Class Factura
                                             Select Case strCampo1
                                                 Case Else
                                                     Dim t As Type = GetType(WSAFIPFE.afipFEC.InfoAgtDptoCltvType)
-                                                    Dim n As String = strCampo1
                                                     Dim pi As PropertyInfo
-                                                    pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                    pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                     oValorPropiedad = pi.GetValue(Me.xfecrealagente, Nothing)
                                                     rspropiedad = oValorPropiedad.ToString()
@@ -497,9 +481,8 @@ Partial Public Class Factura
                                             Select Case strCampo1
                                                 Case Else
                                                     Dim t As Type = GetType(WSAFIPFE.afipFEC.InfoSCAType)
-                                                    Dim n As String = strCampo1
                                                     Dim pi As PropertyInfo
-                                                    pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                    pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                     oValorPropiedad = pi.GetValue(Me.xfecrealsca, Nothing)
                                                     rspropiedad = oValorPropiedad.ToString()
@@ -510,9 +493,8 @@ Partial Public Class Factura
                                     ' voucher nIndice.
                                     Case Else
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.ComprobanteType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarComprobante.arrayComprobantes(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -533,9 +515,8 @@ Partial Public Class Factura
                                     Case Else
 
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.CodigoDescripcionType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarComprobante.arrayObservaciones(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -545,9 +526,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.ConsultarCmpReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarComprobante, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -591,10 +571,9 @@ Partial Public Class Factura
                                                 End If
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.AjusteOperacionType)
-                                                Dim n As String = strCampo1
 
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
                                                 oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte.arrayAjustesOperacion(nIndice), Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
 
@@ -612,10 +591,9 @@ Partial Public Class Factura
                                                 End If
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.CodigoDescripcionType)
-                                                Dim n As String = strCampo1
 
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte.arrayFormasCancelacion(nIndice), Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -641,9 +619,8 @@ Partial Public Class Factura
                                             Case "estado".ToUpper()
 
                                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.EstadoCmpType)
-                                                Dim n As String = strCampo2
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte.arrayNotasDCAsociadas(nIndice).estado, Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -661,10 +638,9 @@ Partial Public Class Factura
                                                         End If
                                                     Case Else
                                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.ItemType)
-                                                        Dim n As String = strCampo2
 
                                                         Dim pi As PropertyInfo
-                                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                        pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
                                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte.arrayNotasDCAsociadas(nIndice).arrayItems(nSubIndice), Nothing)
                                                         rspropiedad = oValorPropiedad.ToString()
 
@@ -682,9 +658,8 @@ Partial Public Class Factura
                                                         End If
                                                     Case Else
                                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.MotivoRechazoType)
-                                                        Dim n As String = strCampo2
                                                         Dim pi As PropertyInfo
-                                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                        pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte.arrayNotasDCAsociadas(nIndice).arrayMotivosRechazo(nSubIndice), Nothing)
                                                         rspropiedad = oValorPropiedad.ToString()
@@ -702,9 +677,8 @@ Partial Public Class Factura
                                                         End If
                                                     Case Else
                                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.OtroTributoType)
-                                                        Dim n As String = strCampo2
                                                         Dim pi As PropertyInfo
-                                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                        pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte.arrayNotasDCAsociadas(nIndice).arrayOtrosTributos(nSubIndice), Nothing)
                                                         rspropiedad = oValorPropiedad.ToString()
@@ -722,9 +696,8 @@ Partial Public Class Factura
                                                         End If
                                                     Case Else
                                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.SubtotalIVAType)
-                                                        Dim n As String = strCampo2
                                                         Dim pi As PropertyInfo
-                                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                        pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte.arrayNotasDCAsociadas(nIndice).arraySubtotalesIVA(nSubIndice), Nothing)
                                                         rspropiedad = oValorPropiedad.ToString()
@@ -734,9 +707,8 @@ Partial Public Class Factura
                                             ' nIndice.
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.ComprobanteType)
-                                                Dim n As String = strCampo1
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte.arrayNotasDCAsociadas(nIndice), Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -754,9 +726,8 @@ Partial Public Class Factura
                                                 End If
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.RetencionType)
-                                                Dim n As String = strCampo1
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte.arrayRetenciones(nIndice), Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -768,9 +739,8 @@ Partial Public Class Factura
                                         Select Case strCampo1
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.EstadoCtaCteType)
-                                                Dim n As String = strCampo1
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte.estadoCtaCte, Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -794,9 +764,8 @@ Partial Public Class Factura
                                                         End If
                                                     Case Else
                                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.ItemType)
-                                                        Dim n As String = strCampo2
                                                         Dim pi As PropertyInfo
-                                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                        pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte.factura.arrayItems(nIndice), Nothing)
                                                         rspropiedad = oValorPropiedad.ToString()
@@ -812,9 +781,8 @@ Partial Public Class Factura
                                                         End If
                                                     Case Else
                                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.MotivoRechazoType)
-                                                        Dim n As String = strCampo2
                                                         Dim pi As PropertyInfo
-                                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                        pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte.factura.arrayMotivosRechazo(nIndice), Nothing)
                                                         rspropiedad = oValorPropiedad.ToString()
@@ -830,9 +798,8 @@ Partial Public Class Factura
                                                         End If
                                                     Case Else
                                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.SubtotalIVAType)
-                                                        Dim n As String = strCampo2
                                                         Dim pi As PropertyInfo
-                                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                        pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte.factura.arraySubtotalesIVA(nIndice), Nothing)
                                                         rspropiedad = oValorPropiedad.ToString()
@@ -848,9 +815,8 @@ Partial Public Class Factura
                                                         End If
                                                     Case Else
                                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.OtroTributoType)
-                                                        Dim n As String = strCampo2
                                                         Dim pi As PropertyInfo
-                                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                        pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte.factura.arrayOtrosTributos(nIndice), Nothing)
                                                         rspropiedad = oValorPropiedad.ToString()
@@ -861,9 +827,8 @@ Partial Public Class Factura
                                             ' from the fourth segment.
                                             Case "estado".ToUpper()
                                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.EstadoCmpType)
-                                                Dim n As String = strCampo2
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte.factura.estado, Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -872,9 +837,8 @@ Partial Public Class Factura
                                             ' invoice. nIndice is not used.
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.ComprobanteType)
-                                                Dim n As String = strCampo1
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte.factura, Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -885,9 +849,8 @@ Partial Public Class Factura
                                     ' account.
                                     Case Else
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.CuentaCorrienteType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.ctaCte, Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -909,9 +872,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.CodigoDescripcionType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte.arrayObservaciones(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -923,9 +885,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.ConsultarCtaCteReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCte, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -960,10 +921,9 @@ Partial Public Class Factura
                                                 End If
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.AjusteOperacionType)
-                                                Dim n As String = strCampo1
 
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
                                                 oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte.arrayAjustesOperacion(nIndice), Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
 
@@ -979,10 +939,9 @@ Partial Public Class Factura
                                                 End If
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.CodigoDescripcionType)
-                                                Dim n As String = strCampo1
 
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte.arrayFormasCancelacion(nIndice), Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -1003,9 +962,8 @@ Partial Public Class Factura
                                             Case "estado".ToUpper()
 
                                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.EstadoCmpType)
-                                                Dim n As String = strCampo2
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte.arrayNotasDCAsociadas(nIndice).estado, Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -1020,10 +978,9 @@ Partial Public Class Factura
                                                         End If
                                                     Case Else
                                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.ItemType)
-                                                        Dim n As String = strCampo2
 
                                                         Dim pi As PropertyInfo
-                                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                        pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
                                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte.arrayNotasDCAsociadas(nIndice).arrayItems(nSubIndice), Nothing)
                                                         rspropiedad = oValorPropiedad.ToString()
 
@@ -1039,9 +996,8 @@ Partial Public Class Factura
                                                         End If
                                                     Case Else
                                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.MotivoRechazoType)
-                                                        Dim n As String = strCampo2
                                                         Dim pi As PropertyInfo
-                                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                        pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte.arrayNotasDCAsociadas(nIndice).arrayMotivosRechazo(nSubIndice), Nothing)
                                                         rspropiedad = oValorPropiedad.ToString()
@@ -1057,9 +1013,8 @@ Partial Public Class Factura
                                                         End If
                                                     Case Else
                                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.OtroTributoType)
-                                                        Dim n As String = strCampo2
                                                         Dim pi As PropertyInfo
-                                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                        pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte.arrayNotasDCAsociadas(nIndice).arrayOtrosTributos(nSubIndice), Nothing)
                                                         rspropiedad = oValorPropiedad.ToString()
@@ -1075,9 +1030,8 @@ Partial Public Class Factura
                                                         End If
                                                     Case Else
                                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.SubtotalIVAType)
-                                                        Dim n As String = strCampo2
                                                         Dim pi As PropertyInfo
-                                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                        pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte.arrayNotasDCAsociadas(nIndice).arraySubtotalesIVA(nSubIndice), Nothing)
                                                         rspropiedad = oValorPropiedad.ToString()
@@ -1085,9 +1039,8 @@ Partial Public Class Factura
 
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.ComprobanteType)
-                                                Dim n As String = strCampo1
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte.arrayNotasDCAsociadas(nIndice), Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -1103,9 +1056,8 @@ Partial Public Class Factura
                                                 End If
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.RetencionType)
-                                                Dim n As String = strCampo1
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte.arrayRetenciones(nIndice), Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -1115,9 +1067,8 @@ Partial Public Class Factura
                                         Select Case strCampo1
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.EstadoCtaCteType)
-                                                Dim n As String = strCampo1
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte.estadoCtaCte, Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -1137,9 +1088,8 @@ Partial Public Class Factura
                                                         End If
                                                     Case Else
                                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.ItemType)
-                                                        Dim n As String = strCampo2
                                                         Dim pi As PropertyInfo
-                                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                        pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura.arrayItems(nIndice), Nothing)
                                                         rspropiedad = oValorPropiedad.ToString()
@@ -1155,9 +1105,8 @@ Partial Public Class Factura
                                                         End If
                                                     Case Else
                                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.MotivoRechazoType)
-                                                        Dim n As String = strCampo2
                                                         Dim pi As PropertyInfo
-                                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                        pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura.arrayMotivosRechazo(nIndice), Nothing)
                                                         rspropiedad = oValorPropiedad.ToString()
@@ -1173,9 +1122,8 @@ Partial Public Class Factura
                                                         End If
                                                     Case Else
                                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.SubtotalIVAType)
-                                                        Dim n As String = strCampo2
                                                         Dim pi As PropertyInfo
-                                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                        pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura.arraySubtotalesIVA(nIndice), Nothing)
                                                         rspropiedad = oValorPropiedad.ToString()
@@ -1191,9 +1139,8 @@ Partial Public Class Factura
                                                         End If
                                                     Case Else
                                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.OtroTributoType)
-                                                        Dim n As String = strCampo2
                                                         Dim pi As PropertyInfo
-                                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                        pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura.arrayOtrosTributos(nIndice), Nothing)
                                                         rspropiedad = oValorPropiedad.ToString()
@@ -1201,18 +1148,16 @@ Partial Public Class Factura
 
                                             Case "estado".ToUpper()
                                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.EstadoCmpType)
-                                                Dim n As String = strCampo2
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo2, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura.estado, Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
 
                                             Case Else
                                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.ComprobanteType)
-                                                Dim n As String = strCampo1
                                                 Dim pi As PropertyInfo
-                                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                                pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                                 oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte.factura, Nothing)
                                                 rspropiedad = oValorPropiedad.ToString()
@@ -1223,9 +1168,8 @@ Partial Public Class Factura
                                     ' production account.
                                     Case Else
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.CuentaCorrienteType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.ctaCte, Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -1244,9 +1188,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.CodigoDescripcionType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte.arrayObservaciones(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -1256,9 +1199,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.ConsultarCtaCteReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCte, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -1296,17 +1238,15 @@ Partial Public Class Factura
                                     ' the state of the first row.
                                     Case "idFacturaCredito".ToUpper()
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.IdComprobanteType)
-                                        Dim n As String = strCampo1
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCtes.arrayInfosCtaCte(nIndice).idFacturaCredito, Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
                                     Case "estadoctacte".ToUpper()
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.EstadoCtaCteType)
-                                        Dim n As String = strCampo1
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCtes.arrayInfosCtaCte(nIndice).estadoCtaCte, Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -1314,9 +1254,8 @@ Partial Public Class Factura
                                     ' nIndice.
                                     Case Else
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.InfoCtaCteType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCtes.arrayInfosCtaCte(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -1337,9 +1276,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.CodigoDescripcionType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCtes.arrayObservaciones(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -1350,9 +1288,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.ConsultarCtasCtesReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecrespuestaconsultarCtasCtes, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -1382,25 +1319,22 @@ Partial Public Class Factura
                                         End If
                                     Case "idFacturaCredito".ToUpper()
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.IdComprobanteType)
-                                        Dim n As String = strCampo1
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCtes.arrayInfosCtaCte(nIndice).idFacturaCredito, Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
                                     Case "estadoctacte".ToUpper()
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.EstadoCtaCteType)
-                                        Dim n As String = strCampo1
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo1, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCtes.arrayInfosCtaCte(nIndice).estadoCtaCte, Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
                                     Case Else
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.InfoCtaCteType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCtes.arrayInfosCtaCte(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -1419,9 +1353,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.CodigoDescripcionType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCtes.arrayObservaciones(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -1430,9 +1363,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.ConsultarCtasCtesReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaconsultarCtasCtes, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -1467,9 +1399,8 @@ Partial Public Class Factura
                                 ' CodigoDescripcionType, so the same field names work for
                                 ' adjustments, cancellation forms and rejection reasons.
                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.CodigoDescripcionType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRespuestaconsultarTiposAjustesOperacion.arrayCodigoDescripcion(nIndice), Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -1495,9 +1426,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.CodigoDescripcionType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaconsultarTiposAjustesOperacion.arrayCodigoDescripcion(nIndice), Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -1527,9 +1457,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.CodigoDescripcionType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRespuestaConsultarTipoFormaCancelacion.arrayCodigoDescripcion(nIndice), Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -1552,9 +1481,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.CodigoDescripcionType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaConsultarTipoFormaCancelacion.arrayCodigoDescripcion(nIndice), Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -1584,9 +1512,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.CodigoDescripcionType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRespuestaconsultarTiposMotivosRechazo.arrayCodigoDescripcion(nIndice), Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -1609,9 +1536,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.CodigoDescripcionType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaconsultarTiposMotivosRechazo.arrayCodigoDescripcion(nIndice), Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -1639,9 +1565,8 @@ Partial Public Class Factura
 
                             Case Else
                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.TipoRetencionType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRespuestaConsultarTiposRetenciones.arrayTiposRetenciones(nIndice), Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -1663,9 +1588,8 @@ Partial Public Class Factura
 
                             Case Else
                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.TipoRetencionType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaConsultarTiposRetenciones.arrayTiposRetenciones(nIndice), Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -1698,9 +1622,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.CuentaEnAgenteType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRespuestaConsultarCuentasComitente.arrayCuentasEnAgente(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -1723,9 +1646,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.CodigoDescripcionType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRespuestaConsultarCuentasComitente.arrayObservacion(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -1734,9 +1656,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.ConsultarCuentasEnAgtDptoCltvReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRespuestaConsultarCuentasComitente, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -1766,9 +1687,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.CuentaEnAgenteType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaConsultarCuentasComitente.arrayCuentasEnAgente(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -1788,9 +1708,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.CodigoDescripcionType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaConsultarCuentasComitente.arrayObservacion(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -1799,9 +1718,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.ConsultarCuentasEnAgtDptoCltvReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaConsultarCuentasComitente, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -1834,9 +1752,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.EstadoCtaCteType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRespuestaConsultarHistorialCtaCte.arrayHistorialEstados(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -1855,9 +1772,8 @@ Partial Public Class Factura
 
                             Case Else
                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.consultarHistorialEstadosCtaCteReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRespuestaConsultarHistorialCtaCte, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -1882,9 +1798,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.EstadoCtaCteType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaConsultarHistorialCtaCte.arrayHistorialEstados(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -1901,9 +1816,8 @@ Partial Public Class Factura
 
                             Case Else
                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.consultarHistorialEstadosCtaCteReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaConsultarHistorialCtaCte, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -1936,9 +1850,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.CodigoDescripcionType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRespuestaconsultarObligadoRecepcion.arrayObservacion(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -1947,9 +1860,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.consultarObligadoRecepcionReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRespuestaconsultarObligadoRecepcion, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -1976,9 +1888,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.CodigoDescripcionType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaconsultarObligadoRecepcion.arrayObservacion(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -1987,9 +1898,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.consultarObligadoRecepcionReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaconsultarObligadoRecepcion, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -2013,9 +1923,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.ConsultarMontoObligadoRecepcionReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecrespuestaConsultarMontoObligadoRecepcion, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -2032,9 +1941,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.ConsultarMontoObligadoRecepcionReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRealrespuestaConsultarMontoObligadoRecepcion, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -2068,9 +1976,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.FacturaInformadaAgtDptoCltvType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRespuestaConsultarFacturasAgtDptoCltvReturnType.arrayFacturasAgtDptoCltv(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -2079,9 +1986,8 @@ Partial Public Class Factura
 
                             Case Else
                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.ConsultarFacturasAgtDptoCltvReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRespuestaConsultarFacturasAgtDptoCltvReturnType, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -2109,9 +2015,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.FacturaInformadaAgtDptoCltvType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaConsultarFacturasAgtDptoCltvReturnType.arrayFacturasAgtDptoCltv(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -2120,9 +2025,8 @@ Partial Public Class Factura
 
                             Case Else
                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.ConsultarFacturasAgtDptoCltvReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaConsultarFacturasAgtDptoCltvReturnType, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -2151,9 +2055,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.OperacionFECredReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRespuestaOperacionFeCred, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -2173,9 +2076,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.OperacionFECredReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaOperacionFeCred, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -2209,9 +2111,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.CodigoDescripcionType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRespuestaRechazarNotaDC.arrayObservaciones(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -2224,9 +2125,8 @@ Partial Public Class Factura
                                 Select Case strCampo
                                     Case Else
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.IdComprobanteType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRespuestaRechazarNotaDC.idComprobante, Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -2235,9 +2135,8 @@ Partial Public Class Factura
 
                             Case Else
                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.RechazarNotaDCReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRespuestaRechazarNotaDC, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -2264,9 +2163,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.CodigoDescripcionType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaRechazarNotaDC.arrayObservaciones(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -2277,9 +2175,8 @@ Partial Public Class Factura
                                 Select Case strCampo
                                     Case Else
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.IdComprobanteType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaRechazarNotaDC.idComprobante, Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -2288,9 +2185,8 @@ Partial Public Class Factura
 
                             Case Else
                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.RechazarNotaDCReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaRechazarNotaDC, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -2323,9 +2219,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.IdComprobanteType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRespuestaObtenerRemito.arrayIdsRemitos(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -2334,9 +2229,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.ObtenerRemitosReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRespuestaObtenerRemito, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -2362,9 +2256,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.IdComprobanteType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaObtenerRemito.arrayIdsRemitos(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -2373,9 +2266,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.ObtenerRemitosReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaObtenerRemito, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -2408,9 +2300,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.EstadoCmpType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRespuestaConsultarHistorialEstadosComprobante.arrayHistorialEstados(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -2423,9 +2314,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFEC.FECTest.IdComprobanteType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRespuestaConsultarHistorialEstadosComprobante.idComprobante, Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -2434,9 +2324,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFEC.FECTest.ConsultarHistorialEstadosComprobanteReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRespuestaConsultarHistorialEstadosComprobante, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
@@ -2461,9 +2350,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.EstadoCmpType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaConsultarHistorialEstadosComprobante.arrayHistorialEstados(nIndice), Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -2475,9 +2363,8 @@ Partial Public Class Factura
 
 
                                         Dim t As Type = GetType(WSAFIPFE.afipFEC.IdComprobanteType)
-                                        Dim n As String = strCampo
                                         Dim pi As PropertyInfo
-                                        pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                        pi = t.GetProperty(strCampo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                         oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaConsultarHistorialEstadosComprobante.idComprobante, Nothing)
                                         rspropiedad = oValorPropiedad.ToString()
@@ -2486,9 +2373,8 @@ Partial Public Class Factura
                             Case Else
 
                                 Dim t As Type = GetType(WSAFIPFE.afipFEC.ConsultarHistorialEstadosComprobanteReturnType)
-                                Dim n As String = strpropiedad
                                 Dim pi As PropertyInfo
-                                pi = t.GetProperty(n, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
+                                pi = t.GetProperty(strpropiedad, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.IgnoreCase)
 
                                 oValorPropiedad = pi.GetValue(Me.xfecRealRespuestaConsultarHistorialEstadosComprobante, Nothing)
                                 rspropiedad = oValorPropiedad.ToString()
