@@ -132,8 +132,7 @@ Partial Public Class Factura
                                             ' If the array itself is Nothing, Length throws and
                                             ' error 199 is recorded.
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52RespuestaTest.datosGenerales.caracterizacion.Length
-                                                resultado = items.ToString()
+                                                resultado = xp52RespuestaTest.datosGenerales.caracterizacion.Length.ToString()
                                             Case Else
                                                 Dim info = GetType(afipPadronTest5.caracterizacion).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 ' nIndice selects the element, counted from zero.
@@ -163,8 +162,7 @@ Partial Public Class Factura
                                     Case "componenteDeSociedad".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52RespuestaTest.datosMonotributo.componenteDeSociedad.Length
-                                                resultado = items.ToString()
+                                                resultado = xp52RespuestaTest.datosMonotributo.componenteDeSociedad.Length.ToString()
                                             Case Else
                                                 Dim info = GetType(afipPadronTest5.relacion).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52RespuestaTest.datosMonotributo.componenteDeSociedad(nIndice), Nothing)
@@ -173,8 +171,7 @@ Partial Public Class Factura
                                     Case "impuesto".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52RespuestaTest.datosMonotributo.impuesto.Length
-                                                resultado = items.ToString()
+                                                resultado = xp52RespuestaTest.datosMonotributo.impuesto.Length.ToString()
                                             Case Else
                                                 Dim info = GetType(afipPadronTest5.impuesto).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52RespuestaTest.datosMonotributo.impuesto(nIndice), Nothing)
@@ -194,8 +191,7 @@ Partial Public Class Factura
                                     Case "regimen".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52RespuestaTest.datosRegimenGeneral.regimen.Length
-                                                resultado = items.ToString()
+                                                resultado = xp52RespuestaTest.datosRegimenGeneral.regimen.Length.ToString()
                                             Case Else
                                                 Dim info = GetType(afipPadronTest5.regimen).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52RespuestaTest.datosRegimenGeneral.regimen(nIndice), Nothing)
@@ -204,8 +200,7 @@ Partial Public Class Factura
                                     Case "actividad".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52RespuestaTest.datosRegimenGeneral.actividad.Length
-                                                resultado = items.ToString()
+                                                resultado = xp52RespuestaTest.datosRegimenGeneral.actividad.Length.ToString()
                                             Case Else
                                                 Dim info = GetType(afipPadronTest5.actividad).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52RespuestaTest.datosRegimenGeneral.actividad(nIndice), Nothing)
@@ -214,8 +209,7 @@ Partial Public Class Factura
                                     Case "impuesto".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52RespuestaTest.datosRegimenGeneral.impuesto.Length
-                                                resultado = items.ToString()
+                                                resultado = xp52RespuestaTest.datosRegimenGeneral.impuesto.Length.ToString()
                                             Case Else
                                                 Dim info = GetType(afipPadronTest5.impuesto).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52RespuestaTest.datosRegimenGeneral.impuesto(nIndice), Nothing)
@@ -233,8 +227,7 @@ Partial Public Class Factura
                                     Case "error".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52RespuestaTest.errorConstancia.[error].Length
-                                                resultado = items.ToString()
+                                                resultado = xp52RespuestaTest.errorConstancia.[error].Length.ToString()
                                             Case Else
                                                 ' Error lists are not searched by property. Any
                                                 ' third segment other than ITEMCANTIDAD, including
@@ -253,8 +246,7 @@ Partial Public Class Factura
                                     Case "error".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52RespuestaTest.errorMonotributo.[error].Length
-                                                resultado = items.ToString()
+                                                resultado = xp52RespuestaTest.errorMonotributo.[error].Length.ToString()
                                             Case Else
                                                 resultado = xp52RespuestaTest.errorMonotributo.[error](nIndice).ToString
                                         End Select
@@ -268,8 +260,7 @@ Partial Public Class Factura
                                     Case "error".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52RespuestaTest.errorRegimenGeneral.[error].Length
-                                                resultado = items.ToString()
+                                                resultado = xp52RespuestaTest.errorRegimenGeneral.[error].Length.ToString()
                                             Case Else
                                                 resultado = xp52RespuestaTest.errorRegimenGeneral.[error](nIndice).ToString
                                         End Select
@@ -312,8 +303,7 @@ Partial Public Class Factura
                                     Case "caracterizacion".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52Respuesta.datosGenerales.caracterizacion.Length
-                                                resultado = items.ToString()
+                                                resultado = xp52Respuesta.datosGenerales.caracterizacion.Length.ToString()
                                             Case Else
                                                 Dim info = GetType(afipPadronTest5.caracterizacion).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52Respuesta.datosGenerales.caracterizacion(nIndice), Nothing)
@@ -337,8 +327,7 @@ Partial Public Class Factura
                                     Case "componenteDeSociedad".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52Respuesta.datosMonotributo.componenteDeSociedad.Length
-                                                resultado = items.ToString()
+                                                resultado = xp52Respuesta.datosMonotributo.componenteDeSociedad.Length.ToString()
                                             Case Else
                                                 Dim info = GetType(afipPadronTest5.relacion).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52Respuesta.datosMonotributo.componenteDeSociedad(nIndice), Nothing)
@@ -347,8 +336,7 @@ Partial Public Class Factura
                                     Case "impuesto".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52Respuesta.datosMonotributo.impuesto.Length
-                                                resultado = items.ToString()
+                                                resultado = xp52Respuesta.datosMonotributo.impuesto.Length.ToString()
                                             Case Else
                                                 Dim info = GetType(afipPadronTest5.impuesto).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52Respuesta.datosMonotributo.impuesto(nIndice), Nothing)
@@ -368,8 +356,7 @@ Partial Public Class Factura
                                     Case "regimen".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52Respuesta.datosRegimenGeneral.regimen.Length
-                                                resultado = items.ToString()
+                                                resultado = xp52Respuesta.datosRegimenGeneral.regimen.Length.ToString()
                                             Case Else
                                                 Dim info = GetType(afipPadronTest5.regimen).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52Respuesta.datosRegimenGeneral.regimen(nIndice), Nothing)
@@ -378,8 +365,7 @@ Partial Public Class Factura
                                     Case "actividad".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52Respuesta.datosRegimenGeneral.actividad.Length
-                                                resultado = items.ToString()
+                                                resultado = xp52Respuesta.datosRegimenGeneral.actividad.Length.ToString()
                                             Case Else
                                                 Dim info = GetType(afipPadronTest5.actividad).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52Respuesta.datosRegimenGeneral.actividad(nIndice), Nothing)
@@ -388,8 +374,7 @@ Partial Public Class Factura
                                     Case "impuesto".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52Respuesta.datosRegimenGeneral.impuesto.Length
-                                                resultado = items.ToString()
+                                                resultado = xp52Respuesta.datosRegimenGeneral.impuesto.Length.ToString()
                                             Case Else
                                                 Dim info = GetType(afipPadronTest5.impuesto).GetProperty(objeto3, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                                 objG = info.GetValue(xp52Respuesta.datosRegimenGeneral.impuesto(nIndice), Nothing)
@@ -405,8 +390,7 @@ Partial Public Class Factura
                                     Case "error".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52Respuesta.errorConstancia.[error].Length
-                                                resultado = items.ToString()
+                                                resultado = xp52Respuesta.errorConstancia.[error].Length.ToString()
                                             Case Else
                                                 resultado = xp52Respuesta.errorConstancia.[error](nIndice).ToString
                                         End Select
@@ -420,8 +404,7 @@ Partial Public Class Factura
                                     Case "error".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52Respuesta.errorMonotributo.[error].Length
-                                                resultado = items.ToString()
+                                                resultado = xp52Respuesta.errorMonotributo.[error].Length.ToString()
                                             Case Else
                                                 resultado = xp52Respuesta.errorMonotributo.[error](nIndice).ToString
                                         End Select
@@ -435,8 +418,7 @@ Partial Public Class Factura
                                     Case "error".ToUpper
                                         Select Case objeto3
                                             Case "itemcantidad".ToUpper
-                                                Dim items As Integer = xp52Respuesta.errorRegimenGeneral.[error].Length
-                                                resultado = items.ToString()
+                                                resultado = xp52Respuesta.errorRegimenGeneral.[error].Length.ToString()
                                             Case Else
                                                 resultado = xp52Respuesta.errorRegimenGeneral.[error](nIndice).ToString
                                         End Select
