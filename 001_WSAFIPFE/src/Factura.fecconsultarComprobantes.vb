@@ -86,11 +86,9 @@ Partial Public Class Factura
 
                 Select Case crolcuitrepresentada.ToUpper
                     Case "emisor".ToUpper
-                        ' These numbers must stay in step with the named values the production
-                        ' branch uses. Emisor is 0 and Receptor is 1.
-                        itipodeRolSimpleType = 0
+                        itipodeRolSimpleType = WSAFIPFEC.FECTest.RolSimpleType.Emisor
                     Case "receptor".ToUpper
-                        itipodeRolSimpleType = 1
+                        itipodeRolSimpleType = WSAFIPFEC.FECTest.RolSimpleType.Receptor
                     Case Else
                         ' Any other text must be an integer. Otherwise the conversion throws and
                         ' the call ends with error 66.
@@ -129,51 +127,51 @@ Partial Public Class Factura
                 ' Unlike role and date type, a numeric string is not accepted here.
                 Select Case cestado.ToUpper
                     Case "aceptada".ToUpper
-                        cestadoctacte = 1
+                        cestadoctacte = WSAFIPFEC.FECTest.EstadoCtaCteSimpleType.Aceptada
                     Case "canceladatotal".ToUpper
-                        cestadoctacte = 4
+                        cestadoctacte = WSAFIPFEC.FECTest.EstadoCtaCteSimpleType.CanceladaTotal
                     Case "InformadaAgDpto".ToUpper
-                        cestadoctacte = 3
+                        cestadoctacte = WSAFIPFEC.FECTest.EstadoCtaCteSimpleType.InformadaAgDpto
                     Case "Modificable".ToUpper
-                        cestadoctacte = 0
+                        cestadoctacte = WSAFIPFEC.FECTest.EstadoCtaCteSimpleType.Modificable
                     Case "rechazada".ToUpper
-                        cestadoctacte = 2
+                        cestadoctacte = WSAFIPFEC.FECTest.EstadoCtaCteSimpleType.Rechazada
                     Case Else
-                        cestadoctacte = 0
+                        cestadoctacte = WSAFIPFEC.FECTest.EstadoCtaCteSimpleType.Modificable
                         iestadoctacteBool = False
                 End Select
 
                 Select Case cestadocomprobante.ToUpper
                     Case "aceptado".ToUpper
-                        iestadocomprobante = 2
+                        iestadocomprobante = WSAFIPFEC.FECTest.EstadoCmpSimpleType.Aceptado
                     Case "InformadaAgDpto".ToUpper
-                        iestadocomprobante = 4
+                        iestadocomprobante = WSAFIPFEC.FECTest.EstadoCmpSimpleType.InformadaAgDpto
                     Case "PendienteRecepcion".ToUpper
-                        iestadocomprobante = 0
+                        iestadocomprobante = WSAFIPFEC.FECTest.EstadoCmpSimpleType.PendienteRecepcion
                     Case "recepcionado".ToUpper
-                        iestadocomprobante = 1
+                        iestadocomprobante = WSAFIPFEC.FECTest.EstadoCmpSimpleType.Recepcionado
                     Case "Rechazado".ToUpper
-                        iestadocomprobante = 3
+                        iestadocomprobante = WSAFIPFEC.FECTest.EstadoCmpSimpleType.Rechazado
                     Case Else
-                        iestadocomprobante = 0
+                        iestadocomprobante = WSAFIPFEC.FECTest.EstadoCmpSimpleType.PendienteRecepcion
                         iestadocomprobanteBool = False
                 End Select
 
 
-                ' "aceptada" and "acep" both select date type 4.
+                ' "aceptada" and "acep" both select the Acep date type.
                 Select Case ctipofecha.ToUpper
                     Case "aceptada".ToUpper, "acep".ToUpper
-                        objFiltrodeFechas.tipo = 4
+                        objFiltrodeFechas.tipo = WSAFIPFEC.FECTest.TipoFechaSimpleType.Acep
                     Case "emision".ToUpper
-                        objFiltrodeFechas.tipo = 0
+                        objFiltrodeFechas.tipo = WSAFIPFEC.FECTest.TipoFechaSimpleType.Emision
                     Case "InfoAgDptoCltv".ToUpper
-                        objFiltrodeFechas.tipo = 5
+                        objFiltrodeFechas.tipo = WSAFIPFEC.FECTest.TipoFechaSimpleType.InfoAgDptoCltv
                     Case "PuestaDispo".ToUpper
-                        objFiltrodeFechas.tipo = 1
+                        objFiltrodeFechas.tipo = WSAFIPFEC.FECTest.TipoFechaSimpleType.PuestaDispo
                     Case "VenAcep".ToUpper
-                        objFiltrodeFechas.tipo = 3
+                        objFiltrodeFechas.tipo = WSAFIPFEC.FECTest.TipoFechaSimpleType.VenAcep
                     Case "VenPago".ToUpper
-                        objFiltrodeFechas.tipo = 2
+                        objFiltrodeFechas.tipo = WSAFIPFEC.FECTest.TipoFechaSimpleType.VenPago
                     Case Else
                         ' Unknown names fall back to a numeric code. An empty string throws and is
                         ' reported as error 66.

@@ -410,12 +410,10 @@ Partial Public Class Factura
                     cvrolcuitrepresentada = crolcuitrepresentada.ToUpper
 
                     If cvrolcuitrepresentada = "emisor".ToUpper Then
-                        ' The numeric codes in this branch and the named members in the live
-                        ' branch must stay in step. Change both together.
-                        myrolcuitrepresentada = 0
+                        myrolcuitrepresentada = WSAFIPFEC.FECTest.RolSimpleType.Emisor
                     Else
                         If cvrolcuitrepresentada = "receptor".ToUpper Then
-                            myrolcuitrepresentada = 1
+                            myrolcuitrepresentada = WSAFIPFEC.FECTest.RolSimpleType.Receptor
                         Else
                             myrolcuitrepresentada = crolcuitrepresentada
                         End If
@@ -435,23 +433,23 @@ Partial Public Class Factura
                     cvestado = cestado.ToUpper
                     ' Every state matched in this chain keeps bsoloPendientes True.
                     If cvestado = "aceptada".ToUpper Then
-                        myestadoExplicitado = 1
+                        myestadoExplicitado = WSAFIPFEC.FECTest.EstadoCtaCteSimpleType.Aceptada
                     Else
                         If cvestado = "canceladatotal".ToUpper Then
-                            myestadoExplicitado = 4
+                            myestadoExplicitado = WSAFIPFEC.FECTest.EstadoCtaCteSimpleType.CanceladaTotal
                         Else
                             If cvestado = "InformadaAgDpto".ToUpper Then
-                                myestadoExplicitado = 3
+                                myestadoExplicitado = WSAFIPFEC.FECTest.EstadoCtaCteSimpleType.InformadaAgDpto
                             Else
                                 If cvestado = "Modificable".ToUpper Then
-                                    myestadoExplicitado = 0
+                                    myestadoExplicitado = WSAFIPFEC.FECTest.EstadoCtaCteSimpleType.Modificable
                                 Else
                                     If cvestado = "rechazada".ToUpper Then
-                                        myestadoExplicitado = 2
+                                        myestadoExplicitado = WSAFIPFEC.FECTest.EstadoCtaCteSimpleType.Rechazada
                                     Else
-                                        ' Any value not matched above sends code 0 and turns
+                                        ' Any value not matched above sends Modificable and turns
                                         ' bsoloPendientes off.
-                                        myestadoExplicitado = 0
+                                        myestadoExplicitado = WSAFIPFEC.FECTest.EstadoCtaCteSimpleType.Modificable
                                         bsoloPendientes = False
                                     End If
                                 End If
@@ -467,28 +465,28 @@ Partial Public Class Factura
                     '5      Último Plazo Comunicación Info
                     Dim cvctipofecha As String
                     cvctipofecha = ctipofecha.ToUpper
-                    ' Both "aceptada" and "acep" select 4. "emision" selects 0, which is outside
-                    ' the 1 to 5 list above.
+                    ' Both "aceptada" and "acep" select Acep. "emision" selects Emision, which is
+                    ' outside the 1 to 5 list above.
                     If cvctipofecha = "aceptada".ToUpper Then
-                        myFiltroFecha.tipo = 4
+                        myFiltroFecha.tipo = WSAFIPFEC.FECTest.TipoFechaSimpleType.Acep
                     Else
                         If cvctipofecha = "acep".ToUpper Then
-                            myFiltroFecha.tipo = 4
+                            myFiltroFecha.tipo = WSAFIPFEC.FECTest.TipoFechaSimpleType.Acep
                         Else
                             If cvctipofecha = "emision".ToUpper Then
-                                myFiltroFecha.tipo = 0
+                                myFiltroFecha.tipo = WSAFIPFEC.FECTest.TipoFechaSimpleType.Emision
                             Else
                                 If cvctipofecha = "InfoAgDptoCltv".ToUpper Then
-                                    myFiltroFecha.tipo = 5
+                                    myFiltroFecha.tipo = WSAFIPFEC.FECTest.TipoFechaSimpleType.InfoAgDptoCltv
                                 Else
                                     If cvctipofecha = "PuestaDispo".ToUpper Then
-                                        myFiltroFecha.tipo = 1
+                                        myFiltroFecha.tipo = WSAFIPFEC.FECTest.TipoFechaSimpleType.PuestaDispo
                                     Else
                                         If cvctipofecha = "VenAcep".ToUpper Then
-                                            myFiltroFecha.tipo = 3
+                                            myFiltroFecha.tipo = WSAFIPFEC.FECTest.TipoFechaSimpleType.VenAcep
                                         Else
                                             If cvctipofecha = "VenPago".ToUpper Then
-                                                myFiltroFecha.tipo = 2
+                                                myFiltroFecha.tipo = WSAFIPFEC.FECTest.TipoFechaSimpleType.VenPago
                                             Else
                                                 ' Unmatched text is converted as a number, for
                                                 ' example "2". Non-numeric text throws and gives
