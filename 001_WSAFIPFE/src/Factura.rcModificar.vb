@@ -38,8 +38,8 @@ Partial Public Class Factura
                 xraRealRespuestaRegistrar = Nothing
 
                 Dim ix As Integer = 0
-                ' CStr(Nothing) compares equal to "", so both Nothing and empty are sent as "0".
-                If CStr(cCodRemito) = "" Then
+                ' Both Nothing and empty are sent as "0".
+                If cCodRemito = "" Then
                     cCodRemito = "0"
                 End If
 
@@ -307,8 +307,8 @@ fin:
                 Dim ix As Integer = 0
                 Dim hayTransportista, hayConductor As Boolean
 
-                ' CStr(Nothing) equals "", so a missing note code is sent as "0".
-                If CStr(cCodRemito) = "" Then
+                ' A missing or empty note code is sent as "0".
+                If cCodRemito = "" Then
                     cCodRemito = "0"
                 End If
 
@@ -316,14 +316,14 @@ fin:
                 hayConductor = True
                 ' An empty transport CUIT is sent as "0". Only hayConductor is passed to the
                 ' service.
-                If CStr(cCuitTransportista) = "" Then
+                If cCuitTransportista = "" Then
                     cCuitTransportista = "0"
                     hayTransportista = False
                 End If
 
                 ' An empty driver CUIT is sent as "0", and hayConductor = False goes with it in
                 ' the call.
-                If CStr(cCuitConductor) = "" Then
+                If cCuitConductor = "" Then
                     cCuitConductor = "0"
                     hayConductor = False
                 End If
