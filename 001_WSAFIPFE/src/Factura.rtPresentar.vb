@@ -663,8 +663,7 @@ Partial Public Class Factura
             ' make the request and get the response
             Using httpResponse As HttpWebResponse = CType(httpRequest.GetResponse(), HttpWebResponse)
                 Using reader As New StreamReader(httpResponse.GetResponseStream())
-                    Dim respText As String = reader.ReadToEnd()
-                    Me.rtstrRespuesta = respText
+                    Me.rtstrRespuesta = reader.ReadToEnd()
                 End Using
             End Using
             ' True only means the HTTP exchange finished. Whether the agency accepted the file
