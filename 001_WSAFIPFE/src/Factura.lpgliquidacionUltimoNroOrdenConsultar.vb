@@ -26,7 +26,7 @@ Partial Public Class Factura
         iUltimoNumeroError = 0
         ' Stays true only while every step has succeeded. If copying the credentials throws, this
         ' flag skips the service call and the default result is returned.
-        Dim numerror As Boolean = True
+        Dim bContinuar As Boolean = True
         ' The item counters are zeroed before any request, so a call that fails early leaves them
         ' at 0 and not at the counts from an earlier call.
         lpgListaItemCantidad = 0
@@ -44,9 +44,9 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                numerror = False
+                bContinuar = False
             End Try
-            If numerror Then
+            If bContinuar Then
                 Dim res As lpgAFIPTest.LpgLiqUltNroOrdenReturnType
                 Try
                     Dim ws As New lpgAFIPTest.LpgService
@@ -61,7 +61,7 @@ Partial Public Class Factura
                     End If
                     res = ws.liquidacionUltimoNroOrdenConsultar(authReq, strPtoEmision)
                     If res Is Nothing Then
-                        numerror = False
+                        bContinuar = False
                         ' Exit Function returns the Integer default 0 and records no error code,
                         ' so a null reply looks the same as an empty counter.
                         Exit Function
@@ -74,7 +74,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    numerror = False
+                    bContinuar = False
                 End Try
             End If
 
@@ -88,9 +88,9 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                numerror = False
+                bContinuar = False
             End Try
-            If numerror Then
+            If bContinuar Then
                 Dim res As lpgAFIP.LpgLiqUltNroOrdenReturnType
                 Try
                     Dim ws As New lpgAFIP.LpgService
@@ -101,7 +101,7 @@ Partial Public Class Factura
                     End If
                     res = ws.liquidacionUltimoNroOrdenConsultar(authReq, strPtoEmision)
                     If res Is Nothing Then
-                        numerror = False
+                        bContinuar = False
                         Exit Function
                     End If
                     If res.nroOrdenSpecified = True Then
@@ -110,7 +110,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    numerror = False
+                    bContinuar = False
                 End Try
             End If
 
@@ -126,7 +126,7 @@ Partial Public Class Factura
     Public Function cgConsultarUltimoNroOrden(ByVal strPtoEmision As String) As Integer
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        Dim numerror As Boolean = True
+        Dim bContinuar As Boolean = True
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
         Dim ultnroord As Integer
@@ -140,9 +140,9 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                numerror = False
+                bContinuar = False
             End Try
-            If numerror Then
+            If bContinuar Then
                 Dim res As lpgAFIPTest.LpgLiqUltNroOrdenReturnType
                 Try
                     Dim ws As New lpgAFIPTest.LpgService
@@ -153,7 +153,7 @@ Partial Public Class Factura
                     End If
                     res = ws.cgConsultarUltimoNroOrden(authReq, strPtoEmision)
                     If res Is Nothing Then
-                        numerror = False
+                        bContinuar = False
                         Exit Function
                     End If
                     If res.nroOrdenSpecified = True Then
@@ -162,7 +162,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    numerror = False
+                    bContinuar = False
                 End Try
             End If
 
@@ -176,9 +176,9 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                numerror = False
+                bContinuar = False
             End Try
-            If numerror Then
+            If bContinuar Then
                 Dim res As lpgAFIP.LpgLiqUltNroOrdenReturnType
                 Try
                     Dim ws As New lpgAFIP.LpgService
@@ -189,7 +189,7 @@ Partial Public Class Factura
                     End If
                     res = ws.cgConsultarUltimoNroOrden(authReq, strPtoEmision)
                     If res Is Nothing Then
-                        numerror = False
+                        bContinuar = False
                         Exit Function
                     End If
                     If res.nroOrdenSpecified = True Then
@@ -198,7 +198,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    numerror = False
+                    bContinuar = False
                 End Try
             End If
 
@@ -213,7 +213,7 @@ Partial Public Class Factura
     Public Function cgConsultarUltimoNroOrdenS(ByVal strPtoEmision As String) As String
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        Dim numerror As Boolean = True
+        Dim bContinuar As Boolean = True
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
         Dim ultnroord As String
@@ -227,9 +227,9 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                numerror = False
+                bContinuar = False
             End Try
-            If numerror Then
+            If bContinuar Then
                 Dim res As lpgAFIPTest.LpgLiqUltNroOrdenReturnType
                 Try
                     Dim ws As New lpgAFIPTest.LpgService
@@ -240,7 +240,7 @@ Partial Public Class Factura
                     End If
                     res = ws.cgConsultarUltimoNroOrden(authReq, strPtoEmision)
                     If res Is Nothing Then
-                        numerror = False
+                        bContinuar = False
                         ' Returns "" directly, since Exit Function would give Nothing for a String
                         ' result.
                         Return ultnroord
@@ -253,7 +253,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    numerror = False
+                    bContinuar = False
                 End Try
             End If
 
@@ -267,9 +267,9 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                numerror = False
+                bContinuar = False
             End Try
-            If numerror Then
+            If bContinuar Then
                 Dim res As lpgAFIP.LpgLiqUltNroOrdenReturnType
                 Try
                     Dim ws As New lpgAFIP.LpgService
@@ -280,7 +280,7 @@ Partial Public Class Factura
                     End If
                     res = ws.cgConsultarUltimoNroOrden(authReq, strPtoEmision)
                     If res Is Nothing Then
-                        numerror = False
+                        bContinuar = False
                         Return ultnroord
                     End If
                     If res.nroOrdenSpecified = True Then
@@ -289,7 +289,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    numerror = False
+                    bContinuar = False
                 End Try
             End If
 
@@ -303,7 +303,7 @@ Partial Public Class Factura
     Friend Function lsgconsultaultimonroorden(ByVal strPtoEmision As String) As Integer
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        Dim numerror As Boolean = True
+        Dim bContinuar As Boolean = True
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
         Dim ultnroord As Integer
@@ -317,9 +317,9 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                numerror = False
+                bContinuar = False
             End Try
-            If numerror Then
+            If bContinuar Then
                 Dim res As lpgAFIPTest.LpgLiqUltNroOrdenReturnType
                 Try
                     Dim ws As New lpgAFIPTest.LpgService
@@ -330,7 +330,7 @@ Partial Public Class Factura
                     End If
                     res = ws.lsgConsultarUltimoNroOrden(authReq, strPtoEmision)
                     If res Is Nothing Then
-                        numerror = False
+                        bContinuar = False
                         Exit Function
                     End If
                     If res.nroOrdenSpecified = True Then
@@ -339,7 +339,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    numerror = False
+                    bContinuar = False
                 End Try
             End If
 
@@ -357,9 +357,9 @@ Partial Public Class Factura
                 Catch ex As Exception
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = ex.Message
-                    numerror = False
+                    bContinuar = False
                 End Try
-                If numerror Then
+                If bContinuar Then
                     Dim res As lpgAFIP.LpgLiqUltNroOrdenReturnType
                     Try
                         Dim ws As New lpgAFIP.LpgService
@@ -370,7 +370,7 @@ Partial Public Class Factura
                         End If
                         res = ws.lsgConsultarUltimoNroOrden(authReq, strPtoEmision)
                         If res Is Nothing Then
-                            numerror = False
+                            bContinuar = False
                             Exit Function
                         End If
                         If res.nroOrdenSpecified = True Then
@@ -379,7 +379,7 @@ Partial Public Class Factura
                     Catch ex As Exception
                         strUltimoMensajeError = ex.Message
                         iUltimoNumeroError = 6
-                        numerror = False
+                        bContinuar = False
                     End Try
                 End If
             End If
@@ -395,7 +395,7 @@ Partial Public Class Factura
     Friend Function lsgconsultaultimonroordenS(ByVal strPtoEmision As String) As String
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        Dim numerror As Boolean = True
+        Dim bContinuar As Boolean = True
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
         Dim ultnroord As String
@@ -409,9 +409,9 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                numerror = False
+                bContinuar = False
             End Try
-            If numerror Then
+            If bContinuar Then
                 Dim res As lpgAFIPTest.LpgLiqUltNroOrdenReturnType
                 Try
                     Dim ws As New lpgAFIPTest.LpgService
@@ -422,7 +422,7 @@ Partial Public Class Factura
                     End If
                     res = ws.lsgConsultarUltimoNroOrden(authReq, strPtoEmision)
                     If res Is Nothing Then
-                        numerror = False
+                        bContinuar = False
                         Return ultnroord
                     End If
                     If res.nroOrdenSpecified = True Then
@@ -431,7 +431,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    numerror = False
+                    bContinuar = False
                 End Try
             End If
 
@@ -446,9 +446,9 @@ Partial Public Class Factura
                 Catch ex As Exception
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = ex.Message
-                    numerror = False
+                    bContinuar = False
                 End Try
-                If numerror Then
+                If bContinuar Then
                     Dim res As lpgAFIP.LpgLiqUltNroOrdenReturnType
                     Try
                         Dim ws As New lpgAFIP.LpgService
@@ -459,7 +459,7 @@ Partial Public Class Factura
                         End If
                         res = ws.lsgConsultarUltimoNroOrden(authReq, strPtoEmision)
                         If res Is Nothing Then
-                            numerror = False
+                            bContinuar = False
                             Return ultnroord
                         End If
                         If res.nroOrdenSpecified = True Then
@@ -468,7 +468,7 @@ Partial Public Class Factura
                     Catch ex As Exception
                         strUltimoMensajeError = ex.Message
                         iUltimoNumeroError = 6
-                        numerror = False
+                        bContinuar = False
                     End Try
                 End If
             End If
@@ -492,7 +492,7 @@ Partial Public Class Factura
 
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        Dim numerror As Boolean = True
+        Dim bContinuar As Boolean = True
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
         Dim anular As String = ""
@@ -505,9 +505,9 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                numerror = False
+                bContinuar = False
             End Try
-            If numerror Then
+            If bContinuar Then
                 Dim res As lpgAFIPTest.LpgAnulacionReturnType
                 Try
                     Dim ws As New lpgAFIPTest.LpgService
@@ -518,7 +518,7 @@ Partial Public Class Factura
                     End If
                     res = ws.liquidacionAnular(authReq, strCOE)
                     If res Is Nothing Then
-                        numerror = False
+                        bContinuar = False
                         Return anular
                     End If
                     ' The result is taken before any errors are loaded. A reply that carries
@@ -553,7 +553,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    numerror = False
+                    bContinuar = False
                 End Try
             End If
 
@@ -567,9 +567,9 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                numerror = False
+                bContinuar = False
             End Try
-            If numerror Then
+            If bContinuar Then
                 Dim res As lpgAFIP.LpgAnulacionReturnType
                 Try
                     Dim ws As New lpgAFIP.LpgService
@@ -580,7 +580,7 @@ Partial Public Class Factura
                     End If
                     res = ws.liquidacionAnular(authReq, strCOE)
                     If res Is Nothing Then
-                        numerror = False
+                        bContinuar = False
                         Return anular
                     End If
                     anular = res.resultado
@@ -603,7 +603,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    numerror = False
+                    bContinuar = False
                 End Try
             End If
 
