@@ -122,9 +122,9 @@ Partial Public Class Factura
                         End Try
                     End If
 
-                    Dim oReq85 As WSAFIPFE.g1AFIPTest.operacionCTGReturnType = g1ws.anularCTG(g1DT)
+                    Dim oRespuestaAnular As WSAFIPFE.g1AFIPTest.operacionCTGReturnType = g1ws.anularCTG(g1DT)
                     ' An empty reply is reported as error 101.
-                    If oReq85 Is Nothing Then
+                    If oRespuestaAnular Is Nothing Then
                         g1AnularCTG = False
                         Me.iUltimoNumeroError = 101
                         Me.strUltimoMensajeError = "sin respuesta"
@@ -135,7 +135,7 @@ Partial Public Class Factura
                             Try
                                 Dim g1X1 As New XmlSerializer(GetType(WSAFIPFE.g1AFIPTest.operacionCTGReturnType))
                                 Using TW As New StreamWriter(ArchivoXMLRecibido)
-                                    g1X1.Serialize(TW, oReq85)
+                                    g1X1.Serialize(TW, oRespuestaAnular)
                                 End Using
                             Catch exarchivo As Exception
                                 strArchivoXMLError = exarchivo.Message
@@ -143,20 +143,20 @@ Partial Public Class Factura
                         End If
                         ' A missing datosResponse returns False but leaves iUltimoNumeroError at
                         ' 0. The reason is expected in the error list read below.
-                        If oReq85.datosResponse Is Nothing Then
+                        If oRespuestaAnular.datosResponse Is Nothing Then
                             g1AnularCTG = False
                         Else
 
                             ' The service values go through ToString and then CType, so every
                             ' response number ends up as a Long.
-                            g1lRespuestaCTGCartaPorte = CType(oReq85.datosResponse.cartaPorte.ToString, Long)
-                            g1lRespuestaCTG = CType(oReq85.datosResponse.ctg.ToString, Long)
-                            g1lRespuestaCTGCodigoOperacion = CType(oReq85.datosResponse.codigoOperacion.ToString, Long)
-                            g1strRespuestaCTGFecha = oReq85.datosResponse.fechaHora
+                            g1lRespuestaCTGCartaPorte = CType(oRespuestaAnular.datosResponse.cartaPorte.ToString, Long)
+                            g1lRespuestaCTG = CType(oRespuestaAnular.datosResponse.ctg.ToString, Long)
+                            g1lRespuestaCTGCodigoOperacion = CType(oRespuestaAnular.datosResponse.codigoOperacion.ToString, Long)
+                            g1strRespuestaCTGFecha = oRespuestaAnular.datosResponse.fechaHora
                         End If
                         ' If the reply has no error list, the error count is set to 0 and the
                         ' result is left as it is.
-                        g1iRespuestaCTGErrorItemCantidad = If(oReq85.arrayErrores Is Nothing, 0, oReq85.arrayErrores.Length)
+                        g1iRespuestaCTGErrorItemCantidad = If(oRespuestaAnular.arrayErrores Is Nothing, 0, oRespuestaAnular.arrayErrores.Length)
                         ' The array is resized only when there is at least one error. For example,
                         ' 3 errors give ReDim(2), which fills indices 0 to 2. With no errors the
                         ' single empty slot from the reset stays.
@@ -164,7 +164,7 @@ Partial Public Class Factura
 
                             ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                             For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                                ag1RespuestaCTGErrores(i).descripcion = oReq85.arrayErrores(i)
+                                ag1RespuestaCTGErrores(i).descripcion = oRespuestaAnular.arrayErrores(i)
                             Next
                         End If
                     End If
@@ -231,8 +231,8 @@ Partial Public Class Factura
                     End If
 
                     ' An empty reply is reported below as error 101.
-                    Dim oReq85 As WSAFIPFE.g1AFIP.operacionCTGReturnType = g1ws.anularCTG(g1DT)
-                    If oReq85 Is Nothing Then
+                    Dim oRespuestaAnular As WSAFIPFE.g1AFIP.operacionCTGReturnType = g1ws.anularCTG(g1DT)
+                    If oRespuestaAnular Is Nothing Then
                         g1AnularCTG = False
                         Me.iUltimoNumeroError = 101
                         Me.strUltimoMensajeError = "sin respuesta"
@@ -243,29 +243,29 @@ Partial Public Class Factura
                             Try
                                 Dim g1X1 As New XmlSerializer(GetType(WSAFIPFE.g1AFIP.operacionCTGReturnType))
                                 Using TW As New StreamWriter(ArchivoXMLRecibido)
-                                    g1X1.Serialize(TW, oReq85)
+                                    g1X1.Serialize(TW, oRespuestaAnular)
                                 End Using
                             Catch exarchivo As Exception
                                 strArchivoXMLError = exarchivo.Message
                             End Try
                         End If
                         ' A missing datosResponse gives False with iUltimoNumeroError left at 0.
-                        If oReq85.datosResponse Is Nothing Then
+                        If oRespuestaAnular.datosResponse Is Nothing Then
                             g1AnularCTG = False
                         Else
 
-                            g1lRespuestaCTGCartaPorte = CType(oReq85.datosResponse.cartaPorte.ToString, Long)
-                            g1lRespuestaCTG = CType(oReq85.datosResponse.ctg.ToString, Long)
-                            g1lRespuestaCTGCodigoOperacion = CType(oReq85.datosResponse.codigoOperacion.ToString, Long)
-                            g1strRespuestaCTGFecha = oReq85.datosResponse.fechaHora
+                            g1lRespuestaCTGCartaPorte = CType(oRespuestaAnular.datosResponse.cartaPorte.ToString, Long)
+                            g1lRespuestaCTG = CType(oRespuestaAnular.datosResponse.ctg.ToString, Long)
+                            g1lRespuestaCTGCodigoOperacion = CType(oRespuestaAnular.datosResponse.codigoOperacion.ToString, Long)
+                            g1strRespuestaCTGFecha = oRespuestaAnular.datosResponse.fechaHora
                         End If
                         ' A missing error list gives an error count of 0.
-                        g1iRespuestaCTGErrorItemCantidad = If(oReq85.arrayErrores Is Nothing, 0, oReq85.arrayErrores.Length)
+                        g1iRespuestaCTGErrorItemCantidad = If(oRespuestaAnular.arrayErrores Is Nothing, 0, oRespuestaAnular.arrayErrores.Length)
                         If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
 
                             ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                             For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                                ag1RespuestaCTGErrores(i).descripcion = oReq85.arrayErrores(i)
+                                ag1RespuestaCTGErrores(i).descripcion = oRespuestaAnular.arrayErrores(i)
                             Next
                         End If
                     End If
@@ -364,9 +364,9 @@ Partial Public Class Factura
                         End Try
                     End If
 
-                    Dim oReq85 As WSAFIPFE.g2AFIPTest.operacionCTGReturnType = g2ws.anularCTG(g2DT)
+                    Dim oRespuestaAnular As WSAFIPFE.g2AFIPTest.operacionCTGReturnType = g2ws.anularCTG(g2DT)
                     ' An empty reply is reported as error 101.
-                    If oReq85 Is Nothing Then
+                    If oRespuestaAnular Is Nothing Then
                         g2AnularCTG = False
                         Me.iUltimoNumeroError = 101
                         Me.strUltimoMensajeError = "sin respuesta"
@@ -377,29 +377,29 @@ Partial Public Class Factura
                             Try
                                 Dim g2X1 As New XmlSerializer(GetType(WSAFIPFE.g2AFIPTest.operacionCTGReturnType))
                                 Using TW As New StreamWriter(ArchivoXMLRecibido)
-                                    g2X1.Serialize(TW, oReq85)
+                                    g2X1.Serialize(TW, oRespuestaAnular)
                                 End Using
                             Catch exarchivo As Exception
                                 strArchivoXMLError = exarchivo.Message
                             End Try
                         End If
                         ' A missing datosResponse gives False with iUltimoNumeroError left at 0.
-                        If oReq85.datosResponse Is Nothing Then
+                        If oRespuestaAnular.datosResponse Is Nothing Then
                             g2AnularCTG = False
                         Else
 
-                            g1lRespuestaCTGCartaPorte = CType(oReq85.datosResponse.cartaPorte.ToString, Long)
-                            g1lRespuestaCTG = CType(oReq85.datosResponse.ctg.ToString, Long)
-                            g1lRespuestaCTGCodigoOperacion = CType(oReq85.datosResponse.codigoOperacion.ToString, Long)
-                            g1strRespuestaCTGFecha = oReq85.datosResponse.fechaHora
+                            g1lRespuestaCTGCartaPorte = CType(oRespuestaAnular.datosResponse.cartaPorte.ToString, Long)
+                            g1lRespuestaCTG = CType(oRespuestaAnular.datosResponse.ctg.ToString, Long)
+                            g1lRespuestaCTGCodigoOperacion = CType(oRespuestaAnular.datosResponse.codigoOperacion.ToString, Long)
+                            g1strRespuestaCTGFecha = oRespuestaAnular.datosResponse.fechaHora
                         End If
                         ' A missing error list gives an error count of 0.
-                        g1iRespuestaCTGErrorItemCantidad = If(oReq85.arrayErrores Is Nothing, 0, oReq85.arrayErrores.Length)
+                        g1iRespuestaCTGErrorItemCantidad = If(oRespuestaAnular.arrayErrores Is Nothing, 0, oRespuestaAnular.arrayErrores.Length)
                         If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
 
                             ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                             For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                                ag1RespuestaCTGErrores(i).descripcion = oReq85.arrayErrores(i)
+                                ag1RespuestaCTGErrores(i).descripcion = oRespuestaAnular.arrayErrores(i)
                             Next
                         End If
                     End If
@@ -462,8 +462,8 @@ Partial Public Class Factura
                     End If
 
                     ' An empty reply is reported as error 101.
-                    Dim oReq85 As WSAFIPFE.g2AFIP.operacionCTGReturnType = g2ws.anularCTG(g2DT)
-                    If oReq85 Is Nothing Then
+                    Dim oRespuestaAnular As WSAFIPFE.g2AFIP.operacionCTGReturnType = g2ws.anularCTG(g2DT)
+                    If oRespuestaAnular Is Nothing Then
                         g2AnularCTG = False
                         Me.iUltimoNumeroError = 101
                         Me.strUltimoMensajeError = "sin respuesta"
@@ -474,29 +474,29 @@ Partial Public Class Factura
                             Try
                                 Dim g2X1 As New XmlSerializer(GetType(WSAFIPFE.g2AFIP.operacionCTGReturnType))
                                 Using TW As New StreamWriter(ArchivoXMLRecibido)
-                                    g2X1.Serialize(TW, oReq85)
+                                    g2X1.Serialize(TW, oRespuestaAnular)
                                 End Using
                             Catch exarchivo As Exception
                                 strArchivoXMLError = exarchivo.Message
                             End Try
                         End If
                         ' A missing datosResponse gives False with iUltimoNumeroError left at 0.
-                        If oReq85.datosResponse Is Nothing Then
+                        If oRespuestaAnular.datosResponse Is Nothing Then
                             g2AnularCTG = False
                         Else
 
-                            g1lRespuestaCTGCartaPorte = CType(oReq85.datosResponse.cartaPorte.ToString, Long)
-                            g1lRespuestaCTG = CType(oReq85.datosResponse.ctg.ToString, Long)
-                            g1lRespuestaCTGCodigoOperacion = CType(oReq85.datosResponse.codigoOperacion.ToString, Long)
-                            g1strRespuestaCTGFecha = oReq85.datosResponse.fechaHora
+                            g1lRespuestaCTGCartaPorte = CType(oRespuestaAnular.datosResponse.cartaPorte.ToString, Long)
+                            g1lRespuestaCTG = CType(oRespuestaAnular.datosResponse.ctg.ToString, Long)
+                            g1lRespuestaCTGCodigoOperacion = CType(oRespuestaAnular.datosResponse.codigoOperacion.ToString, Long)
+                            g1strRespuestaCTGFecha = oRespuestaAnular.datosResponse.fechaHora
                         End If
-                        g1iRespuestaCTGErrorItemCantidad = If(oReq85.arrayErrores Is Nothing, 0, oReq85.arrayErrores.Length)
+                        g1iRespuestaCTGErrorItemCantidad = If(oRespuestaAnular.arrayErrores Is Nothing, 0, oRespuestaAnular.arrayErrores.Length)
                         If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
 
                             ' For example, 2 errors give ReDim(1), which fills indices 0 and 1.
                             ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                             For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                                ag1RespuestaCTGErrores(i).descripcion = oReq85.arrayErrores(i)
+                                ag1RespuestaCTGErrores(i).descripcion = oRespuestaAnular.arrayErrores(i)
                             Next
                         End If
                     End If
