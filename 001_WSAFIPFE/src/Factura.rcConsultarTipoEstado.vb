@@ -248,7 +248,7 @@ Partial Public Class Factura
                 bolOK = False
             End Try
             If bolOK = True Then 'cargo los datos'
-                Dim rcConsulatcaTipoEstadoReturn As rcAFIPTest.ConsultarTiposEstadoReturnType = Nothing
+                Dim rcConsultarTiposEstadoReturn As rcAFIPTest.ConsultarTiposEstadoReturnType = Nothing
 
                 Try
                     ' Create a new Web service object
@@ -258,19 +258,19 @@ Partial Public Class Factura
                     Else
                         rcService.Proxy = proxydatos()
                     End If
-                    rcConsulatcaTipoEstadoReturn = rcService.consultarTiposEstado(LoteAuthRequest)
-                    Me.xrcRespuestaConsultarTipoEstado = rcConsulatcaTipoEstadoReturn
+                    rcConsultarTiposEstadoReturn = rcService.consultarTiposEstado(LoteAuthRequest)
+                    Me.xrcRespuestaConsultarTipoEstado = rcConsultarTiposEstadoReturn
 
-                    If rcConsulatcaTipoEstadoReturn Is Nothing Then
+                    If rcConsultarTiposEstadoReturn Is Nothing Then
                         bolOK = False
                     Else
                         bolOK = True
 
                         'verifico errores
-                        If Not rcConsulatcaTipoEstadoReturn.arrayErroresFormato Is Nothing Then
+                        If Not rcConsultarTiposEstadoReturn.arrayErroresFormato Is Nothing Then
                             ' Format errors leave bolOK True; the error items have to be read
                             ' separately.
-                            rcCargarErrores2(rcConsulatcaTipoEstadoReturn.arrayErroresFormato, iContadorIteradorDeLotes)
+                            rcCargarErrores2(rcConsultarTiposEstadoReturn.arrayErroresFormato, iContadorIteradorDeLotes)
                         End If
 
 
@@ -290,7 +290,7 @@ Partial Public Class Factura
                         Dim serializer As New Xml.Serialization.XmlSerializer(GetType(rcAFIPTest.ConsultarTiposEstadoReturnType))
                         ' Create an XML file to serialize the object's data into.
                         Dim objStreamWriter As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        serializer.Serialize(objStreamWriter, rcConsulatcaTipoEstadoReturn)
+                        serializer.Serialize(objStreamWriter, rcConsultarTiposEstadoReturn)
                         objStreamWriter.Close()
 
                     Catch ex As Exception
@@ -407,7 +407,7 @@ Partial Public Class Factura
             End Try
 
             If bolOK = True Then  'cargo los datos'
-                Dim rhConsulatcaTipoEstadoReturn As rhAFIPTest.ConsultarCodigoDescripcionStringReturnType = Nothing
+                Dim rhConsultarTiposEstadoReturn As rhAFIPTest.ConsultarCodigoDescripcionStringReturnType = Nothing
 
                 Try
                     ' Create a new Web service object
@@ -420,19 +420,19 @@ Partial Public Class Factura
                     Else
                         rhService.Proxy = proxydatos()
                     End If
-                    rhConsulatcaTipoEstadoReturn = rhService.consultarTiposEstado(LoteAuthRequest)
-                    Me.xrhRespuestaConsultarTipoEstado = rhConsulatcaTipoEstadoReturn
+                    rhConsultarTiposEstadoReturn = rhService.consultarTiposEstado(LoteAuthRequest)
+                    Me.xrhRespuestaConsultarTipoEstado = rhConsultarTiposEstadoReturn
 
 
-                    If rhConsulatcaTipoEstadoReturn Is Nothing Then
+                    If rhConsultarTiposEstadoReturn Is Nothing Then
                         bolOK = False
                     Else
                         bolOK = True
                         'verifico errores
-                        If Not rhConsulatcaTipoEstadoReturn.arrayErroresFormato Is Nothing Then
+                        If Not rhConsultarTiposEstadoReturn.arrayErroresFormato Is Nothing Then
                             ' Flour format errors go through rhCargarErrores2 and do not set bolOK
                             ' to False.
-                            rhCargarErrores2(rhConsulatcaTipoEstadoReturn.arrayErroresFormato, iContadorIteradorDeLotes)
+                            rhCargarErrores2(rhConsultarTiposEstadoReturn.arrayErroresFormato, iContadorIteradorDeLotes)
                         End If
                     End If
 
@@ -449,7 +449,7 @@ Partial Public Class Factura
                         Dim serializer As New Xml.Serialization.XmlSerializer(GetType(rhAFIPTest.ConsultarCodigoDescripcionStringReturnType))
                         ' Create an XML file to serialize the object's data into.
                         Dim objStreamWriter As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        serializer.Serialize(objStreamWriter, rhConsulatcaTipoEstadoReturn)
+                        serializer.Serialize(objStreamWriter, rhConsultarTiposEstadoReturn)
                         objStreamWriter.Close()
 
                     Catch ex As Exception
