@@ -64,7 +64,7 @@ Partial Public Class Factura
                 Dim xfiltroFecha As New WSAFIPFEC.FECTest.FiltroFechaType
                 Dim xestado As New WSAFIPFEC.FECTest.EstadoCtaCteSimpleType
                 Dim xBuscarContraparte As Boolean = True
-                Dim xBuscerEstado As Boolean = True
+                Dim xBuscarEstado As Boolean = True
                 Dim xccuitcontraparte As Long
                 Dim xrespuesta As WSAFIPFEC.FECTest.ConsultarCtasCtesReturnType = Nothing
                 Try
@@ -113,7 +113,7 @@ Partial Public Class Factura
                             xestado = WSAFIPFEC.FECTest.EstadoCtaCteSimpleType.rechazada
                         Case Else
                             xestado = WSAFIPFEC.FECTest.EstadoCtaCteSimpleType.modificable
-                            xBuscerEstado = False
+                            xBuscarEstado = False
                     End Select
                     Select Case ctipofecha.ToUpper
                         ' "aceptada" and "acep" both select the acceptance date type.
@@ -161,7 +161,7 @@ Partial Public Class Factura
                     ' Each optional filter is passed as a value followed by a flag saying whether
                     ' it applies. A value and its flag must stay together.
                     xrespuesta = Service.consultarCtasCtes(xfecAuth, xrolcuitrepresentada, xccuitcontraparte,
-                                                           xBuscarContraparte, xfiltroFecha, xestado, xBuscerEstado,
+                                                           xBuscarContraparte, xfiltroFecha, xestado, xBuscarEstado,
                                                            fecNroPagina, bPaginaReserva, xtransferencia, xbvalidaTransf)
                     xfecrespuestaconsultarCtasCtes = xrespuesta
 
@@ -221,7 +221,7 @@ Partial Public Class Factura
                 Dim xfiltroFecha As New WSAFIPFE.afipFEC.FiltroFechaType
                 Dim xestado As New WSAFIPFE.afipFEC.EstadoCtaCteSimpleType
                 Dim xBuscarContraparte As Boolean = True
-                Dim xBuscerEstado As Boolean = True
+                Dim xBuscarEstado As Boolean = True
                 Dim xccuitcontraparte As Long
                 Dim xrespuesta As WSAFIPFE.afipFEC.ConsultarCtasCtesReturnType = Nothing
                 Try
@@ -265,7 +265,7 @@ Partial Public Class Factura
                             xestado = WSAFIPFE.afipFEC.EstadoCtaCteSimpleType.Rechazada
                         Case Else
                             xestado = WSAFIPFE.afipFEC.EstadoCtaCteSimpleType.Modificable
-                            xBuscerEstado = False
+                            xBuscarEstado = False
                     End Select
                     Select Case ctipofecha.ToUpper
                         Case "aceptada".ToUpper
@@ -307,7 +307,7 @@ Partial Public Class Factura
                     End Select
                     ' Value and flag pairs must stay in step with the test branch call.
                     xrespuesta = Service.consultarCtasCtes(xfecAuth, xrolcuitrepresentada, xccuitcontraparte,
-                                                           xBuscarContraparte, xfiltroFecha, xestado, xBuscerEstado,
+                                                           xBuscarContraparte, xfiltroFecha, xestado, xBuscarEstado,
                                                            fecNroPagina, bPaginaReserva, xtransferencia, xbvalidaTransf)
                     xfecRealrespuestaconsultarCtasCtes = xrespuesta
 
