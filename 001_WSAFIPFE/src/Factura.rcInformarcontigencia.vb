@@ -323,13 +323,13 @@ Partial Public Class Factura
 
             If bOK = True Then
                 Try
-                    Dim wsRemCarneInformarcontigencia As New rhAFIPTest.RemHarinaService
+                    Dim wsRemHarinaInformarContingencia As New rhAFIPTest.RemHarinaService
                     ' The address comes from rcDireccionServicioTestURL, the same property the
                     ' meat version uses.
-                    wsRemCarneInformarcontigencia.Url = rcDireccionServicioTestURL
+                    wsRemHarinaInformarContingencia.Url = rcDireccionServicioTestURL
                     If ProxyUserName = "" Then
                     Else
-                        wsRemCarneInformarcontigencia.Proxy = proxydatos()
+                        wsRemHarinaInformarContingencia.Proxy = proxydatos()
                     End If
                     ' The request is written before the service is called, so the file exists even
                     ' when the call throws. Only the contingency object is saved; the credentials
@@ -348,7 +348,7 @@ Partial Public Class Factura
                     End If
 
 
-                    ircInformarContigenciaResult = wsRemCarneInformarcontigencia.informarContingencia(aprAuthRequest, cCodRemito, oContigencia)
+                    ircInformarContigenciaResult = wsRemHarinaInformarContingencia.informarContingencia(aprAuthRequest, cCodRemito, oContigencia)
 
                     If ircInformarContigenciaResult Is Nothing Then
                         bOK = False
@@ -423,11 +423,11 @@ Partial Public Class Factura
 
             If bOK = True Then
                 Try
-                    Dim wsRemCarneInformarContinngencia As New rhAFIP.RemHarinaService
-                    wsRemCarneInformarContinngencia.Url = rcDireccionServicioURL
+                    Dim wsRemHarinaInformarContingencia As New rhAFIP.RemHarinaService
+                    wsRemHarinaInformarContingencia.Url = rcDireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        wsRemCarneInformarContinngencia.Proxy = proxydatos()
+                        wsRemHarinaInformarContingencia.Proxy = proxydatos()
                     End If
                     If Not ArchivoXMLEnviado = "" Then
                         Try
@@ -442,7 +442,7 @@ Partial Public Class Factura
                         End Try
                     End If
 
-                    ircInformarContigenciaResult = wsRemCarneInformarContinngencia.informarContingencia(aprAuthRequest, cCodRemito, oContigencia)
+                    ircInformarContigenciaResult = wsRemHarinaInformarContingencia.informarContingencia(aprAuthRequest, cCodRemito, oContigencia)
 
                     If ircInformarContigenciaResult Is Nothing Then
                         bOK = False
@@ -541,11 +541,11 @@ Partial Public Class Factura
 
             If bOK = True Then
                 Try
-                    Dim wsRemCarneInformarcontigencia As New raAFIPTest.RemAzucarService
-                    wsRemCarneInformarcontigencia.Url = rcDireccionServicioTestURL
+                    Dim wsRemAzucarInformarContingencia As New raAFIPTest.RemAzucarService
+                    wsRemAzucarInformarContingencia.Url = rcDireccionServicioTestURL
                     If ProxyUserName = "" Then
                     Else
-                        wsRemCarneInformarcontigencia.Proxy = proxydatos()
+                        wsRemAzucarInformarContingencia.Proxy = proxydatos()
                     End If
 
                     ' The request is kept in a field, so after the call it still holds what was
@@ -573,7 +573,7 @@ Partial Public Class Factura
                     End If
 
 
-                    ircInformarContigenciaResult = wsRemCarneInformarcontigencia.informarContingencia(aprAuthRequest, xraInformarContigencia)
+                    ircInformarContigenciaResult = wsRemAzucarInformarContingencia.informarContingencia(aprAuthRequest, xraInformarContigencia)
 
                     If ircInformarContigenciaResult Is Nothing Then
                         bOK = False
@@ -635,11 +635,11 @@ Partial Public Class Factura
 
             If bOK = True Then
                 Try
-                    Dim wsRemCarneInformarContinngencia As New raAFIP.RemAzucarService
-                    wsRemCarneInformarContinngencia.Url = rcDireccionServicioURL
+                    Dim wsRemAzucarInformarContingencia As New raAFIP.RemAzucarService
+                    wsRemAzucarInformarContingencia.Url = rcDireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        wsRemCarneInformarContinngencia.Proxy = proxydatos()
+                        wsRemAzucarInformarContingencia.Proxy = proxydatos()
                     End If
 
                     ' Kept in a field like the test request, so it still holds what was last sent
@@ -667,7 +667,7 @@ Partial Public Class Factura
                     End If
 
 
-                    ircInformarContigenciaResult = wsRemCarneInformarContinngencia.informarContingencia(aprAuthRequest, xraRealInformarContigencia)
+                    ircInformarContigenciaResult = wsRemAzucarInformarContingencia.informarContingencia(aprAuthRequest, xraRealInformarContigencia)
 
                     If ircInformarContigenciaResult Is Nothing Then
                         bOK = False
