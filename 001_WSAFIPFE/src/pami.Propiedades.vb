@@ -566,7 +566,7 @@ Partial Public Class pami
     ''' </summary>
     Public Property sclocalidad() As String
         Get
-            Return CStr(asTransacciones(IndiceItem).clocalidad)
+            Return asTransacciones(IndiceItem).clocalidad
         End Get
         Set(ByVal value As String)
             asTransacciones(IndiceItem).clocalidad = value
@@ -577,7 +577,7 @@ Partial Public Class pami
     ''' </summary>
     Public Property scprovincia() As String
         Get
-            Return CStr(asTransacciones(IndiceItem).cprovincia)
+            Return asTransacciones(IndiceItem).cprovincia
         End Get
         Set(ByVal value As String)
             asTransacciones(IndiceItem).cprovincia = value
