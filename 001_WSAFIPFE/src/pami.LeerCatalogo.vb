@@ -91,7 +91,7 @@ Partial Public Class pami
 
         ' With Modo 0 the test-service response is read. Any other value reads the production
         ' response.
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             ' When no response is held, the function returns "" and the error stays 0. A caller
             ' cannot tell this apart from a field that reads as an empty string.
             If Not aatRespuestaCatalogoByGTIN Is Nothing Then
@@ -272,7 +272,7 @@ Partial Public Class pami
             cTexto = ""
         End If
 
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             If Not atRespuestaCatalogoByGTIN Is Nothing Then
                 Try
                     Select Case cItem
@@ -408,7 +408,7 @@ Partial Public Class pami
         ' assigned, so no value carries over between branches.
         Dim inv As Object
 
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             If Not aatRespuestaCatalogoByGLN Is Nothing Then
                 Try
 
@@ -534,7 +534,7 @@ Partial Public Class pami
 
         Dim inv As Object
 
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             If Not atRespuestaCatalogoByGLN Is Nothing Then
                 Try
                     Select Case cItem

@@ -52,7 +52,7 @@ Partial Public Class pami
 
         ' Modo 0 selects the test service proxies and any other value selects production. Both
         ' branches do the same work with proxy types of their own.
-        If Me.Modo = 0 Then
+        If Me.Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
 
                 ' The filter is rebuilt from aaTransacciones. Only the fields assigned below are
@@ -381,7 +381,7 @@ Partial Public Class pami
         straRespuestaCodigoTransaccion = ""
         iaRespuestaResultado = False
 
-        If Me.Modo = 0 Then
+        If Me.Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
 
             ' Cleared first so that a failed call does not leave the previous response visible.
             atRespuestaTransacciones = Nothing
@@ -631,7 +631,7 @@ Partial Public Class pami
         straRespuestaCodigoTransaccion = ""
         iaRespuestaResultado = False
 
-        If Me.Modo = 0 Then
+        If Me.Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             ' Cleared first so that an exception leaves Nothing instead of the previous call's
             ' response.
             atRespuestaCatalogoByGLN = Nothing

@@ -38,7 +38,7 @@ Partial Public Class pami
         ' Modo 0 sends to the test service and any other value to production. The two branches are
         ' identical apart from the proxy and response types, so a change to one must be mirrored
         ' in the other and in the Manual function.
-        If Me.Modo=0 Then
+        If Me.Modo=WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
                 Dim respanmatTest As anmatTest.getTransaccionesNoConfirmadasResponse
 
@@ -460,7 +460,7 @@ TerminarEjecucion:
 
         ' Modo 0 is the test service and any other value is production. Both branches must stay in
         ' step.
-        If Me.Modo=0 Then
+        If Me.Modo=WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
                 Dim oanmatTest As New aanmatTest
                 Dim respanmatTest As anmatTest.getTransaccionesNoConfirmadasResponse

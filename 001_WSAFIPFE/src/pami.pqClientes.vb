@@ -28,7 +28,7 @@ Partial Public Class pami
         strpqRespuestaCodigoTransaccion = ""
         ipqRespuestaResultado = False
 
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
                 Dim objPami As New pamiTest()
                 Dim objTransaccion As WSAFIPFE.sPamiTest.getCatalogoElectronicoByGTINResponse

@@ -31,7 +31,7 @@ Partial Public Class pami
 
         ' Modo 0 uses the test proxy pamiTest. This method sends only in that mode; with any other
         ' Modo it returns with the fields just cleared.
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
                 ' One DTO per item, indexes 0 to pqTransaccionItemCantidad - 1. apqTransacciones
                 ' must have at least that many items. With a count of 0 the array is empty.
@@ -184,7 +184,7 @@ Finally1:
 
         strpqRespuestaCodigoTransaccion = ""
         ipqRespuestaResultado = False
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
 
             Try
                 Dim pamiTest = New pamiTest()
@@ -273,7 +273,7 @@ Finally1:
 
         strpqRespuestaCodigoTransaccion = ""
         ipqRespuestaResultado = False
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
                 Dim pamiTest = New pamiTest()
 
@@ -469,7 +469,7 @@ Finally1:
 
         strpqRespuestaCodigoTransaccion = ""
         ipqRespuestaResultado = False
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
                 Dim pamiTest = New pamiTest()
 

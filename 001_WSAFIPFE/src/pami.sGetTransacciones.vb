@@ -39,7 +39,7 @@ Partial Public Class pami
 
         ' Modo 0 uses the senasaTest client and the ssenasatest types. Any other value uses senasa
         ' and ssenasa. The two branches are otherwise the same and must be changed together.
-        If Modo = 0 Then 'si Modo = 0 
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             'AUTENTICACION
             Dim Respuesta As ssenasatest.getTransaccionesResponse
 

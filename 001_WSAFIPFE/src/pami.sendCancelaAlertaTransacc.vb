@@ -41,7 +41,7 @@ Partial Public Class pami
         isRespuestaResultado = False
 
         ' Modo = 0 selects the test endpoint client; every other value goes to production.
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
                 Dim fe As New senasaTest
                 Dim ssendCancelaTransacResponse As WSAFIPFE.ssenasatest.sendCancelaTransacResponse
@@ -179,7 +179,7 @@ Partial Public Class pami
         strsRespuestaCodigoTransaccion = ""
         isRespuestaResultado = False
 
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
                 Dim fe As New vvsenasaTest
                 Dim vsendCancelaTransacResponse As WSAFIPFE.vsenasatest.sendCancelaTransacResponse
@@ -300,7 +300,7 @@ Partial Public Class pami
         strsRespuestaCodigoTransaccion = ""
         isRespuestaResultado = False
 
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
                 Dim ids_transac() As Long
 
@@ -475,7 +475,7 @@ Partial Public Class pami
         strsRespuestaCodigoTransaccion = ""
         isRespuestaResultado = False
 
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
                 Dim ids_transac() As Long
 

@@ -44,7 +44,7 @@ Partial Public Class pami
 
         ' Modo 0 selects the test proxy and any other value selects production. The parsing below
         ' is repeated for each proxy type, so both branches must be kept in step.
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
                 Dim vOperaciones As New vvsenasaTest
                 ' Only this method sets a send timeout on its proxies, taken from sTimeOut.
@@ -406,7 +406,7 @@ Partial Public Class pami
 
         ' Modo 0 selects the senasaTest proxy and any other value the production one. No send
         ' timeout is set on these proxies.
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
                 Dim vOperaciones As New senasaTest
                 ' The saved request file holds asTransacciones(0), not the a2 to a14 values the
