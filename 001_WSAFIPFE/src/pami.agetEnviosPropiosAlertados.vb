@@ -57,39 +57,39 @@ Partial Public Class pami
 
                 ' The filter is rebuilt from aaTransacciones. Only the fields assigned below are
                 ' sent, and other fields of each item are ignored.
-                Dim arg1() As aTransaccion
-                ReDim arg1(Me.aTransaccionItemCantidad - 1)
+                Dim filtros() As aTransaccion
+                ReDim filtros(Me.aTransaccionItemCantidad - 1)
                 For l = 0 To Me.aTransaccionItemCantidad - 1
 
                     Me.aIndiceItem = l
 
-                    arg1(l) = New aTransaccion
-                    arg1(l).idGlobal = aaTransacciones(l).idGlobal
-                    arg1(l).gln_informador = aaTransacciones(l).gln_informador
-                    arg1(l).gln_origen = aaTransacciones(l).gln_origen
-                    arg1(l).gln_destino = aaTransacciones(l).gln_destino
-                    arg1(l).gtin = aaTransacciones(l).gtin
-                    arg1(l).id_evento = aaTransacciones(l).id_evento
-                    arg1(l).fechaOpDesde = aaTransacciones(l).fechaOpDesde
-                    arg1(l).fechaOpHasta = aaTransacciones(l).fechaOpHasta
-                    arg1(l).fechaTDesde = aaTransacciones(l).fechaTDesde
-                    arg1(l).fechatHasta = aaTransacciones(l).fechatHasta
-                    arg1(l).fechaVtoDesde = aaTransacciones(l).fechaVtoDesde
-                    arg1(l).fechaVtoHasta = aaTransacciones(l).fechaVtoHasta
+                    filtros(l) = New aTransaccion
+                    filtros(l).idGlobal = aaTransacciones(l).idGlobal
+                    filtros(l).gln_informador = aaTransacciones(l).gln_informador
+                    filtros(l).gln_origen = aaTransacciones(l).gln_origen
+                    filtros(l).gln_destino = aaTransacciones(l).gln_destino
+                    filtros(l).gtin = aaTransacciones(l).gtin
+                    filtros(l).id_evento = aaTransacciones(l).id_evento
+                    filtros(l).fechaOpDesde = aaTransacciones(l).fechaOpDesde
+                    filtros(l).fechaOpHasta = aaTransacciones(l).fechaOpHasta
+                    filtros(l).fechaTDesde = aaTransacciones(l).fechaTDesde
+                    filtros(l).fechatHasta = aaTransacciones(l).fechatHasta
+                    filtros(l).fechaVtoDesde = aaTransacciones(l).fechaVtoDesde
+                    filtros(l).fechaVtoHasta = aaTransacciones(l).fechaVtoHasta
 
-                    arg1(l).n_remito = aaTransacciones(l).n_remito
-                    arg1(l).n_factura = aaTransacciones(l).n_factura
-                    arg1(l).idEstado = aaTransacciones(l).idEstado
+                    filtros(l).n_remito = aaTransacciones(l).n_remito
+                    filtros(l).n_factura = aaTransacciones(l).n_factura
+                    filtros(l).idEstado = aaTransacciones(l).idEstado
 
                 Next
 
 
-                Dim arpc As New aanmatTest
+                Dim cliente As New aanmatTest
 
-                Dim crpc As anmatTest.getEnviosPropiosAlertadosResponse
-                crpc = arpc.getEnviosPropiosAlertados(arg1, Me.Usuario, Me.Password, Me.TUsuario, Me.TPassword)
+                Dim respuesta As anmatTest.getEnviosPropiosAlertadosResponse
+                respuesta = cliente.getEnviosPropiosAlertados(filtros, Me.Usuario, Me.Password, Me.TUsuario, Me.TPassword)
 
-                ' The file holds crpc re-serialized by XmlSerializer, not the bytes received, so
+                ' The file holds respuesta re-serialized by XmlSerializer, not the bytes received, so
                 ' elements the proxy type does not map do not appear. An existing file is
                 ' overwritten. A failure here only sets strArchivoXMLError and the response is
                 ' still processed.
@@ -101,7 +101,7 @@ Partial Public Class pami
                         Serializer = New XmlSerializer(GetType(anmatTest.getEnviosPropiosAlertadosResponse))
                         objStreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
 
-                        Serializer.Serialize(objStreamWriter, crpc)
+                        Serializer.Serialize(objStreamWriter, respuesta)
 
                         objStreamWriter.Close()
                     Catch ex As Exception
@@ -114,86 +114,86 @@ Partial Public Class pami
                 ' list then reports no items instead of the number of filters that were sent.
                 Me.aTransaccionItemCantidad = 0
 
-                If crpc Is Nothing Then
+                If respuesta Is Nothing Then
                     blnRes = False
                 Else
                     ' An empty [return] still counts as success because blnRes keeps its initial
                     ' True.
-                    If crpc.[return] Is Nothing Then
+                    If respuesta.[return] Is Nothing Then
                     Else
 
                         blnRes = True
 
                         ' Optional value elements come with a Specified flag. When the flag is
                         ' False, the values reset at the top (0 pages, no error) stay.
-                        If crpc.[return].cantPaginasSpecified Then
+                        If respuesta.[return].cantPaginasSpecified Then
 
-                            Me.iaCantPaginas = crpc.[return].cantPaginas
+                            Me.iaCantPaginas = respuesta.[return].cantPaginas
                         End If
-                        If crpc.[return].hay_errorSpecified Then
+                        If respuesta.[return].hay_errorSpecified Then
 
-                            Me.iaHayError = crpc.[return].hay_error
+                            Me.iaHayError = respuesta.[return].hay_error
                         End If
 
-                        If crpc.[return].errores Is Nothing Then
+                        If respuesta.[return].errores Is Nothing Then
 
                         Else
 
-                            Me.iaErrorItemCantidad = crpc.[return].errores.Length
+                            Me.iaErrorItemCantidad = respuesta.[return].errores.Length
 
                             ' ReDim takes the upper bound, so n errors need n - 1. For example, 3
                             ' errors give ReDim(2) and indices 0 to 2.
                             ReDim Me.aaErrores(Me.iaErrorItemCantidad - 1)
-                            For l = 0 To crpc.[return].errores.Length - 1
+                            For l = 0 To respuesta.[return].errores.Length - 1
 
-                                Me.aaErrores(l).codigo = crpc.[return].errores(l)._c_error
-                                Me.aaErrores(l).descripcion = crpc.[return].errores(l)._d_error
+                                Me.aaErrores(l).codigo = respuesta.[return].errores(l)._c_error
+                                Me.aaErrores(l).descripcion = respuesta.[return].errores(l)._d_error
                             Next
 
                         End If
 
 
-                        If crpc.[return].list Is Nothing Then
+                        If respuesta.[return].list Is Nothing Then
                             Me.aTransaccionItemCantidad = 0
                         Else
-                            Me.aTransaccionItemCantidad = crpc.[return].list.Length
+                            Me.aTransaccionItemCantidad = respuesta.[return].list.Length
 
                             ' Results are written into the existing slots of aaTransacciones and
                             ' the array is not resized here. It must already hold at least
                             ' list.Length items. Slots past that count keep their earlier data.
-                            For l = 0 To crpc.[return].list.Length - 1
-                                Me.aaTransacciones(l).gln_destino = crpc.[return].list(l)._gln_destino
-                                Me.aaTransacciones(l).gln_origen = crpc.[return].list(l)._gln_origen
-                                Me.aaTransacciones(l).gtin = crpc.[return].list(l)._gtin
+                            For l = 0 To respuesta.[return].list.Length - 1
+                                Me.aaTransacciones(l).gln_destino = respuesta.[return].list(l)._gln_destino
+                                Me.aaTransacciones(l).gln_origen = respuesta.[return].list(l)._gln_origen
+                                Me.aaTransacciones(l).gtin = respuesta.[return].list(l)._gtin
                                 ' An omitted estado is stored as "", so callers can tell it apart
                                 ' from a value the service returned.
-                                If crpc.[return].list(l)._id_estadoSpecified Then
-                                    Me.aaTransacciones(l).idEstado = crpc.[return].list(l)._id_estado
+                                If respuesta.[return].list(l)._id_estadoSpecified Then
+                                    Me.aaTransacciones(l).idEstado = respuesta.[return].list(l)._id_estado
                                 Else
                                     Me.aaTransacciones(l).idEstado = ""
                                 End If
-                                If crpc.[return].list(l)._id_transaccion_global Then
-                                    Me.aaTransacciones(l).id_transaccion_global = crpc.[return].list(l)._id_transaccion_global
+                                If respuesta.[return].list(l)._id_transaccion_global Then
+                                    Me.aaTransacciones(l).id_transaccion_global = respuesta.[return].list(l)._id_transaccion_global
 
                                 Else
                                     Me.aaTransacciones(l).id_transaccion_global = ""
                                 End If
-                                Me.aaTransacciones(l).id_transaccion = crpc.[return].list(l)._id_transaccion
-                                Me.aaTransacciones(l).d_evento = crpc.[return].list(l)._d_evento
-                                Me.aaTransacciones(l).f_evento = crpc.[return].list(l)._f_evento
-                                Me.aaTransacciones(l).lote = crpc.[return].list(l)._lote
-                                Me.aaTransacciones(l).n_remito = crpc.[return].list(l)._n_remito
-                                Me.aaTransacciones(l).nombre = crpc.[return].list(l)._nombre
-                                Me.aaTransacciones(l).numero_serial = crpc.[return].list(l)._numero_serial
-                                Me.aaTransacciones(l).razon_social_destino = crpc.[return].list(l)._razon_social_destino
-                                Me.aaTransacciones(l).razon_social_origen = crpc.[return].list(l)._razon_social_origen
-                                If crpc.[return].list(l)._id_detalle_eventoSpecified Then
-                                    Me.aaTransacciones(l).id_detalle_evento = crpc.[return].list(l)._id_detalle_evento
+                                Me.aaTransacciones(l).id_transaccion = respuesta.[return].list(l)._id_transaccion
+                                Me.aaTransacciones(l).d_evento = respuesta.[return].list(l)._d_evento
+                                Me.aaTransacciones(l).f_evento = respuesta.[return].list(l)._f_evento
+                                Me.aaTransacciones(l).lote = respuesta.[return].list(l)._lote
+                                Me.aaTransacciones(l).n_remito = respuesta.[return].list(l)._n_remito
+                                Me.aaTransacciones(l).nombre = respuesta.[return].list(l)._nombre
+                                Me.aaTransacciones(l).numero_serial = respuesta.[return].list(l)._numero_serial
+                                Me.aaTransacciones(l).razon_social_destino = respuesta.[return].list(l)._razon_social_destino
+                                Me.aaTransacciones(l).razon_social_origen = respuesta.[return].list(l)._razon_social_origen
+                                If respuesta.[return].list(l)._id_detalle_eventoSpecified Then
+                                    Me.aaTransacciones(l).id_detalle_evento = respuesta.[return].list(l)._id_detalle_evento
                                 Else
-                                    Me.aaTransacciones(l).id_detalle_evento = crpc.[return].list(l)._id_detalle_evento
+                                    Me.aaTransacciones(l).id_detalle_evento = respuesta.[return].list(l)._id_detalle_evento
                                 End If
 
-                                Me.aaTransacciones(l).vencimiento = crpc.[return].list(l)._vencimiento
+                                Me.aaTransacciones(l).vencimiento = respuesta.[return].list(l)._vencimiento
 
 
                             Next
@@ -215,37 +215,37 @@ Partial Public Class pami
         Else
             Try
 
-                Dim arg1() As aTransaccion
-                ReDim arg1(Me.aTransaccionItemCantidad - 1)
+                Dim filtros() As aTransaccion
+                ReDim filtros(Me.aTransaccionItemCantidad - 1)
                 For l = 0 To Me.aTransaccionItemCantidad - 1
 
                     Me.aIndiceItem = l
 
-                    arg1(l) = New aTransaccion
-                    arg1(l).idGlobal = aaTransacciones(l).idGlobal
-                    arg1(l).gln_informador = aaTransacciones(l).gln_informador
-                    arg1(l).gln_origen = aaTransacciones(l).gln_origen
-                    arg1(l).gln_destino = aaTransacciones(l).gln_destino
-                    arg1(l).gtin = aaTransacciones(l).gtin
-                    arg1(l).id_evento = aaTransacciones(l).id_evento
-                    arg1(l).fechaOpDesde = aaTransacciones(l).fechaOpDesde
-                    arg1(l).fechaOpHasta = aaTransacciones(l).fechaOpHasta
-                    arg1(l).fechaTDesde = aaTransacciones(l).fechaTDesde
-                    arg1(l).fechatHasta = aaTransacciones(l).fechatHasta
-                    arg1(l).fechaVtoDesde = aaTransacciones(l).fechaVtoDesde
-                    arg1(l).fechaVtoHasta = aaTransacciones(l).fechaVtoHasta
+                    filtros(l) = New aTransaccion
+                    filtros(l).idGlobal = aaTransacciones(l).idGlobal
+                    filtros(l).gln_informador = aaTransacciones(l).gln_informador
+                    filtros(l).gln_origen = aaTransacciones(l).gln_origen
+                    filtros(l).gln_destino = aaTransacciones(l).gln_destino
+                    filtros(l).gtin = aaTransacciones(l).gtin
+                    filtros(l).id_evento = aaTransacciones(l).id_evento
+                    filtros(l).fechaOpDesde = aaTransacciones(l).fechaOpDesde
+                    filtros(l).fechaOpHasta = aaTransacciones(l).fechaOpHasta
+                    filtros(l).fechaTDesde = aaTransacciones(l).fechaTDesde
+                    filtros(l).fechatHasta = aaTransacciones(l).fechatHasta
+                    filtros(l).fechaVtoDesde = aaTransacciones(l).fechaVtoDesde
+                    filtros(l).fechaVtoHasta = aaTransacciones(l).fechaVtoHasta
 
-                    arg1(l).n_remito = aaTransacciones(l).n_remito
-                    arg1(l).n_factura = aaTransacciones(l).n_factura
-                    arg1(l).idEstado = aaTransacciones(l).idEstado
+                    filtros(l).n_remito = aaTransacciones(l).n_remito
+                    filtros(l).n_factura = aaTransacciones(l).n_factura
+                    filtros(l).idEstado = aaTransacciones(l).idEstado
 
                 Next
 
 
-                Dim arpc As New aanmat
+                Dim cliente As New aanmat
 
-                Dim crpc As anmat.getEnviosPropiosAlertadosResponse
-                crpc = arpc.getEnviosPropiosAlertados(arg1, Me.Usuario, Me.Password, Me.TUsuario, Me.TPassword)
+                Dim respuesta As anmat.getEnviosPropiosAlertadosResponse
+                respuesta = cliente.getEnviosPropiosAlertados(filtros, Me.Usuario, Me.Password, Me.TUsuario, Me.TPassword)
 
                 ' Same save as in the test branch, using the production response type.
                 If Me.ArchivoXMLRecibido <> "" Then
@@ -256,7 +256,7 @@ Partial Public Class pami
                         Serializer = New XmlSerializer(GetType(anmat.getEnviosPropiosAlertadosResponse))
                         objStreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
 
-                        Serializer.Serialize(objStreamWriter, crpc)
+                        Serializer.Serialize(objStreamWriter, respuesta)
 
                         objStreamWriter.Close()
                     Catch ex As Exception
@@ -268,80 +268,80 @@ Partial Public Class pami
                 ' Zeroed for the same reason as in the test branch.
                 Me.aTransaccionItemCantidad = 0
 
-                If crpc Is Nothing Then
+                If respuesta Is Nothing Then
                     blnRes = False
 
                 Else
                     ' An empty [return] leaves blnRes True here as well.
-                    If crpc.[return] Is Nothing Then
+                    If respuesta.[return] Is Nothing Then
                     Else
 
                         blnRes = True
 
                         ' Unflagged values keep the reset defaults, as in the test branch.
-                        If crpc.[return].cantPaginasSpecified Then
+                        If respuesta.[return].cantPaginasSpecified Then
 
-                            Me.iaCantPaginas = crpc.[return].cantPaginas
+                            Me.iaCantPaginas = respuesta.[return].cantPaginas
                         End If
-                        If crpc.[return].hay_errorSpecified Then
+                        If respuesta.[return].hay_errorSpecified Then
 
-                            Me.iaHayError = crpc.[return].hay_error
+                            Me.iaHayError = respuesta.[return].hay_error
                         End If
 
-                        If crpc.[return].errores Is Nothing Then
+                        If respuesta.[return].errores Is Nothing Then
 
                         Else
 
-                            Me.iaErrorItemCantidad = crpc.[return].errores.Length
+                            Me.iaErrorItemCantidad = respuesta.[return].errores.Length
 
                             ReDim Me.aaErrores(Me.iaErrorItemCantidad - 1)
-                            For l = 0 To crpc.[return].errores.Length - 1
+                            For l = 0 To respuesta.[return].errores.Length - 1
 
-                                Me.aaErrores(l).codigo = crpc.[return].errores(l)._c_error
-                                Me.aaErrores(l).descripcion = crpc.[return].errores(l)._d_error
+                                Me.aaErrores(l).codigo = respuesta.[return].errores(l)._c_error
+                                Me.aaErrores(l).descripcion = respuesta.[return].errores(l)._d_error
                             Next
 
                         End If
 
 
-                        If crpc.[return].list Is Nothing Then
+                        If respuesta.[return].list Is Nothing Then
                             Me.aTransaccionItemCantidad = 0
                         Else
-                            Me.aTransaccionItemCantidad = crpc.[return].list.Length
+                            Me.aTransaccionItemCantidad = respuesta.[return].list.Length
 
                             ' Writes into existing slots of aaTransacciones without resizing, as
                             ' in the test branch.
-                            For l = 0 To crpc.[return].list.Length - 1
-                                Me.aaTransacciones(l).gln_destino = crpc.[return].list(l)._gln_destino
-                                Me.aaTransacciones(l).gln_origen = crpc.[return].list(l)._gln_origen
-                                Me.aaTransacciones(l).gtin = crpc.[return].list(l)._gtin
-                                If crpc.[return].list(l)._id_estadoSpecified Then
-                                    Me.aaTransacciones(l).idEstado = crpc.[return].list(l)._id_estado
+                            For l = 0 To respuesta.[return].list.Length - 1
+                                Me.aaTransacciones(l).gln_destino = respuesta.[return].list(l)._gln_destino
+                                Me.aaTransacciones(l).gln_origen = respuesta.[return].list(l)._gln_origen
+                                Me.aaTransacciones(l).gtin = respuesta.[return].list(l)._gtin
+                                If respuesta.[return].list(l)._id_estadoSpecified Then
+                                    Me.aaTransacciones(l).idEstado = respuesta.[return].list(l)._id_estado
                                 Else
                                     Me.aaTransacciones(l).idEstado = ""
                                 End If
-                                If crpc.[return].list(l)._id_transaccion_global Then
-                                    Me.aaTransacciones(l).id_transaccion_global = crpc.[return].list(l)._id_transaccion_global
+                                If respuesta.[return].list(l)._id_transaccion_global Then
+                                    Me.aaTransacciones(l).id_transaccion_global = respuesta.[return].list(l)._id_transaccion_global
 
                                 Else
                                     Me.aaTransacciones(l).id_transaccion_global = ""
                                 End If
-                                Me.aaTransacciones(l).id_transaccion = crpc.[return].list(l)._id_transaccion
-                                Me.aaTransacciones(l).d_evento = crpc.[return].list(l)._d_evento
-                                Me.aaTransacciones(l).f_evento = crpc.[return].list(l)._f_evento
-                                Me.aaTransacciones(l).lote = crpc.[return].list(l)._lote
-                                Me.aaTransacciones(l).n_remito = crpc.[return].list(l)._n_remito
-                                Me.aaTransacciones(l).nombre = crpc.[return].list(l)._nombre
-                                Me.aaTransacciones(l).numero_serial = crpc.[return].list(l)._numero_serial
-                                Me.aaTransacciones(l).razon_social_destino = crpc.[return].list(l)._razon_social_destino
-                                Me.aaTransacciones(l).razon_social_origen = crpc.[return].list(l)._razon_social_origen
-                                If crpc.[return].list(l)._id_detalle_eventoSpecified Then
-                                    Me.aaTransacciones(l).id_detalle_evento = crpc.[return].list(l)._id_detalle_evento
+                                Me.aaTransacciones(l).id_transaccion = respuesta.[return].list(l)._id_transaccion
+                                Me.aaTransacciones(l).d_evento = respuesta.[return].list(l)._d_evento
+                                Me.aaTransacciones(l).f_evento = respuesta.[return].list(l)._f_evento
+                                Me.aaTransacciones(l).lote = respuesta.[return].list(l)._lote
+                                Me.aaTransacciones(l).n_remito = respuesta.[return].list(l)._n_remito
+                                Me.aaTransacciones(l).nombre = respuesta.[return].list(l)._nombre
+                                Me.aaTransacciones(l).numero_serial = respuesta.[return].list(l)._numero_serial
+                                Me.aaTransacciones(l).razon_social_destino = respuesta.[return].list(l)._razon_social_destino
+                                Me.aaTransacciones(l).razon_social_origen = respuesta.[return].list(l)._razon_social_origen
+                                If respuesta.[return].list(l)._id_detalle_eventoSpecified Then
+                                    Me.aaTransacciones(l).id_detalle_evento = respuesta.[return].list(l)._id_detalle_evento
                                 Else
-                                    Me.aaTransacciones(l).id_detalle_evento = crpc.[return].list(l)._id_detalle_evento
+                                    Me.aaTransacciones(l).id_detalle_evento = respuesta.[return].list(l)._id_detalle_evento
                                 End If
 
-                                Me.aaTransacciones(l).vencimiento = crpc.[return].list(l)._vencimiento
+                                Me.aaTransacciones(l).vencimiento = respuesta.[return].list(l)._vencimiento
 
 
                             Next
@@ -389,55 +389,55 @@ Partial Public Class pami
             Try
 
 
-                Dim arpc As New ppanmattest
+                Dim cliente As New ppanmattest
 
                 ' The send timeout is set only for the transaction query. The catalogue call keeps
                 ' whatever setting its proxy has.
-                arpc.isendtimeout = Me.aTimeOut
+                cliente.isendtimeout = Me.aTimeOut
 
-                Dim arg1() As aTransaccion
+                Dim filtros() As aTransaccion
 
-                ReDim arg1(aTransaccionItemCantidad() - 1)
+                ReDim filtros(aTransaccionItemCantidad() - 1)
                 For l = 0 To Me.aTransaccionItemCantidad - 1
 
                     Me.aIndiceItem = l
 
-                    arg1(l) = New aTransaccion
-                    arg1(l).gln_informador = aaTransacciones(l).gln_informador
-                    arg1(l).gln_origen = aaTransacciones(l).gln_origen
-                    arg1(l).gln_destino = aaTransacciones(l).gln_destino
-                    arg1(l).gtin = aaTransacciones(l).gtin
-                    arg1(l).id_evento = aaTransacciones(l).id_evento
-                    arg1(l).fechaOpDesde = aaTransacciones(l).fechaOpDesde
-                    arg1(l).fechaOpHasta = aaTransacciones(l).fechaOpHasta
-                    arg1(l).fechaTDesde = aaTransacciones(l).fechaTDesde
-                    arg1(l).fechatHasta = aaTransacciones(l).fechatHasta
-                    arg1(l).fechaVtoDesde = aaTransacciones(l).fechaVtoDesde
-                    arg1(l).fechaVtoHasta = aaTransacciones(l).fechaVtoHasta
-                    arg1(l).id_evento = aaTransacciones(l).id_evento
-                    arg1(l).id_transaccion = aaTransacciones(l).id_transaccion
-                    arg1(l).idProvincia = aaTransacciones(l).idProvincia
-                    arg1(l).idLocalidad = aaTransacciones(l).idLocalidad
-                    arg1(l).lote = aaTransacciones(l).lote
-                    arg1(l).offset = aaTransacciones(l).offset
-                    arg1(l).orderby = aaTransacciones(l).orderby
-                    arg1(l).n_remito = aaTransacciones(l).n_remito
-                    arg1(l).numero_serial = aaTransacciones(l).numero_serial
-                    arg1(l).pedido = aaTransacciones(l).pedido
-                    arg1(l).idEstadoTransaccion = aaTransacciones(l).idEstadoTransaccion
-                    arg1(l).idEstado = aaTransacciones(l).idEstado
+                    filtros(l) = New aTransaccion
+                    filtros(l).gln_informador = aaTransacciones(l).gln_informador
+                    filtros(l).gln_origen = aaTransacciones(l).gln_origen
+                    filtros(l).gln_destino = aaTransacciones(l).gln_destino
+                    filtros(l).gtin = aaTransacciones(l).gtin
+                    filtros(l).id_evento = aaTransacciones(l).id_evento
+                    filtros(l).fechaOpDesde = aaTransacciones(l).fechaOpDesde
+                    filtros(l).fechaOpHasta = aaTransacciones(l).fechaOpHasta
+                    filtros(l).fechaTDesde = aaTransacciones(l).fechaTDesde
+                    filtros(l).fechatHasta = aaTransacciones(l).fechatHasta
+                    filtros(l).fechaVtoDesde = aaTransacciones(l).fechaVtoDesde
+                    filtros(l).fechaVtoHasta = aaTransacciones(l).fechaVtoHasta
+                    filtros(l).id_evento = aaTransacciones(l).id_evento
+                    filtros(l).id_transaccion = aaTransacciones(l).id_transaccion
+                    filtros(l).idProvincia = aaTransacciones(l).idProvincia
+                    filtros(l).idLocalidad = aaTransacciones(l).idLocalidad
+                    filtros(l).lote = aaTransacciones(l).lote
+                    filtros(l).offset = aaTransacciones(l).offset
+                    filtros(l).orderby = aaTransacciones(l).orderby
+                    filtros(l).n_remito = aaTransacciones(l).n_remito
+                    filtros(l).numero_serial = aaTransacciones(l).numero_serial
+                    filtros(l).pedido = aaTransacciones(l).pedido
+                    filtros(l).idEstadoTransaccion = aaTransacciones(l).idEstadoTransaccion
+                    filtros(l).idEstado = aaTransacciones(l).idEstado
 
-                    arg1(l).pagina = aaTransacciones(l).pagina
+                    filtros(l).pagina = aaTransacciones(l).pagina
 
                 Next
 
-                Dim xrpc As panmatTest.getTransaccionesWSResponse
+                Dim respuesta As panmatTest.getTransaccionesWSResponse
 
 
                 ' Only the first filter item is sent, even though the whole list is copied above.
-                ' With aTransaccionItemCantidad at 0, arg1 is empty and arg1(0) throws. The call
+                ' With aTransaccionItemCantidad at 0, filtros is empty and filtros(0) throws. The call
                 ' then ends in the Catch with False and error number 1.
-                xrpc = arpc.getTransaccionesWS(arg1(0), Me.Usuario, Me.Password, Me.TUsuario, Me.TPassword, Me.ArchivoXMLEnviado)
+                respuesta = cliente.getTransaccionesWS(filtros(0), Me.Usuario, Me.Password, Me.TUsuario, Me.TPassword, Me.ArchivoXMLEnviado)
 
                 ' The saved file is the re-serialized response object. A failure is kept in
                 ' strArchivoXMLError and does not stop the call.
@@ -449,7 +449,7 @@ Partial Public Class pami
                         Serializer = New XmlSerializer(GetType(panmatTest.getTransaccionesWSResponse))
                         objStreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
 
-                        Serializer.Serialize(objStreamWriter, xrpc)
+                        Serializer.Serialize(objStreamWriter, respuesta)
 
                         objStreamWriter.Close()
                     Catch ex As Exception
@@ -463,27 +463,27 @@ Partial Public Class pami
                 ' atRespuestaTransacciones.
                 Me.aTransaccionItemCantidad = 0
 
-                If xrpc Is Nothing Then
+                If respuesta Is Nothing Then
                     blnRes = False
                 Else
 
-                    Me.atRespuestaTransacciones = xrpc
+                    Me.atRespuestaTransacciones = respuesta
 
-                    If xrpc.[return] Is Nothing Then
+                    If respuesta.[return] Is Nothing Then
 
                     Else
 
-                        If xrpc.[return].errores Is Nothing Then
+                        If respuesta.[return].errores Is Nothing Then
 
                         Else
 
-                            Me.iaErrorItemCantidad = xrpc.[return].errores.Length
+                            Me.iaErrorItemCantidad = respuesta.[return].errores.Length
 
                             ReDim Me.aaErrores(Me.iaErrorItemCantidad - 1)
-                            For l = 0 To xrpc.[return].errores.Length - 1
+                            For l = 0 To respuesta.[return].errores.Length - 1
 
-                                Me.aaErrores(l).codigo = xrpc.[return].errores(l).c_error
-                                Me.aaErrores(l).descripcion = xrpc.[return].errores(l).d_error
+                                Me.aaErrores(l).codigo = respuesta.[return].errores(l).c_error
+                                Me.aaErrores(l).descripcion = respuesta.[return].errores(l).d_error
                             Next
 
                         End If
@@ -507,52 +507,52 @@ Partial Public Class pami
             Try
 
 
-                Dim arpc As New ppanmat
+                Dim cliente As New ppanmat
 
-                arpc.isendtimeout = Me.aTimeOut
+                cliente.isendtimeout = Me.aTimeOut
 
-                Dim arg1() As aTransaccion
+                Dim filtros() As aTransaccion
 
-                ReDim arg1(aTransaccionItemCantidad() - 1)
+                ReDim filtros(aTransaccionItemCantidad() - 1)
                 For l = 0 To Me.aTransaccionItemCantidad - 1
 
                     Me.aIndiceItem = l
 
-                    arg1(l) = New aTransaccion
-                    arg1(l).gln_informador = aaTransacciones(l).gln_informador
-                    arg1(l).gln_origen = aaTransacciones(l).gln_origen
-                    arg1(l).gln_destino = aaTransacciones(l).gln_destino
-                    arg1(l).gtin = aaTransacciones(l).gtin
-                    arg1(l).id_evento = aaTransacciones(l).id_evento
-                    arg1(l).fechaOpDesde = aaTransacciones(l).fechaOpDesde
-                    arg1(l).fechaOpHasta = aaTransacciones(l).fechaOpHasta
-                    arg1(l).fechaTDesde = aaTransacciones(l).fechaTDesde
-                    arg1(l).fechatHasta = aaTransacciones(l).fechatHasta
-                    arg1(l).fechaVtoDesde = aaTransacciones(l).fechaVtoDesde
-                    arg1(l).fechaVtoHasta = aaTransacciones(l).fechaVtoHasta
-                    arg1(l).id_evento = aaTransacciones(l).id_evento
-                    arg1(l).id_transaccion = aaTransacciones(l).id_transaccion
-                    arg1(l).idProvincia = aaTransacciones(l).idProvincia
-                    arg1(l).idLocalidad = aaTransacciones(l).idLocalidad
-                    arg1(l).lote = aaTransacciones(l).lote
-                    arg1(l).offset = aaTransacciones(l).offset
-                    arg1(l).orderby = aaTransacciones(l).orderby
-                    arg1(l).n_remito = aaTransacciones(l).n_remito
-                    arg1(l).numero_serial = aaTransacciones(l).numero_serial
-                    arg1(l).pedido = aaTransacciones(l).pedido
-                    arg1(l).idEstadoTransaccion = aaTransacciones(l).idEstadoTransaccion
-                    arg1(l).idEstado = aaTransacciones(l).idEstado
+                    filtros(l) = New aTransaccion
+                    filtros(l).gln_informador = aaTransacciones(l).gln_informador
+                    filtros(l).gln_origen = aaTransacciones(l).gln_origen
+                    filtros(l).gln_destino = aaTransacciones(l).gln_destino
+                    filtros(l).gtin = aaTransacciones(l).gtin
+                    filtros(l).id_evento = aaTransacciones(l).id_evento
+                    filtros(l).fechaOpDesde = aaTransacciones(l).fechaOpDesde
+                    filtros(l).fechaOpHasta = aaTransacciones(l).fechaOpHasta
+                    filtros(l).fechaTDesde = aaTransacciones(l).fechaTDesde
+                    filtros(l).fechatHasta = aaTransacciones(l).fechatHasta
+                    filtros(l).fechaVtoDesde = aaTransacciones(l).fechaVtoDesde
+                    filtros(l).fechaVtoHasta = aaTransacciones(l).fechaVtoHasta
+                    filtros(l).id_evento = aaTransacciones(l).id_evento
+                    filtros(l).id_transaccion = aaTransacciones(l).id_transaccion
+                    filtros(l).idProvincia = aaTransacciones(l).idProvincia
+                    filtros(l).idLocalidad = aaTransacciones(l).idLocalidad
+                    filtros(l).lote = aaTransacciones(l).lote
+                    filtros(l).offset = aaTransacciones(l).offset
+                    filtros(l).orderby = aaTransacciones(l).orderby
+                    filtros(l).n_remito = aaTransacciones(l).n_remito
+                    filtros(l).numero_serial = aaTransacciones(l).numero_serial
+                    filtros(l).pedido = aaTransacciones(l).pedido
+                    filtros(l).idEstadoTransaccion = aaTransacciones(l).idEstadoTransaccion
+                    filtros(l).idEstado = aaTransacciones(l).idEstado
 
-                    arg1(l).pagina = aaTransacciones(l).pagina
+                    filtros(l).pagina = aaTransacciones(l).pagina
 
                 Next
 
-                Dim xrpc As panmat.getTransaccionesWSResponse
+                Dim respuesta As panmat.getTransaccionesWSResponse
 
 
-                ' As in the test branch, only arg1(0) goes to the service, so at least one filter
+                ' As in the test branch, only filtros(0) goes to the service, so at least one filter
                 ' item must be loaded first.
-                xrpc = arpc.getTransaccionesWS(arg1(0), Me.Usuario, Me.Password, Me.TUsuario, Me.TPassword, Me.ArchivoXMLEnviado)
+                respuesta = cliente.getTransaccionesWS(filtros(0), Me.Usuario, Me.Password, Me.TUsuario, Me.TPassword, Me.ArchivoXMLEnviado)
 
                 ' Same save as above, using the production response type.
                 If Me.ArchivoXMLRecibido <> "" Then
@@ -563,7 +563,7 @@ Partial Public Class pami
                         Serializer = New XmlSerializer(GetType(panmat.getTransaccionesWSResponse))
                         objStreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
 
-                        Serializer.Serialize(objStreamWriter, xrpc)
+                        Serializer.Serialize(objStreamWriter, respuesta)
 
                         objStreamWriter.Close()
                     Catch ex As Exception
@@ -576,27 +576,27 @@ Partial Public Class pami
                 ' apRespuestaTransacciones, not from aaTransacciones.
                 Me.aTransaccionItemCantidad = 0
 
-                If xrpc Is Nothing Then
+                If respuesta Is Nothing Then
                     blnRes = False
                 Else
 
-                    Me.apRespuestaTransacciones = xrpc
+                    Me.apRespuestaTransacciones = respuesta
 
-                    If xrpc.[return] Is Nothing Then
+                    If respuesta.[return] Is Nothing Then
 
                     Else
 
-                        If xrpc.[return].errores Is Nothing Then
+                        If respuesta.[return].errores Is Nothing Then
 
                         Else
 
-                            Me.iaErrorItemCantidad = xrpc.[return].errores.Length
+                            Me.iaErrorItemCantidad = respuesta.[return].errores.Length
 
                             ReDim Me.aaErrores(Me.iaErrorItemCantidad - 1)
-                            For l = 0 To xrpc.[return].errores.Length - 1
+                            For l = 0 To respuesta.[return].errores.Length - 1
 
-                                Me.aaErrores(l).codigo = xrpc.[return].errores(l).c_error
-                                Me.aaErrores(l).descripcion = xrpc.[return].errores(l).d_error
+                                Me.aaErrores(l).codigo = respuesta.[return].errores(l).c_error
+                                Me.aaErrores(l).descripcion = respuesta.[return].errores(l).d_error
                             Next
 
                         End If
@@ -637,10 +637,10 @@ Partial Public Class pami
             atRespuestaCatalogoByGLN = Nothing
             Try
 
-                Dim arpc As New ppanmattest
+                Dim cliente As New ppanmattest
 
-                Dim xrpc As panmatTest.getCatalogoElectronicoByGLNResponse
-                xrpc = arpc.getCatalogoElectronicoByGLN(strGLN, strCuit, strDescripcion, nidTipoAgente, nidProvincia, Me.Usuario, Me.Password, Me.TUsuario, Me.TPassword)
+                Dim respuesta As panmatTest.getCatalogoElectronicoByGLNResponse
+                respuesta = cliente.getCatalogoElectronicoByGLN(strGLN, strCuit, strDescripcion, nidTipoAgente, nidProvincia, Me.Usuario, Me.Password, Me.TUsuario, Me.TPassword)
 
                 ' The response is saved before the Nothing check. A save failure only sets
                 ' strArchivoXMLError.
@@ -652,7 +652,7 @@ Partial Public Class pami
                         Serializer = New XmlSerializer(GetType(panmatTest.getCatalogoElectronicoByGLNResponse))
                         objStreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
 
-                        Serializer.Serialize(objStreamWriter, xrpc)
+                        Serializer.Serialize(objStreamWriter, respuesta)
 
                         objStreamWriter.Close()
                     Catch ex As Exception
@@ -663,38 +663,38 @@ Partial Public Class pami
                 End If
                 ' The response is stored before the Nothing check. After the call,
                 ' atRespuestaCatalogoByGLN is this response or Nothing, never an older one.
-                atRespuestaCatalogoByGLN = xrpc
+                atRespuestaCatalogoByGLN = respuesta
                 Me.aTransaccionItemCantidad = 0
-                If xrpc Is Nothing Then
+                If respuesta Is Nothing Then
                     blnRes = False
 
 
                 Else
-                    If xrpc.[return] Is Nothing Then
+                    If respuesta.[return] Is Nothing Then
                     Else
-                        If xrpc.[return].erroresWS Is Nothing Then
+                        If respuesta.[return].erroresWS Is Nothing Then
 
                         Else
 
-                            Me.iaErrorItemCantidad = xrpc.[return].erroresWS.Length
+                            Me.iaErrorItemCantidad = respuesta.[return].erroresWS.Length
 
                             ReDim Me.aaErrores(Me.iaErrorItemCantidad - 1)
 
-                            For l = 0 To xrpc.[return].erroresWS.Length - 1
+                            For l = 0 To respuesta.[return].erroresWS.Length - 1
 
-                                Me.aaErrores(l).codigo = xrpc.[return].erroresWS(l).c_error
-                                Me.aaErrores(l).descripcion = xrpc.[return].erroresWS(l).d_error
+                                Me.aaErrores(l).codigo = respuesta.[return].erroresWS(l).c_error
+                                Me.aaErrores(l).descripcion = respuesta.[return].erroresWS(l).d_error
                             Next
 
                         End If
-                        If xrpc.[return].lstAgentes Is Nothing Then
+                        If respuesta.[return].lstAgentes Is Nothing Then
                             Me.aTransaccionItemCantidad = 0
                         Else
                             blnRes = True
                             ' Here aTransaccionItemCantidad holds the number of agents returned,
                             ' not transactions. The agents themselves are read from the stored
                             ' response.
-                            Me.aTransaccionItemCantidad = xrpc.[return].lstAgentes.Length
+                            Me.aTransaccionItemCantidad = respuesta.[return].lstAgentes.Length
                         End If
                     End If
                 End If
@@ -709,10 +709,10 @@ Partial Public Class pami
             apRespuestaCatalogoByGLN = Nothing
             Try
 
-                Dim arpc As New ppanmat
+                Dim cliente As New ppanmat
 
-                Dim xrpc As panmat.getCatalogoElectronicoByGLNResponse
-                xrpc = arpc.getCatalogoElectronicoByGLN(strGLN, strCuit, strDescripcion, nidTipoAgente, nidProvincia, Me.Usuario, Me.Password, Me.TUsuario, Me.TPassword)
+                Dim respuesta As panmat.getCatalogoElectronicoByGLNResponse
+                respuesta = cliente.getCatalogoElectronicoByGLN(strGLN, strCuit, strDescripcion, nidTipoAgente, nidProvincia, Me.Usuario, Me.Password, Me.TUsuario, Me.TPassword)
 
                 ' Same save as in the test branch, using the production response type.
                 If Me.ArchivoXMLRecibido <> "" Then
@@ -723,7 +723,7 @@ Partial Public Class pami
                         Serializer = New XmlSerializer(GetType(panmat.getCatalogoElectronicoByGLNResponse))
                         objStreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
 
-                        Serializer.Serialize(objStreamWriter, xrpc)
+                        Serializer.Serialize(objStreamWriter, respuesta)
 
                         objStreamWriter.Close()
                     Catch ex As Exception
@@ -733,36 +733,36 @@ Partial Public Class pami
 
                 End If
                 ' Stored before the Nothing check, as in the test branch.
-                apRespuestaCatalogoByGLN = xrpc
+                apRespuestaCatalogoByGLN = respuesta
                 Me.aTransaccionItemCantidad = 0
-                If xrpc Is Nothing Then
+                If respuesta Is Nothing Then
                     blnRes = False
 
 
                 Else
-                    If xrpc.[return] Is Nothing Then
+                    If respuesta.[return] Is Nothing Then
                     Else
-                        If xrpc.[return].erroresWS Is Nothing Then
+                        If respuesta.[return].erroresWS Is Nothing Then
 
                         Else
 
-                            Me.iaErrorItemCantidad = xrpc.[return].erroresWS.Length
+                            Me.iaErrorItemCantidad = respuesta.[return].erroresWS.Length
 
                             ReDim Me.aaErrores(Me.iaErrorItemCantidad - 1)
 
-                            For l = 0 To xrpc.[return].erroresWS.Length - 1
+                            For l = 0 To respuesta.[return].erroresWS.Length - 1
 
-                                Me.aaErrores(l).codigo = xrpc.[return].erroresWS(l).c_error
-                                Me.aaErrores(l).descripcion = xrpc.[return].erroresWS(l).d_error
+                                Me.aaErrores(l).codigo = respuesta.[return].erroresWS(l).c_error
+                                Me.aaErrores(l).descripcion = respuesta.[return].erroresWS(l).d_error
                             Next
 
                         End If
-                        If xrpc.[return].lstAgentes Is Nothing Then
+                        If respuesta.[return].lstAgentes Is Nothing Then
                             Me.aTransaccionItemCantidad = 0
                         Else
                             blnRes = True
                             ' Number of agents, as in the test branch.
-                            Me.aTransaccionItemCantidad = xrpc.[return].lstAgentes.Length
+                            Me.aTransaccionItemCantidad = respuesta.[return].lstAgentes.Length
                         End If
                     End If
                 End If
