@@ -115,18 +115,15 @@ Partial Public Class pami
                                             ' empty, this line throws, and the call returns ""
                                             ' with error 199 even when the indexes are valid.
                                             getValueMedicamento = aatRespuestaCatalogoByGTIN.return.list(0).monodrogas(0).GetType().GetProperty(cSubItem2, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
-                                            Dim inv As Object
 
                                             ' GetProperty returns Nothing for a name that the
                                             ' element type lacks. This call then throws, and the
                                             ' call ends with error 199.
-                                            inv = getValueMedicamento.GetValue(aatRespuestaCatalogoByGTIN.return.list(nIndice).monodrogas(nIndice2), Nothing)
-
                                             ' A property whose value is Nothing makes ToString
                                             ' throw, which gives error 199 rather than an empty
                                             ' string. Numbers and dates are formatted with the
                                             ' thread's current culture.
-                                            cResultado = inv.ToString
+                                            cResultado = getValueMedicamento.GetValue(aatRespuestaCatalogoByGTIN.return.list(nIndice).monodrogas(nIndice2), Nothing).ToString
                                     End Select
                                 Case "CANTIDAD"
                                     ' This count needs no index, so both index arguments are
@@ -136,11 +133,8 @@ Partial Public Class pami
                                     Dim getValueCatalogo As PropertyInfo
 
                                     getValueCatalogo = aatRespuestaCatalogoByGTIN.return.list(0).GetType().GetProperty(cSubItem1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
-                                    Dim inv As Object
 
-                                    inv = getValueCatalogo.GetValue(aatRespuestaCatalogoByGTIN.return.list(nIndice), Nothing)
-
-                                    cResultado = inv.ToString
+                                    cResultado = getValueCatalogo.GetValue(aatRespuestaCatalogoByGTIN.return.list(nIndice), Nothing).ToString
                             End Select
                         Case Else
                             Dim getValueCatalogo As PropertyInfo
@@ -149,11 +143,8 @@ Partial Public Class pami
                             ' If the property holds an array, ToString gives the type name and not
                             ' the contents.
                             getValueCatalogo = aatRespuestaCatalogoByGTIN.return.GetType().GetProperty(cItem, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
-                            Dim inv As Object
 
-                            inv = getValueCatalogo.GetValue(aatRespuestaCatalogoByGTIN.return, Nothing)
-
-                            cResultado = inv.ToString
+                            cResultado = getValueCatalogo.GetValue(aatRespuestaCatalogoByGTIN.return, Nothing).ToString
                     End Select
                 Catch ex As Exception
                     ' 199 is the only code set here. It covers any exception in the read: an
@@ -178,11 +169,8 @@ Partial Public Class pami
                                             Dim getValueMedicamento As PropertyInfo
 
                                             getValueMedicamento = aaRespuestaCatalogoByGTIN.return.list(0).monodrogas(0).GetType().GetProperty(cSubItem2, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
-                                            Dim inv As Object
 
-                                            inv = getValueMedicamento.GetValue(aaRespuestaCatalogoByGTIN.return.list(nIndice).monodrogas(nIndice2), Nothing)
-
-                                            cResultado = inv.ToString
+                                            cResultado = getValueMedicamento.GetValue(aaRespuestaCatalogoByGTIN.return.list(nIndice).monodrogas(nIndice2), Nothing).ToString
                                     End Select
                                 Case "CANTIDAD"
                                     cResultado = aaRespuestaCatalogoByGTIN.return.list.Length.ToString
@@ -190,21 +178,15 @@ Partial Public Class pami
                                     Dim getValueCatalogo As PropertyInfo
 
                                     getValueCatalogo = aaRespuestaCatalogoByGTIN.return.list(0).GetType().GetProperty(cSubItem1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
-                                    Dim inv As Object
 
-                                    inv = getValueCatalogo.GetValue(aaRespuestaCatalogoByGTIN.return.list(nIndice), Nothing)
-
-                                    cResultado = inv.ToString
+                                    cResultado = getValueCatalogo.GetValue(aaRespuestaCatalogoByGTIN.return.list(nIndice), Nothing).ToString
                             End Select
                         Case Else
                             Dim getValueCatalogo As PropertyInfo
 
                             getValueCatalogo = aaRespuestaCatalogoByGTIN.return.GetType().GetProperty(cItem, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
-                            Dim inv As Object
 
-                            inv = getValueCatalogo.GetValue(aaRespuestaCatalogoByGTIN.return, Nothing)
-
-                            cResultado = inv.ToString
+                            cResultado = getValueCatalogo.GetValue(aaRespuestaCatalogoByGTIN.return, Nothing).ToString
                     End Select
                 Catch ex As Exception
                     iUltimoNumeroError = 199
@@ -287,21 +269,15 @@ Partial Public Class pami
                                     Dim getValueCatalogo As PropertyInfo
 
                                     getValueCatalogo = atRespuestaCatalogoByGTIN.return.lstProductos(0).GetType().GetProperty(cSubItem1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
-                                    Dim inv As Object
 
-                                    inv = getValueCatalogo.GetValue(atRespuestaCatalogoByGTIN.return.lstProductos(nIndice), Nothing)
-
-                                    cResultado = inv.ToString
+                                    cResultado = getValueCatalogo.GetValue(atRespuestaCatalogoByGTIN.return.lstProductos(nIndice), Nothing).ToString
                             End Select
                         Case Else
                             Dim getValueCatalogo As PropertyInfo
 
                             getValueCatalogo = atRespuestaCatalogoByGTIN.return.GetType().GetProperty(cItem, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
-                            Dim inv As Object
 
-                            inv = getValueCatalogo.GetValue(atRespuestaCatalogoByGTIN.return, Nothing)
-
-                            cResultado = inv.ToString
+                            cResultado = getValueCatalogo.GetValue(atRespuestaCatalogoByGTIN.return, Nothing).ToString
                     End Select
                 Catch ex As Exception
                     iUltimoNumeroError = 199
@@ -321,21 +297,15 @@ Partial Public Class pami
                                     Dim getValueMedicamento As PropertyInfo
 
                                     getValueMedicamento = apRespuestaCatalogoByGTIN.return.lstProductos(0).GetType().GetProperty(cSubItem1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
-                                    Dim inv As Object
 
-                                    inv = getValueMedicamento.GetValue(apRespuestaCatalogoByGTIN.return.lstProductos(nIndice), Nothing)
-
-                                    cResultado = inv.ToString
+                                    cResultado = getValueMedicamento.GetValue(apRespuestaCatalogoByGTIN.return.lstProductos(nIndice), Nothing).ToString
                             End Select
                         Case Else
                             Dim getValueCatalogo As PropertyInfo
 
                             getValueCatalogo = apRespuestaCatalogoByGTIN.return.GetType().GetProperty(cItem, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
-                            Dim inv As Object
 
-                            inv = getValueCatalogo.GetValue(apRespuestaCatalogoByGTIN.return, Nothing)
-
-                            cResultado = inv.ToString
+                            cResultado = getValueCatalogo.GetValue(apRespuestaCatalogoByGTIN.return, Nothing).ToString
                     End Select
                 Catch ex As Exception
                     iUltimoNumeroError = 199
@@ -404,10 +374,6 @@ Partial Public Class pami
             cTexto = ""
         End If
 
-        ' inv is declared once for every branch. It is only read on the line right after it is
-        ' assigned, so no value carries over between branches.
-        Dim inv As Object
-
         If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             If Not aatRespuestaCatalogoByGLN Is Nothing Then
                 Try
@@ -422,18 +388,14 @@ Partial Public Class pami
 
                                     getValueCatalogo = aatRespuestaCatalogoByGLN.return.list(0).GetType().GetProperty(cSubItem1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
 
-                                    inv = getValueCatalogo.GetValue(aatRespuestaCatalogoByGLN.return.list(nIndice), Nothing)
-
-                                    cResultado = inv.ToString
+                                    cResultado = getValueCatalogo.GetValue(aatRespuestaCatalogoByGLN.return.list(nIndice), Nothing).ToString
                             End Select
                         Case Else
                             Dim getValueCatalogo As PropertyInfo
 
                             getValueCatalogo = aatRespuestaCatalogoByGLN.return.GetType().GetProperty(cItem, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
 
-                            inv = getValueCatalogo.GetValue(aatRespuestaCatalogoByGLN.return, Nothing)
-
-                            cResultado = inv.ToString
+                            cResultado = getValueCatalogo.GetValue(aatRespuestaCatalogoByGLN.return, Nothing).ToString
                     End Select
                 Catch ex As Exception
                     iUltimoNumeroError = 199
@@ -454,18 +416,14 @@ Partial Public Class pami
 
                                     getValueMedicamento = aaRespuestaCatalogoByGLN.return.list(0).GetType().GetProperty(cSubItem1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
 
-                                    inv = getValueMedicamento.GetValue(aaRespuestaCatalogoByGLN.return.list(nIndice), Nothing)
-
-                                    cResultado = inv.ToString
+                                    cResultado = getValueMedicamento.GetValue(aaRespuestaCatalogoByGLN.return.list(nIndice), Nothing).ToString
                             End Select
                         Case Else
                             Dim getValueCatalogo As PropertyInfo
 
                             getValueCatalogo = aaRespuestaCatalogoByGLN.return.GetType().GetProperty(cItem, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
 
-                            inv = getValueCatalogo.GetValue(aaRespuestaCatalogoByGLN.return, Nothing)
-
-                            cResultado = inv.ToString
+                            cResultado = getValueCatalogo.GetValue(aaRespuestaCatalogoByGLN.return, Nothing).ToString
                     End Select
                 Catch ex As Exception
                     iUltimoNumeroError = 199
@@ -532,8 +490,6 @@ Partial Public Class pami
             cTexto = ""
         End If
 
-        Dim inv As Object
-
         If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             If Not atRespuestaCatalogoByGLN Is Nothing Then
                 Try
@@ -549,18 +505,14 @@ Partial Public Class pami
                                     ' agent list gives error 199 whatever nIndice is.
                                     getValueCatalogo = atRespuestaCatalogoByGLN.return.lstAgentes(0).GetType().GetProperty(cSubItem1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
 
-                                    inv = getValueCatalogo.GetValue(atRespuestaCatalogoByGLN.return.lstAgentes(nIndice), Nothing)
-
-                                    cResultado = inv.ToString
+                                    cResultado = getValueCatalogo.GetValue(atRespuestaCatalogoByGLN.return.lstAgentes(nIndice), Nothing).ToString
                             End Select
                         Case Else
                             Dim getValueCatalogo As PropertyInfo
 
                             getValueCatalogo = atRespuestaCatalogoByGLN.return.GetType().GetProperty(cItem, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
 
-                            inv = getValueCatalogo.GetValue(atRespuestaCatalogoByGLN.return, Nothing)
-
-                            cResultado = inv.ToString
+                            cResultado = getValueCatalogo.GetValue(atRespuestaCatalogoByGLN.return, Nothing).ToString
                     End Select
                 Catch ex As Exception
                     iUltimoNumeroError = 199
@@ -581,18 +533,14 @@ Partial Public Class pami
 
                                     getValueMedicamento = apRespuestaCatalogoByGLN.return.lstAgentes(0).GetType().GetProperty(cSubItem1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
 
-                                    inv = getValueMedicamento.GetValue(apRespuestaCatalogoByGLN.return.lstAgentes(nIndice), Nothing)
-
-                                    cResultado = inv.ToString
+                                    cResultado = getValueMedicamento.GetValue(apRespuestaCatalogoByGLN.return.lstAgentes(nIndice), Nothing).ToString
                             End Select
                         Case Else
                             Dim getValueCatalogo As PropertyInfo
 
                             getValueCatalogo = apRespuestaCatalogoByGLN.return.GetType().GetProperty(cItem, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
 
-                            inv = getValueCatalogo.GetValue(apRespuestaCatalogoByGLN.return, Nothing)
-
-                            cResultado = inv.ToString
+                            cResultado = getValueCatalogo.GetValue(apRespuestaCatalogoByGLN.return, Nothing).ToString
                     End Select
                 Catch ex As Exception
                     iUltimoNumeroError = 199
