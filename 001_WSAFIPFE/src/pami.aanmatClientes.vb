@@ -26,31 +26,25 @@ Partial Public Class pami
 
             Dim request As anmatTest.sendMedicamentos = New anmatTest.sendMedicamentos(medicamentos, usr, pass)
             Dim service As anmatTest.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmatTest.sendMedicamentosResponse = service.sendMedicamentos(request)
-
-            Return response
+            Return service.sendMedicamentos(request)
         End Function
 
         Public Function sendMedicamentosDHSerie(ByVal medicamentos As anmatTest.medicamentosDTODHSerie(), ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmatTest.sendMedicamentosDHSerieResponse
             Dim request As anmatTest.sendMedicamentosDHSerie = New anmatTest.sendMedicamentosDHSerie(medicamentos, usr, pass)
             Dim service As anmatTest.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmatTest.sendMedicamentosDHSerieResponse = service.sendMedicamentosDHSerie(request)
-
-            Return response
+            Return service.sendMedicamentosDHSerie(request)
         End Function
 
         Public Function sendMedicamentosFraccion(ByVal medicamentos As anmatTest.medicamentosDTOFraccion(), ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmatTest.sendMedicamentosFraccionResponse
             Dim request As anmatTest.sendMedicamentosFraccion = New anmatTest.sendMedicamentosFraccion(medicamentos, usr, pass)
             Dim service As anmatTest.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmatTest.sendMedicamentosFraccionResponse = service.sendMedicamentosFraccion(request)
-            Return response
+            Return service.sendMedicamentosFraccion(request)
         End Function
 
         Public Function sendConfirmaTransacc(ByVal medicamentos As anmatTest.confirmacionTransaccionDTO(), ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmatTest.sendConfirmaTransaccResponse
             Dim request As anmatTest.sendConfirmaTransacc = New anmatTest.sendConfirmaTransacc(usr, pass, medicamentos)
             Dim service As anmatTest.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmatTest.sendConfirmaTransaccResponse = service.sendConfirmaTransacc(request)
-            Return response
+            Return service.sendConfirmaTransacc(request)
         End Function
 
         Public Function sendCancelacTransacc(ByVal cId As String, ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmatTest.sendCancelacTransaccResponse
@@ -58,15 +52,13 @@ Partial Public Class pami
             ' rejected, so "2.5" becomes 2.
             Dim request As anmatTest.sendCancelacTransacc = New anmatTest.sendCancelacTransacc(CLng(cId), usr, pass)
             Dim service As anmatTest.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmatTest.sendCancelacTransaccResponse = service.sendCancelacTransacc(request)
-            Return response
+            Return service.sendCancelacTransacc(request)
         End Function
 
         Public Function sendCancelacTransaccParcial(ByVal cId As String, ByVal cGTIN As String, ByVal nSerie As String, ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmatTest.sendCancelacTransaccParcialResponse
             Dim request As anmatTest.sendCancelacTransaccParcial = New anmatTest.sendCancelacTransaccParcial(CLng(cId), usr, pass, cGTIN, nSerie)
             Dim service As anmatTest.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmatTest.sendCancelacTransaccParcialResponse = service.sendCancelacTransaccParcial(request)
-            Return response
+            Return service.sendCancelacTransaccParcial(request)
         End Function
 
         Public Function sendAlertaTransacc(ByVal cId As String, ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmatTest.sendAlertaTransaccResponse
@@ -75,8 +67,7 @@ Partial Public Class pami
             Dim ids As Int64() = {CLng(cId)}
             Dim request As anmatTest.sendAlertaTransacc = New anmatTest.sendAlertaTransacc(usr, pass, ids)
             Dim service As anmatTest.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmatTest.sendAlertaTransaccResponse = service.sendAlertaTransacc(request)
-            Return response
+            Return service.sendAlertaTransacc(request)
         End Function
 
         Public Function getTransaccionesNoConfirmadas(ByVal medicamentos As aTransaccion(), ByVal usr As String, ByVal pass As String, TUsuario As String, Tpassword As String) As anmatTest.getTransaccionesNoConfirmadasResponse
@@ -85,8 +76,7 @@ Partial Public Class pami
             ' and 0 here; use the Manual variant to set them.
             Dim request As anmatTest.getTransaccionesNoConfirmadas = New anmatTest.getTransaccionesNoConfirmadas(usr, pass, CLng(medicamentos(0).idGlobal), medicamentos(0).gln_informador, medicamentos(0).gln_origen, medicamentos(0).gln_destino, medicamentos(0).gtin, CLng(medicamentos(0).id_evento), medicamentos(0).fechaOpDesde, medicamentos(0).fechaOpHasta, medicamentos(0).fechaTDesde, medicamentos(0).fechatHasta, medicamentos(0).fechaVtoDesde, medicamentos(0).fechaVtoHasta, medicamentos(0).n_remito, medicamentos(0).n_factura, CLng(medicamentos(0).idEstado), "", "", CLng("0"), CLng("0"))
             Dim service As anmatTest.IWebServicePortTypeChannel = GetClient(TUsuario, Tpassword)
-            Dim response As anmatTest.getTransaccionesNoConfirmadasResponse = service.getTransaccionesNoConfirmadas(request)
-            Return response
+            Return service.getTransaccionesNoConfirmadas(request)
         End Function
 
         ''' <summary>
@@ -96,8 +86,7 @@ Partial Public Class pami
         Public Function getTransaccionesNoConfirmadasManual(arg2 As String, arg3 As String, arg4 As String, arg5 As String, arg6 As String, arg7 As String, arg8 As String, arg9 As String, arg10 As String, arg11 As String, arg12 As String, arg13 As String, arg14 As String, arg15 As String, arg16 As String, arg17 As String, arg18 As String, arg19 As String, arg20 As String, usr As String, pass As String, TUsuario As String, Tpassword As String) As anmatTest.getTransaccionesNoConfirmadasResponse
             Dim request As anmatTest.getTransaccionesNoConfirmadas = New anmatTest.getTransaccionesNoConfirmadas(usr, pass, CLng(arg2), arg3, arg4, arg5, arg6, CLng(arg7), arg8, arg9, arg10, arg11, arg12, arg13, arg14, arg15, CLng(arg16), arg17, arg18, CLng(arg19), CLng(arg20))
             Dim service As anmatTest.IWebServicePortTypeChannel = GetClient(TUsuario, Tpassword)
-            Dim response As anmatTest.getTransaccionesNoConfirmadasResponse = service.getTransaccionesNoConfirmadas(request)
-            Return response
+            Return service.getTransaccionesNoConfirmadas(request)
         End Function
 
         Public Function getEnviosPropiosAlertados(ByVal medicamentos As aTransaccion(), ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmatTest.getEnviosPropiosAlertadosResponse
@@ -105,8 +94,7 @@ Partial Public Class pami
             ' here, so they must hold numeric text.
             Dim request As anmatTest.getEnviosPropiosAlertados = New anmatTest.getEnviosPropiosAlertados(usr, pass, CLng(medicamentos(0).idGlobal), medicamentos(0).gln_informador, medicamentos(0).gln_origen, medicamentos(0).gln_destino, medicamentos(0).gtin, CLng(medicamentos(0).id_evento), medicamentos(0).fechaOpDesde, medicamentos(0).fechaOpHasta, medicamentos(0).fechaTDesde, medicamentos(0).fechatHasta, medicamentos(0).fechaVtoDesde, medicamentos(0).fechaVtoHasta, CLng(medicamentos(0).n_remito), CLng(medicamentos(0).n_factura))
             Dim service As anmatTest.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmatTest.getEnviosPropiosAlertadosResponse = service.getEnviosPropiosAlertados(request)
-            Return response
+            Return service.getEnviosPropiosAlertados(request)
         End Function
 
         ''' <summary>
@@ -134,8 +122,7 @@ Partial Public Class pami
             ' it. For example "007" becomes "7", "" becomes "0", and non-numeric text throws.
             request.arg9 = CStr(CLng(a9))
             Dim service As anmatTest.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmatTest.getCatalogoElectronicoByGLNResponse = service.getCatalogoElectronicoByGLN(request)
-            Return response
+            Return service.getCatalogoElectronicoByGLN(request)
         End Function
 
         ''' <summary>
@@ -154,8 +141,7 @@ Partial Public Class pami
             request.arg6 = CLng(a6)
             request.arg7 = CLng(a7)
             Dim service As anmatTest.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmatTest.getCatalogoElectronicoByGTINResponse = service.getCatalogoElectronicoByGTIN(request)
-            Return response
+            Return service.getCatalogoElectronicoByGTIN(request)
         End Function
 
         ''' <summary>
@@ -177,8 +163,7 @@ Partial Public Class pami
             If a8 = "" Then a8 = "0"
             request.arg8 = CStr(CLng(a8))
             Dim service As anmatTest.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmatTest.getConsultaStockResponse = service.getConsultaStock(request)
-            Return response
+            Return service.getConsultaStock(request)
         End Function
 
         ''' <summary>
@@ -226,9 +211,7 @@ Partial Public Class pami
                 End Try
             End If
 
-            Dim response As anmatTest.getTransaccionesWSResponse = service.getTransaccionesWS(request)
-
-            Return response
+            Return service.getTransaccionesWS(request)
         End Function
 
         ''' <summary>
@@ -250,15 +233,13 @@ Partial Public Class pami
             System.Net.ServicePointManager.SecurityProtocol = System.Net.SecurityProtocolType.Tls Or CType(768, System.Net.SecurityProtocolType) Or CType(3072, System.Net.SecurityProtocolType)
             Dim myChannelFactory As ChannelFactory = New ChannelFactory(Of anmatTest.IWebServicePortTypeChannel)(myBinding, myEndPointAddress)
             Dim sl As ChannelFactory(Of anmatTest.IWebServicePortTypeChannel) = Nothing
-            Dim customSecureClientChannel As anmatTest.IWebServicePortTypeChannel = Nothing
             sl = New ChannelFactory(Of anmatTest.IWebServicePortTypeChannel)(myBinding, myEndPointAddress)
             ' These credentials feed the username token created by the security element in
             ' CreateMultiFactorAuthenticationBinding.
             sl.Credentials.UserName.UserName = usr
             sl.Credentials.UserName.Password = pass
             pamiCabeceraUsuario.Aplicar(sl)
-            customSecureClientChannel = sl.CreateChannel()
-            Return customSecureClientChannel
+            Return sl.CreateChannel()
         End Function
 
         ''' <summary>
@@ -342,31 +323,25 @@ Partial Public Class pami
 
             Dim request As anmat.sendMedicamentos = New anmat.sendMedicamentos(medicamentos, usr, pass)
             Dim service As anmat.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmat.sendMedicamentosResponse = service.sendMedicamentos(request)
-
-            Return response
+            Return service.sendMedicamentos(request)
         End Function
 
         Public Function sendMedicamentosDHSerie(ByVal medicamentos As anmat.medicamentosDTODHSerie(), ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmat.sendMedicamentosDHSerieResponse
             Dim request As anmat.sendMedicamentosDHSerie = New anmat.sendMedicamentosDHSerie(medicamentos, usr, pass)
             Dim service As anmat.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmat.sendMedicamentosDHSerieResponse = service.sendMedicamentosDHSerie(request)
-
-            Return response
+            Return service.sendMedicamentosDHSerie(request)
         End Function
 
         Public Function sendMedicamentosFraccion(ByVal medicamentos As anmat.medicamentosDTOFraccion(), ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmat.sendMedicamentosFraccionResponse
             Dim request As anmat.sendMedicamentosFraccion = New anmat.sendMedicamentosFraccion(medicamentos, usr, pass)
             Dim service As anmat.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmat.sendMedicamentosFraccionResponse = service.sendMedicamentosFraccion(request)
-            Return response
+            Return service.sendMedicamentosFraccion(request)
         End Function
 
         Public Function sendConfirmaTransacc(ByVal medicamentos As anmat.confirmacionTransaccionDTO(), ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmat.sendConfirmaTransaccResponse
             Dim request As anmat.sendConfirmaTransacc = New anmat.sendConfirmaTransacc(usr, pass, medicamentos)
             Dim service As anmat.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmat.sendConfirmaTransaccResponse = service.sendConfirmaTransacc(request)
-            Return response
+            Return service.sendConfirmaTransacc(request)
         End Function
 
         ''' <summary>
@@ -376,15 +351,13 @@ Partial Public Class pami
         Public Function sendCancelacTransacc(ByVal cId As String, ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmat.sendCancelacTransaccResponse
             Dim request As anmat.sendCancelacTransacc = New anmat.sendCancelacTransacc(CLng(cId), usr, pass)
             Dim service As anmat.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmat.sendCancelacTransaccResponse = service.sendCancelacTransacc(request)
-            Return response
+            Return service.sendCancelacTransacc(request)
         End Function
 
         Public Function sendCancelacTransaccParcial(ByVal cId As String, ByVal cGTIN As String, ByVal nSerie As String, ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmat.sendCancelacTransaccParcialResponse
             Dim request As anmat.sendCancelacTransaccParcial = New anmat.sendCancelacTransaccParcial(CLng(cId), usr, pass, cGTIN, nSerie)
             Dim service As anmat.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmat.sendCancelacTransaccParcialResponse = service.sendCancelacTransaccParcial(request)
-            Return response
+            Return service.sendCancelacTransaccParcial(request)
         End Function
 
         Public Function sendAlertaTransacc(ByVal cId As String, ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmat.sendAlertaTransaccResponse
@@ -393,8 +366,7 @@ Partial Public Class pami
             Dim ids As Int64() = {CLng(cId)}
             Dim request As anmat.sendAlertaTransacc = New anmat.sendAlertaTransacc(usr, pass, ids)
             Dim service As anmat.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmat.sendAlertaTransaccResponse = service.sendAlertaTransacc(request)
-            Return response
+            Return service.sendAlertaTransacc(request)
         End Function
 
         Public Function getTransaccionesNoConfirmadas(ByVal medicamentos As aTransaccion(), ByVal usr As String, ByVal pass As String, TUsuario As String, Tpassword As String) As anmat.getTransaccionesNoConfirmadasResponse
@@ -402,23 +374,20 @@ Partial Public Class pami
             ' always "", "", 0 and 0.
             Dim request As anmat.getTransaccionesNoConfirmadas = New anmat.getTransaccionesNoConfirmadas(usr, pass, CLng(medicamentos(0).idGlobal), medicamentos(0).gln_informador, medicamentos(0).gln_origen, medicamentos(0).gln_destino, medicamentos(0).gtin, CLng(medicamentos(0).id_evento), medicamentos(0).fechaOpDesde, medicamentos(0).fechaOpHasta, medicamentos(0).fechaTDesde, medicamentos(0).fechatHasta, medicamentos(0).fechaVtoDesde, medicamentos(0).fechaVtoHasta, medicamentos(0).n_remito, medicamentos(0).n_factura, CLng(medicamentos(0).idEstado), "", "", CLng("0"), CLng("0"))
             Dim service As anmat.IWebServicePortTypeChannel = GetClient(TUsuario, Tpassword)
-            Dim response As anmat.getTransaccionesNoConfirmadasResponse = service.getTransaccionesNoConfirmadas(request)
-            Return response
+            Return service.getTransaccionesNoConfirmadas(request)
         End Function
 
         Public Function getTransaccionesNoConfirmadasManual(arg2 As String, arg3 As String, arg4 As String, arg5 As String, arg6 As String, arg7 As String, arg8 As String, arg9 As String, arg10 As String, arg11 As String, arg12 As String, arg13 As String, arg14 As String, arg15 As String, arg16 As String, arg17 As String, arg18 As String, arg19 As String, arg20 As String, usr As String, pass As String, TUsuario As String, Tpassword As String) As anmat.getTransaccionesNoConfirmadasResponse
             Dim request As anmat.getTransaccionesNoConfirmadas = New anmat.getTransaccionesNoConfirmadas(usr, pass, CLng(arg2), arg3, arg4, arg5, arg6, CLng(arg7), arg8, arg9, arg10, arg11, arg12, arg13, arg14, arg15, CLng(arg16), arg17, arg18, CLng(arg19), CLng(arg20))
             Dim service As anmat.IWebServicePortTypeChannel = GetClient(TUsuario, Tpassword)
-            Dim response As anmat.getTransaccionesNoConfirmadasResponse = service.getTransaccionesNoConfirmadas(request)
-            Return response
+            Return service.getTransaccionesNoConfirmadas(request)
         End Function
 
         Public Function getEnviosPropiosAlertados(ByVal medicamentos As aTransaccion(), ByVal usr As String, ByVal pass As String, TUsuario As String, TPassword As String) As anmat.getEnviosPropiosAlertadosResponse
             ' n_remito and n_factura go through CLng here, so they must hold numeric text.
             Dim request As anmat.getEnviosPropiosAlertados = New anmat.getEnviosPropiosAlertados(usr, pass, CLng(medicamentos(0).idGlobal), medicamentos(0).gln_informador, medicamentos(0).gln_origen, medicamentos(0).gln_destino, medicamentos(0).gtin, CLng(medicamentos(0).id_evento), medicamentos(0).fechaOpDesde, medicamentos(0).fechaOpHasta, medicamentos(0).fechaTDesde, medicamentos(0).fechatHasta, medicamentos(0).fechaVtoDesde, medicamentos(0).fechaVtoHasta, CLng(medicamentos(0).n_remito), CLng(medicamentos(0).n_factura))
             Dim service As anmat.IWebServicePortTypeChannel = GetClient(TUsuario, TPassword)
-            Dim response As anmat.getEnviosPropiosAlertadosResponse = service.getEnviosPropiosAlertados(request)
-            Return response
+            Return service.getEnviosPropiosAlertados(request)
         End Function
 
     End Class
