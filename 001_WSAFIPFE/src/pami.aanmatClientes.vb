@@ -232,14 +232,14 @@ Partial Public Class pami
             ' 1.0, 1.1 and 1.2.
             System.Net.ServicePointManager.SecurityProtocol = System.Net.SecurityProtocolType.Tls Or CType(768, System.Net.SecurityProtocolType) Or CType(3072, System.Net.SecurityProtocolType)
             Dim myChannelFactory As ChannelFactory = New ChannelFactory(Of anmatTest.IWebServicePortTypeChannel)(myBinding, myEndPointAddress)
-            Dim sl As ChannelFactory(Of anmatTest.IWebServicePortTypeChannel) = Nothing
-            sl = New ChannelFactory(Of anmatTest.IWebServicePortTypeChannel)(myBinding, myEndPointAddress)
+            Dim fabrica As ChannelFactory(Of anmatTest.IWebServicePortTypeChannel) = Nothing
+            fabrica = New ChannelFactory(Of anmatTest.IWebServicePortTypeChannel)(myBinding, myEndPointAddress)
             ' These credentials feed the username token created by the security element in
             ' CreateMultiFactorAuthenticationBinding.
-            sl.Credentials.UserName.UserName = usr
-            sl.Credentials.UserName.Password = pass
-            pamiCabeceraUsuario.Aplicar(sl)
-            Return sl.CreateChannel()
+            fabrica.Credentials.UserName.UserName = usr
+            fabrica.Credentials.UserName.Password = pass
+            pamiCabeceraUsuario.Aplicar(fabrica)
+            Return fabrica.CreateChannel()
         End Function
 
         ''' <summary>
