@@ -226,9 +226,7 @@ Partial Public Class pami
         Public Function SendTransaccion(ByVal transacciones() As sPamiTest.transaccionDTO, ByVal usr As String, ByVal pass As String, ByVal TUsuario As String, ByVal TPassword As String) As sPamiTest.saveTransaccionesResponse
             Dim cliente As sPamiTest.IWebServiceSDRNPortType = GetClient(TUsuario, TPassword)
             Dim request As sPamiTest.saveTransacciones = New sPamiTest.saveTransacciones(transacciones, usr, pass)
-            Dim resp As sPamiTest.saveTransaccionesResponse
-            resp = cliente.saveTransacciones(request)
-            Return resp
+            Return cliente.saveTransacciones(request)
         End Function
 
         Public Function SendCancelacTransac(ByVal idTransaccion As Long, ByVal usr As String, ByVal pass As String, ByVal TUsuario As String, ByVal TPassword As String) As sPamiTest.sendCancelaTransacResponse
@@ -399,9 +397,7 @@ Partial Public Class pami
         Public Function SendTransaccion(ByVal transacciones() As sPami.transaccionDTO, ByVal usr As String, ByVal pass As String, ByVal TUsuario As String, ByVal TPassword As String) As sPami.saveTransaccionesResponse
             Dim cliente As sPami.IWebServiceSDRNPortType = GetClient(TUsuario, TPassword)
             Dim request As sPami.saveTransacciones = New sPami.saveTransacciones(transacciones, usr, pass)
-            Dim resp As sPami.saveTransaccionesResponse
-            resp = cliente.saveTransacciones(request)
-            Return resp
+            Return cliente.saveTransacciones(request)
         End Function
 
         Public Function SendCancelacTransac(ByVal idTransaccion As Long, ByVal usr As String, ByVal pass As String, ByVal TUsuario As String, ByVal TPassword As String) As sPami.sendCancelaTransacResponse
