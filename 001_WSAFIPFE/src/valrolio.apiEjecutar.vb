@@ -1486,13 +1486,13 @@ Partial Public Class valrolio
                   Case 1
                      ' Basic authentication
                      Try
-                        Dim userpasswerd As String
+                        Dim credencialBasica As String
                         ' authPass must already hold "user:password", since the whole trimmed
                         ' value is Base64-encoded. For example, "ck:cs" becomes "Y2s6Y3M=". The
                         ' bytes come from the system ANSI code page.
-                        userpasswerd = xApiEnvio.autorizacion.Item("authPass").ToString.Trim
-                        userpasswerd = Convert.ToBase64String(System.Text.Encoding.[Default].GetBytes(userpasswerd))
-                        httpWebRequest.Headers.Add("Authorization: Basic " & userpasswerd)
+                        credencialBasica = xApiEnvio.autorizacion.Item("authPass").ToString.Trim
+                        credencialBasica = Convert.ToBase64String(System.Text.Encoding.[Default].GetBytes(credencialBasica))
+                        httpWebRequest.Headers.Add("Authorization: Basic " & credencialBasica)
                      Catch ex As Exception
                         ok = False
                         strUltimoMensajeError = ex.Message
