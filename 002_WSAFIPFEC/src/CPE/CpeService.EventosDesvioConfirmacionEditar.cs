@@ -3,530 +3,530 @@ namespace WSAFIPFEC.CPE {
 
         public event nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler nuevoDestinoDestinatarioCPEEmisionDestinoDGCompleted {
             add {
-                nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler e = this.kg;
-                nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler t;
+                nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler current = this.kg;
+                nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler @as = (nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler>(ref kg, @as, t);
+                    snapshot = current;
+                    nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler>(ref kg, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler e = this.kg;
-                nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler t;
+                nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler current = this.kg;
+                nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler @as = (nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler>(ref kg, @as, t);
+                    snapshot = current;
+                    nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler>(ref kg, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event regresoOrigenCPEFerroviariaCompletedEventHandler regresoOrigenCPEFerroviariaCompleted {
             add {
-                regresoOrigenCPEFerroviariaCompletedEventHandler e = this.kh;
-                regresoOrigenCPEFerroviariaCompletedEventHandler t;
+                regresoOrigenCPEFerroviariaCompletedEventHandler current = this.kh;
+                regresoOrigenCPEFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    regresoOrigenCPEFerroviariaCompletedEventHandler @as = (regresoOrigenCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref kh, @as, t);
+                    snapshot = current;
+                    regresoOrigenCPEFerroviariaCompletedEventHandler updated = (regresoOrigenCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref kh, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                regresoOrigenCPEFerroviariaCompletedEventHandler e = this.kh;
-                regresoOrigenCPEFerroviariaCompletedEventHandler t;
+                regresoOrigenCPEFerroviariaCompletedEventHandler current = this.kh;
+                regresoOrigenCPEFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    regresoOrigenCPEFerroviariaCompletedEventHandler @as = (regresoOrigenCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref kh, @as, t);
+                    snapshot = current;
+                    regresoOrigenCPEFerroviariaCompletedEventHandler updated = (regresoOrigenCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref kh, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event desvioCPEFerroviariaCompletedEventHandler desvioCPEFerroviariaCompleted {
             add {
-                desvioCPEFerroviariaCompletedEventHandler e = this.ki;
-                desvioCPEFerroviariaCompletedEventHandler t;
+                desvioCPEFerroviariaCompletedEventHandler current = this.ki;
+                desvioCPEFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    desvioCPEFerroviariaCompletedEventHandler @as = (desvioCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref ki, @as, t);
+                    snapshot = current;
+                    desvioCPEFerroviariaCompletedEventHandler updated = (desvioCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref ki, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                desvioCPEFerroviariaCompletedEventHandler e = this.ki;
-                desvioCPEFerroviariaCompletedEventHandler t;
+                desvioCPEFerroviariaCompletedEventHandler current = this.ki;
+                desvioCPEFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    desvioCPEFerroviariaCompletedEventHandler @as = (desvioCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref ki, @as, t);
+                    snapshot = current;
+                    desvioCPEFerroviariaCompletedEventHandler updated = (desvioCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref ki, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event desvioCPEFerroviariaDGCompletedEventHandler desvioCPEFerroviariaDGCompleted {
             add {
-                desvioCPEFerroviariaDGCompletedEventHandler e = this.kj;
-                desvioCPEFerroviariaDGCompletedEventHandler t;
+                desvioCPEFerroviariaDGCompletedEventHandler current = this.kj;
+                desvioCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    desvioCPEFerroviariaDGCompletedEventHandler @as = (desvioCPEFerroviariaDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref kj, @as, t);
+                    snapshot = current;
+                    desvioCPEFerroviariaDGCompletedEventHandler updated = (desvioCPEFerroviariaDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref kj, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                desvioCPEFerroviariaDGCompletedEventHandler e = this.kj;
-                desvioCPEFerroviariaDGCompletedEventHandler t;
+                desvioCPEFerroviariaDGCompletedEventHandler current = this.kj;
+                desvioCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    desvioCPEFerroviariaDGCompletedEventHandler @as = (desvioCPEFerroviariaDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref kj, @as, t);
+                    snapshot = current;
+                    desvioCPEFerroviariaDGCompletedEventHandler updated = (desvioCPEFerroviariaDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref kj, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event desvioCPEAutomotorDGCompletedEventHandler desvioCPEAutomotorDGCompleted {
             add {
-                desvioCPEAutomotorDGCompletedEventHandler e = this.kk;
-                desvioCPEAutomotorDGCompletedEventHandler t;
+                desvioCPEAutomotorDGCompletedEventHandler current = this.kk;
+                desvioCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    desvioCPEAutomotorDGCompletedEventHandler @as = (desvioCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref kk, @as, t);
+                    snapshot = current;
+                    desvioCPEAutomotorDGCompletedEventHandler updated = (desvioCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref kk, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                desvioCPEAutomotorDGCompletedEventHandler e = this.kk;
-                desvioCPEAutomotorDGCompletedEventHandler t;
+                desvioCPEAutomotorDGCompletedEventHandler current = this.kk;
+                desvioCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    desvioCPEAutomotorDGCompletedEventHandler @as = (desvioCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref kk, @as, t);
+                    snapshot = current;
+                    desvioCPEAutomotorDGCompletedEventHandler updated = (desvioCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref kk, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event confirmacionDefinitivaCPEFerroviariaCompletedEventHandler confirmacionDefinitivaCPEFerroviariaCompleted {
             add {
-                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler e = this.kl;
-                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler t;
+                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler current = this.kl;
+                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    confirmacionDefinitivaCPEFerroviariaCompletedEventHandler @as = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref kl, @as, t);
+                    snapshot = current;
+                    confirmacionDefinitivaCPEFerroviariaCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref kl, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler e = this.kl;
-                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler t;
+                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler current = this.kl;
+                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    confirmacionDefinitivaCPEFerroviariaCompletedEventHandler @as = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref kl, @as, t);
+                    snapshot = current;
+                    confirmacionDefinitivaCPEFerroviariaCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref kl, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler confirmacionDefinitivaCPEFerroviariaDGCompleted {
             add {
-                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler e = this.km;
-                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler t;
+                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler current = this.km;
+                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler @as = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref km, @as, t);
+                    snapshot = current;
+                    confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref km, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler e = this.km;
-                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler t;
+                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler current = this.km;
+                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler @as = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref km, @as, t);
+                    snapshot = current;
+                    confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref km, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler confirmacionDefinitivaCPEAutomotorDGCompleted {
             add {
-                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler e = this.kn;
-                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler t;
+                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler current = this.kn;
+                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler @as = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref kn, @as, t);
+                    snapshot = current;
+                    confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler updated = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref kn, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler e = this.kn;
-                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler t;
+                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler current = this.kn;
+                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler @as = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref kn, @as, t);
+                    snapshot = current;
+                    confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler updated = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref kn, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event confirmacionDefinitivaCPEDuctosDGCompletedEventHandler confirmacionDefinitivaCPEDuctosDGCompleted {
             add {
-                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler e = this.ko;
-                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler t;
+                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler current = this.ko;
+                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    confirmacionDefinitivaCPEDuctosDGCompletedEventHandler @as = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref ko, @as, t);
+                    snapshot = current;
+                    confirmacionDefinitivaCPEDuctosDGCompletedEventHandler updated = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref ko, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler e = this.ko;
-                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler t;
+                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler current = this.ko;
+                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    confirmacionDefinitivaCPEDuctosDGCompletedEventHandler @as = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref ko, @as, t);
+                    snapshot = current;
+                    confirmacionDefinitivaCPEDuctosDGCompletedEventHandler updated = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref ko, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event consultaCPEFerroviariaPorNroOperativoCompletedEventHandler consultaCPEFerroviariaPorNroOperativoCompleted {
             add {
-                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler e = this.kp;
-                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler t;
+                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler current = this.kp;
+                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    consultaCPEFerroviariaPorNroOperativoCompletedEventHandler @as = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref kp, @as, t);
+                    snapshot = current;
+                    consultaCPEFerroviariaPorNroOperativoCompletedEventHandler updated = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref kp, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler e = this.kp;
-                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler t;
+                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler current = this.kp;
+                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    consultaCPEFerroviariaPorNroOperativoCompletedEventHandler @as = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref kp, @as, t);
+                    snapshot = current;
+                    consultaCPEFerroviariaPorNroOperativoCompletedEventHandler updated = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref kp, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event editarCPEFerroviariaCompletedEventHandler editarCPEFerroviariaCompleted {
             add {
-                editarCPEFerroviariaCompletedEventHandler e = this.kq;
-                editarCPEFerroviariaCompletedEventHandler t;
+                editarCPEFerroviariaCompletedEventHandler current = this.kq;
+                editarCPEFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEFerroviariaCompletedEventHandler @as = (editarCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref kq, @as, t);
+                    snapshot = current;
+                    editarCPEFerroviariaCompletedEventHandler updated = (editarCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref kq, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEFerroviariaCompletedEventHandler e = this.kq;
-                editarCPEFerroviariaCompletedEventHandler t;
+                editarCPEFerroviariaCompletedEventHandler current = this.kq;
+                editarCPEFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEFerroviariaCompletedEventHandler @as = (editarCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref kq, @as, t);
+                    snapshot = current;
+                    editarCPEFerroviariaCompletedEventHandler updated = (editarCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref kq, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event editarCPEDGFerroviariaCompletedEventHandler editarCPEDGFerroviariaCompleted {
             add {
-                editarCPEDGFerroviariaCompletedEventHandler e = this.kr;
-                editarCPEDGFerroviariaCompletedEventHandler t;
+                editarCPEDGFerroviariaCompletedEventHandler current = this.kr;
+                editarCPEDGFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEDGFerroviariaCompletedEventHandler @as = (editarCPEDGFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref kr, @as, t);
+                    snapshot = current;
+                    editarCPEDGFerroviariaCompletedEventHandler updated = (editarCPEDGFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref kr, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEDGFerroviariaCompletedEventHandler e = this.kr;
-                editarCPEDGFerroviariaCompletedEventHandler t;
+                editarCPEDGFerroviariaCompletedEventHandler current = this.kr;
+                editarCPEDGFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEDGFerroviariaCompletedEventHandler @as = (editarCPEDGFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref kr, @as, t);
+                    snapshot = current;
+                    editarCPEDGFerroviariaCompletedEventHandler updated = (editarCPEDGFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref kr, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event editarCPEDGAutomotorCompletedEventHandler editarCPEDGAutomotorCompleted {
             add {
-                editarCPEDGAutomotorCompletedEventHandler e = this.ks;
-                editarCPEDGAutomotorCompletedEventHandler t;
+                editarCPEDGAutomotorCompletedEventHandler current = this.ks;
+                editarCPEDGAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEDGAutomotorCompletedEventHandler @as = (editarCPEDGAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref ks, @as, t);
+                    snapshot = current;
+                    editarCPEDGAutomotorCompletedEventHandler updated = (editarCPEDGAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref ks, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEDGAutomotorCompletedEventHandler e = this.ks;
-                editarCPEDGAutomotorCompletedEventHandler t;
+                editarCPEDGAutomotorCompletedEventHandler current = this.ks;
+                editarCPEDGAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEDGAutomotorCompletedEventHandler @as = (editarCPEDGAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref ks, @as, t);
+                    snapshot = current;
+                    editarCPEDGAutomotorCompletedEventHandler updated = (editarCPEDGAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref ks, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event editarCPEDGDuctosCompletedEventHandler editarCPEDGDuctosCompleted {
             add {
-                editarCPEDGDuctosCompletedEventHandler e = this.kt;
-                editarCPEDGDuctosCompletedEventHandler t;
+                editarCPEDGDuctosCompletedEventHandler current = this.kt;
+                editarCPEDGDuctosCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEDGDuctosCompletedEventHandler @as = (editarCPEDGDuctosCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref kt, @as, t);
+                    snapshot = current;
+                    editarCPEDGDuctosCompletedEventHandler updated = (editarCPEDGDuctosCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref kt, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEDGDuctosCompletedEventHandler e = this.kt;
-                editarCPEDGDuctosCompletedEventHandler t;
+                editarCPEDGDuctosCompletedEventHandler current = this.kt;
+                editarCPEDGDuctosCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEDGDuctosCompletedEventHandler @as = (editarCPEDGDuctosCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref kt, @as, t);
+                    snapshot = current;
+                    editarCPEDGDuctosCompletedEventHandler updated = (editarCPEDGDuctosCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref kt, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event editarCPEConfirmadaFerroviariaCompletedEventHandler editarCPEConfirmadaFerroviariaCompleted {
             add {
-                editarCPEConfirmadaFerroviariaCompletedEventHandler e = this.ku;
-                editarCPEConfirmadaFerroviariaCompletedEventHandler t;
+                editarCPEConfirmadaFerroviariaCompletedEventHandler current = this.ku;
+                editarCPEConfirmadaFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEConfirmadaFerroviariaCompletedEventHandler @as = (editarCPEConfirmadaFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref ku, @as, t);
+                    snapshot = current;
+                    editarCPEConfirmadaFerroviariaCompletedEventHandler updated = (editarCPEConfirmadaFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref ku, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEConfirmadaFerroviariaCompletedEventHandler e = this.ku;
-                editarCPEConfirmadaFerroviariaCompletedEventHandler t;
+                editarCPEConfirmadaFerroviariaCompletedEventHandler current = this.ku;
+                editarCPEConfirmadaFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEConfirmadaFerroviariaCompletedEventHandler @as = (editarCPEConfirmadaFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref ku, @as, t);
+                    snapshot = current;
+                    editarCPEConfirmadaFerroviariaCompletedEventHandler updated = (editarCPEConfirmadaFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref ku, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event autorizarCPEAutomotorCompletedEventHandler autorizarCPEAutomotorCompleted {
             add {
-                autorizarCPEAutomotorCompletedEventHandler e = this.kv;
-                autorizarCPEAutomotorCompletedEventHandler t;
+                autorizarCPEAutomotorCompletedEventHandler current = this.kv;
+                autorizarCPEAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    autorizarCPEAutomotorCompletedEventHandler @as = (autorizarCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref kv, @as, t);
+                    snapshot = current;
+                    autorizarCPEAutomotorCompletedEventHandler updated = (autorizarCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref kv, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                autorizarCPEAutomotorCompletedEventHandler e = this.kv;
-                autorizarCPEAutomotorCompletedEventHandler t;
+                autorizarCPEAutomotorCompletedEventHandler current = this.kv;
+                autorizarCPEAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    autorizarCPEAutomotorCompletedEventHandler @as = (autorizarCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref kv, @as, t);
+                    snapshot = current;
+                    autorizarCPEAutomotorCompletedEventHandler updated = (autorizarCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref kv, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event autorizarCPEAutomotorDGCompletedEventHandler autorizarCPEAutomotorDGCompleted {
             add {
-                autorizarCPEAutomotorDGCompletedEventHandler e = this.kw;
-                autorizarCPEAutomotorDGCompletedEventHandler t;
+                autorizarCPEAutomotorDGCompletedEventHandler current = this.kw;
+                autorizarCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    autorizarCPEAutomotorDGCompletedEventHandler @as = (autorizarCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref kw, @as, t);
+                    snapshot = current;
+                    autorizarCPEAutomotorDGCompletedEventHandler updated = (autorizarCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref kw, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                autorizarCPEAutomotorDGCompletedEventHandler e = this.kw;
-                autorizarCPEAutomotorDGCompletedEventHandler t;
+                autorizarCPEAutomotorDGCompletedEventHandler current = this.kw;
+                autorizarCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    autorizarCPEAutomotorDGCompletedEventHandler @as = (autorizarCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref kw, @as, t);
+                    snapshot = current;
+                    autorizarCPEAutomotorDGCompletedEventHandler updated = (autorizarCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref kw, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event autorizarCPEDuctosDGCompletedEventHandler autorizarCPEDuctosDGCompleted {
             add {
-                autorizarCPEDuctosDGCompletedEventHandler e = this.kx;
-                autorizarCPEDuctosDGCompletedEventHandler t;
+                autorizarCPEDuctosDGCompletedEventHandler current = this.kx;
+                autorizarCPEDuctosDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    autorizarCPEDuctosDGCompletedEventHandler @as = (autorizarCPEDuctosDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref kx, @as, t);
+                    snapshot = current;
+                    autorizarCPEDuctosDGCompletedEventHandler updated = (autorizarCPEDuctosDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref kx, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                autorizarCPEDuctosDGCompletedEventHandler e = this.kx;
-                autorizarCPEDuctosDGCompletedEventHandler t;
+                autorizarCPEDuctosDGCompletedEventHandler current = this.kx;
+                autorizarCPEDuctosDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    autorizarCPEDuctosDGCompletedEventHandler @as = (autorizarCPEDuctosDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref kx, @as, t);
+                    snapshot = current;
+                    autorizarCPEDuctosDGCompletedEventHandler updated = (autorizarCPEDuctosDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref kx, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event autorizarCPEEmisionDestinoDGCompletedEventHandler autorizarCPEEmisionDestinoDGCompleted {
             add {
-                autorizarCPEEmisionDestinoDGCompletedEventHandler e = this.ky;
-                autorizarCPEEmisionDestinoDGCompletedEventHandler t;
+                autorizarCPEEmisionDestinoDGCompletedEventHandler current = this.ky;
+                autorizarCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    autorizarCPEEmisionDestinoDGCompletedEventHandler @as = (autorizarCPEEmisionDestinoDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref ky, @as, t);
+                    snapshot = current;
+                    autorizarCPEEmisionDestinoDGCompletedEventHandler updated = (autorizarCPEEmisionDestinoDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref ky, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                autorizarCPEEmisionDestinoDGCompletedEventHandler e = this.ky;
-                autorizarCPEEmisionDestinoDGCompletedEventHandler t;
+                autorizarCPEEmisionDestinoDGCompletedEventHandler current = this.ky;
+                autorizarCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    autorizarCPEEmisionDestinoDGCompletedEventHandler @as = (autorizarCPEEmisionDestinoDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref ky, @as, t);
+                    snapshot = current;
+                    autorizarCPEEmisionDestinoDGCompletedEventHandler updated = (autorizarCPEEmisionDestinoDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref ky, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event consultarCPEAutomotorCompletedEventHandler consultarCPEAutomotorCompleted {
             add {
-                consultarCPEAutomotorCompletedEventHandler e = this.kz;
-                consultarCPEAutomotorCompletedEventHandler t;
+                consultarCPEAutomotorCompletedEventHandler current = this.kz;
+                consultarCPEAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    consultarCPEAutomotorCompletedEventHandler @as = (consultarCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref kz, @as, t);
+                    snapshot = current;
+                    consultarCPEAutomotorCompletedEventHandler updated = (consultarCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref kz, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                consultarCPEAutomotorCompletedEventHandler e = this.kz;
-                consultarCPEAutomotorCompletedEventHandler t;
+                consultarCPEAutomotorCompletedEventHandler current = this.kz;
+                consultarCPEAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    consultarCPEAutomotorCompletedEventHandler @as = (consultarCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref kz, @as, t);
+                    snapshot = current;
+                    consultarCPEAutomotorCompletedEventHandler updated = (consultarCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref kz, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler nuevoDestinoDestinatarioCPEAutomotorCompleted {
             add {
-                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler e = this.la;
-                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler t;
+                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler current = this.la;
+                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler @as = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref la, @as, t);
+                    snapshot = current;
+                    nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref la, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler e = this.la;
-                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler t;
+                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler current = this.la;
+                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler @as = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref la, @as, t);
+                    snapshot = current;
+                    nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref la, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event regresoOrigenCPEAutomotorCompletedEventHandler regresoOrigenCPEAutomotorCompleted {
             add {
-                regresoOrigenCPEAutomotorCompletedEventHandler e = this.lb;
-                regresoOrigenCPEAutomotorCompletedEventHandler t;
+                regresoOrigenCPEAutomotorCompletedEventHandler current = this.lb;
+                regresoOrigenCPEAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    regresoOrigenCPEAutomotorCompletedEventHandler @as = (regresoOrigenCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref lb, @as, t);
+                    snapshot = current;
+                    regresoOrigenCPEAutomotorCompletedEventHandler updated = (regresoOrigenCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref lb, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                regresoOrigenCPEAutomotorCompletedEventHandler e = this.lb;
-                regresoOrigenCPEAutomotorCompletedEventHandler t;
+                regresoOrigenCPEAutomotorCompletedEventHandler current = this.lb;
+                regresoOrigenCPEAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    regresoOrigenCPEAutomotorCompletedEventHandler @as = (regresoOrigenCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref lb, @as, t);
+                    snapshot = current;
+                    regresoOrigenCPEAutomotorCompletedEventHandler updated = (regresoOrigenCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref lb, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
 
         public event regresoOrigenCPEAutomotorDGCompletedEventHandler regresoOrigenCPEAutomotorDGCompleted {
             add {
-                regresoOrigenCPEAutomotorDGCompletedEventHandler e = this.lc;
-                regresoOrigenCPEAutomotorDGCompletedEventHandler t;
+                regresoOrigenCPEAutomotorDGCompletedEventHandler current = this.lc;
+                regresoOrigenCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    regresoOrigenCPEAutomotorDGCompletedEventHandler @as = (regresoOrigenCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref lc, @as, t);
+                    snapshot = current;
+                    regresoOrigenCPEAutomotorDGCompletedEventHandler updated = (regresoOrigenCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref lc, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
             remove {
-                regresoOrigenCPEAutomotorDGCompletedEventHandler e = this.lc;
-                regresoOrigenCPEAutomotorDGCompletedEventHandler t;
+                regresoOrigenCPEAutomotorDGCompletedEventHandler current = this.lc;
+                regresoOrigenCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    regresoOrigenCPEAutomotorDGCompletedEventHandler @as = (regresoOrigenCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)t, (global::System.Delegate)value);
-                    e = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref lc, @as, t);
+                    snapshot = current;
+                    regresoOrigenCPEAutomotorDGCompletedEventHandler updated = (regresoOrigenCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref lc, updated, snapshot);
                 }
-                while ((object)e != (object)t);
+                while ((object)current != (object)snapshot);
             }
         }
     }

@@ -13,24 +13,24 @@ namespace WSAFIPFEC.CPETest {
                 // Snapshot of the current invocation list. It may be null when nobody has
                 // subscribed yet, and Delegate.Combine accepts a null first argument, returning
                 // just the new handler.
-                regresoOrigenCPEFerroviariaCompletedEventHandler e = aq;
-                regresoOrigenCPEFerroviariaCompletedEventHandler t;
+                regresoOrigenCPEFerroviariaCompletedEventHandler current = aq;
+                regresoOrigenCPEFerroviariaCompletedEventHandler snapshot;
                 // The loop ends only when CompareExchange reports that the field held exactly the
-                // snapshot t at the moment of the swap. Comparison is by reference, cast to
+                // snapshot at the moment of the swap. Comparison is by reference, cast to
                 // object, because delegate equality operators compare invocation lists rather than
                 // identity, and only identity shows whether the swap happened.
                 do {
-                    t = e;
+                    snapshot = current;
                     // Delegates are immutable, so Combine builds a new multicast delegate and
-                    // leaves t untouched. Because t is never mutated, a retry can start again from
+                    // leaves snapshot untouched. Because snapshot is never mutated, a retry can start again from
                     // the fresh value without undoing anything. Subscribing the same handler twice
                     // adds it twice, and it will run twice per completion.
-                    regresoOrigenCPEFerroviariaCompletedEventHandler @as = (regresoOrigenCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    // CompareExchange writes @as into the field only if the field still equals t,
-                    // and it always returns the value it found. If that value differs from t, it
+                    regresoOrigenCPEFerroviariaCompletedEventHandler updated = (regresoOrigenCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    // CompareExchange writes updated into the field only if the field still equals snapshot,
+                    // and it always returns the value it found. If that value differs from snapshot, it
                     // becomes the new snapshot for the next pass.
-                    e = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref aq, @as, t);
-                } while ((object)e != (object)t);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref aq, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             // Removal follows the same compare-and-swap retry as add, so an unsubscribe racing
             // with a subscribe on another thread cannot overwrite or drop the other change.
@@ -38,20 +38,20 @@ namespace WSAFIPFEC.CPETest {
                 // Take a fresh snapshot here instead of reusing a cached one. Delegate.Remove must
                 // see the current list, or a handler added concurrently would be dropped when the
                 // result is stored.
-                regresoOrigenCPEFerroviariaCompletedEventHandler e = aq;
-                regresoOrigenCPEFerroviariaCompletedEventHandler t;
+                regresoOrigenCPEFerroviariaCompletedEventHandler current = aq;
+                regresoOrigenCPEFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
+                    snapshot = current;
                     // Delegate.Remove takes out only the last occurrence of value. If the handler
                     // was subscribed twice, one removal leaves one copy behind. If value is not in
                     // the list, the list comes back unchanged. If it was the only handler, the
                     // result is null, which returns the event to its unsubscribed state.
-                    regresoOrigenCPEFerroviariaCompletedEventHandler @as = (regresoOrigenCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    // When the handler was absent, @as is the same reference as t, so the swap
+                    regresoOrigenCPEFerroviariaCompletedEventHandler updated = (regresoOrigenCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    // When the handler was absent, updated is the same reference as snapshot, so the swap
                     // succeeds trivially and the loop exits on the first pass without any visible
                     // change.
-                    e = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref aq, @as, t);
-                } while ((object)e != (object)t);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref aq, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -66,48 +66,46 @@ namespace WSAFIPFEC.CPETest {
                 // meaning no subscribers. Code that raises the event should copy ar into a local
                 // before the null check and the invocation, so a concurrent removal cannot make it
                 // null in between.
-                desvioCPEFerroviariaCompletedEventHandler e = ar;
-                desvioCPEFerroviariaCompletedEventHandler t;
+                desvioCPEFerroviariaCompletedEventHandler current = ar;
+                desvioCPEFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    desvioCPEFerroviariaCompletedEventHandler @as = (desvioCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref ar, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    desvioCPEFerroviariaCompletedEventHandler updated = (desvioCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref ar, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                desvioCPEFerroviariaCompletedEventHandler e = ar;
-                desvioCPEFerroviariaCompletedEventHandler t;
+                desvioCPEFerroviariaCompletedEventHandler current = ar;
+                desvioCPEFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    desvioCPEFerroviariaCompletedEventHandler @as = (desvioCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref ar, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    desvioCPEFerroviariaCompletedEventHandler updated = (desvioCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref ar, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for desvioCPEFerroviariaDG, backed by at. The name as is skipped as a
-        /// backing field and used only as a local, because as is a C# keyword and needs the @
-        /// prefix.
+        /// Completion notice for desvioCPEFerroviariaDG, backed by at.
         /// </summary>
         public event desvioCPEFerroviariaDGCompletedEventHandler desvioCPEFerroviariaDGCompleted {
             add {
-                desvioCPEFerroviariaDGCompletedEventHandler e = at;
-                desvioCPEFerroviariaDGCompletedEventHandler t;
+                desvioCPEFerroviariaDGCompletedEventHandler current = at;
+                desvioCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    desvioCPEFerroviariaDGCompletedEventHandler @as = (desvioCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref at, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    desvioCPEFerroviariaDGCompletedEventHandler updated = (desvioCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref at, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                desvioCPEFerroviariaDGCompletedEventHandler e = at;
-                desvioCPEFerroviariaDGCompletedEventHandler t;
+                desvioCPEFerroviariaDGCompletedEventHandler current = at;
+                desvioCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    desvioCPEFerroviariaDGCompletedEventHandler @as = (desvioCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref at, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    desvioCPEFerroviariaDGCompletedEventHandler updated = (desvioCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref at, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -118,22 +116,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event desvioCPEAutomotorDGCompletedEventHandler desvioCPEAutomotorDGCompleted {
             add {
-                desvioCPEAutomotorDGCompletedEventHandler e = au;
-                desvioCPEAutomotorDGCompletedEventHandler t;
+                desvioCPEAutomotorDGCompletedEventHandler current = au;
+                desvioCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    desvioCPEAutomotorDGCompletedEventHandler @as = (desvioCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref au, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    desvioCPEAutomotorDGCompletedEventHandler updated = (desvioCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref au, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                desvioCPEAutomotorDGCompletedEventHandler e = au;
-                desvioCPEAutomotorDGCompletedEventHandler t;
+                desvioCPEAutomotorDGCompletedEventHandler current = au;
+                desvioCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    desvioCPEAutomotorDGCompletedEventHandler @as = (desvioCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref au, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    desvioCPEAutomotorDGCompletedEventHandler updated = (desvioCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref au, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -142,22 +140,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event confirmacionDefinitivaCPEFerroviariaCompletedEventHandler confirmacionDefinitivaCPEFerroviariaCompleted {
             add {
-                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler e = av;
-                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler t;
+                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler current = av;
+                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    confirmacionDefinitivaCPEFerroviariaCompletedEventHandler @as = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref av, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    confirmacionDefinitivaCPEFerroviariaCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref av, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler e = av;
-                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler t;
+                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler current = av;
+                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    confirmacionDefinitivaCPEFerroviariaCompletedEventHandler @as = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref av, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    confirmacionDefinitivaCPEFerroviariaCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref av, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -166,22 +164,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler confirmacionDefinitivaCPEFerroviariaDGCompleted {
             add {
-                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler e = aw;
-                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler t;
+                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler current = aw;
+                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler @as = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref aw, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref aw, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler e = aw;
-                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler t;
+                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler current = aw;
+                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler @as = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref aw, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref aw, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -190,22 +188,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler confirmacionDefinitivaCPEAutomotorDGCompleted {
             add {
-                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler e = ax;
-                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler t;
+                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler current = ax;
+                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler @as = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref ax, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler updated = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref ax, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler e = ax;
-                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler t;
+                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler current = ax;
+                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler @as = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref ax, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler updated = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref ax, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -214,22 +212,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event confirmacionDefinitivaCPEDuctosDGCompletedEventHandler confirmacionDefinitivaCPEDuctosDGCompleted {
             add {
-                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler e = ay;
-                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler t;
+                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler current = ay;
+                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    confirmacionDefinitivaCPEDuctosDGCompletedEventHandler @as = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref ay, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    confirmacionDefinitivaCPEDuctosDGCompletedEventHandler updated = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref ay, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler e = ay;
-                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler t;
+                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler current = ay;
+                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    confirmacionDefinitivaCPEDuctosDGCompletedEventHandler @as = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref ay, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    confirmacionDefinitivaCPEDuctosDGCompletedEventHandler updated = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref ay, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -239,22 +237,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event consultaCPEFerroviariaPorNroOperativoCompletedEventHandler consultaCPEFerroviariaPorNroOperativoCompleted {
             add {
-                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler e = az;
-                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler t;
+                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler current = az;
+                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    consultaCPEFerroviariaPorNroOperativoCompletedEventHandler @as = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref az, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    consultaCPEFerroviariaPorNroOperativoCompletedEventHandler updated = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref az, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler e = az;
-                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler t;
+                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler current = az;
+                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    consultaCPEFerroviariaPorNroOperativoCompletedEventHandler @as = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref az, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    consultaCPEFerroviariaPorNroOperativoCompletedEventHandler updated = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref az, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -263,22 +261,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event editarCPEFerroviariaCompletedEventHandler editarCPEFerroviariaCompleted {
             add {
-                editarCPEFerroviariaCompletedEventHandler e = ba;
-                editarCPEFerroviariaCompletedEventHandler t;
+                editarCPEFerroviariaCompletedEventHandler current = ba;
+                editarCPEFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEFerroviariaCompletedEventHandler @as = (editarCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref ba, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    editarCPEFerroviariaCompletedEventHandler updated = (editarCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref ba, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEFerroviariaCompletedEventHandler e = ba;
-                editarCPEFerroviariaCompletedEventHandler t;
+                editarCPEFerroviariaCompletedEventHandler current = ba;
+                editarCPEFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEFerroviariaCompletedEventHandler @as = (editarCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref ba, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    editarCPEFerroviariaCompletedEventHandler updated = (editarCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref ba, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -287,22 +285,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event editarCPEDGFerroviariaCompletedEventHandler editarCPEDGFerroviariaCompleted {
             add {
-                editarCPEDGFerroviariaCompletedEventHandler e = bb;
-                editarCPEDGFerroviariaCompletedEventHandler t;
+                editarCPEDGFerroviariaCompletedEventHandler current = bb;
+                editarCPEDGFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEDGFerroviariaCompletedEventHandler @as = (editarCPEDGFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref bb, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    editarCPEDGFerroviariaCompletedEventHandler updated = (editarCPEDGFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref bb, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEDGFerroviariaCompletedEventHandler e = bb;
-                editarCPEDGFerroviariaCompletedEventHandler t;
+                editarCPEDGFerroviariaCompletedEventHandler current = bb;
+                editarCPEDGFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEDGFerroviariaCompletedEventHandler @as = (editarCPEDGFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref bb, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    editarCPEDGFerroviariaCompletedEventHandler updated = (editarCPEDGFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref bb, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -311,22 +309,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event editarCPEDGAutomotorCompletedEventHandler editarCPEDGAutomotorCompleted {
             add {
-                editarCPEDGAutomotorCompletedEventHandler e = bc;
-                editarCPEDGAutomotorCompletedEventHandler t;
+                editarCPEDGAutomotorCompletedEventHandler current = bc;
+                editarCPEDGAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEDGAutomotorCompletedEventHandler @as = (editarCPEDGAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref bc, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    editarCPEDGAutomotorCompletedEventHandler updated = (editarCPEDGAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref bc, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEDGAutomotorCompletedEventHandler e = bc;
-                editarCPEDGAutomotorCompletedEventHandler t;
+                editarCPEDGAutomotorCompletedEventHandler current = bc;
+                editarCPEDGAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEDGAutomotorCompletedEventHandler @as = (editarCPEDGAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref bc, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    editarCPEDGAutomotorCompletedEventHandler updated = (editarCPEDGAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref bc, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -335,22 +333,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event editarCPEDGDuctosCompletedEventHandler editarCPEDGDuctosCompleted {
             add {
-                editarCPEDGDuctosCompletedEventHandler e = bd;
-                editarCPEDGDuctosCompletedEventHandler t;
+                editarCPEDGDuctosCompletedEventHandler current = bd;
+                editarCPEDGDuctosCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEDGDuctosCompletedEventHandler @as = (editarCPEDGDuctosCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref bd, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    editarCPEDGDuctosCompletedEventHandler updated = (editarCPEDGDuctosCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref bd, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEDGDuctosCompletedEventHandler e = bd;
-                editarCPEDGDuctosCompletedEventHandler t;
+                editarCPEDGDuctosCompletedEventHandler current = bd;
+                editarCPEDGDuctosCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEDGDuctosCompletedEventHandler @as = (editarCPEDGDuctosCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref bd, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    editarCPEDGDuctosCompletedEventHandler updated = (editarCPEDGDuctosCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref bd, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -359,22 +357,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event editarCPEConfirmadaFerroviariaCompletedEventHandler editarCPEConfirmadaFerroviariaCompleted {
             add {
-                editarCPEConfirmadaFerroviariaCompletedEventHandler e = be;
-                editarCPEConfirmadaFerroviariaCompletedEventHandler t;
+                editarCPEConfirmadaFerroviariaCompletedEventHandler current = be;
+                editarCPEConfirmadaFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEConfirmadaFerroviariaCompletedEventHandler @as = (editarCPEConfirmadaFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref be, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    editarCPEConfirmadaFerroviariaCompletedEventHandler updated = (editarCPEConfirmadaFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref be, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEConfirmadaFerroviariaCompletedEventHandler e = be;
-                editarCPEConfirmadaFerroviariaCompletedEventHandler t;
+                editarCPEConfirmadaFerroviariaCompletedEventHandler current = be;
+                editarCPEConfirmadaFerroviariaCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    editarCPEConfirmadaFerroviariaCompletedEventHandler @as = (editarCPEConfirmadaFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref be, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    editarCPEConfirmadaFerroviariaCompletedEventHandler updated = (editarCPEConfirmadaFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref be, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -384,22 +382,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event autorizarCPEAutomotorCompletedEventHandler autorizarCPEAutomotorCompleted {
             add {
-                autorizarCPEAutomotorCompletedEventHandler e = bf;
-                autorizarCPEAutomotorCompletedEventHandler t;
+                autorizarCPEAutomotorCompletedEventHandler current = bf;
+                autorizarCPEAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    autorizarCPEAutomotorCompletedEventHandler @as = (autorizarCPEAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref bf, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    autorizarCPEAutomotorCompletedEventHandler updated = (autorizarCPEAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref bf, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                autorizarCPEAutomotorCompletedEventHandler e = bf;
-                autorizarCPEAutomotorCompletedEventHandler t;
+                autorizarCPEAutomotorCompletedEventHandler current = bf;
+                autorizarCPEAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    autorizarCPEAutomotorCompletedEventHandler @as = (autorizarCPEAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref bf, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    autorizarCPEAutomotorCompletedEventHandler updated = (autorizarCPEAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref bf, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -408,22 +406,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event autorizarCPEAutomotorDGCompletedEventHandler autorizarCPEAutomotorDGCompleted {
             add {
-                autorizarCPEAutomotorDGCompletedEventHandler e = bg;
-                autorizarCPEAutomotorDGCompletedEventHandler t;
+                autorizarCPEAutomotorDGCompletedEventHandler current = bg;
+                autorizarCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    autorizarCPEAutomotorDGCompletedEventHandler @as = (autorizarCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref bg, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    autorizarCPEAutomotorDGCompletedEventHandler updated = (autorizarCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref bg, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                autorizarCPEAutomotorDGCompletedEventHandler e = bg;
-                autorizarCPEAutomotorDGCompletedEventHandler t;
+                autorizarCPEAutomotorDGCompletedEventHandler current = bg;
+                autorizarCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    autorizarCPEAutomotorDGCompletedEventHandler @as = (autorizarCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref bg, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    autorizarCPEAutomotorDGCompletedEventHandler updated = (autorizarCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref bg, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -432,22 +430,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event autorizarCPEDuctosDGCompletedEventHandler autorizarCPEDuctosDGCompleted {
             add {
-                autorizarCPEDuctosDGCompletedEventHandler e = bh;
-                autorizarCPEDuctosDGCompletedEventHandler t;
+                autorizarCPEDuctosDGCompletedEventHandler current = bh;
+                autorizarCPEDuctosDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    autorizarCPEDuctosDGCompletedEventHandler @as = (autorizarCPEDuctosDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref bh, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    autorizarCPEDuctosDGCompletedEventHandler updated = (autorizarCPEDuctosDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref bh, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                autorizarCPEDuctosDGCompletedEventHandler e = bh;
-                autorizarCPEDuctosDGCompletedEventHandler t;
+                autorizarCPEDuctosDGCompletedEventHandler current = bh;
+                autorizarCPEDuctosDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    autorizarCPEDuctosDGCompletedEventHandler @as = (autorizarCPEDuctosDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref bh, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    autorizarCPEDuctosDGCompletedEventHandler updated = (autorizarCPEDuctosDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref bh, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -456,22 +454,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event autorizarCPEEmisionDestinoDGCompletedEventHandler autorizarCPEEmisionDestinoDGCompleted {
             add {
-                autorizarCPEEmisionDestinoDGCompletedEventHandler e = bi;
-                autorizarCPEEmisionDestinoDGCompletedEventHandler t;
+                autorizarCPEEmisionDestinoDGCompletedEventHandler current = bi;
+                autorizarCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    autorizarCPEEmisionDestinoDGCompletedEventHandler @as = (autorizarCPEEmisionDestinoDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref bi, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    autorizarCPEEmisionDestinoDGCompletedEventHandler updated = (autorizarCPEEmisionDestinoDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref bi, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                autorizarCPEEmisionDestinoDGCompletedEventHandler e = bi;
-                autorizarCPEEmisionDestinoDGCompletedEventHandler t;
+                autorizarCPEEmisionDestinoDGCompletedEventHandler current = bi;
+                autorizarCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    autorizarCPEEmisionDestinoDGCompletedEventHandler @as = (autorizarCPEEmisionDestinoDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref bi, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    autorizarCPEEmisionDestinoDGCompletedEventHandler updated = (autorizarCPEEmisionDestinoDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref bi, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -480,22 +478,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event consultarCPEAutomotorCompletedEventHandler consultarCPEAutomotorCompleted {
             add {
-                consultarCPEAutomotorCompletedEventHandler e = bj;
-                consultarCPEAutomotorCompletedEventHandler t;
+                consultarCPEAutomotorCompletedEventHandler current = bj;
+                consultarCPEAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    consultarCPEAutomotorCompletedEventHandler @as = (consultarCPEAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref bj, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    consultarCPEAutomotorCompletedEventHandler updated = (consultarCPEAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref bj, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                consultarCPEAutomotorCompletedEventHandler e = bj;
-                consultarCPEAutomotorCompletedEventHandler t;
+                consultarCPEAutomotorCompletedEventHandler current = bj;
+                consultarCPEAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    consultarCPEAutomotorCompletedEventHandler @as = (consultarCPEAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref bj, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    consultarCPEAutomotorCompletedEventHandler updated = (consultarCPEAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref bj, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -504,22 +502,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler nuevoDestinoDestinatarioCPEAutomotorCompleted {
             add {
-                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler e = bk;
-                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler t;
+                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler current = bk;
+                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler @as = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref bk, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref bk, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler e = bk;
-                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler t;
+                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler current = bk;
+                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler @as = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref bk, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref bk, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -528,22 +526,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event regresoOrigenCPEAutomotorCompletedEventHandler regresoOrigenCPEAutomotorCompleted {
             add {
-                regresoOrigenCPEAutomotorCompletedEventHandler e = bl;
-                regresoOrigenCPEAutomotorCompletedEventHandler t;
+                regresoOrigenCPEAutomotorCompletedEventHandler current = bl;
+                regresoOrigenCPEAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    regresoOrigenCPEAutomotorCompletedEventHandler @as = (regresoOrigenCPEAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref bl, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    regresoOrigenCPEAutomotorCompletedEventHandler updated = (regresoOrigenCPEAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref bl, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                regresoOrigenCPEAutomotorCompletedEventHandler e = bl;
-                regresoOrigenCPEAutomotorCompletedEventHandler t;
+                regresoOrigenCPEAutomotorCompletedEventHandler current = bl;
+                regresoOrigenCPEAutomotorCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    regresoOrigenCPEAutomotorCompletedEventHandler @as = (regresoOrigenCPEAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref bl, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    regresoOrigenCPEAutomotorCompletedEventHandler updated = (regresoOrigenCPEAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref bl, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -552,22 +550,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event regresoOrigenCPEAutomotorDGCompletedEventHandler regresoOrigenCPEAutomotorDGCompleted {
             add {
-                regresoOrigenCPEAutomotorDGCompletedEventHandler e = bm;
-                regresoOrigenCPEAutomotorDGCompletedEventHandler t;
+                regresoOrigenCPEAutomotorDGCompletedEventHandler current = bm;
+                regresoOrigenCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    regresoOrigenCPEAutomotorDGCompletedEventHandler @as = (regresoOrigenCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref bm, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    regresoOrigenCPEAutomotorDGCompletedEventHandler updated = (regresoOrigenCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref bm, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                regresoOrigenCPEAutomotorDGCompletedEventHandler e = bm;
-                regresoOrigenCPEAutomotorDGCompletedEventHandler t;
+                regresoOrigenCPEAutomotorDGCompletedEventHandler current = bm;
+                regresoOrigenCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    regresoOrigenCPEAutomotorDGCompletedEventHandler @as = (regresoOrigenCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref bm, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    regresoOrigenCPEAutomotorDGCompletedEventHandler updated = (regresoOrigenCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref bm, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -576,22 +574,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event regresoOrigenCPEFerroviariaDGCompletedEventHandler regresoOrigenCPEFerroviariaDGCompleted {
             add {
-                regresoOrigenCPEFerroviariaDGCompletedEventHandler e = bn;
-                regresoOrigenCPEFerroviariaDGCompletedEventHandler t;
+                regresoOrigenCPEFerroviariaDGCompletedEventHandler current = bn;
+                regresoOrigenCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    regresoOrigenCPEFerroviariaDGCompletedEventHandler @as = (regresoOrigenCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaDGCompletedEventHandler>(ref bn, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    regresoOrigenCPEFerroviariaDGCompletedEventHandler updated = (regresoOrigenCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaDGCompletedEventHandler>(ref bn, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                regresoOrigenCPEFerroviariaDGCompletedEventHandler e = bn;
-                regresoOrigenCPEFerroviariaDGCompletedEventHandler t;
+                regresoOrigenCPEFerroviariaDGCompletedEventHandler current = bn;
+                regresoOrigenCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    regresoOrigenCPEFerroviariaDGCompletedEventHandler @as = (regresoOrigenCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaDGCompletedEventHandler>(ref bn, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    regresoOrigenCPEFerroviariaDGCompletedEventHandler updated = (regresoOrigenCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaDGCompletedEventHandler>(ref bn, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
         
@@ -602,22 +600,22 @@ namespace WSAFIPFEC.CPETest {
         /// </summary>
         public event regresoOrigenCPEEmisionDestinoDGCompletedEventHandler regresoOrigenCPEEmisionDestinoDGCompleted {
             add {
-                regresoOrigenCPEEmisionDestinoDGCompletedEventHandler e = bo;
-                regresoOrigenCPEEmisionDestinoDGCompletedEventHandler t;
+                regresoOrigenCPEEmisionDestinoDGCompletedEventHandler current = bo;
+                regresoOrigenCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    regresoOrigenCPEEmisionDestinoDGCompletedEventHandler @as = (regresoOrigenCPEEmisionDestinoDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEEmisionDestinoDGCompletedEventHandler>(ref bo, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    regresoOrigenCPEEmisionDestinoDGCompletedEventHandler updated = (regresoOrigenCPEEmisionDestinoDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEEmisionDestinoDGCompletedEventHandler>(ref bo, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
             remove {
-                regresoOrigenCPEEmisionDestinoDGCompletedEventHandler e = bo;
-                regresoOrigenCPEEmisionDestinoDGCompletedEventHandler t;
+                regresoOrigenCPEEmisionDestinoDGCompletedEventHandler current = bo;
+                regresoOrigenCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
-                    t = e;
-                    regresoOrigenCPEEmisionDestinoDGCompletedEventHandler @as = (regresoOrigenCPEEmisionDestinoDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)t, (System.Delegate)value);
-                    e = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEEmisionDestinoDGCompletedEventHandler>(ref bo, @as, t);
-                } while ((object)e != (object)t);
+                    snapshot = current;
+                    regresoOrigenCPEEmisionDestinoDGCompletedEventHandler updated = (regresoOrigenCPEEmisionDestinoDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEEmisionDestinoDGCompletedEventHandler>(ref bo, updated, snapshot);
+                } while ((object)current != (object)snapshot);
             }
         }
     }
