@@ -12,13 +12,13 @@ namespace WSAFIPFEC.CPE {
         /// and any error are dropped without notice.
         /// </summary>
         private void OnautorizarCPEDuctosDGOperationCompleted(object arg) {
-            if ((this.kx != null)) {
+            if ((this.autorizarCPEDuctosDGCompletedHandler != null)) {
                 // The cast holds because InvokeAsync always hands an InvokeCompletedEventArgs to
                 // the completion callback.
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
                 // Error and Cancelled are passed along with Results, so the subscriber must check
                 // them before reading the result. A failed call does not throw here.
-                this.kx(this, new autorizarCPEDuctosDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.autorizarCPEDuctosDGCompletedHandler(this, new autorizarCPEDuctosDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         /// <summary>
@@ -67,11 +67,11 @@ namespace WSAFIPFEC.CPE {
         private void OnautorizarCPEEmisionDestinoDGOperationCompleted(object arg) {
             // Unhandled completions are discarded, so subscribe before calling the async overload
             // or the outcome is lost.
-            if ((this.ky != null)) {
+            if ((this.autorizarCPEEmisionDestinoDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
                 // The completed event carries the same respuesta that the synchronous call would
                 // return, wrapped with Error, Cancelled and UserState.
-                this.ky(this, new autorizarCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.autorizarCPEEmisionDestinoDGCompletedHandler(this, new autorizarCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -112,9 +112,9 @@ namespace WSAFIPFEC.CPE {
         /// time. Unsubscribing before the reply arrives drops the result.
         /// </summary>
         private void OnconsultarCPEAutomotorOperationCompleted(object arg) {
-            if ((this.kz != null)) {
+            if ((this.consultarCPEAutomotorCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kz(this, new consultarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEAutomotorCompletedHandler(this, new consultarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -150,9 +150,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OnnuevoDestinoDestinatarioCPEAutomotorOperationCompleted(object arg) {
-            if ((this.la != null)) {
+            if ((this.nuevoDestinoDestinatarioCPEAutomotorCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.la(this, new nuevoDestinoDestinatarioCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.nuevoDestinoDestinatarioCPEAutomotorCompletedHandler(this, new nuevoDestinoDestinatarioCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -186,9 +186,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OnregresoOrigenCPEAutomotorOperationCompleted(object arg) {
-            if ((this.lb != null)) {
+            if ((this.regresoOrigenCPEAutomotorCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.lb(this, new regresoOrigenCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.regresoOrigenCPEAutomotorCompletedHandler(this, new regresoOrigenCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -222,9 +222,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OnregresoOrigenCPEAutomotorDGOperationCompleted(object arg) {
-            if ((this.lc != null)) {
+            if ((this.regresoOrigenCPEAutomotorDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.lc(this, new regresoOrigenCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.regresoOrigenCPEAutomotorDGCompletedHandler(this, new regresoOrigenCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -258,9 +258,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OnregresoOrigenCPEFerroviariaDGOperationCompleted(object arg) {
-            if ((this.ld != null)) {
+            if ((this.regresoOrigenCPEFerroviariaDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ld(this, new regresoOrigenCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.regresoOrigenCPEFerroviariaDGCompletedHandler(this, new regresoOrigenCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -292,9 +292,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OnregresoOrigenCPEEmisionDestinoDGOperationCompleted(object arg) {
-            if ((this.le != null)) {
+            if ((this.regresoOrigenCPEEmisionDestinoDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.le(this, new regresoOrigenCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.regresoOrigenCPEEmisionDestinoDGCompletedHandler(this, new regresoOrigenCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -328,9 +328,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OndesvioCPEAutomotorOperationCompleted(object arg) {
-            if ((this.lf != null)) {
+            if ((this.desvioCPEAutomotorCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.lf(this, new desvioCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.desvioCPEAutomotorCompletedHandler(this, new desvioCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -364,9 +364,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OnconfirmacionDefinitivaCPEAutomotorOperationCompleted(object arg) {
-            if ((this.lg != null)) {
+            if ((this.confirmacionDefinitivaCPEAutomotorCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.lg(this, new confirmacionDefinitivaCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.confirmacionDefinitivaCPEAutomotorCompletedHandler(this, new confirmacionDefinitivaCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -400,9 +400,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OneditarCPEAutomotorOperationCompleted(object arg) {
-            if ((this.lh != null)) {
+            if ((this.editarCPEAutomotorCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.lh(this, new editarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEAutomotorCompletedHandler(this, new editarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -436,9 +436,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OneditarCPEConfirmadaAutomotorOperationCompleted(object arg) {
-            if ((this.li != null)) {
+            if ((this.editarCPEConfirmadaAutomotorCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.li(this, new editarCPEConfirmadaAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEConfirmadaAutomotorCompletedHandler(this, new editarCPEConfirmadaAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         

@@ -7,65 +7,65 @@ namespace WSAFIPFEC.CPE {
     
     public partial class CpeService {
         
-        private autorizarCPEAutomotorCompletedEventHandler kv;
+        private autorizarCPEAutomotorCompletedEventHandler autorizarCPEAutomotorCompletedHandler;
         
-        private autorizarCPEAutomotorDGCompletedEventHandler kw;
+        private autorizarCPEAutomotorDGCompletedEventHandler autorizarCPEAutomotorDGCompletedHandler;
         
-        private autorizarCPEDuctosDGCompletedEventHandler kx;
+        private autorizarCPEDuctosDGCompletedEventHandler autorizarCPEDuctosDGCompletedHandler;
         
-        private autorizarCPEEmisionDestinoDGCompletedEventHandler ky;
+        private autorizarCPEEmisionDestinoDGCompletedEventHandler autorizarCPEEmisionDestinoDGCompletedHandler;
         
-        private confirmacionDefinitivaCPEAutomotorCompletedEventHandler lg;
+        private confirmacionDefinitivaCPEAutomotorCompletedEventHandler confirmacionDefinitivaCPEAutomotorCompletedHandler;
         
-        private confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler kn;
+        private confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler confirmacionDefinitivaCPEAutomotorDGCompletedHandler;
         
-        private confirmacionDefinitivaCPEDuctosDGCompletedEventHandler ko;
+        private confirmacionDefinitivaCPEDuctosDGCompletedEventHandler confirmacionDefinitivaCPEDuctosDGCompletedHandler;
         
-        private confirmacionDefinitivaCPEFerroviariaCompletedEventHandler kl;
+        private confirmacionDefinitivaCPEFerroviariaCompletedEventHandler confirmacionDefinitivaCPEFerroviariaCompletedHandler;
         
-        private confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler km;
+        private confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler confirmacionDefinitivaCPEFerroviariaDGCompletedHandler;
         
-        private consultaCPEFerroviariaPorNroOperativoCompletedEventHandler kp;
+        private consultaCPEFerroviariaPorNroOperativoCompletedEventHandler consultaCPEFerroviariaPorNroOperativoCompletedHandler;
         
-        private consultarCPEAutomotorCompletedEventHandler kz;
+        private consultarCPEAutomotorCompletedEventHandler consultarCPEAutomotorCompletedHandler;
         
-        private desvioCPEAutomotorCompletedEventHandler lf;
+        private desvioCPEAutomotorCompletedEventHandler desvioCPEAutomotorCompletedHandler;
         
-        private desvioCPEAutomotorDGCompletedEventHandler kk;
+        private desvioCPEAutomotorDGCompletedEventHandler desvioCPEAutomotorDGCompletedHandler;
         
-        private desvioCPEFerroviariaCompletedEventHandler ki;
+        private desvioCPEFerroviariaCompletedEventHandler desvioCPEFerroviariaCompletedHandler;
         
-        private desvioCPEFerroviariaDGCompletedEventHandler kj;
+        private desvioCPEFerroviariaDGCompletedEventHandler desvioCPEFerroviariaDGCompletedHandler;
         
-        private editarCPEAutomotorCompletedEventHandler lh;
+        private editarCPEAutomotorCompletedEventHandler editarCPEAutomotorCompletedHandler;
         
-        private editarCPEConfirmadaAutomotorCompletedEventHandler li;
+        private editarCPEConfirmadaAutomotorCompletedEventHandler editarCPEConfirmadaAutomotorCompletedHandler;
         
-        private editarCPEConfirmadaDuctosCompletedEventHandler lj;
+        private editarCPEConfirmadaDuctosCompletedEventHandler editarCPEConfirmadaDuctosCompletedHandler;
         
-        private editarCPEConfirmadaFerroviariaCompletedEventHandler ku;
+        private editarCPEConfirmadaFerroviariaCompletedEventHandler editarCPEConfirmadaFerroviariaCompletedHandler;
         
-        private editarCPEDGAutomotorCompletedEventHandler ks;
+        private editarCPEDGAutomotorCompletedEventHandler editarCPEDGAutomotorCompletedHandler;
         
-        private editarCPEDGDuctosCompletedEventHandler kt;
+        private editarCPEDGDuctosCompletedEventHandler editarCPEDGDuctosCompletedHandler;
         
-        private editarCPEDGFerroviariaCompletedEventHandler kr;
+        private editarCPEDGFerroviariaCompletedEventHandler editarCPEDGFerroviariaCompletedHandler;
         
-        private editarCPEFerroviariaCompletedEventHandler kq;
+        private editarCPEFerroviariaCompletedEventHandler editarCPEFerroviariaCompletedHandler;
         
-        private nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler la;
+        private nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler nuevoDestinoDestinatarioCPEAutomotorCompletedHandler;
         
-        private nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler kg;
+        private nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler;
         
-        private regresoOrigenCPEAutomotorCompletedEventHandler lb;
+        private regresoOrigenCPEAutomotorCompletedEventHandler regresoOrigenCPEAutomotorCompletedHandler;
         
-        private regresoOrigenCPEAutomotorDGCompletedEventHandler lc;
+        private regresoOrigenCPEAutomotorDGCompletedEventHandler regresoOrigenCPEAutomotorDGCompletedHandler;
         
-        private regresoOrigenCPEEmisionDestinoDGCompletedEventHandler le;
+        private regresoOrigenCPEEmisionDestinoDGCompletedEventHandler regresoOrigenCPEEmisionDestinoDGCompletedHandler;
         
-        private regresoOrigenCPEFerroviariaCompletedEventHandler kh;
+        private regresoOrigenCPEFerroviariaCompletedEventHandler regresoOrigenCPEFerroviariaCompletedHandler;
         
-        private regresoOrigenCPEFerroviariaDGCompletedEventHandler ld;
+        private regresoOrigenCPEFerroviariaDGCompletedEventHandler regresoOrigenCPEFerroviariaDGCompletedHandler;
         
         private bool IsLocalFileSystemWebService(string url) {
             if (((url == null) 

@@ -63,11 +63,11 @@ namespace WSAFIPFEC.CPE {
         private void OnconfirmacionDefinitivaCPEFerroviariaDGOperationCompleted(object arg) {
             // With no subscriber, the reply and any error are dropped without notice. Attach the
             // handler before starting the call.
-            if ((this.km != null)) {
+            if ((this.confirmacionDefinitivaCPEFerroviariaDGCompletedHandler != null)) {
                 // The argument passed in is always the InvokeCompletedEventArgs built by the base
                 // class for this operation, so the cast holds.
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.km(this, new confirmacionDefinitivaCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.confirmacionDefinitivaCPEFerroviariaDGCompletedHandler(this, new confirmacionDefinitivaCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -109,9 +109,9 @@ namespace WSAFIPFEC.CPE {
         /// Otherwise the outcome is discarded.
         /// </summary>
         private void OnconfirmacionDefinitivaCPEAutomotorDGOperationCompleted(object arg) {
-            if ((this.kn != null)) {
+            if ((this.confirmacionDefinitivaCPEAutomotorDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kn(this, new confirmacionDefinitivaCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.confirmacionDefinitivaCPEAutomotorDGCompletedHandler(this, new confirmacionDefinitivaCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -150,9 +150,9 @@ namespace WSAFIPFEC.CPE {
         /// Without a subscriber, a failed pipeline confirmation produces no visible error.
         /// </summary>
         private void OnconfirmacionDefinitivaCPEDuctosDGOperationCompleted(object arg) {
-            if ((this.ko != null)) {
+            if ((this.confirmacionDefinitivaCPEDuctosDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ko(this, new confirmacionDefinitivaCPEDuctosDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.confirmacionDefinitivaCPEDuctosDGCompletedHandler(this, new confirmacionDefinitivaCPEDuctosDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -195,9 +195,9 @@ namespace WSAFIPFEC.CPE {
         /// error, cancellation flag and userState.
         /// </summary>
         private void OnconsultaCPEFerroviariaPorNroOperativoOperationCompleted(object arg) {
-            if ((this.kp != null)) {
+            if ((this.consultaCPEFerroviariaPorNroOperativoCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kp(this, new consultaCPEFerroviariaPorNroOperativoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultaCPEFerroviariaPorNroOperativoCompletedHandler(this, new consultaCPEFerroviariaPorNroOperativoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -237,9 +237,9 @@ namespace WSAFIPFEC.CPE {
         /// time.
         /// </summary>
         private void OneditarCPEFerroviariaOperationCompleted(object arg) {
-            if ((this.kq != null)) {
+            if ((this.editarCPEFerroviariaCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kq(this, new editarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEFerroviariaCompletedHandler(this, new editarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -277,9 +277,9 @@ namespace WSAFIPFEC.CPE {
         /// Unobserved completions are dropped, including service faults.
         /// </summary>
         private void OneditarCPEDGFerroviariaOperationCompleted(object arg) {
-            if ((this.kr != null)) {
+            if ((this.editarCPEDGFerroviariaCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kr(this, new editarCPEDGFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEDGFerroviariaCompletedHandler(this, new editarCPEDGFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -318,9 +318,9 @@ namespace WSAFIPFEC.CPE {
         /// Forwards results, error, cancellation and userState unchanged to the typed arguments.
         /// </summary>
         private void OneditarCPEDGAutomotorOperationCompleted(object arg) {
-            if ((this.ks != null)) {
+            if ((this.editarCPEDGAutomotorCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ks(this, new editarCPEDGAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEDGAutomotorCompletedHandler(this, new editarCPEDGAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -358,9 +358,9 @@ namespace WSAFIPFEC.CPE {
         /// No handler means no notice of success or failure.
         /// </summary>
         private void OneditarCPEDGDuctosOperationCompleted(object arg) {
-            if ((this.kt != null)) {
+            if ((this.editarCPEDGDuctosCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kt(this, new editarCPEDGDuctosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEDGDuctosCompletedHandler(this, new editarCPEDGDuctosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -398,9 +398,9 @@ namespace WSAFIPFEC.CPE {
         /// Raises editarCPEConfirmadaFerroviariaCompleted only when it is subscribed.
         /// </summary>
         private void OneditarCPEConfirmadaFerroviariaOperationCompleted(object arg) {
-            if ((this.ku != null)) {
+            if ((this.editarCPEConfirmadaFerroviariaCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ku(this, new editarCPEConfirmadaFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEConfirmadaFerroviariaCompletedHandler(this, new editarCPEConfirmadaFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -440,9 +440,9 @@ namespace WSAFIPFEC.CPE {
         /// Typed event arguments are built from the base completion data.
         /// </summary>
         private void OnautorizarCPEAutomotorOperationCompleted(object arg) {
-            if ((this.kv != null)) {
+            if ((this.autorizarCPEAutomotorCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kv(this, new autorizarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.autorizarCPEAutomotorCompletedHandler(this, new autorizarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -480,9 +480,9 @@ namespace WSAFIPFEC.CPE {
         /// Without a subscriber, the authorization outcome is lost.
         /// </summary>
         private void OnautorizarCPEAutomotorDGOperationCompleted(object arg) {
-            if ((this.kw != null)) {
+            if ((this.autorizarCPEAutomotorDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kw(this, new autorizarCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.autorizarCPEAutomotorDGCompletedHandler(this, new autorizarCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         

@@ -8,50 +8,50 @@ namespace WSAFIPFEC.CPE
     public partial class CpeService : SoapHttpClientProtocol
     {
         /// <summary>
-        /// The event keeps its handlers in the field ld through these accessors, so subscribing or
+        /// The event keeps its handlers in the field regresoOrigenCPEFerroviariaDGCompletedHandler through these accessors, so subscribing or
         /// unsubscribing only changes that field. The events that follow work the same way, each
         /// with its own field.
         /// </summary>
         public event regresoOrigenCPEFerroviariaDGCompletedEventHandler regresoOrigenCPEFerroviariaDGCompleted
         {
-            add { ld += value; }
-            remove { ld -= value; }
+            add { regresoOrigenCPEFerroviariaDGCompletedHandler += value; }
+            remove { regresoOrigenCPEFerroviariaDGCompletedHandler -= value; }
         }
 
         public event regresoOrigenCPEEmisionDestinoDGCompletedEventHandler regresoOrigenCPEEmisionDestinoDGCompleted
         {
-            add { le += value; }
-            remove { le -= value; }
+            add { regresoOrigenCPEEmisionDestinoDGCompletedHandler += value; }
+            remove { regresoOrigenCPEEmisionDestinoDGCompletedHandler -= value; }
         }
 
         public event desvioCPEAutomotorCompletedEventHandler desvioCPEAutomotorCompleted
         {
-            add { lf += value; }
-            remove { lf -= value; }
+            add { desvioCPEAutomotorCompletedHandler += value; }
+            remove { desvioCPEAutomotorCompletedHandler -= value; }
         }
 
         public event confirmacionDefinitivaCPEAutomotorCompletedEventHandler confirmacionDefinitivaCPEAutomotorCompleted
         {
-            add { lg += value; }
-            remove { lg -= value; }
+            add { confirmacionDefinitivaCPEAutomotorCompletedHandler += value; }
+            remove { confirmacionDefinitivaCPEAutomotorCompletedHandler -= value; }
         }
 
         public event editarCPEAutomotorCompletedEventHandler editarCPEAutomotorCompleted
         {
-            add { lh += value; }
-            remove { lh -= value; }
+            add { editarCPEAutomotorCompletedHandler += value; }
+            remove { editarCPEAutomotorCompletedHandler -= value; }
         }
 
         public event editarCPEConfirmadaAutomotorCompletedEventHandler editarCPEConfirmadaAutomotorCompleted
         {
-            add { li += value; }
-            remove { li -= value; }
+            add { editarCPEConfirmadaAutomotorCompletedHandler += value; }
+            remove { editarCPEConfirmadaAutomotorCompletedHandler -= value; }
         }
 
         public event editarCPEConfirmadaDuctosCompletedEventHandler editarCPEConfirmadaDuctosCompleted
         {
-            add { lj += value; }
-            remove { lj -= value; }
+            add { editarCPEConfirmadaDuctosCompletedHandler += value; }
+            remove { editarCPEConfirmadaDuctosCompletedHandler -= value; }
         }
 
         /// <summary>

@@ -3,22 +3,22 @@ namespace WSAFIPFEC.CPE {
 
         public event nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler nuevoDestinoDestinatarioCPEEmisionDestinoDGCompleted {
             add {
-                nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler current = this.kg;
+                nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler current = this.nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler;
                 nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler>(ref kg, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler>(ref nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler current = this.kg;
+                nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler current = this.nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler;
                 nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler>(ref kg, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler>(ref nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -26,22 +26,22 @@ namespace WSAFIPFEC.CPE {
 
         public event regresoOrigenCPEFerroviariaCompletedEventHandler regresoOrigenCPEFerroviariaCompleted {
             add {
-                regresoOrigenCPEFerroviariaCompletedEventHandler current = this.kh;
+                regresoOrigenCPEFerroviariaCompletedEventHandler current = this.regresoOrigenCPEFerroviariaCompletedHandler;
                 regresoOrigenCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     regresoOrigenCPEFerroviariaCompletedEventHandler updated = (regresoOrigenCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref kh, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref regresoOrigenCPEFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                regresoOrigenCPEFerroviariaCompletedEventHandler current = this.kh;
+                regresoOrigenCPEFerroviariaCompletedEventHandler current = this.regresoOrigenCPEFerroviariaCompletedHandler;
                 regresoOrigenCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     regresoOrigenCPEFerroviariaCompletedEventHandler updated = (regresoOrigenCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref kh, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref regresoOrigenCPEFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -49,22 +49,22 @@ namespace WSAFIPFEC.CPE {
 
         public event desvioCPEFerroviariaCompletedEventHandler desvioCPEFerroviariaCompleted {
             add {
-                desvioCPEFerroviariaCompletedEventHandler current = this.ki;
+                desvioCPEFerroviariaCompletedEventHandler current = this.desvioCPEFerroviariaCompletedHandler;
                 desvioCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     desvioCPEFerroviariaCompletedEventHandler updated = (desvioCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref ki, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref desvioCPEFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                desvioCPEFerroviariaCompletedEventHandler current = this.ki;
+                desvioCPEFerroviariaCompletedEventHandler current = this.desvioCPEFerroviariaCompletedHandler;
                 desvioCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     desvioCPEFerroviariaCompletedEventHandler updated = (desvioCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref ki, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref desvioCPEFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -72,22 +72,22 @@ namespace WSAFIPFEC.CPE {
 
         public event desvioCPEFerroviariaDGCompletedEventHandler desvioCPEFerroviariaDGCompleted {
             add {
-                desvioCPEFerroviariaDGCompletedEventHandler current = this.kj;
+                desvioCPEFerroviariaDGCompletedEventHandler current = this.desvioCPEFerroviariaDGCompletedHandler;
                 desvioCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     desvioCPEFerroviariaDGCompletedEventHandler updated = (desvioCPEFerroviariaDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref kj, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref desvioCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                desvioCPEFerroviariaDGCompletedEventHandler current = this.kj;
+                desvioCPEFerroviariaDGCompletedEventHandler current = this.desvioCPEFerroviariaDGCompletedHandler;
                 desvioCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     desvioCPEFerroviariaDGCompletedEventHandler updated = (desvioCPEFerroviariaDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref kj, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref desvioCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -95,22 +95,22 @@ namespace WSAFIPFEC.CPE {
 
         public event desvioCPEAutomotorDGCompletedEventHandler desvioCPEAutomotorDGCompleted {
             add {
-                desvioCPEAutomotorDGCompletedEventHandler current = this.kk;
+                desvioCPEAutomotorDGCompletedEventHandler current = this.desvioCPEAutomotorDGCompletedHandler;
                 desvioCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     desvioCPEAutomotorDGCompletedEventHandler updated = (desvioCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref kk, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref desvioCPEAutomotorDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                desvioCPEAutomotorDGCompletedEventHandler current = this.kk;
+                desvioCPEAutomotorDGCompletedEventHandler current = this.desvioCPEAutomotorDGCompletedHandler;
                 desvioCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     desvioCPEAutomotorDGCompletedEventHandler updated = (desvioCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref kk, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref desvioCPEAutomotorDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -118,22 +118,22 @@ namespace WSAFIPFEC.CPE {
 
         public event confirmacionDefinitivaCPEFerroviariaCompletedEventHandler confirmacionDefinitivaCPEFerroviariaCompleted {
             add {
-                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler current = this.kl;
+                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler current = this.confirmacionDefinitivaCPEFerroviariaCompletedHandler;
                 confirmacionDefinitivaCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     confirmacionDefinitivaCPEFerroviariaCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref kl, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref confirmacionDefinitivaCPEFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler current = this.kl;
+                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler current = this.confirmacionDefinitivaCPEFerroviariaCompletedHandler;
                 confirmacionDefinitivaCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     confirmacionDefinitivaCPEFerroviariaCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref kl, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref confirmacionDefinitivaCPEFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -141,22 +141,22 @@ namespace WSAFIPFEC.CPE {
 
         public event confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler confirmacionDefinitivaCPEFerroviariaDGCompleted {
             add {
-                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler current = this.km;
+                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler current = this.confirmacionDefinitivaCPEFerroviariaDGCompletedHandler;
                 confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref km, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref confirmacionDefinitivaCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler current = this.km;
+                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler current = this.confirmacionDefinitivaCPEFerroviariaDGCompletedHandler;
                 confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref km, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref confirmacionDefinitivaCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -164,22 +164,22 @@ namespace WSAFIPFEC.CPE {
 
         public event confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler confirmacionDefinitivaCPEAutomotorDGCompleted {
             add {
-                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler current = this.kn;
+                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler current = this.confirmacionDefinitivaCPEAutomotorDGCompletedHandler;
                 confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler updated = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref kn, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref confirmacionDefinitivaCPEAutomotorDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler current = this.kn;
+                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler current = this.confirmacionDefinitivaCPEAutomotorDGCompletedHandler;
                 confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler updated = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref kn, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref confirmacionDefinitivaCPEAutomotorDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -187,22 +187,22 @@ namespace WSAFIPFEC.CPE {
 
         public event confirmacionDefinitivaCPEDuctosDGCompletedEventHandler confirmacionDefinitivaCPEDuctosDGCompleted {
             add {
-                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler current = this.ko;
+                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler current = this.confirmacionDefinitivaCPEDuctosDGCompletedHandler;
                 confirmacionDefinitivaCPEDuctosDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     confirmacionDefinitivaCPEDuctosDGCompletedEventHandler updated = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref ko, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref confirmacionDefinitivaCPEDuctosDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler current = this.ko;
+                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler current = this.confirmacionDefinitivaCPEDuctosDGCompletedHandler;
                 confirmacionDefinitivaCPEDuctosDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     confirmacionDefinitivaCPEDuctosDGCompletedEventHandler updated = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref ko, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref confirmacionDefinitivaCPEDuctosDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -210,22 +210,22 @@ namespace WSAFIPFEC.CPE {
 
         public event consultaCPEFerroviariaPorNroOperativoCompletedEventHandler consultaCPEFerroviariaPorNroOperativoCompleted {
             add {
-                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler current = this.kp;
+                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler current = this.consultaCPEFerroviariaPorNroOperativoCompletedHandler;
                 consultaCPEFerroviariaPorNroOperativoCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     consultaCPEFerroviariaPorNroOperativoCompletedEventHandler updated = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref kp, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref consultaCPEFerroviariaPorNroOperativoCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler current = this.kp;
+                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler current = this.consultaCPEFerroviariaPorNroOperativoCompletedHandler;
                 consultaCPEFerroviariaPorNroOperativoCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     consultaCPEFerroviariaPorNroOperativoCompletedEventHandler updated = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref kp, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref consultaCPEFerroviariaPorNroOperativoCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -233,22 +233,22 @@ namespace WSAFIPFEC.CPE {
 
         public event editarCPEFerroviariaCompletedEventHandler editarCPEFerroviariaCompleted {
             add {
-                editarCPEFerroviariaCompletedEventHandler current = this.kq;
+                editarCPEFerroviariaCompletedEventHandler current = this.editarCPEFerroviariaCompletedHandler;
                 editarCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEFerroviariaCompletedEventHandler updated = (editarCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref kq, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref editarCPEFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEFerroviariaCompletedEventHandler current = this.kq;
+                editarCPEFerroviariaCompletedEventHandler current = this.editarCPEFerroviariaCompletedHandler;
                 editarCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEFerroviariaCompletedEventHandler updated = (editarCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref kq, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref editarCPEFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -256,22 +256,22 @@ namespace WSAFIPFEC.CPE {
 
         public event editarCPEDGFerroviariaCompletedEventHandler editarCPEDGFerroviariaCompleted {
             add {
-                editarCPEDGFerroviariaCompletedEventHandler current = this.kr;
+                editarCPEDGFerroviariaCompletedEventHandler current = this.editarCPEDGFerroviariaCompletedHandler;
                 editarCPEDGFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEDGFerroviariaCompletedEventHandler updated = (editarCPEDGFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref kr, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref editarCPEDGFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEDGFerroviariaCompletedEventHandler current = this.kr;
+                editarCPEDGFerroviariaCompletedEventHandler current = this.editarCPEDGFerroviariaCompletedHandler;
                 editarCPEDGFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEDGFerroviariaCompletedEventHandler updated = (editarCPEDGFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref kr, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref editarCPEDGFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -279,22 +279,22 @@ namespace WSAFIPFEC.CPE {
 
         public event editarCPEDGAutomotorCompletedEventHandler editarCPEDGAutomotorCompleted {
             add {
-                editarCPEDGAutomotorCompletedEventHandler current = this.ks;
+                editarCPEDGAutomotorCompletedEventHandler current = this.editarCPEDGAutomotorCompletedHandler;
                 editarCPEDGAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEDGAutomotorCompletedEventHandler updated = (editarCPEDGAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref ks, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref editarCPEDGAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEDGAutomotorCompletedEventHandler current = this.ks;
+                editarCPEDGAutomotorCompletedEventHandler current = this.editarCPEDGAutomotorCompletedHandler;
                 editarCPEDGAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEDGAutomotorCompletedEventHandler updated = (editarCPEDGAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref ks, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref editarCPEDGAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -302,22 +302,22 @@ namespace WSAFIPFEC.CPE {
 
         public event editarCPEDGDuctosCompletedEventHandler editarCPEDGDuctosCompleted {
             add {
-                editarCPEDGDuctosCompletedEventHandler current = this.kt;
+                editarCPEDGDuctosCompletedEventHandler current = this.editarCPEDGDuctosCompletedHandler;
                 editarCPEDGDuctosCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEDGDuctosCompletedEventHandler updated = (editarCPEDGDuctosCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref kt, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref editarCPEDGDuctosCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEDGDuctosCompletedEventHandler current = this.kt;
+                editarCPEDGDuctosCompletedEventHandler current = this.editarCPEDGDuctosCompletedHandler;
                 editarCPEDGDuctosCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEDGDuctosCompletedEventHandler updated = (editarCPEDGDuctosCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref kt, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref editarCPEDGDuctosCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -325,22 +325,22 @@ namespace WSAFIPFEC.CPE {
 
         public event editarCPEConfirmadaFerroviariaCompletedEventHandler editarCPEConfirmadaFerroviariaCompleted {
             add {
-                editarCPEConfirmadaFerroviariaCompletedEventHandler current = this.ku;
+                editarCPEConfirmadaFerroviariaCompletedEventHandler current = this.editarCPEConfirmadaFerroviariaCompletedHandler;
                 editarCPEConfirmadaFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEConfirmadaFerroviariaCompletedEventHandler updated = (editarCPEConfirmadaFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref ku, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref editarCPEConfirmadaFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEConfirmadaFerroviariaCompletedEventHandler current = this.ku;
+                editarCPEConfirmadaFerroviariaCompletedEventHandler current = this.editarCPEConfirmadaFerroviariaCompletedHandler;
                 editarCPEConfirmadaFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEConfirmadaFerroviariaCompletedEventHandler updated = (editarCPEConfirmadaFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref ku, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref editarCPEConfirmadaFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -348,22 +348,22 @@ namespace WSAFIPFEC.CPE {
 
         public event autorizarCPEAutomotorCompletedEventHandler autorizarCPEAutomotorCompleted {
             add {
-                autorizarCPEAutomotorCompletedEventHandler current = this.kv;
+                autorizarCPEAutomotorCompletedEventHandler current = this.autorizarCPEAutomotorCompletedHandler;
                 autorizarCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     autorizarCPEAutomotorCompletedEventHandler updated = (autorizarCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref kv, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref autorizarCPEAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                autorizarCPEAutomotorCompletedEventHandler current = this.kv;
+                autorizarCPEAutomotorCompletedEventHandler current = this.autorizarCPEAutomotorCompletedHandler;
                 autorizarCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     autorizarCPEAutomotorCompletedEventHandler updated = (autorizarCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref kv, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref autorizarCPEAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -371,22 +371,22 @@ namespace WSAFIPFEC.CPE {
 
         public event autorizarCPEAutomotorDGCompletedEventHandler autorizarCPEAutomotorDGCompleted {
             add {
-                autorizarCPEAutomotorDGCompletedEventHandler current = this.kw;
+                autorizarCPEAutomotorDGCompletedEventHandler current = this.autorizarCPEAutomotorDGCompletedHandler;
                 autorizarCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     autorizarCPEAutomotorDGCompletedEventHandler updated = (autorizarCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref kw, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref autorizarCPEAutomotorDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                autorizarCPEAutomotorDGCompletedEventHandler current = this.kw;
+                autorizarCPEAutomotorDGCompletedEventHandler current = this.autorizarCPEAutomotorDGCompletedHandler;
                 autorizarCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     autorizarCPEAutomotorDGCompletedEventHandler updated = (autorizarCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref kw, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref autorizarCPEAutomotorDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -394,22 +394,22 @@ namespace WSAFIPFEC.CPE {
 
         public event autorizarCPEDuctosDGCompletedEventHandler autorizarCPEDuctosDGCompleted {
             add {
-                autorizarCPEDuctosDGCompletedEventHandler current = this.kx;
+                autorizarCPEDuctosDGCompletedEventHandler current = this.autorizarCPEDuctosDGCompletedHandler;
                 autorizarCPEDuctosDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     autorizarCPEDuctosDGCompletedEventHandler updated = (autorizarCPEDuctosDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref kx, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref autorizarCPEDuctosDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                autorizarCPEDuctosDGCompletedEventHandler current = this.kx;
+                autorizarCPEDuctosDGCompletedEventHandler current = this.autorizarCPEDuctosDGCompletedHandler;
                 autorizarCPEDuctosDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     autorizarCPEDuctosDGCompletedEventHandler updated = (autorizarCPEDuctosDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref kx, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref autorizarCPEDuctosDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -417,22 +417,22 @@ namespace WSAFIPFEC.CPE {
 
         public event autorizarCPEEmisionDestinoDGCompletedEventHandler autorizarCPEEmisionDestinoDGCompleted {
             add {
-                autorizarCPEEmisionDestinoDGCompletedEventHandler current = this.ky;
+                autorizarCPEEmisionDestinoDGCompletedEventHandler current = this.autorizarCPEEmisionDestinoDGCompletedHandler;
                 autorizarCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     autorizarCPEEmisionDestinoDGCompletedEventHandler updated = (autorizarCPEEmisionDestinoDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref ky, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref autorizarCPEEmisionDestinoDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                autorizarCPEEmisionDestinoDGCompletedEventHandler current = this.ky;
+                autorizarCPEEmisionDestinoDGCompletedEventHandler current = this.autorizarCPEEmisionDestinoDGCompletedHandler;
                 autorizarCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     autorizarCPEEmisionDestinoDGCompletedEventHandler updated = (autorizarCPEEmisionDestinoDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref ky, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref autorizarCPEEmisionDestinoDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -440,22 +440,22 @@ namespace WSAFIPFEC.CPE {
 
         public event consultarCPEAutomotorCompletedEventHandler consultarCPEAutomotorCompleted {
             add {
-                consultarCPEAutomotorCompletedEventHandler current = this.kz;
+                consultarCPEAutomotorCompletedEventHandler current = this.consultarCPEAutomotorCompletedHandler;
                 consultarCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     consultarCPEAutomotorCompletedEventHandler updated = (consultarCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref kz, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref consultarCPEAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                consultarCPEAutomotorCompletedEventHandler current = this.kz;
+                consultarCPEAutomotorCompletedEventHandler current = this.consultarCPEAutomotorCompletedHandler;
                 consultarCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     consultarCPEAutomotorCompletedEventHandler updated = (consultarCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref kz, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref consultarCPEAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -463,22 +463,22 @@ namespace WSAFIPFEC.CPE {
 
         public event nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler nuevoDestinoDestinatarioCPEAutomotorCompleted {
             add {
-                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler current = this.la;
+                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler current = this.nuevoDestinoDestinatarioCPEAutomotorCompletedHandler;
                 nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref la, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref nuevoDestinoDestinatarioCPEAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler current = this.la;
+                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler current = this.nuevoDestinoDestinatarioCPEAutomotorCompletedHandler;
                 nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref la, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref nuevoDestinoDestinatarioCPEAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -486,22 +486,22 @@ namespace WSAFIPFEC.CPE {
 
         public event regresoOrigenCPEAutomotorCompletedEventHandler regresoOrigenCPEAutomotorCompleted {
             add {
-                regresoOrigenCPEAutomotorCompletedEventHandler current = this.lb;
+                regresoOrigenCPEAutomotorCompletedEventHandler current = this.regresoOrigenCPEAutomotorCompletedHandler;
                 regresoOrigenCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     regresoOrigenCPEAutomotorCompletedEventHandler updated = (regresoOrigenCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref lb, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref regresoOrigenCPEAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                regresoOrigenCPEAutomotorCompletedEventHandler current = this.lb;
+                regresoOrigenCPEAutomotorCompletedEventHandler current = this.regresoOrigenCPEAutomotorCompletedHandler;
                 regresoOrigenCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     regresoOrigenCPEAutomotorCompletedEventHandler updated = (regresoOrigenCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref lb, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref regresoOrigenCPEAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
@@ -509,22 +509,22 @@ namespace WSAFIPFEC.CPE {
 
         public event regresoOrigenCPEAutomotorDGCompletedEventHandler regresoOrigenCPEAutomotorDGCompleted {
             add {
-                regresoOrigenCPEAutomotorDGCompletedEventHandler current = this.lc;
+                regresoOrigenCPEAutomotorDGCompletedEventHandler current = this.regresoOrigenCPEAutomotorDGCompletedHandler;
                 regresoOrigenCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     regresoOrigenCPEAutomotorDGCompletedEventHandler updated = (regresoOrigenCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref lc, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref regresoOrigenCPEAutomotorDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }
             remove {
-                regresoOrigenCPEAutomotorDGCompletedEventHandler current = this.lc;
+                regresoOrigenCPEAutomotorDGCompletedEventHandler current = this.regresoOrigenCPEAutomotorDGCompletedHandler;
                 regresoOrigenCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     regresoOrigenCPEAutomotorDGCompletedEventHandler updated = (regresoOrigenCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
-                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref lc, updated, snapshot);
+                    current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref regresoOrigenCPEAutomotorDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
             }

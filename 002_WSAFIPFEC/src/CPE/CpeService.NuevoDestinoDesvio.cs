@@ -249,12 +249,12 @@ namespace WSAFIPFEC.CPE {
         }
         
         /// <summary>
-        /// When kg is null, the completion is dropped.
+        /// When nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler is null, the completion is dropped.
         /// </summary>
         private void OnnuevoDestinoDestinatarioCPEEmisionDestinoDGOperationCompleted(object arg) {
-            if ((this.kg != null)) {
+            if ((this.nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kg(this, new nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler(this, new nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -286,12 +286,12 @@ namespace WSAFIPFEC.CPE {
         }
         
         /// <summary>
-        /// When kh is null, the completion is dropped.
+        /// When regresoOrigenCPEFerroviariaCompletedHandler is null, the completion is dropped.
         /// </summary>
         private void OnregresoOrigenCPEFerroviariaOperationCompleted(object arg) {
-            if ((this.kh != null)) {
+            if ((this.regresoOrigenCPEFerroviariaCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kh(this, new regresoOrigenCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.regresoOrigenCPEFerroviariaCompletedHandler(this, new regresoOrigenCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -323,12 +323,12 @@ namespace WSAFIPFEC.CPE {
         }
         
         /// <summary>
-        /// When ki is null, the completion is dropped.
+        /// When desvioCPEFerroviariaCompletedHandler is null, the completion is dropped.
         /// </summary>
         private void OndesvioCPEFerroviariaOperationCompleted(object arg) {
-            if ((this.ki != null)) {
+            if ((this.desvioCPEFerroviariaCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ki(this, new desvioCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.desvioCPEFerroviariaCompletedHandler(this, new desvioCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -359,12 +359,12 @@ namespace WSAFIPFEC.CPE {
         }
         
         /// <summary>
-        /// When kj is null, the completion is dropped.
+        /// When desvioCPEFerroviariaDGCompletedHandler is null, the completion is dropped.
         /// </summary>
         private void OndesvioCPEFerroviariaDGOperationCompleted(object arg) {
-            if ((this.kj != null)) {
+            if ((this.desvioCPEFerroviariaDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kj(this, new desvioCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.desvioCPEFerroviariaDGCompletedHandler(this, new desvioCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -395,12 +395,12 @@ namespace WSAFIPFEC.CPE {
         }
         
         /// <summary>
-        /// When kk is null, the completion is dropped.
+        /// When desvioCPEAutomotorDGCompletedHandler is null, the completion is dropped.
         /// </summary>
         private void OndesvioCPEAutomotorDGOperationCompleted(object arg) {
-            if ((this.kk != null)) {
+            if ((this.desvioCPEAutomotorDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kk(this, new desvioCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.desvioCPEAutomotorDGCompletedHandler(this, new desvioCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -437,12 +437,12 @@ namespace WSAFIPFEC.CPE {
         }
         
         /// <summary>
-        /// When kl is null, the completion, including any error, is dropped.
+        /// When confirmacionDefinitivaCPEFerroviariaCompletedHandler is null, the completion, including any error, is dropped.
         /// </summary>
         private void OnconfirmacionDefinitivaCPEFerroviariaOperationCompleted(object arg) {
-            if ((this.kl != null)) {
+            if ((this.confirmacionDefinitivaCPEFerroviariaCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.kl(this, new confirmacionDefinitivaCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.confirmacionDefinitivaCPEFerroviariaCompletedHandler(this, new confirmacionDefinitivaCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
     }

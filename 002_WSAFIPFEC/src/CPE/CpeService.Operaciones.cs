@@ -20,9 +20,9 @@ namespace WSAFIPFEC.CPE {
         }
         
         private void OneditarCPEConfirmadaDuctosOperationCompleted(object arg) {
-            if ((this.lj != null)) {
+            if ((this.editarCPEConfirmadaDuctosCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.lj(this, new editarCPEConfirmadaDuctosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEConfirmadaDuctosCompletedHandler(this, new editarCPEConfirmadaDuctosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
     }
