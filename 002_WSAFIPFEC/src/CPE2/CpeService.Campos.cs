@@ -7,23 +7,23 @@ namespace WSAFIPFEC.CPE2 {
     
     public partial class CpeService {
         
-        private confirmacionDefinitivaCPEAutomotorCompletedEventHandler fk;
+        private confirmacionDefinitivaCPEAutomotorCompletedEventHandler confirmacionDefinitivaCPEAutomotorCompletedHandler;
         
-        private desvioCPEAutomotorCompletedEventHandler fj;
+        private desvioCPEAutomotorCompletedEventHandler desvioCPEAutomotorCompletedHandler;
         
-        private editarCPEAutomotorCompletedEventHandler fl;
+        private editarCPEAutomotorCompletedEventHandler editarCPEAutomotorCompletedHandler;
         
-        private editarCPEConfirmadaAutomotorCompletedEventHandler fm;
+        private editarCPEConfirmadaAutomotorCompletedEventHandler editarCPEConfirmadaAutomotorCompletedHandler;
         
-        private editarCPEConfirmadaDuctosCompletedEventHandler fp;
+        private editarCPEConfirmadaDuctosCompletedEventHandler editarCPEConfirmadaDuctosCompletedHandler;
         
-        private editarCPEDGConfirmadaAutomotorCompletedEventHandler fn;
+        private editarCPEDGConfirmadaAutomotorCompletedEventHandler editarCPEDGConfirmadaAutomotorCompletedHandler;
         
-        private editarCPEDGConfirmadaFerroviariaCompletedEventHandler fo;
+        private editarCPEDGConfirmadaFerroviariaCompletedEventHandler editarCPEDGConfirmadaFerroviariaCompletedHandler;
         
-        private regresoOrigenCPEEmisionDestinoDGCompletedEventHandler fi;
+        private regresoOrigenCPEEmisionDestinoDGCompletedEventHandler regresoOrigenCPEEmisionDestinoDGCompletedHandler;
         
-        private regresoOrigenCPEFerroviariaDGCompletedEventHandler fh;
+        private regresoOrigenCPEFerroviariaDGCompletedEventHandler regresoOrigenCPEFerroviariaDGCompletedHandler;
         
         private bool IsLocalFileSystemWebService(string url) {
             if (((url == null) 

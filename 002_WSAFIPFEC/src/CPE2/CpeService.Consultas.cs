@@ -10,61 +10,61 @@ namespace WSAFIPFEC.CPE2 {
         
         /// <remarks/>
         public event regresoOrigenCPEFerroviariaDGCompletedEventHandler regresoOrigenCPEFerroviariaDGCompleted {
-            // Handlers are combined into the delegate held in fh, so a handler added twice is
+            // Handlers are combined into the delegate held in regresoOrigenCPEFerroviariaDGCompletedHandler, so a handler added twice is
             // called twice and must be removed twice.
-            add { this.fh += value; }
-            // Removing a handler that was never added leaves fh unchanged and throws nothing.
-            remove { this.fh -= value; }
+            add { this.regresoOrigenCPEFerroviariaDGCompletedHandler += value; }
+            // Removing a handler that was never added leaves regresoOrigenCPEFerroviariaDGCompletedHandler unchanged and throws nothing.
+            remove { this.regresoOrigenCPEFerroviariaDGCompletedHandler -= value; }
         }
         
         /// <remarks/>
         public event regresoOrigenCPEEmisionDestinoDGCompletedEventHandler regresoOrigenCPEEmisionDestinoDGCompleted {
             // This accessor pair and the ones below follow the same combine and remove rules as
-            // the one above, each on its own field, from fi through fp.
-            add { this.fi += value; }
-            remove { this.fi -= value; }
+            // the one above, each on its own field.
+            add { this.regresoOrigenCPEEmisionDestinoDGCompletedHandler += value; }
+            remove { this.regresoOrigenCPEEmisionDestinoDGCompletedHandler -= value; }
         }
         
         /// <remarks/>
         public event desvioCPEAutomotorCompletedEventHandler desvioCPEAutomotorCompleted {
-            add { this.fj += value; }
-            remove { this.fj -= value; }
+            add { this.desvioCPEAutomotorCompletedHandler += value; }
+            remove { this.desvioCPEAutomotorCompletedHandler -= value; }
         }
         
         /// <remarks/>
         public event confirmacionDefinitivaCPEAutomotorCompletedEventHandler confirmacionDefinitivaCPEAutomotorCompleted {
-            add { this.fk += value; }
-            remove { this.fk -= value; }
+            add { this.confirmacionDefinitivaCPEAutomotorCompletedHandler += value; }
+            remove { this.confirmacionDefinitivaCPEAutomotorCompletedHandler -= value; }
         }
         
         /// <remarks/>
         public event editarCPEAutomotorCompletedEventHandler editarCPEAutomotorCompleted {
-            add { this.fl += value; }
-            remove { this.fl -= value; }
+            add { this.editarCPEAutomotorCompletedHandler += value; }
+            remove { this.editarCPEAutomotorCompletedHandler -= value; }
         }
         
         /// <remarks/>
         public event editarCPEConfirmadaAutomotorCompletedEventHandler editarCPEConfirmadaAutomotorCompleted {
-            add { this.fm += value; }
-            remove { this.fm -= value; }
+            add { this.editarCPEConfirmadaAutomotorCompletedHandler += value; }
+            remove { this.editarCPEConfirmadaAutomotorCompletedHandler -= value; }
         }
         
         /// <remarks/>
         public event editarCPEDGConfirmadaAutomotorCompletedEventHandler editarCPEDGConfirmadaAutomotorCompleted {
-            add { this.fn += value; }
-            remove { this.fn -= value; }
+            add { this.editarCPEDGConfirmadaAutomotorCompletedHandler += value; }
+            remove { this.editarCPEDGConfirmadaAutomotorCompletedHandler -= value; }
         }
         
         /// <remarks/>
         public event editarCPEDGConfirmadaFerroviariaCompletedEventHandler editarCPEDGConfirmadaFerroviariaCompleted {
-            add { this.fo += value; }
-            remove { this.fo -= value; }
+            add { this.editarCPEDGConfirmadaFerroviariaCompletedHandler += value; }
+            remove { this.editarCPEDGConfirmadaFerroviariaCompletedHandler -= value; }
         }
         
         /// <remarks/>
         public event editarCPEConfirmadaDuctosCompletedEventHandler editarCPEConfirmadaDuctosCompleted {
-            add { this.fp += value; }
-            remove { this.fp -= value; }
+            add { this.editarCPEConfirmadaDuctosCompletedHandler += value; }
+            remove { this.editarCPEConfirmadaDuctosCompletedHandler -= value; }
         }
         
         /// <remarks/>

@@ -29,9 +29,9 @@ namespace WSAFIPFEC.CPE2 {
         }
         
         private void OneditarCPEAutomotorOperationCompleted(object arg) {
-            if ((this.fl != null)) {
+            if ((this.editarCPEAutomotorCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.fl(this, new editarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.editarCPEAutomotorCompletedHandler(this, new editarCPEAutomotorCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
     }
