@@ -7,101 +7,101 @@ namespace WSAFIPFEC.CPETest {
     
     public partial class CpeService {
         
-        private aceptarEmisionDestinoDGCompletedEventHandler x;
+        private aceptarEmisionDestinoDGCompletedEventHandler aceptarEmisionDestinoDGCompletedHandler;
         
-        private aceptarEmisionDGCompletedEventHandler v;
+        private aceptarEmisionDGCompletedEventHandler aceptarEmisionDGCompletedHandler;
         
-        private autorizarCPEAutomotorCompletedEventHandler bf;
+        private autorizarCPEAutomotorCompletedEventHandler autorizarCPEAutomotorCompletedHandler;
         
-        private autorizarCPEAutomotorDGCompletedEventHandler bg;
+        private autorizarCPEAutomotorDGCompletedEventHandler autorizarCPEAutomotorDGCompletedHandler;
         
-        private autorizarCPEDuctosDGCompletedEventHandler bh;
+        private autorizarCPEDuctosDGCompletedEventHandler autorizarCPEDuctosDGCompletedHandler;
         
-        private autorizarCPEEmisionDestinoDGCompletedEventHandler bi;
+        private autorizarCPEEmisionDestinoDGCompletedEventHandler autorizarCPEEmisionDestinoDGCompletedHandler;
         
-        private autorizarCPEFerroviariaCompletedEventHandler af;
+        private autorizarCPEFerroviariaCompletedEventHandler autorizarCPEFerroviariaCompletedHandler;
         
-        private autorizarCPEFerroviariaDGCompletedEventHandler ag;
+        private autorizarCPEFerroviariaDGCompletedEventHandler autorizarCPEFerroviariaDGCompletedHandler;
         
-        private cerrarContingenciaCPECompletedEventHandler ab;
+        private cerrarContingenciaCPECompletedEventHandler cerrarContingenciaCPECompletedHandler;
         
-        private cerrarContingenciaCPEEmisionDestinoDGCompletedEventHandler ac;
+        private cerrarContingenciaCPEEmisionDestinoDGCompletedEventHandler cerrarContingenciaCPEEmisionDestinoDGCompletedHandler;
         
-        private confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler ax;
+        private confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler confirmacionDefinitivaCPEAutomotorDGCompletedHandler;
         
-        private confirmacionDefinitivaCPEDuctosDGCompletedEventHandler ay;
+        private confirmacionDefinitivaCPEDuctosDGCompletedEventHandler confirmacionDefinitivaCPEDuctosDGCompletedHandler;
         
-        private confirmacionDefinitivaCPEFerroviariaCompletedEventHandler av;
+        private confirmacionDefinitivaCPEFerroviariaCompletedEventHandler confirmacionDefinitivaCPEFerroviariaCompletedHandler;
         
-        private confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler aw;
+        private confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler confirmacionDefinitivaCPEFerroviariaDGCompletedHandler;
         
-        private consultaCPEFerroviariaPorNroOperativoCompletedEventHandler az;
+        private consultaCPEFerroviariaPorNroOperativoCompletedEventHandler consultaCPEFerroviariaPorNroOperativoCompletedHandler;
         
-        private consultarCPEAutomotorCompletedEventHandler bj;
+        private consultarCPEAutomotorCompletedEventHandler consultarCPEAutomotorCompletedHandler;
         
-        private consultarCPEAutomotorDGCompletedEventHandler aj;
+        private consultarCPEAutomotorDGCompletedEventHandler consultarCPEAutomotorDGCompletedHandler;
         
-        private consultarCPEDuctosCompletedEventHandler al;
+        private consultarCPEDuctosCompletedEventHandler consultarCPEDuctosCompletedHandler;
         
-        private consultarCPEEmisionDestinoDGCompletedEventHandler ak;
+        private consultarCPEEmisionDestinoDGCompletedEventHandler consultarCPEEmisionDestinoDGCompletedHandler;
         
-        private consultarCPEFerroviariaCompletedEventHandler ah;
+        private consultarCPEFerroviariaCompletedEventHandler consultarCPEFerroviariaCompletedHandler;
         
-        private consultarCPEFerroviariaDGCompletedEventHandler ai;
+        private consultarCPEFerroviariaDGCompletedEventHandler consultarCPEFerroviariaDGCompletedHandler;
         
-        private consultarCPEPorDestinoCompletedEventHandler z;
+        private consultarCPEPorDestinoCompletedEventHandler consultarCPEPorDestinoCompletedHandler;
         
-        private consultarCPEPPendientesDeResolucionCompletedEventHandler aa;
+        private consultarCPEPPendientesDeResolucionCompletedEventHandler consultarCPEPPendientesDeResolucionCompletedHandler;
         
-        private consultarPlantasCompletedEventHandler ad;
+        private consultarPlantasCompletedEventHandler consultarPlantasCompletedHandler;
         
-        private consultarPlantasDGCompletedEventHandler ae;
+        private consultarPlantasDGCompletedEventHandler consultarPlantasDGCompletedHandler;
         
-        private descargadoDestinoCPECompletedEventHandler s;
+        private descargadoDestinoCPECompletedEventHandler descargadoDestinoCPECompletedHandler;
         
-        private descargadoDestinoCPEEmisionDestinoDGCompletedEventHandler u;
+        private descargadoDestinoCPEEmisionDestinoDGCompletedEventHandler descargadoDestinoCPEEmisionDestinoDGCompletedHandler;
         
-        private desvioCPEAutomotorDGCompletedEventHandler au;
+        private desvioCPEAutomotorDGCompletedEventHandler desvioCPEAutomotorDGCompletedHandler;
         
-        private desvioCPEFerroviariaCompletedEventHandler ar;
+        private desvioCPEFerroviariaCompletedEventHandler desvioCPEFerroviariaCompletedHandler;
         
-        private desvioCPEFerroviariaDGCompletedEventHandler at;
+        private desvioCPEFerroviariaDGCompletedEventHandler desvioCPEFerroviariaDGCompletedHandler;
         
-        private editarCPEConfirmadaFerroviariaCompletedEventHandler be;
+        private editarCPEConfirmadaFerroviariaCompletedEventHandler editarCPEConfirmadaFerroviariaCompletedHandler;
         
-        private editarCPEDGAutomotorCompletedEventHandler bc;
+        private editarCPEDGAutomotorCompletedEventHandler editarCPEDGAutomotorCompletedHandler;
         
-        private editarCPEDGDuctosCompletedEventHandler bd;
+        private editarCPEDGDuctosCompletedEventHandler editarCPEDGDuctosCompletedHandler;
         
-        private editarCPEDGFerroviariaCompletedEventHandler bb;
+        private editarCPEDGFerroviariaCompletedEventHandler editarCPEDGFerroviariaCompletedHandler;
         
-        private editarCPEFerroviariaCompletedEventHandler ba;
+        private editarCPEFerroviariaCompletedEventHandler editarCPEFerroviariaCompletedHandler;
         
-        private nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler bk;
+        private nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler nuevoDestinoDestinatarioCPEAutomotorCompletedHandler;
         
-        private nuevoDestinoDestinatarioCPEAutomotorDGCompletedEventHandler ao;
+        private nuevoDestinoDestinatarioCPEAutomotorDGCompletedEventHandler nuevoDestinoDestinatarioCPEAutomotorDGCompletedHandler;
         
-        private nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler ap;
+        private nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler;
         
-        private nuevoDestinoDestinatarioCPEFerroviariaCompletedEventHandler am;
+        private nuevoDestinoDestinatarioCPEFerroviariaCompletedEventHandler nuevoDestinoDestinatarioCPEFerroviariaCompletedHandler;
         
-        private nuevoDestinoDestinatarioCPEFerroviariaDGCompletedEventHandler an;
+        private nuevoDestinoDestinatarioCPEFerroviariaDGCompletedEventHandler nuevoDestinoDestinatarioCPEFerroviariaDGCompletedHandler;
         
-        private rechazarEmisionDestinoDGCompletedEventHandler y;
+        private rechazarEmisionDestinoDGCompletedEventHandler rechazarEmisionDestinoDGCompletedHandler;
         
-        private rechazarEmisionDGCompletedEventHandler w;
+        private rechazarEmisionDGCompletedEventHandler rechazarEmisionDGCompletedHandler;
         
-        private rechazoCPECompletedEventHandler r;
+        private rechazoCPECompletedEventHandler rechazoCPECompletedHandler;
         
-        private regresoOrigenCPEAutomotorCompletedEventHandler bl;
+        private regresoOrigenCPEAutomotorCompletedEventHandler regresoOrigenCPEAutomotorCompletedHandler;
         
-        private regresoOrigenCPEAutomotorDGCompletedEventHandler bm;
+        private regresoOrigenCPEAutomotorDGCompletedEventHandler regresoOrigenCPEAutomotorDGCompletedHandler;
         
-        private regresoOrigenCPEEmisionDestinoDGCompletedEventHandler bo;
+        private regresoOrigenCPEEmisionDestinoDGCompletedEventHandler regresoOrigenCPEEmisionDestinoDGCompletedHandler;
         
-        private regresoOrigenCPEFerroviariaCompletedEventHandler aq;
+        private regresoOrigenCPEFerroviariaCompletedEventHandler regresoOrigenCPEFerroviariaCompletedHandler;
         
-        private regresoOrigenCPEFerroviariaDGCompletedEventHandler bn;
+        private regresoOrigenCPEFerroviariaDGCompletedEventHandler regresoOrigenCPEFerroviariaDGCompletedHandler;
         
         private bool IsLocalFileSystemWebService(string url) {
             if (((url == null) 

@@ -68,14 +68,14 @@ namespace WSAFIPFEC.CPETest
         /// </summary>
         private void OnconsultarCPEPorDestinoOperationCompleted(object arg)
         {
-            if ((this.z != null))
+            if ((this.consultarCPEPorDestinoCompletedHandler != null))
             {
                 // InvokeAsync hands this callback an InvokeCompletedEventArgs, which is what makes
                 // the cast hold.
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
                 // Results is the same array the synchronous path reads at index 0. It is passed
                 // whole, along with Error, Cancelled and the caller's userState.
-                this.z(this, new consultarCPEPorDestinoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEPorDestinoCompletedHandler(this, new consultarCPEPorDestinoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -122,10 +122,10 @@ namespace WSAFIPFEC.CPETest
         /// </summary>
         private void OnconsultarCPEPPendientesDeResolucionOperationCompleted(object arg)
         {
-            if ((this.aa != null))
+            if ((this.consultarCPEPPendientesDeResolucionCompletedHandler != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.aa(this, new consultarCPEPPendientesDeResolucionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEPPendientesDeResolucionCompletedHandler(this, new consultarCPEPPendientesDeResolucionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -172,10 +172,10 @@ namespace WSAFIPFEC.CPETest
         /// </summary>
         private void OncerrarContingenciaCPEOperationCompleted(object arg)
         {
-            if ((this.ab != null))
+            if ((this.cerrarContingenciaCPECompletedHandler != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ab(this, new cerrarContingenciaCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.cerrarContingenciaCPECompletedHandler(this, new cerrarContingenciaCPECompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -217,10 +217,10 @@ namespace WSAFIPFEC.CPETest
         
         private void OncerrarContingenciaCPEEmisionDestinoDGOperationCompleted(object arg)
         {
-            if ((this.ac != null))
+            if ((this.cerrarContingenciaCPEEmisionDestinoDGCompletedHandler != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ac(this, new cerrarContingenciaCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.cerrarContingenciaCPEEmisionDestinoDGCompletedHandler(this, new cerrarContingenciaCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -263,10 +263,10 @@ namespace WSAFIPFEC.CPETest
         
         private void OnconsultarPlantasOperationCompleted(object arg)
         {
-            if ((this.ad != null))
+            if ((this.consultarPlantasCompletedHandler != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ad(this, new consultarPlantasCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarPlantasCompletedHandler(this, new consultarPlantasCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -305,10 +305,10 @@ namespace WSAFIPFEC.CPETest
         
         private void OnconsultarPlantasDGOperationCompleted(object arg)
         {
-            if ((this.ae != null))
+            if ((this.consultarPlantasDGCompletedHandler != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ae(this, new consultarPlantasDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarPlantasDGCompletedHandler(this, new consultarPlantasDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -356,10 +356,10 @@ namespace WSAFIPFEC.CPETest
         /// </summary>
         private void OnautorizarCPEFerroviariaOperationCompleted(object arg)
         {
-            if ((this.af != null))
+            if ((this.autorizarCPEFerroviariaCompletedHandler != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.af(this, new autorizarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.autorizarCPEFerroviariaCompletedHandler(this, new autorizarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -397,10 +397,10 @@ namespace WSAFIPFEC.CPETest
         
         private void OnautorizarCPEFerroviariaDGOperationCompleted(object arg)
         {
-            if ((this.ag != null))
+            if ((this.autorizarCPEFerroviariaDGCompletedHandler != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ag(this, new autorizarCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.autorizarCPEFerroviariaDGCompletedHandler(this, new autorizarCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -439,10 +439,10 @@ namespace WSAFIPFEC.CPETest
         
         private void OnconsultarCPEFerroviariaOperationCompleted(object arg)
         {
-            if ((this.ah != null))
+            if ((this.consultarCPEFerroviariaCompletedHandler != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ah(this, new consultarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEFerroviariaCompletedHandler(this, new consultarCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -478,10 +478,10 @@ namespace WSAFIPFEC.CPETest
         
         private void OnconsultarCPEFerroviariaDGOperationCompleted(object arg)
         {
-            if ((this.ai != null))
+            if ((this.consultarCPEFerroviariaDGCompletedHandler != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ai(this, new consultarCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEFerroviariaDGCompletedHandler(this, new consultarCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -519,10 +519,10 @@ namespace WSAFIPFEC.CPETest
         
         private void OnconsultarCPEAutomotorDGOperationCompleted(object arg)
         {
-            if ((this.aj != null))
+            if ((this.consultarCPEAutomotorDGCompletedHandler != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.aj(this, new consultarCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEAutomotorDGCompletedHandler(this, new consultarCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }
@@ -566,10 +566,10 @@ namespace WSAFIPFEC.CPETest
         /// </summary>
         private void OnconsultarCPEEmisionDestinoDGOperationCompleted(object arg)
         {
-            if ((this.ak != null))
+            if ((this.consultarCPEEmisionDestinoDGCompletedHandler != null))
             {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ak(this, new consultarCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEEmisionDestinoDGCompletedHandler(this, new consultarCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
 
         }

@@ -13,14 +13,14 @@ namespace WSAFIPFEC.CPETest {
             add {
                 // The cast is needed because Combine returns the base Delegate type. It cannot
                 // fail here, since both operands share this handler type or are null.
-                this.r = ((rechazoCPECompletedEventHandler)(System.Delegate.Combine(this.r, value)));
+                this.rechazoCPECompletedHandler = ((rechazoCPECompletedEventHandler)(System.Delegate.Combine(this.rechazoCPECompletedHandler, value)));
             }
             // Delegate.Remove drops only the last matching occurrence. It returns null once no
             // handlers remain, so the event reads as having no subscribers again.
             remove {
                 // Removing a handler that was never added leaves the list unchanged and throws
                 // nothing. Passing null is also allowed.
-                this.r = ((rechazoCPECompletedEventHandler)(System.Delegate.Remove(this.r, value)));
+                this.rechazoCPECompletedHandler = ((rechazoCPECompletedEventHandler)(System.Delegate.Remove(this.rechazoCPECompletedHandler, value)));
             }
         }
         
@@ -29,10 +29,10 @@ namespace WSAFIPFEC.CPETest {
             // Adding the same handler twice makes it run twice per completion. Removing it once
             // leaves one copy subscribed.
             add {
-                this.s = ((descargadoDestinoCPECompletedEventHandler)(System.Delegate.Combine(this.s, value)));
+                this.descargadoDestinoCPECompletedHandler = ((descargadoDestinoCPECompletedEventHandler)(System.Delegate.Combine(this.descargadoDestinoCPECompletedHandler, value)));
             }
             remove {
-                this.s = ((descargadoDestinoCPECompletedEventHandler)(System.Delegate.Remove(this.s, value)));
+                this.descargadoDestinoCPECompletedHandler = ((descargadoDestinoCPECompletedEventHandler)(System.Delegate.Remove(this.descargadoDestinoCPECompletedHandler, value)));
             }
         }
         
@@ -42,10 +42,10 @@ namespace WSAFIPFEC.CPETest {
             // one delegate between two events would make the subscribers of one also receive the
             // other's notifications.
             add {
-                this.u = ((descargadoDestinoCPEEmisionDestinoDGCompletedEventHandler)(System.Delegate.Combine(this.u, value)));
+                this.descargadoDestinoCPEEmisionDestinoDGCompletedHandler = ((descargadoDestinoCPEEmisionDestinoDGCompletedEventHandler)(System.Delegate.Combine(this.descargadoDestinoCPEEmisionDestinoDGCompletedHandler, value)));
             }
             remove {
-                this.u = ((descargadoDestinoCPEEmisionDestinoDGCompletedEventHandler)(System.Delegate.Remove(this.u, value)));
+                this.descargadoDestinoCPEEmisionDestinoDGCompletedHandler = ((descargadoDestinoCPEEmisionDestinoDGCompletedEventHandler)(System.Delegate.Remove(this.descargadoDestinoCPEEmisionDestinoDGCompletedHandler, value)));
             }
         }
         
@@ -54,10 +54,10 @@ namespace WSAFIPFEC.CPETest {
             // Add and remove must name the same delegate. Otherwise unsubscribing silently fails
             // and the handler keeps firing.
             add {
-                this.v = ((aceptarEmisionDGCompletedEventHandler)(System.Delegate.Combine(this.v, value)));
+                this.aceptarEmisionDGCompletedHandler = ((aceptarEmisionDGCompletedEventHandler)(System.Delegate.Combine(this.aceptarEmisionDGCompletedHandler, value)));
             }
             remove {
-                this.v = ((aceptarEmisionDGCompletedEventHandler)(System.Delegate.Remove(this.v, value)));
+                this.aceptarEmisionDGCompletedHandler = ((aceptarEmisionDGCompletedEventHandler)(System.Delegate.Remove(this.aceptarEmisionDGCompletedHandler, value)));
             }
         }
         
@@ -66,30 +66,30 @@ namespace WSAFIPFEC.CPETest {
             // The cast in Remove is needed for the same reason as in Combine. A null result casts
             // to null without error.
             add {
-                this.w = ((rechazarEmisionDGCompletedEventHandler)(System.Delegate.Combine(this.w, value)));
+                this.rechazarEmisionDGCompletedHandler = ((rechazarEmisionDGCompletedEventHandler)(System.Delegate.Combine(this.rechazarEmisionDGCompletedHandler, value)));
             }
             remove {
-                this.w = ((rechazarEmisionDGCompletedEventHandler)(System.Delegate.Remove(this.w, value)));
+                this.rechazarEmisionDGCompletedHandler = ((rechazarEmisionDGCompletedEventHandler)(System.Delegate.Remove(this.rechazarEmisionDGCompletedHandler, value)));
             }
         }
         
         /// <remarks/>
         public event aceptarEmisionDestinoDGCompletedEventHandler aceptarEmisionDestinoDGCompleted {
             add {
-                this.x = ((aceptarEmisionDestinoDGCompletedEventHandler)(System.Delegate.Combine(this.x, value)));
+                this.aceptarEmisionDestinoDGCompletedHandler = ((aceptarEmisionDestinoDGCompletedEventHandler)(System.Delegate.Combine(this.aceptarEmisionDestinoDGCompletedHandler, value)));
             }
             remove {
-                this.x = ((aceptarEmisionDestinoDGCompletedEventHandler)(System.Delegate.Remove(this.x, value)));
+                this.aceptarEmisionDestinoDGCompletedHandler = ((aceptarEmisionDestinoDGCompletedEventHandler)(System.Delegate.Remove(this.aceptarEmisionDestinoDGCompletedHandler, value)));
             }
         }
         
         /// <remarks/>
         public event rechazarEmisionDestinoDGCompletedEventHandler rechazarEmisionDestinoDGCompleted {
             add {
-                this.y = ((rechazarEmisionDestinoDGCompletedEventHandler)(System.Delegate.Combine(this.y, value)));
+                this.rechazarEmisionDestinoDGCompletedHandler = ((rechazarEmisionDestinoDGCompletedEventHandler)(System.Delegate.Combine(this.rechazarEmisionDestinoDGCompletedHandler, value)));
             }
             remove {
-                this.y = ((rechazarEmisionDestinoDGCompletedEventHandler)(System.Delegate.Remove(this.y, value)));
+                this.rechazarEmisionDestinoDGCompletedHandler = ((rechazarEmisionDestinoDGCompletedEventHandler)(System.Delegate.Remove(this.rechazarEmisionDestinoDGCompletedHandler, value)));
             }
         }
         
@@ -98,10 +98,10 @@ namespace WSAFIPFEC.CPETest {
             // Subscribers are called in the order they were added, because Combine appends to the
             // end of the list.
             add {
-                this.z = ((consultarCPEPorDestinoCompletedEventHandler)(System.Delegate.Combine(this.z, value)));
+                this.consultarCPEPorDestinoCompletedHandler = ((consultarCPEPorDestinoCompletedEventHandler)(System.Delegate.Combine(this.consultarCPEPorDestinoCompletedHandler, value)));
             }
             remove {
-                this.z = ((consultarCPEPorDestinoCompletedEventHandler)(System.Delegate.Remove(this.z, value)));
+                this.consultarCPEPorDestinoCompletedHandler = ((consultarCPEPorDestinoCompletedEventHandler)(System.Delegate.Remove(this.consultarCPEPorDestinoCompletedHandler, value)));
             }
         }
         
@@ -111,50 +111,50 @@ namespace WSAFIPFEC.CPETest {
             // one completion. The removal replaces the stored delegate but does not change the one
             // already in use.
             add {
-                this.aa = ((consultarCPEPPendientesDeResolucionCompletedEventHandler)(System.Delegate.Combine(this.aa, value)));
+                this.consultarCPEPPendientesDeResolucionCompletedHandler = ((consultarCPEPPendientesDeResolucionCompletedEventHandler)(System.Delegate.Combine(this.consultarCPEPPendientesDeResolucionCompletedHandler, value)));
             }
             remove {
-                this.aa = ((consultarCPEPPendientesDeResolucionCompletedEventHandler)(System.Delegate.Remove(this.aa, value)));
+                this.consultarCPEPPendientesDeResolucionCompletedHandler = ((consultarCPEPPendientesDeResolucionCompletedEventHandler)(System.Delegate.Remove(this.consultarCPEPPendientesDeResolucionCompletedHandler, value)));
             }
         }
         
         /// <remarks/>
         public event cerrarContingenciaCPECompletedEventHandler cerrarContingenciaCPECompleted {
             add {
-                this.ab = ((cerrarContingenciaCPECompletedEventHandler)(System.Delegate.Combine(this.ab, value)));
+                this.cerrarContingenciaCPECompletedHandler = ((cerrarContingenciaCPECompletedEventHandler)(System.Delegate.Combine(this.cerrarContingenciaCPECompletedHandler, value)));
             }
             remove {
-                this.ab = ((cerrarContingenciaCPECompletedEventHandler)(System.Delegate.Remove(this.ab, value)));
+                this.cerrarContingenciaCPECompletedHandler = ((cerrarContingenciaCPECompletedEventHandler)(System.Delegate.Remove(this.cerrarContingenciaCPECompletedHandler, value)));
             }
         }
         
         /// <remarks/>
         public event cerrarContingenciaCPEEmisionDestinoDGCompletedEventHandler cerrarContingenciaCPEEmisionDestinoDGCompleted {
             add {
-                this.ac = ((cerrarContingenciaCPEEmisionDestinoDGCompletedEventHandler)(System.Delegate.Combine(this.ac, value)));
+                this.cerrarContingenciaCPEEmisionDestinoDGCompletedHandler = ((cerrarContingenciaCPEEmisionDestinoDGCompletedEventHandler)(System.Delegate.Combine(this.cerrarContingenciaCPEEmisionDestinoDGCompletedHandler, value)));
             }
             remove {
-                this.ac = ((cerrarContingenciaCPEEmisionDestinoDGCompletedEventHandler)(System.Delegate.Remove(this.ac, value)));
+                this.cerrarContingenciaCPEEmisionDestinoDGCompletedHandler = ((cerrarContingenciaCPEEmisionDestinoDGCompletedEventHandler)(System.Delegate.Remove(this.cerrarContingenciaCPEEmisionDestinoDGCompletedHandler, value)));
             }
         }
         
         /// <remarks/>
         public event consultarPlantasCompletedEventHandler consultarPlantasCompleted {
             add {
-                this.ad = ((consultarPlantasCompletedEventHandler)(System.Delegate.Combine(this.ad, value)));
+                this.consultarPlantasCompletedHandler = ((consultarPlantasCompletedEventHandler)(System.Delegate.Combine(this.consultarPlantasCompletedHandler, value)));
             }
             remove {
-                this.ad = ((consultarPlantasCompletedEventHandler)(System.Delegate.Remove(this.ad, value)));
+                this.consultarPlantasCompletedHandler = ((consultarPlantasCompletedEventHandler)(System.Delegate.Remove(this.consultarPlantasCompletedHandler, value)));
             }
         }
         
         /// <remarks/>
         public event consultarPlantasDGCompletedEventHandler consultarPlantasDGCompleted {
             add {
-                this.ae = ((consultarPlantasDGCompletedEventHandler)(System.Delegate.Combine(this.ae, value)));
+                this.consultarPlantasDGCompletedHandler = ((consultarPlantasDGCompletedEventHandler)(System.Delegate.Combine(this.consultarPlantasDGCompletedHandler, value)));
             }
             remove {
-                this.ae = ((consultarPlantasDGCompletedEventHandler)(System.Delegate.Remove(this.ae, value)));
+                this.consultarPlantasDGCompletedHandler = ((consultarPlantasDGCompletedEventHandler)(System.Delegate.Remove(this.consultarPlantasDGCompletedHandler, value)));
             }
         }
         
@@ -163,70 +163,70 @@ namespace WSAFIPFEC.CPETest {
             // The rail authorization events follow the same add and remove rules as the ones
             // above. Only the handler type and the stored delegate differ.
             add {
-                this.af = ((autorizarCPEFerroviariaCompletedEventHandler)(System.Delegate.Combine(this.af, value)));
+                this.autorizarCPEFerroviariaCompletedHandler = ((autorizarCPEFerroviariaCompletedEventHandler)(System.Delegate.Combine(this.autorizarCPEFerroviariaCompletedHandler, value)));
             }
             remove {
-                this.af = ((autorizarCPEFerroviariaCompletedEventHandler)(System.Delegate.Remove(this.af, value)));
+                this.autorizarCPEFerroviariaCompletedHandler = ((autorizarCPEFerroviariaCompletedEventHandler)(System.Delegate.Remove(this.autorizarCPEFerroviariaCompletedHandler, value)));
             }
         }
         
         /// <remarks/>
         public event autorizarCPEFerroviariaDGCompletedEventHandler autorizarCPEFerroviariaDGCompleted {
             add {
-                this.ag = ((autorizarCPEFerroviariaDGCompletedEventHandler)(System.Delegate.Combine(this.ag, value)));
+                this.autorizarCPEFerroviariaDGCompletedHandler = ((autorizarCPEFerroviariaDGCompletedEventHandler)(System.Delegate.Combine(this.autorizarCPEFerroviariaDGCompletedHandler, value)));
             }
             remove {
-                this.ag = ((autorizarCPEFerroviariaDGCompletedEventHandler)(System.Delegate.Remove(this.ag, value)));
+                this.autorizarCPEFerroviariaDGCompletedHandler = ((autorizarCPEFerroviariaDGCompletedEventHandler)(System.Delegate.Remove(this.autorizarCPEFerroviariaDGCompletedHandler, value)));
             }
         }
         
         /// <remarks/>
         public event consultarCPEFerroviariaCompletedEventHandler consultarCPEFerroviariaCompleted {
             add {
-                this.ah = ((consultarCPEFerroviariaCompletedEventHandler)(System.Delegate.Combine(this.ah, value)));
+                this.consultarCPEFerroviariaCompletedHandler = ((consultarCPEFerroviariaCompletedEventHandler)(System.Delegate.Combine(this.consultarCPEFerroviariaCompletedHandler, value)));
             }
             remove {
-                this.ah = ((consultarCPEFerroviariaCompletedEventHandler)(System.Delegate.Remove(this.ah, value)));
+                this.consultarCPEFerroviariaCompletedHandler = ((consultarCPEFerroviariaCompletedEventHandler)(System.Delegate.Remove(this.consultarCPEFerroviariaCompletedHandler, value)));
             }
         }
         
         /// <remarks/>
         public event consultarCPEFerroviariaDGCompletedEventHandler consultarCPEFerroviariaDGCompleted {
             add {
-                this.ai = ((consultarCPEFerroviariaDGCompletedEventHandler)(System.Delegate.Combine(this.ai, value)));
+                this.consultarCPEFerroviariaDGCompletedHandler = ((consultarCPEFerroviariaDGCompletedEventHandler)(System.Delegate.Combine(this.consultarCPEFerroviariaDGCompletedHandler, value)));
             }
             remove {
-                this.ai = ((consultarCPEFerroviariaDGCompletedEventHandler)(System.Delegate.Remove(this.ai, value)));
+                this.consultarCPEFerroviariaDGCompletedHandler = ((consultarCPEFerroviariaDGCompletedEventHandler)(System.Delegate.Remove(this.consultarCPEFerroviariaDGCompletedHandler, value)));
             }
         }
         
         /// <remarks/>
         public event consultarCPEAutomotorDGCompletedEventHandler consultarCPEAutomotorDGCompleted {
             add {
-                this.aj = ((consultarCPEAutomotorDGCompletedEventHandler)(System.Delegate.Combine(this.aj, value)));
+                this.consultarCPEAutomotorDGCompletedHandler = ((consultarCPEAutomotorDGCompletedEventHandler)(System.Delegate.Combine(this.consultarCPEAutomotorDGCompletedHandler, value)));
             }
             remove {
-                this.aj = ((consultarCPEAutomotorDGCompletedEventHandler)(System.Delegate.Remove(this.aj, value)));
+                this.consultarCPEAutomotorDGCompletedHandler = ((consultarCPEAutomotorDGCompletedEventHandler)(System.Delegate.Remove(this.consultarCPEAutomotorDGCompletedHandler, value)));
             }
         }
         
         /// <remarks/>
         public event consultarCPEEmisionDestinoDGCompletedEventHandler consultarCPEEmisionDestinoDGCompleted {
             add {
-                this.ak = ((consultarCPEEmisionDestinoDGCompletedEventHandler)(System.Delegate.Combine(this.ak, value)));
+                this.consultarCPEEmisionDestinoDGCompletedHandler = ((consultarCPEEmisionDestinoDGCompletedEventHandler)(System.Delegate.Combine(this.consultarCPEEmisionDestinoDGCompletedHandler, value)));
             }
             remove {
-                this.ak = ((consultarCPEEmisionDestinoDGCompletedEventHandler)(System.Delegate.Remove(this.ak, value)));
+                this.consultarCPEEmisionDestinoDGCompletedHandler = ((consultarCPEEmisionDestinoDGCompletedEventHandler)(System.Delegate.Remove(this.consultarCPEEmisionDestinoDGCompletedHandler, value)));
             }
         }
         
         /// <remarks/>
         public event consultarCPEDuctosCompletedEventHandler consultarCPEDuctosCompleted {
             add {
-                this.al = ((consultarCPEDuctosCompletedEventHandler)(System.Delegate.Combine(this.al, value)));
+                this.consultarCPEDuctosCompletedHandler = ((consultarCPEDuctosCompletedEventHandler)(System.Delegate.Combine(this.consultarCPEDuctosCompletedHandler, value)));
             }
             remove {
-                this.al = ((consultarCPEDuctosCompletedEventHandler)(System.Delegate.Remove(this.al, value)));
+                this.consultarCPEDuctosCompletedHandler = ((consultarCPEDuctosCompletedEventHandler)(System.Delegate.Remove(this.consultarCPEDuctosCompletedHandler, value)));
             }
         }
         
@@ -235,40 +235,40 @@ namespace WSAFIPFEC.CPETest {
             // Each destination-change variant has its own event. Subscribing to one does not
             // report completions of the others.
             add {
-                this.am = ((nuevoDestinoDestinatarioCPEFerroviariaCompletedEventHandler)(System.Delegate.Combine(this.am, value)));
+                this.nuevoDestinoDestinatarioCPEFerroviariaCompletedHandler = ((nuevoDestinoDestinatarioCPEFerroviariaCompletedEventHandler)(System.Delegate.Combine(this.nuevoDestinoDestinatarioCPEFerroviariaCompletedHandler, value)));
             }
             remove {
-                this.am = ((nuevoDestinoDestinatarioCPEFerroviariaCompletedEventHandler)(System.Delegate.Remove(this.am, value)));
+                this.nuevoDestinoDestinatarioCPEFerroviariaCompletedHandler = ((nuevoDestinoDestinatarioCPEFerroviariaCompletedEventHandler)(System.Delegate.Remove(this.nuevoDestinoDestinatarioCPEFerroviariaCompletedHandler, value)));
             }
         }
         
         /// <remarks/>
         public event nuevoDestinoDestinatarioCPEFerroviariaDGCompletedEventHandler nuevoDestinoDestinatarioCPEFerroviariaDGCompleted {
             add {
-                this.an = ((nuevoDestinoDestinatarioCPEFerroviariaDGCompletedEventHandler)(System.Delegate.Combine(this.an, value)));
+                this.nuevoDestinoDestinatarioCPEFerroviariaDGCompletedHandler = ((nuevoDestinoDestinatarioCPEFerroviariaDGCompletedEventHandler)(System.Delegate.Combine(this.nuevoDestinoDestinatarioCPEFerroviariaDGCompletedHandler, value)));
             }
             remove {
-                this.an = ((nuevoDestinoDestinatarioCPEFerroviariaDGCompletedEventHandler)(System.Delegate.Remove(this.an, value)));
+                this.nuevoDestinoDestinatarioCPEFerroviariaDGCompletedHandler = ((nuevoDestinoDestinatarioCPEFerroviariaDGCompletedEventHandler)(System.Delegate.Remove(this.nuevoDestinoDestinatarioCPEFerroviariaDGCompletedHandler, value)));
             }
         }
         
         /// <remarks/>
         public event nuevoDestinoDestinatarioCPEAutomotorDGCompletedEventHandler nuevoDestinoDestinatarioCPEAutomotorDGCompleted {
             add {
-                this.ao = ((nuevoDestinoDestinatarioCPEAutomotorDGCompletedEventHandler)(System.Delegate.Combine(this.ao, value)));
+                this.nuevoDestinoDestinatarioCPEAutomotorDGCompletedHandler = ((nuevoDestinoDestinatarioCPEAutomotorDGCompletedEventHandler)(System.Delegate.Combine(this.nuevoDestinoDestinatarioCPEAutomotorDGCompletedHandler, value)));
             }
             remove {
-                this.ao = ((nuevoDestinoDestinatarioCPEAutomotorDGCompletedEventHandler)(System.Delegate.Remove(this.ao, value)));
+                this.nuevoDestinoDestinatarioCPEAutomotorDGCompletedHandler = ((nuevoDestinoDestinatarioCPEAutomotorDGCompletedEventHandler)(System.Delegate.Remove(this.nuevoDestinoDestinatarioCPEAutomotorDGCompletedHandler, value)));
             }
         }
         
         /// <remarks/>
         public event nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler nuevoDestinoDestinatarioCPEEmisionDestinoDGCompleted {
             add {
-                this.ap = ((nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler)(System.Delegate.Combine(this.ap, value)));
+                this.nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler = ((nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler)(System.Delegate.Combine(this.nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler, value)));
             }
             remove {
-                this.ap = ((nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler)(System.Delegate.Remove(this.ap, value)));
+                this.nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler = ((nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler)(System.Delegate.Remove(this.nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler, value)));
             }
         }
     }

@@ -13,7 +13,7 @@ namespace WSAFIPFEC.CPETest {
                 // Snapshot of the current invocation list. It may be null when nobody has
                 // subscribed yet, and Delegate.Combine accepts a null first argument, returning
                 // just the new handler.
-                regresoOrigenCPEFerroviariaCompletedEventHandler current = aq;
+                regresoOrigenCPEFerroviariaCompletedEventHandler current = regresoOrigenCPEFerroviariaCompletedHandler;
                 regresoOrigenCPEFerroviariaCompletedEventHandler snapshot;
                 // The loop ends only when CompareExchange reports that the field held exactly the
                 // snapshot at the moment of the swap. Comparison is by reference, cast to
@@ -29,7 +29,7 @@ namespace WSAFIPFEC.CPETest {
                     // CompareExchange writes updated into the field only if the field still equals snapshot,
                     // and it always returns the value it found. If that value differs from snapshot, it
                     // becomes the new snapshot for the next pass.
-                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref aq, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref regresoOrigenCPEFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             // Removal follows the same compare-and-swap retry as add, so an unsubscribe racing
@@ -38,7 +38,7 @@ namespace WSAFIPFEC.CPETest {
                 // Take a fresh snapshot here instead of reusing a cached one. Delegate.Remove must
                 // see the current list, or a handler added concurrently would be dropped when the
                 // result is stored.
-                regresoOrigenCPEFerroviariaCompletedEventHandler current = aq;
+                regresoOrigenCPEFerroviariaCompletedEventHandler current = regresoOrigenCPEFerroviariaCompletedHandler;
                 regresoOrigenCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
@@ -50,571 +50,571 @@ namespace WSAFIPFEC.CPETest {
                     // When the handler was absent, updated is the same reference as snapshot, so the swap
                     // succeeds trivially and the loop exits on the first pass without any visible
                     // change.
-                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref aq, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref regresoOrigenCPEFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for the asynchronous desvioCPEFerroviaria call. It is backed by ar and
+        /// Completion notice for the asynchronous desvioCPEFerroviaria call. It is backed by desvioCPEFerroviariaCompletedHandler and
         /// uses the same retrying compare-and-swap as above, so subscribing and unsubscribing are
         /// safe from any thread.
         /// </summary>
         public event desvioCPEFerroviariaCompletedEventHandler desvioCPEFerroviariaCompleted {
             add {
-                // Every read and write of this event goes through ar, and it starts as null,
-                // meaning no subscribers. Code that raises the event should copy ar into a local
+                // Every read and write of this event goes through desvioCPEFerroviariaCompletedHandler, and it starts as null,
+                // meaning no subscribers. Code that raises the event should copy desvioCPEFerroviariaCompletedHandler into a local
                 // before the null check and the invocation, so a concurrent removal cannot make it
                 // null in between.
-                desvioCPEFerroviariaCompletedEventHandler current = ar;
+                desvioCPEFerroviariaCompletedEventHandler current = desvioCPEFerroviariaCompletedHandler;
                 desvioCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     desvioCPEFerroviariaCompletedEventHandler updated = (desvioCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref ar, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref desvioCPEFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                desvioCPEFerroviariaCompletedEventHandler current = ar;
+                desvioCPEFerroviariaCompletedEventHandler current = desvioCPEFerroviariaCompletedHandler;
                 desvioCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     desvioCPEFerroviariaCompletedEventHandler updated = (desvioCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref ar, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref desvioCPEFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for desvioCPEFerroviariaDG, backed by at.
+        /// Completion notice for desvioCPEFerroviariaDG, backed by desvioCPEFerroviariaDGCompletedHandler.
         /// </summary>
         public event desvioCPEFerroviariaDGCompletedEventHandler desvioCPEFerroviariaDGCompleted {
             add {
-                desvioCPEFerroviariaDGCompletedEventHandler current = at;
+                desvioCPEFerroviariaDGCompletedEventHandler current = desvioCPEFerroviariaDGCompletedHandler;
                 desvioCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     desvioCPEFerroviariaDGCompletedEventHandler updated = (desvioCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref at, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref desvioCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                desvioCPEFerroviariaDGCompletedEventHandler current = at;
+                desvioCPEFerroviariaDGCompletedEventHandler current = desvioCPEFerroviariaDGCompletedHandler;
                 desvioCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     desvioCPEFerroviariaDGCompletedEventHandler updated = (desvioCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref at, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref desvioCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for desvioCPEAutomotorDG, backed by au. The add and remove pair must
+        /// Completion notice for desvioCPEAutomotorDG, backed by desvioCPEAutomotorDGCompletedHandler. The add and remove pair must
         /// stay on the same field. Pointing one of them at a different backing field would make
         /// unsubscribe silently do nothing.
         /// </summary>
         public event desvioCPEAutomotorDGCompletedEventHandler desvioCPEAutomotorDGCompleted {
             add {
-                desvioCPEAutomotorDGCompletedEventHandler current = au;
+                desvioCPEAutomotorDGCompletedEventHandler current = desvioCPEAutomotorDGCompletedHandler;
                 desvioCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     desvioCPEAutomotorDGCompletedEventHandler updated = (desvioCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref au, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref desvioCPEAutomotorDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                desvioCPEAutomotorDGCompletedEventHandler current = au;
+                desvioCPEAutomotorDGCompletedEventHandler current = desvioCPEAutomotorDGCompletedHandler;
                 desvioCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     desvioCPEAutomotorDGCompletedEventHandler updated = (desvioCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref au, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref desvioCPEAutomotorDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for confirmacionDefinitivaCPEFerroviaria, backed by av.
+        /// Completion notice for confirmacionDefinitivaCPEFerroviaria, backed by confirmacionDefinitivaCPEFerroviariaCompletedHandler.
         /// </summary>
         public event confirmacionDefinitivaCPEFerroviariaCompletedEventHandler confirmacionDefinitivaCPEFerroviariaCompleted {
             add {
-                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler current = av;
+                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler current = confirmacionDefinitivaCPEFerroviariaCompletedHandler;
                 confirmacionDefinitivaCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     confirmacionDefinitivaCPEFerroviariaCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref av, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref confirmacionDefinitivaCPEFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler current = av;
+                confirmacionDefinitivaCPEFerroviariaCompletedEventHandler current = confirmacionDefinitivaCPEFerroviariaCompletedHandler;
                 confirmacionDefinitivaCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     confirmacionDefinitivaCPEFerroviariaCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref av, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref confirmacionDefinitivaCPEFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for confirmacionDefinitivaCPEFerroviariaDG, backed by aw.
+        /// Completion notice for confirmacionDefinitivaCPEFerroviariaDG, backed by confirmacionDefinitivaCPEFerroviariaDGCompletedHandler.
         /// </summary>
         public event confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler confirmacionDefinitivaCPEFerroviariaDGCompleted {
             add {
-                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler current = aw;
+                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler current = confirmacionDefinitivaCPEFerroviariaDGCompletedHandler;
                 confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref aw, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref confirmacionDefinitivaCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler current = aw;
+                confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler current = confirmacionDefinitivaCPEFerroviariaDGCompletedHandler;
                 confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref aw, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref confirmacionDefinitivaCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for confirmacionDefinitivaCPEAutomotorDG, backed by ax.
+        /// Completion notice for confirmacionDefinitivaCPEAutomotorDG, backed by confirmacionDefinitivaCPEAutomotorDGCompletedHandler.
         /// </summary>
         public event confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler confirmacionDefinitivaCPEAutomotorDGCompleted {
             add {
-                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler current = ax;
+                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler current = confirmacionDefinitivaCPEAutomotorDGCompletedHandler;
                 confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler updated = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref ax, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref confirmacionDefinitivaCPEAutomotorDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler current = ax;
+                confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler current = confirmacionDefinitivaCPEAutomotorDGCompletedHandler;
                 confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler updated = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref ax, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref confirmacionDefinitivaCPEAutomotorDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for confirmacionDefinitivaCPEDuctosDG, backed by ay.
+        /// Completion notice for confirmacionDefinitivaCPEDuctosDG, backed by confirmacionDefinitivaCPEDuctosDGCompletedHandler.
         /// </summary>
         public event confirmacionDefinitivaCPEDuctosDGCompletedEventHandler confirmacionDefinitivaCPEDuctosDGCompleted {
             add {
-                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler current = ay;
+                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler current = confirmacionDefinitivaCPEDuctosDGCompletedHandler;
                 confirmacionDefinitivaCPEDuctosDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     confirmacionDefinitivaCPEDuctosDGCompletedEventHandler updated = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref ay, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref confirmacionDefinitivaCPEDuctosDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler current = ay;
+                confirmacionDefinitivaCPEDuctosDGCompletedEventHandler current = confirmacionDefinitivaCPEDuctosDGCompletedHandler;
                 confirmacionDefinitivaCPEDuctosDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     confirmacionDefinitivaCPEDuctosDGCompletedEventHandler updated = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref ay, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref confirmacionDefinitivaCPEDuctosDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for consultaCPEFerroviariaPorNroOperativo, backed by az. Each event
+        /// Completion notice for consultaCPEFerroviariaPorNroOperativo, backed by consultaCPEFerroviariaPorNroOperativoCompletedHandler. Each event
         /// has its own field, so handlers for one operation never fire for another.
         /// </summary>
         public event consultaCPEFerroviariaPorNroOperativoCompletedEventHandler consultaCPEFerroviariaPorNroOperativoCompleted {
             add {
-                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler current = az;
+                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler current = consultaCPEFerroviariaPorNroOperativoCompletedHandler;
                 consultaCPEFerroviariaPorNroOperativoCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     consultaCPEFerroviariaPorNroOperativoCompletedEventHandler updated = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref az, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref consultaCPEFerroviariaPorNroOperativoCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler current = az;
+                consultaCPEFerroviariaPorNroOperativoCompletedEventHandler current = consultaCPEFerroviariaPorNroOperativoCompletedHandler;
                 consultaCPEFerroviariaPorNroOperativoCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     consultaCPEFerroviariaPorNroOperativoCompletedEventHandler updated = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref az, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref consultaCPEFerroviariaPorNroOperativoCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for editarCPEFerroviaria, backed by ba.
+        /// Completion notice for editarCPEFerroviaria, backed by editarCPEFerroviariaCompletedHandler.
         /// </summary>
         public event editarCPEFerroviariaCompletedEventHandler editarCPEFerroviariaCompleted {
             add {
-                editarCPEFerroviariaCompletedEventHandler current = ba;
+                editarCPEFerroviariaCompletedEventHandler current = editarCPEFerroviariaCompletedHandler;
                 editarCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEFerroviariaCompletedEventHandler updated = (editarCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref ba, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref editarCPEFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEFerroviariaCompletedEventHandler current = ba;
+                editarCPEFerroviariaCompletedEventHandler current = editarCPEFerroviariaCompletedHandler;
                 editarCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEFerroviariaCompletedEventHandler updated = (editarCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref ba, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref editarCPEFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for editarCPEDGFerroviaria, backed by bb.
+        /// Completion notice for editarCPEDGFerroviaria, backed by editarCPEDGFerroviariaCompletedHandler.
         /// </summary>
         public event editarCPEDGFerroviariaCompletedEventHandler editarCPEDGFerroviariaCompleted {
             add {
-                editarCPEDGFerroviariaCompletedEventHandler current = bb;
+                editarCPEDGFerroviariaCompletedEventHandler current = editarCPEDGFerroviariaCompletedHandler;
                 editarCPEDGFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEDGFerroviariaCompletedEventHandler updated = (editarCPEDGFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref bb, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref editarCPEDGFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEDGFerroviariaCompletedEventHandler current = bb;
+                editarCPEDGFerroviariaCompletedEventHandler current = editarCPEDGFerroviariaCompletedHandler;
                 editarCPEDGFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEDGFerroviariaCompletedEventHandler updated = (editarCPEDGFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref bb, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref editarCPEDGFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for editarCPEDGAutomotor, backed by bc.
+        /// Completion notice for editarCPEDGAutomotor, backed by editarCPEDGAutomotorCompletedHandler.
         /// </summary>
         public event editarCPEDGAutomotorCompletedEventHandler editarCPEDGAutomotorCompleted {
             add {
-                editarCPEDGAutomotorCompletedEventHandler current = bc;
+                editarCPEDGAutomotorCompletedEventHandler current = editarCPEDGAutomotorCompletedHandler;
                 editarCPEDGAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEDGAutomotorCompletedEventHandler updated = (editarCPEDGAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref bc, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref editarCPEDGAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEDGAutomotorCompletedEventHandler current = bc;
+                editarCPEDGAutomotorCompletedEventHandler current = editarCPEDGAutomotorCompletedHandler;
                 editarCPEDGAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEDGAutomotorCompletedEventHandler updated = (editarCPEDGAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref bc, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref editarCPEDGAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for editarCPEDGDuctos, backed by bd.
+        /// Completion notice for editarCPEDGDuctos, backed by editarCPEDGDuctosCompletedHandler.
         /// </summary>
         public event editarCPEDGDuctosCompletedEventHandler editarCPEDGDuctosCompleted {
             add {
-                editarCPEDGDuctosCompletedEventHandler current = bd;
+                editarCPEDGDuctosCompletedEventHandler current = editarCPEDGDuctosCompletedHandler;
                 editarCPEDGDuctosCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEDGDuctosCompletedEventHandler updated = (editarCPEDGDuctosCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref bd, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref editarCPEDGDuctosCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEDGDuctosCompletedEventHandler current = bd;
+                editarCPEDGDuctosCompletedEventHandler current = editarCPEDGDuctosCompletedHandler;
                 editarCPEDGDuctosCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEDGDuctosCompletedEventHandler updated = (editarCPEDGDuctosCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref bd, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref editarCPEDGDuctosCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for editarCPEConfirmadaFerroviaria, backed by be.
+        /// Completion notice for editarCPEConfirmadaFerroviaria, backed by editarCPEConfirmadaFerroviariaCompletedHandler.
         /// </summary>
         public event editarCPEConfirmadaFerroviariaCompletedEventHandler editarCPEConfirmadaFerroviariaCompleted {
             add {
-                editarCPEConfirmadaFerroviariaCompletedEventHandler current = be;
+                editarCPEConfirmadaFerroviariaCompletedEventHandler current = editarCPEConfirmadaFerroviariaCompletedHandler;
                 editarCPEConfirmadaFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEConfirmadaFerroviariaCompletedEventHandler updated = (editarCPEConfirmadaFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref be, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref editarCPEConfirmadaFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                editarCPEConfirmadaFerroviariaCompletedEventHandler current = be;
+                editarCPEConfirmadaFerroviariaCompletedEventHandler current = editarCPEConfirmadaFerroviariaCompletedHandler;
                 editarCPEConfirmadaFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     editarCPEConfirmadaFerroviariaCompletedEventHandler updated = (editarCPEConfirmadaFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref be, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref editarCPEConfirmadaFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for autorizarCPEAutomotor, backed by bf. Handlers run on whatever
+        /// Completion notice for autorizarCPEAutomotor, backed by autorizarCPEAutomotorCompletedHandler. Handlers run on whatever
         /// thread raises the event, so they must not assume they are on the thread that subscribed.
         /// </summary>
         public event autorizarCPEAutomotorCompletedEventHandler autorizarCPEAutomotorCompleted {
             add {
-                autorizarCPEAutomotorCompletedEventHandler current = bf;
+                autorizarCPEAutomotorCompletedEventHandler current = autorizarCPEAutomotorCompletedHandler;
                 autorizarCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     autorizarCPEAutomotorCompletedEventHandler updated = (autorizarCPEAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref bf, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref autorizarCPEAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                autorizarCPEAutomotorCompletedEventHandler current = bf;
+                autorizarCPEAutomotorCompletedEventHandler current = autorizarCPEAutomotorCompletedHandler;
                 autorizarCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     autorizarCPEAutomotorCompletedEventHandler updated = (autorizarCPEAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref bf, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref autorizarCPEAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for autorizarCPEAutomotorDG, backed by bg.
+        /// Completion notice for autorizarCPEAutomotorDG, backed by autorizarCPEAutomotorDGCompletedHandler.
         /// </summary>
         public event autorizarCPEAutomotorDGCompletedEventHandler autorizarCPEAutomotorDGCompleted {
             add {
-                autorizarCPEAutomotorDGCompletedEventHandler current = bg;
+                autorizarCPEAutomotorDGCompletedEventHandler current = autorizarCPEAutomotorDGCompletedHandler;
                 autorizarCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     autorizarCPEAutomotorDGCompletedEventHandler updated = (autorizarCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref bg, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref autorizarCPEAutomotorDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                autorizarCPEAutomotorDGCompletedEventHandler current = bg;
+                autorizarCPEAutomotorDGCompletedEventHandler current = autorizarCPEAutomotorDGCompletedHandler;
                 autorizarCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     autorizarCPEAutomotorDGCompletedEventHandler updated = (autorizarCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref bg, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref autorizarCPEAutomotorDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for autorizarCPEDuctosDG, backed by bh.
+        /// Completion notice for autorizarCPEDuctosDG, backed by autorizarCPEDuctosDGCompletedHandler.
         /// </summary>
         public event autorizarCPEDuctosDGCompletedEventHandler autorizarCPEDuctosDGCompleted {
             add {
-                autorizarCPEDuctosDGCompletedEventHandler current = bh;
+                autorizarCPEDuctosDGCompletedEventHandler current = autorizarCPEDuctosDGCompletedHandler;
                 autorizarCPEDuctosDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     autorizarCPEDuctosDGCompletedEventHandler updated = (autorizarCPEDuctosDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref bh, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref autorizarCPEDuctosDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                autorizarCPEDuctosDGCompletedEventHandler current = bh;
+                autorizarCPEDuctosDGCompletedEventHandler current = autorizarCPEDuctosDGCompletedHandler;
                 autorizarCPEDuctosDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     autorizarCPEDuctosDGCompletedEventHandler updated = (autorizarCPEDuctosDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref bh, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref autorizarCPEDuctosDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for autorizarCPEEmisionDestinoDG, backed by bi.
+        /// Completion notice for autorizarCPEEmisionDestinoDG, backed by autorizarCPEEmisionDestinoDGCompletedHandler.
         /// </summary>
         public event autorizarCPEEmisionDestinoDGCompletedEventHandler autorizarCPEEmisionDestinoDGCompleted {
             add {
-                autorizarCPEEmisionDestinoDGCompletedEventHandler current = bi;
+                autorizarCPEEmisionDestinoDGCompletedEventHandler current = autorizarCPEEmisionDestinoDGCompletedHandler;
                 autorizarCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     autorizarCPEEmisionDestinoDGCompletedEventHandler updated = (autorizarCPEEmisionDestinoDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref bi, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref autorizarCPEEmisionDestinoDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                autorizarCPEEmisionDestinoDGCompletedEventHandler current = bi;
+                autorizarCPEEmisionDestinoDGCompletedEventHandler current = autorizarCPEEmisionDestinoDGCompletedHandler;
                 autorizarCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     autorizarCPEEmisionDestinoDGCompletedEventHandler updated = (autorizarCPEEmisionDestinoDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref bi, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref autorizarCPEEmisionDestinoDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for consultarCPEAutomotor, backed by bj.
+        /// Completion notice for consultarCPEAutomotor, backed by consultarCPEAutomotorCompletedHandler.
         /// </summary>
         public event consultarCPEAutomotorCompletedEventHandler consultarCPEAutomotorCompleted {
             add {
-                consultarCPEAutomotorCompletedEventHandler current = bj;
+                consultarCPEAutomotorCompletedEventHandler current = consultarCPEAutomotorCompletedHandler;
                 consultarCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     consultarCPEAutomotorCompletedEventHandler updated = (consultarCPEAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref bj, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref consultarCPEAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                consultarCPEAutomotorCompletedEventHandler current = bj;
+                consultarCPEAutomotorCompletedEventHandler current = consultarCPEAutomotorCompletedHandler;
                 consultarCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     consultarCPEAutomotorCompletedEventHandler updated = (consultarCPEAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref bj, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref consultarCPEAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for nuevoDestinoDestinatarioCPEAutomotor, backed by bk.
+        /// Completion notice for nuevoDestinoDestinatarioCPEAutomotor, backed by nuevoDestinoDestinatarioCPEAutomotorCompletedHandler.
         /// </summary>
         public event nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler nuevoDestinoDestinatarioCPEAutomotorCompleted {
             add {
-                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler current = bk;
+                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler current = nuevoDestinoDestinatarioCPEAutomotorCompletedHandler;
                 nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref bk, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref nuevoDestinoDestinatarioCPEAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler current = bk;
+                nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler current = nuevoDestinoDestinatarioCPEAutomotorCompletedHandler;
                 nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref bk, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref nuevoDestinoDestinatarioCPEAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for regresoOrigenCPEAutomotor, backed by bl.
+        /// Completion notice for regresoOrigenCPEAutomotor, backed by regresoOrigenCPEAutomotorCompletedHandler.
         /// </summary>
         public event regresoOrigenCPEAutomotorCompletedEventHandler regresoOrigenCPEAutomotorCompleted {
             add {
-                regresoOrigenCPEAutomotorCompletedEventHandler current = bl;
+                regresoOrigenCPEAutomotorCompletedEventHandler current = regresoOrigenCPEAutomotorCompletedHandler;
                 regresoOrigenCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     regresoOrigenCPEAutomotorCompletedEventHandler updated = (regresoOrigenCPEAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref bl, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref regresoOrigenCPEAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                regresoOrigenCPEAutomotorCompletedEventHandler current = bl;
+                regresoOrigenCPEAutomotorCompletedEventHandler current = regresoOrigenCPEAutomotorCompletedHandler;
                 regresoOrigenCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     regresoOrigenCPEAutomotorCompletedEventHandler updated = (regresoOrigenCPEAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref bl, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref regresoOrigenCPEAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for regresoOrigenCPEAutomotorDG, backed by bm.
+        /// Completion notice for regresoOrigenCPEAutomotorDG, backed by regresoOrigenCPEAutomotorDGCompletedHandler.
         /// </summary>
         public event regresoOrigenCPEAutomotorDGCompletedEventHandler regresoOrigenCPEAutomotorDGCompleted {
             add {
-                regresoOrigenCPEAutomotorDGCompletedEventHandler current = bm;
+                regresoOrigenCPEAutomotorDGCompletedEventHandler current = regresoOrigenCPEAutomotorDGCompletedHandler;
                 regresoOrigenCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     regresoOrigenCPEAutomotorDGCompletedEventHandler updated = (regresoOrigenCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref bm, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref regresoOrigenCPEAutomotorDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                regresoOrigenCPEAutomotorDGCompletedEventHandler current = bm;
+                regresoOrigenCPEAutomotorDGCompletedEventHandler current = regresoOrigenCPEAutomotorDGCompletedHandler;
                 regresoOrigenCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     regresoOrigenCPEAutomotorDGCompletedEventHandler updated = (regresoOrigenCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref bm, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref regresoOrigenCPEAutomotorDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for regresoOrigenCPEFerroviariaDG, backed by bn.
+        /// Completion notice for regresoOrigenCPEFerroviariaDG, backed by regresoOrigenCPEFerroviariaDGCompletedHandler.
         /// </summary>
         public event regresoOrigenCPEFerroviariaDGCompletedEventHandler regresoOrigenCPEFerroviariaDGCompleted {
             add {
-                regresoOrigenCPEFerroviariaDGCompletedEventHandler current = bn;
+                regresoOrigenCPEFerroviariaDGCompletedEventHandler current = regresoOrigenCPEFerroviariaDGCompletedHandler;
                 regresoOrigenCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     regresoOrigenCPEFerroviariaDGCompletedEventHandler updated = (regresoOrigenCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaDGCompletedEventHandler>(ref bn, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaDGCompletedEventHandler>(ref regresoOrigenCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                regresoOrigenCPEFerroviariaDGCompletedEventHandler current = bn;
+                regresoOrigenCPEFerroviariaDGCompletedEventHandler current = regresoOrigenCPEFerroviariaDGCompletedHandler;
                 regresoOrigenCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     regresoOrigenCPEFerroviariaDGCompletedEventHandler updated = (regresoOrigenCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaDGCompletedEventHandler>(ref bn, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaDGCompletedEventHandler>(ref regresoOrigenCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }
         
         /// <summary>
-        /// Completion notice for regresoOrigenCPEEmisionDestinoDG, backed by bo. When adding a new
+        /// Completion notice for regresoOrigenCPEEmisionDestinoDG, backed by regresoOrigenCPEEmisionDestinoDGCompletedHandler. When adding a new
         /// operation's event, copy this accessor pair whole and give it its own backing field, so
         /// the compare-and-swap targets exactly the field that is read.
         /// </summary>
         public event regresoOrigenCPEEmisionDestinoDGCompletedEventHandler regresoOrigenCPEEmisionDestinoDGCompleted {
             add {
-                regresoOrigenCPEEmisionDestinoDGCompletedEventHandler current = bo;
+                regresoOrigenCPEEmisionDestinoDGCompletedEventHandler current = regresoOrigenCPEEmisionDestinoDGCompletedHandler;
                 regresoOrigenCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     regresoOrigenCPEEmisionDestinoDGCompletedEventHandler updated = (regresoOrigenCPEEmisionDestinoDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEEmisionDestinoDGCompletedEventHandler>(ref bo, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEEmisionDestinoDGCompletedEventHandler>(ref regresoOrigenCPEEmisionDestinoDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
             remove {
-                regresoOrigenCPEEmisionDestinoDGCompletedEventHandler current = bo;
+                regresoOrigenCPEEmisionDestinoDGCompletedEventHandler current = regresoOrigenCPEEmisionDestinoDGCompletedHandler;
                 regresoOrigenCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
                     regresoOrigenCPEEmisionDestinoDGCompletedEventHandler updated = (regresoOrigenCPEEmisionDestinoDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
-                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEEmisionDestinoDGCompletedEventHandler>(ref bo, updated, snapshot);
+                    current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEEmisionDestinoDGCompletedEventHandler>(ref regresoOrigenCPEEmisionDestinoDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
         }

@@ -60,15 +60,15 @@ namespace WSAFIPFEC.CPETest
         /// rather than a worker.
         /// </summary>
         private void OnconsultarCPEDuctosOperationCompleted(object arg) {
-            // When al is null the result and any Error are dropped with no notice. A background
-            // call started before al is set is silently lost.
-            if ((this.al != null)) {
+            // When consultarCPEDuctosCompletedHandler is null the result and any Error are dropped with no notice. A background
+            // call started before consultarCPEDuctosCompletedHandler is set is silently lost.
+            if ((this.consultarCPEDuctosCompletedHandler != null)) {
                 // The cast holds because InvokeAsync hands this callback an
                 // InvokeCompletedEventArgs.
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
                 // Results, Error, Cancelled and UserState are forwarded as received. Nothing here
                 // checks Error before building the typed args.
-                this.al(this, new consultarCPEDuctosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.consultarCPEDuctosCompletedHandler(this, new consultarCPEDuctosCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -105,10 +105,10 @@ namespace WSAFIPFEC.CPETest
         }
         
         private void OnnuevoDestinoDestinatarioCPEFerroviariaOperationCompleted(object arg) {
-            // As with al, a null am discards the completion and its Error.
-            if ((this.am != null)) {
+            // As with consultarCPEDuctosCompletedHandler, a null nuevoDestinoDestinatarioCPEFerroviariaCompletedHandler discards the completion and its Error.
+            if ((this.nuevoDestinoDestinatarioCPEFerroviariaCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.am(this, new nuevoDestinoDestinatarioCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.nuevoDestinoDestinatarioCPEFerroviariaCompletedHandler(this, new nuevoDestinoDestinatarioCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -140,10 +140,10 @@ namespace WSAFIPFEC.CPETest
         }
         
         private void OnnuevoDestinoDestinatarioCPEFerroviariaDGOperationCompleted(object arg) {
-            // A null an discards the completion.
-            if ((this.an != null)) {
+            // A null nuevoDestinoDestinatarioCPEFerroviariaDGCompletedHandler discards the completion.
+            if ((this.nuevoDestinoDestinatarioCPEFerroviariaDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.an(this, new nuevoDestinoDestinatarioCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.nuevoDestinoDestinatarioCPEFerroviariaDGCompletedHandler(this, new nuevoDestinoDestinatarioCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -174,10 +174,10 @@ namespace WSAFIPFEC.CPETest
         }
         
         private void OnnuevoDestinoDestinatarioCPEAutomotorDGOperationCompleted(object arg) {
-            // A null ao discards the completion.
-            if ((this.ao != null)) {
+            // A null nuevoDestinoDestinatarioCPEAutomotorDGCompletedHandler discards the completion.
+            if ((this.nuevoDestinoDestinatarioCPEAutomotorDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ao(this, new nuevoDestinoDestinatarioCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.nuevoDestinoDestinatarioCPEAutomotorDGCompletedHandler(this, new nuevoDestinoDestinatarioCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -208,10 +208,10 @@ namespace WSAFIPFEC.CPETest
         }
         
         private void OnnuevoDestinoDestinatarioCPEEmisionDestinoDGOperationCompleted(object arg) {
-            // A null ap discards the completion.
-            if ((this.ap != null)) {
+            // A null nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler discards the completion.
+            if ((this.nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ap(this, new nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler(this, new nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -242,10 +242,10 @@ namespace WSAFIPFEC.CPETest
         }
         
         private void OnregresoOrigenCPEFerroviariaOperationCompleted(object arg) {
-            // A null aq discards the completion.
-            if ((this.aq != null)) {
+            // A null regresoOrigenCPEFerroviariaCompletedHandler discards the completion.
+            if ((this.regresoOrigenCPEFerroviariaCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.aq(this, new regresoOrigenCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.regresoOrigenCPEFerroviariaCompletedHandler(this, new regresoOrigenCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -276,10 +276,10 @@ namespace WSAFIPFEC.CPETest
         }
         
         private void OndesvioCPEFerroviariaOperationCompleted(object arg) {
-            // A null ar discards the completion.
-            if ((this.ar != null)) {
+            // A null desvioCPEFerroviariaCompletedHandler discards the completion.
+            if ((this.desvioCPEFerroviariaCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.ar(this, new desvioCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.desvioCPEFerroviariaCompletedHandler(this, new desvioCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -310,10 +310,10 @@ namespace WSAFIPFEC.CPETest
         }
         
         private void OndesvioCPEFerroviariaDGOperationCompleted(object arg) {
-            // A null at discards the completion.
-            if ((this.at != null)) {
+            // A null desvioCPEFerroviariaDGCompletedHandler discards the completion.
+            if ((this.desvioCPEFerroviariaDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.at(this, new desvioCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.desvioCPEFerroviariaDGCompletedHandler(this, new desvioCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -343,10 +343,10 @@ namespace WSAFIPFEC.CPETest
         }
         
         private void OndesvioCPEAutomotorDGOperationCompleted(object arg) {
-            // A null au discards the completion.
-            if ((this.au != null)) {
+            // A null desvioCPEAutomotorDGCompletedHandler discards the completion.
+            if ((this.desvioCPEAutomotorDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.au(this, new desvioCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.desvioCPEAutomotorDGCompletedHandler(this, new desvioCPEAutomotorDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -377,10 +377,10 @@ namespace WSAFIPFEC.CPETest
         }
         
         private void OnconfirmacionDefinitivaCPEFerroviariaOperationCompleted(object arg) {
-            // A null av discards the completion.
-            if ((this.av != null)) {
+            // A null confirmacionDefinitivaCPEFerroviariaCompletedHandler discards the completion.
+            if ((this.confirmacionDefinitivaCPEFerroviariaCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.av(this, new confirmacionDefinitivaCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.confirmacionDefinitivaCPEFerroviariaCompletedHandler(this, new confirmacionDefinitivaCPEFerroviariaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
         
@@ -410,11 +410,11 @@ namespace WSAFIPFEC.CPETest
         }
         
         private void OnconfirmacionDefinitivaCPEFerroviariaDGOperationCompleted(object arg) {
-            // A null aw discards the completion, including a failed confirmation, which the caller
+            // A null confirmacionDefinitivaCPEFerroviariaDGCompletedHandler discards the completion, including a failed confirmation, which the caller
             // would then never see.
-            if ((this.aw != null)) {
+            if ((this.confirmacionDefinitivaCPEFerroviariaDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.aw(this, new confirmacionDefinitivaCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.confirmacionDefinitivaCPEFerroviariaDGCompletedHandler(this, new confirmacionDefinitivaCPEFerroviariaDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
     }

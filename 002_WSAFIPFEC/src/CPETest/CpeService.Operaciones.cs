@@ -168,9 +168,9 @@ namespace WSAFIPFEC.CPETest {
         }
         
         private void OnautorizarCPEEmisionDestinoDGOperationCompleted(object arg) {
-            if ((this.bi != null)) {
+            if ((this.autorizarCPEEmisionDestinoDGCompletedHandler != null)) {
                 System.Web.Services.Protocols.InvokeCompletedEventArgs invokeArgs = ((System.Web.Services.Protocols.InvokeCompletedEventArgs)(arg));
-                this.bi(this, new autorizarCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
+                this.autorizarCPEEmisionDestinoDGCompletedHandler(this, new autorizarCPEEmisionDestinoDGCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState));
             }
         }
     }
