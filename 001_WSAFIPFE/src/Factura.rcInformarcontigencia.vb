@@ -110,19 +110,19 @@ Partial Public Class Factura
 
             If bOK = True Then
                 Try
-                    Dim wsRemCarneInformarcontigencia As New rcAFIPTest.RemCarneService
-                    wsRemCarneInformarcontigencia.Url = rcDireccionServicioTestURL
+                    Dim wsRemCarneInformarContingencia As New rcAFIPTest.RemCarneService
+                    wsRemCarneInformarContingencia.Url = rcDireccionServicioTestURL
                     ' With no proxy user name the client keeps its default proxy; otherwise the
                     ' one built by proxydatos() is used.
                     If ProxyUserName = "" Then
                     Else
-                        wsRemCarneInformarcontigencia.Proxy = proxydatos()
+                        wsRemCarneInformarContingencia.Proxy = proxydatos()
                     End If
 
 
                     ' The meat request carries only the observation and type; the remito code goes
                     ' as a separate argument.
-                    ircInformarContigenciaResult = wsRemCarneInformarcontigencia.informarContingencia(aprAuthRequest, cCodRemito, oContigencia)
+                    ircInformarContigenciaResult = wsRemCarneInformarContingencia.informarContingencia(aprAuthRequest, cCodRemito, oContigencia)
 
                     ' A Nothing response gives False with no error number and an empty message.
                     If ircInformarContigenciaResult Is Nothing Then
@@ -204,14 +204,14 @@ Partial Public Class Factura
 
             If bOK = True Then
                 Try
-                    Dim wsRemCarneInformarContinngencia As New rcAFIP.RemCarneService
-                    wsRemCarneInformarContinngencia.Url = rcDireccionServicioURL
+                    Dim wsRemCarneInformarContingencia As New rcAFIP.RemCarneService
+                    wsRemCarneInformarContingencia.Url = rcDireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        wsRemCarneInformarContinngencia.Proxy = proxydatos()
+                        wsRemCarneInformarContingencia.Proxy = proxydatos()
                     End If
 
-                    ircInformarContigenciaResult = wsRemCarneInformarContinngencia.informarContingencia(aprAuthRequest, cCodRemito, oContigencia)
+                    ircInformarContigenciaResult = wsRemCarneInformarContingencia.informarContingencia(aprAuthRequest, cCodRemito, oContigencia)
 
                     If ircInformarContigenciaResult Is Nothing Then
                         bOK = False
