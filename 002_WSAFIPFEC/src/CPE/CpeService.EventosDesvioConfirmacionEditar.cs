@@ -7,7 +7,7 @@ namespace WSAFIPFEC.CPE {
                 nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler>(ref nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -17,7 +17,7 @@ namespace WSAFIPFEC.CPE {
                 nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedEventHandler>(ref nuevoDestinoDestinatarioCPEEmisionDestinoDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -30,7 +30,7 @@ namespace WSAFIPFEC.CPE {
                 regresoOrigenCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    regresoOrigenCPEFerroviariaCompletedEventHandler updated = (regresoOrigenCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    regresoOrigenCPEFerroviariaCompletedEventHandler updated = (regresoOrigenCPEFerroviariaCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref regresoOrigenCPEFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -40,7 +40,7 @@ namespace WSAFIPFEC.CPE {
                 regresoOrigenCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    regresoOrigenCPEFerroviariaCompletedEventHandler updated = (regresoOrigenCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    regresoOrigenCPEFerroviariaCompletedEventHandler updated = (regresoOrigenCPEFerroviariaCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaCompletedEventHandler>(ref regresoOrigenCPEFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -53,7 +53,7 @@ namespace WSAFIPFEC.CPE {
                 desvioCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    desvioCPEFerroviariaCompletedEventHandler updated = (desvioCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    desvioCPEFerroviariaCompletedEventHandler updated = (desvioCPEFerroviariaCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref desvioCPEFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -63,7 +63,7 @@ namespace WSAFIPFEC.CPE {
                 desvioCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    desvioCPEFerroviariaCompletedEventHandler updated = (desvioCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    desvioCPEFerroviariaCompletedEventHandler updated = (desvioCPEFerroviariaCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref desvioCPEFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -76,7 +76,7 @@ namespace WSAFIPFEC.CPE {
                 desvioCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    desvioCPEFerroviariaDGCompletedEventHandler updated = (desvioCPEFerroviariaDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    desvioCPEFerroviariaDGCompletedEventHandler updated = (desvioCPEFerroviariaDGCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref desvioCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -86,7 +86,7 @@ namespace WSAFIPFEC.CPE {
                 desvioCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    desvioCPEFerroviariaDGCompletedEventHandler updated = (desvioCPEFerroviariaDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    desvioCPEFerroviariaDGCompletedEventHandler updated = (desvioCPEFerroviariaDGCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref desvioCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -99,7 +99,7 @@ namespace WSAFIPFEC.CPE {
                 desvioCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    desvioCPEAutomotorDGCompletedEventHandler updated = (desvioCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    desvioCPEAutomotorDGCompletedEventHandler updated = (desvioCPEAutomotorDGCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref desvioCPEAutomotorDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -109,7 +109,7 @@ namespace WSAFIPFEC.CPE {
                 desvioCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    desvioCPEAutomotorDGCompletedEventHandler updated = (desvioCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    desvioCPEAutomotorDGCompletedEventHandler updated = (desvioCPEAutomotorDGCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref desvioCPEAutomotorDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -122,7 +122,7 @@ namespace WSAFIPFEC.CPE {
                 confirmacionDefinitivaCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    confirmacionDefinitivaCPEFerroviariaCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    confirmacionDefinitivaCPEFerroviariaCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref confirmacionDefinitivaCPEFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -132,7 +132,7 @@ namespace WSAFIPFEC.CPE {
                 confirmacionDefinitivaCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    confirmacionDefinitivaCPEFerroviariaCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    confirmacionDefinitivaCPEFerroviariaCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref confirmacionDefinitivaCPEFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -145,7 +145,7 @@ namespace WSAFIPFEC.CPE {
                 confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref confirmacionDefinitivaCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -155,7 +155,7 @@ namespace WSAFIPFEC.CPE {
                 confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref confirmacionDefinitivaCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -168,7 +168,7 @@ namespace WSAFIPFEC.CPE {
                 confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler updated = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler updated = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref confirmacionDefinitivaCPEAutomotorDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -178,7 +178,7 @@ namespace WSAFIPFEC.CPE {
                 confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler updated = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler updated = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref confirmacionDefinitivaCPEAutomotorDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -191,7 +191,7 @@ namespace WSAFIPFEC.CPE {
                 confirmacionDefinitivaCPEDuctosDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    confirmacionDefinitivaCPEDuctosDGCompletedEventHandler updated = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    confirmacionDefinitivaCPEDuctosDGCompletedEventHandler updated = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref confirmacionDefinitivaCPEDuctosDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -201,7 +201,7 @@ namespace WSAFIPFEC.CPE {
                 confirmacionDefinitivaCPEDuctosDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    confirmacionDefinitivaCPEDuctosDGCompletedEventHandler updated = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    confirmacionDefinitivaCPEDuctosDGCompletedEventHandler updated = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref confirmacionDefinitivaCPEDuctosDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -214,7 +214,7 @@ namespace WSAFIPFEC.CPE {
                 consultaCPEFerroviariaPorNroOperativoCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    consultaCPEFerroviariaPorNroOperativoCompletedEventHandler updated = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    consultaCPEFerroviariaPorNroOperativoCompletedEventHandler updated = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref consultaCPEFerroviariaPorNroOperativoCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -224,7 +224,7 @@ namespace WSAFIPFEC.CPE {
                 consultaCPEFerroviariaPorNroOperativoCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    consultaCPEFerroviariaPorNroOperativoCompletedEventHandler updated = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    consultaCPEFerroviariaPorNroOperativoCompletedEventHandler updated = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref consultaCPEFerroviariaPorNroOperativoCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -237,7 +237,7 @@ namespace WSAFIPFEC.CPE {
                 editarCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEFerroviariaCompletedEventHandler updated = (editarCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    editarCPEFerroviariaCompletedEventHandler updated = (editarCPEFerroviariaCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref editarCPEFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -247,7 +247,7 @@ namespace WSAFIPFEC.CPE {
                 editarCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEFerroviariaCompletedEventHandler updated = (editarCPEFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    editarCPEFerroviariaCompletedEventHandler updated = (editarCPEFerroviariaCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref editarCPEFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -260,7 +260,7 @@ namespace WSAFIPFEC.CPE {
                 editarCPEDGFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEDGFerroviariaCompletedEventHandler updated = (editarCPEDGFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    editarCPEDGFerroviariaCompletedEventHandler updated = (editarCPEDGFerroviariaCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref editarCPEDGFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -270,7 +270,7 @@ namespace WSAFIPFEC.CPE {
                 editarCPEDGFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEDGFerroviariaCompletedEventHandler updated = (editarCPEDGFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    editarCPEDGFerroviariaCompletedEventHandler updated = (editarCPEDGFerroviariaCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref editarCPEDGFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -283,7 +283,7 @@ namespace WSAFIPFEC.CPE {
                 editarCPEDGAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEDGAutomotorCompletedEventHandler updated = (editarCPEDGAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    editarCPEDGAutomotorCompletedEventHandler updated = (editarCPEDGAutomotorCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref editarCPEDGAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -293,7 +293,7 @@ namespace WSAFIPFEC.CPE {
                 editarCPEDGAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEDGAutomotorCompletedEventHandler updated = (editarCPEDGAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    editarCPEDGAutomotorCompletedEventHandler updated = (editarCPEDGAutomotorCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref editarCPEDGAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -306,7 +306,7 @@ namespace WSAFIPFEC.CPE {
                 editarCPEDGDuctosCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEDGDuctosCompletedEventHandler updated = (editarCPEDGDuctosCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    editarCPEDGDuctosCompletedEventHandler updated = (editarCPEDGDuctosCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref editarCPEDGDuctosCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -316,7 +316,7 @@ namespace WSAFIPFEC.CPE {
                 editarCPEDGDuctosCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEDGDuctosCompletedEventHandler updated = (editarCPEDGDuctosCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    editarCPEDGDuctosCompletedEventHandler updated = (editarCPEDGDuctosCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref editarCPEDGDuctosCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -329,7 +329,7 @@ namespace WSAFIPFEC.CPE {
                 editarCPEConfirmadaFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEConfirmadaFerroviariaCompletedEventHandler updated = (editarCPEConfirmadaFerroviariaCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    editarCPEConfirmadaFerroviariaCompletedEventHandler updated = (editarCPEConfirmadaFerroviariaCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref editarCPEConfirmadaFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -339,7 +339,7 @@ namespace WSAFIPFEC.CPE {
                 editarCPEConfirmadaFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEConfirmadaFerroviariaCompletedEventHandler updated = (editarCPEConfirmadaFerroviariaCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    editarCPEConfirmadaFerroviariaCompletedEventHandler updated = (editarCPEConfirmadaFerroviariaCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref editarCPEConfirmadaFerroviariaCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -352,7 +352,7 @@ namespace WSAFIPFEC.CPE {
                 autorizarCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    autorizarCPEAutomotorCompletedEventHandler updated = (autorizarCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    autorizarCPEAutomotorCompletedEventHandler updated = (autorizarCPEAutomotorCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref autorizarCPEAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -362,7 +362,7 @@ namespace WSAFIPFEC.CPE {
                 autorizarCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    autorizarCPEAutomotorCompletedEventHandler updated = (autorizarCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    autorizarCPEAutomotorCompletedEventHandler updated = (autorizarCPEAutomotorCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref autorizarCPEAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -375,7 +375,7 @@ namespace WSAFIPFEC.CPE {
                 autorizarCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    autorizarCPEAutomotorDGCompletedEventHandler updated = (autorizarCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    autorizarCPEAutomotorDGCompletedEventHandler updated = (autorizarCPEAutomotorDGCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref autorizarCPEAutomotorDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -385,7 +385,7 @@ namespace WSAFIPFEC.CPE {
                 autorizarCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    autorizarCPEAutomotorDGCompletedEventHandler updated = (autorizarCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    autorizarCPEAutomotorDGCompletedEventHandler updated = (autorizarCPEAutomotorDGCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref autorizarCPEAutomotorDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -398,7 +398,7 @@ namespace WSAFIPFEC.CPE {
                 autorizarCPEDuctosDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    autorizarCPEDuctosDGCompletedEventHandler updated = (autorizarCPEDuctosDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    autorizarCPEDuctosDGCompletedEventHandler updated = (autorizarCPEDuctosDGCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref autorizarCPEDuctosDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -408,7 +408,7 @@ namespace WSAFIPFEC.CPE {
                 autorizarCPEDuctosDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    autorizarCPEDuctosDGCompletedEventHandler updated = (autorizarCPEDuctosDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    autorizarCPEDuctosDGCompletedEventHandler updated = (autorizarCPEDuctosDGCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref autorizarCPEDuctosDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -421,7 +421,7 @@ namespace WSAFIPFEC.CPE {
                 autorizarCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    autorizarCPEEmisionDestinoDGCompletedEventHandler updated = (autorizarCPEEmisionDestinoDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    autorizarCPEEmisionDestinoDGCompletedEventHandler updated = (autorizarCPEEmisionDestinoDGCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref autorizarCPEEmisionDestinoDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -431,7 +431,7 @@ namespace WSAFIPFEC.CPE {
                 autorizarCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    autorizarCPEEmisionDestinoDGCompletedEventHandler updated = (autorizarCPEEmisionDestinoDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    autorizarCPEEmisionDestinoDGCompletedEventHandler updated = (autorizarCPEEmisionDestinoDGCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref autorizarCPEEmisionDestinoDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -444,7 +444,7 @@ namespace WSAFIPFEC.CPE {
                 consultarCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    consultarCPEAutomotorCompletedEventHandler updated = (consultarCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    consultarCPEAutomotorCompletedEventHandler updated = (consultarCPEAutomotorCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref consultarCPEAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -454,7 +454,7 @@ namespace WSAFIPFEC.CPE {
                 consultarCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    consultarCPEAutomotorCompletedEventHandler updated = (consultarCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    consultarCPEAutomotorCompletedEventHandler updated = (consultarCPEAutomotorCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref consultarCPEAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -467,7 +467,7 @@ namespace WSAFIPFEC.CPE {
                 nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref nuevoDestinoDestinatarioCPEAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -477,7 +477,7 @@ namespace WSAFIPFEC.CPE {
                 nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref nuevoDestinoDestinatarioCPEAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -490,7 +490,7 @@ namespace WSAFIPFEC.CPE {
                 regresoOrigenCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    regresoOrigenCPEAutomotorCompletedEventHandler updated = (regresoOrigenCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    regresoOrigenCPEAutomotorCompletedEventHandler updated = (regresoOrigenCPEAutomotorCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref regresoOrigenCPEAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -500,7 +500,7 @@ namespace WSAFIPFEC.CPE {
                 regresoOrigenCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    regresoOrigenCPEAutomotorCompletedEventHandler updated = (regresoOrigenCPEAutomotorCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    regresoOrigenCPEAutomotorCompletedEventHandler updated = (regresoOrigenCPEAutomotorCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref regresoOrigenCPEAutomotorCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -513,7 +513,7 @@ namespace WSAFIPFEC.CPE {
                 regresoOrigenCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    regresoOrigenCPEAutomotorDGCompletedEventHandler updated = (regresoOrigenCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Combine((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    regresoOrigenCPEAutomotorDGCompletedEventHandler updated = (regresoOrigenCPEAutomotorDGCompletedEventHandler)global::System.Delegate.Combine(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref regresoOrigenCPEAutomotorDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);
@@ -523,7 +523,7 @@ namespace WSAFIPFEC.CPE {
                 regresoOrigenCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    regresoOrigenCPEAutomotorDGCompletedEventHandler updated = (regresoOrigenCPEAutomotorDGCompletedEventHandler)(object)global::System.Delegate.Remove((global::System.Delegate)snapshot, (global::System.Delegate)value);
+                    regresoOrigenCPEAutomotorDGCompletedEventHandler updated = (regresoOrigenCPEAutomotorDGCompletedEventHandler)global::System.Delegate.Remove(snapshot, value);
                     current = global::System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref regresoOrigenCPEAutomotorDGCompletedHandler, updated, snapshot);
                 }
                 while ((object)current != (object)snapshot);

@@ -25,7 +25,7 @@ namespace WSAFIPFEC.CPETest {
                     // leaves snapshot untouched. Because snapshot is never mutated, a retry can start again from
                     // the fresh value without undoing anything. Subscribing the same handler twice
                     // adds it twice, and it will run twice per completion.
-                    regresoOrigenCPEFerroviariaCompletedEventHandler updated = (regresoOrigenCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    regresoOrigenCPEFerroviariaCompletedEventHandler updated = (regresoOrigenCPEFerroviariaCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     // CompareExchange writes updated into the field only if the field still equals snapshot,
                     // and it always returns the value it found. If that value differs from snapshot, it
                     // becomes the new snapshot for the next pass.
@@ -46,7 +46,7 @@ namespace WSAFIPFEC.CPETest {
                     // was subscribed twice, one removal leaves one copy behind. If value is not in
                     // the list, the list comes back unchanged. If it was the only handler, the
                     // result is null, which returns the event to its unsubscribed state.
-                    regresoOrigenCPEFerroviariaCompletedEventHandler updated = (regresoOrigenCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    regresoOrigenCPEFerroviariaCompletedEventHandler updated = (regresoOrigenCPEFerroviariaCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     // When the handler was absent, updated is the same reference as snapshot, so the swap
                     // succeeds trivially and the loop exits on the first pass without any visible
                     // change.
@@ -70,7 +70,7 @@ namespace WSAFIPFEC.CPETest {
                 desvioCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    desvioCPEFerroviariaCompletedEventHandler updated = (desvioCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    desvioCPEFerroviariaCompletedEventHandler updated = (desvioCPEFerroviariaCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref desvioCPEFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -79,7 +79,7 @@ namespace WSAFIPFEC.CPETest {
                 desvioCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    desvioCPEFerroviariaCompletedEventHandler updated = (desvioCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    desvioCPEFerroviariaCompletedEventHandler updated = (desvioCPEFerroviariaCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaCompletedEventHandler>(ref desvioCPEFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -94,7 +94,7 @@ namespace WSAFIPFEC.CPETest {
                 desvioCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    desvioCPEFerroviariaDGCompletedEventHandler updated = (desvioCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    desvioCPEFerroviariaDGCompletedEventHandler updated = (desvioCPEFerroviariaDGCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref desvioCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -103,7 +103,7 @@ namespace WSAFIPFEC.CPETest {
                 desvioCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    desvioCPEFerroviariaDGCompletedEventHandler updated = (desvioCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    desvioCPEFerroviariaDGCompletedEventHandler updated = (desvioCPEFerroviariaDGCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<desvioCPEFerroviariaDGCompletedEventHandler>(ref desvioCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -120,7 +120,7 @@ namespace WSAFIPFEC.CPETest {
                 desvioCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    desvioCPEAutomotorDGCompletedEventHandler updated = (desvioCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    desvioCPEAutomotorDGCompletedEventHandler updated = (desvioCPEAutomotorDGCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref desvioCPEAutomotorDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -129,7 +129,7 @@ namespace WSAFIPFEC.CPETest {
                 desvioCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    desvioCPEAutomotorDGCompletedEventHandler updated = (desvioCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    desvioCPEAutomotorDGCompletedEventHandler updated = (desvioCPEAutomotorDGCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<desvioCPEAutomotorDGCompletedEventHandler>(ref desvioCPEAutomotorDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -144,7 +144,7 @@ namespace WSAFIPFEC.CPETest {
                 confirmacionDefinitivaCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    confirmacionDefinitivaCPEFerroviariaCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    confirmacionDefinitivaCPEFerroviariaCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref confirmacionDefinitivaCPEFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -153,7 +153,7 @@ namespace WSAFIPFEC.CPETest {
                 confirmacionDefinitivaCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    confirmacionDefinitivaCPEFerroviariaCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    confirmacionDefinitivaCPEFerroviariaCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaCompletedEventHandler>(ref confirmacionDefinitivaCPEFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -168,7 +168,7 @@ namespace WSAFIPFEC.CPETest {
                 confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref confirmacionDefinitivaCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -177,7 +177,7 @@ namespace WSAFIPFEC.CPETest {
                 confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler updated = (confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEFerroviariaDGCompletedEventHandler>(ref confirmacionDefinitivaCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -192,7 +192,7 @@ namespace WSAFIPFEC.CPETest {
                 confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler updated = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler updated = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref confirmacionDefinitivaCPEAutomotorDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -201,7 +201,7 @@ namespace WSAFIPFEC.CPETest {
                 confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler updated = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler updated = (confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEAutomotorDGCompletedEventHandler>(ref confirmacionDefinitivaCPEAutomotorDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -216,7 +216,7 @@ namespace WSAFIPFEC.CPETest {
                 confirmacionDefinitivaCPEDuctosDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    confirmacionDefinitivaCPEDuctosDGCompletedEventHandler updated = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    confirmacionDefinitivaCPEDuctosDGCompletedEventHandler updated = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref confirmacionDefinitivaCPEDuctosDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -225,7 +225,7 @@ namespace WSAFIPFEC.CPETest {
                 confirmacionDefinitivaCPEDuctosDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    confirmacionDefinitivaCPEDuctosDGCompletedEventHandler updated = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    confirmacionDefinitivaCPEDuctosDGCompletedEventHandler updated = (confirmacionDefinitivaCPEDuctosDGCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<confirmacionDefinitivaCPEDuctosDGCompletedEventHandler>(ref confirmacionDefinitivaCPEDuctosDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -241,7 +241,7 @@ namespace WSAFIPFEC.CPETest {
                 consultaCPEFerroviariaPorNroOperativoCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    consultaCPEFerroviariaPorNroOperativoCompletedEventHandler updated = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    consultaCPEFerroviariaPorNroOperativoCompletedEventHandler updated = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref consultaCPEFerroviariaPorNroOperativoCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -250,7 +250,7 @@ namespace WSAFIPFEC.CPETest {
                 consultaCPEFerroviariaPorNroOperativoCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    consultaCPEFerroviariaPorNroOperativoCompletedEventHandler updated = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    consultaCPEFerroviariaPorNroOperativoCompletedEventHandler updated = (consultaCPEFerroviariaPorNroOperativoCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<consultaCPEFerroviariaPorNroOperativoCompletedEventHandler>(ref consultaCPEFerroviariaPorNroOperativoCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -265,7 +265,7 @@ namespace WSAFIPFEC.CPETest {
                 editarCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEFerroviariaCompletedEventHandler updated = (editarCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    editarCPEFerroviariaCompletedEventHandler updated = (editarCPEFerroviariaCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref editarCPEFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -274,7 +274,7 @@ namespace WSAFIPFEC.CPETest {
                 editarCPEFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEFerroviariaCompletedEventHandler updated = (editarCPEFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    editarCPEFerroviariaCompletedEventHandler updated = (editarCPEFerroviariaCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<editarCPEFerroviariaCompletedEventHandler>(ref editarCPEFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -289,7 +289,7 @@ namespace WSAFIPFEC.CPETest {
                 editarCPEDGFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEDGFerroviariaCompletedEventHandler updated = (editarCPEDGFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    editarCPEDGFerroviariaCompletedEventHandler updated = (editarCPEDGFerroviariaCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref editarCPEDGFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -298,7 +298,7 @@ namespace WSAFIPFEC.CPETest {
                 editarCPEDGFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEDGFerroviariaCompletedEventHandler updated = (editarCPEDGFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    editarCPEDGFerroviariaCompletedEventHandler updated = (editarCPEDGFerroviariaCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<editarCPEDGFerroviariaCompletedEventHandler>(ref editarCPEDGFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -313,7 +313,7 @@ namespace WSAFIPFEC.CPETest {
                 editarCPEDGAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEDGAutomotorCompletedEventHandler updated = (editarCPEDGAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    editarCPEDGAutomotorCompletedEventHandler updated = (editarCPEDGAutomotorCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref editarCPEDGAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -322,7 +322,7 @@ namespace WSAFIPFEC.CPETest {
                 editarCPEDGAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEDGAutomotorCompletedEventHandler updated = (editarCPEDGAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    editarCPEDGAutomotorCompletedEventHandler updated = (editarCPEDGAutomotorCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<editarCPEDGAutomotorCompletedEventHandler>(ref editarCPEDGAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -337,7 +337,7 @@ namespace WSAFIPFEC.CPETest {
                 editarCPEDGDuctosCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEDGDuctosCompletedEventHandler updated = (editarCPEDGDuctosCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    editarCPEDGDuctosCompletedEventHandler updated = (editarCPEDGDuctosCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref editarCPEDGDuctosCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -346,7 +346,7 @@ namespace WSAFIPFEC.CPETest {
                 editarCPEDGDuctosCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEDGDuctosCompletedEventHandler updated = (editarCPEDGDuctosCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    editarCPEDGDuctosCompletedEventHandler updated = (editarCPEDGDuctosCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<editarCPEDGDuctosCompletedEventHandler>(ref editarCPEDGDuctosCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -361,7 +361,7 @@ namespace WSAFIPFEC.CPETest {
                 editarCPEConfirmadaFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEConfirmadaFerroviariaCompletedEventHandler updated = (editarCPEConfirmadaFerroviariaCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    editarCPEConfirmadaFerroviariaCompletedEventHandler updated = (editarCPEConfirmadaFerroviariaCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref editarCPEConfirmadaFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -370,7 +370,7 @@ namespace WSAFIPFEC.CPETest {
                 editarCPEConfirmadaFerroviariaCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    editarCPEConfirmadaFerroviariaCompletedEventHandler updated = (editarCPEConfirmadaFerroviariaCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    editarCPEConfirmadaFerroviariaCompletedEventHandler updated = (editarCPEConfirmadaFerroviariaCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<editarCPEConfirmadaFerroviariaCompletedEventHandler>(ref editarCPEConfirmadaFerroviariaCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -386,7 +386,7 @@ namespace WSAFIPFEC.CPETest {
                 autorizarCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    autorizarCPEAutomotorCompletedEventHandler updated = (autorizarCPEAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    autorizarCPEAutomotorCompletedEventHandler updated = (autorizarCPEAutomotorCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref autorizarCPEAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -395,7 +395,7 @@ namespace WSAFIPFEC.CPETest {
                 autorizarCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    autorizarCPEAutomotorCompletedEventHandler updated = (autorizarCPEAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    autorizarCPEAutomotorCompletedEventHandler updated = (autorizarCPEAutomotorCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorCompletedEventHandler>(ref autorizarCPEAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -410,7 +410,7 @@ namespace WSAFIPFEC.CPETest {
                 autorizarCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    autorizarCPEAutomotorDGCompletedEventHandler updated = (autorizarCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    autorizarCPEAutomotorDGCompletedEventHandler updated = (autorizarCPEAutomotorDGCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref autorizarCPEAutomotorDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -419,7 +419,7 @@ namespace WSAFIPFEC.CPETest {
                 autorizarCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    autorizarCPEAutomotorDGCompletedEventHandler updated = (autorizarCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    autorizarCPEAutomotorDGCompletedEventHandler updated = (autorizarCPEAutomotorDGCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<autorizarCPEAutomotorDGCompletedEventHandler>(ref autorizarCPEAutomotorDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -434,7 +434,7 @@ namespace WSAFIPFEC.CPETest {
                 autorizarCPEDuctosDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    autorizarCPEDuctosDGCompletedEventHandler updated = (autorizarCPEDuctosDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    autorizarCPEDuctosDGCompletedEventHandler updated = (autorizarCPEDuctosDGCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref autorizarCPEDuctosDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -443,7 +443,7 @@ namespace WSAFIPFEC.CPETest {
                 autorizarCPEDuctosDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    autorizarCPEDuctosDGCompletedEventHandler updated = (autorizarCPEDuctosDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    autorizarCPEDuctosDGCompletedEventHandler updated = (autorizarCPEDuctosDGCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<autorizarCPEDuctosDGCompletedEventHandler>(ref autorizarCPEDuctosDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -458,7 +458,7 @@ namespace WSAFIPFEC.CPETest {
                 autorizarCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    autorizarCPEEmisionDestinoDGCompletedEventHandler updated = (autorizarCPEEmisionDestinoDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    autorizarCPEEmisionDestinoDGCompletedEventHandler updated = (autorizarCPEEmisionDestinoDGCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref autorizarCPEEmisionDestinoDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -467,7 +467,7 @@ namespace WSAFIPFEC.CPETest {
                 autorizarCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    autorizarCPEEmisionDestinoDGCompletedEventHandler updated = (autorizarCPEEmisionDestinoDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    autorizarCPEEmisionDestinoDGCompletedEventHandler updated = (autorizarCPEEmisionDestinoDGCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<autorizarCPEEmisionDestinoDGCompletedEventHandler>(ref autorizarCPEEmisionDestinoDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -482,7 +482,7 @@ namespace WSAFIPFEC.CPETest {
                 consultarCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    consultarCPEAutomotorCompletedEventHandler updated = (consultarCPEAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    consultarCPEAutomotorCompletedEventHandler updated = (consultarCPEAutomotorCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref consultarCPEAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -491,7 +491,7 @@ namespace WSAFIPFEC.CPETest {
                 consultarCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    consultarCPEAutomotorCompletedEventHandler updated = (consultarCPEAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    consultarCPEAutomotorCompletedEventHandler updated = (consultarCPEAutomotorCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<consultarCPEAutomotorCompletedEventHandler>(ref consultarCPEAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -506,7 +506,7 @@ namespace WSAFIPFEC.CPETest {
                 nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref nuevoDestinoDestinatarioCPEAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -515,7 +515,7 @@ namespace WSAFIPFEC.CPETest {
                 nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler updated = (nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<nuevoDestinoDestinatarioCPEAutomotorCompletedEventHandler>(ref nuevoDestinoDestinatarioCPEAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -530,7 +530,7 @@ namespace WSAFIPFEC.CPETest {
                 regresoOrigenCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    regresoOrigenCPEAutomotorCompletedEventHandler updated = (regresoOrigenCPEAutomotorCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    regresoOrigenCPEAutomotorCompletedEventHandler updated = (regresoOrigenCPEAutomotorCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref regresoOrigenCPEAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -539,7 +539,7 @@ namespace WSAFIPFEC.CPETest {
                 regresoOrigenCPEAutomotorCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    regresoOrigenCPEAutomotorCompletedEventHandler updated = (regresoOrigenCPEAutomotorCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    regresoOrigenCPEAutomotorCompletedEventHandler updated = (regresoOrigenCPEAutomotorCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorCompletedEventHandler>(ref regresoOrigenCPEAutomotorCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -554,7 +554,7 @@ namespace WSAFIPFEC.CPETest {
                 regresoOrigenCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    regresoOrigenCPEAutomotorDGCompletedEventHandler updated = (regresoOrigenCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    regresoOrigenCPEAutomotorDGCompletedEventHandler updated = (regresoOrigenCPEAutomotorDGCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref regresoOrigenCPEAutomotorDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -563,7 +563,7 @@ namespace WSAFIPFEC.CPETest {
                 regresoOrigenCPEAutomotorDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    regresoOrigenCPEAutomotorDGCompletedEventHandler updated = (regresoOrigenCPEAutomotorDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    regresoOrigenCPEAutomotorDGCompletedEventHandler updated = (regresoOrigenCPEAutomotorDGCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEAutomotorDGCompletedEventHandler>(ref regresoOrigenCPEAutomotorDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -578,7 +578,7 @@ namespace WSAFIPFEC.CPETest {
                 regresoOrigenCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    regresoOrigenCPEFerroviariaDGCompletedEventHandler updated = (regresoOrigenCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    regresoOrigenCPEFerroviariaDGCompletedEventHandler updated = (regresoOrigenCPEFerroviariaDGCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaDGCompletedEventHandler>(ref regresoOrigenCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -587,7 +587,7 @@ namespace WSAFIPFEC.CPETest {
                 regresoOrigenCPEFerroviariaDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    regresoOrigenCPEFerroviariaDGCompletedEventHandler updated = (regresoOrigenCPEFerroviariaDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    regresoOrigenCPEFerroviariaDGCompletedEventHandler updated = (regresoOrigenCPEFerroviariaDGCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEFerroviariaDGCompletedEventHandler>(ref regresoOrigenCPEFerroviariaDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -604,7 +604,7 @@ namespace WSAFIPFEC.CPETest {
                 regresoOrigenCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    regresoOrigenCPEEmisionDestinoDGCompletedEventHandler updated = (regresoOrigenCPEEmisionDestinoDGCompletedEventHandler)(object)System.Delegate.Combine((System.Delegate)snapshot, (System.Delegate)value);
+                    regresoOrigenCPEEmisionDestinoDGCompletedEventHandler updated = (regresoOrigenCPEEmisionDestinoDGCompletedEventHandler)System.Delegate.Combine(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEEmisionDestinoDGCompletedEventHandler>(ref regresoOrigenCPEEmisionDestinoDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
@@ -613,7 +613,7 @@ namespace WSAFIPFEC.CPETest {
                 regresoOrigenCPEEmisionDestinoDGCompletedEventHandler snapshot;
                 do {
                     snapshot = current;
-                    regresoOrigenCPEEmisionDestinoDGCompletedEventHandler updated = (regresoOrigenCPEEmisionDestinoDGCompletedEventHandler)(object)System.Delegate.Remove((System.Delegate)snapshot, (System.Delegate)value);
+                    regresoOrigenCPEEmisionDestinoDGCompletedEventHandler updated = (regresoOrigenCPEEmisionDestinoDGCompletedEventHandler)System.Delegate.Remove(snapshot, value);
                     current = System.Threading.Interlocked.CompareExchange<regresoOrigenCPEEmisionDestinoDGCompletedEventHandler>(ref regresoOrigenCPEEmisionDestinoDGCompletedHandler, updated, snapshot);
                 } while ((object)current != (object)snapshot);
             }
