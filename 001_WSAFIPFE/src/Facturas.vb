@@ -31,7 +31,7 @@ Partial Public Class Factura
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
         Dim respuesta As Boolean = True
-        Dim intProxy As Integer
+        Dim intPosPunto As Integer
         Dim Usoproxy As Integer
         'Variables para serialar
         Dim TextWriter As StreamWriter
@@ -45,7 +45,7 @@ Partial Public Class Factura
         ' A new lpgRespuesta on every call, so a coe from an earlier call never survives into this
         ' one.
         lpgxRespuesta = New lpgRespuesta
-        intProxy = 0
+        intPosPunto = 0
         Usoproxy = 0
         If Modo = modoFiscal.Test Then
 
@@ -79,25 +79,25 @@ Partial Public Class Factura
                             XmlSerializer.Serialize(TextWriter, xlpgCabecera)
                             TextWriter.Close()
 
-                            ' intProxy holds the position of the last dot, used to insert a suffix
+                            ' intPosPunto holds the position of the last dot, used to insert a suffix
                             ' before the extension, e.g. "envio.xml" becomes "envioPlanta.xml".
                             ' Without a dot the suffix is appended: "envio" becomes "envioPlanta".
-                            intProxy = ArchivoXMLEnviado.LastIndexOf(".")
-                            If intProxy < 0 Then
+                            intPosPunto = ArchivoXMLEnviado.LastIndexOf(".")
+                            If intPosPunto < 0 Then
                                 cadTempArch = ArchivoXMLEnviado & "Planta"
                             Else
-                                cadTempArch = ArchivoXMLEnviado.Substring(0, intProxy) & "Planta." & ArchivoXMLEnviado.Substring(intProxy + 1)
+                                cadTempArch = ArchivoXMLEnviado.Substring(0, intPosPunto) & "Planta." & ArchivoXMLEnviado.Substring(intPosPunto + 1)
                             End If
 
                             XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.lpgAFIPTest.CgAutorizarPrimariaType))
                             TextWriter = New StreamWriter(cadTempArch)
                             XmlSerializer.Serialize(TextWriter, xlpgplantadepositoelevador)
                             TextWriter.Close()
-                            intProxy = ArchivoXMLEnviado.LastIndexOf(".")
-                            If intProxy < 0 Then
+                            intPosPunto = ArchivoXMLEnviado.LastIndexOf(".")
+                            If intPosPunto < 0 Then
                                 cadTempArch = ArchivoXMLEnviado & "Retiro"
                             Else
-                                cadTempArch = ArchivoXMLEnviado.Substring(0, intProxy) & "Retiro." & ArchivoXMLEnviado.Substring(intProxy + 1)
+                                cadTempArch = ArchivoXMLEnviado.Substring(0, intPosPunto) & "Retiro." & ArchivoXMLEnviado.Substring(intPosPunto + 1)
                             End If
 
                             XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.lpgAFIPTest.CgAutorizarRetiroTransferenciaType))
@@ -106,11 +106,11 @@ Partial Public Class Factura
 
                             TextWriter.Close()
 
-                            intProxy = ArchivoXMLEnviado.LastIndexOf(".")
-                            If intProxy < 0 Then
+                            intPosPunto = ArchivoXMLEnviado.LastIndexOf(".")
+                            If intPosPunto < 0 Then
                                 cadTempArch = ArchivoXMLEnviado & "Pre"
                             Else
-                                cadTempArch = ArchivoXMLEnviado.Substring(0, intProxy) & "Pre." & ArchivoXMLEnviado.Substring(intProxy + 1)
+                                cadTempArch = ArchivoXMLEnviado.Substring(0, intPosPunto) & "Pre." & ArchivoXMLEnviado.Substring(intPosPunto + 1)
                             End If
 
                             XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.lpgAFIPTest.CgAutorizarPreexistenteType))
@@ -227,33 +227,33 @@ Partial Public Class Factura
                                 XmlSerializer.Serialize(TextWriter, xlpgCabeceraReal)
                                 TextWriter.Close()
 
-                                intProxy = ArchivoXMLEnviado.LastIndexOf(".")
-                                If intProxy < 0 Then
+                                intPosPunto = ArchivoXMLEnviado.LastIndexOf(".")
+                                If intPosPunto < 0 Then
                                     cadTempArch = ArchivoXMLEnviado & "Planta"
                                 Else
-                                    cadTempArch = ArchivoXMLEnviado.Substring(0, intProxy) & "Planta." & ArchivoXMLEnviado.Substring(intProxy + 1)
+                                    cadTempArch = ArchivoXMLEnviado.Substring(0, intPosPunto) & "Planta." & ArchivoXMLEnviado.Substring(intPosPunto + 1)
                                 End If
 
                                 XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.lpgAFIP.CgAutorizarPrimariaType))
                                 TextWriter = New StreamWriter(cadTempArch)
                                 XmlSerializer.Serialize(TextWriter, xlpgplantadepositoelevadorReal)
                                 TextWriter.Close()
-                                intProxy = ArchivoXMLEnviado.LastIndexOf(".")
-                                If intProxy < 0 Then
+                                intPosPunto = ArchivoXMLEnviado.LastIndexOf(".")
+                                If intPosPunto < 0 Then
                                     cadTempArch = ArchivoXMLEnviado & "Retiro"
                                 Else
-                                    cadTempArch = ArchivoXMLEnviado.Substring(0, intProxy) & "Retiro." & ArchivoXMLEnviado.Substring(intProxy + 1)
+                                    cadTempArch = ArchivoXMLEnviado.Substring(0, intPosPunto) & "Retiro." & ArchivoXMLEnviado.Substring(intPosPunto + 1)
                                 End If
 
                                 XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.lpgAFIP.CgAutorizarRetiroTransferenciaType))
                                 TextWriter = New StreamWriter(cadTempArch)
                                 XmlSerializer.Serialize(TextWriter, xlpgRetiroTransferenciaReal)
                                 TextWriter.Close()
-                                intProxy = ArchivoXMLEnviado.LastIndexOf(".")
-                                If intProxy < 0 Then
+                                intPosPunto = ArchivoXMLEnviado.LastIndexOf(".")
+                                If intPosPunto < 0 Then
                                     cadTempArch = ArchivoXMLEnviado & "Pre"
                                 Else
-                                    cadTempArch = ArchivoXMLEnviado.Substring(0, intProxy) & "Pre." & ArchivoXMLEnviado.Substring(intProxy + 1)
+                                    cadTempArch = ArchivoXMLEnviado.Substring(0, intPosPunto) & "Pre." & ArchivoXMLEnviado.Substring(intPosPunto + 1)
                                 End If
 
                                 XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.lpgAFIP.CgAutorizarPreexistenteType))
