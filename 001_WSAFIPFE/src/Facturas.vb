@@ -146,14 +146,14 @@ Partial Public Class Factura
                             respuesta = True
                         End If
 
-                        ' Business errors are loaded with 0 and format errors with 1, so both
-                        ' lists can be told apart after loading.
+                        ' Business errors are loaded as TipoError.Errores and format errors as
+                        ' TipoError.ErroresFormato, so both lists can be told apart after loading.
                         If Not xlpgRespuestaCGAutorizar.errores Is Nothing Then
-                            lpgCargarErrores(xlpgRespuestaCGAutorizar.errores, 0)
+                            lpgCargarErrores(xlpgRespuestaCGAutorizar.errores, TipoError.Errores)
                         End If
 
                         If Not xlpgRespuestaCGAutorizar.erroresFormato Is Nothing Then
-                            lpgCargarErrores(xlpgRespuestaCGAutorizar.erroresFormato, 1)
+                            lpgCargarErrores(xlpgRespuestaCGAutorizar.erroresFormato, TipoError.ErroresFormato)
                         End If
 
 
@@ -286,11 +286,11 @@ Partial Public Class Factura
                             End If
 
                             If Not xlpgRespuestaCGAutorizarReal.errores Is Nothing Then
-                                lpgCargarErroresReal(xlpgRespuestaCGAutorizarReal.errores, 0)
+                                lpgCargarErroresReal(xlpgRespuestaCGAutorizarReal.errores, TipoError.Errores)
                             End If
 
                             If Not xlpgRespuestaCGAutorizarReal.erroresFormato Is Nothing Then
-                                lpgCargarErroresReal(xlpgRespuestaCGAutorizarReal.erroresFormato, 1)
+                                lpgCargarErroresReal(xlpgRespuestaCGAutorizarReal.erroresFormato, TipoError.ErroresFormato)
                             End If
 
                             If Not xlpgRespuestaCGAutorizarReal.autorizacion Is Nothing Then
