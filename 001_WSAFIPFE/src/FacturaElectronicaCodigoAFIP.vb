@@ -49,14 +49,14 @@ Partial Public Class Factura
         ' Any Modo other than Test goes to the production service.
         If Modo = modoFiscal.Test Then
 
-            Dim strAuthFW As New WSAFIPFE.turismoTest.AuthRequestType
+            Dim tAuth As New WSAFIPFE.turismoTest.AuthRequestType
             Try
                 ' CLng throws for a cuit that is empty, non-numeric or outside the Long range. In
                 ' that case token and sign stay unset, the catch below records code 55, and no
                 ' request is sent.
-                strAuthFW.cuitRepresentada = CLng(Me.cuit)
-                strAuthFW.token = Me.ttoken
-                strAuthFW.sign = Me.tSign
+                tAuth.cuitRepresentada = CLng(Me.cuit)
+                tAuth.token = Me.ttoken
+                tAuth.sign = Me.tSign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -70,20 +70,20 @@ Partial Public Class Factura
 
                     ' A new client is built for every call, so the Url and Proxy settings below
                     ' never leak between queries.
-                    Dim strServicio As New WSAFIPFE.turismoTest.CTService
+                    Dim tServicio As New WSAFIPFE.turismoTest.CTService
 
                     ' Set explicitly so the request goes to tDireccionServicioTestURL instead of
                     ' the address built into the generated proxy.
-                    strServicio.Url = Me.tDireccionServicioTestURL
+                    tServicio.Url = Me.tDireccionServicioTestURL
 
                     ' A proxy is attached only when ProxyUserName is given. With an empty name the
                     ' client keeps its default proxy behaviour.
                     If ProxyUserName = "" Then
                     Else
-                        strServicio.Proxy = proxydatos()
+                        tServicio.Proxy = proxydatos()
                     End If
 
-                    xtRespuesta = strServicio.consultarCondicionesIVA(strAuthFW)
+                    xtRespuesta = tServicio.consultarCondicionesIVA(tAuth)
                     ' Stored before the Nothing check, so the field holds exactly what this call
                     ' returned, Nothing included.
                     xtRespuestaConsultarCondicionesIVA = xtRespuesta
@@ -125,11 +125,11 @@ Partial Public Class Factura
 
             ' The production branch mirrors the test one, but it uses the turismo proxy types,
             ' tDireccionServicioURL, the xtReal field and tCargarErroresReal.
-            Dim strAuthFW As New WSAFIPFE.turismo.AuthRequestType
+            Dim tAuth As New WSAFIPFE.turismo.AuthRequestType
             Try
-                strAuthFW.cuitRepresentada = CLng(Me.cuit)
-                strAuthFW.token = Me.ttoken
-                strAuthFW.sign = Me.tSign
+                tAuth.cuitRepresentada = CLng(Me.cuit)
+                tAuth.token = Me.ttoken
+                tAuth.sign = Me.tSign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -143,18 +143,18 @@ Partial Public Class Factura
                 Dim xtRespuesta As WSAFIPFE.turismo.ConsultarCondicionesIVAReturnType = Nothing
                 Try
 
-                    Dim strServicio As New WSAFIPFE.turismo.CTService
+                    Dim tServicio As New WSAFIPFE.turismo.CTService
 
-                    strServicio.Url = Me.tDireccionServicioURL
+                    tServicio.Url = Me.tDireccionServicioURL
 
 
                     If ProxyUserName = "" Then
                     Else
-                        strServicio.Proxy = proxydatos()
+                        tServicio.Proxy = proxydatos()
                     End If
 
 
-                    xtRespuesta = strServicio.consultarCondicionesIVA(strAuthFW)
+                    xtRespuesta = tServicio.consultarCondicionesIVA(tAuth)
                     xtRealRespuestaConsultarCondicionesIVA = xtRespuesta
                     If xtRespuesta Is Nothing Then
                         tConsultarCondicionesIVA = False
@@ -212,11 +212,11 @@ Partial Public Class Factura
 
         If Modo = modoFiscal.Test Then
 
-            Dim strAuthFW As New WSAFIPFE.turismoTest.AuthRequestType
+            Dim tAuth As New WSAFIPFE.turismoTest.AuthRequestType
             Try
-                strAuthFW.cuitRepresentada = CLng(Me.cuit)
-                strAuthFW.token = Me.ttoken
-                strAuthFW.sign = Me.tSign
+                tAuth.cuitRepresentada = CLng(Me.cuit)
+                tAuth.token = Me.ttoken
+                tAuth.sign = Me.tSign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -228,18 +228,18 @@ Partial Public Class Factura
                 Dim xtRespuesta As WSAFIPFE.turismoTest.ConsultarCodigosItemTurismoReturnType = Nothing
                 Try
 
-                    Dim strServicio As New WSAFIPFE.turismoTest.CTService
+                    Dim tServicio As New WSAFIPFE.turismoTest.CTService
 
-                    strServicio.Url = Me.tDireccionServicioTestURL
+                    tServicio.Url = Me.tDireccionServicioTestURL
 
                     If ProxyUserName = "" Then
                     Else
-                        strServicio.Proxy = proxydatos()
+                        tServicio.Proxy = proxydatos()
                     End If
 
                     ' Stored in the test field; the production field stays Nothing after the reset
                     ' above.
-                    xtRespuesta = strServicio.consultarCodigosItemTurismo(strAuthFW)
+                    xtRespuesta = tServicio.consultarCodigosItemTurismo(tAuth)
                     xtRespuestaConsultarCodigosItemTurismo = xtRespuesta
                     If xtRespuesta Is Nothing Then
                         tConsultarCodigosItemTurismo = False
@@ -270,11 +270,11 @@ Partial Public Class Factura
             End If
         Else
 
-            Dim strAuthFW As New WSAFIPFE.turismo.AuthRequestType
+            Dim tAuth As New WSAFIPFE.turismo.AuthRequestType
             Try
-                strAuthFW.cuitRepresentada = CLng(Me.cuit)
-                strAuthFW.token = Me.ttoken
-                strAuthFW.sign = Me.tSign
+                tAuth.cuitRepresentada = CLng(Me.cuit)
+                tAuth.token = Me.ttoken
+                tAuth.sign = Me.tSign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -286,19 +286,19 @@ Partial Public Class Factura
                 Dim xtRespuesta As WSAFIPFE.turismo.ConsultarCodigosItemTurismoReturnType = Nothing
                 Try
 
-                    Dim strServicio As New WSAFIPFE.turismo.CTService
+                    Dim tServicio As New WSAFIPFE.turismo.CTService
 
                     ' Production endpoint; tDireccionServicioTestURL is never used in this branch.
-                    strServicio.Url = Me.tDireccionServicioURL
+                    tServicio.Url = Me.tDireccionServicioURL
 
 
                     If ProxyUserName = "" Then
                     Else
-                        strServicio.Proxy = proxydatos()
+                        tServicio.Proxy = proxydatos()
                     End If
 
 
-                    xtRespuesta = strServicio.consultarCodigosItemTurismo(strAuthFW)
+                    xtRespuesta = tServicio.consultarCodigosItemTurismo(tAuth)
                     xtRealRespuestaConsultarCodigosItemTurismo = xtRespuesta
                     If xtRespuesta Is Nothing Then
                         tConsultarCodigosItemTurismo = False
@@ -352,11 +352,11 @@ Partial Public Class Factura
 
         If Modo = modoFiscal.Test Then
 
-            Dim strAuthFW As New WSAFIPFE.turismoTest.AuthRequestType
+            Dim tAuth As New WSAFIPFE.turismoTest.AuthRequestType
             Try
-                strAuthFW.cuitRepresentada = CLng(Me.cuit)
-                strAuthFW.token = Me.ttoken
-                strAuthFW.sign = Me.tSign
+                tAuth.cuitRepresentada = CLng(Me.cuit)
+                tAuth.token = Me.ttoken
+                tAuth.sign = Me.tSign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -368,18 +368,18 @@ Partial Public Class Factura
                 Dim xtRespuesta As WSAFIPFE.turismoTest.ConsultarCuitPaisesReturnType = Nothing
                 Try
 
-                    Dim strServicio As New WSAFIPFE.turismoTest.CTService
+                    Dim tServicio As New WSAFIPFE.turismoTest.CTService
 
-                    strServicio.Url = Me.tDireccionServicioTestURL
+                    tServicio.Url = Me.tDireccionServicioTestURL
 
                     If ProxyUserName = "" Then
                     Else
-                        strServicio.Proxy = proxydatos()
+                        tServicio.Proxy = proxydatos()
                     End If
 
                     ' The operation name differs from this function's name, so keep it in line
                     ' with the proxy when regenerating it.
-                    xtRespuesta = strServicio.consultarCUITsPaises(strAuthFW)
+                    xtRespuesta = tServicio.consultarCUITsPaises(tAuth)
                     xtRespuestaConsultarCuitPaises = xtRespuesta
                     If xtRespuesta Is Nothing Then
                         tConsultarCuitPaises = False
@@ -410,11 +410,11 @@ Partial Public Class Factura
             End If
         Else
 
-            Dim strAuthFW As New WSAFIPFE.turismo.AuthRequestType
+            Dim tAuth As New WSAFIPFE.turismo.AuthRequestType
             Try
-                strAuthFW.cuitRepresentada = CLng(Me.cuit)
-                strAuthFW.token = Me.ttoken
-                strAuthFW.sign = Me.tSign
+                tAuth.cuitRepresentada = CLng(Me.cuit)
+                tAuth.token = Me.ttoken
+                tAuth.sign = Me.tSign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -426,19 +426,19 @@ Partial Public Class Factura
                 Dim xtRespuesta As WSAFIPFE.turismo.ConsultarCuitPaisesReturnType = Nothing
                 Try
 
-                    Dim strServicio As New WSAFIPFE.turismo.CTService
+                    Dim tServicio As New WSAFIPFE.turismo.CTService
 
-                    strServicio.Url = Me.tDireccionServicioURL
+                    tServicio.Url = Me.tDireccionServicioURL
 
 
                     If ProxyUserName = "" Then
                     Else
-                        strServicio.Proxy = proxydatos()
+                        tServicio.Proxy = proxydatos()
                     End If
 
 
                     ' Same operation name in the production proxy.
-                    xtRespuesta = strServicio.consultarCUITsPaises(strAuthFW)
+                    xtRespuesta = tServicio.consultarCUITsPaises(tAuth)
                     xtRealRespuestaConsultarCuitPaises = xtRespuesta
                     If xtRespuesta Is Nothing Then
                         tConsultarCuitPaises = False
@@ -491,11 +491,11 @@ Partial Public Class Factura
 
         If Modo = modoFiscal.Test Then
 
-            Dim strAuthFW As New WSAFIPFE.turismoTest.AuthRequestType
+            Dim tAuth As New WSAFIPFE.turismoTest.AuthRequestType
             Try
-                strAuthFW.cuitRepresentada = CLng(Me.cuit)
-                strAuthFW.token = Me.ttoken
-                strAuthFW.sign = Me.tSign
+                tAuth.cuitRepresentada = CLng(Me.cuit)
+                tAuth.token = Me.ttoken
+                tAuth.sign = Me.tSign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -507,18 +507,18 @@ Partial Public Class Factura
                 Dim xtRespuesta As WSAFIPFE.turismoTest.ConsultarFormasPagoReturnType = Nothing
                 Try
 
-                    Dim strServicio As New WSAFIPFE.turismoTest.CTService
+                    Dim tServicio As New WSAFIPFE.turismoTest.CTService
 
-                    strServicio.Url = Me.tDireccionServicioTestURL
+                    tServicio.Url = Me.tDireccionServicioTestURL
 
                     If ProxyUserName = "" Then
                     Else
-                        strServicio.Proxy = proxydatos()
+                        tServicio.Proxy = proxydatos()
                     End If
 
                     ' Stored before the Nothing check, so callers see Nothing when the service
                     ' returns nothing.
-                    xtRespuesta = strServicio.consultarFormasPago(strAuthFW)
+                    xtRespuesta = tServicio.consultarFormasPago(tAuth)
                     xtRespuestaConsultarFormasPago = xtRespuesta
                     If xtRespuesta Is Nothing Then
                         tConsultarFormasPago = False
@@ -549,11 +549,11 @@ Partial Public Class Factura
             End If
         Else
 
-            Dim strAuthFW As New WSAFIPFE.turismo.AuthRequestType
+            Dim tAuth As New WSAFIPFE.turismo.AuthRequestType
             Try
-                strAuthFW.cuitRepresentada = CLng(Me.cuit)
-                strAuthFW.token = Me.ttoken
-                strAuthFW.sign = Me.tSign
+                tAuth.cuitRepresentada = CLng(Me.cuit)
+                tAuth.token = Me.ttoken
+                tAuth.sign = Me.tSign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -565,19 +565,19 @@ Partial Public Class Factura
                 Dim xtRespuesta As WSAFIPFE.turismo.ConsultarFormasPagoReturnType = Nothing
                 Try
 
-                    Dim strServicio As New WSAFIPFE.turismo.CTService
+                    Dim tServicio As New WSAFIPFE.turismo.CTService
 
-                    strServicio.Url = Me.tDireccionServicioURL
+                    tServicio.Url = Me.tDireccionServicioURL
 
 
                     If ProxyUserName = "" Then
                     Else
-                        strServicio.Proxy = proxydatos()
+                        tServicio.Proxy = proxydatos()
                     End If
 
 
                     ' Production call; a failure lands in the catch below with code 66.
-                    xtRespuesta = strServicio.consultarFormasPago(strAuthFW)
+                    xtRespuesta = tServicio.consultarFormasPago(tAuth)
                     xtRealRespuestaConsultarFormasPago = xtRespuesta
                     If xtRespuesta Is Nothing Then
                         tConsultarFormasPago = False
@@ -630,11 +630,11 @@ Partial Public Class Factura
 
         If Modo = modoFiscal.Test Then
 
-            Dim strAuthFW As New WSAFIPFE.turismoTest.AuthRequestType
+            Dim tAuth As New WSAFIPFE.turismoTest.AuthRequestType
             Try
-                strAuthFW.cuitRepresentada = CLng(Me.cuit)
-                strAuthFW.token = Me.ttoken
-                strAuthFW.sign = Me.tSign
+                tAuth.cuitRepresentada = CLng(Me.cuit)
+                tAuth.token = Me.ttoken
+                tAuth.sign = Me.tSign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -646,17 +646,17 @@ Partial Public Class Factura
                 Dim xtRespuesta As WSAFIPFE.turismoTest.ConsultarMonedasReturnType = Nothing
                 Try
 
-                    Dim strServicio As New WSAFIPFE.turismoTest.CTService
+                    Dim tServicio As New WSAFIPFE.turismoTest.CTService
 
-                    strServicio.Url = Me.tDireccionServicioTestURL
+                    tServicio.Url = Me.tDireccionServicioTestURL
 
                     If ProxyUserName = "" Then
                     Else
-                        strServicio.Proxy = proxydatos()
+                        tServicio.Proxy = proxydatos()
                     End If
 
                     ' Stored in the test field only.
-                    xtRespuesta = strServicio.consultarMonedas(strAuthFW)
+                    xtRespuesta = tServicio.consultarMonedas(tAuth)
                     xtRespuestaConsultarMonedas = xtRespuesta
                     If xtRespuesta Is Nothing Then
                         tConsultarMonedas = False
@@ -688,11 +688,11 @@ Partial Public Class Factura
             End If
         Else
 
-            Dim strAuthFW As New WSAFIPFE.turismo.AuthRequestType
+            Dim tAuth As New WSAFIPFE.turismo.AuthRequestType
             Try
-                strAuthFW.cuitRepresentada = CLng(Me.cuit)
-                strAuthFW.token = Me.ttoken
-                strAuthFW.sign = Me.tSign
+                tAuth.cuitRepresentada = CLng(Me.cuit)
+                tAuth.token = Me.ttoken
+                tAuth.sign = Me.tSign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -704,19 +704,19 @@ Partial Public Class Factura
                 Dim xtRespuesta As WSAFIPFE.turismo.ConsultarMonedasReturnType = Nothing
                 Try
 
-                    Dim strServicio As New WSAFIPFE.turismo.CTService
+                    Dim tServicio As New WSAFIPFE.turismo.CTService
 
-                    strServicio.Url = Me.tDireccionServicioURL
+                    tServicio.Url = Me.tDireccionServicioURL
 
 
                     If ProxyUserName = "" Then
                     Else
-                        strServicio.Proxy = proxydatos()
+                        tServicio.Proxy = proxydatos()
                     End If
 
 
                     ' Production call to the tDireccionServicioURL endpoint.
-                    xtRespuesta = strServicio.consultarMonedas(strAuthFW)
+                    xtRespuesta = tServicio.consultarMonedas(tAuth)
                     xtRealRespuestaConsultarMonedas = xtRespuesta
                     If xtRespuesta Is Nothing Then
                         tConsultarMonedas = False
