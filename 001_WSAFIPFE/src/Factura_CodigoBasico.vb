@@ -87,7 +87,7 @@ Partial Public Class Factura
                 If Modo = modoFiscal.Test Then
 
                     Dim Auth As New rcAFIPTest.AuthRequestType
-                    Dim Err As rcAFIPTest.ConsultarRemitoReturnType = Nothing
+                    Dim Respuesta As rcAFIPTest.ConsultarRemitoReturnType = Nothing
                     Dim vehiculoDato As New rcAFIPTest.VehiculoType
 
                     ' Only assigning the credential fields is inside this Try, so error 55 never
@@ -117,29 +117,29 @@ Partial Public Class Factura
                             ' The meat service takes the taxpayer id pair right after the client
                             ' pair. The flour service takes it last, so the argument order must
                             ' follow each proxy's signature.
-                            Err = objWS.consultarRemito(Auth, cCodRemito, lCodRemito, cIdCliente, lIdCliente, cCuit, lCuit, cTipoComprobante, iTipoComprobante, cPuntoEmision, iPuntoEmision, cNumero, lNumero)
+                            Respuesta = objWS.consultarRemito(Auth, cCodRemito, lCodRemito, cIdCliente, lIdCliente, cCuit, lCuit, cTipoComprobante, iTipoComprobante, cPuntoEmision, iPuntoEmision, cNumero, lNumero)
                             ' A Nothing response returns False but leaves the error number at 0
                             ' and the message empty. The jump still goes through the XML save
                             ' below.
-                            If Err Is Nothing Then
+                            If Respuesta Is Nothing Then
                                 rcConsultarRemito = False
                                 GoTo Salida
                             Else
                                 rcConsultarRemito = True
                             End If
-                            xrcRespuestaConsultarRemito = Err
+                            xrcRespuestaConsultarRemito = Respuesta
 
                             ' Errors are loaded as kind 0, format errors as kind 2 through the
                             ' second loader, and observations as kind 3. Each array is loaded only
                             ' when the service sent it.
-                            If Not Err.arrayErrores Is Nothing Then
-                                rcCargarErrores(Err.arrayErrores, 0)
+                            If Not Respuesta.arrayErrores Is Nothing Then
+                                rcCargarErrores(Respuesta.arrayErrores, 0)
                             End If
-                            If Not Err.arrayErroresFormato Is Nothing Then
-                                rcCargarErrores2(Err.arrayErroresFormato, 2)
+                            If Not Respuesta.arrayErroresFormato Is Nothing Then
+                                rcCargarErrores2(Respuesta.arrayErroresFormato, 2)
                             End If
-                            If Not Err.arrayObservaciones Is Nothing Then
-                                rcCargarErrores(Err.arrayObservaciones, 3)
+                            If Not Respuesta.arrayObservaciones Is Nothing Then
+                                rcCargarErrores(Respuesta.arrayObservaciones, 3)
                             End If
                         Catch ex2 As Exception
                             strUltimoMensajeError = ex2.Message
@@ -147,7 +147,7 @@ Partial Public Class Factura
                             rcConsultarRemito = False
                         End Try
 ' Reached after success, after a Nothing response and after a caught exception, so the file is
-' written whenever the credentials step succeeded. In the last two cases Err may be Nothing.
+' written whenever the credentials step succeeded. In the last two cases Respuesta may be Nothing.
 Salida:
                         If ArchivoXMLRecibido <> "" Then
                             Dim mySerializador As XmlSerializer
@@ -158,7 +158,7 @@ Salida:
                                 ' return value.
                                 Dim myWriter As New StreamWriter(ArchivoXMLRecibido)
 
-                                mySerializador.Serialize(myWriter, Err)
+                                mySerializador.Serialize(myWriter, Respuesta)
                                 myWriter.Close()
                             Catch salvedaDatos As Exception
                                 strArchivoXMLError = salvedaDatos.Message
@@ -168,7 +168,7 @@ Salida:
                 Else
 
                     Dim Auth As New rcAFIP.AuthRequestType
-                    Dim Err As rcAFIP.ConsultarRemitoReturnType = Nothing
+                    Dim Respuesta As rcAFIP.ConsultarRemitoReturnType = Nothing
                     Dim vehiculoDato As New rcAFIP.VehiculoType
 
                     Try
@@ -193,8 +193,8 @@ Salida:
                             End If
 
 
-                            Err = objWS.consultarRemito(Auth, cCodRemito, lCodRemito, cIdCliente, lIdCliente, cCuit, lCuit, cTipoComprobante, iTipoComprobante, cPuntoEmision, iPuntoEmision, cNumero, lNumero)
-                            If Err Is Nothing Then
+                            Respuesta = objWS.consultarRemito(Auth, cCodRemito, lCodRemito, cIdCliente, lIdCliente, cCuit, lCuit, cTipoComprobante, iTipoComprobante, cPuntoEmision, iPuntoEmision, cNumero, lNumero)
+                            If Respuesta Is Nothing Then
                                 rcConsultarRemito = False
                                 GoTo Salida2
                             Else
@@ -203,16 +203,16 @@ Salida:
                             ' The production response is stored before its arrays are loaded, so
                             ' if loading throws it stays set while the method returns False with
                             ' error 66.
-                            xrcRealRespuestaConsultarRemito = Err
+                            xrcRealRespuestaConsultarRemito = Respuesta
 
-                            If Not Err.arrayErrores Is Nothing Then
-                                rcRealCargarErrores(Err.arrayErrores, 0)
+                            If Not Respuesta.arrayErrores Is Nothing Then
+                                rcRealCargarErrores(Respuesta.arrayErrores, 0)
                             End If
-                            If Not Err.arrayErroresFormato Is Nothing Then
-                                rcRealCargarErrores2(Err.arrayErroresFormato, 2)
+                            If Not Respuesta.arrayErroresFormato Is Nothing Then
+                                rcRealCargarErrores2(Respuesta.arrayErroresFormato, 2)
                             End If
-                            If Not Err.arrayObservaciones Is Nothing Then
-                                rcRealCargarErrores(Err.arrayObservaciones, 3)
+                            If Not Respuesta.arrayObservaciones Is Nothing Then
+                                rcRealCargarErrores(Respuesta.arrayObservaciones, 3)
                             End If
                         Catch ex2 As Exception
                             strUltimoMensajeError = ex2.Message
@@ -226,7 +226,7 @@ Salida2:
                                 mySerializador = New XmlSerializer(GetType(rcAFIP.ConsultarRemitoReturnType))
                                 Dim myWriter As New StreamWriter(ArchivoXMLRecibido)
 
-                                mySerializador.Serialize(myWriter, Err)
+                                mySerializador.Serialize(myWriter, Respuesta)
                                 myWriter.Close()
                             Catch salvedaDatos As Exception
                                 strArchivoXMLError = salvedaDatos.Message
@@ -314,7 +314,7 @@ Salida2:
                 If Modo = modoFiscal.Test Then
 
                     Dim Auth As New rcAFIPTest.AuthRequestType
-                    Dim Err As rcAFIPTest.ConsultarRemitoImporteReturnType = Nothing
+                    Dim Respuesta As rcAFIPTest.ConsultarRemitoImporteReturnType = Nothing
                     Dim vehiculoDato As New rcAFIPTest.VehiculoType
 
                     Try
@@ -339,8 +339,8 @@ Salida2:
                             End If
 
 
-                            Err = objWS.consultarRemitoImporte(Auth, cCodRemito, lCodRemito, cIdCliente, lIdCliente, cCuit, lCuit, cTipoComprobante, iTipoComprobante, cPuntoEmision, iPuntoEmision, cNumero, lNumero)
-                            If Err Is Nothing Then
+                            Respuesta = objWS.consultarRemitoImporte(Auth, cCodRemito, lCodRemito, cIdCliente, lIdCliente, cCuit, lCuit, cTipoComprobante, iTipoComprobante, cPuntoEmision, iPuntoEmision, cNumero, lNumero)
+                            If Respuesta Is Nothing Then
                                 rcConsultarRemitoImporte = False
                                 GoTo Salida
                             Else
@@ -349,16 +349,16 @@ Salida2:
                             ' The response is stored before its errors are loaded, so a caller can
                             ' read it even if loading one of the arrays throws and the method
                             ' returns False.
-                            xrcRespuestaconsultarremitoImporte = Err
+                            xrcRespuestaconsultarremitoImporte = Respuesta
 
-                            If Not Err.arrayErrores Is Nothing Then
-                                rcCargarErrores(Err.arrayErrores, 0)
+                            If Not Respuesta.arrayErrores Is Nothing Then
+                                rcCargarErrores(Respuesta.arrayErrores, 0)
                             End If
-                            If Not Err.arrayErroresFormato Is Nothing Then
-                                rcCargarErrores2(Err.arrayErroresFormato, 2)
+                            If Not Respuesta.arrayErroresFormato Is Nothing Then
+                                rcCargarErrores2(Respuesta.arrayErroresFormato, 2)
                             End If
-                            If Not Err.arrayObservaciones Is Nothing Then
-                                rcCargarErrores(Err.arrayObservaciones, 3)
+                            If Not Respuesta.arrayObservaciones Is Nothing Then
+                                rcCargarErrores(Respuesta.arrayObservaciones, 3)
                             End If
                         Catch ex2 As Exception
                             strUltimoMensajeError = ex2.Message
@@ -372,7 +372,7 @@ Salida:
                                 mySerializador = New XmlSerializer(GetType(rcAFIPTest.ConsultarRemitoImporteReturnType))
                                 Dim myWriter As New StreamWriter(ArchivoXMLRecibido)
 
-                                mySerializador.Serialize(myWriter, Err)
+                                mySerializador.Serialize(myWriter, Respuesta)
                                 myWriter.Close()
                             Catch salvedaDatos As Exception
                                 strArchivoXMLError = salvedaDatos.Message
@@ -382,7 +382,7 @@ Salida:
                 Else
 
                     Dim Auth As New rcAFIP.AuthRequestType
-                    Dim Err As rcAFIP.ConsultarRemitoImporteReturnType = Nothing
+                    Dim Respuesta As rcAFIP.ConsultarRemitoImporteReturnType = Nothing
                     Dim vehiculoDato As New rcAFIP.VehiculoType
 
                     Try
@@ -405,23 +405,23 @@ Salida:
                             End If
 
 
-                            Err = objWS.consultarRemitoImporte(Auth, cCodRemito, lCodRemito, cIdCliente, lIdCliente, cCuit, lCuit, cTipoComprobante, iTipoComprobante, cPuntoEmision, iPuntoEmision, cNumero, lNumero)
-                            If Err Is Nothing Then
+                            Respuesta = objWS.consultarRemitoImporte(Auth, cCodRemito, lCodRemito, cIdCliente, lIdCliente, cCuit, lCuit, cTipoComprobante, iTipoComprobante, cPuntoEmision, iPuntoEmision, cNumero, lNumero)
+                            If Respuesta Is Nothing Then
                                 rcConsultarRemitoImporte = False
                                 GoTo Salida2
                             Else
                                 rcConsultarRemitoImporte = True
                             End If
-                            xrcRealRespuestaconsultarremitoImporte = Err
+                            xrcRealRespuestaconsultarremitoImporte = Respuesta
 
-                            If Not Err.arrayErrores Is Nothing Then
-                                rcRealCargarErrores(Err.arrayErrores, 0)
+                            If Not Respuesta.arrayErrores Is Nothing Then
+                                rcRealCargarErrores(Respuesta.arrayErrores, 0)
                             End If
-                            If Not Err.arrayErroresFormato Is Nothing Then
-                                rcRealCargarErrores2(Err.arrayErroresFormato, 2)
+                            If Not Respuesta.arrayErroresFormato Is Nothing Then
+                                rcRealCargarErrores2(Respuesta.arrayErroresFormato, 2)
                             End If
-                            If Not Err.arrayObservaciones Is Nothing Then
-                                rcRealCargarErrores(Err.arrayObservaciones, 3)
+                            If Not Respuesta.arrayObservaciones Is Nothing Then
+                                rcRealCargarErrores(Respuesta.arrayObservaciones, 3)
                             End If
                         Catch ex2 As Exception
                             strUltimoMensajeError = ex2.Message
@@ -436,7 +436,7 @@ Salida2:
                                 mySerializador = New XmlSerializer(GetType(rcAFIP.ConsultarRemitoImporteReturnType))
                                 Dim myWriter As New StreamWriter(ArchivoXMLRecibido)
 
-                                mySerializador.Serialize(myWriter, Err)
+                                mySerializador.Serialize(myWriter, Respuesta)
                                 myWriter.Close()
                             Catch salvedaDatos As Exception
                                 strArchivoXMLError = salvedaDatos.Message
@@ -512,7 +512,7 @@ Salida2:
         If Modo = modoFiscal.Test Then
 
             Dim Auth As New rhAFIPTest.AuthRequestType
-            Dim Err As rhAFIPTest.ConsultarRemitoReturnType = Nothing
+            Dim Respuesta As rhAFIPTest.ConsultarRemitoReturnType = Nothing
             Dim vehiculoDato As New rhAFIPTest.VehiculoType
 
             Try
@@ -540,26 +540,26 @@ Salida2:
 
                     ' The taxpayer id pair comes last here, after the number pair, unlike the meat
                     ' service call.
-                    Err = objWS.consultarRemito(Auth, cCodRemito, lCodRemito, cIdCliente, lIdCliente, cTipoComprobante, iTipoComprobante, cPuntoEmision, iPuntoEmision, cNumero, lNumero, cCuit, lCuit)
-                    If Err Is Nothing Then
+                    Respuesta = objWS.consultarRemito(Auth, cCodRemito, lCodRemito, cIdCliente, lIdCliente, cTipoComprobante, iTipoComprobante, cPuntoEmision, iPuntoEmision, cNumero, lNumero, cCuit, lCuit)
+                    If Respuesta Is Nothing Then
                         rhConsultarRemito = False
                         GoTo Salida
                     Else
                         rhConsultarRemito = True
                     End If
-                    xrhRespuestaConsultarRemito = Err
+                    xrhRespuestaConsultarRemito = Respuesta
 
-                    If Not Err.arrayErrores Is Nothing Then
+                    If Not Respuesta.arrayErrores Is Nothing Then
                         ' The flour response uses its own loaders, rhCargarErrores and
                         ' rhCargarErrores2, with the same kinds: 0 for errors, 2 for format errors
                         ' and 3 for observations.
-                        rhCargarErrores(Err.arrayErrores, 0)
+                        rhCargarErrores(Respuesta.arrayErrores, 0)
                     End If
-                    If Not Err.arrayErroresFormato Is Nothing Then
-                        rhCargarErrores2(Err.arrayErroresFormato, 2)
+                    If Not Respuesta.arrayErroresFormato Is Nothing Then
+                        rhCargarErrores2(Respuesta.arrayErroresFormato, 2)
                     End If
-                    If Not Err.arrayObservaciones Is Nothing Then
-                        rhCargarErrores(Err.arrayObservaciones, 3)
+                    If Not Respuesta.arrayObservaciones Is Nothing Then
+                        rhCargarErrores(Respuesta.arrayObservaciones, 3)
                     End If
                 Catch ex2 As Exception
                     strUltimoMensajeError = ex2.Message
@@ -573,7 +573,7 @@ Salida:
                         mySerializador = New XmlSerializer(GetType(rhAFIPTest.ConsultarRemitoReturnType))
                         Dim myWriter As New StreamWriter(ArchivoXMLRecibido)
 
-                        mySerializador.Serialize(myWriter, Err)
+                        mySerializador.Serialize(myWriter, Respuesta)
                         myWriter.Close()
                     Catch salvedaDatos As Exception
                         strArchivoXMLError = salvedaDatos.Message
@@ -583,7 +583,7 @@ Salida:
         Else
 
             Dim Auth As New rhAFIP.AuthRequestType
-            Dim Err As rhAFIP.ConsultarRemitoReturnType = Nothing
+            Dim Respuesta As rhAFIP.ConsultarRemitoReturnType = Nothing
             Dim vehiculoDato As New rhAFIP.VehiculoType
 
             Try
@@ -608,23 +608,23 @@ Salida:
                     End If
 
 
-                    Err = objWS.consultarRemito(Auth, cCodRemito, lCodRemito, cIdCliente, lIdCliente, cTipoComprobante, iTipoComprobante, cPuntoEmision, iPuntoEmision, cNumero, lNumero, cCuit, lCuit)
-                    If Err Is Nothing Then
+                    Respuesta = objWS.consultarRemito(Auth, cCodRemito, lCodRemito, cIdCliente, lIdCliente, cTipoComprobante, iTipoComprobante, cPuntoEmision, iPuntoEmision, cNumero, lNumero, cCuit, lCuit)
+                    If Respuesta Is Nothing Then
                         rhConsultarRemito = False
                         GoTo Salida2
                     Else
                         rhConsultarRemito = True
                     End If
-                    xrhRealRespuestaConsultarRemito = Err
+                    xrhRealRespuestaConsultarRemito = Respuesta
 
-                    If Not Err.arrayErrores Is Nothing Then
-                        rhRealCargarErrores(Err.arrayErrores, 0)
+                    If Not Respuesta.arrayErrores Is Nothing Then
+                        rhRealCargarErrores(Respuesta.arrayErrores, 0)
                     End If
-                    If Not Err.arrayErroresFormato Is Nothing Then
-                        rhRealCargarErrores2(Err.arrayErroresFormato, 2)
+                    If Not Respuesta.arrayErroresFormato Is Nothing Then
+                        rhRealCargarErrores2(Respuesta.arrayErroresFormato, 2)
                     End If
-                    If Not Err.arrayObservaciones Is Nothing Then
-                        rhRealCargarErrores(Err.arrayObservaciones, 3)
+                    If Not Respuesta.arrayObservaciones Is Nothing Then
+                        rhRealCargarErrores(Respuesta.arrayObservaciones, 3)
                     End If
                 Catch ex2 As Exception
                     strUltimoMensajeError = ex2.Message
@@ -638,7 +638,7 @@ Salida2:
                         mySerializador = New XmlSerializer(GetType(rhAFIP.ConsultarRemitoReturnType))
                         Dim myWriter As New StreamWriter(ArchivoXMLRecibido)
 
-                        mySerializador.Serialize(myWriter, Err)
+                        mySerializador.Serialize(myWriter, Respuesta)
                         myWriter.Close()
                     Catch salvedaDatos As Exception
                         strArchivoXMLError = salvedaDatos.Message
