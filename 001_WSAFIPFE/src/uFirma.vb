@@ -71,12 +71,12 @@ Class uFirma
 
                 ' The text is encoded as UTF-8 before hashing. Any other encoding would
                 ' produce a different hash for non-ASCII characters.
-                Dim bytesCertificadoFirmante As Byte() = Enc_.GetBytes(cTexto)
+                Dim bytesTexto As Byte() = Enc_.GetBytes(cTexto)
                 Firmador = New System.Security.Cryptography.SHA1CryptoServiceProvider()
                 ' Only the SHA-1 digest is signed, never the text itself, so a verifier must
                 ' hash the same UTF-8 bytes. The digest is always 20 bytes long.
-                Dim hasher As Byte() = Firmador.ComputeHash(bytesCertificadoFirmante)
-                bytesCms = Certificado.FirmaBytesMensaje(hasher, cert)
+                Dim bytesHash As Byte() = Firmador.ComputeHash(bytesTexto)
+                bytesCms = Certificado.FirmaBytesMensaje(bytesHash, cert)
                 ' Base64 turns n bytes into 4*ceil(n/3) characters. For example, 20 bytes
                 ' become 28 characters.
                 cCadenaBase64 = System.Convert.ToBase64String(bytesCms)
