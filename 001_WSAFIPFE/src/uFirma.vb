@@ -45,7 +45,6 @@ Class uFirma
 
         ' Firma el texto pasado como parámetro
 
-        Dim cCadenaBase64 As String = ""
         Dim res As String = ""
         lastErrorMensaje = ""
         lastErrorNumero = 0
@@ -79,9 +78,7 @@ Class uFirma
                 bytesCms = Certificado.FirmaBytesMensaje(bytesHash, cert)
                 ' Base64 turns n bytes into 4*ceil(n/3) characters. For example, 20 bytes
                 ' become 28 characters.
-                cCadenaBase64 = System.Convert.ToBase64String(bytesCms)
-
-                res = cCadenaBase64
+                res = System.Convert.ToBase64String(bytesCms)
             Catch ex As Exception
                 ' Every failure, whether loading the certificate, hashing or signing, maps to
                 ' error number 2. In that case res stays empty.
