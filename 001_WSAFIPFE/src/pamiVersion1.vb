@@ -23,7 +23,7 @@ Partial Public Class pami
         isRespuestaResultado = False
 
 
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
                 Dim vOperaciones As New vvsenasaTest
                 vOperaciones.isendtimeout = Me.sTimeOut
