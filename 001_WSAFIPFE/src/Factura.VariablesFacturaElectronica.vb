@@ -8,11 +8,9 @@ Partial Public Class Factura
 
     Public ReadOnly Property revision() As String
         Get
-            Dim ver As String
             ' Reads the file version resource of the assembly file on disk, not the assembly
             ' version attribute.
-            ver = System.Reflection.Assembly.GetExecutingAssembly().Location
-            Return FileVersionInfo.GetVersionInfo(ver).FileVersion
+            Return FileVersionInfo.GetVersionInfo(System.Reflection.Assembly.GetExecutingAssembly().Location).FileVersion
 
         End Get
     End Property
@@ -36,8 +34,6 @@ Partial Public Class Factura
 
         Get
             Dim f1qr As New f1qrjson
-            Dim jsonData As String = ""
-            Dim jsonStr As String
             f1qr.ver = qrVersion
             ' Substring expects F1DetalleCbteFch as at least eight characters in yyyymmdd form and
             ' rewrites it as yyyy-mm-dd. A shorter value throws ArgumentOutOfRangeException and
@@ -76,17 +72,13 @@ Partial Public Class Factura
             End If
 
             Dim js As New JavaScriptSerializer()
-            jsonStr = js.Serialize(f1qr)
-            jsonData = jsonStr
-            Return jsonData
+            Return js.Serialize(f1qr)
         End Get
     End Property
 
     Public ReadOnly Property fxqrTexto() As String
         Get
             Dim f1qr As New f1qrjson
-            Dim jsonData As String = ""
-            Dim jsonStr As String
             f1qr.ver = qrVersion
             f1qr.fecha = Me.fxFechaEmision.Substring(0, 4) & "-" & fxFechaEmision.Substring(4, 2) & "-" & fxFechaEmision.Substring(6, 2)
             f1qr.cuit = Me.strCuit
@@ -123,9 +115,7 @@ Partial Public Class Factura
             End If
 
             Dim js As New JavaScriptSerializer()
-            jsonStr = js.Serialize(f1qr)
-            jsonData = jsonStr
-            Return jsonData
+            Return js.Serialize(f1qr)
         End Get
     End Property
 
@@ -133,8 +123,6 @@ Partial Public Class Factura
     Public ReadOnly Property bqrTexto() As String
         Get
             Dim f1qr As New f1qrjson
-            Dim jsonData As String = ""
-            Dim jsonStr As String
             f1qr.ver = qrVersion
             ' bFecha_cbte must also be an eight-character yyyymmdd string, or Substring throws.
             f1qr.fecha = Me.bFecha_cbte.Substring(0, 4) & "-" & bFecha_cbte.Substring(4, 2) & "-" & bFecha_cbte.Substring(6, 2)
@@ -168,17 +156,13 @@ Partial Public Class Factura
             End If
 
             Dim js As New JavaScriptSerializer()
-            jsonStr = js.Serialize(f1qr)
-            jsonData = jsonStr
-            Return jsonData
+            Return js.Serialize(f1qr)
         End Get
     End Property
 
     Public ReadOnly Property fxqrcaeaTexto() As String
         Get
             Dim f1qr As New f1qrjson
-            Dim jsonData As String = ""
-            Dim jsonStr As String
             f1qr.ver = qrVersion
             f1qr.fecha = Me.fxFechaEmision.Substring(0, 4) & "-" & fxFechaEmision.Substring(4, 2) & "-" & fxFechaEmision.Substring(6, 2)
             f1qr.cuit = Me.strCuit
@@ -211,17 +195,13 @@ Partial Public Class Factura
             End If
 
             Dim js As New JavaScriptSerializer()
-            jsonStr = js.Serialize(f1qr)
-            jsonData = jsonStr
-            Return jsonData
+            Return js.Serialize(f1qr)
         End Get
     End Property
 
     Public ReadOnly Property f1qrcaeaTexto() As String
         Get
             Dim f1qr As New f1qrjson
-            Dim jsonData As String = ""
-            Dim jsonStr As String
             f1qr.ver = qrVersion
             f1qr.fecha = Me.F1DetalleCbteFch.Substring(0, 4) & "-" & F1DetalleCbteFch.Substring(4, 2) & "-" & F1DetalleCbteFch.Substring(6, 2)
             f1qr.cuit = Me.strCuit
@@ -252,16 +232,12 @@ Partial Public Class Factura
             End If
 
             Dim js As New JavaScriptSerializer()
-            jsonStr = js.Serialize(f1qr)
-            jsonData = jsonStr
-            Return jsonData
+            Return js.Serialize(f1qr)
         End Get
     End Property
     Public ReadOnly Property f1qrmanualTexto() As String
         Get
             Dim f1qr As New f1qrjson
-            Dim jsonData As String = ""
-            Dim jsonStr As String
             f1qr.ver = qrVersion
             f1qr.fecha = Me.F1DetalleCbteFch.Substring(0, 4) & "-" & F1DetalleCbteFch.Substring(4, 2) & "-" & F1DetalleCbteFch.Substring(6, 2)
             f1qr.cuit = Me.strCuit
@@ -282,9 +258,7 @@ Partial Public Class Factura
             ' check, unlike the other builders.
             f1qr.codAut = Me.F1DetalleCAEA
             Dim js As New JavaScriptSerializer()
-            jsonStr = js.Serialize(f1qr)
-            jsonData = jsonStr
-            Return jsonData
+            Return js.Serialize(f1qr)
         End Get
     End Property
 
@@ -296,8 +270,7 @@ Partial Public Class Factura
             ' outside ASCII into '?' before encoding. Output length is 4 * ceil(n / 3): 150 JSON
             ' bytes give 200 Base64 characters.
             Dim bytes() As Byte = System.Text.ASCIIEncoding.ASCII.GetBytes(Me.f1qrTexto)
-            Dim returnValue As String = Convert.ToBase64String(bytes)
-            Return returnValue
+            Return Convert.ToBase64String(bytes)
         End Get
     End Property
 
@@ -306,8 +279,7 @@ Partial Public Class Factura
             Dim textoQR As String = ""
             ' Same encoding rule as f1qrTexto64, applied to the CAEA JSON.
             Dim bytes() As Byte = System.Text.ASCIIEncoding.ASCII.GetBytes(Me.fxqrcaeaTexto)
-            Dim returnValue As String = Convert.ToBase64String(bytes)
-            Return returnValue
+            Return Convert.ToBase64String(bytes)
         End Get
     End Property
 
@@ -316,8 +288,7 @@ Partial Public Class Factura
             Dim textoQR As String = ""
             ' Same encoding rule as f1qrTexto64.
             Dim bytes() As Byte = System.Text.ASCIIEncoding.ASCII.GetBytes(Me.fxqrTexto)
-            Dim returnValue As String = Convert.ToBase64String(bytes)
-            Return returnValue
+            Return Convert.ToBase64String(bytes)
         End Get
     End Property
 
@@ -327,8 +298,7 @@ Partial Public Class Factura
             ' Same encoding rule as f1qrTexto64. Any exception from bqrTexto, such as a short
             ' date, passes through to the caller.
             Dim bytes() As Byte = System.Text.ASCIIEncoding.ASCII.GetBytes(Me.bqrTexto)
-            Dim returnValue As String = Convert.ToBase64String(bytes)
-            Return returnValue
+            Return Convert.ToBase64String(bytes)
         End Get
     End Property
     Public ReadOnly Property f1qrmanualTexto64() As String
@@ -336,8 +306,7 @@ Partial Public Class Factura
             Dim textoQR As String = ""
             ' Same encoding rule as f1qrTexto64.
             Dim bytes() As Byte = System.Text.ASCIIEncoding.ASCII.GetBytes(Me.f1qrmanualTexto)
-            Dim returnValue As String = Convert.ToBase64String(bytes)
-            Return returnValue
+            Return Convert.ToBase64String(bytes)
         End Get
     End Property
 
@@ -346,15 +315,13 @@ Partial Public Class Factura
             Dim textoQR As String = ""
             ' Same encoding rule as f1qrTexto64.
             Dim bytes() As Byte = System.Text.ASCIIEncoding.ASCII.GetBytes(Me.f1qrcaeaTexto)
-            Dim returnValue As String = Convert.ToBase64String(bytes)
-            Return returnValue
+            Return Convert.ToBase64String(bytes)
         End Get
     End Property
     Public ReadOnly Property f1qrURL() As String
         Get
             ' Fixed address. It does not change with paso or any other setting.
-            Dim url As String = "https://www.afip.gob.ar/fe/qr/"
-            Return url
+            Return "https://www.afip.gob.ar/fe/qr/"
         End Get
     End Property
 
