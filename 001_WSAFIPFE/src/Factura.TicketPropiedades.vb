@@ -1741,11 +1741,9 @@ Partial Public Class Factura
 
     Public ReadOnly Property bCodigoDeBarraAFIP() As String
         Get
-            Dim lstr As String = ""
             ' Unlike the f1 and fe barcodes, the b, x and fx barcodes have no presence check. They
             ' always call CodigoDeBarraAFIP, even when no response is held.
-            lstr = CodigoDeBarraAFIP(strCuit, bTipo_cbte, bPunto_vta, bRespuestaCAE, bRespuestaFch_venc_cae)
-            Return lstr
+            Return CodigoDeBarraAFIP(strCuit, bTipo_cbte, bPunto_vta, bRespuestaCAE, bRespuestaFch_venc_cae)
 
         End Get
 
@@ -1753,9 +1751,7 @@ Partial Public Class Factura
 
     Public ReadOnly Property xCodigoDeBarraAFIP() As String
         Get
-            Dim lstr As String = ""
-            lstr = CodigoDeBarraAFIP(strCuit, xtipo_cbte, xPunto_vta, xRespuestaCAE, xRespuestaFch_vence_cae)
-            Return lstr
+            Return CodigoDeBarraAFIP(strCuit, xtipo_cbte, xPunto_vta, xRespuestaCAE, xRespuestaFch_vence_cae)
 
         End Get
 
@@ -1763,9 +1759,7 @@ Partial Public Class Factura
 
     Public ReadOnly Property fxCodigoDeBarraAFIP() As String
         Get
-            Dim lstr As String = ""
-            lstr = CodigoDeBarraAFIP(strCuit, fxCodigoTipoComprobante, fxNumeroPuntoVenta, fxRespuestaCAE, fxRespuestaFechaVencimientoCAE)
-            Return lstr
+            Return CodigoDeBarraAFIP(strCuit, fxCodigoTipoComprobante, fxNumeroPuntoVenta, fxRespuestaCAE, fxRespuestaFechaVencimientoCAE)
 
         End Get
 
