@@ -289,16 +289,16 @@ Partial Public Class Factura
             ' one or two characters: "1" becomes "001" and " 12 " becomes "012". Three-character
             ' and longer codes pass through unchanged and are never truncated. Empty input becomes
             ' "00", not three characters, and Nothing throws at Trim.
-            Dim tmp1 As String = value.Trim()
-            If tmp1.Length < 3 Then
-                tmp1 = "0" + tmp1
+            Dim codigoMoneda As String = value.Trim()
+            If codigoMoneda.Length < 3 Then
+                codigoMoneda = "0" + codigoMoneda
             End If
-            If tmp1.Length < 3 Then
-                tmp1 = "0" + tmp1
+            If codigoMoneda.Length < 3 Then
+                codigoMoneda = "0" + codigoMoneda
             End If
             ' Writes through fxCodigoMoneda, so both properties share strfxCodigoMoneda and the
             ' getter above returns the padded text.
-            fxCodigoMoneda = tmp1
+            fxCodigoMoneda = codigoMoneda
         End Set
     End Property
 
