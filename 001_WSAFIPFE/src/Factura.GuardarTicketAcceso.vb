@@ -387,7 +387,6 @@ Partial Public Class Factura
         ' Identificador is forced to "0" before it is read, so every saved ticket has UniqueId 0.
         ' For example, CType("0", Long) gives 0.
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         ' iModo is written into the ticket, but no restore method shown reads it back. A ticket
@@ -413,12 +412,11 @@ Partial Public Class Factura
         ' Serialize leaves the stream position at the end. Without rewinding, ReadToEnd would
         ' return an empty string.
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
         ' StreamReader decodes the bytes as UTF-8. Any non-ASCII character in this text becomes
         ' '?' when the restore methods read it back.
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
     ''' <summary>
     ''' Same layout as GuardarTicketAcceso, using btoken, bsign and the tb time pair.
@@ -428,7 +426,6 @@ Partial Public Class Factura
         strUltimoPedidoXML = ""
         strUltimoPedidoFirmadoXML = ""
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         Ticket.iModo = Modo
@@ -443,17 +440,15 @@ Partial Public Class Factura
         Dim stream As New System.IO.MemoryStream()
         serTicket.Serialize(stream, Ticket)
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
     Public Function xGuardarTicketAcceso() As String
         strUltimaRespuestaXML = ""
         strUltimoPedidoXML = ""
         strUltimoPedidoFirmadoXML = ""
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         Ticket.iModo = Modo
@@ -468,17 +463,15 @@ Partial Public Class Factura
         Dim stream As New System.IO.MemoryStream()
         serTicket.Serialize(stream, Ticket)
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
     Public Function p1GuardarTicketAcceso() As String
         strUltimaRespuestaXML = ""
         strUltimoPedidoXML = ""
         strUltimoPedidoFirmadoXML = ""
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         Ticket.iModo = Modo
@@ -493,17 +486,15 @@ Partial Public Class Factura
         Dim stream As New System.IO.MemoryStream()
         serTicket.Serialize(stream, Ticket)
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
     Public Function sriGuardarTicketAcceso() As String
         strUltimaRespuestaXML = ""
         strUltimoPedidoXML = ""
         strUltimoPedidoFirmadoXML = ""
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         Ticket.iModo = Modo
@@ -518,10 +509,9 @@ Partial Public Class Factura
         Dim stream As New System.IO.MemoryStream()
         serTicket.Serialize(stream, Ticket)
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
 
     Public Function cpeGuardarTicketAcceso() As String
@@ -529,7 +519,6 @@ Partial Public Class Factura
         strUltimoPedidoXML = ""
         strUltimoPedidoFirmadoXML = ""
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         Ticket.iModo = Modo
@@ -544,17 +533,15 @@ Partial Public Class Factura
         Dim stream As New System.IO.MemoryStream()
         serTicket.Serialize(stream, Ticket)
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
     Public Function f1GuardarTicketAcceso() As String
         strUltimaRespuestaXML = ""
         strUltimoPedidoXML = ""
         strUltimoPedidoFirmadoXML = ""
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         Ticket.iModo = Modo
@@ -569,17 +556,15 @@ Partial Public Class Factura
         Dim stream As New System.IO.MemoryStream()
         serTicket.Serialize(stream, Ticket)
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
     Public Function rpGuardarTicketAcceso() As String
         strUltimaRespuestaXML = ""
         strUltimoPedidoXML = ""
         strUltimoPedidoFirmadoXML = ""
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         Ticket.iModo = Modo
@@ -594,17 +579,15 @@ Partial Public Class Factura
         Dim stream As New System.IO.MemoryStream()
         serTicket.Serialize(stream, Ticket)
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
     Public Function fxGuardarTicketAcceso() As String
         strUltimaRespuestaXML = ""
         strUltimoPedidoXML = ""
         strUltimoPedidoFirmadoXML = ""
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         Ticket.iModo = Modo
@@ -619,17 +602,15 @@ Partial Public Class Factura
         Dim stream As New System.IO.MemoryStream()
         serTicket.Serialize(stream, Ticket)
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
     Public Function gGuardarTicketAcceso() As String
         strUltimaRespuestaXML = ""
         strUltimoPedidoXML = ""
         strUltimoPedidoFirmadoXML = ""
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         Ticket.iModo = Modo
@@ -644,17 +625,15 @@ Partial Public Class Factura
         Dim stream As New System.IO.MemoryStream()
         serTicket.Serialize(stream, Ticket)
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
     Public Function g1GuardarTicketAcceso() As String
         strUltimaRespuestaXML = ""
         strUltimoPedidoXML = ""
         strUltimoPedidoFirmadoXML = ""
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         Ticket.iModo = Modo
@@ -669,17 +648,15 @@ Partial Public Class Factura
         Dim stream As New System.IO.MemoryStream()
         serTicket.Serialize(stream, Ticket)
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
     Public Function lpgGuardarTicketAcceso() As String
         strUltimaRespuestaXML = ""
         strUltimoPedidoXML = ""
         strUltimoPedidoFirmadoXML = ""
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         Ticket.iModo = Modo
@@ -694,17 +671,15 @@ Partial Public Class Factura
         Dim stream As New System.IO.MemoryStream()
         serTicket.Serialize(stream, Ticket)
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
     Public Function lumGuardarTicketAcceso() As String
         strUltimaRespuestaXML = ""
         strUltimoPedidoXML = ""
         strUltimoPedidoFirmadoXML = ""
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         Ticket.iModo = Modo
@@ -719,17 +694,15 @@ Partial Public Class Factura
         Dim stream As New System.IO.MemoryStream()
         serTicket.Serialize(stream, Ticket)
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
     Public Function lspGuardarTicketAcceso() As String
         strUltimaRespuestaXML = ""
         strUltimoPedidoXML = ""
         strUltimoPedidoFirmadoXML = ""
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         Ticket.iModo = Modo
@@ -744,17 +717,15 @@ Partial Public Class Factura
         Dim stream As New System.IO.MemoryStream()
         serTicket.Serialize(stream, Ticket)
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
     Public Function tGuardarTicketAcceso() As String
         strUltimaRespuestaXML = ""
         strUltimoPedidoXML = ""
         strUltimoPedidoFirmadoXML = ""
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         Ticket.iModo = Modo
@@ -769,10 +740,9 @@ Partial Public Class Factura
         Dim stream As New System.IO.MemoryStream()
         serTicket.Serialize(stream, Ticket)
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
     ''' <summary>
     ''' Saves the rc ticket. rcVersion must be the same as when the ticket was restored or obtained,
@@ -783,7 +753,6 @@ Partial Public Class Factura
         strUltimoPedidoXML = ""
         strUltimoPedidoFirmadoXML = ""
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         Ticket.iModo = Modo
@@ -818,10 +787,9 @@ Partial Public Class Factura
         Dim stream As New System.IO.MemoryStream()
         serTicket.Serialize(stream, Ticket)
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
     ''' <summary>
     ''' Produces the XML that fecRestaurarTicketAcceso reads. The field pairs match: fectoken,
@@ -832,7 +800,6 @@ Partial Public Class Factura
         strUltimoPedidoXML = ""
         strUltimoPedidoFirmadoXML = ""
         Identificador = "0"
-        Dim strRet As String = ""
         Dim Ticket As New ticket
         Ticket.UniqueId = CType(Identificador, Long)
         Ticket.iModo = Modo
@@ -847,10 +814,9 @@ Partial Public Class Factura
         Dim stream As New System.IO.MemoryStream()
         serTicket.Serialize(stream, Ticket)
         stream.Position = 0
-        Dim strTicket As New StreamReader(stream)
+        Dim reader As New StreamReader(stream)
 
-        strRet = strTicket.ReadToEnd()
-        Return strRet
+        Return reader.ReadToEnd()
     End Function
 #End Region
 

@@ -24,7 +24,6 @@ Partial Public Class Factura
         strUltimaRespuestaXML = "" : strUltimoPedidoXML = "" : strUltimoPedidoFirmadoXML = "" : Identificador = "0"
 
         Dim ticketRespuesta As ticket
-        Dim sResultado As String = ""
         ticketRespuesta = New ticket
         ' Identificador was set to "0" at the top of this method, so UniqueId is always 0 in the
         ' exported XML. The identifier from the last successful ticket request is not carried
@@ -51,8 +50,7 @@ Partial Public Class Factura
         ' StreamReader detects the encoding from the bytes XmlSerializer wrote, so the returned
         ' string is the document text, including its XML declaration.
         sr = New StreamReader(ms)
-        sResultado = sr.ReadToEnd
-        Return sResultado
+        Return sr.ReadToEnd
 
     End Function
 
@@ -64,7 +62,6 @@ Partial Public Class Factura
         strUltimaRespuestaXML = "" : strUltimoPedidoXML = "" : strUltimoPedidoFirmadoXML = "" : Identificador = "0"
 
         Dim ticketRespuesta As ticket
-        Dim sResultado As String = ""
         ticketRespuesta = New ticket
         ticketRespuesta.UniqueId = CUInt(CLng(Identificador))
         ticketRespuesta.iModo = Modo
@@ -86,8 +83,7 @@ Partial Public Class Factura
         ms.Position = 0
         Dim sr As StreamReader
         sr = New StreamReader(ms)
-        sResultado = sr.ReadToEnd
-        Return sResultado
+        Return sr.ReadToEnd
 
     End Function
 
