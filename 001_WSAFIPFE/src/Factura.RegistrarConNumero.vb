@@ -221,7 +221,7 @@ Partial Public Class Factura
                         fedr(i) = fedrs
                     Next
                     p.Fedr = fedr
-                    Dim pfar As afipTest.FEResponse
+                    Dim feresp As afipTest.FEResponse
                     Dim feservicio = New afipTest.Service
                     ' The proxy is set only when a user name is given, matching the ticket
                     ' methods.
@@ -229,16 +229,16 @@ Partial Public Class Factura
                     Else
                         feservicio.Proxy = proxydatos()
                     End If
-                    pfar = feservicio.FEAutRequest(PEDIDO, p)
+                    feresp = feservicio.FEAutRequest(PEDIDO, p)
                     ' A missing response gives error 100. Nothing is written to ArchivoXMLRecibido
                     ' and no detail is filled.
-                    If pfar Is Nothing Then
+                    If feresp Is Nothing Then
                         boResultado = False
                         iUltimoNumeroError = 100
                         strUltimoMensajeError = "Sin respuesta"
                     Else
                         Dim fecresp As afipTest.FECabeceraResponse
-                        fecresp = pfar.FecResp
+                        fecresp = feresp.FecResp
                         ' Without a header the count is set to 0 and the previous detail array is
                         ' left as it was.
                         If fecresp Is Nothing Then
@@ -259,35 +259,35 @@ Partial Public Class Factura
                             strFERespuestaMotivo = fecresp.motivo
                             strFERespuestaReproceso = fecresp.reproceso
                             strFERespuestaResultado = fecresp.resultado
-                            For i = 0 To pfar.FedResp.Length - 1
-                                Dim ff As afipTest.FEDetalleResponse
-                                ff = pfar.FedResp(i)
-                                aFERespuestaDetalle(i).cae = ff.cae
+                            For i = 0 To feresp.FedResp.Length - 1
+                                Dim fedetresp As afipTest.FEDetalleResponse
+                                fedetresp = feresp.FedResp(i)
+                                aFERespuestaDetalle(i).cae = fedetresp.cae
                                 ' The service marks a record without an authorization code with
                                 ' the literal text "NULL". One such record makes the whole call
                                 ' return False, but the remaining records are still copied.
-                                If ff.cae = "NULL" Then
+                                If fedetresp.cae = "NULL" Then
                                     boResultado = False
                                 End If
-                                aFERespuestaDetalle(i).cbt_desde = ff.cbt_desde
-                                aFERespuestaDetalle(i).cbt_hasta = ff.cbt_hasta
-                                aFERespuestaDetalle(i).fecha_cbte = ff.fecha_cbte
-                                aFERespuestaDetalle(i).fecha_serv_desde = ff.fecha_serv_desde
-                                aFERespuestaDetalle(i).fecha_serv_hasta = ff.fecha_serv_hasta
-                                aFERespuestaDetalle(i).fecha_venc_pago = ff.fecha_venc_pago
-                                aFERespuestaDetalle(i).fecha_vto = ff.fecha_vto
-                                aFERespuestaDetalle(i).imp_neto = ff.imp_neto
-                                aFERespuestaDetalle(i).imp_op_ex = ff.imp_op_ex
-                                aFERespuestaDetalle(i).imp_tot_conc = ff.imp_tot_conc
-                                aFERespuestaDetalle(i).imp_total = ff.imp_total
-                                aFERespuestaDetalle(i).impto_liq = ff.impto_liq
-                                aFERespuestaDetalle(i).impto_liq_rni = ff.impto_liq_rni
-                                aFERespuestaDetalle(i).motivo = ff.motivo
-                                aFERespuestaDetalle(i).nro_doc = ff.nro_doc
-                                aFERespuestaDetalle(i).punto_vta = ff.punto_vta
-                                aFERespuestaDetalle(i).resultado = ff.resultado
-                                aFERespuestaDetalle(i).tipo_cbte = ff.tipo_cbte
-                                aFERespuestaDetalle(i).tipo_doc = ff.tipo_doc
+                                aFERespuestaDetalle(i).cbt_desde = fedetresp.cbt_desde
+                                aFERespuestaDetalle(i).cbt_hasta = fedetresp.cbt_hasta
+                                aFERespuestaDetalle(i).fecha_cbte = fedetresp.fecha_cbte
+                                aFERespuestaDetalle(i).fecha_serv_desde = fedetresp.fecha_serv_desde
+                                aFERespuestaDetalle(i).fecha_serv_hasta = fedetresp.fecha_serv_hasta
+                                aFERespuestaDetalle(i).fecha_venc_pago = fedetresp.fecha_venc_pago
+                                aFERespuestaDetalle(i).fecha_vto = fedetresp.fecha_vto
+                                aFERespuestaDetalle(i).imp_neto = fedetresp.imp_neto
+                                aFERespuestaDetalle(i).imp_op_ex = fedetresp.imp_op_ex
+                                aFERespuestaDetalle(i).imp_tot_conc = fedetresp.imp_tot_conc
+                                aFERespuestaDetalle(i).imp_total = fedetresp.imp_total
+                                aFERespuestaDetalle(i).impto_liq = fedetresp.impto_liq
+                                aFERespuestaDetalle(i).impto_liq_rni = fedetresp.impto_liq_rni
+                                aFERespuestaDetalle(i).motivo = fedetresp.motivo
+                                aFERespuestaDetalle(i).nro_doc = fedetresp.nro_doc
+                                aFERespuestaDetalle(i).punto_vta = fedetresp.punto_vta
+                                aFERespuestaDetalle(i).resultado = fedetresp.resultado
+                                aFERespuestaDetalle(i).tipo_cbte = fedetresp.tipo_cbte
+                                aFERespuestaDetalle(i).tipo_doc = fedetresp.tipo_doc
                             Next
                         End If
 
@@ -297,7 +297,7 @@ Partial Public Class Factura
                             Try
                                 Dim s1 As New System.Xml.Serialization.XmlSerializer(GetType(afipTest.FEResponse))
                                 Dim w1 As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                                s1.Serialize(w1, pfar)
+                                s1.Serialize(w1, feresp)
                                 w1.Close()
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
@@ -316,9 +316,9 @@ Partial Public Class Factura
                     ' Whenever a response arrives, the last error becomes the service message with
                     ' number 1000, even for an approved batch. Callers judge success by the return
                     ' value and by Permsg/PerCode, not by the error number.
-                    If Not pfar Is Nothing Then
-                        strPermsg = pfar.RError.perrmsg
-                        iPerCode = pfar.RError.percode
+                    If Not feresp Is Nothing Then
+                        strPermsg = feresp.RError.perrmsg
+                        iPerCode = feresp.RError.percode
                         strUltimoMensajeError = Permsg
                         iUltimoNumeroError = 1000
                     End If
@@ -383,7 +383,7 @@ Partial Public Class Factura
                         fedr(i) = fedrs
                     Next
                     p.Fedr = fedr
-                    Dim pfar As afipTest.FEResponse
+                    Dim feresp As afipTest.FEResponse
                     Dim feservicio = New afipTest.Service
                     feservicio.Url = DireccionServicioURL
                     If ProxyUserName = "" Then
@@ -403,14 +403,14 @@ Partial Public Class Factura
                             strArchivoXMLError = ex.Message
                         End Try
                     End If
-                    pfar = feservicio.FEAutRequest(PEDIDO, p)
-                    If pfar Is Nothing Then
+                    feresp = feservicio.FEAutRequest(PEDIDO, p)
+                    If feresp Is Nothing Then
                         boResultado = False
                         iUltimoNumeroError = 100
                         strUltimoMensajeError = "Sin respuesta"
                     Else
                         Dim fecresp As afipTest.FECabeceraResponse
-                        fecresp = pfar.FecResp
+                        fecresp = feresp.FecResp
                         If fecresp Is Nothing Then
                             iFERespuestaCantidadReg = 0
                             boResultado = False
@@ -429,35 +429,35 @@ Partial Public Class Factura
                             strFERespuestaMotivo = fecresp.motivo
                             strFERespuestaReproceso = fecresp.reproceso
                             strFERespuestaResultado = fecresp.resultado
-                            For i = 0 To pfar.FedResp.Length - 1
-                                Dim ff As afipTest.FEDetalleResponse
-                                ff = pfar.FedResp(i)
-                                aFERespuestaDetalle(i).cae = ff.cae
+                            For i = 0 To feresp.FedResp.Length - 1
+                                Dim fedetresp As afipTest.FEDetalleResponse
+                                fedetresp = feresp.FedResp(i)
+                                aFERespuestaDetalle(i).cae = fedetresp.cae
                                 ' The literal text "NULL" marks a record without an authorization
                                 ' code. One such record makes the whole call return False, but
                                 ' copying continues.
-                                If ff.cae = "NULL" Then
+                                If fedetresp.cae = "NULL" Then
                                     boResultado = False
                                 End If
-                                aFERespuestaDetalle(i).cbt_desde = ff.cbt_desde
-                                aFERespuestaDetalle(i).cbt_hasta = ff.cbt_hasta
-                                aFERespuestaDetalle(i).fecha_cbte = ff.fecha_cbte
-                                aFERespuestaDetalle(i).fecha_serv_desde = ff.fecha_serv_desde
-                                aFERespuestaDetalle(i).fecha_serv_hasta = ff.fecha_serv_hasta
-                                aFERespuestaDetalle(i).fecha_venc_pago = ff.fecha_venc_pago
-                                aFERespuestaDetalle(i).fecha_vto = ff.fecha_vto
-                                aFERespuestaDetalle(i).imp_neto = ff.imp_neto
-                                aFERespuestaDetalle(i).imp_op_ex = ff.imp_op_ex
-                                aFERespuestaDetalle(i).imp_tot_conc = ff.imp_tot_conc
-                                aFERespuestaDetalle(i).imp_total = ff.imp_total
-                                aFERespuestaDetalle(i).impto_liq = ff.impto_liq
-                                aFERespuestaDetalle(i).impto_liq_rni = ff.impto_liq_rni
-                                aFERespuestaDetalle(i).motivo = ff.motivo
-                                aFERespuestaDetalle(i).nro_doc = ff.nro_doc
-                                aFERespuestaDetalle(i).punto_vta = ff.punto_vta
-                                aFERespuestaDetalle(i).resultado = ff.resultado
-                                aFERespuestaDetalle(i).tipo_cbte = ff.tipo_cbte
-                                aFERespuestaDetalle(i).tipo_doc = ff.tipo_doc
+                                aFERespuestaDetalle(i).cbt_desde = fedetresp.cbt_desde
+                                aFERespuestaDetalle(i).cbt_hasta = fedetresp.cbt_hasta
+                                aFERespuestaDetalle(i).fecha_cbte = fedetresp.fecha_cbte
+                                aFERespuestaDetalle(i).fecha_serv_desde = fedetresp.fecha_serv_desde
+                                aFERespuestaDetalle(i).fecha_serv_hasta = fedetresp.fecha_serv_hasta
+                                aFERespuestaDetalle(i).fecha_venc_pago = fedetresp.fecha_venc_pago
+                                aFERespuestaDetalle(i).fecha_vto = fedetresp.fecha_vto
+                                aFERespuestaDetalle(i).imp_neto = fedetresp.imp_neto
+                                aFERespuestaDetalle(i).imp_op_ex = fedetresp.imp_op_ex
+                                aFERespuestaDetalle(i).imp_tot_conc = fedetresp.imp_tot_conc
+                                aFERespuestaDetalle(i).imp_total = fedetresp.imp_total
+                                aFERespuestaDetalle(i).impto_liq = fedetresp.impto_liq
+                                aFERespuestaDetalle(i).impto_liq_rni = fedetresp.impto_liq_rni
+                                aFERespuestaDetalle(i).motivo = fedetresp.motivo
+                                aFERespuestaDetalle(i).nro_doc = fedetresp.nro_doc
+                                aFERespuestaDetalle(i).punto_vta = fedetresp.punto_vta
+                                aFERespuestaDetalle(i).resultado = fedetresp.resultado
+                                aFERespuestaDetalle(i).tipo_cbte = fedetresp.tipo_cbte
+                                aFERespuestaDetalle(i).tipo_doc = fedetresp.tipo_doc
                             Next
                         End If
 
@@ -465,7 +465,7 @@ Partial Public Class Factura
                             Try
                                 Dim s1 As New System.Xml.Serialization.XmlSerializer(GetType(afipTest.FEResponse))
                                 Dim w1 As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                                s1.Serialize(w1, pfar)
+                                s1.Serialize(w1, feresp)
                                 w1.Close()
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
@@ -481,9 +481,9 @@ Partial Public Class Factura
                     ' Whenever a response arrives, the last error becomes the service message with
                     ' number 1000, even for an approved batch. Callers judge success by the return
                     ' value and by Permsg/PerCode.
-                    If Not pfar Is Nothing Then
-                        strPermsg = pfar.RError.perrmsg
-                        iPerCode = pfar.RError.percode
+                    If Not feresp Is Nothing Then
+                        strPermsg = feresp.RError.perrmsg
+                        iPerCode = feresp.RError.percode
                         strUltimoMensajeError = Permsg
                         iUltimoNumeroError = 1000
                     End If
