@@ -8,7 +8,7 @@ Partial Public Class Factura
     ''' </summary>
     Public Function RecuperaLastCPMS(ByVal ipuntoVenta As Integer, iTipoComprobante As TipoComprobante) As String
 
-        Dim lista As String = "0"
+        Dim strUltimoComprobante As String = "0"
         Dim pasa As Boolean = True
         ' All four error fields are reset so that values from an earlier call never leak into this
         ' result.
@@ -50,7 +50,7 @@ Partial Public Class Factura
                         ' built-in address and timeout.
                         Dim r As afipTest.FERecuperaLastCMPResponse
                         r = servicio.FERecuperaLastCMPRequest(autFEx, cps)
-                        lista = r.cbte_nro.tostring
+                        strUltimoComprobante = r.cbte_nro.tostring
                         ' These four fields are overwritten with the server's values even when the
                         ' call succeeds, so they reflect the server's reply and not an earlier
                         ' failure.
@@ -94,7 +94,7 @@ Partial Public Class Factura
 
                         Dim r As afipTest.FERecuperaLastCMPResponse
                         r = servicio.FERecuperaLastCMPRequest(autFEx, cps)
-                        lista = r.cbte_nro.tostring
+                        strUltimoComprobante = r.cbte_nro.tostring
                         strUltimoMensajeError = r.RError.perrmsg
                         iUltimoNumeroError = r.RError.percode
                         strPermsg = r.RError.perrmsg
@@ -114,7 +114,7 @@ Partial Public Class Factura
 
         End If
 
-        Return lista
+        Return strUltimoComprobante
 
     End Function
     ''' <summary>
