@@ -41,8 +41,8 @@ Partial Public Class Factura
                 '2 
                 If bResultadoGral Then
                     Try
-                        Dim _ultrequest As New WSAFIPFE.afipTest.FEConsultaCAEReq
-                        Dim _ultResponse As WSAFIPFE.afipTest.FEConsultaCAEResponse
+                        Dim _consultaCAERequest As New WSAFIPFE.afipTest.FEConsultaCAEReq
+                        Dim _consultaCAEResponse As WSAFIPFE.afipTest.FEConsultaCAEResponse
                         Dim objService As New WSAFIPFE.afipTest.Service
 
                         ' The proxy is only set when ProxyUserName is non-empty. Otherwise the
@@ -52,17 +52,17 @@ Partial Public Class Factura
                             objService.Proxy = proxydatos()
                         End If
 
-                        _ultrequest.cae = cCae
-                        _ultrequest.cuit_emisor = cCuit
-                        _ultrequest.cbt_nro = iNumero
-                        _ultrequest.fecha_cbte = cFecha
-                        _ultrequest.imp_total = mTotal
-                        _ultrequest.punto_vta = iPuntoVenta
-                        _ultrequest.tipo_cbte = iTipoComprobante
-                        _ultResponse = objService.FEConsultaCAERequest(_authrequest, _ultrequest)
+                        _consultaCAERequest.cae = cCae
+                        _consultaCAERequest.cuit_emisor = cCuit
+                        _consultaCAERequest.cbt_nro = iNumero
+                        _consultaCAERequest.fecha_cbte = cFecha
+                        _consultaCAERequest.imp_total = mTotal
+                        _consultaCAERequest.punto_vta = iPuntoVenta
+                        _consultaCAERequest.tipo_cbte = iTipoComprobante
+                        _consultaCAEResponse = objService.FEConsultaCAERequest(_authrequest, _consultaCAERequest)
                         ' Any Resultado other than 1 counts as not verified, and in that case the
                         ' error fields are left unchanged.
-                        If _ultResponse.Resultado = 1 Then
+                        If _consultaCAEResponse.Resultado = 1 Then
                             bResultadoGral = True
                         Else
                             bResultadoGral = False
@@ -91,8 +91,8 @@ Partial Public Class Factura
                 '2 
                 If bResultadoGral Then
                     Try
-                        Dim _ultrequest As New WSAFIPFE.afipTest.FEConsultaCAEReq
-                        Dim _ultResponse As WSAFIPFE.afipTest.FEConsultaCAEResponse
+                        Dim _consultaCAERequest As New WSAFIPFE.afipTest.FEConsultaCAEReq
+                        Dim _consultaCAEResponse As WSAFIPFE.afipTest.FEConsultaCAEResponse
                         Dim objService As New WSAFIPFE.afipTest.Service
 
                         If ProxyUserName = "" Then
@@ -107,15 +107,15 @@ Partial Public Class Factura
                         ' an immediate timeout.
                         If TimeOut <> 0 Then objService.Timeout = Me.TimeOut
 
-                        _ultrequest.cae = cCae
-                        _ultrequest.cuit_emisor = cCuit
-                        _ultrequest.cbt_nro = iNumero
-                        _ultrequest.fecha_cbte = cFecha
-                        _ultrequest.imp_total = mTotal
-                        _ultrequest.punto_vta = iPuntoVenta
-                        _ultrequest.tipo_cbte = iTipoComprobante
-                        _ultResponse = objService.FEConsultaCAERequest(_authrequest, _ultrequest)
-                        If _ultResponse.Resultado = 1 Then
+                        _consultaCAERequest.cae = cCae
+                        _consultaCAERequest.cuit_emisor = cCuit
+                        _consultaCAERequest.cbt_nro = iNumero
+                        _consultaCAERequest.fecha_cbte = cFecha
+                        _consultaCAERequest.imp_total = mTotal
+                        _consultaCAERequest.punto_vta = iPuntoVenta
+                        _consultaCAERequest.tipo_cbte = iTipoComprobante
+                        _consultaCAEResponse = objService.FEConsultaCAERequest(_authrequest, _consultaCAERequest)
+                        If _consultaCAEResponse.Resultado = 1 Then
                             bResultadoGral = True
                         Else
                             bResultadoGral = False
@@ -161,7 +161,7 @@ Partial Public Class Factura
                 '2 
                 If bResultadoGral Then
                     Try
-                        Dim _ultResponse As WSAFIPFE.afipTest.FERecuperaQTYResponse
+                        Dim _qtyResponse As WSAFIPFE.afipTest.FERecuperaQTYResponse
                         Dim objService As New WSAFIPFE.afipTest.Service
 
                         If ProxyUserName = "" Then
@@ -169,11 +169,11 @@ Partial Public Class Factura
                             objService.Proxy = proxydatos()
                         End If
 
-                        _ultResponse = objService.FERecuperaQTYRequest(_authrequest)
+                        _qtyResponse = objService.FERecuperaQTYRequest(_authrequest)
 
                         ' The qty wrapper must be present in the response. If it is missing, the
                         ' call falls into the Catch and the method returns 0.
-                        iQty = _ultResponse.qty.value
+                        iQty = _qtyResponse.qty.value
 
                     Catch ex As Exception
                         strUltimoMensajeError = ex.Message
@@ -201,7 +201,7 @@ Partial Public Class Factura
                 '2 
                 If bResultadoGral Then
                     Try
-                        Dim _ultResponse As WSAFIPFE.afipTest.FERecuperaQTYResponse
+                        Dim _qtyResponse As WSAFIPFE.afipTest.FERecuperaQTYResponse
                         Dim objService As New WSAFIPFE.afipTest.Service
 
                         If ProxyUserName = "" Then
@@ -211,9 +211,9 @@ Partial Public Class Factura
 
                         objService.Url = Me.DireccionServicioURL
                         If TimeOut <> 0 Then objService.Timeout = Me.TimeOut
-                        _ultResponse = objService.FERecuperaQTYRequest(_authrequest)
+                        _qtyResponse = objService.FERecuperaQTYRequest(_authrequest)
 
-                        iQty = _ultResponse.qty.value
+                        iQty = _qtyResponse.qty.value
 
                     Catch ex As Exception
                         strUltimoMensajeError = ex.Message
@@ -232,7 +232,7 @@ Partial Public Class Factura
     ''' </summary>
     Public Function FEUltNroRequest() As String
         Dim bResultadoGral As Boolean
-        Dim iQty As Int64 = 0
+        Dim iUltimoNumero As Int64 = 0
         bResultadoGral = True
         ' All four error fields are cleared first, so after a successful call they hold only what
         ' this response reported.
@@ -242,7 +242,7 @@ Partial Public Class Factura
         iUltimoNumeroError = 0
         If TicketValido Then
             If Me.Modo = Factura.modoFiscal.Test Then
-                iQty = 0
+                iUltimoNumero = 0
                 Dim _authrequest As New WSAFIPFE.afipTest.FEAuthRequest
 
                 '1ro seteo auth
@@ -253,7 +253,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     iUltimoNumeroError = 5
                     strUltimoMensajeError = ex.Message
-                    iQty = 0
+                    iUltimoNumero = 0
                     bResultadoGral = False
                 End Try
 
@@ -273,7 +273,7 @@ Partial Public Class Factura
 
                         ' nro is Int64, so numbers above Integer.MaxValue (2147483647) are kept
                         ' without overflow before being converted to a string.
-                        iQty = _feultnroResponse.nro.value
+                        iUltimoNumero = _feultnroResponse.nro.value
                         strPermsg = _feultnroResponse.RError.perrmsg
                         iPerCode = _feultnroResponse.RError.percode
 
@@ -285,7 +285,7 @@ Partial Public Class Factura
                     Catch ex As Exception
                         strUltimoMensajeError = ex.Message
                         iUltimoNumeroError = PermisoWSFELote
-                        iQty = 0
+                        iUltimoNumero = 0
                     End Try
                 End If
 
@@ -301,7 +301,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     iUltimoNumeroError = 5
                     strUltimoMensajeError = ex.Message
-                    iQty = 0
+                    iUltimoNumero = 0
                     bResultadoGral = False
                 End Try
 
@@ -322,7 +322,7 @@ Partial Public Class Factura
 
                         _feultnroResponse = objService.FEUltNroRequest(_authrequest)
 
-                        iQty = _feultnroResponse.nro.value
+                        iUltimoNumero = _feultnroResponse.nro.value
                         strPermsg = _feultnroResponse.RError.perrmsg
                         iPerCode = _feultnroResponse.RError.percode
 
@@ -332,12 +332,12 @@ Partial Public Class Factura
                     Catch ex As Exception
                         strUltimoMensajeError = ex.Message
                         iUltimoNumeroError = PermisoWSFELote
-                        iQty = 0
+                        iUltimoNumero = 0
                     End Try
                 End If
             End If
         End If
-        FEUltNroRequest = iQty.ToString
+        FEUltNroRequest = iUltimoNumero.ToString
     End Function
 
 
@@ -381,7 +381,7 @@ Partial Public Class Factura
                 '2 
                 If bResultadoGral Then
                     Try
-                        Dim _BFERequest_Mon As WSAFIPFE.bAFIPTest.BFEResponse_Mon
+                        Dim _BFEResponse_Mon As WSAFIPFE.bAFIPTest.BFEResponse_Mon
                         Dim objService As New WSAFIPFE.bAFIPTest.Service
 
                         If ProxyUserName = "" Then
@@ -391,19 +391,19 @@ Partial Public Class Factura
 
                         ' Test mode leaves the client's default URL. Production sets
                         ' bDireccionServicioURL below.
-                        _BFERequest_Mon = objService.BFEGetPARAM_MON(_authrequest)
+                        _BFEResponse_Mon = objService.BFEGetPARAM_MON(_authrequest)
 
-                        iberrcode = _BFERequest_Mon.BFEErr.ErrCode
-                        strberrmsg = _BFERequest_Mon.BFEErr.ErrMsg
+                        iberrcode = _BFEResponse_Mon.BFEErr.ErrCode
+                        strberrmsg = _BFEResponse_Mon.BFEErr.ErrMsg
 
 
-                        iberrcode = _BFERequest_Mon.BFEErr.ErrCode
-                        strberrmsg = _BFERequest_Mon.BFEErr.ErrMsg
+                        iberrcode = _BFEResponse_Mon.BFEErr.ErrCode
+                        strberrmsg = _BFEResponse_Mon.BFEErr.ErrMsg
                         ' ErrCode 0 is the only success value. With any other code the currency
                         ' list is not rebuilt, and ErrCode and ErrMsg stay in iberrcode and
                         ' strberrmsg.
                         If iberrcode = 0 Then
-                            ibMonedaItemCantidad = _BFERequest_Mon.BFEResultGet.Length
+                            ibMonedaItemCantidad = _BFEResponse_Mon.BFEResultGet.Length
                             ' The array is sized from bMonedaItemCantidad, but the loop runs up to
                             ' ibMonedaItemCantidad, so the two must give the same value. For
                             ' example, 3 results give ReDim 0 To 2 and indexes 0 to 2.
@@ -413,10 +413,10 @@ Partial Public Class Factura
                             ReDim aBMoneda(0 To iCantidadItems - 1)
 
                             For iRet = 0 To ibMonedaItemCantidad - 1
-                                aBMoneda(iRet).id = _BFERequest_Mon.BFEResultGet(iRet).Mon_Id
-                                aBMoneda(iRet).ds = _BFERequest_Mon.BFEResultGet(iRet).Mon_Ds
-                                aBMoneda(iRet).Vig_Desde = _BFERequest_Mon.BFEResultGet(iRet).Mon_vig_desde
-                                aBMoneda(iRet).Vig_hasta = _BFERequest_Mon.BFEResultGet(iRet).Mon_vig_hasta
+                                aBMoneda(iRet).id = _BFEResponse_Mon.BFEResultGet(iRet).Mon_Id
+                                aBMoneda(iRet).ds = _BFEResponse_Mon.BFEResultGet(iRet).Mon_Ds
+                                aBMoneda(iRet).Vig_Desde = _BFEResponse_Mon.BFEResultGet(iRet).Mon_vig_desde
+                                aBMoneda(iRet).Vig_hasta = _BFEResponse_Mon.BFEResultGet(iRet).Mon_vig_hasta
 
                             Next
 
@@ -451,7 +451,7 @@ Partial Public Class Factura
                 '2 
                 If bResultadoGral Then
                     Try
-                        Dim _BFERequest_Mon As WSAFIPFE.bAFIP.BFEResponse_Mon
+                        Dim _BFEResponse_Mon As WSAFIPFE.bAFIP.BFEResponse_Mon
                         Dim objService As New WSAFIPFE.bAFIP.Service
 
                         If ProxyUserName = "" Then
@@ -460,24 +460,24 @@ Partial Public Class Factura
                         End If
 
                         objService.Url = Me.bDireccionServicioURL
-                        _BFERequest_Mon = objService.BFEGetPARAM_MON(_authrequest)
+                        _BFEResponse_Mon = objService.BFEGetPARAM_MON(_authrequest)
 
-                        iberrcode = _BFERequest_Mon.BFEErr.ErrCode
-                        strberrmsg = _BFERequest_Mon.BFEErr.ErrMsg
+                        iberrcode = _BFEResponse_Mon.BFEErr.ErrCode
+                        strberrmsg = _BFEResponse_Mon.BFEErr.ErrMsg
 
 
-                        iberrcode = _BFERequest_Mon.BFEErr.ErrCode
-                        strberrmsg = _BFERequest_Mon.BFEErr.ErrMsg
+                        iberrcode = _BFEResponse_Mon.BFEErr.ErrCode
+                        strberrmsg = _BFEResponse_Mon.BFEErr.ErrMsg
                         If iberrcode = 0 Then
-                            ibMonedaItemCantidad = _BFERequest_Mon.BFEResultGet.Length
+                            ibMonedaItemCantidad = _BFEResponse_Mon.BFEResultGet.Length
                             iCantidadItems = bMonedaItemCantidad
                             ReDim aBMoneda(0 To iCantidadItems - 1)
 
                             For iRet = 0 To ibMonedaItemCantidad - 1
-                                aBMoneda(iRet).id = _BFERequest_Mon.BFEResultGet(iRet).Mon_Id
-                                aBMoneda(iRet).ds = _BFERequest_Mon.BFEResultGet(iRet).Mon_Ds
-                                aBMoneda(iRet).Vig_Desde = _BFERequest_Mon.BFEResultGet(iRet).Mon_vig_desde
-                                aBMoneda(iRet).Vig_hasta = _BFERequest_Mon.BFEResultGet(iRet).Mon_vig_hasta
+                                aBMoneda(iRet).id = _BFEResponse_Mon.BFEResultGet(iRet).Mon_Id
+                                aBMoneda(iRet).ds = _BFEResponse_Mon.BFEResultGet(iRet).Mon_Ds
+                                aBMoneda(iRet).Vig_Desde = _BFEResponse_Mon.BFEResultGet(iRet).Mon_vig_desde
+                                aBMoneda(iRet).Vig_hasta = _BFEResponse_Mon.BFEResultGet(iRet).Mon_vig_hasta
 
                             Next
 
@@ -532,7 +532,7 @@ Partial Public Class Factura
                 '2 
                 If bResultadoGral Then
                     Try
-                        Dim _BFERequest_Mon As WSAFIPFE.bAFIPTest1.BFEResponse_Mon
+                        Dim _BFEResponse_Mon As WSAFIPFE.bAFIPTest1.BFEResponse_Mon
                         Dim objService As New WSAFIPFE.bAFIPTest1.Service
 
                         If ProxyUserName = "" Then
@@ -540,24 +540,24 @@ Partial Public Class Factura
                             objService.Proxy = proxydatos()
                         End If
 
-                        _BFERequest_Mon = objService.BFEGetPARAM_MON(_authrequest)
+                        _BFEResponse_Mon = objService.BFEGetPARAM_MON(_authrequest)
 
-                        iberrcode = _BFERequest_Mon.BFEErr.ErrCode
-                        strberrmsg = _BFERequest_Mon.BFEErr.ErrMsg
+                        iberrcode = _BFEResponse_Mon.BFEErr.ErrCode
+                        strberrmsg = _BFEResponse_Mon.BFEErr.ErrMsg
 
 
-                        iberrcode = _BFERequest_Mon.BFEErr.ErrCode
-                        strberrmsg = _BFERequest_Mon.BFEErr.ErrMsg
+                        iberrcode = _BFEResponse_Mon.BFEErr.ErrCode
+                        strberrmsg = _BFEResponse_Mon.BFEErr.ErrMsg
                         If iberrcode = 0 Then
-                            ibMonedaItemCantidad = _BFERequest_Mon.BFEResultGet.Length
+                            ibMonedaItemCantidad = _BFEResponse_Mon.BFEResultGet.Length
                             iCantidadItems = bMonedaItemCantidad
                             ReDim aBMoneda(0 To iCantidadItems - 1)
 
                             For iRet = 0 To ibMonedaItemCantidad - 1
-                                aBMoneda(iRet).id = _BFERequest_Mon.BFEResultGet(iRet).Mon_Id
-                                aBMoneda(iRet).ds = _BFERequest_Mon.BFEResultGet(iRet).Mon_Ds
-                                aBMoneda(iRet).Vig_Desde = _BFERequest_Mon.BFEResultGet(iRet).Mon_vig_desde
-                                aBMoneda(iRet).Vig_hasta = _BFERequest_Mon.BFEResultGet(iRet).Mon_vig_hasta
+                                aBMoneda(iRet).id = _BFEResponse_Mon.BFEResultGet(iRet).Mon_Id
+                                aBMoneda(iRet).ds = _BFEResponse_Mon.BFEResultGet(iRet).Mon_Ds
+                                aBMoneda(iRet).Vig_Desde = _BFEResponse_Mon.BFEResultGet(iRet).Mon_vig_desde
+                                aBMoneda(iRet).Vig_hasta = _BFEResponse_Mon.BFEResultGet(iRet).Mon_vig_hasta
 
                             Next
 
@@ -591,7 +591,7 @@ Partial Public Class Factura
                 '2 
                 If bResultadoGral Then
                     Try
-                        Dim _BFERequest_Mon As WSAFIPFE.bAFIP1.BFEResponse_Mon
+                        Dim _BFEResponse_Mon As WSAFIPFE.bAFIP1.BFEResponse_Mon
                         Dim objService As New WSAFIPFE.bAFIP1.Service
 
                         If ProxyUserName = "" Then
@@ -602,24 +602,24 @@ Partial Public Class Factura
                         ' Version-1 production endpoint. It differs from the bDireccionServicioURL
                         ' used by the unversioned call.
                         objService.Url = Me.bDireccionServicioURL1
-                        _BFERequest_Mon = objService.BFEGetPARAM_MON(_authrequest)
+                        _BFEResponse_Mon = objService.BFEGetPARAM_MON(_authrequest)
 
-                        iberrcode = _BFERequest_Mon.BFEErr.ErrCode
-                        strberrmsg = _BFERequest_Mon.BFEErr.ErrMsg
+                        iberrcode = _BFEResponse_Mon.BFEErr.ErrCode
+                        strberrmsg = _BFEResponse_Mon.BFEErr.ErrMsg
 
 
-                        iberrcode = _BFERequest_Mon.BFEErr.ErrCode
-                        strberrmsg = _BFERequest_Mon.BFEErr.ErrMsg
+                        iberrcode = _BFEResponse_Mon.BFEErr.ErrCode
+                        strberrmsg = _BFEResponse_Mon.BFEErr.ErrMsg
                         If iberrcode = 0 Then
-                            ibMonedaItemCantidad = _BFERequest_Mon.BFEResultGet.Length
+                            ibMonedaItemCantidad = _BFEResponse_Mon.BFEResultGet.Length
                             iCantidadItems = bMonedaItemCantidad
                             ReDim aBMoneda(0 To iCantidadItems - 1)
 
                             For iRet = 0 To ibMonedaItemCantidad - 1
-                                aBMoneda(iRet).id = _BFERequest_Mon.BFEResultGet(iRet).Mon_Id
-                                aBMoneda(iRet).ds = _BFERequest_Mon.BFEResultGet(iRet).Mon_Ds
-                                aBMoneda(iRet).Vig_Desde = _BFERequest_Mon.BFEResultGet(iRet).Mon_vig_desde
-                                aBMoneda(iRet).Vig_hasta = _BFERequest_Mon.BFEResultGet(iRet).Mon_vig_hasta
+                                aBMoneda(iRet).id = _BFEResponse_Mon.BFEResultGet(iRet).Mon_Id
+                                aBMoneda(iRet).ds = _BFEResponse_Mon.BFEResultGet(iRet).Mon_Ds
+                                aBMoneda(iRet).Vig_Desde = _BFEResponse_Mon.BFEResultGet(iRet).Mon_vig_desde
+                                aBMoneda(iRet).Vig_hasta = _BFEResponse_Mon.BFEResultGet(iRet).Mon_vig_hasta
 
                             Next
 
