@@ -70,14 +70,14 @@ Partial Public Class Factura
             Dim servicio As String = fxNombreServicio
             '-----------------------------------------------------------------------
             Try
-                Dim aDevolver As String
+                Dim loginTicketResponse As String
                 ' A failure can come back two ways: as a nonzero lastErrorNumero or as an
                 ' exception. Both are handled below.
-                aDevolver = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
+                loginTicketResponse = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
                 '-----------------------------------------------------------------------
                 strUltimoPedidoXML = MiSolicitudAcceso.UltimoPedidoXML.OuterXml
                 strUltimoPedidoFirmadoXML = MiSolicitudAcceso.UltimoPedidoFirmadoXML
-                strUltimaRespuestaXML = aDevolver
+                strUltimaRespuestaXML = loginTicketResponse
 
                 ' The certificate validity is recorded whenever the call returns, even when
                 ' lastErrorNumero reports a failure.
@@ -161,12 +161,12 @@ Partial Public Class Factura
             Dim servicio As String = dNombreServicio
             '-----------------------------------------------------------------------
             Try
-                Dim aDevolver As String
-                aDevolver = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
+                Dim loginTicketResponse As String
+                loginTicketResponse = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
                 '-----------------------------------------------------------------------
                 strUltimoPedidoXML = MiSolicitudAcceso.UltimoPedidoXML.OuterXml
                 strUltimoPedidoFirmadoXML = MiSolicitudAcceso.UltimoPedidoFirmadoXML
-                strUltimaRespuestaXML = aDevolver
+                strUltimaRespuestaXML = loginTicketResponse
 
                 strArchivoCertificadoVto = MiSolicitudAcceso.vto
 
@@ -240,12 +240,12 @@ Partial Public Class Factura
             Dim servicio As String = "wsctg"
             '-----------------------------------------------------------------------
             Try
-                Dim aDevolver As String
-                aDevolver = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
+                Dim loginTicketResponse As String
+                loginTicketResponse = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
                 '-----------------------------------------------------------------------
                 strUltimoPedidoXML = MiSolicitudAcceso.UltimoPedidoXML.OuterXml
                 strUltimoPedidoFirmadoXML = MiSolicitudAcceso.UltimoPedidoFirmadoXML
-                strUltimaRespuestaXML = aDevolver
+                strUltimaRespuestaXML = loginTicketResponse
 
                 strArchivoCertificadoVto = MiSolicitudAcceso.vto
 
@@ -317,12 +317,12 @@ Partial Public Class Factura
             Dim servicio As String = "wsctg"
             '-----------------------------------------------------------------------
             Try
-                Dim aDevolver As String
-                aDevolver = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
+                Dim loginTicketResponse As String
+                loginTicketResponse = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
                 '-----------------------------------------------------------------------
                 strUltimoPedidoXML = MiSolicitudAcceso.UltimoPedidoXML.OuterXml
                 strUltimoPedidoFirmadoXML = MiSolicitudAcceso.UltimoPedidoFirmadoXML
-                strUltimaRespuestaXML = aDevolver
+                strUltimaRespuestaXML = loginTicketResponse
 
                 strArchivoCertificadoVto = MiSolicitudAcceso.vto
 
@@ -395,12 +395,12 @@ Partial Public Class Factura
             Dim servicio As String = lpgNombreServicio
             '-----------------------------------------------------------------------
             Try
-                Dim aDevolver As String
-                aDevolver = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
+                Dim loginTicketResponse As String
+                loginTicketResponse = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
                 '-----------------------------------------------------------------------
                 strUltimoPedidoXML = MiSolicitudAcceso.UltimoPedidoXML.OuterXml
                 strUltimoPedidoFirmadoXML = MiSolicitudAcceso.UltimoPedidoFirmadoXML
-                strUltimaRespuestaXML = aDevolver
+                strUltimaRespuestaXML = loginTicketResponse
 
                 strArchivoCertificadoVto = MiSolicitudAcceso.vto
 
@@ -469,12 +469,12 @@ Partial Public Class Factura
             Dim servicio As String = lspNombreServicio
             '-----------------------------------------------------------------------
             Try
-                Dim aDevolver As String
-                aDevolver = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
+                Dim loginTicketResponse As String
+                loginTicketResponse = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
                 '-----------------------------------------------------------------------
                 strUltimoPedidoXML = MiSolicitudAcceso.UltimoPedidoXML.OuterXml
                 strUltimoPedidoFirmadoXML = MiSolicitudAcceso.UltimoPedidoFirmadoXML
-                strUltimaRespuestaXML = aDevolver
+                strUltimaRespuestaXML = loginTicketResponse
 
                 strArchivoCertificadoVto = MiSolicitudAcceso.vto
 
@@ -545,12 +545,12 @@ Partial Public Class Factura
             Dim servicio As String = tNombreServicio
             '-----------------------------------------------------------------------
             Try
-                Dim aDevolver As String
-                aDevolver = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
+                Dim loginTicketResponse As String
+                loginTicketResponse = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
                 '-----------------------------------------------------------------------
                 strUltimoPedidoXML = MiSolicitudAcceso.UltimoPedidoXML.OuterXml
                 strUltimoPedidoFirmadoXML = MiSolicitudAcceso.UltimoPedidoFirmadoXML
-                strUltimaRespuestaXML = aDevolver
+                strUltimaRespuestaXML = loginTicketResponse
 
                 strArchivoCertificadoVto = MiSolicitudAcceso.vto
 
@@ -631,12 +631,12 @@ Partial Public Class Factura
             End Select
             '-----------------------------------------------------------------------
             Try
-                Dim aDevolver As String
-                aDevolver = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
+                Dim loginTicketResponse As String
+                loginTicketResponse = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
                 '-----------------------------------------------------------------------
                 strUltimoPedidoXML = MiSolicitudAcceso.UltimoPedidoXML.OuterXml
                 strUltimoPedidoFirmadoXML = MiSolicitudAcceso.UltimoPedidoFirmadoXML
-                strUltimaRespuestaXML = aDevolver
+                strUltimaRespuestaXML = loginTicketResponse
 
                 strArchivoCertificadoVto = MiSolicitudAcceso.vto
 
@@ -741,12 +741,12 @@ Partial Public Class Factura
             Dim servicio As String = fecNombreServicio
             '-----------------------------------------------------------------------
             Try
-                Dim aDevolver As String
-                aDevolver = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
+                Dim loginTicketResponse As String
+                loginTicketResponse = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
                 '-----------------------------------------------------------------------
                 strUltimoPedidoXML = MiSolicitudAcceso.UltimoPedidoXML.OuterXml
                 strUltimoPedidoFirmadoXML = MiSolicitudAcceso.UltimoPedidoFirmadoXML
-                strUltimaRespuestaXML = aDevolver
+                strUltimaRespuestaXML = loginTicketResponse
 
                 strArchivoCertificadoVto = MiSolicitudAcceso.vto
 
@@ -816,12 +816,12 @@ Partial Public Class Factura
             Dim servicio As String = lumNombreServicio
             '-----------------------------------------------------------------------
             Try
-                Dim aDevolver As String
-                aDevolver = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
+                Dim loginTicketResponse As String
+                loginTicketResponse = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
                 '-----------------------------------------------------------------------
                 strUltimoPedidoXML = MiSolicitudAcceso.UltimoPedidoXML.OuterXml
                 strUltimoPedidoFirmadoXML = MiSolicitudAcceso.UltimoPedidoFirmadoXML
-                strUltimaRespuestaXML = aDevolver
+                strUltimaRespuestaXML = loginTicketResponse
 
                 strArchivoCertificadoVto = MiSolicitudAcceso.vto
 
@@ -897,12 +897,12 @@ Partial Public Class Factura
             Dim servicio As String = ocNombreServicio
             '-----------------------------------------------------------------------
             Try
-                Dim aDevolver As String
-                aDevolver = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
+                Dim loginTicketResponse As String
+                loginTicketResponse = MiSolicitudAcceso.ObtenerLoginTicketResponse(servicio, dWSAAURL, RutaArchivoCertificado, Modo, Identificador, ArchivoError, iTipoRutaArchivoCertificado, ArchivoCertificadoPassword, ArchivoCertificadoTipo)
                 '-----------------------------------------------------------------------
                 strUltimoPedidoXML = MiSolicitudAcceso.UltimoPedidoXML.OuterXml
                 strUltimoPedidoFirmadoXML = MiSolicitudAcceso.UltimoPedidoFirmadoXML
-                strUltimaRespuestaXML = aDevolver
+                strUltimaRespuestaXML = loginTicketResponse
 
                 strArchivoCertificadoVto = MiSolicitudAcceso.vto
 
