@@ -64,7 +64,7 @@ Partial Public Class Factura
                     ' The array is sized from FECabeceraCantReg, so aFEDetalle must hold at least
                     ' that many lines. A count of 0 gives an empty array, and the loop below sends
                     ' no detail.
-                    Dim aFEDetallest(iCantReg - 1) As afipTest.FEDetalleRequest
+                    Dim aFEDetalleRequest(iCantReg - 1) As afipTest.FEDetalleRequest
                     Dim FEDetalleRequest As afipTest.FEDetalleRequest
                     Dim FEResponse As afipTest.FEResponse
 
@@ -104,12 +104,12 @@ Partial Public Class Factura
                         FEDetalleRequest.tipo_cbte = Me.aFEDetalle(iIndice).tipo_cbte
                         FEDetalleRequest.tipo_doc = Me.aFEDetalle(iIndice).tipo_doc
 
-                        aFEDetallest(iIndice) = FEDetalleRequest
+                        aFEDetalleRequest(iIndice) = FEDetalleRequest
 
                     Next
 
 
-                    FERequest.Fedr = aFEDetallest
+                    FERequest.Fedr = aFEDetalleRequest
 
                     ' This test branch does not set Url or Timeout. The afipTest.Service instance
                     ' uses whatever values it already holds.
@@ -306,7 +306,7 @@ Partial Public Class Factura
 
                     Dim FERequest As New afipTest.FERequest
                     Dim FECabeceraRequest As New afipTest.FECabeceraRequest
-                    Dim aFEDetallest(iCantReg - 1) As afipTest.FEDetalleRequest
+                    Dim aFEDetalleRequest(iCantReg - 1) As afipTest.FEDetalleRequest
                     Dim FEDetalleRequest As afipTest.FEDetalleRequest
                     Dim FEResponse As afipTest.FEResponse
 
@@ -342,11 +342,11 @@ Partial Public Class Factura
                         FEDetalleRequest.tipo_cbte = Me.aFEDetalle(iIndice).tipo_cbte
                         FEDetalleRequest.tipo_doc = Me.aFEDetalle(iIndice).tipo_doc
 
-                        aFEDetallest(iIndice) = FEDetalleRequest
+                        aFEDetalleRequest(iIndice) = FEDetalleRequest
 
                     Next
 
-                    FERequest.Fedr = aFEDetallest
+                    FERequest.Fedr = aFEDetalleRequest
 
                     Dim proxy As New afipTest.Service
 
