@@ -17,7 +17,6 @@ Partial Public Class Factura
         End If
         Dim result As Boolean = True
         IndiceItem = 0
-        Dim CAIsItemCantidad As Integer = 0
         Dim ix As Integer = 0
         ' The count is zeroed before the call, but axTipo_expo is replaced only on success. After
         ' a failure the previous array can still be present, so the count is what tells how many
@@ -64,8 +63,7 @@ Partial Public Class Factura
                             ' A missing FEXResultGet raises an exception and ends in the 516
                             ' handler.
                             ixTipo_expoItemCantidad = xFEXResult.FEXResultGet.Length
-                            CAIsItemCantidad = xTipo_expoItemCantidad
-                            Me.axTipo_expo = New xTipo_expos(CAIsItemCantidad - 1) {}
+                            Me.axTipo_expo = New xTipo_expos(xTipo_expoItemCantidad - 1) {}
                             For ix = 0 To ixTipo_expoItemCantidad - 1
                                 axTipo_expo(ix).tex_id = xFEXResult.FEXResultGet(ix).Tex_Id
                                 axTipo_expo(ix).tex_ds = xFEXResult.FEXResultGet(ix).Tex_Ds
@@ -120,8 +118,7 @@ Partial Public Class Factura
                         strxerrmsg = xFEXResult.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
                             ixTipo_expoItemCantidad = xFEXResult.FEXResultGet.Length
-                            CAIsItemCantidad = xTipo_expoItemCantidad
-                            Me.axTipo_expo = New xTipo_expos(CAIsItemCantidad - 1) {}
+                            Me.axTipo_expo = New xTipo_expos(xTipo_expoItemCantidad - 1) {}
                             For ix = 0 To ixTipo_expoItemCantidad - 1
                                 axTipo_expo(ix).tex_id = xFEXResult.FEXResultGet(ix).Tex_Id
                                 axTipo_expo(ix).tex_ds = xFEXResult.FEXResultGet(ix).Tex_Ds
@@ -153,7 +150,6 @@ Partial Public Class Factura
     Friend Function xFEGetPARAM_Tipo_expo1() As Boolean
         Dim result As Boolean = True
         IndiceItem = 0
-        Dim CAIsItemCantidad As Integer = 0
         Dim ix As Integer = 0
         ixTipo_expoItemCantidad = 0
         If xTicketValido Then
@@ -181,8 +177,7 @@ Partial Public Class Factura
                         strxerrmsg = xFEXResult.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
                             ixTipo_expoItemCantidad = xFEXResult.FEXResultGet.Length
-                            CAIsItemCantidad = xTipo_expoItemCantidad
-                            Me.axTipo_expo = New xTipo_expos(CAIsItemCantidad - 1) {}
+                            Me.axTipo_expo = New xTipo_expos(xTipo_expoItemCantidad - 1) {}
                             For ix = 0 To ixTipo_expoItemCantidad - 1
                                 axTipo_expo(ix).tex_id = xFEXResult.FEXResultGet(ix).Tex_Id
                                 axTipo_expo(ix).tex_ds = xFEXResult.FEXResultGet(ix).Tex_Ds
@@ -230,8 +225,7 @@ Partial Public Class Factura
                         strxerrmsg = xFEXResult.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
                             ixTipo_expoItemCantidad = xFEXResult.FEXResultGet.Length
-                            CAIsItemCantidad = xTipo_expoItemCantidad
-                            Me.axTipo_expo = New xTipo_expos(CAIsItemCantidad - 1) {}
+                            Me.axTipo_expo = New xTipo_expos(xTipo_expoItemCantidad - 1) {}
                             For ix = 0 To ixTipo_expoItemCantidad - 1
                                 axTipo_expo(ix).tex_id = xFEXResult.FEXResultGet(ix).Tex_Id
                                 axTipo_expo(ix).tex_ds = xFEXResult.FEXResultGet(ix).Tex_Ds
@@ -265,7 +259,6 @@ Partial Public Class Factura
         End If
         Dim result As Boolean = True
         IndiceItem = 0
-        Dim CAIsItemCantidad As Integer = 0
         Dim ix As Integer = 0
         ixIncoTermsItemCantidad = 0
         If xTicketValido Then
@@ -293,8 +286,7 @@ Partial Public Class Factura
                         strxerrmsg = xFEXResult.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
                             ixIncoTermsItemCantidad = xFEXResult.FEXResultGet.Length
-                            CAIsItemCantidad = xIncoTermsItemCantidad
-                            Me.axIncoTerms = New xIncotermss(CAIsItemCantidad - 1) {}
+                            Me.axIncoTerms = New xIncotermss(xIncoTermsItemCantidad - 1) {}
                             For ix = 0 To ixIncoTermsItemCantidad - 1
                                 axIncoTerms(ix).inc_id = xFEXResult.FEXResultGet(ix).Inc_Id
                                 axIncoTerms(ix).inc_ds = xFEXResult.FEXResultGet(ix).Inc_Ds
@@ -340,8 +332,7 @@ Partial Public Class Factura
                         strxerrmsg = xFEXResult.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
                             ixIncoTermsItemCantidad = xFEXResult.FEXResultGet.Length
-                            CAIsItemCantidad = xIncoTermsItemCantidad
-                            Me.axIncoTerms = New xIncotermss(CAIsItemCantidad - 1) {}
+                            Me.axIncoTerms = New xIncotermss(xIncoTermsItemCantidad - 1) {}
                             For ix = 0 To ixIncoTermsItemCantidad - 1
                                 axIncoTerms(ix).inc_id = xFEXResult.FEXResultGet(ix).Inc_Id
                                 axIncoTerms(ix).inc_ds = xFEXResult.FEXResultGet(ix).Inc_Ds
@@ -373,7 +364,6 @@ Partial Public Class Factura
     Friend Function xFEGetPARAM_IncoTerms1() As Boolean
         Dim result As Boolean = True
         IndiceItem = 0
-        Dim CAIsItemCantidad As Integer = 0
         Dim ix As Integer = 0
         ixIncoTermsItemCantidad = 0
         If xTicketValido Then
@@ -407,10 +397,10 @@ Partial Public Class Factura
                         If ArchivoXMLRecibido = "" Then
                         Else
                             Try
-                                Dim xi As New Xml.Serialization.XmlSerializer(GetType(xAFIP1.FEXResponse_Inc))
-                                Dim xx As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                                xi.Serialize(xx, xFEXResult)
-                                xx.Close()
+                                Dim serializer As New Xml.Serialization.XmlSerializer(GetType(xAFIP1.FEXResponse_Inc))
+                                Dim writer As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                                serializer.Serialize(writer, xFEXResult)
+                                writer.Close()
                             Catch er As Exception
                                 ' A failure to write the file is kept only in strArchivoXMLError.
                                 ' It does not change result or the fetched list.
@@ -421,8 +411,7 @@ Partial Public Class Factura
                         strxerrmsg = xFEXResult.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
                             ixIncoTermsItemCantidad = xFEXResult.FEXResultGet.Length
-                            CAIsItemCantidad = xIncoTermsItemCantidad
-                            Me.axIncoTerms = New xIncotermss(CAIsItemCantidad - 1) {}
+                            Me.axIncoTerms = New xIncotermss(xIncoTermsItemCantidad - 1) {}
                             For ix = 0 To ixIncoTermsItemCantidad - 1
                                 ' A Nothing entry becomes four empty strings instead of being
                                 ' skipped, so axIncoTerms keeps the same length and order as
@@ -479,8 +468,7 @@ Partial Public Class Factura
                         strxerrmsg = xFEXResult.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
                             ixIncoTermsItemCantidad = xFEXResult.FEXResultGet.Length
-                            CAIsItemCantidad = xIncoTermsItemCantidad
-                            Me.axIncoTerms = New xIncotermss(CAIsItemCantidad - 1) {}
+                            Me.axIncoTerms = New xIncotermss(xIncoTermsItemCantidad - 1) {}
                             For ix = 0 To ixIncoTermsItemCantidad - 1
                                 ' As in the test branch, a Nothing entry is stored as empty
                                 ' strings so positions match the response.
@@ -526,7 +514,6 @@ Partial Public Class Factura
         End If
         Dim result As Boolean = True
         IndiceItem = 0
-        Dim CAIsItemCantidad As Integer = 0
         Dim ix As Integer = 0
         ixPaisItemCantidad = 0
         If xTicketValido Then
@@ -554,8 +541,7 @@ Partial Public Class Factura
                         strxerrmsg = xFEXResult.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
                             ixPaisItemCantidad = xFEXResult.FEXResultGet.Length
-                            CAIsItemCantidad = xPaisItemCantidad
-                            Me.axPais = New xPais(CAIsItemCantidad - 1) {}
+                            Me.axPais = New xPais(xPaisItemCantidad - 1) {}
                             For ix = 0 To ixPaisItemCantidad - 1
                                 ' Each country carries only a code and a description, so unlike
                                 ' the other lists no validity dates are copied.
@@ -601,8 +587,7 @@ Partial Public Class Factura
                         strxerrmsg = xFEXResult.FEXErr.ErrMsg
                         If ixerrcode = 0 Then
                             ixPaisItemCantidad = xFEXResult.FEXResultGet.Length
-                            CAIsItemCantidad = xPaisItemCantidad
-                            Me.axPais = New xPais(CAIsItemCantidad - 1) {}
+                            Me.axPais = New xPais(xPaisItemCantidad - 1) {}
                             For ix = 0 To ixPaisItemCantidad - 1
                                 Try
                                     axPais(ix).codigo = xFEXResult.FEXResultGet(ix).DST_Codigo
