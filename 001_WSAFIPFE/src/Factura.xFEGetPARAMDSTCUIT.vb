@@ -20,7 +20,7 @@ Partial Public Class Factura
     ''' ErrCode, or when building the request or calling the service throws.
     ''' </summary>
     Friend Function xFEGetPARAM_DST_PAIS1() As Boolean
-        Dim b_ As Boolean = True
+        Dim bResultado As Boolean = True
         ' Reset at the start of every fetch, whatever the outcome.
         IndiceItem = 0
         'Request Objects
@@ -56,10 +56,10 @@ Partial Public Class Factura
                 Catch xerr
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = xerr.Message
-                    b_ = False
+                    bResultado = False
                 End Try
 
-                If b_ = True Then
+                If bResultado = True Then
 
                     Try
                         wsfe = New xAFIP1.Service
@@ -90,12 +90,12 @@ Partial Public Class Factura
                                 axPais(ixPaisItemActual).ds = fxres.FEXResultGet(ixPaisItemActual).DST_Ds
                             Next ixPaisItemActual
                         Else
-                            b_ = False
+                            bResultado = False
                         End If
                     Catch xerr
                         strUltimoMensajeError = xerr.Message
                         iUltimoNumeroError = 516
-                        b_ = False
+                        bResultado = False
                     End Try
                 End If
             Else
@@ -111,10 +111,10 @@ Partial Public Class Factura
                 Catch xerr
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = xerr.Message
-                    b_ = False
+                    bResultado = False
                 End Try
 
-                If b_ = True Then
+                If bResultado = True Then
                     Try
                         wsfe = New WSAFIPFE.xAFIP1.Service
 
@@ -154,19 +154,19 @@ Partial Public Class Factura
                                 End Try
                             Next ixPaisItemActual
                         Else
-                            b_ = False
+                            bResultado = False
                         End If
                     Catch xerr
                         strUltimoMensajeError = xerr.Message
                         iUltimoNumeroError = 516
-                        b_ = False
+                        bResultado = False
                     End Try
                 End If
             End If
         Else
-            b_ = False
+            bResultado = False
         End If
-        Return b_
+        Return bResultado
     End Function
 
     ''' <summary>
@@ -177,7 +177,7 @@ Partial Public Class Factura
         If xVersion = 1 Then
             Return xFEGetPARAM_DST_CUIT1()
         End If
-        Dim b_ As Boolean = True
+        Dim bResultado As Boolean = True
         IndiceItem = 0
         'Request Objects
         '----------------------------------------------------------------------------------------------
@@ -206,9 +206,9 @@ Partial Public Class Factura
                 Catch xerr
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = xerr.Message
-                    b_ = False
+                    bResultado = False
                 End Try
-                If b_ = True Then
+                If bResultado = True Then
                     Try
                         wsfe = New WSAFIPFE.xAFIPTest.Service
 
@@ -233,12 +233,12 @@ Partial Public Class Factura
                                 axPaisCuit(ixPaisItemActual).ds = fxres.FEXResultGet(ixPaisItemActual).DST_Ds
                             Next ixPaisItemActual
                         Else
-                            b_ = False
+                            bResultado = False
                         End If
                     Catch xerr
                         strUltimoMensajeError = xerr.Message
                         iUltimoNumeroError = 516
-                        b_ = False
+                        bResultado = False
                     End Try
                 End If
             Else
@@ -254,10 +254,10 @@ Partial Public Class Factura
                 Catch xerr
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = xerr.Message
-                    b_ = False
+                    bResultado = False
                 End Try
 
-                If b_ = True Then
+                If bResultado = True Then
                     Try
                         wsfe = New WSAFIPFE.xAFIP.Service
 
@@ -287,19 +287,19 @@ Partial Public Class Factura
                                 axPaisCuit(ixPaisItemActual).ds = fxres.FEXResultGet(ixPaisItemActual).DST_Ds
                             Next ixPaisItemActual
                         Else
-                            b_ = False
+                            bResultado = False
                         End If
                     Catch xerr
                         strUltimoMensajeError = xerr.Message
                         iUltimoNumeroError = 516
-                        b_ = False
+                        bResultado = False
                     End Try
                 End If
             End If
         Else
-            b_ = False
+            bResultado = False
         End If
-        Return b_
+        Return bResultado
     End Function
 
 
@@ -308,7 +308,7 @@ Partial Public Class Factura
     ''' xDireccionServicioURL1, the same pair as the country lookup.
     ''' </summary>
     Public Function xFEGetPARAM_DST_CUIT1() As Boolean
-        Dim b_ As Boolean = True
+        Dim bResultado As Boolean = True
         IndiceItem = 0
         'Request Objects
         '----------------------------------------------------------------------------------------------
@@ -334,9 +334,9 @@ Partial Public Class Factura
                 Catch xerr
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = xerr.Message
-                    b_ = False
+                    bResultado = False
                 End Try
-                If b_ = True Then
+                If bResultado = True Then
                     Try
                         wsfe = New xAFIP1.Service
 
@@ -361,12 +361,12 @@ Partial Public Class Factura
                                 axPaisCuit(ixPaisItemActual).ds = fxres.FEXResultGet(ixPaisItemActual).DST_Ds
                             Next ixPaisItemActual
                         Else
-                            b_ = False
+                            bResultado = False
                         End If
                     Catch xerr
                         strUltimoMensajeError = xerr.Message
                         iUltimoNumeroError = 516
-                        b_ = False
+                        bResultado = False
                     End Try
                 End If
             Else
@@ -382,10 +382,10 @@ Partial Public Class Factura
                 Catch xerr
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = xerr.Message
-                    b_ = False
+                    bResultado = False
                 End Try
 
-                If b_ = True Then
+                If bResultado = True Then
                     Try
                         wsfe = New WSAFIPFE.xAFIP1.Service
 
@@ -413,19 +413,19 @@ Partial Public Class Factura
                                 axPaisCuit(ixPaisItemActual).ds = fxres.FEXResultGet(ixPaisItemActual).DST_Ds
                             Next ixPaisItemActual
                         Else
-                            b_ = False
+                            bResultado = False
                         End If
                     Catch xerr
                         strUltimoMensajeError = xerr.Message
                         iUltimoNumeroError = 516
-                        b_ = False
+                        bResultado = False
                     End Try
                 End If
             End If
         Else
-            b_ = False
+            bResultado = False
         End If
-        Return b_
+        Return bResultado
     End Function
 
     ''' <summary>
@@ -438,7 +438,7 @@ Partial Public Class Factura
         'SEGGetPARAM_MON
         ' Recupera el código y la descripción de las monedas para comercio exterior admitidas
         '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-        Dim b_ As Boolean = True
+        Dim bResultado As Boolean = True
         IndiceItem = 0
         '----------------------------------------------------------------------------------------------
         Dim isPtoVta As Int32
@@ -464,10 +464,10 @@ Partial Public Class Factura
                 Catch xerr
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = xerr.Message
-                    b_ = False
+                    bResultado = False
                 End Try
 
-                If b_ = True Then
+                If bResultado = True Then
                     Try
                         wsfe = New WSAFIPFE.sAFIPTest.Service
 
@@ -500,12 +500,12 @@ Partial Public Class Factura
                                 aSMoneda(isPtoVtaItemActual).Vig_hasta = fxres.SEGResultGet(isPtoVtaItemActual).Mon_vig_hasta
                             Next isPtoVtaItemActual
                         Else
-                            b_ = False
+                            bResultado = False
                         End If
                     Catch xerr
                         strUltimoMensajeError = xerr.Message
                         iUltimoNumeroError = 516
-                        b_ = False
+                        bResultado = False
                     End Try
                 End If
             Else
@@ -521,10 +521,10 @@ Partial Public Class Factura
                 Catch xerr
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = xerr.Message
-                    b_ = False
+                    bResultado = False
                 End Try
 
-                If b_ = True Then
+                If bResultado = True Then
                     Try
                         wsfe = New WSAFIPFE.sAFIP.Service
 
@@ -554,19 +554,19 @@ Partial Public Class Factura
                                 aSMoneda(isPtoVtaItemActual).Vig_hasta = fxres.SEGResultGet(isPtoVtaItemActual).Mon_vig_hasta
                             Next isPtoVtaItemActual
                         Else
-                            b_ = False
+                            bResultado = False
                         End If
                     Catch xerr
                         strUltimoMensajeError = xerr.Message
                         iUltimoNumeroError = 516
-                        b_ = False
+                        bResultado = False
                     End Try
                 End If
             End If
         Else
-            b_ = False
+            bResultado = False
         End If
-        Return b_
+        Return bResultado
     End Function
 
     ''' <summary>
@@ -580,7 +580,7 @@ Partial Public Class Factura
         ' Recupera el código y la descripción
         ' de los tipos de comprobantes habilitados.
         '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-        Dim b_ As Boolean = True
+        Dim bResultado As Boolean = True
         IndiceItem = 0
         '----------------------------------------------------------------------------------------------
         Dim isTipo_cpteItemActual As Int32
@@ -607,10 +607,10 @@ Partial Public Class Factura
                 Catch xerr
                     iUltimoNumeroError = 56
                     strUltimoMensajeError = xerr.Message
-                    b_ = False
+                    bResultado = False
                 End Try
 
-                If b_ = True Then
+                If bResultado = True Then
                     Try
                         wsfe = New WSAFIPFE.sAFIPTest.Service
 
@@ -638,12 +638,12 @@ Partial Public Class Factura
                                 aSTipo_cpte(isTipo_cpteItemActual).Vig_hasta = fxres.SEGResultGet(isTipo_cpteItemActual).Cbte_vig_hasta
                             Next isTipo_cpteItemActual
                         Else
-                            b_ = False
+                            bResultado = False
                         End If
                     Catch xerr
                         strUltimoMensajeError = xerr.Message
                         iUltimoNumeroError = 517
-                        b_ = False
+                        bResultado = False
                     End Try
                 End If
             Else
@@ -659,10 +659,10 @@ Partial Public Class Factura
                 Catch xerr
                     iUltimoNumeroError = 56
                     strUltimoMensajeError = xerr.Message
-                    b_ = False
+                    bResultado = False
                 End Try
 
-                If b_ = True Then
+                If bResultado = True Then
                     Try
                         wsfe = New WSAFIPFE.sAFIP.Service
 
@@ -690,19 +690,19 @@ Partial Public Class Factura
                                 aSTipo_cpte(isTipo_cpteItemActual).Vig_hasta = fxres.SEGResultGet(isTipo_cpteItemActual).Cbte_vig_hasta
                             Next isTipo_cpteItemActual
                         Else
-                            b_ = False
+                            bResultado = False
                         End If
                     Catch xerr
                         strUltimoMensajeError = xerr.Message
                         iUltimoNumeroError = 517
-                        b_ = False
+                        bResultado = False
                     End Try
                 End If
             End If
         Else
-            b_ = False
+            bResultado = False
         End If
-        Return b_
+        Return bResultado
     End Function
 
 End Class
