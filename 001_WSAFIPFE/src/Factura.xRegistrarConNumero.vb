@@ -125,18 +125,18 @@ Partial Public Class Factura
 
 
                     For i = 0 To xItemCantidad - 1
-                        Dim t As New WSAFIPFE.xAFIPTest.Item
+                        Dim item As New WSAFIPFE.xAFIPTest.Item
                         ' xIndiceItem chooses which entry the xITEM properties read, so it must be
                         ' set before they are read. The permit and associated-document loops reuse
                         ' it, and after the loops it stays at the last index used.
                         xIndiceItem = i 'ITEMPRoducto
-                        t.Pro_codigo = xITEMPro_codigo
-                        t.Pro_ds = xITEMPro_ds
-                        t.Pro_precio_uni = xITEMPro_precio_uni
-                        t.Pro_total_item = xITEMPro_precio_item
-                        t.Pro_umed = xITEMPro_umed
-                        t.Pro_qty = xITEMPro_qty
-                        items(i) = t
+                        item.Pro_codigo = xITEMPro_codigo
+                        item.Pro_ds = xITEMPro_ds
+                        item.Pro_precio_uni = xITEMPro_precio_uni
+                        item.Pro_total_item = xITEMPro_precio_item
+                        item.Pro_umed = xITEMPro_umed
+                        item.Pro_qty = xITEMPro_qty
+                        items(i) = item
                     Next
 
                     reqTest.Items = items
@@ -144,10 +144,10 @@ Partial Public Class Factura
                     'permisos
                     For i = 0 To xPermisoCantidad - 1
                         xIndiceItem = i
-                        Dim cc As New WSAFIPFE.xAFIPTest.Permiso
-                        cc.Dst_merc = xPERMISO_dst_merc
-                        cc.Id_permiso = xPERMISO_id_permiso
-                        perms(i) = cc
+                        Dim perm As New WSAFIPFE.xAFIPTest.Permiso
+                        perm.Dst_merc = xPERMISO_dst_merc
+                        perm.Id_permiso = xPERMISO_id_permiso
+                        perms(i) = perm
                     Next
 
                     ' Permits are always built. When xPermisoNoInformar is 1, the array is
@@ -161,13 +161,13 @@ Partial Public Class Factura
                     'comprobantes Asoc
                     For i = 0 To xCmps_asocCantidad - 1
                         xIndiceItem = i
-                        Dim cc As New WSAFIPFE.xAFIPTest.Cmp_asoc
+                        Dim cmp_asoc As New WSAFIPFE.xAFIPTest.Cmp_asoc
 
 
-                        cc.Cbte_nro = xCMPS_ASOC_cbte_nroS
-                        cc.Cbte_punto_vta = xCMPS_ASOC_cbte_punto_venta
-                        cc.CBte_tipo = xCMPS_ASOC_cbte_tipo
-                        cmps_asoc(i) = cc
+                        cmp_asoc.Cbte_nro = xCMPS_ASOC_cbte_nroS
+                        cmp_asoc.Cbte_punto_vta = xCMPS_ASOC_cbte_punto_venta
+                        cmp_asoc.CBte_tipo = xCMPS_ASOC_cbte_tipo
+                        cmps_asoc(i) = cmp_asoc
                     Next
                     reqTest.Cmps_asoc = cmps_asoc
 
@@ -340,15 +340,15 @@ Partial Public Class Factura
 
 
                     For i = 0 To xItemCantidad - 1
-                        Dim t As New WSAFIPFE.xAFIP.Item
+                        Dim item As New WSAFIPFE.xAFIP.Item
                         xIndiceItem = i 'ITEMPRoducto
-                        t.Pro_codigo = xITEMPro_codigo
-                        t.Pro_ds = xITEMPro_ds
-                        t.Pro_precio_uni = xITEMPro_precio_uni
-                        t.Pro_total_item = xITEMPro_precio_item
-                        t.Pro_umed = xITEMPro_umed
-                        t.Pro_qty = xITEMPro_qty
-                        items(i) = t
+                        item.Pro_codigo = xITEMPro_codigo
+                        item.Pro_ds = xITEMPro_ds
+                        item.Pro_precio_uni = xITEMPro_precio_uni
+                        item.Pro_total_item = xITEMPro_precio_item
+                        item.Pro_umed = xITEMPro_umed
+                        item.Pro_qty = xITEMPro_qty
+                        items(i) = item
                     Next
 
                     req.Items = items
@@ -356,10 +356,10 @@ Partial Public Class Factura
                     'permisos
                     For i = 0 To xPermisoCantidad - 1
                         xIndiceItem = i
-                        Dim cc As New WSAFIPFE.xAFIP.Permiso
-                        cc.Dst_merc = xPERMISO_dst_merc
-                        cc.Id_permiso = xPERMISO_id_permiso
-                        perms(i) = cc
+                        Dim perm As New WSAFIPFE.xAFIP.Permiso
+                        perm.Dst_merc = xPERMISO_dst_merc
+                        perm.Id_permiso = xPERMISO_id_permiso
+                        perms(i) = perm
                     Next
 
                     If xPermisoNoInformar = 1 Then
@@ -371,12 +371,12 @@ Partial Public Class Factura
                     'comprobantes Asoc
                     For i = 0 To xCmps_asocCantidad - 1
                         xIndiceItem = i
-                        Dim cc As New WSAFIPFE.xAFIP.Cmp_asoc
+                        Dim cmp_asoc As New WSAFIPFE.xAFIP.Cmp_asoc
 
-                        cc.Cbte_nro = xCMPS_ASOC_cbte_nroS
-                        cc.Cbte_punto_vta = xCMPS_ASOC_cbte_punto_venta
-                        cc.CBte_tipo = xCMPS_ASOC_cbte_tipo
-                        cmps_asoc(i) = cc
+                        cmp_asoc.Cbte_nro = xCMPS_ASOC_cbte_nroS
+                        cmp_asoc.Cbte_punto_vta = xCMPS_ASOC_cbte_punto_venta
+                        cmp_asoc.CBte_tipo = xCMPS_ASOC_cbte_tipo
+                        cmps_asoc(i) = cmp_asoc
                     Next
                     req.Cmps_asoc = cmps_asoc
 
