@@ -48,12 +48,12 @@ Partial Public Class Factura
         If Modo = modoFiscal.Test Then
             If xTicketValido Then
                 'primer bloque autorizacion
-                Dim ClsFEXAtrReqT As New xAFIP1.ClsFEXAuthRequest
+                Dim clsFexAuthReqT As New xAFIP1.ClsFEXAuthRequest
 
                 Try
-                    ClsFEXAtrReqT.Cuit = cuit               'cuit informante
-                    ClsFEXAtrReqT.Token = xtoken            'TOKEN válido
-                    ClsFEXAtrReqT.Sign = xsign              'SIGN válido
+                    clsFexAuthReqT.Cuit = cuit               'cuit informante
+                    clsFexAuthReqT.Token = xtoken            'TOKEN válido
+                    clsFexAuthReqT.Sign = xsign              'SIGN válido
                 Catch ex As Exception
                     ' If assigning the credentials throws, nothing is built or sent and the method
                     ' returns False with code 520.
@@ -203,7 +203,7 @@ Partial Public Class Factura
 
                     ' In this branch neither Url nor Timeout is set, so the endpoint and timeout
                     ' built into the test proxy class are used.
-                    fexT = ws.FEXAuthorize(ClsFEXAtrReqT, clsFexReqT)
+                    fexT = ws.FEXAuthorize(clsFexAuthReqT, clsFexReqT)
 
                     'controlar error
                     If fexT Is Nothing Then
@@ -280,12 +280,12 @@ Partial Public Class Factura
         Else
             If xTicketValido Then
                 'primer bloque autorizacion
-                Dim ClsFEXAtrReq1 As New WSAFIPFE.xAFIP1.ClsFEXAuthRequest
+                Dim clsFexAuthReq1 As New WSAFIPFE.xAFIP1.ClsFEXAuthRequest
 
                 Try
-                    ClsFEXAtrReq1.Cuit = cuit               'cuit informante
-                    ClsFEXAtrReq1.Token = xtoken            'TOKEN válido
-                    ClsFEXAtrReq1.Sign = xsign              'SIGN válido
+                    clsFexAuthReq1.Cuit = cuit               'cuit informante
+                    clsFexAuthReq1.Token = xtoken            'TOKEN válido
+                    clsFexAuthReq1.Sign = xsign              'SIGN válido
                 Catch ex As Exception
                     ' Same rule as the test branch: if the credentials cannot be assigned, the
                     ' request is not sent.
@@ -438,7 +438,7 @@ Partial Public Class Factura
 
                     ' SOAP or network exceptions from this call propagate to the caller. No code
                     ' or message is stored for them.
-                    fex1 = ws.FEXAuthorize(ClsFEXAtrReq1, clsFexReq1)
+                    fex1 = ws.FEXAuthorize(clsFexAuthReq1, clsFexReq1)
 
                     'controlar error
                     If fex1 Is Nothing Then
