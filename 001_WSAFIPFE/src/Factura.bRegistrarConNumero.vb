@@ -35,18 +35,18 @@ Partial Public Class Factura
         If Modo = modoFiscal.Test Then
             ' Test
             If BTicketValido Then
-                Dim setBFEAuthRequest = New bAFIPTest.ClsBFEAuthRequest
+                Dim bfeAuthRequest = New bAFIPTest.ClsBFEAuthRequest
                 Try
-                    setBFEAuthRequest.Cuit = cuit
-                    setBFEAuthRequest.Token = btoken
-                    setBFEAuthRequest.Sign = bsign
+                    bfeAuthRequest.Cuit = cuit
+                    bfeAuthRequest.Token = btoken
+                    bfeAuthRequest.Sign = bsign
                 Catch ex As Exception
                     iUltimoNumeroError = 520
                     strUltimoMensajeError = ex.Message
                     fRetorno = False
                 End Try
                 If fRetorno Then
-                    Dim seBFERequest = New bAFIPTest.ClsBFERequest
+                    Dim bfeRequest = New bAFIPTest.ClsBFERequest
                     Dim Item() As bAFIPTest.Item
                     ' When bItemCantidad is 0 this gives an empty array (0 To -1) and the loop
                     ' below runs zero times.
@@ -55,32 +55,32 @@ Partial Public Class Factura
                     ' cIdentificador must not be Nothing, since Trim is called on it. Blank or
                     ' whitespace sends "0" as the Id.
                     If cIdentificador.Trim = "" Then
-                        seBFERequest.Id = "0"
+                        bfeRequest.Id = "0"
                     Else
-                        seBFERequest.Id = cIdentificador
+                        bfeRequest.Id = cIdentificador
                     End If
                     ' This is set before the call, so it keeps the requested number even when
                     ' authorization fails.
                     ibRespuestaCbte_numero = nNumero
-                    seBFERequest.Cbte_nro = nNumero
-                    seBFERequest.Fecha_cbte = bFecha_cbte
-                    seBFERequest.Imp_iibb = bImp_iibb
-                    seBFERequest.Imp_internos = bImp_internos
-                    seBFERequest.Imp_moneda_ctz = bImp_moneda_ctz
-                    seBFERequest.Imp_moneda_Id = bImp_moneda_id
-                    seBFERequest.Imp_neto = bImp_neto
-                    seBFERequest.Imp_op_ex = bimp_op_ex
-                    seBFERequest.Imp_perc = bImp_perc
-                    seBFERequest.Imp_perc_mun = bImp_perc_mun
-                    seBFERequest.Imp_total = bImp_total
-                    seBFERequest.Impto_liq = bimpto_liq
-                    seBFERequest.Imp_tot_conc = bImp_total_conc
-                    seBFERequest.Impto_liq_rni = bimpto_liq_rni
-                    seBFERequest.Nro_doc = bNro_doc
-                    seBFERequest.Punto_vta = nPuntoVenta
-                    seBFERequest.Tipo_cbte = nTipoComprobante
-                    seBFERequest.Tipo_doc = bTipo_Doc
-                    seBFERequest.Zona = bZona
+                    bfeRequest.Cbte_nro = nNumero
+                    bfeRequest.Fecha_cbte = bFecha_cbte
+                    bfeRequest.Imp_iibb = bImp_iibb
+                    bfeRequest.Imp_internos = bImp_internos
+                    bfeRequest.Imp_moneda_ctz = bImp_moneda_ctz
+                    bfeRequest.Imp_moneda_Id = bImp_moneda_id
+                    bfeRequest.Imp_neto = bImp_neto
+                    bfeRequest.Imp_op_ex = bimp_op_ex
+                    bfeRequest.Imp_perc = bImp_perc
+                    bfeRequest.Imp_perc_mun = bImp_perc_mun
+                    bfeRequest.Imp_total = bImp_total
+                    bfeRequest.Impto_liq = bimpto_liq
+                    bfeRequest.Imp_tot_conc = bImp_total_conc
+                    bfeRequest.Impto_liq_rni = bimpto_liq_rni
+                    bfeRequest.Nro_doc = bNro_doc
+                    bfeRequest.Punto_vta = nPuntoVenta
+                    bfeRequest.Tipo_cbte = nTipoComprobante
+                    bfeRequest.Tipo_doc = bTipo_Doc
+                    bfeRequest.Zona = bZona
 
                     For i = 0 To bItemCantidad - 1
                         Item1 = New bAFIPTest.Item
@@ -98,7 +98,7 @@ Partial Public Class Factura
                         Item1.Iva_id = bITEMIva_id
                         Item(i) = Item1
                     Next
-                    seBFERequest.Items = Item
+                    bfeRequest.Items = Item
 
                     Dim objAuthorize As New bAFIPTest.Service
                     ' A proxy is used only when ProxyUserName is not empty.
@@ -116,7 +116,7 @@ Partial Public Class Factura
                             Dim enviadoSerializer = New System.Xml.Serialization.XmlSerializer(GetType(bAFIPTest.ClsBFERequest))
                             ' StreamWriter overwrites any existing file at this path.
                             Dim fenviado As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            enviadoSerializer.Serialize(fenviado, seBFERequest)
+                            enviadoSerializer.Serialize(fenviado, bfeRequest)
                             fenviado.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -126,7 +126,7 @@ Partial Public Class Factura
                     ' Exceptions from the web service call are not caught here and reach the
                     ' caller. In test mode Url is never assigned, so the client's built-in
                     ' address is used.
-                    Dim beResponseAuthorize As bAFIPTest.BFEResponseAuthorize = objAuthorize.BFEAuthorize(setBFEAuthRequest, seBFERequest)
+                    Dim beResponseAuthorize As bAFIPTest.BFEResponseAuthorize = objAuthorize.BFEAuthorize(bfeAuthRequest, bfeRequest)
 
                     If beResponseAuthorize Is Nothing Then
                         fRetorno = False
@@ -184,11 +184,11 @@ Partial Public Class Factura
         Else
             'Produccion
             iPaso += 1
-            Dim setBFEAuthRequest = New bAFIP.ClsBFEAuthRequest
+            Dim bfeAuthRequest = New bAFIP.ClsBFEAuthRequest
             Try
-                setBFEAuthRequest.Cuit = cuit
-                setBFEAuthRequest.Token = btoken
-                setBFEAuthRequest.Sign = bsign
+                bfeAuthRequest.Cuit = cuit
+                bfeAuthRequest.Token = btoken
+                bfeAuthRequest.Sign = bsign
 
             Catch ex As Exception
                 iUltimoNumeroError = 520
@@ -202,37 +202,37 @@ Partial Public Class Factura
             If BTicketValido And fRetorno Then
                 iPaso += 1
 
-                Dim seBFERequest = New bAFIP.ClsBFERequest
+                Dim bfeRequest = New bAFIP.ClsBFERequest
                 Dim Item() As bAFIP.Item
                 ReDim Item(0 To bItemCantidad - 1)
                 Dim Item1 As bAFIP.Item
 
                 If cIdentificador.Trim = "" Then
-                    seBFERequest.Id = "0"
+                    bfeRequest.Id = "0"
                 Else
-                    seBFERequest.Id = cIdentificador
+                    bfeRequest.Id = cIdentificador
                 End If
                 iPaso += 1
                 ibRespuestaCbte_numero = nNumero
-                seBFERequest.Cbte_nro = nNumero
-                seBFERequest.Fecha_cbte = bFecha_cbte
-                seBFERequest.Imp_iibb = bImp_iibb
-                seBFERequest.Imp_internos = bImp_internos
-                seBFERequest.Imp_moneda_ctz = bImp_moneda_ctz
-                seBFERequest.Imp_moneda_Id = bImp_moneda_id
-                seBFERequest.Imp_neto = bImp_neto
-                seBFERequest.Imp_op_ex = bimp_op_ex
-                seBFERequest.Imp_perc = bImp_perc
-                seBFERequest.Imp_perc_mun = bImp_perc_mun
-                seBFERequest.Imp_total = bImp_total
-                seBFERequest.Impto_liq = bimpto_liq
-                seBFERequest.Imp_tot_conc = bImp_total_conc
-                seBFERequest.Impto_liq_rni = bimpto_liq_rni
-                seBFERequest.Nro_doc = bNro_doc
-                seBFERequest.Punto_vta = nPuntoVenta
-                seBFERequest.Tipo_cbte = nTipoComprobante
-                seBFERequest.Tipo_doc = bTipo_Doc
-                seBFERequest.Zona = bZona
+                bfeRequest.Cbte_nro = nNumero
+                bfeRequest.Fecha_cbte = bFecha_cbte
+                bfeRequest.Imp_iibb = bImp_iibb
+                bfeRequest.Imp_internos = bImp_internos
+                bfeRequest.Imp_moneda_ctz = bImp_moneda_ctz
+                bfeRequest.Imp_moneda_Id = bImp_moneda_id
+                bfeRequest.Imp_neto = bImp_neto
+                bfeRequest.Imp_op_ex = bimp_op_ex
+                bfeRequest.Imp_perc = bImp_perc
+                bfeRequest.Imp_perc_mun = bImp_perc_mun
+                bfeRequest.Imp_total = bImp_total
+                bfeRequest.Impto_liq = bimpto_liq
+                bfeRequest.Imp_tot_conc = bImp_total_conc
+                bfeRequest.Impto_liq_rni = bimpto_liq_rni
+                bfeRequest.Nro_doc = bNro_doc
+                bfeRequest.Punto_vta = nPuntoVenta
+                bfeRequest.Tipo_cbte = nTipoComprobante
+                bfeRequest.Tipo_doc = bTipo_Doc
+                bfeRequest.Zona = bZona
                 iPaso += 1
 
                 For i = 0 To bItemCantidad - 1
@@ -249,7 +249,7 @@ Partial Public Class Factura
                     Item1.Iva_id = bITEMIva_id
                     Item(i) = Item1
                 Next
-                seBFERequest.Items = Item
+                bfeRequest.Items = Item
 
 
                 Dim objAuthorize As New bAFIP.Service
@@ -268,7 +268,7 @@ Partial Public Class Factura
                     Try
                         Dim enviadoSerializer = New System.Xml.Serialization.XmlSerializer(GetType(bAFIP.ClsBFERequest))
                         Dim fenviado As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                        enviadoSerializer.Serialize(fenviado, seBFERequest)
+                        enviadoSerializer.Serialize(fenviado, bfeRequest)
                         fenviado.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -277,7 +277,7 @@ Partial Public Class Factura
 
                 Dim beResponseAuthorize As bAFIP.BFEResponseAuthorize
 
-                beResponseAuthorize = objAuthorize.BFEAuthorize(setBFEAuthRequest, seBFERequest)
+                beResponseAuthorize = objAuthorize.BFEAuthorize(bfeAuthRequest, bfeRequest)
                 iPaso += 1
 
                 If beResponseAuthorize Is Nothing Then
