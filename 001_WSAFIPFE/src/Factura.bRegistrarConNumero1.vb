@@ -79,7 +79,7 @@ Partial Public Class Factura
                     Dim nConAsociados As Integer
                     Dim nConAsociados2 As Integer
 
-                    Dim oLg As bAFIPTest1.Service
+                    Dim oServicio As bAFIPTest1.Service
 
                     ' A blank or all-space identifier is sent as "0".
                     If cIdentificador.Trim = "" Then
@@ -169,10 +169,10 @@ Partial Public Class Factura
                         Next
                     End If
                     oReq.CbtesAsoc = oCbtesAsoc
-                    oLg = New bAFIPTest1.Service
+                    oServicio = New bAFIPTest1.Service
                     If ProxyUserName = "" Then
                     Else
-                        oLg.Proxy = proxydatos()
+                        oServicio.Proxy = proxydatos()
                     End If
 
                     ' The request is written before sending, so it exists even if the call throws.
@@ -193,12 +193,12 @@ Partial Public Class Factura
                     ' A TimeOut of 0 keeps the proxy class's default timeout.
                     If TimeOut = 0 Then
                     Else
-                        oLg.Timeout = TimeOut
+                        oServicio.Timeout = TimeOut
                     End If
 
                     ' Exceptions from the call are not caught here. Fields already reset or filled
                     ' keep those values.
-                    oResp = oLg.BFEAuthorize(oAuth, oReq)
+                    oResp = oServicio.BFEAuthorize(oAuth, oReq)
 
                     If oResp Is Nothing Then
                         bretorno = False
@@ -287,7 +287,7 @@ Partial Public Class Factura
                 Dim nConAsociados As Integer
                 Dim nConAsociados2 As Integer
 
-                Dim oLg As bAFIP1.Service
+                Dim oServicio As bAFIP1.Service
                 If cIdentificador.Trim = "" Then
                     oReq.Id = "0"
                 Else
@@ -381,18 +381,18 @@ Partial Public Class Factura
                     Next
                 End If
                 oReq.CbtesAsoc = oCbtesAsoc
-                oLg = New bAFIP1.Service
+                oServicio = New bAFIP1.Service
                 If ProxyUserName = "" Then
                 Else
-                    oLg.Proxy = proxydatos()
+                    oServicio.Proxy = proxydatos()
                 End If
                 If TimeOut = 0 Then
                 Else
-                    oLg.Timeout = TimeOut
+                    oServicio.Timeout = TimeOut
                 End If
                 ' Only production overrides the URL. The test proxy keeps the address built into
                 ' its class.
-                oLg.Url = bDireccionServicioURL1
+                oServicio.Url = bDireccionServicioURL1
 
                 iPaso = iPaso + 1
                 If Not ArchivoXMLEnviado = "" Then
@@ -407,7 +407,7 @@ Partial Public Class Factura
                         strArchivoXMLError = ex.Message
                     End Try
                 End If
-                oResp = oLg.BFEAuthorize(oAuth, oReq)
+                oResp = oServicio.BFEAuthorize(oAuth, oReq)
 
                 iPaso = iPaso + 1
                 If oResp Is Nothing Then
