@@ -72,21 +72,21 @@ Partial Public Class Factura
 
                     ' This proxy keeps its default Url, unlike the production branch, which
                     ' assigns bDireccionServicioURL1.
-                    Dim varSolicitud As bAFIPTest1.BFEGetCMPResponse = registrosServicio.BFEGetCMP(varClsWSRequest, varComprobanteItemT1)
+                    Dim varRespuesta As bAFIPTest1.BFEGetCMPResponse = registrosServicio.BFEGetCMP(varClsWSRequest, varComprobanteItemT1)
 
                     ' A Nothing response is reported as error 519 and no XML file is written.
-                    If varSolicitud Is Nothing Then
+                    If varRespuesta Is Nothing Then
                         bloqueoError = False
                         strUltimoMensajeError = "sin respuesta "
                         iUltimoNumeroError = 519
                     Else
-                        strUltimoMensajeError = varSolicitud.BFEErr.ErrMsg
-                        iberrcode = varSolicitud.BFEErr.ErrCode
-                        strberrmsg = varSolicitud.BFEErr.ErrMsg
+                        strUltimoMensajeError = varRespuesta.BFEErr.ErrMsg
+                        iberrcode = varRespuesta.BFEErr.ErrCode
+                        strberrmsg = varRespuesta.BFEErr.ErrMsg
                         ' The event code and message overwrite the error code and message just
                         ' read. After this call iberrcode and strberrmsg hold the event values.
-                        iberrcode = varSolicitud.BFEEvents.EventCode
-                        strberrmsg = varSolicitud.BFEEvents.EventMsg
+                        iberrcode = varRespuesta.BFEEvents.EventCode
+                        strberrmsg = varRespuesta.BFEEvents.EventMsg
                         ' Set to 520 whenever a response arrives, even a successful one. Callers
                         ' should rely on the return value.
                         iUltimoNumeroError = 520
@@ -96,41 +96,41 @@ Partial Public Class Factura
                         strbRespuestaCAE = ""
 
 
-                        If Not varSolicitud.BFEResultGet Is Nothing Then
+                        If Not varRespuesta.BFEResultGet Is Nothing Then
 
-                            bNro_doc = varSolicitud.BFEResultGet.Nro_doc.ToString()
+                            bNro_doc = varRespuesta.BFEResultGet.Nro_doc.ToString()
                             ' In test mode this is read without checking
                             ' CondicionIVAReceptorIdSpecified.
-                            bCondicionIvaReceptor = varSolicitud.BFEResultGet.CondicionIVAReceptorId
-                            bFecha_cbte = varSolicitud.BFEResultGet.Fecha_cbte_orig
-                            bFecha_cae = varSolicitud.BFEResultGet.Fch_venc_Cae
-                            bFecha_cbte_orig = varSolicitud.BFEResultGet.Fecha_cbte_orig
-                            bFecha_cbte_cae = varSolicitud.BFEResultGet.Fecha_cbte_cae
-                            bImp_iibb = varSolicitud.BFEResultGet.Imp_iibb
-                            bImp_internos = varSolicitud.BFEResultGet.Imp_internos
-                            bImp_moneda_id = varSolicitud.BFEResultGet.Imp_moneda_Id
-                            bImp_moneda_ctz = varSolicitud.BFEResultGet.Imp_moneda_ctz
-                            bCanMisMonExt = varSolicitud.BFEResultGet.CanMisMonExt
-                            bImp_neto = varSolicitud.BFEResultGet.Imp_neto
-                            bimp_op_ex = varSolicitud.BFEResultGet.Imp_op_ex
-                            bImp_perc = varSolicitud.BFEResultGet.Imp_perc
-                            bImp_perc_mun = varSolicitud.BFEResultGet.Imp_perc_mun
-                            bImp_total = varSolicitud.BFEResultGet.Imp_total
-                            bImp_total_conc = varSolicitud.BFEResultGet.Imp_tot_conc
-                            bimpto_liq = varSolicitud.BFEResultGet.Impto_liq
-                            bimpto_liq_rni = varSolicitud.BFEResultGet.Impto_liq_rni
-                            bPunto_vta = varSolicitud.BFEResultGet.Punto_vta
-                            bTipo_Doc = varSolicitud.BFEResultGet.Tipo_doc
-                            bcbte_nro = CType(varSolicitud.BFEResultGet.Cbte_nro, Integer)
+                            bCondicionIvaReceptor = varRespuesta.BFEResultGet.CondicionIVAReceptorId
+                            bFecha_cbte = varRespuesta.BFEResultGet.Fecha_cbte_orig
+                            bFecha_cae = varRespuesta.BFEResultGet.Fch_venc_Cae
+                            bFecha_cbte_orig = varRespuesta.BFEResultGet.Fecha_cbte_orig
+                            bFecha_cbte_cae = varRespuesta.BFEResultGet.Fecha_cbte_cae
+                            bImp_iibb = varRespuesta.BFEResultGet.Imp_iibb
+                            bImp_internos = varRespuesta.BFEResultGet.Imp_internos
+                            bImp_moneda_id = varRespuesta.BFEResultGet.Imp_moneda_Id
+                            bImp_moneda_ctz = varRespuesta.BFEResultGet.Imp_moneda_ctz
+                            bCanMisMonExt = varRespuesta.BFEResultGet.CanMisMonExt
+                            bImp_neto = varRespuesta.BFEResultGet.Imp_neto
+                            bimp_op_ex = varRespuesta.BFEResultGet.Imp_op_ex
+                            bImp_perc = varRespuesta.BFEResultGet.Imp_perc
+                            bImp_perc_mun = varRespuesta.BFEResultGet.Imp_perc_mun
+                            bImp_total = varRespuesta.BFEResultGet.Imp_total
+                            bImp_total_conc = varRespuesta.BFEResultGet.Imp_tot_conc
+                            bimpto_liq = varRespuesta.BFEResultGet.Impto_liq
+                            bimpto_liq_rni = varRespuesta.BFEResultGet.Impto_liq_rni
+                            bPunto_vta = varRespuesta.BFEResultGet.Punto_vta
+                            bTipo_Doc = varRespuesta.BFEResultGet.Tipo_doc
+                            bcbte_nro = CType(varRespuesta.BFEResultGet.Cbte_nro, Integer)
 
-                            strbRespuestaCUIT = varSolicitud.BFEResultGet.Cuit.ToString()
-                            strbRespuestaCAE = varSolicitud.BFEResultGet.Cae
-                            strbRespuestaFch_cbte = varSolicitud.BFEResultGet.Fecha_cbte_orig
-                            strbRespuestafch_venc_cae = varSolicitud.BFEResultGet.Fch_venc_Cae 'CAEVencimiento
-                            strbRespuestaObs = varSolicitud.BFEResultGet.Obs
-                            strbRespuestaResultado = varSolicitud.BFEResultGet.Resultado
+                            strbRespuestaCUIT = varRespuesta.BFEResultGet.Cuit.ToString()
+                            strbRespuestaCAE = varRespuesta.BFEResultGet.Cae
+                            strbRespuestaFch_cbte = varRespuesta.BFEResultGet.Fecha_cbte_orig
+                            strbRespuestafch_venc_cae = varRespuesta.BFEResultGet.Fch_venc_Cae 'CAEVencimiento
+                            strbRespuestaObs = varRespuesta.BFEResultGet.Obs
+                            strbRespuestaResultado = varRespuesta.BFEResultGet.Resultado
 
-                            ibRespuestaCbte_numero = varSolicitud.BFEResultGet.Cbte_nro
+                            ibRespuestaCbte_numero = varRespuesta.BFEResultGet.Cbte_nro
 
 
                             ' The QR is generated only when a target file is set. It runs after
@@ -141,7 +141,7 @@ Partial Public Class Factura
 
                             ' A result without items still keeps the header fields stored above,
                             ' but the call returns False.
-                            If (varSolicitud.BFEResultGet.Items Is Nothing) Then
+                            If (varRespuesta.BFEResultGet.Items Is Nothing) Then
                                 bItemCantidad = 0
                                 ReDim abProductoItem(0 To 0)
                                 bloqueoError = False
@@ -149,22 +149,22 @@ Partial Public Class Factura
                             Else
                                 ' bItemCantidad is the item count. With 3 items it is 3, the array
                                 ' is sized 0 To 2 and the loop reads items 0 to 2.
-                                bItemCantidad = varSolicitud.BFEResultGet.Items.Length
+                                bItemCantidad = varRespuesta.BFEResultGet.Items.Length
                                 bitem = bItemCantidad
                                 ReDim abProductoItem(0 To bitem - 1)
                                 For bitem = 0 To bItemCantidad - 1
                                     ' IndiceItem is set before the item fields in each pass, so
                                     ' the assignments that follow run with that index current.
                                     IndiceItem = bitem
-                                    bITEMimp_bonif = varSolicitud.BFEResultGet.Items(bitem).Imp_bonif
-                                    bITEMimp_total = varSolicitud.BFEResultGet.Items(bitem).Imp_total
-                                    bITEMIva_id = varSolicitud.BFEResultGet.Items(bitem).Iva_id
-                                    bITEMpro_codigo_ncm = varSolicitud.BFEResultGet.Items(bitem).Pro_codigo_ncm
-                                    bITEMpro_codigo_sec = varSolicitud.BFEResultGet.Items(bitem).Pro_codigo_sec
-                                    bITEMpro_ds = varSolicitud.BFEResultGet.Items(bitem).Pro_ds
-                                    bITEMpro_precio_uni = varSolicitud.BFEResultGet.Items(bitem).Pro_precio_uni
-                                    bITEMpro_qty = varSolicitud.BFEResultGet.Items(bitem).Pro_qty
-                                    bITEMpro_umed = varSolicitud.BFEResultGet.Items(bitem).Pro_umed
+                                    bITEMimp_bonif = varRespuesta.BFEResultGet.Items(bitem).Imp_bonif
+                                    bITEMimp_total = varRespuesta.BFEResultGet.Items(bitem).Imp_total
+                                    bITEMIva_id = varRespuesta.BFEResultGet.Items(bitem).Iva_id
+                                    bITEMpro_codigo_ncm = varRespuesta.BFEResultGet.Items(bitem).Pro_codigo_ncm
+                                    bITEMpro_codigo_sec = varRespuesta.BFEResultGet.Items(bitem).Pro_codigo_sec
+                                    bITEMpro_ds = varRespuesta.BFEResultGet.Items(bitem).Pro_ds
+                                    bITEMpro_precio_uni = varRespuesta.BFEResultGet.Items(bitem).Pro_precio_uni
+                                    bITEMpro_qty = varRespuesta.BFEResultGet.Items(bitem).Pro_qty
+                                    bITEMpro_umed = varRespuesta.BFEResultGet.Items(bitem).Pro_umed
                                 Next bitem
                             End If
 
@@ -181,7 +181,7 @@ Partial Public Class Factura
                                 Dim tw As New IO.StreamWriter(ArchivoXMLRecibido)
                                 ' Written whenever a response exists, even when BFEResultGet is
                                 ' Nothing, so the raw reply can be checked later.
-                                ser.Serialize(tw, varSolicitud)
+                                ser.Serialize(tw, varRespuesta)
                                 tw.Close()
                             Catch ex As Exception
                                 ' A failed save is recorded only in strArchivoXMLError and does
@@ -229,97 +229,97 @@ Partial Public Class Factura
                     varComprobanteItemT1.Tipo_cbte = nTipoComprobante
 
                     ' Same request as the test branch, built on the bAFIP1 proxy types.
-                    Dim varSolicitud As bAFIP1.BFEGetCMPResponse = registrosServicio.BFEGetCMP(varClsWSRequest, varComprobanteItemT1)
+                    Dim varRespuesta As bAFIP1.BFEGetCMPResponse = registrosServicio.BFEGetCMP(varClsWSRequest, varComprobanteItemT1)
 
-                    If varSolicitud Is Nothing Then
+                    If varRespuesta Is Nothing Then
                         bloqueoError = False
                         strUltimoMensajeError = "sin respuesta "
                         iUltimoNumeroError = 519
                     Else
-                        strUltimoMensajeError = varSolicitud.BFEErr.ErrMsg
-                        iberrcode = varSolicitud.BFEErr.ErrCode
-                        strberrmsg = varSolicitud.BFEErr.ErrMsg
-                        iberrcode = varSolicitud.BFEEvents.EventCode
-                        strberrmsg = varSolicitud.BFEEvents.EventMsg
+                        strUltimoMensajeError = varRespuesta.BFEErr.ErrMsg
+                        iberrcode = varRespuesta.BFEErr.ErrCode
+                        strberrmsg = varRespuesta.BFEErr.ErrMsg
+                        iberrcode = varRespuesta.BFEEvents.EventCode
+                        strberrmsg = varRespuesta.BFEEvents.EventMsg
                         iUltimoNumeroError = 520
                         bItemCantidad = 0
                         strbRespuestaCAE = ""
 
 
-                        If Not varSolicitud.BFEResultGet Is Nothing Then
+                        If Not varRespuesta.BFEResultGet Is Nothing Then
 
-                            bNro_doc = varSolicitud.BFEResultGet.Nro_doc.ToString()
-                            bFecha_cae = varSolicitud.BFEResultGet.Fch_venc_Cae
-                            bFecha_cbte = varSolicitud.BFEResultGet.Fecha_cbte_orig
-                            bFecha_cbte_orig = varSolicitud.BFEResultGet.Fecha_cbte_orig
-                            bFecha_cbte_cae = varSolicitud.BFEResultGet.Fecha_cbte_cae
-                            bImp_iibb = varSolicitud.BFEResultGet.Imp_iibb
-                            bImp_internos = varSolicitud.BFEResultGet.Imp_internos
-                            bImp_moneda_id = varSolicitud.BFEResultGet.Imp_moneda_Id
-                            bImp_moneda_ctz = varSolicitud.BFEResultGet.Imp_moneda_ctz
-                            bImp_neto = varSolicitud.BFEResultGet.Imp_neto
-                            bimp_op_ex = varSolicitud.BFEResultGet.Imp_op_ex
-                            bImp_perc = varSolicitud.BFEResultGet.Imp_perc
-                            bImp_perc_mun = varSolicitud.BFEResultGet.Imp_perc_mun
-                            bImp_total = varSolicitud.BFEResultGet.Imp_total
-                            bImp_total_conc = varSolicitud.BFEResultGet.Imp_tot_conc
-                            bimpto_liq = varSolicitud.BFEResultGet.Impto_liq
-                            bimpto_liq_rni = varSolicitud.BFEResultGet.Impto_liq_rni
-                            bPunto_vta = varSolicitud.BFEResultGet.Punto_vta
-                            bTipo_Doc = varSolicitud.BFEResultGet.Tipo_doc
-                            bcbte_nro = CType(varSolicitud.BFEResultGet.Cbte_nro, Integer)
-                            strbRespuestaCUIT = varSolicitud.BFEResultGet.Cuit.ToString()
+                            bNro_doc = varRespuesta.BFEResultGet.Nro_doc.ToString()
+                            bFecha_cae = varRespuesta.BFEResultGet.Fch_venc_Cae
+                            bFecha_cbte = varRespuesta.BFEResultGet.Fecha_cbte_orig
+                            bFecha_cbte_orig = varRespuesta.BFEResultGet.Fecha_cbte_orig
+                            bFecha_cbte_cae = varRespuesta.BFEResultGet.Fecha_cbte_cae
+                            bImp_iibb = varRespuesta.BFEResultGet.Imp_iibb
+                            bImp_internos = varRespuesta.BFEResultGet.Imp_internos
+                            bImp_moneda_id = varRespuesta.BFEResultGet.Imp_moneda_Id
+                            bImp_moneda_ctz = varRespuesta.BFEResultGet.Imp_moneda_ctz
+                            bImp_neto = varRespuesta.BFEResultGet.Imp_neto
+                            bimp_op_ex = varRespuesta.BFEResultGet.Imp_op_ex
+                            bImp_perc = varRespuesta.BFEResultGet.Imp_perc
+                            bImp_perc_mun = varRespuesta.BFEResultGet.Imp_perc_mun
+                            bImp_total = varRespuesta.BFEResultGet.Imp_total
+                            bImp_total_conc = varRespuesta.BFEResultGet.Imp_tot_conc
+                            bimpto_liq = varRespuesta.BFEResultGet.Impto_liq
+                            bimpto_liq_rni = varRespuesta.BFEResultGet.Impto_liq_rni
+                            bPunto_vta = varRespuesta.BFEResultGet.Punto_vta
+                            bTipo_Doc = varRespuesta.BFEResultGet.Tipo_doc
+                            bcbte_nro = CType(varRespuesta.BFEResultGet.Cbte_nro, Integer)
+                            strbRespuestaCUIT = varRespuesta.BFEResultGet.Cuit.ToString()
 
                             ' CanMisMonExt depends on the CondicionIVAReceptorIdSpecified flag.
                             ' When that flag is unset it becomes an empty string.
-                            If varSolicitud.BFEResultGet.CondicionIVAReceptorIdSpecified Then
-                                bCanMisMonExt = varSolicitud.BFEResultGet.CanMisMonExt
+                            If varRespuesta.BFEResultGet.CondicionIVAReceptorIdSpecified Then
+                                bCanMisMonExt = varRespuesta.BFEResultGet.CanMisMonExt
                             Else
                                 bCanMisMonExt = ""
                             End If
                             ' When the receptor condition is not specified, 0 is stored.
-                            If varSolicitud.BFEResultGet.CondicionIVAReceptorIdSpecified Then
-                                bCondicionIvaReceptor = varSolicitud.BFEResultGet.CondicionIVAReceptorId
+                            If varRespuesta.BFEResultGet.CondicionIVAReceptorIdSpecified Then
+                                bCondicionIvaReceptor = varRespuesta.BFEResultGet.CondicionIVAReceptorId
                             Else
                                 bCondicionIvaReceptor = 0
                             End If
 
-                            strbRespuestaCAE = varSolicitud.BFEResultGet.Cae
-                            strbRespuestaFch_cbte = varSolicitud.BFEResultGet.Fecha_cbte_orig
+                            strbRespuestaCAE = varRespuesta.BFEResultGet.Cae
+                            strbRespuestaFch_cbte = varRespuesta.BFEResultGet.Fecha_cbte_orig
                             ' Production takes this from Fecha_cbte_cae, while test mode takes it
                             ' from Fch_venc_Cae.
-                            strbRespuestafch_venc_cae = varSolicitud.BFEResultGet.Fecha_cbte_cae 'CAEVencimiento
-                            strbRespuestaObs = varSolicitud.BFEResultGet.Obs
-                            strbRespuestaResultado = varSolicitud.BFEResultGet.Resultado
+                            strbRespuestafch_venc_cae = varRespuesta.BFEResultGet.Fecha_cbte_cae 'CAEVencimiento
+                            strbRespuestaObs = varRespuesta.BFEResultGet.Obs
+                            strbRespuestaResultado = varRespuesta.BFEResultGet.Resultado
 
-                            ibRespuestaCbte_numero = varSolicitud.BFEResultGet.Cbte_nro
+                            ibRespuestaCbte_numero = varRespuesta.BFEResultGet.Cbte_nro
 
 
                             If Not bQrArchivo = "" Then
                                 f1qrGenerar(100)
                             End If
 
-                            If (varSolicitud.BFEResultGet.Items Is Nothing) Then
+                            If (varRespuesta.BFEResultGet.Items Is Nothing) Then
                                 bItemCantidad = 0
                                 ReDim abProductoItem(0 To 0)
                                 bloqueoError = False
                             Else
                                 ' Same sizing as in test mode: the count, with the loop stopping
                                 ' before that value.
-                                bItemCantidad = varSolicitud.BFEResultGet.Items.Length
+                                bItemCantidad = varRespuesta.BFEResultGet.Items.Length
                                 bitem = bItemCantidad
                                 ReDim abProductoItem(0 To bitem - 1)
                                 For bitem = 0 To bItemCantidad - 1
                                     IndiceItem = bitem
-                                    bITEMimp_bonif = varSolicitud.BFEResultGet.Items(bitem).Imp_bonif
-                                    bITEMimp_total = varSolicitud.BFEResultGet.Items(bitem).Imp_total
-                                    bITEMIva_id = varSolicitud.BFEResultGet.Items(bitem).Iva_id
-                                    bITEMpro_codigo_ncm = varSolicitud.BFEResultGet.Items(bitem).Pro_codigo_ncm
-                                    bITEMpro_codigo_sec = varSolicitud.BFEResultGet.Items(bitem).Pro_codigo_sec
-                                    bITEMpro_ds = varSolicitud.BFEResultGet.Items(bitem).Pro_ds
-                                    bITEMpro_precio_uni = varSolicitud.BFEResultGet.Items(bitem).Pro_precio_uni
-                                    bITEMpro_qty = varSolicitud.BFEResultGet.Items(bitem).Pro_qty
-                                    bITEMpro_umed = varSolicitud.BFEResultGet.Items(bitem).Pro_umed
+                                    bITEMimp_bonif = varRespuesta.BFEResultGet.Items(bitem).Imp_bonif
+                                    bITEMimp_total = varRespuesta.BFEResultGet.Items(bitem).Imp_total
+                                    bITEMIva_id = varRespuesta.BFEResultGet.Items(bitem).Iva_id
+                                    bITEMpro_codigo_ncm = varRespuesta.BFEResultGet.Items(bitem).Pro_codigo_ncm
+                                    bITEMpro_codigo_sec = varRespuesta.BFEResultGet.Items(bitem).Pro_codigo_sec
+                                    bITEMpro_ds = varRespuesta.BFEResultGet.Items(bitem).Pro_ds
+                                    bITEMpro_precio_uni = varRespuesta.BFEResultGet.Items(bitem).Pro_precio_uni
+                                    bITEMpro_qty = varRespuesta.BFEResultGet.Items(bitem).Pro_qty
+                                    bITEMpro_umed = varRespuesta.BFEResultGet.Items(bitem).Pro_umed
                                 Next bitem
                             End If
 
@@ -334,7 +334,7 @@ Partial Public Class Factura
                                 ' response cannot be read back with this serializer.
                                 Dim ser As New System.Xml.Serialization.XmlSerializer(GetType(bAFIP1.BFEGetCMPResponse))
                                 Dim tw As New IO.StreamWriter(ArchivoXMLRecibido)
-                                ser.Serialize(tw, varSolicitud)
+                                ser.Serialize(tw, varRespuesta)
                                 tw.Close()
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
