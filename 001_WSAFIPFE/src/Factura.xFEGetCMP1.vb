@@ -67,12 +67,12 @@ Partial Public Class Factura
                 End Try
 
                 If xComp = True Then
-                    Dim oRef As New xAFIP1.Service
+                    Dim oServicio As New xAFIP1.Service
                     ' A proxy is attached only when ProxyUserName is not empty.
                     If ProxyUserName = "" Then
 
                     Else
-                        oRef.Proxy = proxydatos()
+                        oServicio.Proxy = proxydatos()
                     End If
 
                     Dim oget As New xAFIP1.ClsFEXGetCMP
@@ -82,7 +82,7 @@ Partial Public Class Factura
 
                     ' The test branch sets neither Url nor Timeout, so the proxy's own defaults
                     ' apply.
-                    Dim oResp As xAFIP1.FEXGetCMPResponse = oRef.FEXGetCMP(oAuth1, oget)
+                    Dim oResp As xAFIP1.FEXGetCMPResponse = oServicio.FEXGetCMP(oAuth1, oget)
                     If oResp Is Nothing Then
                         xComp = False
                         strUltimoMensajeError = "sin respuesta "
@@ -324,17 +324,17 @@ Partial Public Class Factura
                 End Try
 
                 If xComp = True Then
-                    Dim oRef As New xAFIP1.Service
+                    Dim oServicio As New xAFIP1.Service
                     If ProxyUserName = "" Then
 
                     Else
-                        oRef.Proxy = proxydatos()
+                        oServicio.Proxy = proxydatos()
                     End If
                     ' Production always sends to xDireccionServicioURL1. A TimeOut of 0 keeps the
                     ' proxy's default timeout.
-                    oRef.Url = xDireccionServicioURL1
+                    oServicio.Url = xDireccionServicioURL1
                     If TimeOut <> 0 Then
-                        oRef.Timeout = TimeOut
+                        oServicio.Timeout = TimeOut
                     End If
 
                     Dim oget As New xAFIP1.ClsFEXGetCMP
@@ -342,7 +342,7 @@ Partial Public Class Factura
                     oget.Punto_vta = nPuntoVenta
                     oget.Cbte_tipo = nTipoComprobante
 
-                    Dim oResp As xAFIP1.FEXGetCMPResponse = oRef.FEXGetCMP(oAuth1, oget)
+                    Dim oResp As xAFIP1.FEXGetCMPResponse = oServicio.FEXGetCMP(oAuth1, oget)
                     If oResp Is Nothing Then
                         xComp = False
                         strUltimoMensajeError = "sin respuesta "
