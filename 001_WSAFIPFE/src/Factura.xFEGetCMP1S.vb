@@ -60,17 +60,17 @@ Partial Public Class Factura
                     End If
                     '-----------------------------------------------------------------------'
 
-                    Dim oPtoVenta As New xAFIP1.ClsFEXGetCMP
+                    Dim oCmp As New xAFIP1.ClsFEXGetCMP
 
                     ' CLng throws on a non-numeric or out-of-range number. This is not caught
                     ' here, so the exception reaches the caller.
-                    oPtoVenta.Cbte_nro = CLng(cNumeroComprobante)
-                    oPtoVenta.Punto_vta = nPuntoVenta
-                    oPtoVenta.Cbte_tipo = CShort(nTipoComprobante)
+                    oCmp.Cbte_nro = CLng(cNumeroComprobante)
+                    oCmp.Punto_vta = nPuntoVenta
+                    oCmp.Cbte_tipo = CShort(nTipoComprobante)
 
                     ' A SOAP fault or network error from this call is not caught here and reaches
                     ' the caller.
-                    Dim eRespuesta As xAFIP1.FEXGetCMPResponse = SERVICIO.FEXGetCMP(ta, oPtoVenta)
+                    Dim eRespuesta As xAFIP1.FEXGetCMPResponse = SERVICIO.FEXGetCMP(ta, oCmp)
 
                     ' An empty reply is recorded as error 519.
                     If eRespuesta Is Nothing Then
@@ -285,12 +285,12 @@ Partial Public Class Factura
                         '**************************************
                         If Not Me.ArchivoXMLRecibido = "" Then
                             Try
-                                Dim writerF As XmlSerializer = New XmlSerializer(GetType(xAFIP1.FEXGetCMPResponse))
+                                Dim serializer As XmlSerializer = New XmlSerializer(GetType(xAFIP1.FEXGetCMPResponse))
                                 ' This StreamWriter constructor overwrites an existing file at the
                                 ' path.
                                 Dim fileF As System.IO.StreamWriter = New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
 
-                                writerF.Serialize(fileF, eRespuesta)
+                                serializer.Serialize(fileF, eRespuesta)
                                 fileF.Close()
                             Catch excepcion
                                 ' A save failure is recorded separately and does not change the
@@ -347,14 +347,14 @@ Partial Public Class Factura
 
                     '-----------------------------------------------------------------------'
 
-                    Dim oPtoVenta As New xAFIP1.ClsFEXGetCMP
+                    Dim oCmp As New xAFIP1.ClsFEXGetCMP
 
                     ' CLng throws on a non-numeric number, uncaught, as in test mode.
-                    oPtoVenta.Cbte_nro = CLng(cNumeroComprobante)
-                    oPtoVenta.Punto_vta = nPuntoVenta
-                    oPtoVenta.Cbte_tipo = CShort(nTipoComprobante)
+                    oCmp.Cbte_nro = CLng(cNumeroComprobante)
+                    oCmp.Punto_vta = nPuntoVenta
+                    oCmp.Cbte_tipo = CShort(nTipoComprobante)
 
-                    Dim eRespuesta As xAFIP1.FEXGetCMPResponse = SERVICIO.FEXGetCMP(ta, oPtoVenta)
+                    Dim eRespuesta As xAFIP1.FEXGetCMPResponse = SERVICIO.FEXGetCMP(ta, oCmp)
 
                     ' An empty reply is recorded as error 519.
                     If eRespuesta Is Nothing Then
@@ -554,11 +554,11 @@ Partial Public Class Factura
                         '**************************************
                         If Not Me.ArchivoXMLRecibido = "" Then
                             Try
-                                Dim writerF As XmlSerializer = New XmlSerializer(GetType(xAFIP1.FEXGetCMPResponse))
+                                Dim serializer As XmlSerializer = New XmlSerializer(GetType(xAFIP1.FEXGetCMPResponse))
                                 ' Overwrites an existing file at the path.
                                 Dim fileF As System.IO.StreamWriter = New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
 
-                                writerF.Serialize(fileF, eRespuesta)
+                                serializer.Serialize(fileF, eRespuesta)
                                 fileF.Close()
                             Catch excepcion
                                 ' A save failure is kept apart from the lookup result.
