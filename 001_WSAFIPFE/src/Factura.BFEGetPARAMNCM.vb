@@ -338,29 +338,29 @@ Partial Public Class Factura
                             FEservice.Proxy = proxydatos()
                         End If
 
-                        Dim FEParamGetCtz As bAFIPTest.BFEResponse_NCM = FEservice.BFEGetPARAM_NCM(FEAuthRequest)
+                        Dim FEParamGetNCM As bAFIPTest.BFEResponse_NCM = FEservice.BFEGetPARAM_NCM(FEAuthRequest)
 
-                        iberrcode = FEParamGetCtz.BFEErr.ErrCode
-                        strberrmsg = FEParamGetCtz.BFEErr.ErrMsg
+                        iberrcode = FEParamGetNCM.BFEErr.ErrCode
+                        strberrmsg = FEParamGetNCM.BFEErr.ErrMsg
 
-                        iberrcode = FEParamGetCtz.BFEErr.ErrCode
-                        strberrmsg = FEParamGetCtz.BFEErr.ErrMsg
+                        iberrcode = FEParamGetNCM.BFEErr.ErrCode
+                        strberrmsg = FEParamGetNCM.BFEErr.ErrMsg
 
                         'Si no hubo error
                         If iberrcode = 0 Then
                             ' The stored count is the number of entries returned, so every
                             ' returned entry is copied.
-                            ibProductoItemCantidad = FEParamGetCtz.BFEResultGet.Length
+                            ibProductoItemCantidad = FEParamGetNCM.BFEResultGet.Length
 
                             ReDim aBProducto(bProductoItemCantidad - 1)
 
 
                             For iProducto = 0 To bProductoItemCantidad - 1
-                                aBProducto(iProducto).NCM_codigo = FEParamGetCtz.BFEResultGet(iProducto).NCM_Codigo
-                                aBProducto(iProducto).NCM_ds = FEParamGetCtz.BFEResultGet(iProducto).NCM_Ds
-                                aBProducto(iProducto).NCM_nota = FEParamGetCtz.BFEResultGet(iProducto).NCM_Nota
-                                aBProducto(iProducto).NCM_Vig_Desde = FEParamGetCtz.BFEResultGet(iProducto).NCM_vig_desde
-                                aBProducto(iProducto).NCM_Vig_hasta = FEParamGetCtz.BFEResultGet(iProducto).NCM_vig_hasta
+                                aBProducto(iProducto).NCM_codigo = FEParamGetNCM.BFEResultGet(iProducto).NCM_Codigo
+                                aBProducto(iProducto).NCM_ds = FEParamGetNCM.BFEResultGet(iProducto).NCM_Ds
+                                aBProducto(iProducto).NCM_nota = FEParamGetNCM.BFEResultGet(iProducto).NCM_Nota
+                                aBProducto(iProducto).NCM_Vig_Desde = FEParamGetNCM.BFEResultGet(iProducto).NCM_vig_desde
+                                aBProducto(iProducto).NCM_Vig_hasta = FEParamGetNCM.BFEResultGet(iProducto).NCM_vig_hasta
                             Next
 
 
@@ -405,27 +405,27 @@ Partial Public Class Factura
                         ' bDireccionServicioURL. The test proxy keeps its built-in default.
                         FEservice.Url = bDireccionServicioURL
 
-                        Dim FEParamGetCtz As bAFIP.BFEResponse_NCM = FEservice.BFEGetPARAM_NCM(FEAuthRequest)
+                        Dim FEParamGetNCM As bAFIP.BFEResponse_NCM = FEservice.BFEGetPARAM_NCM(FEAuthRequest)
 
-                        iberrcode = FEParamGetCtz.BFEErr.ErrCode
-                        strberrmsg = FEParamGetCtz.BFEErr.ErrMsg
+                        iberrcode = FEParamGetNCM.BFEErr.ErrCode
+                        strberrmsg = FEParamGetNCM.BFEErr.ErrMsg
 
-                        iberrcode = FEParamGetCtz.BFEErr.ErrCode
-                        strberrmsg = FEParamGetCtz.BFEErr.ErrMsg
+                        iberrcode = FEParamGetNCM.BFEErr.ErrCode
+                        strberrmsg = FEParamGetNCM.BFEErr.ErrMsg
 
                         'Si no hubo error
                         If iberrcode = 0 Then
-                            ibProductoItemCantidad = FEParamGetCtz.BFEResultGet.Length
+                            ibProductoItemCantidad = FEParamGetNCM.BFEResultGet.Length
 
                             ReDim aBProducto(bProductoItemCantidad - 1)
 
 
                             For iProducto = 0 To bProductoItemCantidad - 1
-                                aBProducto(iProducto).NCM_codigo = FEParamGetCtz.BFEResultGet(iProducto).NCM_Codigo
-                                aBProducto(iProducto).NCM_ds = FEParamGetCtz.BFEResultGet(iProducto).NCM_Ds
-                                aBProducto(iProducto).NCM_nota = FEParamGetCtz.BFEResultGet(iProducto).NCM_Nota
-                                aBProducto(iProducto).NCM_Vig_Desde = FEParamGetCtz.BFEResultGet(iProducto).NCM_vig_desde
-                                aBProducto(iProducto).NCM_Vig_hasta = FEParamGetCtz.BFEResultGet(iProducto).NCM_vig_hasta
+                                aBProducto(iProducto).NCM_codigo = FEParamGetNCM.BFEResultGet(iProducto).NCM_Codigo
+                                aBProducto(iProducto).NCM_ds = FEParamGetNCM.BFEResultGet(iProducto).NCM_Ds
+                                aBProducto(iProducto).NCM_nota = FEParamGetNCM.BFEResultGet(iProducto).NCM_Nota
+                                aBProducto(iProducto).NCM_Vig_Desde = FEParamGetNCM.BFEResultGet(iProducto).NCM_vig_desde
+                                aBProducto(iProducto).NCM_Vig_hasta = FEParamGetNCM.BFEResultGet(iProducto).NCM_vig_hasta
                             Next
 
 
@@ -486,29 +486,29 @@ Partial Public Class Factura
                             FEservice.Proxy = proxydatos()
                         End If
 
-                        Dim FEParamGetCtz As bAFIPTest1.BFEResponse_NCM = FEservice.BFEGetPARAM_NCM(FEAuthRequest)
+                        Dim FEParamGetNCM As bAFIPTest1.BFEResponse_NCM = FEservice.BFEGetPARAM_NCM(FEAuthRequest)
 
-                        iberrcode = FEParamGetCtz.BFEErr.ErrCode
-                        strberrmsg = FEParamGetCtz.BFEErr.ErrMsg
+                        iberrcode = FEParamGetNCM.BFEErr.ErrCode
+                        strberrmsg = FEParamGetNCM.BFEErr.ErrMsg
 
-                        iberrcode = FEParamGetCtz.BFEErr.ErrCode
-                        strberrmsg = FEParamGetCtz.BFEErr.ErrMsg
+                        iberrcode = FEParamGetNCM.BFEErr.ErrCode
+                        strberrmsg = FEParamGetNCM.BFEErr.ErrMsg
 
                         'Si no hubo error
                         If iberrcode = 0 Then
                             ' The count comes from the returned array, the same as in the
                             ' other version.
-                            ibProductoItemCantidad = FEParamGetCtz.BFEResultGet.Length
+                            ibProductoItemCantidad = FEParamGetNCM.BFEResultGet.Length
 
                             ReDim aBProducto(bProductoItemCantidad - 1)
 
 
                             For iProducto = 0 To bProductoItemCantidad - 1
-                                aBProducto(iProducto).NCM_codigo = FEParamGetCtz.BFEResultGet(iProducto).NCM_Codigo
-                                aBProducto(iProducto).NCM_ds = FEParamGetCtz.BFEResultGet(iProducto).NCM_Ds
-                                aBProducto(iProducto).NCM_nota = FEParamGetCtz.BFEResultGet(iProducto).NCM_Nota
-                                aBProducto(iProducto).NCM_Vig_Desde = FEParamGetCtz.BFEResultGet(iProducto).NCM_vig_desde
-                                aBProducto(iProducto).NCM_Vig_hasta = FEParamGetCtz.BFEResultGet(iProducto).NCM_vig_hasta
+                                aBProducto(iProducto).NCM_codigo = FEParamGetNCM.BFEResultGet(iProducto).NCM_Codigo
+                                aBProducto(iProducto).NCM_ds = FEParamGetNCM.BFEResultGet(iProducto).NCM_Ds
+                                aBProducto(iProducto).NCM_nota = FEParamGetNCM.BFEResultGet(iProducto).NCM_Nota
+                                aBProducto(iProducto).NCM_Vig_Desde = FEParamGetNCM.BFEResultGet(iProducto).NCM_vig_desde
+                                aBProducto(iProducto).NCM_Vig_hasta = FEParamGetNCM.BFEResultGet(iProducto).NCM_vig_hasta
                             Next
 
 
@@ -550,27 +550,27 @@ Partial Public Class Factura
                         ' not bDireccionServicioURL.
                         FEservice.Url = bDireccionServicioURL1
 
-                        Dim FEParamGetCtz As bAFIP1.BFEResponse_NCM = FEservice.BFEGetPARAM_NCM(FEAuthRequest)
+                        Dim FEParamGetNCM As bAFIP1.BFEResponse_NCM = FEservice.BFEGetPARAM_NCM(FEAuthRequest)
 
-                        iberrcode = FEParamGetCtz.BFEErr.ErrCode
-                        strberrmsg = FEParamGetCtz.BFEErr.ErrMsg
+                        iberrcode = FEParamGetNCM.BFEErr.ErrCode
+                        strberrmsg = FEParamGetNCM.BFEErr.ErrMsg
 
-                        iberrcode = FEParamGetCtz.BFEErr.ErrCode
-                        strberrmsg = FEParamGetCtz.BFEErr.ErrMsg
+                        iberrcode = FEParamGetNCM.BFEErr.ErrCode
+                        strberrmsg = FEParamGetNCM.BFEErr.ErrMsg
 
                         'Si no hubo error
                         If iberrcode = 0 Then
-                            ibProductoItemCantidad = FEParamGetCtz.BFEResultGet.Length
+                            ibProductoItemCantidad = FEParamGetNCM.BFEResultGet.Length
 
                             ReDim aBProducto(bProductoItemCantidad - 1)
 
 
                             For iProducto = 0 To bProductoItemCantidad - 1
-                                aBProducto(iProducto).NCM_codigo = FEParamGetCtz.BFEResultGet(iProducto).NCM_Codigo
-                                aBProducto(iProducto).NCM_ds = FEParamGetCtz.BFEResultGet(iProducto).NCM_Ds
-                                aBProducto(iProducto).NCM_nota = FEParamGetCtz.BFEResultGet(iProducto).NCM_Nota
-                                aBProducto(iProducto).NCM_Vig_Desde = FEParamGetCtz.BFEResultGet(iProducto).NCM_vig_desde
-                                aBProducto(iProducto).NCM_Vig_hasta = FEParamGetCtz.BFEResultGet(iProducto).NCM_vig_hasta
+                                aBProducto(iProducto).NCM_codigo = FEParamGetNCM.BFEResultGet(iProducto).NCM_Codigo
+                                aBProducto(iProducto).NCM_ds = FEParamGetNCM.BFEResultGet(iProducto).NCM_Ds
+                                aBProducto(iProducto).NCM_nota = FEParamGetNCM.BFEResultGet(iProducto).NCM_Nota
+                                aBProducto(iProducto).NCM_Vig_Desde = FEParamGetNCM.BFEResultGet(iProducto).NCM_vig_desde
+                                aBProducto(iProducto).NCM_Vig_hasta = FEParamGetNCM.BFEResultGet(iProducto).NCM_vig_hasta
                             Next
 
 
