@@ -622,7 +622,7 @@ Partial Public Class Factura
             Dim bOK As Boolean = True
             ' Starts as "0" so an invalid ticket or a thrown call still returns a parseable
             ' number.
-            Dim iCMPNumero As String = "0"
+            Dim strCMPNumero As String = "0"
 
             ixerrcode = 0
             strxerrmsg = ""
@@ -663,11 +663,11 @@ Partial Public Class Factura
                             strUltimoMensajeError = objRes.FEXErr.ErrMsg
 
                             If (objRes.FEXResult_LastCMP Is Nothing) Then
-                                iCMPNumero = "0"
+                                strCMPNumero = "0"
                             Else
                                 ' Cbte_nro is converted with ToString, so the text matches the
                                 ' integer the service sent.
-                                iCMPNumero = objRes.FEXResult_LastCMP.Cbte_nro.ToString
+                                strCMPNumero = objRes.FEXResult_LastCMP.Cbte_nro.ToString
                             End If
 
 
@@ -712,9 +712,9 @@ Partial Public Class Factura
                             strUltimoMensajeError = objRes.FEXErr.ErrMsg
 
                             If (objRes.FEXResult_LastCMP Is Nothing) Then
-                                iCMPNumero = "0"
+                                strCMPNumero = "0"
                             Else
-                                iCMPNumero = objRes.FEXResult_LastCMP.Cbte_nro.ToString
+                                strCMPNumero = objRes.FEXResult_LastCMP.Cbte_nro.ToString
                             End If
 
 
@@ -732,7 +732,7 @@ Partial Public Class Factura
                 bOK = False
             End If
 
-            Return iCMPNumero
+            Return strCMPNumero
         End If
 
     End Function
