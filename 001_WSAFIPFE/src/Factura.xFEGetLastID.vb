@@ -174,8 +174,8 @@ Partial Public Class Factura
         Dim blState As Boolean = True
         ' A failure returns "" rather than the "0" used by the LastCMP methods, so callers must
         ' check iUltimoNumeroError before parsing. An Id of 1234 comes back as "1234".
-        Dim lnProchoID As Long = 0
-        Dim strProchoID As String = ""
+        Dim lnUltimoID As Long = 0
+        Dim strUltimoID As String = ""
         '
         ixerrcode = 0
         strxerrmsg = ""
@@ -209,8 +209,8 @@ Partial Public Class Factura
                         ' service answers with an error and no FEXResultGet, this line throws and
                         ' the catch records 518 with the exception text. Only ixerrcode and
                         ' strxerrmsg then still carry the service's own error.
-                        lnProchoID = xFEResult.FEXResultGet.Id
-                        strProchoID = lnProchoID.ToString
+                        lnUltimoID = xFEResult.FEXResultGet.Id
+                        strUltimoID = lnUltimoID.ToString
                         strxerrmsg = xFEResult.FEXErr.ErrMsg
 
                         ' Verifica RESULT GET
@@ -249,8 +249,8 @@ Partial Public Class Factura
                         strxerrmsg = xFEResult.FEXErr.ErrMsg
                         ' Same ordering as the test branch: a missing FEXResultGet throws here,
                         ' and the service error survives only in ixerrcode and strxerrmsg.
-                        lnProchoID = xFEResult.FEXResultGet.Id
-                        strProchoID = lnProchoID.ToString
+                        lnUltimoID = xFEResult.FEXResultGet.Id
+                        strUltimoID = lnUltimoID.ToString
                         strxerrmsg = xFEResult.FEXErr.ErrMsg
 
                         ' Verifica RESULT GET
@@ -268,7 +268,7 @@ Partial Public Class Factura
             blState = False
         End If
         '
-        xFEGetLast_ID = strProchoID
+        xFEGetLast_ID = strUltimoID
     End Function
 
     '
@@ -282,8 +282,8 @@ Partial Public Class Factura
     Friend Function xFEGetLast_ID1() As String
         '
         Dim blState As Boolean = True
-        Dim lnProchoID As Long = 0
-        Dim strProchoID As String = ""
+        Dim lnUltimoID As Long = 0
+        Dim strUltimoID As String = ""
         '
         ixerrcode = 0
         strxerrmsg = ""
@@ -315,8 +315,8 @@ Partial Public Class Factura
                         strxerrmsg = xFEResult.FEXErr.ErrMsg
                         ' A missing FEXResultGet throws here before iUltimoNumeroError receives
                         ' the service code, so the caller sees 518 instead.
-                        lnProchoID = xFEResult.FEXResultGet.Id
-                        strProchoID = lnProchoID.ToString
+                        lnUltimoID = xFEResult.FEXResultGet.Id
+                        strUltimoID = lnUltimoID.ToString
                         strxerrmsg = xFEResult.FEXErr.ErrMsg
 
                         ' Verifica RESULT GET
@@ -355,8 +355,8 @@ Partial Public Class Factura
                         strxerrmsg = xFEResult.FEXErr.ErrMsg
                         ' Same as the test branch: a missing FEXResultGet ends in the catch with
                         ' 518, and "" is returned.
-                        lnProchoID = xFEResult.FEXResultGet.Id
-                        strProchoID = lnProchoID.ToString
+                        lnUltimoID = xFEResult.FEXResultGet.Id
+                        strUltimoID = lnUltimoID.ToString
                         strxerrmsg = xFEResult.FEXErr.ErrMsg
 
                         ' Verifica RESULT GET
@@ -374,7 +374,7 @@ Partial Public Class Factura
             blState = False
         End If
         '
-        xFEGetLast_ID1 = strProchoID
+        xFEGetLast_ID1 = strUltimoID
     End Function
 
     '    Devuelvo un entero por el interop de SQL
