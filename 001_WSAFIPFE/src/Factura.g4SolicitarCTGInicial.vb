@@ -178,11 +178,11 @@ Partial Public Class Factura
                         ' Without a controls array, the control count stays 0 from the reset.
                         If soapSolicitarCTGRespuesta.datosSolicitarCTGResponse.arrayControles Is Nothing Then
                         Else
-                            Me.g1iRespuestaCTGControlItemCantidad = CInt(soapSolicitarCTGRespuesta.datosSolicitarCTGResponse.arrayControles.Length)
+                            Me.g1iRespuestaCTGControlItemCantidad = soapSolicitarCTGRespuesta.datosSolicitarCTGResponse.arrayControles.Length
                         End If
                     End If
                     If soapSolicitarCTGRespuesta.arrayErrores IsNot Nothing Then
-                        Me.g1iRespuestaCTGErrorItemCantidad = CInt(soapSolicitarCTGRespuesta.arrayErrores.Length)
+                        Me.g1iRespuestaCTGErrorItemCantidad = soapSolicitarCTGRespuesta.arrayErrores.Length
                     End If
                     Me.g1strRespuestaCTGObservacion = soapSolicitarCTGRespuesta.observacion
 
@@ -332,11 +332,11 @@ Partial Public Class Factura
                         End If
                         If soapSolicitarCTGRespuesta.datosSolicitarCTGResponse.arrayControles Is Nothing Then
                         Else
-                            Me.g1iRespuestaCTGControlItemCantidad = CInt(soapSolicitarCTGRespuesta.datosSolicitarCTGResponse.arrayControles.Length)
+                            Me.g1iRespuestaCTGControlItemCantidad = soapSolicitarCTGRespuesta.datosSolicitarCTGResponse.arrayControles.Length
                         End If
                     End If
                     If soapSolicitarCTGRespuesta.arrayErrores IsNot Nothing Then
-                        Me.g1iRespuestaCTGErrorItemCantidad = CInt(soapSolicitarCTGRespuesta.arrayErrores.Length)
+                        Me.g1iRespuestaCTGErrorItemCantidad = soapSolicitarCTGRespuesta.arrayErrores.Length
                     End If
                     Me.g1strRespuestaCTGObservacion = soapSolicitarCTGRespuesta.observacion
 
