@@ -126,9 +126,9 @@ Partial Public Class Factura
                     If Not Me.ArchivoXMLEnviado = "" Then
                         Try
                             Dim objetoserializador2 As New XmlSerializer(GetType(WSAFIPFEC.G4Test.solicitarCTGInicialRequestType))
-                            Dim objetosreader2 As New StreamWriter(Me.ArchivoXMLEnviado)
-                            objetoserializador2.Serialize(objetosreader2, soapSolicitarCTGInicialRequestType)
-                            objetosreader2.Close()
+                            Dim objetoswriter2 As New StreamWriter(Me.ArchivoXMLEnviado)
+                            objetoserializador2.Serialize(objetoswriter2, soapSolicitarCTGInicialRequestType)
+                            objetoswriter2.Close()
                         Catch ex As Exception
                             Me.strArchivoXMLError = ex.Message
                         End Try
@@ -148,9 +148,9 @@ Partial Public Class Factura
                     If Not Me.ArchivoXMLRecibido = "" Then
                         Try
                             Dim objetoserializador As New XmlSerializer(GetType(WSAFIPFEC.G4Test.solicitarCTGReturnType))
-                            Dim objetosreader As New StreamWriter(Me.ArchivoXMLRecibido)
-                            objetoserializador.Serialize(objetosreader, soapSolicitarCTGRespuesta)
-                            objetosreader.Close()
+                            Dim objetoswriter As New StreamWriter(Me.ArchivoXMLRecibido)
+                            objetoserializador.Serialize(objetoswriter, soapSolicitarCTGRespuesta)
+                            objetoswriter.Close()
                         Catch ex As Exception
                             Me.strArchivoXMLError = ex.Message
                         End Try
@@ -288,9 +288,9 @@ Partial Public Class Factura
                     If Not Me.ArchivoXMLEnviado = "" Then
                         Try
                             Dim objetoserializador2 As New XmlSerializer(GetType(WSAFIPFE.g4AFIP.solicitarCTGInicialRequestType))
-                            Dim objetosreader2 As New StreamWriter(Me.ArchivoXMLEnviado)
-                            objetoserializador2.Serialize(objetosreader2, soapSolicitarCTGInicialRequestType)
-                            objetosreader2.Close()
+                            Dim objetoswriter2 As New StreamWriter(Me.ArchivoXMLEnviado)
+                            objetoserializador2.Serialize(objetoswriter2, soapSolicitarCTGInicialRequestType)
+                            objetoswriter2.Close()
                         Catch ex As Exception
                             Me.strArchivoXMLError = ex.Message
                         End Try
@@ -306,9 +306,9 @@ Partial Public Class Factura
                     If Not Me.ArchivoXMLRecibido = "" Then
                         Try
                             Dim objetoserializador As New XmlSerializer(GetType(WSAFIPFE.g4AFIP.solicitarCTGReturnType))
-                            Dim objetosreader As New StreamWriter(Me.ArchivoXMLRecibido)
-                            objetoserializador.Serialize(objetosreader, soapSolicitarCTGRespuesta)
-                            objetosreader.Close()
+                            Dim objetoswriter As New StreamWriter(Me.ArchivoXMLRecibido)
+                            objetoserializador.Serialize(objetoswriter, soapSolicitarCTGRespuesta)
+                            objetoswriter.Close()
                         Catch ex As Exception
                             Me.strArchivoXMLError = ex.Message
                         End Try
