@@ -48,7 +48,7 @@ Partial Public Class Factura
       Dim n As Integer
 
       Dim x As XmlSerializer
-      Dim Writr As StreamWriter
+      Dim writer As StreamWriter
 
 
       ' Resets state so values from an earlier call do not carry over into this one.
@@ -147,10 +147,10 @@ Partial Public Class Factura
                If Not ArchivoXMLEnviado = "" Then
                   Try
                      x = New XmlSerializer(GetType(g2AFIPTest.confirmarArriboRequestType))
-                     Writr = New StreamWriter(ArchivoXMLEnviado)
+                     writer = New StreamWriter(ArchivoXMLEnviado)
 
-                     x.Serialize(Writr, g2confirmarArriboRequestTypeTest)
-                     Writr.Close()
+                     x.Serialize(writer, g2confirmarArriboRequestTypeTest)
+                     writer.Close()
                   Catch ex1 As Exception
                      strArchivoXMLError = ex1.Message
                   End Try
@@ -173,10 +173,10 @@ Partial Public Class Factura
                If Not ArchivoXMLRecibido = "" Then
                   Try
                      x = New XmlSerializer(GetType(g2AFIPTest.operacionCTGReturnType))
-                     Writr = New StreamWriter(ArchivoXMLRecibido)
+                     writer = New StreamWriter(ArchivoXMLRecibido)
 
-                     x.Serialize(Writr, g2confirmarArriboReplyTypeTest)
-                     Writr.Close()
+                     x.Serialize(writer, g2confirmarArriboReplyTypeTest)
+                     writer.Close()
                   Catch ex1 As Exception
                      strArchivoXMLError = ex1.Message
                   End Try
@@ -262,10 +262,10 @@ Partial Public Class Factura
                If Not ArchivoXMLEnviado = "" Then
                   Try
                      x = New XmlSerializer(GetType(g2AFIP.confirmarArriboRequestType))
-                     Writr = New StreamWriter(ArchivoXMLEnviado)
+                     writer = New StreamWriter(ArchivoXMLEnviado)
 
-                     x.Serialize(Writr, g2confirmarArriboRequestTypeProd)
-                     Writr.Close()
+                     x.Serialize(writer, g2confirmarArriboRequestTypeProd)
+                     writer.Close()
                   Catch ex1 As Exception
                      strArchivoXMLError = ex1.Message
                   End Try
@@ -283,10 +283,10 @@ Partial Public Class Factura
                If Not ArchivoXMLRecibido = "" Then
                   Try
                      x = New XmlSerializer(GetType(g2AFIP.operacionCTGReturnType))
-                     Writr = New StreamWriter(ArchivoXMLRecibido)
+                     writer = New StreamWriter(ArchivoXMLRecibido)
 
-                     x.Serialize(Writr, g2confirmarArriboReplyTypeProd)
-                     Writr.Close()
+                     x.Serialize(writer, g2confirmarArriboReplyTypeProd)
+                     writer.Close()
                   Catch ex1 As Exception
                      strArchivoXMLError = ex1.Message
                   End Try
@@ -361,7 +361,7 @@ Partial Public Class Factura
       Dim n As Integer
 
       Dim x As XmlSerializer
-      Dim Writr As StreamWriter
+      Dim writer As StreamWriter
 
 
       ' Resets state so values from an earlier call do not carry over.
@@ -452,10 +452,10 @@ Partial Public Class Factura
                If Not ArchivoXMLEnviado = "" Then
                   Try
                      x = New XmlSerializer(GetType(WSAFIPFEC.G4Test.confirmarArriboRequestType))
-                     Writr = New StreamWriter(ArchivoXMLEnviado)
+                     writer = New StreamWriter(ArchivoXMLEnviado)
 
-                     x.Serialize(Writr, g4confirmarArriboRequestTypeTest)
-                     Writr.Close()
+                     x.Serialize(writer, g4confirmarArriboRequestTypeTest)
+                     writer.Close()
                   Catch ex1 As Exception
                      strArchivoXMLError = ex1.Message
                   End Try
@@ -473,10 +473,10 @@ Partial Public Class Factura
                If Not ArchivoXMLRecibido = "" Then
                   Try
                      x = New XmlSerializer(GetType(WSAFIPFEC.G4Test.operacionCTGReturnType))
-                     Writr = New StreamWriter(ArchivoXMLRecibido)
+                     writer = New StreamWriter(ArchivoXMLRecibido)
 
-                     x.Serialize(Writr, g4confirmarArriboReplyTypeTest)
-                     Writr.Close()
+                     x.Serialize(writer, g4confirmarArriboReplyTypeTest)
+                     writer.Close()
                   Catch ex1 As Exception
                      strArchivoXMLError = ex1.Message
                   End Try
@@ -552,10 +552,10 @@ Partial Public Class Factura
                If Not ArchivoXMLEnviado = "" Then
                   Try
                      x = New XmlSerializer(GetType(g4AFIP.confirmarArriboRequestType))
-                     Writr = New StreamWriter(ArchivoXMLEnviado)
+                     writer = New StreamWriter(ArchivoXMLEnviado)
 
-                     x.Serialize(Writr, g4confirmarArriboRequestTypeProd)
-                     Writr.Close()
+                     x.Serialize(writer, g4confirmarArriboRequestTypeProd)
+                     writer.Close()
                   Catch ex1 As Exception
                      strArchivoXMLError = ex1.Message
                   End Try
@@ -573,10 +573,10 @@ Partial Public Class Factura
                If Not ArchivoXMLRecibido = "" Then
                   Try
                      x = New XmlSerializer(GetType(g4AFIP.operacionCTGReturnType))
-                     Writr = New StreamWriter(ArchivoXMLRecibido)
+                     writer = New StreamWriter(ArchivoXMLRecibido)
 
-                     x.Serialize(Writr, g4confirmarArriboReplyTypeProd)
-                     Writr.Close()
+                     x.Serialize(writer, g4confirmarArriboReplyTypeProd)
+                     writer.Close()
                   Catch ex1 As Exception
                      strArchivoXMLError = ex1.Message
                   End Try
