@@ -116,9 +116,9 @@ Partial Public Class Factura
                     ' fail the request.
                     If ArchivoXMLEnviado <> "" Then
                         Try
-                            Dim Reader1 As New XmlSerializer(GetType(g2AFIPTest.solicitarCTGInicialRequestType))
+                            Dim Serializer1 As New XmlSerializer(GetType(g2AFIPTest.solicitarCTGInicialRequestType))
                             Dim WriteToXml1 As New StreamWriter(ArchivoXMLEnviado)
-                            Reader1.Serialize(WriteToXml1, gDatosEntradaTest)
+                            Serializer1.Serialize(WriteToXml1, gDatosEntradaTest)
                             WriteToXml1.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -142,9 +142,9 @@ Partial Public Class Factura
                         ' even if reading them later raises an error.
                         If ArchivoXMLRecibido <> "" Then
                             Try
-                                Dim Reader2 As New XmlSerializer(GetType(g2AFIPTest.solicitarCTGReturnType))
+                                Dim Serializer2 As New XmlSerializer(GetType(g2AFIPTest.solicitarCTGReturnType))
                                 Dim WriteToXml2 As New StreamWriter(ArchivoXMLRecibido)
-                                Reader2.Serialize(WriteToXml2, gRegistroOficialTest)
+                                Serializer2.Serialize(WriteToXml2, gRegistroOficialTest)
                                 WriteToXml2.Close()
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
@@ -297,9 +297,9 @@ Partial Public Class Factura
 
                     If ArchivoXMLEnviado <> "" Then
                         Try
-                            Dim Reader1 As New XmlSerializer(GetType(g2AFIP.solicitarCTGInicialRequestType))
+                            Dim Serializer1 As New XmlSerializer(GetType(g2AFIP.solicitarCTGInicialRequestType))
                             Dim WriteToXml1 As New StreamWriter(ArchivoXMLEnviado)
-                            Reader1.Serialize(WriteToXml1, gDatosEntrada)
+                            Serializer1.Serialize(WriteToXml1, gDatosEntrada)
                             WriteToXml1.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -317,9 +317,9 @@ Partial Public Class Factura
 
                         If ArchivoXMLRecibido <> "" Then
                             Try
-                                Dim Reader2 As New XmlSerializer(GetType(g2AFIP.solicitarCTGReturnType))
+                                Dim Serializer2 As New XmlSerializer(GetType(g2AFIP.solicitarCTGReturnType))
                                 Dim WriteToXml2 As New StreamWriter(ArchivoXMLRecibido)
-                                Reader2.Serialize(WriteToXml2, gRegistroOficial)
+                                Serializer2.Serialize(WriteToXml2, gRegistroOficial)
                                 WriteToXml2.Close()
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
