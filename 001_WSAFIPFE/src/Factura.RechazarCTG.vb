@@ -103,12 +103,12 @@ Partial Public Class Factura
                     ' kept too.
                     If ArchivoXMLRecibido <> "" Then
                         Dim g2serRespuesta As XmlSerializer
-                        Dim g2srReader As StreamWriter
+                        Dim g2srWriter As StreamWriter
                         Try
                             g2serRespuesta = New XmlSerializer(GetType(g2AFIPTest.operacionCTGReturnType))
-                            g2srReader = New StreamWriter(ArchivoXMLRecibido)
-                            g2serRespuesta.Serialize(g2srReader, g2respAFIP)
-                            g2srReader.Close()
+                            g2srWriter = New StreamWriter(ArchivoXMLRecibido)
+                            g2serRespuesta.Serialize(g2srWriter, g2respAFIP)
+                            g2srWriter.Close()
                         Catch g2ex As Exception
                             strArchivoXMLError = g2ex.Message
                         End Try
@@ -209,12 +209,12 @@ Partial Public Class Factura
                     End If
                     If ArchivoXMLRecibido <> "" Then
                         Dim g2serRespuesta As XmlSerializer
-                        Dim g2srReader As StreamWriter
+                        Dim g2srWriter As StreamWriter
                         Try
                             g2serRespuesta = New XmlSerializer(GetType(g2AFIP.operacionCTGReturnType))
-                            g2srReader = New StreamWriter(ArchivoXMLRecibido)
-                            g2serRespuesta.Serialize(g2srReader, g2respAFIP)
-                            g2srReader.Close()
+                            g2srWriter = New StreamWriter(ArchivoXMLRecibido)
+                            g2serRespuesta.Serialize(g2srWriter, g2respAFIP)
+                            g2srWriter.Close()
                         Catch g2ex As Exception
                             strArchivoXMLError = g2ex.Message
                         End Try
@@ -342,12 +342,12 @@ Partial Public Class Factura
                     ' kept too.
                     If ArchivoXMLRecibido <> "" Then
                         Dim g4serRespuesta As XmlSerializer
-                        Dim g4srReader As StreamWriter
+                        Dim g4srWriter As StreamWriter
                         Try
                             g4serRespuesta = New XmlSerializer(GetType(WSAFIPFEC.G4Test.operacionCTGReturnType))
-                            g4srReader = New StreamWriter(ArchivoXMLRecibido)
-                            g4serRespuesta.Serialize(g4srReader, g4respAFIP)
-                            g4srReader.Close()
+                            g4srWriter = New StreamWriter(ArchivoXMLRecibido)
+                            g4serRespuesta.Serialize(g4srWriter, g4respAFIP)
+                            g4srWriter.Close()
                         Catch g4ex As Exception
                             strArchivoXMLError = g4ex.Message
                         End Try
@@ -446,13 +446,13 @@ Partial Public Class Factura
                     End If
                     If ArchivoXMLRecibido <> "" Then
                         Dim g4serRespuesta As XmlSerializer
-                        Dim g4srReader As StreamWriter
+                        Dim g4srWriter As StreamWriter
                         Try
                             g4serRespuesta = New XmlSerializer(GetType(g4AFIP.operacionCTGReturnType))
                             ' StreamWriter replaces any file already at ArchivoXMLRecibido.
-                            g4srReader = New StreamWriter(ArchivoXMLRecibido)
-                            g4serRespuesta.Serialize(g4srReader, g4respAFIP)
-                            g4srReader.Close()
+                            g4srWriter = New StreamWriter(ArchivoXMLRecibido)
+                            g4serRespuesta.Serialize(g4srWriter, g4respAFIP)
+                            g4srWriter.Close()
                         Catch g4ex As Exception
                             strArchivoXMLError = g4ex.Message
                         End Try
