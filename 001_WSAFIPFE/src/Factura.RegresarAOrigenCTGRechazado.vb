@@ -83,10 +83,10 @@ Partial Public Class Factura
                 Try
 
                     Dim MyPara As New g1AFIPTest.regresarAOrigenCTGRechazadoRequestType
-                    Dim w4 As New g1AFIPTest.datosCTGType
+                    Dim datosCTG As New g1AFIPTest.datosCTGType
 
 
-                    With w4
+                    With datosCTG
                         ' Non-numeric carta de porte or CTG text throws here. The general
                         ' catch then reports it as error 7.
                         .cartaPorte = CLng(strCartaPorte)
@@ -107,7 +107,7 @@ Partial Public Class Factura
 
                     MyPara.auth = Auth1
 
-                    MyPara.datosRegresarAOrigenCTGRechazado = w4
+                    MyPara.datosRegresarAOrigenCTGRechazado = datosCTG
 
                     ' The request copy is written before the call, so it exists even when the
                     ' call fails. A failure to write it only fills strArchivoXMLError and does
@@ -123,13 +123,13 @@ Partial Public Class Factura
                         End Try
                     End If
 
-                    Dim w5 As g1AFIPTest.operacionCTGReturnType
+                    Dim respuesta As g1AFIPTest.operacionCTGReturnType
 
-                    w5 = srvCTG.regresarAOrigenCTGRechazado(MyPara)
+                    respuesta = srvCTG.regresarAOrigenCTGRechazado(MyPara)
 
                     ' A null response is error 101. The GoTo skips saving the response and
                     ' reading its errors.
-                    If w5 Is Nothing Then
+                    If respuesta Is Nothing Then
                         bResultGeneral = False
                         iUltimoNumeroError = 101
                         strUltimoMensajeError = "sin respuesta"
@@ -141,7 +141,7 @@ Partial Public Class Factura
                         Try
                             Dim xmlSerRet As New System.Xml.Serialization.XmlSerializer(GetType(g1AFIPTest.operacionCTGReturnType))
                             Dim sw2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                            xmlSerRet.Serialize(sw2, w5)
+                            xmlSerRet.Serialize(sw2, respuesta)
                             sw2.Close()
                         Catch ex2 As Exception
                             strArchivoXMLError = ex2.Message
@@ -150,26 +150,26 @@ Partial Public Class Factura
 
                     ' A missing datosResponse marks the call as failed, but the error list
                     ' below is still read so the caller can see why.
-                    If w5.datosResponse Is Nothing Then
+                    If respuesta.datosResponse Is Nothing Then
                         bResultGeneral = False
                     Else
 
-                        g1lRespuestaCTGCartaPorte = CLng(w5.datosResponse.cartaPorte.ToString)
-                        g1lRespuestaCTG = CLng(w5.datosResponse.ctg.ToString)
-                        g1lRespuestaCTGCodigoOperacion = CLng(w5.datosResponse.codigoOperacion.ToString)
-                        g1strRespuestaCTGFecha = w5.datosResponse.fechaHora
+                        g1lRespuestaCTGCartaPorte = CLng(respuesta.datosResponse.cartaPorte.ToString)
+                        g1lRespuestaCTG = CLng(respuesta.datosResponse.ctg.ToString)
+                        g1lRespuestaCTGCodigoOperacion = CLng(respuesta.datosResponse.codigoOperacion.ToString)
+                        g1strRespuestaCTGFecha = respuesta.datosResponse.fechaHora
 
                     End If
 
                     ' If the response has no error array, the error count stays 0.
-                    If w5.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = w5.arrayErrores.Length
+                    If respuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
 
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ' The upper bound is count minus 1. For example, 3 errors give indices
                         ' 0 to 2.
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(i).descripcion = w5.arrayErrores(i)
+                            ag1RespuestaCTGErrores(i).descripcion = respuesta.arrayErrores(i)
                         Next
                     End If
 
@@ -216,9 +216,9 @@ NoDefinido:
 
 
                     Dim MyPara As New g1AFIP.regresarAOrigenCTGRechazadoRequestType
-                    Dim w4 As New g1AFIP.datosCTGType
+                    Dim datosCTG As New g1AFIP.datosCTGType
 
-                    With w4
+                    With datosCTG
                         .cartaPorte = CLng(strCartaPorte)
                         .ctg = CLng(strCTG)
 
@@ -237,7 +237,7 @@ NoDefinido:
 
 
                     MyPara.auth = Auth1
-                    MyPara.datosRegresarAOrigenCTGRechazado = w4
+                    MyPara.datosRegresarAOrigenCTGRechazado = datosCTG
 
 
                     If ArchivoXMLEnviado <> "" Then
@@ -251,11 +251,11 @@ NoDefinido:
                         End Try
                     End If
 
-                    Dim w5 As g1AFIP.operacionCTGReturnType
+                    Dim respuesta As g1AFIP.operacionCTGReturnType
 
-                    w5 = srvCTG.regresarAOrigenCTGRechazado(MyPara)
+                    respuesta = srvCTG.regresarAOrigenCTGRechazado(MyPara)
 
-                    If w5 Is Nothing Then
+                    If respuesta Is Nothing Then
                         bResultGeneral = False
                         iUltimoNumeroError = 101
                         strUltimoMensajeError = "sin respuesta"
@@ -267,7 +267,7 @@ NoDefinido:
                         Try
                             Dim xmlSerRet As New System.Xml.Serialization.XmlSerializer(GetType(g1AFIP.operacionCTGReturnType))
                             Dim sw2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                            xmlSerRet.Serialize(sw2, w5)
+                            xmlSerRet.Serialize(sw2, respuesta)
                             sw2.Close()
                         Catch ex2 As Exception
                             strArchivoXMLError = ex2.Message
@@ -275,23 +275,23 @@ NoDefinido:
                     End If
 
 
-                    If w5.datosResponse Is Nothing Then
+                    If respuesta.datosResponse Is Nothing Then
                         bResultGeneral = False
                     Else
 
-                        g1lRespuestaCTGCartaPorte = CLng(w5.datosResponse.cartaPorte.ToString)
-                        g1lRespuestaCTG = CLng(w5.datosResponse.ctg.ToString)
-                        g1lRespuestaCTGCodigoOperacion = CLng(w5.datosResponse.codigoOperacion.ToString)
-                        g1strRespuestaCTGFecha = w5.datosResponse.fechaHora
+                        g1lRespuestaCTGCartaPorte = CLng(respuesta.datosResponse.cartaPorte.ToString)
+                        g1lRespuestaCTG = CLng(respuesta.datosResponse.ctg.ToString)
+                        g1lRespuestaCTGCodigoOperacion = CLng(respuesta.datosResponse.codigoOperacion.ToString)
+                        g1strRespuestaCTGFecha = respuesta.datosResponse.fechaHora
 
                     End If
 
-                    If w5.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = w5.arrayErrores.Length
+                    If respuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
 
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(i).descripcion = w5.arrayErrores(i)
+                            ag1RespuestaCTGErrores(i).descripcion = respuesta.arrayErrores(i)
                         Next
                     End If
 
@@ -373,9 +373,9 @@ NoDefinido1:
                 Try
 
                     Dim MyPara As New g2AFIPTest.regresarAOrigenCTGRechazadoRequestType
-                    Dim w4 As New g2AFIPTest.datosRegresarAOrigenCTGRechazadoType
+                    Dim datosCTG As New g2AFIPTest.datosRegresarAOrigenCTGRechazadoType
 
-                    With w4
+                    With datosCTG
                         .cartaPorte = CLng(strCartaPorte)
                         .ctg = CLng(strCTG)
                         ' CUInt throws on a negative value, so nKmARecorrer must be 0 or more.
@@ -396,7 +396,7 @@ NoDefinido1:
                     End If
 
                     MyPara.auth = Auth1
-                    MyPara.datosRegresarAOrigenCTGRechazado = w4
+                    MyPara.datosRegresarAOrigenCTGRechazado = datosCTG
 
                     If ArchivoXMLEnviado <> "" Then
                         Try
@@ -409,11 +409,11 @@ NoDefinido1:
                         End Try
                     End If
 
-                    Dim w5 As g2AFIPTest.operacionCTGReturnType
+                    Dim respuesta As g2AFIPTest.operacionCTGReturnType
 
-                    w5 = srvCTG.regresarAOrigenCTGRechazado(MyPara)
+                    respuesta = srvCTG.regresarAOrigenCTGRechazado(MyPara)
 
-                    If w5 Is Nothing Then
+                    If respuesta Is Nothing Then
                         bResultGeneral = False
                         iUltimoNumeroError = 101
                         strUltimoMensajeError = "sin respuesta"
@@ -424,30 +424,30 @@ NoDefinido1:
                         Try
                             Dim xmlSerRet As New System.Xml.Serialization.XmlSerializer(GetType(g2AFIPTest.operacionCTGReturnType))
                             Dim sw2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                            xmlSerRet.Serialize(sw2, w5)
+                            xmlSerRet.Serialize(sw2, respuesta)
                             sw2.Close()
                         Catch ex2 As Exception
                             strArchivoXMLError = ex2.Message
                         End Try
                     End If
 
-                    If w5.datosResponse Is Nothing Then
+                    If respuesta.datosResponse Is Nothing Then
                         bResultGeneral = False
                     Else
 
-                        g1lRespuestaCTGCartaPorte = CLng(w5.datosResponse.cartaPorte.ToString)
-                        g1lRespuestaCTG = CLng(w5.datosResponse.ctg.ToString)
-                        g1lRespuestaCTGCodigoOperacion = CLng(w5.datosResponse.codigoOperacion.ToString)
-                        g1strRespuestaCTGFecha = w5.datosResponse.fechaHora
+                        g1lRespuestaCTGCartaPorte = CLng(respuesta.datosResponse.cartaPorte.ToString)
+                        g1lRespuestaCTG = CLng(respuesta.datosResponse.ctg.ToString)
+                        g1lRespuestaCTGCodigoOperacion = CLng(respuesta.datosResponse.codigoOperacion.ToString)
+                        g1strRespuestaCTGFecha = respuesta.datosResponse.fechaHora
 
                     End If
 
-                    If w5.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = w5.arrayErrores.Length
+                    If respuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
 
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(i).descripcion = w5.arrayErrores(i)
+                            ag1RespuestaCTGErrores(i).descripcion = respuesta.arrayErrores(i)
                         Next
                     End If
 
@@ -490,9 +490,9 @@ NoDefinido:
                 Try
 
                     Dim MyPara As New g2AFIP.regresarAOrigenCTGRechazadoRequestType
-                    Dim w4 As New g2AFIP.datosRegresarAOrigenCTGRechazadoType
+                    Dim datosCTG As New g2AFIP.datosRegresarAOrigenCTGRechazadoType
 
-                    With w4
+                    With datosCTG
                         .cartaPorte = CLng(strCartaPorte)
                         .ctg = CLng(strCTG)
                         .kmARecorrer = CUInt(nKmARecorrer)
@@ -510,7 +510,7 @@ NoDefinido:
 
 
                     MyPara.auth = Auth1
-                    MyPara.datosRegresarAOrigenCTGRechazado = w4
+                    MyPara.datosRegresarAOrigenCTGRechazado = datosCTG
 
 
                     If ArchivoXMLEnviado <> "" Then
@@ -524,11 +524,11 @@ NoDefinido:
                         End Try
                     End If
 
-                    Dim w5 As g2AFIP.operacionCTGReturnType
+                    Dim respuesta As g2AFIP.operacionCTGReturnType
 
-                    w5 = srvCTG.regresarAOrigenCTGRechazado(MyPara)
+                    respuesta = srvCTG.regresarAOrigenCTGRechazado(MyPara)
 
-                    If w5 Is Nothing Then
+                    If respuesta Is Nothing Then
                         bResultGeneral = False
                         iUltimoNumeroError = 101
                         strUltimoMensajeError = "sin respuesta"
@@ -540,7 +540,7 @@ NoDefinido:
                         Try
                             Dim xmlSerRet As New System.Xml.Serialization.XmlSerializer(GetType(g2AFIP.operacionCTGReturnType))
                             Dim sw2 As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                            xmlSerRet.Serialize(sw2, w5)
+                            xmlSerRet.Serialize(sw2, respuesta)
                             sw2.Close()
                         Catch ex2 As Exception
                             strArchivoXMLError = ex2.Message
@@ -548,23 +548,23 @@ NoDefinido:
                     End If
 
 
-                    If w5.datosResponse Is Nothing Then
+                    If respuesta.datosResponse Is Nothing Then
                         bResultGeneral = False
                     Else
 
-                        g1lRespuestaCTGCartaPorte = CLng(w5.datosResponse.cartaPorte.ToString)
-                        g1lRespuestaCTG = CLng(w5.datosResponse.ctg.ToString)
-                        g1lRespuestaCTGCodigoOperacion = CLng(w5.datosResponse.codigoOperacion.ToString)
-                        g1strRespuestaCTGFecha = w5.datosResponse.fechaHora
+                        g1lRespuestaCTGCartaPorte = CLng(respuesta.datosResponse.cartaPorte.ToString)
+                        g1lRespuestaCTG = CLng(respuesta.datosResponse.ctg.ToString)
+                        g1lRespuestaCTGCodigoOperacion = CLng(respuesta.datosResponse.codigoOperacion.ToString)
+                        g1strRespuestaCTGFecha = respuesta.datosResponse.fechaHora
 
                     End If
 
-                    If w5.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = w5.arrayErrores.Length
+                    If respuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
 
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(i).descripcion = w5.arrayErrores(i)
+                            ag1RespuestaCTGErrores(i).descripcion = respuesta.arrayErrores(i)
                         Next
                     End If
 
