@@ -309,7 +309,7 @@ Public Partial Class Factura
         Dim ximp54 As Integer
 
         Dim ximp5test As Integer
-        Dim xstr5test As Integer
+        Dim ximp54test As Integer
 
         bres = False
 
@@ -330,8 +330,8 @@ Public Partial Class Factura
             If bres Then Return bres
 
             icantimp54 = CInt(Val(p5LeerPropiedad("p1getpersona", "datosMonotributo.impuesto.itemcantidad", "", 0, 0)))
-            For xstr5test = 0 To icantimp54 - 1
-                impid = CInt(Val(p5LeerPropiedad("p1getpersona", "datosMonotributo.impuesto.idImpuesto", "", xstr5test, 0)))
+            For ximp54test = 0 To icantimp54 - 1
+                impid = CInt(Val(p5LeerPropiedad("p1getpersona", "datosMonotributo.impuesto.idImpuesto", "", ximp54test, 0)))
 
                 If icodigo = impid Then
                     bres = True
@@ -381,7 +381,7 @@ Public Partial Class Factura
         Dim ximp54 As Integer
 
         Dim ximp5test As Integer
-        Dim xstr5test As Integer
+        Dim ximp54test As Integer
 
         bres = False
 
@@ -401,8 +401,8 @@ Public Partial Class Factura
             If bres Then Return bres
 
             icantimp54 = CInt(Val(p5LeerPropiedad("p1getpersona", "datosMonotributo.impuesto.itemcantidad", "", 0, 0)))
-            For xstr5test = 0 To icantimp54 - 1
-                impid = CInt(Val(p5LeerPropiedad("p1getpersona", "datosMonotributo.impuesto.idImpuesto", "", xstr5test, 0)))
+            For ximp54test = 0 To icantimp54 - 1
+                impid = CInt(Val(p5LeerPropiedad("p1getpersona", "datosMonotributo.impuesto.idImpuesto", "", ximp54test, 0)))
 
                 If icodigo = impid Then
                     bres = True
@@ -453,7 +453,7 @@ Public Partial Class Factura
         Dim ximp54 As Integer
 
         Dim ximp5test As Integer
-        Dim xstr5test As Integer
+        Dim ximp54test As Integer
 
         bres = False
 
@@ -473,8 +473,8 @@ Public Partial Class Factura
             If bres Then Return bres
 
             icantimp54 = CInt(Val(p52LeerPropiedad("p1getpersona", "datosMonotributo.impuesto.itemcantidad", "", 0, 0)))
-            For xstr5test = 0 To icantimp54 - 1
-                impid = CInt(Val(p52LeerPropiedad("p1getpersona", "datosMonotributo.impuesto.idImpuesto", "", xstr5test, 0)))
+            For ximp54test = 0 To icantimp54 - 1
+                impid = CInt(Val(p52LeerPropiedad("p1getpersona", "datosMonotributo.impuesto.idImpuesto", "", ximp54test, 0)))
 
                 If icodigo = impid Then
                     bres = True
@@ -524,7 +524,7 @@ Public Partial Class Factura
         Dim ximp54 As Integer
 
         Dim ximp5test As Integer
-        Dim xstr5test As Integer
+        Dim ximp54test As Integer
 
         bres = False
 
@@ -545,8 +545,8 @@ Public Partial Class Factura
             If bres Then Return bres
 
             icantimp54 = CInt(Val(p52LeerPropiedad("p1getpersona", "datosMonotributo.impuesto.itemcantidad", "", 0, 0)))
-            For xstr5test = 0 To icantimp54 - 1
-                impid = CInt(Val(p52LeerPropiedad("p1getpersona", "datosMonotributo.impuesto.idImpuesto", "", xstr5test, 0)))
+            For ximp54test = 0 To icantimp54 - 1
+                impid = CInt(Val(p52LeerPropiedad("p1getpersona", "datosMonotributo.impuesto.idImpuesto", "", ximp54test, 0)))
 
                 If icodigo = impid Then
                     bres = True
