@@ -845,18 +845,18 @@ Partial Public Class Factura
 
                             Dim codigoprovincia As SByte = resPrueba.arrayProvincias(i).codigo
 
-                            Dim requestPromp As New g1AFIPTest.consultarLocalidadesPorProvinciaRequestType()
+                            Dim requestLocalidades As New g1AFIPTest.consultarLocalidadesPorProvinciaRequestType()
                             ' The same auth object signs the provinces request and every
                             ' per-province request.
-                            requestPromp.auth = authPrueba
-                            requestPromp.codigoProvincia = codigoprovincia
-                            Dim resPromp As g1AFIPTest.consultarLocalidadesPorProvinciaReturnType = proxyPrueba.consultarLocalidadesPorProvincia(requestPromp)
+                            requestLocalidades.auth = authPrueba
+                            requestLocalidades.codigoProvincia = codigoprovincia
+                            Dim resLocalidades As g1AFIPTest.consultarLocalidadesPorProvinciaReturnType = proxyPrueba.consultarLocalidadesPorProvincia(requestLocalidades)
 
 
                             ' A missing response for one province sets the result to False but
                             ' does not stop the loop. Later provinces are still appended, so the
                             ' list can be partial while the function reports failure.
-                            If resPromp Is Nothing Then
+                            If resLocalidades Is Nothing Then
                                 g1ObtenerLocalidadesTodas = False
 
                             Else
@@ -864,12 +864,12 @@ Partial Public Class Factura
                                 ' The count grows by the whole province before its entries are
                                 ' copied. If copying throws partway, the count is ahead of the
                                 ' entries actually written.
-                                g1LocalidadTodasItemCantidad += resPromp.arrayLocalidades.Length
+                                g1LocalidadTodasItemCantidad += resLocalidades.arrayLocalidades.Length
 
-                                For j = 0 To resPromp.arrayLocalidades.Length - 1
+                                For j = 0 To resLocalidades.arrayLocalidades.Length - 1
 
-                                    agLocalidadTodas(iLocal).codigoLocalidad = resPromp.arrayLocalidades(j).codigo
-                                    agLocalidadTodas(iLocal).descripcionLocalidad = resPromp.arrayLocalidades(j).descripcion
+                                    agLocalidadTodas(iLocal).codigoLocalidad = resLocalidades.arrayLocalidades(j).codigo
+                                    agLocalidadTodas(iLocal).descripcionLocalidad = resLocalidades.arrayLocalidades(j).descripcion
                                     ' Province code and description are repeated on every
                                     ' locality, so each entry can be read without a separate
                                     ' provinces list.
@@ -951,26 +951,26 @@ Partial Public Class Factura
 
                             Dim codigoprovincia As SByte = res.arrayProvincias(i).codigo
 
-                            Dim requestPromp As New g1AFIP.consultarLocalidadesPorProvinciaRequestType()
-                            requestPromp.auth = auth
-                            requestPromp.codigoProvincia = codigoprovincia
-                            Dim resPromp As g1AFIP.consultarLocalidadesPorProvinciaReturnType = proxy.consultarLocalidadesPorProvincia(requestPromp)
+                            Dim requestLocalidades As New g1AFIP.consultarLocalidadesPorProvinciaRequestType()
+                            requestLocalidades.auth = auth
+                            requestLocalidades.codigoProvincia = codigoprovincia
+                            Dim resLocalidades As g1AFIP.consultarLocalidadesPorProvinciaReturnType = proxy.consultarLocalidadesPorProvincia(requestLocalidades)
 
                             ' One province without a response makes the result False, but the loop
                             ' goes on with the remaining provinces.
-                            If resPromp Is Nothing Then
+                            If resLocalidades Is Nothing Then
                                 g1ObtenerLocalidadesTodas = False
 
                             Else
 
                                 ' The count is added before the copy loop, so an exception inside
                                 ' the loop leaves it larger than iLocal.
-                                g1LocalidadTodasItemCantidad += resPromp.arrayLocalidades.Length
+                                g1LocalidadTodasItemCantidad += resLocalidades.arrayLocalidades.Length
 
-                                For j = 0 To resPromp.arrayLocalidades.Length - 1
+                                For j = 0 To resLocalidades.arrayLocalidades.Length - 1
 
-                                    agLocalidadTodas(iLocal).codigoLocalidad = resPromp.arrayLocalidades(j).codigo
-                                    agLocalidadTodas(iLocal).descripcionLocalidad = resPromp.arrayLocalidades(j).descripcion
+                                    agLocalidadTodas(iLocal).codigoLocalidad = resLocalidades.arrayLocalidades(j).codigo
+                                    agLocalidadTodas(iLocal).descripcionLocalidad = resLocalidades.arrayLocalidades(j).descripcion
                                     agLocalidadTodas(iLocal).codigoProvincia = res.arrayProvincias(i).codigo
                                     agLocalidadTodas(iLocal).descripcionProvincia = res.arrayProvincias(i).descripcion
                                     iLocal += 1
