@@ -17,10 +17,10 @@ Partial Public Class Factura
         ' reply succeed. A failure to save the reply file does not change the result and is only
         ' kept in strArchivoXMLError.
         Dim respuesta As Boolean = True
-        Dim g1DummyRespuestaTest As WSAFIPFEC.G4Test.dummyResponseType = Nothing
-        Dim g1DummyRespuesta As WSAFIPFE.g4AFIP.dummyResponseType = Nothing
-        Dim g1DummyRespuestaBinding As WSAFIPFE.g4AFIP.CTGService_v40 = Nothing
-        Dim g1DummyRespuestaBindingTest As WSAFIPFEC.G4Test.CTGService_v40 = Nothing
+        Dim g4DummyRespuestaTest As WSAFIPFEC.G4Test.dummyResponseType = Nothing
+        Dim g4DummyRespuesta As WSAFIPFE.g4AFIP.dummyResponseType = Nothing
+        Dim g4DummyRespuestaBinding As WSAFIPFE.g4AFIP.CTGService_v40 = Nothing
+        Dim g4DummyRespuestaBindingTest As WSAFIPFEC.G4Test.CTGService_v40 = Nothing
         ' Cleared first so that after a failed call the three status strings are empty instead of
         ' holding an earlier check's values.
         strgRespuestaDummyDbServer = ""
@@ -31,17 +31,17 @@ Partial Public Class Factura
         If Modo = modoFiscal.Test Then
             If respuesta Then
                 Try
-                    g1DummyRespuestaBindingTest = New WSAFIPFEC.G4Test.CTGService_v40
+                    g4DummyRespuestaBindingTest = New WSAFIPFEC.G4Test.CTGService_v40
                     ' A proxy is applied only when ProxyUserName is not empty. With an empty user
                     ' name no proxy is set on the client.
                     If ProxyUserName = "" Then
                     Else
-                        CType(g1DummyRespuestaBindingTest, System.Web.Services.Protocols.HttpWebClientProtocol).Proxy = proxydatos()
+                        CType(g4DummyRespuestaBindingTest, System.Web.Services.Protocols.HttpWebClientProtocol).Proxy = proxydatos()
                     End If
                     ' Setting Url after construction makes the address held by this object
                     ' override the client's default address.
-                    g1DummyRespuestaBindingTest.Url = g4DireccionServicioTestURL
-                    g1DummyRespuestaTest = g1DummyRespuestaBindingTest.dummy()
+                    g4DummyRespuestaBindingTest.Url = g4DireccionServicioTestURL
+                    g4DummyRespuestaTest = g4DummyRespuestaBindingTest.dummy()
                     ' guarda el xml recibido
                     If ArchivoXMLRecibido <> "" Then
                         Try
@@ -49,7 +49,7 @@ Partial Public Class Factura
                             ' follows the client types rather than the exact bytes received.
                             Dim xmlserializer As New XmlSerializer(GetType(WSAFIPFEC.G4Test.dummyResponseType))
                             Dim writer1 As New StreamWriter(ArchivoXMLRecibido)
-                            xmlserializer.Serialize(writer1, g1DummyRespuestaTest)
+                            xmlserializer.Serialize(writer1, g4DummyRespuestaTest)
                             writer1.Close()
                         Catch e4 As Exception
                             ' A write failure is kept apart from the call result, so the check
@@ -59,9 +59,9 @@ Partial Public Class Factura
                     End If
                     ' fin guardar xml recibido
                     ' obtiene los datos de retorno
-                    strgRespuestaDummyDbServer = g1DummyRespuestaTest.response.dbserver
-                    strgRespuestaDummyAuthServer = g1DummyRespuestaTest.response.authserver
-                    strgRespuestaDummyAppServer = g1DummyRespuestaTest.response.appserver
+                    strgRespuestaDummyDbServer = g4DummyRespuestaTest.response.dbserver
+                    strgRespuestaDummyAuthServer = g4DummyRespuestaTest.response.authserver
+                    strgRespuestaDummyAppServer = g4DummyRespuestaTest.response.appserver
 
                 Catch e1 As Exception
                     strUltimoMensajeError = e1.Message
@@ -73,19 +73,19 @@ Partial Public Class Factura
         Else                                      ' modo = produccion
             If respuesta Then
                 Try
-                    g1DummyRespuestaBinding = New WSAFIPFE.g4AFIP.CTGService_v40
+                    g4DummyRespuestaBinding = New WSAFIPFE.g4AFIP.CTGService_v40
                     If ProxyUserName = "" Then
                     Else
-                        g1DummyRespuestaBinding.Proxy = proxydatos()
+                        g4DummyRespuestaBinding.Proxy = proxydatos()
                     End If
-                    g1DummyRespuestaBinding.Url = g4DireccionServicioURL
-                    g1DummyRespuesta = g1DummyRespuestaBinding.dummy()
+                    g4DummyRespuestaBinding.Url = g4DireccionServicioURL
+                    g4DummyRespuesta = g4DummyRespuestaBinding.dummy()
                     ' guarda el xml recibido
                     If ArchivoXMLRecibido <> "" Then
                         Try
                             Dim xmlserializer As New XmlSerializer(GetType(WSAFIPFE.g4AFIP.dummyResponseType))
                             Dim writer1 As New StreamWriter(ArchivoXMLRecibido)
-                            xmlserializer.Serialize(writer1, g1DummyRespuesta)
+                            xmlserializer.Serialize(writer1, g4DummyRespuesta)
                             writer1.Close()
                         Catch e4 As Exception
                             strArchivoXMLError = e4.Message
@@ -93,9 +93,9 @@ Partial Public Class Factura
                     End If
                     ' fin guardar xml recibido
                     ' obtiene los datos de retorno
-                    strgRespuestaDummyDbServer = g1DummyRespuesta.response.dbserver
-                    strgRespuestaDummyAuthServer = g1DummyRespuesta.response.authserver
-                    strgRespuestaDummyAppServer = g1DummyRespuesta.response.appserver
+                    strgRespuestaDummyDbServer = g4DummyRespuesta.response.dbserver
+                    strgRespuestaDummyAuthServer = g4DummyRespuesta.response.authserver
+                    strgRespuestaDummyAppServer = g4DummyRespuesta.response.appserver
                 Catch e1 As Exception
                     strUltimoMensajeError = e1.Message
                     iUltimoNumeroError = 6
