@@ -142,8 +142,7 @@ Partial Public Class Factura
     ''' </summary>
     Public Function BFEGetPARAM_Tipo_cbte() As Boolean
         If Me.bVersion = 1 Then
-            BFEGetPARAM_Tipo_cbte = BFEGetPARAM_Tipo_cbte1()
-            Return BFEGetPARAM_Tipo_cbte
+            Return BFEGetPARAM_Tipo_cbte1()
         End If
         BFEGetPARAM_Tipo_cbte = True
         Me.IndiceItem = 0
@@ -506,8 +505,7 @@ Partial Public Class Factura
     ''' </summary>
     Public Function BFEGetPARAM_TipoIva() As Boolean
         If Me.bVersion = 1 Then
-            BFEGetPARAM_TipoIva = BFEGetPARAM_TipoIva1()
-            Return BFEGetPARAM_TipoIva
+            Return BFEGetPARAM_TipoIva1()
         End If
         BFEGetPARAM_TipoIva = True
         Me.IndiceItem = 0
