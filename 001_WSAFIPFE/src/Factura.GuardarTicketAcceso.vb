@@ -33,7 +33,6 @@ Partial Public Class Factura
             Try
 
                 Dim serTicket As New XmlSerializer(GetType(ticket))
-                Dim obj As Object
 
                 Dim encoding As New System.Text.ASCIIEncoding()
 
@@ -44,8 +43,7 @@ Partial Public Class Factura
                 Dim memstrem As New MemoryStream(byte1)
                 ' Malformed XML, or a root element that does not match the ticket type, throws
                 ' here and goes to the Catch.
-                obj = serTicket.Deserialize(memstrem)
-                Ticket = CType(obj, ticket)
+                Ticket = CType(serTicket.Deserialize(memstrem), ticket)
                 ' A nonzero error number stored inside the ticket stops its token, sign and times
                 ' from being loaded.
                 If Ticket.lastErrorNumero = 0 Then
@@ -115,15 +113,13 @@ Partial Public Class Factura
             Try
 
                 Dim serTicket As New XmlSerializer(GetType(ticket))
-                Dim obj As Object
 
                 Dim encoding As New System.Text.ASCIIEncoding()
 
                 Dim byte1() As Byte
                 byte1 = encoding.GetBytes(strTicket)
                 Dim memstrem As New MemoryStream(byte1)
-                obj = serTicket.Deserialize(memstrem)
-                Ticket = CType(obj, ticket)
+                Ticket = CType(serTicket.Deserialize(memstrem), ticket)
                 If Ticket.lastErrorNumero = 0 Then
 
                     ' The mapping is version 1 to trh, version 2 to tra, and any other value to
@@ -214,15 +210,13 @@ Partial Public Class Factura
             Try
 
                 Dim serTicket As New XmlSerializer(GetType(ticket))
-                Dim obj As Object
 
                 Dim encoding As New System.Text.ASCIIEncoding()
 
                 Dim byte1() As Byte
                 byte1 = encoding.GetBytes(strTicket)
                 Dim memstrem As New MemoryStream(byte1)
-                obj = serTicket.Deserialize(memstrem)
-                Ticket = CType(obj, ticket)
+                Ticket = CType(serTicket.Deserialize(memstrem), ticket)
                 If Ticket.lastErrorNumero = 0 Then
                     Identificador = Ticket.UniqueId.ToString
                     fectoken = Ticket.Token
@@ -271,15 +265,13 @@ Partial Public Class Factura
             Try
 
                 Dim serTicket As New XmlSerializer(GetType(ticket))
-                Dim obj As Object
 
                 Dim encoding As New System.Text.ASCIIEncoding()
 
                 Dim byte1() As Byte
                 byte1 = encoding.GetBytes(strTicket)
                 Dim memstrem As New MemoryStream(byte1)
-                obj = serTicket.Deserialize(memstrem)
-                Ticket = CType(obj, ticket)
+                Ticket = CType(serTicket.Deserialize(memstrem), ticket)
                 If Ticket.lastErrorNumero = 0 Then
                     Identificador = Ticket.UniqueId.ToString
                     cctoken = Ticket.Token
@@ -331,15 +323,13 @@ Partial Public Class Factura
             Try
 
                 Dim serTicket As New XmlSerializer(GetType(ticket))
-                Dim obj As Object
 
                 Dim encoding As New System.Text.ASCIIEncoding()
 
                 Dim byte1() As Byte
                 byte1 = encoding.GetBytes(strTicket)
                 Dim memstrem As New MemoryStream(byte1)
-                obj = serTicket.Deserialize(memstrem)
-                Ticket = CType(obj, ticket)
+                Ticket = CType(serTicket.Deserialize(memstrem), ticket)
                 If Ticket.lastErrorNumero = 0 Then
                     Identificador = Ticket.UniqueId.ToString
                     octoken = Ticket.Token
