@@ -72,7 +72,7 @@ namespace WSAFIPFEC.CPE
         {
             // Passes no user state, so the completion arrives with UserState null and concurrent
             // dummy calls cannot be told apart in the handler.
-            dummyAsync((object)null);
+            dummyAsync(null);
         }
 
         public void dummyAsync(object userState)

@@ -1218,7 +1218,7 @@ namespace WSAFIPFEC.CPE2 {
         public object Result {
             get {
                 this.RaiseExceptionIfNecessary();
-                return ((object)(this.results[0]));
+                return this.results[0];
             }
         }
     }
@@ -1241,7 +1241,7 @@ namespace WSAFIPFEC.CPE2 {
         public object Result {
             get {
                 this.RaiseExceptionIfNecessary();
-                return ((object)(this.results[0]));
+                return this.results[0];
             }
         }
     }
