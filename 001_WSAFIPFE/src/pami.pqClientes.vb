@@ -336,14 +336,11 @@ Partial Public Class pami
             ServicePointManager.ServerCertificateValidationCallback = AddressOf customXertificateValidation
             ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls Or SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls12
             Dim factory2 As ChannelFactory(Of WSAFIPFE.sPamiTest.IWebServiceSDRNPortType) = Nothing
-            Dim cliente As sPamiTest.IWebServiceSDRNPortType = Nothing
             factory2 = New ChannelFactory(Of WSAFIPFE.sPamiTest.IWebServiceSDRNPortType)(binding, endpoint)
             factory2.Credentials.UserName.UserName = usr
             factory2.Credentials.UserName.Password = pass
             pamiCabeceraUsuario.Aplicar(factory2)
-            cliente = factory2.CreateChannel()
-
-            Return cliente
+            Return factory2.CreateChannel()
         End Function
 
         Private Shared Function CreateMultiFactorAuthenticationBinding() As System.ServiceModel.Channels.Binding
@@ -421,8 +418,6 @@ Partial Public Class pami
         Public Function getOperadores(ByVal transacciones As pami.pqTransaccion, ByVal usr As String, ByVal pass As String, ByVal TUsuario As String, ByVal TPassword As String) As sPami.getOperadoresResponse
             Dim cliente As sPami.IWebServiceSDRNPortType
             Dim objRequest As sPami.getOperadores
-            Dim respuesta As sPami.getOperadoresResponse
-            respuesta = Nothing
             cliente = GetClient(TUsuario, TPassword)
 
             objRequest = New sPami.getOperadores()
@@ -431,16 +426,12 @@ Partial Public Class pami
             objRequest.arg2 = transacciones.RNQP
             objRequest.arg3 = transacciones.cantidadpaginas
             objRequest.arg4 = transacciones.cantidadporpaginas
-            respuesta = cliente.getOperadores(objRequest)
-
-            Return respuesta
+            Return cliente.getOperadores(objRequest)
         End Function
 
         Public Function getCatalogoElectronicoByGLN(ByVal transacciones As pami.pqTransaccion, ByVal usr As String, ByVal pass As String, ByVal TUsuario As String, ByVal TPassword As String) As sPami.getCatalogoElectronicoByGLNResponse
             Dim cliente As sPami.IWebServiceSDRNPortType
             Dim objRequest As sPami.getCatalogoElectronicoByGLN
-            Dim respuesta As sPami.getCatalogoElectronicoByGLNResponse
-            respuesta = Nothing
             cliente = GetClient(TUsuario, TPassword)
 
             objRequest = New sPami.getCatalogoElectronicoByGLN()
@@ -464,16 +455,12 @@ Partial Public Class pami
             Else
                 objRequest.arg7 = CLng(transacciones.idlocalidad)
             End If
-            respuesta = cliente.getCatalogoElectronicoByGLN(objRequest)
-
-            Return respuesta
+            Return cliente.getCatalogoElectronicoByGLN(objRequest)
         End Function
 
         Public Function getCatalogoElectronicoByGTIN(ByVal transacciones As pami.pqTransaccion, ByVal usr As String, ByVal pass As String, ByVal TUsuario As String, ByVal TPassword As String) As sPami.getCatalogoElectronicoByGTINResponse
             Dim cliente As sPami.IWebServiceSDRNPortType
             Dim objRequest As sPami.getCatalogoElectronicoByGTIN
-            Dim respuesta As sPami.getCatalogoElectronicoByGTINResponse
-            respuesta = Nothing
             cliente = GetClient(TUsuario, TPassword)
 
             objRequest = New sPami.getCatalogoElectronicoByGTIN()
@@ -484,9 +471,7 @@ Partial Public Class pami
             objRequest.arg3 = transacciones.gtin
             objRequest.arg4 = transacciones.razonsocial
             objRequest.arg5 = transacciones.gtin2
-            respuesta = cliente.getCatalogoElectronicoByGTIN(objRequest)
-
-            Return respuesta
+            Return cliente.getCatalogoElectronicoByGTIN(objRequest)
         End Function
 
         Public Function getTransaccionsWS(ByVal a2 As String, ByVal a3 As String, ByVal a4 As String, ByVal a5 As String, ByVal a6 As String, ByVal a7 As String, ByVal a8 As String, ByVal a9 As String, ByVal a10 As String, ByVal a11 As String, ByVal a12 As String, ByVal a13 As String, ByVal a14 As String, ByVal a15 As String, ByVal a16 As String, ByVal usr As String, ByVal pass As String, ByVal TUsuario As String, ByVal TPassword As String) As sPami.getTransaccionesWsResponse
@@ -554,14 +539,11 @@ Partial Public Class pami
             ServicePointManager.ServerCertificateValidationCallback = AddressOf customXertificateValidation
             ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls Or SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls12
             Dim factory2 As ChannelFactory(Of WSAFIPFE.sPami.IWebServiceSDRNPortType) = Nothing
-            Dim cliente As sPami.IWebServiceSDRNPortType = Nothing
             factory2 = New ChannelFactory(Of WSAFIPFE.sPami.IWebServiceSDRNPortType)(binding, endpoint)
             factory2.Credentials.UserName.UserName = usr
             factory2.Credentials.UserName.Password = pass
             pamiCabeceraUsuario.Aplicar(factory2)
-            cliente = factory2.CreateChannel()
-
-            Return cliente
+            Return factory2.CreateChannel()
         End Function
 
         Private Shared Function CreateMultiFactorAuthenticationBinding() As System.ServiceModel.Channels.Binding
