@@ -335,12 +335,12 @@ Partial Public Class pami
 
             ServicePointManager.ServerCertificateValidationCallback = AddressOf customXertificateValidation
             ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls Or SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls12
-            Dim factory2 As ChannelFactory(Of WSAFIPFE.sPamiTest.IWebServiceSDRNPortType) = Nothing
-            factory2 = New ChannelFactory(Of WSAFIPFE.sPamiTest.IWebServiceSDRNPortType)(binding, endpoint)
-            factory2.Credentials.UserName.UserName = usr
-            factory2.Credentials.UserName.Password = pass
-            pamiCabeceraUsuario.Aplicar(factory2)
-            Return factory2.CreateChannel()
+            Dim fabrica As ChannelFactory(Of WSAFIPFE.sPamiTest.IWebServiceSDRNPortType) = Nothing
+            fabrica = New ChannelFactory(Of WSAFIPFE.sPamiTest.IWebServiceSDRNPortType)(binding, endpoint)
+            fabrica.Credentials.UserName.UserName = usr
+            fabrica.Credentials.UserName.Password = pass
+            pamiCabeceraUsuario.Aplicar(fabrica)
+            Return fabrica.CreateChannel()
         End Function
 
         Private Shared Function CreateMultiFactorAuthenticationBinding() As System.ServiceModel.Channels.Binding
@@ -538,12 +538,12 @@ Partial Public Class pami
 
             ServicePointManager.ServerCertificateValidationCallback = AddressOf customXertificateValidation
             ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls Or SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls12
-            Dim factory2 As ChannelFactory(Of WSAFIPFE.sPami.IWebServiceSDRNPortType) = Nothing
-            factory2 = New ChannelFactory(Of WSAFIPFE.sPami.IWebServiceSDRNPortType)(binding, endpoint)
-            factory2.Credentials.UserName.UserName = usr
-            factory2.Credentials.UserName.Password = pass
-            pamiCabeceraUsuario.Aplicar(factory2)
-            Return factory2.CreateChannel()
+            Dim fabrica As ChannelFactory(Of WSAFIPFE.sPami.IWebServiceSDRNPortType) = Nothing
+            fabrica = New ChannelFactory(Of WSAFIPFE.sPami.IWebServiceSDRNPortType)(binding, endpoint)
+            fabrica.Credentials.UserName.UserName = usr
+            fabrica.Credentials.UserName.Password = pass
+            pamiCabeceraUsuario.Aplicar(fabrica)
+            Return fabrica.CreateChannel()
         End Function
 
         Private Shared Function CreateMultiFactorAuthenticationBinding() As System.ServiceModel.Channels.Binding
