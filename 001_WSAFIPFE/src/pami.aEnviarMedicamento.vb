@@ -381,7 +381,7 @@ Partial Public Class pami
 
         ' Each mode keeps its own last response. Reading after switching Modo looks at the other
         ' mode's response, which may be absent.
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
 
             If atRespuestaMedico Is Nothing = False Then
 
@@ -511,7 +511,7 @@ Partial Public Class pami
             cTexto = ""
         End If
 
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
 
             If aatRespuestaConsultaStock Is Nothing = False Then
 

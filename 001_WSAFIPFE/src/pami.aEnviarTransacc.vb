@@ -311,7 +311,7 @@ Partial Public Class pami
         straid_transac_asociada = ""
         iaRespuestaResultado = False
 
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
 
                 Dim ws As aanmatTest
@@ -457,7 +457,7 @@ Partial Public Class pami
         straid_transac_asociada = ""
         iaRespuestaResultado = False
 
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
 
                 Dim ws As aanmatTest
@@ -600,7 +600,7 @@ Partial Public Class pami
         straid_transac_asociada = ""
         iaRespuestaResultado = False
 
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
 
                 Dim ws As ppanmattest
@@ -745,7 +745,7 @@ Partial Public Class pami
         iaRespuestaResultado = False
 
 
-        If Modo = 0 Then
+        If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
 
 

@@ -407,7 +407,7 @@ Partial Public Class pami
         strpqRespuestaCodigoTransaccion = ""
         ipqRespuestaResultado = False
 
-        If Modo <> 0 Then
+        If Modo <> WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             'AUTENTICACION
             Dim Respuesta As sPami.getTransaccionesWsResponse
 
