@@ -85,7 +85,7 @@ Partial Public Class pami
                     xaTransacciones(lngI).vencimiento = aaTransacciones(lngI).vencimiento
                 Next
 
-                Dim aa As New aanmatTest
+                Dim cliente As New aanmatTest
 
                 ' A failure while writing the file is kept only in strArchivoXMLError. It does not
                 ' change the return value and does not stop the send.
@@ -106,7 +106,7 @@ Partial Public Class pami
                 Dim Salida As anmatTest.sendMedicamentosFraccionResponse
                 ' The two credential pairs are passed in this order and both come from the same
                 ' properties in test and production.
-                Salida = aa.sendMedicamentosFraccion(xaTransacciones,
+                Salida = cliente.sendMedicamentosFraccion(xaTransacciones,
                                         Usuario, Password,
                                         TUsuario, TPassword)
 
@@ -228,7 +228,7 @@ Partial Public Class pami
                         xaTransacciones(lngI).vencimiento = aaTransacciones(lngI).vencimiento
                     Next
 
-                    Dim aa As New aanmat
+                    Dim cliente As New aanmat
 
                     If ArchivoXMLEnviado <> "" Then
                         Try
@@ -245,7 +245,7 @@ Partial Public Class pami
                     End If
 
                     Dim Salida As anmat.sendMedicamentosFraccionResponse
-                    Salida = aa.sendMedicamentosFraccion(xaTransacciones,
+                    Salida = cliente.sendMedicamentosFraccion(xaTransacciones,
                                             Usuario, Password,
                                             TUsuario, TPassword)
 
@@ -368,7 +368,7 @@ Partial Public Class pami
                     xaTransacciones(lngI).vencimiento = aaTransacciones(lngI).vencimiento
                 Next
 
-                Dim aa As New aanmatTest
+                Dim cliente As New aanmatTest
 
                 ' A failure to write this file only sets strArchivoXMLError. The send still
                 ' proceeds and the return value is unaffected.
@@ -387,7 +387,7 @@ Partial Public Class pami
                 End If
 
                 Dim Salida As anmatTest.sendMedicamentosDHSerieResponse
-                Salida = aa.sendMedicamentosDHSerie(xaTransacciones,
+                Salida = cliente.sendMedicamentosDHSerie(xaTransacciones,
                                         Usuario, Password,
                                         TUsuario, TPassword)
 
@@ -496,7 +496,7 @@ Partial Public Class pami
                         xaTransacciones(lngI).vencimiento = aaTransacciones(lngI).vencimiento
                     Next
 
-                    Dim aa As New aanmat
+                    Dim cliente As New aanmat
 
                     If ArchivoXMLEnviado <> "" Then
                         Try
@@ -513,7 +513,7 @@ Partial Public Class pami
                     End If
 
                     Dim Salida As anmat.sendMedicamentosDHSerieResponse
-                    Salida = aa.sendMedicamentosDHSerie(xaTransacciones,
+                    Salida = cliente.sendMedicamentosDHSerie(xaTransacciones,
                                             Usuario, Password,
                                             TUsuario, TPassword)
 
