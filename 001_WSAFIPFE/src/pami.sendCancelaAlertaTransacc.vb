@@ -43,14 +43,14 @@ Partial Public Class pami
         ' Modo = 0 selects the test endpoint client; every other value goes to production.
         If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
-                Dim fe As New senasaTest
+                Dim cliente As New senasaTest
                 Dim ssendCancelaTransacResponse As WSAFIPFE.ssenasatest.sendCancelaTransacResponse
                 ' An empty argument becomes "0" because CLng("") throws. Any other non-numeric
                 ' text still throws and is reported as error 1.
                 If transacciones = "" Then
                     transacciones = "0"
                 End If
-                ssendCancelaTransacResponse = fe.sendCancelaTransac(CLng(transacciones), Usuario, Password, TUsuario, TPassword)
+                ssendCancelaTransacResponse = cliente.sendCancelaTransac(CLng(transacciones), Usuario, Password, TUsuario, TPassword)
 
                 ' persists XML output file
                 If Not ArchivoXMLRecibido = "" Then
@@ -111,13 +111,13 @@ Partial Public Class pami
             ' This production branch repeats the test branch step for step, using the production
             ' client and response types.
             Try
-                Dim fe As New senasa
+                Dim cliente As New senasa
                 Dim ssendCancelaTransacResponse As WSAFIPFE.ssenasa.sendCancelaTransacResponse
                 ' Same empty-to-"0" rule as the test branch.
                 If transacciones = "" Then
                     transacciones = "0"
                 End If
-                ssendCancelaTransacResponse = fe.sendCancelaTransac(CLng(transacciones), Usuario, Password, TUsuario, TPassword)
+                ssendCancelaTransacResponse = cliente.sendCancelaTransac(CLng(transacciones), Usuario, Password, TUsuario, TPassword)
 
                 ' persists XML output file
                 If Not ArchivoXMLRecibido = "" Then
@@ -181,13 +181,13 @@ Partial Public Class pami
 
         If Modo = WSAFIPFE.rTipoAmbiente.iTestHomologacion Then
             Try
-                Dim fe As New vvsenasaTest
+                Dim cliente As New vvsenasaTest
                 Dim vsendCancelaTransacResponse As WSAFIPFE.vsenasatest.sendCancelaTransacResponse
                 ' Same empty-to-"0" rule as in ssendCancelaTransac.
                 If transacciones = "" Then
                     transacciones = "0"
                 End If
-                vsendCancelaTransacResponse = fe.sendCancelaTransac(CLng(transacciones), Usuario, Password, TUsuario, TPassword)
+                vsendCancelaTransacResponse = cliente.sendCancelaTransac(CLng(transacciones), Usuario, Password, TUsuario, TPassword)
 
                 ' persists XML output file
                 If Not ArchivoXMLRecibido = "" Then
@@ -230,13 +230,13 @@ Partial Public Class pami
 
         Else  ' modo produccion
             Try
-                Dim fe As New vvsenasa
+                Dim cliente As New vvsenasa
                 Dim vsendCancelaTransacResponse As WSAFIPFE.vsenasa.sendCancelaTransacResponse
                 ' Same empty-to-"0" rule as the test branch.
                 If transacciones = "" Then
                     transacciones = "0"
                 End If
-                vsendCancelaTransacResponse = fe.sendCancelaTransac(CLng(transacciones), Usuario, Password, TUsuario, TPassword)
+                vsendCancelaTransacResponse = cliente.sendCancelaTransac(CLng(transacciones), Usuario, Password, TUsuario, TPassword)
 
                 ' persists XML output file
                 If Not ArchivoXMLRecibido = "" Then
@@ -316,7 +316,7 @@ Partial Public Class pami
                     ids_transac(iIndice) = asTransacciones(iIndice).p_ids_transac
                 Next
 
-                Dim fe As New senasaTest
+                Dim cliente As New senasaTest
                 Dim ssendAlertaTransaccResponse As WSAFIPFE.ssenasatest.sendAlertaTransaccResponse
 
                 ' persists XML input parameters
@@ -340,7 +340,7 @@ Partial Public Class pami
 
                 ' The whole ids_transac array is sent in a single call, in the order of
                 ' asTransacciones.
-                ssendAlertaTransaccResponse = fe.sendAlertaTransacc(ids_transac, Usuario, Password, TUsuario, TPassword)
+                ssendAlertaTransaccResponse = cliente.sendAlertaTransacc(ids_transac, Usuario, Password, TUsuario, TPassword)
 
                 ' persists XML output file
                 If Not ArchivoXMLRecibido = "" Then
@@ -396,7 +396,7 @@ Partial Public Class pami
                     ids_transac(iIndice) = asTransacciones(iIndice).p_ids_transac
                 Next
 
-                Dim fe As New senasa
+                Dim cliente As New senasa
                 Dim ssendAlertaTransaccResponse As WSAFIPFE.ssenasa.sendAlertaTransaccResponse
 
                 ' persists XML input file
@@ -415,7 +415,7 @@ Partial Public Class pami
                     End Try
                 End If
 
-                ssendAlertaTransaccResponse = fe.sendAlertaTransacc(ids_transac, Usuario, Password, TUsuario, TPassword)
+                ssendAlertaTransaccResponse = cliente.sendAlertaTransacc(ids_transac, Usuario, Password, TUsuario, TPassword)
 
                 ' persists XML output file
                 If Not ArchivoXMLRecibido = "" Then
@@ -486,7 +486,7 @@ Partial Public Class pami
                     ids_transac(iIndice) = asTransacciones(iIndice).p_ids_transac
                 Next
 
-                Dim fe As New vvsenasaTest
+                Dim cliente As New vvsenasaTest
                 Dim vsendAlertaTransaccResponse As WSAFIPFE.vsenasatest.sendAlertaTransaccResponse
 
                 ' persists XML input parameters
@@ -505,7 +505,7 @@ Partial Public Class pami
                     End Try
                 End If
 
-                vsendAlertaTransaccResponse = fe.sendAlertaTransacc(ids_transac, Usuario, Password, TUsuario, TPassword)
+                vsendAlertaTransaccResponse = cliente.sendAlertaTransacc(ids_transac, Usuario, Password, TUsuario, TPassword)
 
                 ' persists XML output file
                 If Not ArchivoXMLRecibido = "" Then
@@ -557,7 +557,7 @@ Partial Public Class pami
                     ids_transac(iIndice) = asTransacciones(iIndice).p_ids_transac
                 Next
 
-                Dim fe As New vvsenasa
+                Dim cliente As New vvsenasa
                 Dim vsendAlertaTransaccResponse As WSAFIPFE.vsenasa.sendAlertaTransaccResponse
 
                 ' persists XML input file
@@ -576,7 +576,7 @@ Partial Public Class pami
                     End Try
                 End If
 
-                vsendAlertaTransaccResponse = fe.sendAlertaTransacc(ids_transac, Usuario, Password, TUsuario, TPassword)
+                vsendAlertaTransaccResponse = cliente.sendAlertaTransacc(ids_transac, Usuario, Password, TUsuario, TPassword)
 
                 ' persists XML output file
                 If Not ArchivoXMLRecibido = "" Then
