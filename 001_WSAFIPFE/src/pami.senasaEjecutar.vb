@@ -510,9 +510,9 @@ Partial Public Class pami
 
 
                 If ok Then
-                    Dim cresp As String = "<usuario>:<clave>"
-                    cresp = Convert.ToBase64String(System.Text.Encoding.Default.GetBytes(cresp))
-                    request.Headers.Add("Authorization: Basic " + cresp)
+                    Dim credencialBasica As String = "<usuario>:<clave>"
+                    credencialBasica = Convert.ToBase64String(System.Text.Encoding.Default.GetBytes(credencialBasica))
+                    request.Headers.Add("Authorization: Basic " + credencialBasica)
 
                     Try
                     If xSenasa2022.datos Is Nothing Then
@@ -729,9 +729,9 @@ Partial Public Class pami
                         Case 1
                             Try
 
-                                Dim cresp As String = xSenasa2022.autorizacion.Item("authPass").ToString.Trim
-                                cresp = Convert.ToBase64String(System.Text.Encoding.Default.GetBytes(cresp))
-                                request.Headers.Add("Authorization: Basic " + cresp)
+                                Dim credencialBasica As String = xSenasa2022.autorizacion.Item("authPass").ToString.Trim
+                                credencialBasica = Convert.ToBase64String(System.Text.Encoding.Default.GetBytes(credencialBasica))
+                                request.Headers.Add("Authorization: Basic " + credencialBasica)
                             Catch exf As Exception
                                 ok = False
                                 strUltimoMensajeError = exf.Message
