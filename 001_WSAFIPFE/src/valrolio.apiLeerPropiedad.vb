@@ -103,7 +103,7 @@ Partial Public Class valrolio
         Dim dArray As Dictionary(Of String, Object) = Nothing
         Dim aArray As ArrayList = Nothing
         Dim indice As Integer
-        Dim ndato1 As Integer
+        Dim nNivel As Integer
         Dim elemento As Integer
         Dim lEsLista As Integer ' 0 NO ES LISTA NI DICCIONARIO - 1 ES UNA LISTA - 2 ES UN DICCIONARIO
 
@@ -148,7 +148,7 @@ Partial Public Class valrolio
 
                 '-----------
                 indice = 0
-                ndato1 = 0
+                nNivel = 0
                 cLlaveSiguiente = ""
                 elemento = 0
                 lEsLista = 0
@@ -230,7 +230,7 @@ Partial Public Class valrolio
                     If UltimoNumeroError = 0 Then
                         If lEsLista = 1 Then
                             ' TOMO EL INDICE EN EL PRIMER NIVEL Y EL SUBINDICE EN LOS SIGUIENTES
-                            If ndato1 = 0 Then
+                            If nNivel = 0 Then
                                 indice = nIndice
                             Else
                                 indice = nSubIndice
@@ -299,7 +299,7 @@ Partial Public Class valrolio
                                 Exit Do
                             End Try
 
-                            ndato1 = ndato1 + 1
+                            nNivel = nNivel + 1
 
                         ElseIf lEsLista = 2 Then
                             Try
