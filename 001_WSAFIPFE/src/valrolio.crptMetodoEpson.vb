@@ -81,14 +81,14 @@ Partial Public Class valrolio
                         End If
 
                         Dim Serializador As New System.Web.Script.Serialization.JavaScriptSerializer()
-                        Dim loGETstring As Net.HttpWebRequest = Nothing
+                        Dim loSolicitud As Net.HttpWebRequest = Nothing
 
                         If loMetodo Then
                             ' For PRUEBA, valor receives the request URL, not data from the reply.
                             ' The body is only saved to ArchivoXMLRecibido and is not parsed.
                             criptoRespuesta.valor = loUrl.ToString
                             Try
-                                loGETstring = Net.WebRequest.Create(loUrl)
+                                loSolicitud = Net.WebRequest.Create(loUrl)
                             Catch ex As Exception
                                 loMetodo = False
                             End Try
@@ -97,17 +97,17 @@ Partial Public Class valrolio
 
                             Dim loRespuesta As Net.HttpWebResponse = Nothing
 
-                            loGETstring.ContentType = "application/json"
-                            loGETstring.Method = "GET"
-                            loGETstring.Accept = "application/json"
+                            loSolicitud.ContentType = "application/json"
+                            loSolicitud.Method = "GET"
+                            loSolicitud.Accept = "application/json"
                             ' The exchange reads the API key from this header. The query signature
                             ' alone does not identify the account.
-                            loGETstring.Headers.Add("X-MBX-APIKEY", "YOUR_BINANCE_API_KEY")
+                            loSolicitud.Headers.Add("X-MBX-APIKEY", "YOUR_BINANCE_API_KEY")
 
                             Try
                                 ' GetResponse throws for non-success HTTP statuses as well as for
                                 ' network failures, so both end up as error 111.
-                                loRespuesta = loGETstring.GetResponse
+                                loRespuesta = loSolicitud.GetResponse
                             Catch ex As Exception
                                 loMetodo = False
                                 iultimonumeroerror = 111
@@ -196,11 +196,11 @@ Partial Public Class valrolio
                                         End If
 
                                         Dim Serializador As New System.Web.Script.Serialization.JavaScriptSerializer()
-                                        Dim loGETstring As Net.HttpWebRequest = Nothing
+                                        Dim loSolicitud As Net.HttpWebRequest = Nothing
 
                                         If loMetodo Then
                                             Try
-                                                loGETstring = Net.WebRequest.Create(loUrl)
+                                                loSolicitud = Net.WebRequest.Create(loUrl)
                                             Catch ex As Exception
                                                 loMetodo = False
                                             End Try
@@ -209,12 +209,12 @@ Partial Public Class valrolio
 
                                             Dim loRespuesta As Net.HttpWebResponse = Nothing
 
-                                            loGETstring.ContentType = "text/xml"
-                                            loGETstring.Method = "GET"
-                                            loGETstring.Accept = "application/json"
+                                            loSolicitud.ContentType = "text/xml"
+                                            loSolicitud.Method = "GET"
+                                            loSolicitud.Accept = "application/json"
 
                                             Try
-                                                loRespuesta = loGETstring.GetResponse
+                                                loRespuesta = loSolicitud.GetResponse
                                             Catch ex As Exception
                                                 loMetodo = False
                                                 iultimonumeroerror = 111
@@ -314,11 +314,11 @@ Partial Public Class valrolio
                         End If
 
                         Dim Serializador As New System.Web.Script.Serialization.JavaScriptSerializer()
-                        Dim loGETstring As Net.HttpWebRequest = Nothing
+                        Dim loSolicitud As Net.HttpWebRequest = Nothing
 
                         If loMetodo Then
                             Try
-                                loGETstring = Net.WebRequest.Create(loUrl)
+                                loSolicitud = Net.WebRequest.Create(loUrl)
                             Catch ex As Exception
                                 loMetodo = False
                             End Try
@@ -327,12 +327,12 @@ Partial Public Class valrolio
 
                             Dim loRespuesta As Net.HttpWebResponse = Nothing
 
-                            loGETstring.ContentType = "text/xml"
-                            loGETstring.Method = "GET"
-                            loGETstring.Accept = "application/json"
+                            loSolicitud.ContentType = "text/xml"
+                            loSolicitud.Method = "GET"
+                            loSolicitud.Accept = "application/json"
 
                             Try
-                                loRespuesta = loGETstring.GetResponse
+                                loRespuesta = loSolicitud.GetResponse
                             Catch ex As Exception
                                 loMetodo = False
                                 iultimonumeroerror = 111
