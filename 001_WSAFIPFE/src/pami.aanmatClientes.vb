@@ -221,7 +221,7 @@ Partial Public Class pami
         Private Function GetClient(ByVal usr As String, ByVal pass As String) As anmatTest.IWebServicePortTypeChannel
             Dim myBinding As CustomBinding = DirectCast(CreateMultiFactorAuthenticationBinding(), CustomBinding)
             Dim myEndPointAddress As New EndpointAddress(EndPointAddr)
-            Dim foo As anmatTest.IWebServicePortTypeChannel = ChannelFactory(Of anmatTest.IWebServicePortTypeChannel).CreateChannel(myBinding, myEndPointAddress)
+            Dim canal As anmatTest.IWebServicePortTypeChannel = ChannelFactory(Of anmatTest.IWebServicePortTypeChannel).CreateChannel(myBinding, myEndPointAddress)
             ' ServicePointManager settings are process-wide, so they apply to every HTTPS
             ' connection in the AppDomain, not just this channel. They are set before the first
             ' service call, because the TLS handshake happens then and not when the channel is
