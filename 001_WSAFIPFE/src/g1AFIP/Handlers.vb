@@ -8,7 +8,7 @@ Imports System.Web.Services
 Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
 
-' Completion delegates that CTService_v11's ...Completed events name and no other file of g1AFIP declares
+' Completion delegates that CTGService_v11's ...Completed events name and no other file of g1AFIP declares
 ' (Reference.Delegates.vb holds these for g1AFIPTest only). Written from the events of the service class.
 
 Namespace g1AFIP
