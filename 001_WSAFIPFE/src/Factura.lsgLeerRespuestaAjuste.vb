@@ -84,8 +84,8 @@ Partial Public Class Factura
                             Case "TOTALESUNIFICADOS"
                                 ' The second segment names a field of totalesUnificados directly;
                                 ' nIndice is ignored.
-                                Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgTotalesUnificadosType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjuste.totalesUnificados, Nothing)
+                                Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgTotalesUnificadosType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.totalesUnificados, Nothing)
                                 txtresultado = valor.ToString()
                             Case "AJUSTECREDITO"
                                 Select Case propiedad2
@@ -97,16 +97,16 @@ Partial Public Class Factura
                                             ' AJUSTECREDITO.RETENCIONES.RETENCION.field. Any other
                                             ' third segment is itself the field name.
                                             Case "RETENCION"
-                                                Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgPercepcionType).GetProperty(propiedad4, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjuste.ajusteCredito.percepcion(nIndice), Nothing)
+                                                Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgPercepcionType).GetProperty(propiedad4, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteCredito.percepcion(nIndice), Nothing)
                                                 txtresultado = valor.ToString()
                                             ' The count ignores nIndice. If the array is Nothing,
                                             ' this throws and sets 199 instead of returning "0".
                                             Case "CANTIDAD"
                                                 txtresultado = lsgRespuestaAjuste.ajusteCredito.percepcion.Length.ToString()
                                             Case Else
-                                                Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgPercepcionType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjuste.ajusteCredito.percepcion(nIndice), Nothing)
+                                                Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgPercepcionType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteCredito.percepcion(nIndice), Nothing)
                                                 txtresultado = valor.ToString()
                                         End Select
                                     ' The third segment is either CANTIDAD or a field of
@@ -116,15 +116,15 @@ Partial Public Class Factura
                                             Case "CANTIDAD"
                                                 txtresultado = lsgRespuestaAjuste.ajusteCredito.importe.Length.ToString()
                                             Case Else
-                                                Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LpgImportesNetoAjustadoType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjuste.ajusteCredito.importe(nIndice), Nothing)
+                                                Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LpgImportesNetoAjustadoType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteCredito.importe(nIndice), Nothing)
                                                 txtresultado = valor.ToString()
                                         End Select
                                     Case Else
                                         ' Any other second segment is a property of the credit
                                         ' adjustment itself, not of an array element.
-                                        Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgAjusteCredDebRespType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                        Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjuste.ajusteCredito, Nothing)
+                                        Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgAjusteCredDebRespType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                        Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteCredito, Nothing)
                                         txtresultado = valor.ToString()
                                 End Select
                             Case "AJUSTEDEBITO"
@@ -133,14 +133,14 @@ Partial Public Class Factura
                                         Select Case propiedad3
 
                                             Case "RETENCION"
-                                                Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgPercepcionType).GetProperty(propiedad4, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjuste.ajusteDebito.percepcion(nIndice), Nothing)
+                                                Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgPercepcionType).GetProperty(propiedad4, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteDebito.percepcion(nIndice), Nothing)
                                                 txtresultado = valor.ToString()
                                             Case "CANTIDAD"
                                                 txtresultado = lsgRespuestaAjuste.ajusteDebito.percepcion.Length.ToString()
                                             Case Else
-                                                Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgPercepcionType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjuste.ajusteDebito.percepcion(nIndice), Nothing)
+                                                Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgPercepcionType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteDebito.percepcion(nIndice), Nothing)
                                                 txtresultado = valor.ToString()
                                         End Select
                                     Case "IMPORTES", "IMPORTE"
@@ -148,13 +148,13 @@ Partial Public Class Factura
                                             Case "CANTIDAD"
                                                 txtresultado = lsgRespuestaAjuste.ajusteDebito.importe.Length.ToString()
                                             Case Else
-                                                Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LpgImportesNetoAjustadoType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjuste.ajusteDebito.importe(nIndice), Nothing)
+                                                Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LpgImportesNetoAjustadoType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteDebito.importe(nIndice), Nothing)
                                                 txtresultado = valor.ToString()
                                         End Select
                                     Case Else
-                                        Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgAjusteCredDebRespType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                        Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjuste.ajusteDebito, Nothing)
+                                        Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgAjusteCredDebRespType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                        Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteDebito, Nothing)
                                         txtresultado = valor.ToString()
                                 End Select
                             Case Else
@@ -162,8 +162,8 @@ Partial Public Class Factura
                                 ' top-level property of the response. A value whose type does not
                                 ' override ToString comes back as its type name rather than its
                                 ' contents.
-                                Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgAjustarXCoeContratoReturnType).GetProperty(propiedad1, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjuste, Nothing)
+                                Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgAjustarXCoeContratoReturnType).GetProperty(propiedad1, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste, Nothing)
                                 txtresultado = valor.ToString()
                         End Select
                     Catch ex As Exception
@@ -181,22 +181,22 @@ Partial Public Class Factura
                     Try
                         Select Case propiedad1
                             Case "TOTALESUNIFICADOS"
-                                Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIP.LpgTotalesUnifcadosType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjusteReal.totalesUnificados, Nothing)
+                                Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LpgTotalesUnifcadosType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.totalesUnificados, Nothing)
                                 txtresultado = valor.ToString()
                             Case "AJUSTECREDITO"
                                 Select Case propiedad2
                                     Case "RETENCIONES", "PERCEPCIONES", "RETENCION", "PERCEPCION"
                                         Select Case propiedad3
                                             Case "RETENCION"
-                                                Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgPercepcionType).GetProperty(propiedad4, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjusteReal.ajusteCredito.percepcion(nIndice), Nothing)
+                                                Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgPercepcionType).GetProperty(propiedad4, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteCredito.percepcion(nIndice), Nothing)
                                                 txtresultado = valor.ToString()
                                             Case "CANTIDAD"
                                                 txtresultado = lsgRespuestaAjusteReal.ajusteCredito.percepcion.Length.ToString()
                                             Case Else
-                                                Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgPercepcionType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjusteReal.ajusteCredito.percepcion(nIndice), Nothing)
+                                                Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgPercepcionType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteCredito.percepcion(nIndice), Nothing)
                                                 txtresultado = valor.ToString()
                                         End Select
                                     Case "IMPORTES", "IMPORTE"
@@ -204,13 +204,13 @@ Partial Public Class Factura
                                             Case "CANTIDAD"
                                                 txtresultado = lsgRespuestaAjusteReal.ajusteCredito.importe.Length.ToString()
                                             Case Else
-                                                Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIP.LpgImportesNetoAjustadoType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjusteReal.ajusteCredito.importe(nIndice), Nothing)
+                                                Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LpgImportesNetoAjustadoType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteCredito.importe(nIndice), Nothing)
                                                 txtresultado = valor.ToString()
                                         End Select
                                     Case Else
-                                        Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgAjusteCredDebRespType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                        Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjusteReal.ajusteCredito, Nothing)
+                                        Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgAjusteCredDebRespType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                        Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteCredito, Nothing)
                                         txtresultado = valor.ToString()
                                 End Select
                             Case "AJUSTEDEBITO"
@@ -219,14 +219,14 @@ Partial Public Class Factura
                                         Select Case propiedad3
 
                                             Case "RETENCION"
-                                                Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgPercepcionType).GetProperty(propiedad4, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjusteReal.ajusteDebito.percepcion(nIndice), Nothing)
+                                                Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgPercepcionType).GetProperty(propiedad4, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteDebito.percepcion(nIndice), Nothing)
                                                 txtresultado = valor.ToString()
                                             Case "CANTIDAD"
                                                 txtresultado = lsgRespuestaAjusteReal.ajusteDebito.percepcion.Length.ToString()
                                             Case Else
-                                                Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgPercepcionType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjusteReal.ajusteDebito.percepcion(nIndice), Nothing)
+                                                Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgPercepcionType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteDebito.percepcion(nIndice), Nothing)
                                                 txtresultado = valor.ToString()
                                         End Select
                                     Case "IMPORTES", "IMPORTE"
@@ -234,18 +234,18 @@ Partial Public Class Factura
                                             Case "CANTIDAD"
                                                 txtresultado = lsgRespuestaAjusteReal.ajusteDebito.importe.Length.ToString()
                                             Case Else
-                                                Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIP.LpgImportesNetoAjustadoType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjusteReal.ajusteDebito.importe(nIndice), Nothing)
+                                                Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LpgImportesNetoAjustadoType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteDebito.importe(nIndice), Nothing)
                                                 txtresultado = valor.ToString()
                                         End Select
                                     Case Else
-                                        Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgAjusteCredDebRespType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                        Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjusteReal.ajusteDebito, Nothing)
+                                        Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgAjusteCredDebRespType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                        Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteDebito, Nothing)
                                         txtresultado = valor.ToString()
                                 End Select
                             Case Else
-                                Dim propiedadAGUIDAR As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgAjustarXCoeContratoReturnType).GetProperty(propiedad1, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                Dim valor = propiedadAGUIDAR.GetValue(lsgRespuestaAjusteReal, Nothing)
+                                Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgAjustarXCoeContratoReturnType).GetProperty(propiedad1, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal, Nothing)
                                 txtresultado = valor.ToString()
                         End Select
                     Catch ex As Exception
