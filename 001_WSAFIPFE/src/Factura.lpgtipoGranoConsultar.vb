@@ -27,7 +27,7 @@ Partial Public Class Factura
         'AFIP - 20150626 - No traigo la lista por aplicar solo el último número de orden de liquidación
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
-        Dim lt As Long = 0
+        Dim ultimoNroOrden As Long = 0
 
         ' Only modoFiscal.Test uses the test proxy and lpgDireccionServicioTestURL. Every other
         ' mode takes the production branch.
@@ -49,7 +49,7 @@ Partial Public Class Factura
             If lauth = True Then
                 Try
                     Dim lpgFE As New lpgAFIPTest.LpgService
-                    Dim lxx As lpgAFIPTest.LpgLiqUltNroOrdenReturnType
+                    Dim respuesta As lpgAFIPTest.LpgLiqUltNroOrdenReturnType
                     lpgFE.Url = lpgDireccionServicioTestURL
 
                     ' The proxy is assigned only when ProxyUserName is non-empty. Otherwise the
@@ -60,18 +60,18 @@ Partial Public Class Factura
                     End If
                     ' CLng(strPtoEmision) runs inside this Try, so a non-numeric point of issue is
                     ' reported as error 6, like a service failure, and not as 55.
-                    lxx = lpgFE.liquidacionUltimoNroOrdenConsultar(lauthentype, CLng(strPtoEmision))
+                    respuesta = lpgFE.liquidacionUltimoNroOrdenConsultar(lauthentype, CLng(strPtoEmision))
 
                     ' A null response sets no error number, so the function returns "0" with
                     ' iUltimoNumeroError still at 0.
-                    If lxx Is Nothing Then
+                    If respuesta Is Nothing Then
                         lauth = False
                         Exit Try
                     End If
 
                     ' aplicamos el ultimo numero de liquidacion en la variable para devolver
-                    If lxx.nroOrdenSpecified = True Then
-                        lt = lxx.nroOrden
+                    If respuesta.nroOrdenSpecified = True Then
+                        ultimoNroOrden = respuesta.nroOrden
                     End If
 
                 Catch ex As Exception
@@ -96,7 +96,7 @@ Partial Public Class Factura
             If lauth = True Then
                 Try
                     Dim lpgFE As New lpgAFIP.LpgService
-                    Dim lxx As lpgAFIP.LpgLiqUltNroOrdenReturnType
+                    Dim respuesta As lpgAFIP.LpgLiqUltNroOrdenReturnType
                     lpgFE.Url = lpgDireccionServicioURL
 
                     If ProxyUserName = "" Then
@@ -105,16 +105,16 @@ Partial Public Class Factura
                     End If
                     ' As in the test branch, a non-numeric strPtoEmision throws here and becomes
                     ' error 6.
-                    lxx = lpgFE.liquidacionUltimoNroOrdenConsultar(lauthentype, CLng(strPtoEmision))
+                    respuesta = lpgFE.liquidacionUltimoNroOrdenConsultar(lauthentype, CLng(strPtoEmision))
 
-                    If lxx Is Nothing Then
+                    If respuesta Is Nothing Then
                         lauth = False
                         Exit Try
                     End If
 
                     ' aplicamos el ultimo numero de liquidacion en la variable para devolver
-                    If lxx.nroOrdenSpecified = True Then
-                        lt = lxx.nroOrden
+                    If respuesta.nroOrdenSpecified = True Then
+                        ultimoNroOrden = respuesta.nroOrden
                     End If
 
                 Catch ex As Exception
@@ -125,9 +125,9 @@ Partial Public Class Factura
             End If
         End If
 
-        ' lt stays 0 unless nroOrden is specified, so "0" is the result of every path below the
-        ' version checks that gets no number.
-        lpgliquidacionUltimoNroOrdenConsultarS = lt.ToString()
+        ' ultimoNroOrden stays 0 unless nroOrden is specified, so "0" is the result of every path
+        ' below the version checks that gets no number.
+        lpgliquidacionUltimoNroOrdenConsultarS = ultimoNroOrden.ToString()
 
     End Function
 
@@ -164,16 +164,16 @@ Partial Public Class Factura
             If lauth = True Then
                 Try
                     Dim lpgFE As New lpgAFIPTest.LpgService
-                    Dim lxx As lpgAFIPTest.LpgCampaniaReturnType
+                    Dim respuesta As lpgAFIPTest.LpgCampaniaReturnType
                     lpgFE.Url = lpgDireccionServicioTestURL
 
                     If ProxyUserName = "" Then
                     Else
                         lpgFE.Proxy = proxydatos()
                     End If
-                    lxx = lpgFE.campaniasConsultar(lauthentype)
+                    respuesta = lpgFE.campaniasConsultar(lauthentype)
 
-                    If lxx Is Nothing Then
+                    If respuesta Is Nothing Then
                         lauth = False
                         ' Exit Try skips loading both the list and the errors, so both counters
                         ' stay at 0 and the function returns False.
@@ -181,24 +181,24 @@ Partial Public Class Factura
                     End If
 
                     ' cargamos la lista de campañas para devolver
-                    If lxx.campanias IsNot Nothing Then
+                    If respuesta.campanias IsNot Nothing Then
                         ' The count is set to the full response length before copying. alpgLista
                         ' is written by index and never resized here, so it must already hold at
                         ' least that many entries. Otherwise the copy throws and is reported as
                         ' error 6.
-                        lpgListaItemCantidad = lxx.campanias.Length
+                        lpgListaItemCantidad = respuesta.campanias.Length
                         For li = 0 To lpgListaItemCantidad - 1
-                            alpgLista(li).codigo = lxx.campanias(li).codigo
-                            alpgLista(li).descripcion = lxx.campanias(li).descripcion
+                            alpgLista(li).codigo = respuesta.campanias(li).codigo
+                            alpgLista(li).descripcion = respuesta.campanias(li).descripcion
                         Next
                     End If
 
                     ' aplicar los errores en la lista de errores
-                    If lxx.errores IsNot Nothing Then lpgCargarErrores(lxx.errores, 0)
+                    If respuesta.errores IsNot Nothing Then lpgCargarErrores(respuesta.errores, 0)
                     ' Errors returned inside a valid response, whether in errores or
                     ' erroresFormato, go into the error list and do not make the function return
                     ' False.
-                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErrores(lxx.erroresFormato, 0)
+                    If respuesta.erroresFormato IsNot Nothing Then lpgCargarErrores(respuesta.erroresFormato, 0)
 
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
@@ -222,35 +222,35 @@ Partial Public Class Factura
             If lauth = True Then
                 Try
                     Dim lpgFE As New lpgAFIP.LpgService
-                    Dim lxx As lpgAFIP.LpgCampaniaReturnType
+                    Dim respuesta As lpgAFIP.LpgCampaniaReturnType
                     lpgFE.Url = lpgDireccionServicioURL
 
                     If ProxyUserName = "" Then
                     Else
                         lpgFE.Proxy = proxydatos()
                     End If
-                    lxx = lpgFE.campaniasConsultar(lauthentype)
+                    respuesta = lpgFE.campaniasConsultar(lauthentype)
 
-                    If lxx Is Nothing Then
+                    If respuesta Is Nothing Then
                         lauth = False
                         Exit Try
                     End If
 
                     ' cargamos la lista de campañas para devolver
-                    If lxx.campanias IsNot Nothing Then
-                        lpgListaItemCantidad = lxx.campanias.Length
+                    If respuesta.campanias IsNot Nothing Then
+                        lpgListaItemCantidad = respuesta.campanias.Length
                         For li = 0 To lpgListaItemCantidad - 1
-                            alpgLista(li).codigo = lxx.campanias(li).codigo
-                            alpgLista(li).descripcion = lxx.campanias(li).descripcion
+                            alpgLista(li).codigo = respuesta.campanias(li).codigo
+                            alpgLista(li).descripcion = respuesta.campanias(li).descripcion
                         Next
                     End If
 
                     ' aplicar los errores en la lista de errores
-                    If lxx.errores IsNot Nothing Then lpgCargarErroresReal(lxx.errores, 0)
+                    If respuesta.errores IsNot Nothing Then lpgCargarErroresReal(respuesta.errores, 0)
                     ' This branch holds lpgAFIP types, so its errors go through
                     ' lpgCargarErroresReal. The test branch passes its lpgAFIPTest types to
                     ' lpgCargarErrores.
-                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErroresReal(lxx.erroresFormato, 0)
+                    If respuesta.erroresFormato IsNot Nothing Then lpgCargarErroresReal(respuesta.erroresFormato, 0)
 
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
@@ -295,32 +295,32 @@ Partial Public Class Factura
             If lauth = True Then
                 Try
                     Dim lpgFE As New lpgAFIPTest.LpgService
-                    Dim lxx As lpgAFIPTest.LpgTipoGranoReturnType
+                    Dim respuesta As lpgAFIPTest.LpgTipoGranoReturnType
                     lpgFE.Url = lpgDireccionServicioTestURL
 
                     If ProxyUserName = "" Then
                     Else
                         lpgFE.Proxy = proxydatos()
                     End If
-                    lxx = lpgFE.tipoGranoConsultar(lauthentype)
+                    respuesta = lpgFE.tipoGranoConsultar(lauthentype)
 
-                    If lxx Is Nothing Then
+                    If respuesta Is Nothing Then
                         lauth = False
                         Exit Try
                     End If
 
                     ' cargamos la lista de granos para devolver
-                    If lxx.granos IsNot Nothing Then
-                        lpgListaItemCantidad = lxx.granos.Length
+                    If respuesta.granos IsNot Nothing Then
+                        lpgListaItemCantidad = respuesta.granos.Length
                         For li = 0 To lpgListaItemCantidad - 1
-                            alpgLista(li).codigo = lxx.granos(li).codigo
-                            alpgLista(li).descripcion = lxx.granos(li).descripcion
+                            alpgLista(li).codigo = respuesta.granos(li).codigo
+                            alpgLista(li).descripcion = respuesta.granos(li).descripcion
                         Next
                     End If
 
                     ' aplicar los errores en la lista de errores
-                    If lxx.errores IsNot Nothing Then lpgCargarErrores(lxx.errores, 0)
-                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErrores(lxx.erroresFormato, 0)
+                    If respuesta.errores IsNot Nothing Then lpgCargarErrores(respuesta.errores, 0)
+                    If respuesta.erroresFormato IsNot Nothing Then lpgCargarErrores(respuesta.erroresFormato, 0)
 
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
@@ -344,32 +344,32 @@ Partial Public Class Factura
             If lauth = True Then
                 Try
                     Dim lpgFE As New lpgAFIP.LpgService
-                    Dim lxx As lpgAFIP.LpgTipoGranoReturnType
+                    Dim respuesta As lpgAFIP.LpgTipoGranoReturnType
                     lpgFE.Url = lpgDireccionServicioURL
 
                     If ProxyUserName = "" Then
                     Else
                         lpgFE.Proxy = proxydatos()
                     End If
-                    lxx = lpgFE.tipoGranoConsultar(lauthentype)
+                    respuesta = lpgFE.tipoGranoConsultar(lauthentype)
 
-                    If lxx Is Nothing Then
+                    If respuesta Is Nothing Then
                         lauth = False
                         Exit Try
                     End If
 
                     ' cargamos la lista de granos para devolver
-                    If lxx.granos IsNot Nothing Then
-                        lpgListaItemCantidad = lxx.granos.Length
+                    If respuesta.granos IsNot Nothing Then
+                        lpgListaItemCantidad = respuesta.granos.Length
                         For li = 0 To lpgListaItemCantidad - 1
-                            alpgLista(li).codigo = lxx.granos(li).codigo
-                            alpgLista(li).descripcion = lxx.granos(li).descripcion
+                            alpgLista(li).codigo = respuesta.granos(li).codigo
+                            alpgLista(li).descripcion = respuesta.granos(li).descripcion
                         Next
                     End If
 
                     ' aplicar los errores en la lista de errores
-                    If lxx.errores IsNot Nothing Then lpgCargarErroresReal(lxx.errores, 0)
-                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErroresReal(lxx.erroresFormato, 0)
+                    If respuesta.errores IsNot Nothing Then lpgCargarErroresReal(respuesta.errores, 0)
+                    If respuesta.erroresFormato IsNot Nothing Then lpgCargarErroresReal(respuesta.erroresFormato, 0)
 
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
@@ -411,32 +411,32 @@ Partial Public Class Factura
             If lauth = True Then
                 Try
                     Dim lpgFE As New lpgAFIPTest.LpgService
-                    Dim lxx As lpgAFIPTest.LpgGradoRefReturnType
+                    Dim respuesta As lpgAFIPTest.LpgGradoRefReturnType
                     lpgFE.Url = lpgDireccionServicioTestURL
 
                     If ProxyUserName = "" Then
                     Else
                         lpgFE.Proxy = proxydatos()
                     End If
-                    lxx = lpgFE.codigoGradoReferenciaConsultar(lauthentype)
+                    respuesta = lpgFE.codigoGradoReferenciaConsultar(lauthentype)
 
-                    If lxx Is Nothing Then
+                    If respuesta Is Nothing Then
                         lauth = False
                         Exit Try
                     End If
 
                     ' cargamos la lista de grados de referencia para devolver
-                    If lxx.gradosRef IsNot Nothing Then
-                        lpgListaItemCantidad = lxx.gradosRef.Length
+                    If respuesta.gradosRef IsNot Nothing Then
+                        lpgListaItemCantidad = respuesta.gradosRef.Length
                         For li = 0 To lpgListaItemCantidad - 1
-                            alpgLista(li).codigo = lxx.gradosRef(li).codigo
-                            alpgLista(li).descripcion = lxx.gradosRef(li).descripcion
+                            alpgLista(li).codigo = respuesta.gradosRef(li).codigo
+                            alpgLista(li).descripcion = respuesta.gradosRef(li).descripcion
                         Next
                     End If
 
                     ' aplicar los errores en la lista de errores
-                    If lxx.errores IsNot Nothing Then lpgCargarErrores(lxx.errores, 0)
-                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErrores(lxx.erroresFormato, 0)
+                    If respuesta.errores IsNot Nothing Then lpgCargarErrores(respuesta.errores, 0)
+                    If respuesta.erroresFormato IsNot Nothing Then lpgCargarErrores(respuesta.erroresFormato, 0)
 
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
@@ -460,32 +460,32 @@ Partial Public Class Factura
             If lauth = True Then
                 Try
                     Dim lpgFE As New lpgAFIP.LpgService
-                    Dim lxx As lpgAFIP.LpgGradoRefReturnType
+                    Dim respuesta As lpgAFIP.LpgGradoRefReturnType
                     lpgFE.Url = lpgDireccionServicioURL
 
                     If ProxyUserName = "" Then
                     Else
                         lpgFE.Proxy = proxydatos()
                     End If
-                    lxx = lpgFE.codigoGradoReferenciaConsultar(lauthentype)
+                    respuesta = lpgFE.codigoGradoReferenciaConsultar(lauthentype)
 
-                    If lxx Is Nothing Then
+                    If respuesta Is Nothing Then
                         lauth = False
                         Exit Try
                     End If
 
                     ' cargamos la lista de grados de referencia para devolver
-                    If lxx.gradosRef IsNot Nothing Then
-                        lpgListaItemCantidad = lxx.gradosRef.Length
+                    If respuesta.gradosRef IsNot Nothing Then
+                        lpgListaItemCantidad = respuesta.gradosRef.Length
                         For li = 0 To lpgListaItemCantidad - 1
-                            alpgLista(li).codigo = lxx.gradosRef(li).codigo
-                            alpgLista(li).descripcion = lxx.gradosRef(li).descripcion
+                            alpgLista(li).codigo = respuesta.gradosRef(li).codigo
+                            alpgLista(li).descripcion = respuesta.gradosRef(li).descripcion
                         Next
                     End If
 
                     ' aplicar los errores en la lista de errores
-                    If lxx.errores IsNot Nothing Then lpgCargarErroresReal(lxx.errores, 0)
-                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErroresReal(lxx.erroresFormato, 0)
+                    If respuesta.errores IsNot Nothing Then lpgCargarErroresReal(respuesta.errores, 0)
+                    If respuesta.erroresFormato IsNot Nothing Then lpgCargarErroresReal(respuesta.erroresFormato, 0)
 
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
@@ -527,7 +527,7 @@ Partial Public Class Factura
             If lauth = True Then
                 Try
                     Dim lpgFE As New lpgAFIPTest.LpgService
-                    Dim lxx As lpgAFIPTest.LpgGradoEntReturnType
+                    Dim respuesta As lpgAFIPTest.LpgGradoEntReturnType
                     lpgFE.Url = lpgDireccionServicioTestURL
 
                     If ProxyUserName = "" Then
@@ -536,29 +536,29 @@ Partial Public Class Factura
                     End If
                     ' strcodGrano is converted inside the Try, so a non-numeric grain code is
                     ' reported as error 6, not 55.
-                    lxx = lpgFE.codigoGradoEntregadoXTipoGranoConsultar(lauthentype, CLng(strcodGrano))
+                    respuesta = lpgFE.codigoGradoEntregadoXTipoGranoConsultar(lauthentype, CLng(strcodGrano))
 
-                    If lxx Is Nothing Then
+                    If respuesta Is Nothing Then
                         lauth = False
                         Exit Try
                     End If
 
                     ' cargamos la lista de grados entregados para devolver
-                    If lxx.gradoEnt IsNot Nothing Then
-                        lpgListaItemCantidad = lxx.gradoEnt.Length
+                    If respuesta.gradoEnt IsNot Nothing Then
+                        lpgListaItemCantidad = respuesta.gradoEnt.Length
                         For li = 0 To lpgListaItemCantidad - 1
-                            alpgLista(li).codigo = lxx.gradoEnt(li).codigoDescripcion.codigo
-                            alpgLista(li).descripcion = lxx.gradoEnt(li).codigoDescripcion.descripcion
+                            alpgLista(li).codigo = respuesta.gradoEnt(li).codigoDescripcion.codigo
+                            alpgLista(li).descripcion = respuesta.gradoEnt(li).codigoDescripcion.descripcion
                             ' valor is only written by the delivered-grade query. The other lists
                             ' leave valor untouched, so their entries can carry a valor from an
                             ' earlier grade query.
-                            alpgLista(li).valor = lxx.gradoEnt(li).valor
+                            alpgLista(li).valor = respuesta.gradoEnt(li).valor
                         Next
                     End If
 
                     ' aplicar los errores en la lista de errores
-                    If lxx.errores IsNot Nothing Then lpgCargarErrores(lxx.errores, 0)
-                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErrores(lxx.erroresFormato, 0)
+                    If respuesta.errores IsNot Nothing Then lpgCargarErrores(respuesta.errores, 0)
+                    If respuesta.erroresFormato IsNot Nothing Then lpgCargarErrores(respuesta.erroresFormato, 0)
 
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
@@ -582,33 +582,33 @@ Partial Public Class Factura
             If lauth = True Then
                 Try
                     Dim lpgFE As New lpgAFIP.LpgService
-                    Dim lxx As lpgAFIP.LpgGradoEntReturnType
+                    Dim respuesta As lpgAFIP.LpgGradoEntReturnType
                     lpgFE.Url = lpgDireccionServicioURL
 
                     If ProxyUserName = "" Then
                     Else
                         lpgFE.Proxy = proxydatos()
                     End If
-                    lxx = lpgFE.codigoGradoEntregadoXTipoGranoConsultar(lauthentype, CLng(strcodGrano))
+                    respuesta = lpgFE.codigoGradoEntregadoXTipoGranoConsultar(lauthentype, CLng(strcodGrano))
 
-                    If lxx Is Nothing Then
+                    If respuesta Is Nothing Then
                         lauth = False
                         Exit Try
                     End If
 
                     ' cargamos la lista de grados entregados para devolver
-                    If lxx.gradoEnt IsNot Nothing Then
-                        lpgListaItemCantidad = lxx.gradoEnt.Length
+                    If respuesta.gradoEnt IsNot Nothing Then
+                        lpgListaItemCantidad = respuesta.gradoEnt.Length
                         For li = 0 To lpgListaItemCantidad - 1
-                            alpgLista(li).codigo = lxx.gradoEnt(li).codigoDescripcion.codigo
-                            alpgLista(li).descripcion = lxx.gradoEnt(li).codigoDescripcion.descripcion
-                            alpgLista(li).valor = lxx.gradoEnt(li).valor
+                            alpgLista(li).codigo = respuesta.gradoEnt(li).codigoDescripcion.codigo
+                            alpgLista(li).descripcion = respuesta.gradoEnt(li).codigoDescripcion.descripcion
+                            alpgLista(li).valor = respuesta.gradoEnt(li).valor
                         Next
                     End If
 
                     ' aplicar los errores en la lista de errores
-                    If lxx.errores IsNot Nothing Then lpgCargarErroresReal(lxx.errores, 0)
-                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErroresReal(lxx.erroresFormato, 0)
+                    If respuesta.errores IsNot Nothing Then lpgCargarErroresReal(respuesta.errores, 0)
+                    If respuesta.erroresFormato IsNot Nothing Then lpgCargarErroresReal(respuesta.erroresFormato, 0)
 
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
@@ -650,32 +650,32 @@ Partial Public Class Factura
             If lauth = True Then
                 Try
                     Dim lpgFE As New lpgAFIPTest.LpgService
-                    Dim lxx As lpgAFIPTest.LpgTipoCertDepReturnType
+                    Dim respuesta As lpgAFIPTest.LpgTipoCertDepReturnType
                     lpgFE.Url = lpgDireccionServicioTestURL
 
                     If ProxyUserName = "" Then
                     Else
                         lpgFE.Proxy = proxydatos()
                     End If
-                    lxx = lpgFE.tipoCertificadoDepositoConsultar(lauthentype)
+                    respuesta = lpgFE.tipoCertificadoDepositoConsultar(lauthentype)
 
-                    If lxx Is Nothing Then
+                    If respuesta Is Nothing Then
                         lauth = False
                         Exit Try
                     End If
 
                     ' cargamos la lista de tipos de certificado para devolver
-                    If lxx.tiposCertDep IsNot Nothing Then
-                        lpgListaItemCantidad = lxx.tiposCertDep.Length
+                    If respuesta.tiposCertDep IsNot Nothing Then
+                        lpgListaItemCantidad = respuesta.tiposCertDep.Length
                         For li = 0 To lpgListaItemCantidad - 1
-                            alpgLista(li).codigo = lxx.tiposCertDep(li).codigo
-                            alpgLista(li).descripcion = lxx.tiposCertDep(li).descripcion
+                            alpgLista(li).codigo = respuesta.tiposCertDep(li).codigo
+                            alpgLista(li).descripcion = respuesta.tiposCertDep(li).descripcion
                         Next
                     End If
 
                     ' aplicar los errores en la lista de errores
-                    If lxx.errores IsNot Nothing Then lpgCargarErrores(lxx.errores, 0)
-                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErrores(lxx.erroresFormato, 0)
+                    If respuesta.errores IsNot Nothing Then lpgCargarErrores(respuesta.errores, 0)
+                    If respuesta.erroresFormato IsNot Nothing Then lpgCargarErrores(respuesta.erroresFormato, 0)
 
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
@@ -699,32 +699,32 @@ Partial Public Class Factura
             If lauth = True Then
                 Try
                     Dim lpgFE As New lpgAFIP.LpgService
-                    Dim lxx As lpgAFIP.LpgTipoCertDepReturnType
+                    Dim respuesta As lpgAFIP.LpgTipoCertDepReturnType
                     lpgFE.Url = lpgDireccionServicioURL
 
                     If ProxyUserName = "" Then
                     Else
                         lpgFE.Proxy = proxydatos()
                     End If
-                    lxx = lpgFE.tipoCertificadoDepositoConsultar(lauthentype)
+                    respuesta = lpgFE.tipoCertificadoDepositoConsultar(lauthentype)
 
-                    If lxx Is Nothing Then
+                    If respuesta Is Nothing Then
                         lauth = False
                         Exit Try
                     End If
 
                     ' cargamos la lista de tipos de certificado para devolver
-                    If lxx.tiposCertDep IsNot Nothing Then
-                        lpgListaItemCantidad = lxx.tiposCertDep.Length
+                    If respuesta.tiposCertDep IsNot Nothing Then
+                        lpgListaItemCantidad = respuesta.tiposCertDep.Length
                         For li = 0 To lpgListaItemCantidad - 1
-                            alpgLista(li).codigo = lxx.tiposCertDep(li).codigo
-                            alpgLista(li).descripcion = lxx.tiposCertDep(li).descripcion
+                            alpgLista(li).codigo = respuesta.tiposCertDep(li).codigo
+                            alpgLista(li).descripcion = respuesta.tiposCertDep(li).descripcion
                         Next
                     End If
 
                     ' aplicar los errores en la lista de errores
-                    If lxx.errores IsNot Nothing Then lpgCargarErroresReal(lxx.errores, 0)
-                    If lxx.erroresFormato IsNot Nothing Then lpgCargarErroresReal(lxx.erroresFormato, 0)
+                    If respuesta.errores IsNot Nothing Then lpgCargarErroresReal(respuesta.errores, 0)
+                    If respuesta.erroresFormato IsNot Nothing Then lpgCargarErroresReal(respuesta.erroresFormato, 0)
 
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
