@@ -49,15 +49,15 @@ Partial Public Class Factura
         If Modo = modoFiscal.Test Then
 
 
-            Dim a4 As New lspAFIPTest.Auth
+            Dim auth As New lspAFIPTest.Auth
             'opcion test
 
             Try
                 ' The lsp queries authenticate with lsptoken and lspSign, which are kept apart
                 ' from the lum token and sign.
-                a4.cuit = cuit
-                a4.token = lsptoken
-                a4.sign = lspSign
+                auth.cuit = cuit
+                auth.token = lsptoken
+                auth.sign = lspSign
 
             Catch ex As Exception
 
@@ -87,7 +87,7 @@ Partial Public Class Factura
                         w.Proxy = proxydatos()
                     End If
 
-                    R = w.consultarProvincias(a4)
+                    R = w.consultarProvincias(auth)
 
                     ' Stored before the Nothing check so callers can read the whole reply, errores
                     ' included.
@@ -141,12 +141,12 @@ Partial Public Class Factura
         Else    'opcion produccion  
             ' The production branch uses the lspAFIP types, which differ from the test ones, so
             ' Auth and the reply cannot be shared between branches.
-            Dim a4 As New lspAFIP.Auth
+            Dim auth As New lspAFIP.Auth
 
             Try
-                a4.cuit = cuit
-                a4.token = lsptoken
-                a4.sign = lspSign
+                auth.cuit = cuit
+                auth.token = lsptoken
+                auth.sign = lspSign
 
             Catch ex As Exception
 
@@ -171,7 +171,7 @@ Partial Public Class Factura
                         w.Proxy = proxydatos()
                     End If
 
-                    R = w.consultarProvincias(a4)
+                    R = w.consultarProvincias(auth)
 
                     ' Production replies go to the Real field; the test field reset above is not
                     ' touched here.
@@ -243,14 +243,14 @@ Partial Public Class Factura
 
         If Modo = modoFiscal.Test Then
 
-            Dim a4 As New lspAFIPTest.Auth
+            Dim auth As New lspAFIPTest.Auth
 
             'opcion test
 
             Try
-                a4.cuit = cuit
-                a4.token = lsptoken
-                a4.sign = lspSign
+                auth.cuit = cuit
+                auth.token = lsptoken
+                auth.sign = lspSign
 
             Catch ex As Exception
 
@@ -278,7 +278,7 @@ Partial Public Class Factura
 
                     ' Same Auth and proxy handling as consultarProvincias; only the operation and
                     ' the reply type differ.
-                    R = w.consultarConceptosAvicola(a4)
+                    R = w.consultarConceptosAvicola(auth)
 
                     ' Stored before the Nothing check so callers can read the reply, errores
                     ' included.
@@ -353,14 +353,14 @@ Partial Public Class Factura
 
         If Modo = modoFiscal.Test Then
 
-            Dim a4 As New lspAFIPTest.Auth
+            Dim auth As New lspAFIPTest.Auth
 
             'opcion test
 
             Try
-                a4.cuit = cuit
-                a4.token = lsptoken
-                a4.sign = lspSign
+                auth.cuit = cuit
+                auth.token = lsptoken
+                auth.sign = lspSign
 
             Catch ex As Exception
 
@@ -388,7 +388,7 @@ Partial Public Class Factura
 
                     ' Same Auth and proxy handling as consultarProvincias; only the operation and
                     ' the reply type differ.
-                    R = w.consultarOperaciones(a4)
+                    R = w.consultarOperaciones(auth)
 
                     xlspRespuestaConsultarOperacion = R
 
@@ -428,12 +428,12 @@ Partial Public Class Factura
 
         Else    'opcion produccion
 
-            Dim a4 As New lspAFIP.Auth
+            Dim auth As New lspAFIP.Auth
 
             Try
-                a4.cuit = cuit
-                a4.token = lsptoken
-                a4.sign = lspSign
+                auth.cuit = cuit
+                auth.token = lsptoken
+                auth.sign = lspSign
 
 
             Catch ex As Exception
@@ -459,7 +459,7 @@ Partial Public Class Factura
                         w.Proxy = proxydatos()
                     End If
 
-                    R = w.consultarOperaciones(a4)
+                    R = w.consultarOperaciones(auth)
 
                     ' Production replies go to the Real field; test replies go to
                     ' xlspRespuestaConsultarOperacion.
@@ -525,14 +525,14 @@ Partial Public Class Factura
 
         If Modo = modoFiscal.Test Then
 
-            Dim a4 As New lspAFIPTest.Auth
+            Dim auth As New lspAFIPTest.Auth
 
             'opcion test
 
             Try
-                a4.cuit = cuit
-                a4.token = lsptoken
-                a4.sign = lspSign
+                auth.cuit = cuit
+                auth.token = lsptoken
+                auth.sign = lspSign
 
 
             Catch ex As Exception
@@ -561,7 +561,7 @@ Partial Public Class Factura
 
                     ' Same Auth and proxy handling as consultarProvincias; only the operation and
                     ' the reply type differ.
-                    R = w.consultarCaracteresParticipante(a4)
+                    R = w.consultarCaracteresParticipante(auth)
 
                     ' Test replies go to this field; production replies go to
                     ' xlspRespuestaRealConsultaCaracteresParticipante.
@@ -604,13 +604,13 @@ Partial Public Class Factura
 
         Else    'opcion produccion
 
-            Dim a4 As New lspAFIP.Auth
+            Dim auth As New lspAFIP.Auth
 
 
             Try
-                a4.cuit = cuit
-                a4.token = lsptoken
-                a4.sign = lspSign
+                auth.cuit = cuit
+                auth.token = lsptoken
+                auth.sign = lspSign
 
 
             Catch ex As Exception
@@ -636,7 +636,7 @@ Partial Public Class Factura
                         w.Proxy = proxydatos()
                     End If
 
-                    R = w.consultarCaracteresParticipante(a4)
+                    R = w.consultarCaracteresParticipante(auth)
 
                     ' Production replies go to the Real field.
                     xlspRespuestaRealConsultaCaracteresParticipante = R
@@ -706,15 +706,15 @@ Partial Public Class Factura
 
         If Modo = modoFiscal.Test Then
 
-            Dim a4 As New lumAFIPTest.Auth
+            Dim auth As New lumAFIPTest.Auth
 
             'opcion test
 
             Try
-                a4.cuit = cuit
+                auth.cuit = cuit
                 ' The lum service authenticates with lumtoken and lumSign, not the lsp ones.
-                a4.token = lumtoken
-                a4.sign = lumSign
+                auth.token = lumtoken
+                auth.sign = lumSign
 
             Catch ex As Exception
 
@@ -729,7 +729,7 @@ Partial Public Class Factura
 
                 ' The request object holds the province code; it is built per call and per mode
                 ' because the test and production types differ.
-                Dim b5 As New lumAFIPTest.ConsultarLocalidadesPorProvinciaSolicitud
+                Dim solicitud As New lumAFIPTest.ConsultarLocalidadesPorProvinciaSolicitud
                 Dim R As lumAFIPTest.ConsultarLocalidadesPorProvinciaRespuesta = Nothing
 
                 Try
@@ -744,8 +744,8 @@ Partial Public Class Factura
 
                     ' nProvincia is sent as given; this code applies no range check, so the
                     ' service alone decides whether the code is valid.
-                    b5.codProvincia = nProvincia
-                    R = w.consultarLocalidadesPorProvincia(a4, b5)
+                    solicitud.codProvincia = nProvincia
+                    R = w.consultarLocalidadesPorProvincia(auth, solicitud)
 
                     xlumRespuestaConsultarLocalidad = R
 
@@ -792,11 +792,11 @@ Partial Public Class Factura
         Else    'opcion produccion  
 
             ' The production branch uses the lumAFIP types, which differ from the test ones.
-            Dim a4 As New lumAFIP.Auth
+            Dim auth As New lumAFIP.Auth
             Try
-                a4.cuit = cuit
-                a4.token = lumtoken
-                a4.sign = lumSign
+                auth.cuit = cuit
+                auth.token = lumtoken
+                auth.sign = lumSign
 
             Catch ex As Exception
 
@@ -810,7 +810,7 @@ Partial Public Class Factura
 
             Dim R As lumAFIP.ConsultarLocalidadesPorProvinciaRespuesta = Nothing
 
-            Dim b5 As New lumAFIP.ConsultarLocalidadesPorProvinciaSolicitud
+            Dim solicitud As New lumAFIP.ConsultarLocalidadesPorProvinciaSolicitud
             Try
                 Dim w As New lumAFIP.LumService
                 w.Url = lumDireccionServicioURL
@@ -822,10 +822,10 @@ Partial Public Class Factura
                 End If
 
 
-                b5.codProvincia = nProvincia
+                solicitud.codProvincia = nProvincia
 
 
-                R = w.consultarLocalidadesPorProvincia(a4, b5)
+                R = w.consultarLocalidadesPorProvincia(auth, solicitud)
 
                 ' Production replies go to the Real field.
                 xlumRespuestaConsultarLocalidadReal = R
