@@ -82,7 +82,7 @@ Partial Public Class Factura
                         wsT.Proxy = proxydatos()
                     End If
 
-                    SalidaConsulta = DirectCast(wsT.anularRemito(Auth, CLng(cCodRemito), cObservacion), WSAFIPFE.rhAFIPTest.OperacionReturnType)
+                    SalidaConsulta = wsT.anularRemito(Auth, CLng(cCodRemito), cObservacion)
 
                     xrhRespuestaAnularRemito = SalidaConsulta
 
@@ -163,7 +163,7 @@ guardarxmlrc:
                     End If
 
 
-                    SalidaConsulta = DirectCast(ws.anularRemito(Auth, CLng(cCodRemito), cObservacion), WSAFIPFE.rhAFIP.OperacionReturnType)
+                    SalidaConsulta = ws.anularRemito(Auth, CLng(cCodRemito), cObservacion)
 
                     xrhRealRespuestaAnularRemito = SalidaConsulta
 
@@ -315,7 +315,7 @@ guardarxml:
                             ' holds; this method does not set it. CShort needs cCategoriaReceptor
                             ' within -32768 to 32767; otherwise the overflow is caught as error
                             ' 66, and an empty string fails the same way.
-                            SalidaConsulta = DirectCast(ws.registrarRecepcion(Auth, CLng(cCodRemito), xrcregistrarEstado, xrcRegistrarRecepcionMercaderia, CShort(cCategoriaReceptor)), WSAFIPFE.rcAFIPTest.RegistrarRecepcionReturnType)
+                            SalidaConsulta = ws.registrarRecepcion(Auth, CLng(cCodRemito), xrcregistrarEstado, xrcRegistrarRecepcionMercaderia, CShort(cCategoriaReceptor))
 
                             xrcRespuestaRegistrar = SalidaConsulta
 
@@ -417,7 +417,7 @@ guardarxmlrc:
                                 ws.Proxy = proxydatos()
                             End If
 
-                            SalidaConsulta = DirectCast(ws.registrarRecepcion(Auth, CLng(cCodRemito), xrcRealregistrarEstado, xrcRealRegistrarRecepcionMercaderia, CShort(cCategoriaReceptor)), WSAFIPFE.rcAFIP.RegistrarRecepcionReturnType)
+                            SalidaConsulta = ws.registrarRecepcion(Auth, CLng(cCodRemito), xrcRealregistrarEstado, xrcRealRegistrarRecepcionMercaderia, CShort(cCategoriaReceptor))
 
                             xrcRealRespuestaRegistrar = SalidaConsulta
 
@@ -519,7 +519,7 @@ guardarxml:
 
                     ' Both cId and cCodRemito go through CLng. Unlike the shipping-note code, an
                     ' empty cId is not defaulted and fails as error 66.
-                    SalidaConsulta = DirectCast(ws.registrarReingreso(Auth, CLng(cId), CLng(cCodRemito)), WSAFIPFE.rhAFIPTest.OperacionReturnType)
+                    SalidaConsulta = ws.registrarReingreso(Auth, CLng(cId), CLng(cCodRemito))
 
                     xrhRespuestaRegistrar = SalidaConsulta
 
@@ -596,7 +596,7 @@ guardarxmlrh:
                         ws.Proxy = proxydatos()
                     End If
 
-                    SalidaConsulta = DirectCast(ws.registrarReingreso(Auth, CLng(cId), CLng(cCodRemito)), WSAFIPFE.rhAFIP.OperacionReturnType)
+                    SalidaConsulta = ws.registrarReingreso(Auth, CLng(cId), CLng(cCodRemito))
 
                     xrhRealRespuestaRegistrar = SalidaConsulta
 
