@@ -275,13 +275,11 @@ guardarxml:
                         Dim SalidaConsulta As WSAFIPFE.rcAFIPTest.RegistrarRecepcionReturnType = Nothing
 
                         xrcregistrarEstado = New WSAFIPFE.rcAFIPTest.EstadoRecepcionSimpleType
-                        Dim stCRSST As String
                         ' The state is matched case-insensitively, by number or by code: "2" and
                         ' "nac" both give NAC. Any other text must be integer text; it goes
                         ' through CInt and is cast to the enum without checking that it names a
                         ' member. A failed conversion is reported as error 66.
-                        stCRSST = cEStado.ToUpper
-                        Select Case stCRSST
+                        Select Case cEStado.ToUpper
                             Case "0", "ACE"
                                 xrcregistrarEstado = WSAFIPFE.rcAFIPTest.EstadoRecepcionSimpleType.ACE
                             Case "1", "ACP"
@@ -385,9 +383,7 @@ guardarxmlrc:
                         ' This production branch follows the test branch, using the rcAFIP types
                         ' and the Real fields.
                         xrcRealregistrarEstado = New WSAFIPFE.rcAFIP.EstadoRecepcionSimpleType
-                        Dim stCRSST As String
-                        stCRSST = cEStado.ToUpper
-                        Select Case stCRSST
+                        Select Case cEStado.ToUpper
                             Case "0", "ACE"
                                 xrcRealregistrarEstado = WSAFIPFE.rcAFIP.EstadoRecepcionSimpleType.ACE
                             Case "1", "ACP"
