@@ -188,10 +188,10 @@ Partial Public Class Factura
                         ' check the errors loaded here.
                         bresult = True
                         If xlpgRespuestaCGBuscarCTG.errores IsNot Nothing Then
-                            lpgCargarErrores(xlpgRespuestaCGBuscarCTG.errores, 0)
+                            lpgCargarErrores(xlpgRespuestaCGBuscarCTG.errores, TipoError.Errores)
                         End If
                         If xlpgRespuestaCGBuscarCTG.erroresFormato IsNot Nothing Then
-                            lpgCargarErrores(xlpgRespuestaCGBuscarCTG.erroresFormato, 1)
+                            lpgCargarErrores(xlpgRespuestaCGBuscarCTG.erroresFormato, TipoError.ErroresFormato)
                         End If
 
 
@@ -353,10 +353,10 @@ Partial Public Class Factura
                             ' are loaded with 0 and format errors with 1.
                             bresult = True
                             If xlpgRespuestaCGBuscarCTGReal.errores IsNot Nothing Then
-                                lpgCargarErroresReal(xlpgRespuestaCGBuscarCTGReal.errores, 0)
+                                lpgCargarErroresReal(xlpgRespuestaCGBuscarCTGReal.errores, TipoError.Errores)
                             End If
                             If xlpgRespuestaCGBuscarCTGReal.erroresFormato IsNot Nothing Then
-                                lpgCargarErroresReal(xlpgRespuestaCGBuscarCTGReal.erroresFormato, 1)
+                                lpgCargarErroresReal(xlpgRespuestaCGBuscarCTGReal.erroresFormato, TipoError.ErroresFormato)
                             End If
                         End If
                     Catch ex As Exception
@@ -485,10 +485,10 @@ Partial Public Class Factura
                         ' loaded below.
                         bresult = True
                         If xlpgRespuestaCgBuscarCertConSaldoDisponible.errores IsNot Nothing Then
-                            lpgCargarErrores(xlpgRespuestaCgBuscarCertConSaldoDisponible.errores, 0)
+                            lpgCargarErrores(xlpgRespuestaCgBuscarCertConSaldoDisponible.errores, TipoError.Errores)
                         End If
                         If xlpgRespuestaCgBuscarCertConSaldoDisponible.erroresFormato IsNot Nothing Then
-                            lpgCargarErrores(xlpgRespuestaCgBuscarCertConSaldoDisponible.erroresFormato, 1)
+                            lpgCargarErrores(xlpgRespuestaCgBuscarCertConSaldoDisponible.erroresFormato, TipoError.ErroresFormato)
                         End If
                     End If
                 Catch ex As Exception
@@ -584,10 +584,10 @@ Partial Public Class Factura
                         Else
                             bresult = True
                             If xlpgRespuestaCgBuscarCertConSaldoDisponibleReal.errores IsNot Nothing Then
-                                lpgCargarErroresReal(xlpgRespuestaCgBuscarCertConSaldoDisponibleReal.errores, 0)
+                                lpgCargarErroresReal(xlpgRespuestaCgBuscarCertConSaldoDisponibleReal.errores, TipoError.Errores)
                             End If
                             If xlpgRespuestaCgBuscarCertConSaldoDisponibleReal.erroresFormato IsNot Nothing Then
-                                lpgCargarErroresReal(xlpgRespuestaCgBuscarCertConSaldoDisponibleReal.erroresFormato, 1)
+                                lpgCargarErroresReal(xlpgRespuestaCgBuscarCertConSaldoDisponibleReal.erroresFormato, TipoError.ErroresFormato)
                             End If
                         End If
                     Catch ex As Exception

@@ -113,10 +113,10 @@ Partial Public Class Factura
 
                             If Not xlpgRespuestaCGConsultar.errores Is Nothing Then
                                 ' código,  descripción
-                                lpgCargarErrores(xlpgRespuestaCGConsultar.errores, 0)
+                                lpgCargarErrores(xlpgRespuestaCGConsultar.errores, TipoError.Errores)
                             End If
                             If Not xlpgRespuestaCGConsultar.erroresFormato Is Nothing Then
-                                lpgCargarErrores(xlpgRespuestaCGConsultar.erroresFormato, 1)
+                                lpgCargarErrores(xlpgRespuestaCGConsultar.erroresFormato, TipoError.ErroresFormato)
                             End If
 
                             ' The COE is copied only when an authorization comes back; otherwise
@@ -217,10 +217,10 @@ SalidaCG:
 
                                 If Not xlpgRespuestaCGConsultarReal.errores Is Nothing Then
                                     ' código,  descripción
-                                    lpgCargarErroresReal(xlpgRespuestaCGConsultarReal.errores, 0)
+                                    lpgCargarErroresReal(xlpgRespuestaCGConsultarReal.errores, TipoError.Errores)
                                 End If
                                 If Not xlpgRespuestaCGConsultarReal.erroresFormato Is Nothing Then
-                                    lpgCargarErroresReal(xlpgRespuestaCGConsultarReal.erroresFormato, 1)
+                                    lpgCargarErroresReal(xlpgRespuestaCGConsultarReal.erroresFormato, TipoError.ErroresFormato)
 
                                 End If
 

@@ -405,11 +405,11 @@ Partial Public Class Factura
                     If Not x_lpgRespuesta.errores Is Nothing Then
                         ' lpgCargarErrores receives 0 for the errores list and 1 for
                         ' erroresFormato.
-                        lpgCargarErrores(x_lpgRespuesta.errores, 0)
+                        lpgCargarErrores(x_lpgRespuesta.errores, TipoError.Errores)
                     End If
 
                     If Not x_lpgRespuesta.erroresFormato Is Nothing Then
-                        lpgCargarErrores(x_lpgRespuesta.erroresFormato, 1)
+                        lpgCargarErrores(x_lpgRespuesta.erroresFormato, TipoError.ErroresFormato)
                     End If
 
                     If Not x_lpgRespuesta.coeRelacionados Is Nothing Then
@@ -501,10 +501,10 @@ Partial Public Class Factura
                     bOk = True
 
                     If Not x_lpgRespuestaReal.errores Is Nothing Then
-                        lpgCargarErroresReal(x_lpgRespuestaReal.errores, 0)
+                        lpgCargarErroresReal(x_lpgRespuestaReal.errores, TipoError.Errores)
                     End If
                     If Not x_lpgRespuestaReal.erroresFormato Is Nothing Then
-                        lpgCargarErroresReal(x_lpgRespuestaReal.erroresFormato, 1)
+                        lpgCargarErroresReal(x_lpgRespuestaReal.erroresFormato, TipoError.ErroresFormato)
                     End If
                     If Not x_lpgRespuestaReal.coeRelacionados Is Nothing Then
                         iCantidadCOE = x_lpgRespuestaReal.coeRelacionados.Length

@@ -83,10 +83,10 @@ Partial Public Class Factura
                         If lpgres.errores IsNot Nothing Then
                             ' Service errors are passed with 0 and format errors with 1, and both
                             ' lists are loaded when present.
-                            lpgCargarErrores(lpgres.errores, 0)
+                            lpgCargarErrores(lpgres.errores, TipoError.Errores)
                         End If
                         If lpgres.erroresFormato IsNot Nothing Then
-                            lpgCargarErrores(lpgres.erroresFormato, 1)
+                            lpgCargarErrores(lpgres.erroresFormato, TipoError.ErroresFormato)
                         End If
 
                         If lpgres.ajusteUnificado IsNot Nothing Then
@@ -219,10 +219,10 @@ Partial Public Class Factura
                         iResult = True
 
                         If lpgres.errores IsNot Nothing Then
-                            lpgCargarErroresReal(lpgres.errores, 0)
+                            lpgCargarErroresReal(lpgres.errores, TipoError.Errores)
                         End If
                         If lpgres.erroresFormato IsNot Nothing Then
-                            lpgCargarErroresReal(lpgres.erroresFormato, 1)
+                            lpgCargarErroresReal(lpgres.erroresFormato, TipoError.ErroresFormato)
                         End If
 
 
@@ -380,10 +380,10 @@ Partial Public Class Factura
 
 
                         If lpgres.errores IsNot Nothing Then
-                            lpgCargarErrores(lpgres.errores, 0)
+                            lpgCargarErrores(lpgres.errores, TipoError.Errores)
                         End If
                         If lpgres.erroresFormato IsNot Nothing Then
-                            lpgCargarErrores(lpgres.erroresFormato, 1)
+                            lpgCargarErrores(lpgres.erroresFormato, TipoError.ErroresFormato)
                         End If
 
                         If lpgres.ajusteUnificado IsNot Nothing Then
@@ -518,10 +518,10 @@ Partial Public Class Factura
 
 
                         If lpgres.errores IsNot Nothing Then
-                            lpgCargarErroresReal(lpgres.errores, 0)
+                            lpgCargarErroresReal(lpgres.errores, TipoError.Errores)
                         End If
                         If lpgres.erroresFormato IsNot Nothing Then
-                            lpgCargarErroresReal(lpgres.erroresFormato, 1)
+                            lpgCargarErroresReal(lpgres.erroresFormato, TipoError.ErroresFormato)
                         End If
 
 

@@ -132,11 +132,11 @@ Partial Public Class Factura
                         ' Business errors are loaded with kind 0 and format errors with kind 1.
                         ' Both lists may be present together.
                         If Not lRet.errores Is Nothing Then
-                            lpgCargarErrores(lRet.errores, 0)
+                            lpgCargarErrores(lRet.errores, TipoError.Errores)
                         End If
 
                         If Not lRet.erroresFormato Is Nothing Then
-                            lpgCargarErrores(lRet.erroresFormato, 1)
+                            lpgCargarErrores(lRet.erroresFormato, TipoError.ErroresFormato)
                         End If
 
                         ' If writing the PDF fails, control jumps to the catch. The method then
@@ -389,11 +389,11 @@ Partial Public Class Factura
                             ' Production errors go through lpgCargarErroresReal because the error
                             ' types differ from the test proxy's. Business errors use kind 0 and
                             ' format errors use kind 1.
-                            lpgCargarErroresReal(lRet.errores, 0)
+                            lpgCargarErroresReal(lRet.errores, TipoError.Errores)
                         End If
 
                         If Not lRet.erroresFormato Is Nothing Then
-                            lpgCargarErroresReal(lRet.erroresFormato, 1)
+                            lpgCargarErroresReal(lRet.erroresFormato, TipoError.ErroresFormato)
                         End If
 
                         ' A failure writing the PDF returns False with error 66 and leaves

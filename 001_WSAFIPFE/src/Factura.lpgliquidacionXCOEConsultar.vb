@@ -115,8 +115,8 @@ Partial Public Class Factura
                     End If
                     ' List code 0 marks service errors and 1 marks format errors. The production
                     ' branch loads the same lists with lpgCargarErroresReal.
-                    If Not XLpgRet.errores Is Nothing Then lpgCargarErrores(XLpgRet.errores, 0)
-                    If Not XLpgRet.erroresFormato Is Nothing Then lpgCargarErrores(XLpgRet.erroresFormato, 1)
+                    If Not XLpgRet.errores Is Nothing Then lpgCargarErrores(XLpgRet.errores, TipoError.Errores)
+                    If Not XLpgRet.erroresFormato Is Nothing Then lpgCargarErrores(XLpgRet.erroresFormato, TipoError.ErroresFormato)
                     If lpgPDF = "" Or XLpgRet.pdf Is Nothing Then
                         'no genero pdf
                     Else
@@ -365,8 +365,8 @@ salto:
                     Else
                         System.IO.File.WriteAllBytes(lpgPDF, XLpgRet.pdf)
                     End If
-                    If Not XLpgRet.errores Is Nothing Then lpgCargarErroresReal(XLpgRet.errores, 0)
-                    If Not XLpgRet.erroresFormato Is Nothing Then lpgCargarErroresReal(XLpgRet.erroresFormato, 1)
+                    If Not XLpgRet.errores Is Nothing Then lpgCargarErroresReal(XLpgRet.errores, TipoError.Errores)
+                    If Not XLpgRet.erroresFormato Is Nothing Then lpgCargarErroresReal(XLpgRet.erroresFormato, TipoError.ErroresFormato)
                     If lpgPDF = "" Or XLpgRet.pdf Is Nothing Then
                         'no genero pdf
                     Else

@@ -96,10 +96,10 @@ Partial Public Class Factura
                         If myLsgReturn.errores IsNot Nothing Then
                             ' The second argument tells the loader which list it receives: 0 for
                             ' errores, 1 for erroresFormato.
-                            lpgCargarErrores(myLsgReturn.errores, 0)
+                            lpgCargarErrores(myLsgReturn.errores, TipoError.Errores)
                         End If
                         If myLsgReturn.erroresFormato IsNot Nothing Then
-                            lpgCargarErrores(myLsgReturn.erroresFormato, 1)
+                            lpgCargarErrores(myLsgReturn.erroresFormato, TipoError.ErroresFormato)
                         End If
                         If myLsgReturn.autorizacion IsNot Nothing Then
                             lpgxRespuesta.codTipoAjuste = myLsgReturn.autorizacion.codTipoAjuste
@@ -418,10 +418,10 @@ Partial Public Class Factura
                         If myLsgReturn.errores IsNot Nothing Then
                             ' Production replies go to lpgCargarErroresReal, while the test branch
                             ' uses lpgCargarErrores.
-                            lpgCargarErroresReal(myLsgReturn.errores, 0)
+                            lpgCargarErroresReal(myLsgReturn.errores, TipoError.Errores)
                         End If
                         If myLsgReturn.erroresFormato IsNot Nothing Then
-                            lpgCargarErroresReal(myLsgReturn.erroresFormato, 1)
+                            lpgCargarErroresReal(myLsgReturn.erroresFormato, TipoError.ErroresFormato)
                         End If
                         If myLsgReturn.autorizacion IsNot Nothing Then
                             lpgxRespuesta.codTipoAjuste = myLsgReturn.autorizacion.codTipoAjuste
