@@ -440,7 +440,7 @@ finConsultarComprobanteReal:
                 If ArchivoXMLEnviado <> "" Then
                     ''''' GUARDAR ARCHIVO
                     Try
-                        Dim writer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarComprobanteReturnType))
+                        Dim serializer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarComprobanteReturnType))
                         Dim fs As StreamWriter = New StreamWriter(ArchivoXMLEnviado)
                         fs.Close()
                     Catch ex As Exception
@@ -488,11 +488,11 @@ ConsultarComprobante:
                 If ArchivoXMLRecibido <> "" Then
                     ''''' GUARDAR ARCHIVO
                     Try
-                        Dim writer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarComprobanteReturnType))
+                        Dim serializer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarComprobanteReturnType))
                         ' StreamWriter replaces any existing file at this path rather than
                         ' appending to it.
                         Dim fs As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
-                        writer.Serialize(fs, liRetorno)
+                        serializer.Serialize(fs, liRetorno)
                         fs.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -515,7 +515,7 @@ ConsultarComprobante:
                 If ArchivoXMLEnviado <> "" Then
                     ''''' GUARDAR ARCHIVO
                     Try
-                        Dim writer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarComprobanteReturnType))
+                        Dim serializer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarComprobanteReturnType))
                         Dim fs As StreamWriter = New StreamWriter(ArchivoXMLEnviado)
                         fs.Close()
                     Catch ex As Exception
@@ -554,9 +554,9 @@ ConsultarComprobanteReal:
                 If ArchivoXMLRecibido <> "" Then
                     ''''' GUARDAR ARCHIVO
                     Try
-                        Dim writer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarComprobanteReturnType))
+                        Dim serializer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarComprobanteReturnType))
                         Dim fs As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
-                        writer.Serialize(fs, liRetorno)
+                        serializer.Serialize(fs, liRetorno)
                         fs.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -639,9 +639,9 @@ ConsultarComprobanteReal:
 ConsultarCotizacion:
                 If ArchivoXMLRecibido <> "" Then
                     Try
-                        Dim writer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarCotizacionReturnType))
+                        Dim serializer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarCotizacionReturnType))
                         Dim fs As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
-                        writer.Serialize(fs, xDatos)
+                        serializer.Serialize(fs, xDatos)
                         fs.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -690,9 +690,9 @@ ConsultarCotizacion:
 ConsultarCotizacionReal:
                 If ArchivoXMLRecibido <> "" Then
                     Try
-                        Dim writer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarCotizacionReturnType))
+                        Dim serializer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarCotizacionReturnType))
                         Dim fs As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
-                        writer.Serialize(fs, xDatos)
+                        serializer.Serialize(fs, xDatos)
                         fs.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message

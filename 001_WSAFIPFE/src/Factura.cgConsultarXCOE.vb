@@ -139,10 +139,10 @@ Partial Public Class Factura
                 'ENVIA RESULTADO A ARCHIVO XML
                 If ArchivoXMLRecibido <> "" Then
                     Try
-                        Dim writer As System.Xml.Serialization.XmlSerializer
-                        writer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.CgConsultarReturnType))
+                        Dim serializer As System.Xml.Serialization.XmlSerializer
+                        serializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.CgConsultarReturnType))
                         Dim file As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        writer.Serialize(file, ResultadoGet)
+                        serializer.Serialize(file, ResultadoGet)
                         file.Close()
                     Catch objException As Exception
                         ' A failure here is kept apart in strArchivoXMLError so it does not change
@@ -217,10 +217,10 @@ Partial Public Class Factura
                 'ENVIA RESULTADO A ARCHIVO XML
                 If ArchivoXMLRecibido <> "" Then
                     Try
-                        Dim writer As System.Xml.Serialization.XmlSerializer
-                        writer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.CgConsultarReturnType))
+                        Dim serializer As System.Xml.Serialization.XmlSerializer
+                        serializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.CgConsultarReturnType))
                         Dim file As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        writer.Serialize(file, ResultadoGet)
+                        serializer.Serialize(file, ResultadoGet)
                         file.Close()
                     Catch objException As Exception
                         strArchivoXMLError = objException.Message
@@ -340,13 +340,13 @@ Partial Public Class Factura
                 'ENVIA RESULTADO A ARCHIVO XML
                 If ArchivoXMLRecibido <> "" Then
                     Try
-                        Dim writer As System.Xml.Serialization.XmlSerializer
-                        writer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.CgSolicitarAnulacionReturnType))
+                        Dim serializer As System.Xml.Serialization.XmlSerializer
+                        serializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.CgSolicitarAnulacionReturnType))
                         Dim file As New System.IO.StreamWriter(ArchivoXMLRecibido)
                         ' This serializes the class field, which holds the same reply as
                         ' ResultadoCgAnulacion. After a call that threw, the field is still
                         ' Nothing from the reset above.
-                        writer.Serialize(file, xlpgRespuestaCGSolicitarAnulacion)
+                        serializer.Serialize(file, xlpgRespuestaCGSolicitarAnulacion)
                         file.Close()
                     Catch objException As Exception
                         strArchivoXMLError = objException.Message
@@ -432,10 +432,10 @@ Partial Public Class Factura
                 'ENVIA RESULTADO A ARCHIVO XML
                 If ArchivoXMLRecibido <> "" Then
                     Try
-                        Dim writer As System.Xml.Serialization.XmlSerializer
-                        writer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.CgSolicitarAnulacionReturnType))
+                        Dim serializer As System.Xml.Serialization.XmlSerializer
+                        serializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.CgSolicitarAnulacionReturnType))
                         Dim file As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        writer.Serialize(file, xlpgRespuestaCGSolicitarAnulacionReal)
+                        serializer.Serialize(file, xlpgRespuestaCGSolicitarAnulacionReal)
                         file.Close()
                     Catch objException As Exception
                         strArchivoXMLError = objException.Message
@@ -514,10 +514,10 @@ Partial Public Class Factura
                 'ENVIA RESULTADO A ARCHIVO XML
                 If ArchivoXMLRecibido <> "" Then
                     Try
-                        Dim writer As System.Xml.Serialization.XmlSerializer
-                        writer = New System.Xml.Serialization.XmlSerializer(GetType(lumAFIPTest.ConsultarProvinciasRespuesta))
+                        Dim serializer As System.Xml.Serialization.XmlSerializer
+                        serializer = New System.Xml.Serialization.XmlSerializer(GetType(lumAFIPTest.ConsultarProvinciasRespuesta))
                         Dim file As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        writer.Serialize(file, lumRespuestaConsultarProvincia)
+                        serializer.Serialize(file, lumRespuestaConsultarProvincia)
                         file.Close()
                     Catch objException As Exception
                         strArchivoXMLError = objException.Message
@@ -572,10 +572,10 @@ Partial Public Class Factura
                 'ENVIA RESULTADO A ARCHIVO XML
                 If ArchivoXMLRecibido <> "" Then
                     Try
-                        Dim writer As System.Xml.Serialization.XmlSerializer
-                        writer = New System.Xml.Serialization.XmlSerializer(GetType(lumAFIP.ConsultarProvinciasRespuesta))
+                        Dim serializer As System.Xml.Serialization.XmlSerializer
+                        serializer = New System.Xml.Serialization.XmlSerializer(GetType(lumAFIP.ConsultarProvinciasRespuesta))
                         Dim file As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        writer.Serialize(file, lumRespuestaConsultarProvincia)
+                        serializer.Serialize(file, lumRespuestaConsultarProvincia)
                         file.Close()
                     Catch objException As Exception
                         strArchivoXMLError = objException.Message

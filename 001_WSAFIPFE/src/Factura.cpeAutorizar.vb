@@ -86,9 +86,9 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
 
                         Try
-                            Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE.EditarCPEConfirmadaFerroviariaSolicitud))
+                            Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE.EditarCPEConfirmadaFerroviariaSolicitud))
                             Dim file As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            writer.Serialize(file, xcpeRealEditarCPEConfirmadaFerroviariaSolicitud)
+                            serializer.Serialize(file, xcpeRealEditarCPEConfirmadaFerroviariaSolicitud)
                             file.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -220,9 +220,9 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
 
                         Try
-                            Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPETest.EditarCPEConfirmadaFerroviariaSolicitud))
+                            Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPETest.EditarCPEConfirmadaFerroviariaSolicitud))
                             Dim file As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            writer.Serialize(file, xcpeEditarCPEConfirmadaFerroviariaSolicitud)
+                            serializer.Serialize(file, xcpeEditarCPEConfirmadaFerroviariaSolicitud)
                             file.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -306,9 +306,9 @@ sinError:
         ' text saved by the catch branch is kept in the file.
         If Me.ArchivoXMLRecibido <> "" And Not xcpeCartaPorteRespuesta Is Nothing Then
             Try
-                Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPETest.CartaPorteRespuesta))
+                Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPETest.CartaPorteRespuesta))
                 Dim file As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                writer.Serialize(file, xcpeCartaPorteRespuesta)
+                serializer.Serialize(file, xcpeCartaPorteRespuesta)
                 file.Close()
             Catch ex As Exception
                 strArchivoXMLError = ex.Message
@@ -318,9 +318,9 @@ sinError:
         ' cannot write it.
         If Me.ArchivoXMLRecibido <> "" And Not xcpeRealCartaPorteRespuesta Is Nothing Then
             Try
-                Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE.CartaPorteRespuesta))
+                Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE.CartaPorteRespuesta))
                 Dim file As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                writer.Serialize(file, xcpeRealCartaPorteRespuesta)
+                serializer.Serialize(file, xcpeRealCartaPorteRespuesta)
                 file.Close()
             Catch ex As Exception
                 strArchivoXMLError = ex.Message
@@ -402,9 +402,9 @@ sinError:
                     If ArchivoXMLEnviado <> "" Then
 
                         Try
-                            Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE.AutorizarAutomotorSolicitud))
+                            Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE.AutorizarAutomotorSolicitud))
                             Dim file As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            writer.Serialize(file, xcpeRealAutorizarAutomotorSolicitud)
+                            serializer.Serialize(file, xcpeRealAutorizarAutomotorSolicitud)
                             file.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -517,9 +517,9 @@ sinError:
                     If ArchivoXMLEnviado <> "" Then
 
                         Try
-                            Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPETest.AutorizarAutomotorSolicitud))
+                            Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPETest.AutorizarAutomotorSolicitud))
                             Dim file As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            writer.Serialize(file, xcpeAutorizarAutomotorSolicitud)
+                            serializer.Serialize(file, xcpeAutorizarAutomotorSolicitud)
                             file.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -603,9 +603,9 @@ sinError:
         ' At most one of these two writes happens, for the same reason as in cpeEditarConfirmadaF.
         If Me.ArchivoXMLRecibido <> "" And Not xcpeDetalleAutomotorRespuesta Is Nothing Then
             Try
-                Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPETest.DetalleAutomotorRespuesta))
+                Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPETest.DetalleAutomotorRespuesta))
                 Dim file As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                writer.Serialize(file, xcpeDetalleAutomotorRespuesta)
+                serializer.Serialize(file, xcpeDetalleAutomotorRespuesta)
                 file.Close()
             Catch ex As Exception
                 strArchivoXMLError = ex.Message
@@ -613,9 +613,9 @@ sinError:
         End If
         If Me.ArchivoXMLRecibido <> "" And Not xcpeRealDetalleAutomotorRespuesta Is Nothing Then
             Try
-                Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE.DetalleAutomotorRespuesta))
+                Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE.DetalleAutomotorRespuesta))
                 Dim file As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                writer.Serialize(file, xcpeRealDetalleAutomotorRespuesta)
+                serializer.Serialize(file, xcpeRealDetalleAutomotorRespuesta)
                 file.Close()
             Catch ex As Exception
                 strArchivoXMLError = ex.Message

@@ -106,9 +106,9 @@ Partial Public Class Factura
                     ' call fails. A failure writing it does not stop the call.
                     If ArchivoXMLEnviado <> "" Then
                         Try
-                            Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAnulacionBaseType))
+                            Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAnulacionBaseType))
                             Dim file As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            writer.Serialize(file, anulacion)
+                            serializer.Serialize(file, anulacion)
                             file.Close()
                         Catch exp As Exception
                             strArchivoXMLError = exp.Message
@@ -308,9 +308,9 @@ Partial Public Class Factura
                         Try
                             ' The received response is dumped even when it carries errors. A
                             ' failure here is stored only in strArchivoXMLError.
-                            Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgLiqConsReturnType))
+                            Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgLiqConsReturnType))
                             Dim file As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                            writer.Serialize(file, lRet)
+                            serializer.Serialize(file, lRet)
                             file.Close()
                         Catch exp As Exception
                             strArchivoXMLError = exp.Message
@@ -365,9 +365,9 @@ Partial Public Class Factura
                     ' call fails. A failure writing it does not stop the call.
                     If ArchivoXMLEnviado <> "" Then
                         Try
-                            Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgAnulacionBaseType))
+                            Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgAnulacionBaseType))
                             Dim file As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            writer.Serialize(file, anulacion)
+                            serializer.Serialize(file, anulacion)
                             file.Close()
                         Catch exp As Exception
                             strArchivoXMLError = exp.Message
@@ -554,9 +554,9 @@ Partial Public Class Factura
                         Try
                             ' A failure here is stored only in strArchivoXMLError and does not
                             ' change the result.
-                            Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgLiqConsReturnType))
+                            Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgLiqConsReturnType))
                             Dim file As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                            writer.Serialize(file, lRet)
+                            serializer.Serialize(file, lRet)
                             file.Close()
                         Catch exp As Exception
                             strArchivoXMLError = exp.Message

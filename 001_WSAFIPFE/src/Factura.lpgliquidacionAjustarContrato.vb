@@ -340,12 +340,12 @@ Partial Public Class Factura
                     ' appended, so "envio" gives "enviod" and "envioc".
                     If ArchivoXMLEnviado <> "" Then
                         Try
-                            Dim writer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAjusteContratoBaseType))
+                            Dim serializer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAjusteContratoBaseType))
                             Dim sw As StreamWriter = New StreamWriter(ArchivoXMLEnviado)
                             Dim archivoxmlsec As String
 
                             Dim posxmlsec As Integer
-                            writer.Serialize(sw, liquidacion)
+                            serializer.Serialize(sw, liquidacion)
                             sw.Close()
                             posxmlsec = ArchivoXMLEnviado.LastIndexOf(".")
                             If posxmlsec < 0 Then
@@ -355,9 +355,9 @@ Partial Public Class Factura
                             End If
 
 
-                            writer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAjustePorImporteType))
+                            serializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAjustePorImporteType))
                             sw = New StreamWriter(archivoxmlsec)
-                            writer.Serialize(sw, vAjusteDebito)
+                            serializer.Serialize(sw, vAjusteDebito)
                             sw.Close()
                             posxmlsec = ArchivoXMLEnviado.LastIndexOf(".")
                             If posxmlsec < 0 Then
@@ -367,9 +367,9 @@ Partial Public Class Factura
                             End If
 
 
-                            writer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAjustePorImporteType))
+                            serializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAjustePorImporteType))
                             sw = New StreamWriter(archivoxmlsec)
-                            writer.Serialize(sw, vAjusteCredito)
+                            serializer.Serialize(sw, vAjusteCredito)
                             sw.Close()
                         Catch excepcionSerializar As Exception
                             strArchivoXMLError = excepcionSerializar.Message
@@ -404,9 +404,9 @@ Partial Public Class Factura
                     ' kept even if reading that data throws below.
                     If ArchivoXMLRecibido <> "" Then
                         Try
-                            Dim writer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAjusteContratoReturnType))
+                            Dim serializer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAjusteContratoReturnType))
                             Dim sw As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
-                            writer.Serialize(sw, ajusteret)
+                            serializer.Serialize(sw, ajusteret)
                             sw.Close()
                         Catch excepcionSerializar As Exception
                             strArchivoXMLError = excepcionSerializar.Message
@@ -716,12 +716,12 @@ Partial Public Class Factura
                     If ArchivoXMLEnviado <> "" Then
 
                         Try
-                            Dim writer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgAjusteContratoBaseType))
+                            Dim serializer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgAjusteContratoBaseType))
                             Dim sw As StreamWriter = New StreamWriter(ArchivoXMLEnviado)
                             Dim archivoxmlsec As String
 
                             Dim posxmlsec As Integer
-                            writer.Serialize(sw, liquidacion)
+                            serializer.Serialize(sw, liquidacion)
                             sw.Close()
                             posxmlsec = ArchivoXMLEnviado.LastIndexOf(".")
                             If posxmlsec < 0 Then
@@ -731,9 +731,9 @@ Partial Public Class Factura
                             End If
 
 
-                            writer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgAjustePorImporteType))
+                            serializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgAjustePorImporteType))
                             sw = New StreamWriter(archivoxmlsec)
-                            writer.Serialize(sw, vAjusteDebito)
+                            serializer.Serialize(sw, vAjusteDebito)
                             sw.Close()
                             posxmlsec = ArchivoXMLEnviado.LastIndexOf(".")
                             If posxmlsec < 0 Then
@@ -743,9 +743,9 @@ Partial Public Class Factura
                             End If
 
 
-                            writer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgAjustePorImporteType))
+                            serializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgAjustePorImporteType))
                             sw = New StreamWriter(archivoxmlsec)
-                            writer.Serialize(sw, vAjusteCredito)
+                            serializer.Serialize(sw, vAjusteCredito)
                             sw.Close()
 
                         Catch excepcionSerializar As Exception
@@ -778,9 +778,9 @@ Partial Public Class Factura
                     ' reading fails.
                     If ArchivoXMLRecibido <> "" Then
                         Try
-                            Dim writer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgAjusteContratoReturnType))
+                            Dim serializer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgAjusteContratoReturnType))
                             Dim sw As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
-                            writer.Serialize(sw, ajusteret)
+                            serializer.Serialize(sw, ajusteret)
                             sw.Close()
                         Catch excepcionSerializar As Exception
                             strArchivoXMLError = excepcionSerializar.Message
