@@ -34,13 +34,13 @@ Partial Public Class Factura
 
         If Modo = modoFiscal.Test Then ' Ingresa en modo de pruebas
 
-            Dim xA As New WSAFIPFEC.CPE2TEST.Auth
+            Dim xAuth As New WSAFIPFEC.CPE2TEST.Auth
             Try
                 ' CLng fails on a non-numeric or blank cuit. That failure is recorded as error 55
                 ' and the service is not called.
-                xA.cuitRepresentada = CLng(cuit)
-                xA.token = cpe2token
-                xA.sign = cpe2sign
+                xAuth.cuitRepresentada = CLng(cuit)
+                xAuth.token = cpe2token
+                xAuth.sign = cpe2sign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -48,26 +48,26 @@ Partial Public Class Factura
             End Try
 
             If fResultado Then
-                Dim xR As New WSAFIPFEC.CPE2TEST.ConsultarAutomotorDGSolicitud
+                Dim xSolicitud As New WSAFIPFEC.CPE2TEST.ConsultarAutomotorDGSolicitud
                 ' The flag always ends up True, so nroCTG is always sent, as 0 when cCTG is empty.
-                xR.nroCTGSpecified = False
+                xSolicitud.nroCTGSpecified = False
                 If cCTG = "" Then
-                    xR.nroCTG = 0
+                    xSolicitud.nroCTG = 0
                 Else
                     ' This string-to-number conversion runs outside any Try. A non-numeric CTG
                     ' therefore raises to the caller instead of setting the last error.
-                    xR.nroCTG = cCTG
+                    xSolicitud.nroCTG = cCTG
                 End If
-                xR.nroCTGSpecified = True
+                xSolicitud.nroCTGSpecified = True
 
                 ' When the Specified flag is False, XmlSerializer leaves cuitSolicitante out of
                 ' the request, so a blank value omits the element instead of sending 0.
                 If cCuitSolicitante.Trim = "" Then
-                    xR.cuitSolicitanteSpecified = False
-                    xR.cuitSolicitante = 0
+                    xSolicitud.cuitSolicitanteSpecified = False
+                    xSolicitud.cuitSolicitante = 0
                 Else
-                    xR.cuitSolicitanteSpecified = True
-                    xR.cuitSolicitante = cCuitSolicitante
+                    xSolicitud.cuitSolicitanteSpecified = True
+                    xSolicitud.cuitSolicitante = cCuitSolicitante
                 End If
 
                 Try
@@ -89,14 +89,14 @@ Partial Public Class Factura
                     Else
                         Try
                             Dim writer As StreamWriter
-                            Dim ArchivoXML As XmlSerializer
-                            ArchivoXML = New XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.ConsultarAutomotorDGSolicitud))
+                            Dim serializer As XmlSerializer
+                            serializer = New XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.ConsultarAutomotorDGSolicitud))
                             Dim pathSol As String
                             pathSol = ArchivoXMLEnviado
 
                             ' Crear archivo de request
                             writer = New StreamWriter(pathSol)
-                            ArchivoXML.Serialize(writer, xR)
+                            serializer.Serialize(writer, xSolicitud)
                             writer.Close()
 
                         Catch ex As Exception
@@ -111,7 +111,7 @@ Partial Public Class Factura
                         servicioCPE.Timeout = TimeOut
                     End If
 
-                    xcpe2DetalleAutomotorDGRespuesta = servicioCPE.consultarCPEAutomotorDG(xA, xR)
+                    xcpe2DetalleAutomotorDGRespuesta = servicioCPE.consultarCPEAutomotorDG(xAuth, xSolicitud)
 
                     If xcpe2DetalleAutomotorDGRespuesta Is Nothing Then
                         fResultado = False
@@ -140,14 +140,14 @@ Partial Public Class Factura
                 Else
                     Try
                         Dim writer As StreamWriter
-                        Dim ArchivoXML As XmlSerializer
-                        ArchivoXML = New XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.DetalleAutomotorDGRespuesta))
+                        Dim serializer As XmlSerializer
+                        serializer = New XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.DetalleAutomotorDGRespuesta))
                         Dim pathSol As String
                         pathSol = ArchivoXMLRecibido
 
                         ' Crear archivo de respuesta
                         writer = New StreamWriter(pathSol)
-                        ArchivoXML.Serialize(writer, xcpe2DetalleAutomotorDGRespuesta)
+                        serializer.Serialize(writer, xcpe2DetalleAutomotorDGRespuesta)
                         writer.Close()
 
                     Catch ex As Exception
@@ -159,11 +159,11 @@ Partial Public Class Factura
 
             ' Production branch. It mirrors the test branch, but with the production proxy types,
             ' the production URL and the production response field.
-            Dim xA As New WSAFIPFEC.CPE2.Auth
+            Dim xAuth As New WSAFIPFEC.CPE2.Auth
             Try
-                xA.cuitRepresentada = CLng(cuit)
-                xA.token = cpe2token
-                xA.sign = cpe2sign
+                xAuth.cuitRepresentada = CLng(cuit)
+                xAuth.token = cpe2token
+                xAuth.sign = cpe2sign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -171,21 +171,21 @@ Partial Public Class Factura
             End Try
 
             If fResultado Then
-                Dim xR As New WSAFIPFEC.CPE2.ConsultarAutomotorDGSolicitud
-                xR.nroCTGSpecified = False
+                Dim xSolicitud As New WSAFIPFEC.CPE2.ConsultarAutomotorDGSolicitud
+                xSolicitud.nroCTGSpecified = False
                 If cCTG = "" Then
-                    xR.nroCTG = 0
+                    xSolicitud.nroCTG = 0
                 Else
-                    xR.nroCTG = cCTG
+                    xSolicitud.nroCTG = cCTG
                 End If
-                xR.nroCTGSpecified = True
+                xSolicitud.nroCTGSpecified = True
 
                 If cCuitSolicitante.Trim = "" Then
-                    xR.cuitSolicitanteSpecified = False
-                    xR.cuitSolicitante = 0
+                    xSolicitud.cuitSolicitanteSpecified = False
+                    xSolicitud.cuitSolicitante = 0
                 Else
-                    xR.cuitSolicitanteSpecified = True
-                    xR.cuitSolicitante = cCuitSolicitante
+                    xSolicitud.cuitSolicitanteSpecified = True
+                    xSolicitud.cuitSolicitante = cCuitSolicitante
                 End If
 
                 Try
@@ -203,14 +203,14 @@ Partial Public Class Factura
                     Else
                         Try
                             Dim writer As StreamWriter
-                            Dim ArchivoXML As XmlSerializer
-                            ArchivoXML = New XmlSerializer(GetType(WSAFIPFEC.CPE2.ConsultarAutomotorDGSolicitud))
+                            Dim serializer As XmlSerializer
+                            serializer = New XmlSerializer(GetType(WSAFIPFEC.CPE2.ConsultarAutomotorDGSolicitud))
                             Dim pathSol As String
                             pathSol = ArchivoXMLEnviado
 
                             ' Crear archivo de request
                             writer = New StreamWriter(pathSol)
-                            ArchivoXML.Serialize(writer, xR)
+                            serializer.Serialize(writer, xSolicitud)
                             writer.Close()
 
                         Catch ex As Exception
@@ -223,7 +223,7 @@ Partial Public Class Factura
                         servicioCPE.Timeout = TimeOut
                     End If
 
-                    xcpe2RealDetalleautomotorDGRespuesta = servicioCPE.consultarCPEAutomotorDG(xA, xR)
+                    xcpe2RealDetalleautomotorDGRespuesta = servicioCPE.consultarCPEAutomotorDG(xAuth, xSolicitud)
 
                     If xcpe2RealDetalleautomotorDGRespuesta Is Nothing Then
                         fResultado = False
@@ -246,14 +246,14 @@ Partial Public Class Factura
                 Else
                     Try
                         Dim writer As StreamWriter
-                        Dim ArchivoXML As XmlSerializer
-                        ArchivoXML = New XmlSerializer(GetType(WSAFIPFEC.CPE2.DetalleAutomotorDGRespuesta))
+                        Dim serializer As XmlSerializer
+                        serializer = New XmlSerializer(GetType(WSAFIPFEC.CPE2.DetalleAutomotorDGRespuesta))
                         Dim pathSol As String
                         pathSol = ArchivoXMLRecibido
 
                         ' Crear archivo de respuesta
                         writer = New StreamWriter(pathSol)
-                        ArchivoXML.Serialize(writer, xcpe2RealDetalleautomotorDGRespuesta)
+                        serializer.Serialize(writer, xcpe2RealDetalleautomotorDGRespuesta)
                         writer.Close()
 
                     Catch ex As Exception
@@ -325,11 +325,11 @@ Partial Public Class Factura
 
             If Modo = modoFiscal.Test Then ' Ingresa en modo de pruebas
 
-                Dim xA As New WSAFIPFEC.CPETest.Auth
+                Dim xAuth As New WSAFIPFEC.CPETest.Auth
                 Try
-                    xA.cuitRepresentada = CLng(cuit)
-                    xA.token = cpetoken
-                    xA.sign = cpesign
+                    xAuth.cuitRepresentada = CLng(cuit)
+                    xAuth.token = cpetoken
+                    xAuth.sign = cpesign
                 Catch ex As Exception
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = ex.Message
@@ -337,19 +337,19 @@ Partial Public Class Factura
                 End Try
 
                 If fResultado Then
-                    Dim xR As New WSAFIPFEC.CPETest.ConsultarCPEPorDestinoSolicitud
+                    Dim xSolicitud As New WSAFIPFEC.CPETest.ConsultarCPEPorDestinoSolicitud
                     ' A blank plant is sent as 0. CLng runs outside any Try, so a non-numeric
                     ' plant raises to the caller.
                     If cPlanta.Trim = "" Then
                         cPlanta = "0"
                     End If
-                    xR.planta = CLng(cPlanta)
+                    xSolicitud.planta = CLng(cPlanta)
                     ' Dates must be exactly eight digits, year then month then day with no
                     ' separators, for example yyyyMMdd. Any other form ends in error 55 before the
                     ' service is contacted.
                     Try
-                        xR.fechaPartidaDesde = Date.ParseExact(cDesde, "yyyyMMdd", Nothing)
-                        xR.fechaPartidaHasta = Date.ParseExact(cHasta, "yyyyMMdd", Nothing)
+                        xSolicitud.fechaPartidaDesde = Date.ParseExact(cDesde, "yyyyMMdd", Nothing)
+                        xSolicitud.fechaPartidaHasta = Date.ParseExact(cHasta, "yyyyMMdd", Nothing)
                     Catch ex As Exception
                         iUltimoNumeroError = 55
                         strUltimoMensajeError = ex.Message
@@ -358,11 +358,11 @@ Partial Public Class Factura
                     ' With 0, the type element is omitted from the request and pending waybills of
                     ' every type are returned.
                     If nTipoCPE = 0 Then
-                        xR.tipoCartaPorteSpecified = False
+                        xSolicitud.tipoCartaPorteSpecified = False
 
                     Else
-                        xR.tipoCartaPorteSpecified = True
-                        xR.tipoCartaPorte = nTipoCPE
+                        xSolicitud.tipoCartaPorteSpecified = True
+                        xSolicitud.tipoCartaPorte = nTipoCPE
                     End If
 
                     Try
@@ -380,14 +380,14 @@ Partial Public Class Factura
                         Else
                             Try
                                 Dim writer As StreamWriter
-                                Dim ArchivoXML As XmlSerializer
-                                ArchivoXML = New XmlSerializer(GetType(WSAFIPFEC.CPETest.ConsultarCPEPorDestinoSolicitud))
+                                Dim serializer As XmlSerializer
+                                serializer = New XmlSerializer(GetType(WSAFIPFEC.CPETest.ConsultarCPEPorDestinoSolicitud))
                                 Dim pathSol As String
                                 pathSol = ArchivoXMLEnviado
 
                                 ' Crear archivo de request
                                 writer = New StreamWriter(pathSol)
-                                ArchivoXML.Serialize(writer, xR)
+                                serializer.Serialize(writer, xSolicitud)
                                 writer.Close()
 
                             Catch ex As Exception
@@ -400,7 +400,7 @@ Partial Public Class Factura
                             servicioCPE.Timeout = TimeOut
                         End If
 
-                        xcpeConsultarCPEPorDestinoRespuesta = servicioCPE.consultarCPEPorDestino(xA, xR)
+                        xcpeConsultarCPEPorDestinoRespuesta = servicioCPE.consultarCPEPorDestino(xAuth, xSolicitud)
 
                         ' Same result rule as the version 2 query: any response object gives True,
                         ' and errors are only loaded into the list.
@@ -425,14 +425,14 @@ Partial Public Class Factura
                     Else
                         Try
                             Dim writer As StreamWriter
-                            Dim ArchivoXML As XmlSerializer
-                            ArchivoXML = New XmlSerializer(GetType(WSAFIPFEC.CPETest.ConsultarCPEPorDestinoRespuesta))
+                            Dim serializer As XmlSerializer
+                            serializer = New XmlSerializer(GetType(WSAFIPFEC.CPETest.ConsultarCPEPorDestinoRespuesta))
                             Dim pathSol As String
                             pathSol = ArchivoXMLRecibido
 
                             ' Crear archivo de respuesta
                             writer = New StreamWriter(pathSol)
-                            ArchivoXML.Serialize(writer, xcpeConsultarCPEPorDestinoRespuesta)
+                            serializer.Serialize(writer, xcpeConsultarCPEPorDestinoRespuesta)
                             writer.Close()
 
                         Catch ex As Exception
@@ -444,11 +444,11 @@ Partial Public Class Factura
 
                 ' Production branch of the original service. It uses the production proxy types
                 ' and URL and fills xcpeRealConsultarCPEPorDestinoRespuesta.
-                Dim xA As New WSAFIPFEC.CPE.Auth
+                Dim xAuth As New WSAFIPFEC.CPE.Auth
                 Try
-                    xA.cuitRepresentada = CLng(cuit)
-                    xA.token = cpetoken
-                    xA.sign = cpesign
+                    xAuth.cuitRepresentada = CLng(cuit)
+                    xAuth.token = cpetoken
+                    xAuth.sign = cpesign
                 Catch ex As Exception
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = ex.Message
@@ -456,25 +456,25 @@ Partial Public Class Factura
                 End Try
 
                 If fResultado Then
-                    Dim xR As New WSAFIPFEC.CPE.ConsultarCPEPorDestinoSolicitud
+                    Dim xSolicitud As New WSAFIPFEC.CPE.ConsultarCPEPorDestinoSolicitud
                     If cPlanta.Trim = "" Then
                         cPlanta = "0"
                     End If
-                    xR.planta = CLng(cPlanta)
+                    xSolicitud.planta = CLng(cPlanta)
                     Try
-                        xR.fechaPartidaDesde = Date.ParseExact(cDesde, "yyyyMMdd", Nothing)
-                        xR.fechaPartidaHasta = Date.ParseExact(cHasta, "yyyyMMdd", Nothing)
+                        xSolicitud.fechaPartidaDesde = Date.ParseExact(cDesde, "yyyyMMdd", Nothing)
+                        xSolicitud.fechaPartidaHasta = Date.ParseExact(cHasta, "yyyyMMdd", Nothing)
                     Catch ex As Exception
                         iUltimoNumeroError = 55
                         strUltimoMensajeError = ex.Message
                         Return False
                     End Try
                     If nTipoCPE = 0 Then
-                        xR.tipoCartaPorteSpecified = False
+                        xSolicitud.tipoCartaPorteSpecified = False
 
                     Else
-                        xR.tipoCartaPorteSpecified = True
-                        xR.tipoCartaPorte = nTipoCPE
+                        xSolicitud.tipoCartaPorteSpecified = True
+                        xSolicitud.tipoCartaPorte = nTipoCPE
                     End If
 
                     Try
@@ -492,14 +492,14 @@ Partial Public Class Factura
                         Else
                             Try
                                 Dim writer As StreamWriter
-                                Dim ArchivoXML As XmlSerializer
-                                ArchivoXML = New XmlSerializer(GetType(WSAFIPFEC.CPE.ConsultarCPEPorDestinoSolicitud))
+                                Dim serializer As XmlSerializer
+                                serializer = New XmlSerializer(GetType(WSAFIPFEC.CPE.ConsultarCPEPorDestinoSolicitud))
                                 Dim pathSol As String
                                 pathSol = ArchivoXMLEnviado
 
                                 ' Crear archivo de request
                                 writer = New StreamWriter(pathSol)
-                                ArchivoXML.Serialize(writer, xR)
+                                serializer.Serialize(writer, xSolicitud)
                                 writer.Close()
 
                             Catch ex As Exception
@@ -512,7 +512,7 @@ Partial Public Class Factura
                             servicioCPE.Timeout = TimeOut
                         End If
 
-                        xcpeRealConsultarCPEPorDestinoRespuesta = servicioCPE.consultarCPEPorDestino(xA, xR)
+                        xcpeRealConsultarCPEPorDestinoRespuesta = servicioCPE.consultarCPEPorDestino(xAuth, xSolicitud)
 
                         If xcpeRealConsultarCPEPorDestinoRespuesta Is Nothing Then
                             fResultado = False
@@ -537,14 +537,14 @@ Partial Public Class Factura
                     Else
                         Try
                             Dim writer As StreamWriter
-                            Dim ArchivoXML As XmlSerializer
-                            ArchivoXML = New XmlSerializer(GetType(WSAFIPFEC.CPE.ConsultarCPEPorDestinoRespuesta))
+                            Dim serializer As XmlSerializer
+                            serializer = New XmlSerializer(GetType(WSAFIPFEC.CPE.ConsultarCPEPorDestinoRespuesta))
                             Dim pathSol As String
                             pathSol = ArchivoXMLRecibido
 
                             ' Crear archivo de respuesta
                             writer = New StreamWriter(pathSol)
-                            ArchivoXML.Serialize(writer, xcpeRealConsultarCPEPorDestinoRespuesta)
+                            serializer.Serialize(writer, xcpeRealConsultarCPEPorDestinoRespuesta)
                             writer.Close()
 
                         Catch ex As Exception
