@@ -134,9 +134,9 @@ Partial Public Class Factura
                 ' This also runs after a failed call, with resultado still Nothing. StreamWriter
                 ' replaces any file already at that path.
                 Try
-                    Dim archivoXML As New XmlSerializer(GetType(WSAFIPFEC.CPETest.ConsultarLocalidadesPorProvinciaRespuesta))
+                    Dim serializadorXML As New XmlSerializer(GetType(WSAFIPFEC.CPETest.ConsultarLocalidadesPorProvinciaRespuesta))
                     Dim escritorXML As New StreamWriter(ArchivoXMLRecibido)
-                    archivoXML.Serialize(escritorXML, resultado)
+                    serializadorXML.Serialize(escritorXML, resultado)
                     escritorXML.Close()
                 Catch ex As Exception
                     ' A failed save is recorded here only. The return value and
@@ -208,9 +208,9 @@ L1191:
             'v1.02.08 serializo el XML recibido.
             If ArchivoXMLRecibido <> "" Then
                 Try
-                    Dim archivoXML As New XmlSerializer(GetType(WSAFIPFEC.CPE.ConsultarLocalidadesPorProvinciaRespuesta))
+                    Dim serializadorXML As New XmlSerializer(GetType(WSAFIPFEC.CPE.ConsultarLocalidadesPorProvinciaRespuesta))
                     Dim escritorXML As New StreamWriter(ArchivoXMLRecibido)
-                    archivoXML.Serialize(escritorXML, resultado)
+                    serializadorXML.Serialize(escritorXML, resultado)
                     escritorXML.Close()
                 Catch ex As Exception
                     strArchivoXMLError = ex.Message
@@ -314,9 +314,9 @@ L1192:
                     ' The serializer type must match the reply type of this generation and
                     ' environment. Otherwise Serialize throws and the failure ends up only in
                     ' strArchivoXMLError.
-                    Dim archivoXML As New XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.ConsultarLocalidadesPorProvinciaRespuesta))
+                    Dim serializadorXML As New XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.ConsultarLocalidadesPorProvinciaRespuesta))
                     Dim escritorXML As New StreamWriter(ArchivoXMLRecibido)
-                    archivoXML.Serialize(escritorXML, resultado)
+                    serializadorXML.Serialize(escritorXML, resultado)
                     escritorXML.Close()
                 Catch ex As Exception
                     strArchivoXMLError = ex.Message
@@ -384,9 +384,9 @@ L1191:
             'v1.02.08 serializo el XML recibido.
             If ArchivoXMLRecibido <> "" Then
                 Try
-                    Dim archivoXML As New XmlSerializer(GetType(WSAFIPFEC.CPE2.ConsultarLocalidadesPorProvinciaRespuesta))
+                    Dim serializadorXML As New XmlSerializer(GetType(WSAFIPFEC.CPE2.ConsultarLocalidadesPorProvinciaRespuesta))
                     Dim escritorXML As New StreamWriter(ArchivoXMLRecibido)
-                    archivoXML.Serialize(escritorXML, resultado)
+                    serializadorXML.Serialize(escritorXML, resultado)
                     escritorXML.Close()
                 Catch ex As Exception
                     strArchivoXMLError = ex.Message
@@ -500,9 +500,9 @@ L1192:
             If ArchivoXMLRecibido <> "" Then
                 ' Runs even after a failed call and overwrites the file at ArchivoXMLRecibido.
                 Try
-                    Dim archivoXML As New XmlSerializer(GetType(WSAFIPFEC.CPETest.ConsultarProvinciasRespuesta))
+                    Dim serializadorXML As New XmlSerializer(GetType(WSAFIPFEC.CPETest.ConsultarProvinciasRespuesta))
                     Dim escritorXML As New StreamWriter(ArchivoXMLRecibido)
-                    archivoXML.Serialize(escritorXML, resultado)
+                    serializadorXML.Serialize(escritorXML, resultado)
                     escritorXML.Close()
                 Catch ex As Exception
                     strArchivoXMLError = ex.Message
@@ -571,9 +571,9 @@ L1191:
             'v1.02.08 serializo el XML recibido.
             If ArchivoXMLRecibido <> "" Then
                 Try
-                    Dim archivoXML As New XmlSerializer(GetType(WSAFIPFEC.CPE.ConsultarProvinciasRespuesta))
+                    Dim serializadorXML As New XmlSerializer(GetType(WSAFIPFEC.CPE.ConsultarProvinciasRespuesta))
                     Dim escritorXML As New StreamWriter(ArchivoXMLRecibido)
-                    archivoXML.Serialize(escritorXML, resultado)
+                    serializadorXML.Serialize(escritorXML, resultado)
                     escritorXML.Close()
                 Catch ex As Exception
                     strArchivoXMLError = ex.Message
@@ -667,9 +667,9 @@ L1192:
             If ArchivoXMLRecibido <> "" Then
                 Try
                     ' Serializer type must match this generation's test reply type.
-                    Dim archivoXML As New XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.ConsultarProvinciasRespuesta))
+                    Dim serializadorXML As New XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.ConsultarProvinciasRespuesta))
                     Dim escritorXML As New StreamWriter(ArchivoXMLRecibido)
-                    archivoXML.Serialize(escritorXML, resultado)
+                    serializadorXML.Serialize(escritorXML, resultado)
                     escritorXML.Close()
                 Catch ex As Exception
                     strArchivoXMLError = ex.Message
@@ -739,9 +739,9 @@ L1191:
                 Try
                     ' Serializer type must match this generation's production reply type. A
                     ' mismatch shows up only in strArchivoXMLError.
-                    Dim archivoXML As New XmlSerializer(GetType(WSAFIPFEC.CPE2.ConsultarProvinciasRespuesta))
+                    Dim serializadorXML As New XmlSerializer(GetType(WSAFIPFEC.CPE2.ConsultarProvinciasRespuesta))
                     Dim escritorXML As New StreamWriter(ArchivoXMLRecibido)
-                    archivoXML.Serialize(escritorXML, resultado)
+                    serializadorXML.Serialize(escritorXML, resultado)
                     escritorXML.Close()
                 Catch ex As Exception
                     strArchivoXMLError = ex.Message
