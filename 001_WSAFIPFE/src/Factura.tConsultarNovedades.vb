@@ -42,14 +42,14 @@ Partial Public Class Factura
         '******************************************************************************************************************
         If Me.Modo = modoFiscal.Test Then
             '------Inicio de la llamada a la web--------
-            Dim xtWDEmisor As WSAFIPFE.turismoTest.AuthRequestType = New WSAFIPFE.turismoTest.AuthRequestType
+            Dim xtAuth As WSAFIPFE.turismoTest.AuthRequestType = New WSAFIPFE.turismoTest.AuthRequestType
             ' If reading cuit, ttoken or tSign throws, the error number is 55, bResultado becomes
             ' False, and neither the web call nor the XML save is attempted.
             Try
                 'Parametros de seguridad
-                xtWDEmisor.cuitRepresentada = Me.cuit
-                xtWDEmisor.token = Me.ttoken
-                xtWDEmisor.sign = Me.tSign
+                xtAuth.cuitRepresentada = Me.cuit
+                xtAuth.token = Me.ttoken
+                xtAuth.sign = Me.tSign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -65,19 +65,19 @@ Partial Public Class Factura
                 '****************************LA SECCION DE LA CONEXION!*****************************
                 Try
                     'Parámetros del método
-                    Dim xtWDMetodo As WSAFIPFE.turismoTest.CTService = New WSAFIPFE.turismoTest.CTService
+                    Dim xService As WSAFIPFE.turismoTest.CTService = New WSAFIPFE.turismoTest.CTService
                     'Asigno las direcciones de los servicios a la conexion
-                    xtWDMetodo.Url = Me.tDireccionServicioTestURL
+                    xService.Url = Me.tDireccionServicioTestURL
                     'Si se trabaja con proxy
                     If ProxyUserName = "" Then
                     Else
                         ' The proxy is applied only when ProxyUserName is non-empty. With an empty
                         ' user name, proxydatos is ignored and the client keeps its default proxy
                         ' setting.
-                        xtWDMetodo.Proxy = Me.proxydatos
+                        xService.Proxy = Me.proxydatos
                     End If
                     'Genero la Conexion al webservice y trao el resultado
-                    xtRespuesta = xtWDMetodo.consultarNovedades(xtWDEmisor)
+                    xtRespuesta = xService.consultarNovedades(xtAuth)
                     ' Stored before the null check, so a Nothing answer leaves this field Nothing
                     ' as well.
                     xtRespuestaConsultarNovedades = xtRespuesta
@@ -116,14 +116,14 @@ Partial Public Class Factura
                     ' neither the return value nor the other error fields.
                     Try
                         'Versionado------------------------------------
-                        Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarNovedadesReturnType))
+                        Dim serializer As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarNovedadesReturnType))
                         ' A StreamWriter opened on a path overwrites an existing file, so
                         ' ArchivoXMLRecibido holds only the latest answer.
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
                             ' The serializer type must match this branch's response type. Passing a
                             ' turismo object to a turismoTest serializer throws, and that would only
                             ' surface through strArchivoXMLError.
-                            result.Serialize(Filestream, xtRespuesta)
+                            serializer.Serialize(Filestream, xtRespuesta)
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -136,13 +136,13 @@ Partial Public Class Factura
             'Produccion real
             '******************************************************************************************************************
             '------Inicio de la llamada a la web--------
-            Dim xtWDEmisor As WSAFIPFE.turismo.AuthRequestType = New WSAFIPFE.turismo.AuthRequestType
+            Dim xtAuth As WSAFIPFE.turismo.AuthRequestType = New WSAFIPFE.turismo.AuthRequestType
             ' Production branch: any Modo other than modoFiscal.Test ends up here.
             Try
                 'Parametros de seguridad
-                xtWDEmisor.cuitRepresentada = Me.cuit
-                xtWDEmisor.token = Me.ttoken
-                xtWDEmisor.sign = Me.tSign
+                xtAuth.cuitRepresentada = Me.cuit
+                xtAuth.token = Me.ttoken
+                xtAuth.sign = Me.tSign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -154,16 +154,16 @@ Partial Public Class Factura
                 '****************************LA SECCION DE LA CONEXION!*****************************
                 Try
                     'Parámetros del método
-                    Dim xtWDMetodo As WSAFIPFE.turismo.CTService = New WSAFIPFE.turismo.CTService
+                    Dim xService As WSAFIPFE.turismo.CTService = New WSAFIPFE.turismo.CTService
                     'Asigno las direcciones de los servicios a la conexion
-                    xtWDMetodo.Url = Me.tDireccionServicioURL
+                    xService.Url = Me.tDireccionServicioURL
                     'Si se trabaja con proxy
                     If ProxyUserName = "" Then
                     Else
-                        xtWDMetodo.Proxy = Me.proxydatos
+                        xService.Proxy = Me.proxydatos
                     End If
                     'Genero la Conexion al webservice y trao el resultado
-                    xtRespuesta = xtWDMetodo.consultarNovedades(xtWDEmisor)
+                    xtRespuesta = xService.consultarNovedades(xtAuth)
                     ' Only the Real field is filled in this branch. The test field stays Nothing
                     ' from the reset at the top.
                     xtRealRespuestaConsultarNovedades = xtRespuesta
@@ -195,9 +195,9 @@ Partial Public Class Factura
                     ' same ArchivoXMLRecibido path.
                     Try
                         'Versionado------------------------------------
-                        Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarNovedadesReturnType))
+                        Dim serializer As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarNovedadesReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                            result.Serialize(Filestream, xtRespuesta)
+                            serializer.Serialize(Filestream, xtRespuesta)
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -233,13 +233,13 @@ Partial Public Class Factura
         '******************************************************************************************************************
         If Me.Modo = modoFiscal.Test Then
             '------Inicio de la llamada a la web--------
-            Dim xtWDEmisor As WSAFIPFE.turismoTest.AuthRequestType = New WSAFIPFE.turismoTest.AuthRequestType
+            Dim xtAuth As WSAFIPFE.turismoTest.AuthRequestType = New WSAFIPFE.turismoTest.AuthRequestType
             ' A failure reading the credentials gives 55 and skips both the call and the save.
             Try
                 'Parametros de seguridad
-                xtWDEmisor.cuitRepresentada = Me.cuit
-                xtWDEmisor.token = Me.ttoken
-                xtWDEmisor.sign = Me.tSign
+                xtAuth.cuitRepresentada = Me.cuit
+                xtAuth.token = Me.ttoken
+                xtAuth.sign = Me.tSign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -251,16 +251,16 @@ Partial Public Class Factura
                 '****************************LA SECCION DE LA CONEXION!*****************************
                 Try
                     'Parámetros del método
-                    Dim xtWDMetodo As WSAFIPFE.turismoTest.CTService = New WSAFIPFE.turismoTest.CTService
+                    Dim xService As WSAFIPFE.turismoTest.CTService = New WSAFIPFE.turismoTest.CTService
                     'Asigno las direcciones de los servicios a la conexion
-                    xtWDMetodo.Url = Me.tDireccionServicioTestURL
+                    xService.Url = Me.tDireccionServicioTestURL
                     'Si se trabaja con proxy
                     If ProxyUserName = "" Then
                     Else
-                        xtWDMetodo.Proxy = Me.proxydatos
+                        xService.Proxy = Me.proxydatos
                     End If
                     'Genero la Conexion al webservice y trao el resultado
-                    xtRespuesta = xtWDMetodo.consultarPaises(xtWDEmisor)
+                    xtRespuesta = xService.consultarPaises(xtAuth)
                     ' Stored before the null check, so this field is Nothing when the service
                     ' returns nothing or the call throws.
                     xtRespuestaConsultarPaises = xtRespuesta
@@ -290,9 +290,9 @@ Partial Public Class Factura
                     ' failure only sets strArchivoXMLError.
                     Try
                         'Versionado------------------------------------
-                        Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarPaisesReturnType))
+                        Dim serializer As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarPaisesReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                            result.Serialize(Filestream, xtRespuesta)
+                            serializer.Serialize(Filestream, xtRespuesta)
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -305,13 +305,13 @@ Partial Public Class Factura
             'Produccion real
             '******************************************************************************************************************
             '------Inicio de la llamada a la web--------
-            Dim xtWDEmisor As WSAFIPFE.turismo.AuthRequestType = New WSAFIPFE.turismo.AuthRequestType
+            Dim xtAuth As WSAFIPFE.turismo.AuthRequestType = New WSAFIPFE.turismo.AuthRequestType
             ' Production branch, used for every Modo other than modoFiscal.Test.
             Try
                 'Parametros de seguridad
-                xtWDEmisor.cuitRepresentada = Me.cuit
-                xtWDEmisor.token = Me.ttoken
-                xtWDEmisor.sign = Me.tSign
+                xtAuth.cuitRepresentada = Me.cuit
+                xtAuth.token = Me.ttoken
+                xtAuth.sign = Me.tSign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -323,16 +323,16 @@ Partial Public Class Factura
                 '****************************LA SECCION DE LA CONEXION!*****************************
                 Try
                     'Parámetros del método
-                    Dim xtWDMetodo As WSAFIPFE.turismo.CTService = New WSAFIPFE.turismo.CTService
+                    Dim xService As WSAFIPFE.turismo.CTService = New WSAFIPFE.turismo.CTService
                     'Asigno las direcciones de los servicios a la conexion
-                    xtWDMetodo.Url = Me.tDireccionServicioURL
+                    xService.Url = Me.tDireccionServicioURL
                     'Si se trabaja con proxy
                     If ProxyUserName = "" Then
                     Else
-                        xtWDMetodo.Proxy = Me.proxydatos
+                        xService.Proxy = Me.proxydatos
                     End If
                     'Genero la Conexion al webservice y trao el resultado
-                    xtRespuesta = xtWDMetodo.consultarPaises(xtWDEmisor)
+                    xtRespuesta = xService.consultarPaises(xtAuth)
                     ' Only the Real field is set here. The test field keeps the Nothing assigned
                     ' at the top.
                     xtRealRespuestaConsultarPaises = xtRespuesta
@@ -360,9 +360,9 @@ Partial Public Class Factura
                 Else
                     Try
                         'Versionado------------------------------------
-                        Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarPaisesReturnType))
+                        Dim serializer As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarPaisesReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                            result.Serialize(Filestream, xtRespuesta)
+                            serializer.Serialize(Filestream, xtRespuesta)
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -398,13 +398,13 @@ Partial Public Class Factura
         '******************************************************************************************************************
         If Me.Modo = modoFiscal.Test Then
             '------Inicio de la llamada a la web--------
-            Dim xtWDEmisor As WSAFIPFE.turismoTest.AuthRequestType = New WSAFIPFE.turismoTest.AuthRequestType
+            Dim xtAuth As WSAFIPFE.turismoTest.AuthRequestType = New WSAFIPFE.turismoTest.AuthRequestType
             ' A failure reading the credentials gives 55 and skips both the call and the save.
             Try
                 'Parametros de seguridad
-                xtWDEmisor.cuitRepresentada = Me.cuit
-                xtWDEmisor.token = Me.ttoken
-                xtWDEmisor.sign = Me.tSign
+                xtAuth.cuitRepresentada = Me.cuit
+                xtAuth.token = Me.ttoken
+                xtAuth.sign = Me.tSign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -416,16 +416,16 @@ Partial Public Class Factura
                 '****************************LA SECCION DE LA CONEXION!*****************************
                 Try
                     'Parámetros del método
-                    Dim xtWDMetodo As WSAFIPFE.turismoTest.CTService = New WSAFIPFE.turismoTest.CTService
+                    Dim xService As WSAFIPFE.turismoTest.CTService = New WSAFIPFE.turismoTest.CTService
                     'Asigno las direcciones de los servicios a la conexion
-                    xtWDMetodo.Url = Me.tDireccionServicioTestURL
+                    xService.Url = Me.tDireccionServicioTestURL
                     'Si se trabaja con proxy
                     If ProxyUserName = "" Then
                     Else
-                        xtWDMetodo.Proxy = Me.proxydatos
+                        xService.Proxy = Me.proxydatos
                     End If
                     'Genero la Conexion al webservice y trao el resultado
-                    xtRespuesta = xtWDMetodo.consultarRelacionEmisorReceptor(xtWDEmisor)
+                    xtRespuesta = xService.consultarRelacionEmisorReceptor(xtAuth)
                     ' Stored before the null check, so this field is Nothing when the service
                     ' returns nothing or the call throws.
                     xtRespuestaConsultarRelacionEmisorReceptor = xtRespuesta
@@ -456,9 +456,9 @@ Partial Public Class Factura
                     ' there.
                     Try
                         'Versionado------------------------------------
-                        Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarRelacionEmisorReceptorReturnType))
+                        Dim serializer As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarRelacionEmisorReceptorReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                            result.Serialize(Filestream, xtRespuesta)
+                            serializer.Serialize(Filestream, xtRespuesta)
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -471,13 +471,13 @@ Partial Public Class Factura
             'Produccion real
             '******************************************************************************************************************
             '------Inicio de la llamada a la web--------
-            Dim xtWDEmisor As WSAFIPFE.turismo.AuthRequestType = New WSAFIPFE.turismo.AuthRequestType
+            Dim xtAuth As WSAFIPFE.turismo.AuthRequestType = New WSAFIPFE.turismo.AuthRequestType
             ' Production branch, used for every Modo other than modoFiscal.Test.
             Try
                 'Parametros de seguridad
-                xtWDEmisor.cuitRepresentada = Me.cuit
-                xtWDEmisor.token = Me.ttoken
-                xtWDEmisor.sign = Me.tSign
+                xtAuth.cuitRepresentada = Me.cuit
+                xtAuth.token = Me.ttoken
+                xtAuth.sign = Me.tSign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -489,16 +489,16 @@ Partial Public Class Factura
                 '****************************LA SECCION DE LA CONEXION!*****************************
                 Try
                     'Parámetros del método
-                    Dim xtWDMetodo As WSAFIPFE.turismo.CTService = New WSAFIPFE.turismo.CTService
+                    Dim xService As WSAFIPFE.turismo.CTService = New WSAFIPFE.turismo.CTService
                     'Asigno las direcciones de los servicios a la conexion
-                    xtWDMetodo.Url = Me.tDireccionServicioURL
+                    xService.Url = Me.tDireccionServicioURL
                     'Si se trabaja con proxy
                     If ProxyUserName = "" Then
                     Else
-                        xtWDMetodo.Proxy = Me.proxydatos
+                        xService.Proxy = Me.proxydatos
                     End If
                     'Genero la Conexion al webservice y trao el resultado
-                    xtRespuesta = xtWDMetodo.consultarRelacionEmisorReceptor(xtWDEmisor)
+                    xtRespuesta = xService.consultarRelacionEmisorReceptor(xtAuth)
                     ' Only the Real field is set here. The test field keeps the Nothing assigned
                     ' at the top.
                     xtRealRespuestaConsultarRelacionEmisorReceptor = xtRespuesta
@@ -526,9 +526,9 @@ Partial Public Class Factura
                 Else
                     Try
                         'Versionado------------------------------------
-                        Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarRelacionEmisorReceptorReturnType))
+                        Dim serializer As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarRelacionEmisorReceptorReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                            result.Serialize(Filestream, xtRespuesta)
+                            serializer.Serialize(Filestream, xtRespuesta)
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -563,13 +563,13 @@ Partial Public Class Factura
         ''******************************************************************************************************************
         If Me.Modo = modoFiscal.Test Then
             '------Inicio de la llamada a la web--------
-            Dim xtWDEmisor As WSAFIPFE.turismoTest.AuthRequestType = New WSAFIPFE.turismoTest.AuthRequestType
+            Dim xtAuth As WSAFIPFE.turismoTest.AuthRequestType = New WSAFIPFE.turismoTest.AuthRequestType
             ' A failure reading the credentials gives 55 and skips both the call and the save.
             Try
                 'Parametros de seguridad
-                xtWDEmisor.cuitRepresentada = Me.cuit
-                xtWDEmisor.token = Me.ttoken
-                xtWDEmisor.sign = Me.tSign
+                xtAuth.cuitRepresentada = Me.cuit
+                xtAuth.token = Me.ttoken
+                xtAuth.sign = Me.tSign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -581,16 +581,16 @@ Partial Public Class Factura
                 '****************************LA SECCION DE LA CONEXION!*****************************
                 Try
                     'Parámetros del método
-                    Dim xtWDMetodo As WSAFIPFE.turismoTest.CTService = New WSAFIPFE.turismoTest.CTService
+                    Dim xService As WSAFIPFE.turismoTest.CTService = New WSAFIPFE.turismoTest.CTService
                     'Asigno las direcciones de los servicios a la conexion
-                    xtWDMetodo.Url = Me.tDireccionServicioTestURL
+                    xService.Url = Me.tDireccionServicioTestURL
                     'Si se trabaja con proxy
                     If ProxyUserName = "" Then
                     Else
-                        xtWDMetodo.Proxy = Me.proxydatos
+                        xService.Proxy = Me.proxydatos
                     End If
                     'Genero la Conexion al webservice y trao el resultado
-                    xtRespuesta = xtWDMetodo.consultarTiposComprobantes(xtWDEmisor)
+                    xtRespuesta = xService.consultarTiposComprobantes(xtAuth)
                     ' Stored before the null check, so this field is Nothing when the service
                     ' returns nothing or the call throws.
                     xtRespuestaConsultarTiposComprobantes = xtRespuesta
@@ -620,9 +620,9 @@ Partial Public Class Factura
                     ' failure only sets strArchivoXMLError.
                     Try
                         'Versionado------------------------------------
-                        Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarTiposComprobantesReturnType))
+                        Dim serializer As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarTiposComprobantesReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                            result.Serialize(Filestream, xtRespuesta)
+                            serializer.Serialize(Filestream, xtRespuesta)
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -635,13 +635,13 @@ Partial Public Class Factura
             'Produccion real
             '******************************************************************************************************************
             '------Inicio de la llamada a la web--------
-            Dim xtWDEmisor As WSAFIPFE.turismo.AuthRequestType = New WSAFIPFE.turismo.AuthRequestType
+            Dim xtAuth As WSAFIPFE.turismo.AuthRequestType = New WSAFIPFE.turismo.AuthRequestType
             ' Production branch, used for every Modo other than modoFiscal.Test.
             Try
                 'Parametros de seguridad
-                xtWDEmisor.cuitRepresentada = Me.cuit
-                xtWDEmisor.token = Me.ttoken
-                xtWDEmisor.sign = Me.tSign
+                xtAuth.cuitRepresentada = Me.cuit
+                xtAuth.token = Me.ttoken
+                xtAuth.sign = Me.tSign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -653,16 +653,16 @@ Partial Public Class Factura
                 '****************************LA SECCION DE LA CONEXION!*****************************
                 Try
                     'Parámetros del método
-                    Dim xtWDMetodo As WSAFIPFE.turismo.CTService = New WSAFIPFE.turismo.CTService
+                    Dim xService As WSAFIPFE.turismo.CTService = New WSAFIPFE.turismo.CTService
                     'Asigno las direcciones de los servicios a la conexion
-                    xtWDMetodo.Url = Me.tDireccionServicioURL
+                    xService.Url = Me.tDireccionServicioURL
                     'Si se trabaja con proxy
                     If ProxyUserName = "" Then
                     Else
-                        xtWDMetodo.Proxy = Me.proxydatos
+                        xService.Proxy = Me.proxydatos
                     End If
                     'Genero la Conexion al webservice y trao el resultado
-                    xtRespuesta = xtWDMetodo.consultarTiposComprobantes(xtWDEmisor)
+                    xtRespuesta = xService.consultarTiposComprobantes(xtAuth)
                     ' Only the Real field is set here. The test field keeps the Nothing assigned
                     ' at the top.
                     xtRealRespuestaConsultarTiposComprobantes = xtRespuesta
@@ -690,9 +690,9 @@ Partial Public Class Factura
                 Else
                     Try
                         'Versionado------------------------------------
-                        Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarTiposComprobantesReturnType))
+                        Dim serializer As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarTiposComprobantesReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                            result.Serialize(Filestream, xtRespuesta)
+                            serializer.Serialize(Filestream, xtRespuesta)
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -730,13 +730,13 @@ Partial Public Class Factura
         '******************************************************************************************************************
         If Me.Modo = modoFiscal.Test Then
             '------Inicio de la llamada a la web--------
-            Dim xtWDEmisor As WSAFIPFE.turismoTest.AuthRequestType = New WSAFIPFE.turismoTest.AuthRequestType
+            Dim xtAuth As WSAFIPFE.turismoTest.AuthRequestType = New WSAFIPFE.turismoTest.AuthRequestType
             ' A failure reading the credentials gives 55 and skips both the call and the save.
             Try
                 'Parametros de seguridad
-                xtWDEmisor.cuitRepresentada = Me.cuit
-                xtWDEmisor.token = Me.ttoken
-                xtWDEmisor.sign = Me.tSign
+                xtAuth.cuitRepresentada = Me.cuit
+                xtAuth.token = Me.ttoken
+                xtAuth.sign = Me.tSign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -748,16 +748,16 @@ Partial Public Class Factura
                 '****************************LA SECCION DE LA CONEXION!*****************************
                 Try
                     'Parámetros del método
-                    Dim xtWDMetodo As WSAFIPFE.turismoTest.CTService = New WSAFIPFE.turismoTest.CTService
+                    Dim xService As WSAFIPFE.turismoTest.CTService = New WSAFIPFE.turismoTest.CTService
                     'Asigno las direcciones de los servicios a la conexion
-                    xtWDMetodo.Url = Me.tDireccionServicioTestURL
+                    xService.Url = Me.tDireccionServicioTestURL
                     'Si se trabaja con proxy
                     If ProxyUserName = "" Then
                     Else
-                        xtWDMetodo.Proxy = Me.proxydatos
+                        xService.Proxy = Me.proxydatos
                     End If
                     'Genero la Conexion al webservice y trao el resultado
-                    xtRespuesta = xtWDMetodo.consultarTiposDocumento(xtWDEmisor)
+                    xtRespuesta = xService.consultarTiposDocumento(xtAuth)
                     ' Stored before the null check, so this field is Nothing when the service
                     ' returns nothing or the call throws.
                     xtRespuestaConsultarTiposDocumento = xtRespuesta
@@ -787,9 +787,9 @@ Partial Public Class Factura
                     ' failure only sets strArchivoXMLError.
                     Try
                         'Versionado------------------------------------
-                        Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarTiposDocumentoReturnType))
+                        Dim serializer As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismoTest.ConsultarTiposDocumentoReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                            result.Serialize(Filestream, xtRespuesta)
+                            serializer.Serialize(Filestream, xtRespuesta)
                         End Using
                         '************************************
                     Catch exc As Exception
@@ -802,13 +802,13 @@ Partial Public Class Factura
             'Produccion real
             '******************************************************************************************************************
             '------Inicio de la llamada a la web--------
-            Dim xtWDEmisor As WSAFIPFE.turismo.AuthRequestType = New WSAFIPFE.turismo.AuthRequestType
+            Dim xtAuth As WSAFIPFE.turismo.AuthRequestType = New WSAFIPFE.turismo.AuthRequestType
             ' Production branch, used for every Modo other than modoFiscal.Test.
             Try
                 'Parametros de seguridad
-                xtWDEmisor.cuitRepresentada = Me.cuit
-                xtWDEmisor.token = Me.ttoken
-                xtWDEmisor.sign = Me.tSign
+                xtAuth.cuitRepresentada = Me.cuit
+                xtAuth.token = Me.ttoken
+                xtAuth.sign = Me.tSign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -820,16 +820,16 @@ Partial Public Class Factura
                 '****************************LA SECCION DE LA CONEXION!*****************************
                 Try
                     'Parámetros del método
-                    Dim xtWDMetodo As WSAFIPFE.turismo.CTService = New WSAFIPFE.turismo.CTService
+                    Dim xService As WSAFIPFE.turismo.CTService = New WSAFIPFE.turismo.CTService
                     'Asigno las direcciones de los servicios a la conexion
-                    xtWDMetodo.Url = Me.tDireccionServicioURL
+                    xService.Url = Me.tDireccionServicioURL
                     'Si se trabaja con proxy
                     If ProxyUserName = "" Then
                     Else
-                        xtWDMetodo.Proxy = Me.proxydatos
+                        xService.Proxy = Me.proxydatos
                     End If
                     'Genero la Conexion al webservice y trao el resultado
-                    xtRespuesta = xtWDMetodo.consultarTiposDocumento(xtWDEmisor)
+                    xtRespuesta = xService.consultarTiposDocumento(xtAuth)
                     ' Only the Real field is set here. The test field keeps the Nothing assigned
                     ' at the top.
                     xtRealRespuestaConsultarTiposDocumento = xtRespuesta
@@ -857,9 +857,9 @@ Partial Public Class Factura
                 Else
                     Try
                         'Versionado------------------------------------
-                        Dim result As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarTiposDocumentoReturnType))
+                        Dim serializer As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.turismo.ConsultarTiposDocumentoReturnType))
                         Using Filestream As StreamWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                            result.Serialize(Filestream, xtRespuesta)
+                            serializer.Serialize(Filestream, xtRespuesta)
                         End Using
                         '************************************
                     Catch exc As Exception
