@@ -86,9 +86,9 @@ Partial Public Class Factura
                     ' strArchivoXMLError and never changes the result.
                     If ArchivoXMLEnviado <> "" Then
                         Try
-                            Dim wri As New XmlSerializer(GetType(xAceptarCtaCte))
+                            Dim serializer As New XmlSerializer(GetType(xAceptarCtaCte))
                             Dim r As New StreamWriter(ArchivoXMLEnviado)
-                            wri.Serialize(r, xfecAceptarCtaCte)
+                            serializer.Serialize(r, xfecAceptarCtaCte)
                             r.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -129,9 +129,9 @@ Partial Public Class Factura
 fecsalir:
                 If ArchivoXMLRecibido <> "" Then
                     Try
-                        Dim wri As New XmlSerializer(GetType(WSAFIPFEC.FECTest.consultarHistorialEstadosCtaCteReturnType))
+                        Dim serializer As New XmlSerializer(GetType(WSAFIPFEC.FECTest.consultarHistorialEstadosCtaCteReturnType))
                         Dim r As New StreamWriter(ArchivoXMLRecibido)
-                        wri.Serialize(r, impresp)
+                        serializer.Serialize(r, impresp)
                         r.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -178,9 +178,9 @@ fecsalir:
 
                     If ArchivoXMLEnviado <> "" Then
                         Try
-                            Dim wri As New XmlSerializer(GetType(xRealAceptarCtaCte))
+                            Dim serializer As New XmlSerializer(GetType(xRealAceptarCtaCte))
                             Dim r As New StreamWriter(ArchivoXMLEnviado)
-                            wri.Serialize(r, xfecRealAceptarCtaCte)
+                            serializer.Serialize(r, xfecRealAceptarCtaCte)
                             r.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -216,9 +216,9 @@ fecsalir:
 fecrealsalir:
                 If ArchivoXMLRecibido <> "" Then
                     Try
-                        Dim wri As New XmlSerializer(GetType(WSAFIPFE.afipFEC.consultarHistorialEstadosCtaCteReturnType))
+                        Dim serializer As New XmlSerializer(GetType(WSAFIPFE.afipFEC.consultarHistorialEstadosCtaCteReturnType))
                         Dim r As New StreamWriter(ArchivoXMLRecibido)
-                        wri.Serialize(r, realimpresp)
+                        serializer.Serialize(r, realimpresp)
                         r.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -286,9 +286,9 @@ fecrealsalir:
 
                     If ArchivoXMLEnviado <> "" Then
                         Try
-                            Dim wri As New XmlSerializer(GetType(xAceptarCtaCte))
+                            Dim serializer As New XmlSerializer(GetType(xAceptarCtaCte))
                             Dim r As New StreamWriter(ArchivoXMLEnviado)
-                            wri.Serialize(r, xfecAceptarCtaCte)
+                            serializer.Serialize(r, xfecAceptarCtaCte)
                             r.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -323,9 +323,9 @@ fecrealsalir:
 fecsalir:
                 If ArchivoXMLRecibido <> "" Then
                     Try
-                        Dim wri As New XmlSerializer(GetType(WSAFIPFEC.FECTest.ConsultarHistorialEstadosComprobanteReturnType))
+                        Dim serializer As New XmlSerializer(GetType(WSAFIPFEC.FECTest.ConsultarHistorialEstadosComprobanteReturnType))
                         Dim r As New StreamWriter(ArchivoXMLRecibido)
-                        wri.Serialize(r, impresp)
+                        serializer.Serialize(r, impresp)
                         r.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -369,9 +369,9 @@ fecsalir:
 
                     If ArchivoXMLEnviado <> "" Then
                         Try
-                            Dim wri As New XmlSerializer(GetType(xRealAceptarCtaCte))
+                            Dim serializer As New XmlSerializer(GetType(xRealAceptarCtaCte))
                             Dim r As New StreamWriter(ArchivoXMLEnviado)
-                            wri.Serialize(r, xfecRealAceptarCtaCte)
+                            serializer.Serialize(r, xfecRealAceptarCtaCte)
                             r.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -406,9 +406,9 @@ fecsalir:
 fecrealsalir:
                 If ArchivoXMLRecibido <> "" Then
                     Try
-                        Dim wri As New XmlSerializer(GetType(WSAFIPFE.afipFEC.ConsultarHistorialEstadosComprobanteReturnType))
+                        Dim serializer As New XmlSerializer(GetType(WSAFIPFE.afipFEC.ConsultarHistorialEstadosComprobanteReturnType))
                         Dim r As New StreamWriter(ArchivoXMLRecibido)
-                        wri.Serialize(r, realimpresp)
+                        serializer.Serialize(r, realimpresp)
                         r.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
