@@ -48,8 +48,8 @@ Partial Public Class Factura
 
             If blnRetorno Then
 
-                Dim wsip As WSAFIPFEC.FECTest.RechazarNotaDCReturnType
-                wsip = Nothing
+                Dim respuesta As WSAFIPFEC.FECTest.RechazarNotaDCReturnType
+                respuesta = Nothing
 
                 Try
                     Dim proxyserv As New WSAFIPFEC.FECTest.FECredService
@@ -80,11 +80,11 @@ Partial Public Class Factura
                     ' If xfecAceptarCtaCte was never set, this line throws inside the Try and the
                     ' method returns False with error 66. Test mode reads only xfecAceptarCtaCte,
                     ' and production mode reads only xfecRealAceptarCtaCte.
-                    wsip = proxyserv.rechazarNotaDC(wsaut, xfecAceptarCtaCte.idComprobante, xfecAceptarCtaCte.motivoRechazo)
-                    xfecRespuestaRechazarNotaDC = wsip
+                    respuesta = proxyserv.rechazarNotaDC(wsaut, xfecAceptarCtaCte.idComprobante, xfecAceptarCtaCte.motivoRechazo)
+                    xfecRespuestaRechazarNotaDC = respuesta
 
 
-                    If wsip Is Nothing Then
+                    If respuesta Is Nothing Then
                         blnRetorno = False
                     Else
 
@@ -95,12 +95,12 @@ Partial Public Class Factura
 
                         ' Format errors are loaded before the other errors. Both loaders run only
                         ' when their array is present, so an empty response adds nothing.
-                        If Not wsip.arrayErroresFormato Is Nothing Then
-                            fecCargarErrores2(wsip.arrayErroresFormato, 0)
+                        If Not respuesta.arrayErroresFormato Is Nothing Then
+                            fecCargarErrores2(respuesta.arrayErroresFormato, 0)
                         End If
 
-                        If Not wsip.arrayErrores Is Nothing Then
-                            fecCargarErrores(wsip.arrayErrores, 1)
+                        If Not respuesta.arrayErrores Is Nothing Then
+                            fecCargarErrores(respuesta.arrayErrores, 1)
                         End If
 
                     End If
@@ -111,7 +111,7 @@ Partial Public Class Factura
                     blnRetorno = False
                 End Try
 
-                ' The received file is written even when the call threw, so wsip may still be
+                ' The received file is written even when the call threw, so respuesta may still be
                 ' Nothing here. A failure writing this file only sets strArchivoXMLError and never
                 ' changes the return value or the last error number.
                 If ArchivoXMLRecibido <> "" Then
@@ -120,7 +120,7 @@ Partial Public Class Factura
                         Dim ser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FECTest.RechazarNotaDCReturnType))
                         objStreamWriterRecibido = New System.IO.StreamWriter(ArchivoXMLRecibido)
                         Using objStreamWriterRecibido
-                            ser.Serialize(objStreamWriterRecibido, wsip)
+                            ser.Serialize(objStreamWriterRecibido, respuesta)
                         End Using
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -150,8 +150,8 @@ Partial Public Class Factura
 
                 If blnRetorno Then
 
-                    Dim wsip As afipFEC.RechazarNotaDCReturnType
-                    wsip = Nothing
+                    Dim respuesta As afipFEC.RechazarNotaDCReturnType
+                    respuesta = Nothing
 
                     Try
                         Dim proxyserv As New afipFEC.FECredService
@@ -175,22 +175,22 @@ Partial Public Class Factura
                         End If
 
 
-                        wsip = proxyserv.rechazarNotaDC(wsaut, xfecRealAceptarCtaCte.idComprobante, xfecRealAceptarCtaCte.motivoRechazo)
-                        xfecRealRespuestaRechazarNotaDC = wsip
+                        respuesta = proxyserv.rechazarNotaDC(wsaut, xfecRealAceptarCtaCte.idComprobante, xfecRealAceptarCtaCte.motivoRechazo)
+                        xfecRealRespuestaRechazarNotaDC = respuesta
 
                         ' As in test mode, a response that carries service errors still returns
                         ' True.
-                        If wsip Is Nothing Then
+                        If respuesta Is Nothing Then
                             blnRetorno = False
                         Else
                             blnRetorno = True
 
-                            If Not wsip.arrayErroresFormato Is Nothing Then
-                                fecRealCargarErrores2(wsip.arrayErroresFormato, 0)
+                            If Not respuesta.arrayErroresFormato Is Nothing Then
+                                fecRealCargarErrores2(respuesta.arrayErroresFormato, 0)
                             End If
 
-                            If Not wsip.arrayErrores Is Nothing Then
-                                fecRealCargarErrores(wsip.arrayErrores, 1)
+                            If Not respuesta.arrayErrores Is Nothing Then
+                                fecRealCargarErrores(respuesta.arrayErrores, 1)
                             End If
 
                         End If
@@ -201,7 +201,7 @@ Partial Public Class Factura
                         blnRetorno = False
                     End Try
 
-                    ' The received file is written even after an exception, so wsip may be
+                    ' The received file is written even after an exception, so respuesta may be
                     ' Nothing. Write failures only set strArchivoXMLError.
                     If ArchivoXMLRecibido <> "" Then
                         Dim objStreamWriterRecibido As System.IO.StreamWriter
@@ -209,7 +209,7 @@ Partial Public Class Factura
                             Dim ser As New System.Xml.Serialization.XmlSerializer(GetType(afipFEC.RechazarNotaDCReturnType))
                             objStreamWriterRecibido = New System.IO.StreamWriter(ArchivoXMLRecibido)
                             Using objStreamWriterRecibido
-                                ser.Serialize(objStreamWriterRecibido, wsip)
+                                ser.Serialize(objStreamWriterRecibido, respuesta)
                             End Using
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -262,8 +262,8 @@ Partial Public Class Factura
 
             If blnRetorno Then
 
-                Dim wsip As WSAFIPFEC.FECTest.ObtenerRemitosReturnType
-                wsip = Nothing
+                Dim respuesta As WSAFIPFEC.FECTest.ObtenerRemitosReturnType
+                respuesta = Nothing
 
                 Try
                     Dim proxyserv As New WSAFIPFEC.FECTest.FECredService
@@ -287,22 +287,22 @@ Partial Public Class Factura
 
                     ' Only idComprobante is sent. The other fields of the request object appear
                     ' only in the sent XML file.
-                    wsip = proxyserv.obtenerRemitos(wsaut, xfecAceptarCtaCte.idComprobante)
-                    xfecRespuestaObtenerRemito = wsip
+                    respuesta = proxyserv.obtenerRemitos(wsaut, xfecAceptarCtaCte.idComprobante)
+                    xfecRespuestaObtenerRemito = respuesta
 
 
-                    If wsip Is Nothing Then
+                    If respuesta Is Nothing Then
                         blnRetorno = False
                     Else
 
                         blnRetorno = True
 
-                        If Not wsip.arrayErroresFormato Is Nothing Then
-                            fecCargarErrores2(wsip.arrayErroresFormato, 0)
+                        If Not respuesta.arrayErroresFormato Is Nothing Then
+                            fecCargarErrores2(respuesta.arrayErroresFormato, 0)
                         End If
 
-                        If Not wsip.arrayErrores Is Nothing Then
-                            fecCargarErrores(wsip.arrayErrores, 1)
+                        If Not respuesta.arrayErrores Is Nothing Then
+                            fecCargarErrores(respuesta.arrayErrores, 1)
                         End If
 
                     End If
@@ -318,7 +318,7 @@ Partial Public Class Factura
                     Try
                         Dim ser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FECTest.ObtenerRemitosReturnType))
                         objStreamWriterRecibido = New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        ser.Serialize(objStreamWriterRecibido, wsip)
+                        ser.Serialize(objStreamWriterRecibido, respuesta)
                         objStreamWriterRecibido.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -342,8 +342,8 @@ Partial Public Class Factura
 
             If blnRetorno Then
 
-                Dim wsip As afipFEC.ObtenerRemitosReturnType
-                wsip = Nothing
+                Dim respuesta As afipFEC.ObtenerRemitosReturnType
+                respuesta = Nothing
 
                 Try
                     Dim proxyserv As New afipFEC.FECredService
@@ -366,20 +366,20 @@ Partial Public Class Factura
                     End If
 
 
-                    wsip = proxyserv.obtenerRemitos(wsaut, xfecRealAceptarCtaCte.idComprobante)
-                    xfecRealRespuestaObtenerRemito = wsip
+                    respuesta = proxyserv.obtenerRemitos(wsaut, xfecRealAceptarCtaCte.idComprobante)
+                    xfecRealRespuestaObtenerRemito = respuesta
 
-                    If wsip Is Nothing Then
+                    If respuesta Is Nothing Then
                         blnRetorno = False
                     Else
                         blnRetorno = True
 
-                        If Not wsip.arrayErroresFormato Is Nothing Then
-                            fecRealCargarErrores2(wsip.arrayErroresFormato, 0)
+                        If Not respuesta.arrayErroresFormato Is Nothing Then
+                            fecRealCargarErrores2(respuesta.arrayErroresFormato, 0)
                         End If
 
-                        If Not wsip.arrayErrores Is Nothing Then
-                            fecRealCargarErrores(wsip.arrayErrores, 1)
+                        If Not respuesta.arrayErrores Is Nothing Then
+                            fecRealCargarErrores(respuesta.arrayErrores, 1)
                         End If
 
                     End If
@@ -395,7 +395,7 @@ Partial Public Class Factura
                     Try
                         Dim ser As New System.Xml.Serialization.XmlSerializer(GetType(afipFEC.ObtenerRemitosReturnType))
                         objStreamWriterRecibido = New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        ser.Serialize(objStreamWriterRecibido, wsip)
+                        ser.Serialize(objStreamWriterRecibido, respuesta)
                         objStreamWriterRecibido.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -448,8 +448,8 @@ Partial Public Class Factura
 
             If blnRetorno Then
 
-                Dim wsip As WSAFIPFEC.FECTest.consultarHistorialEstadosCtaCteReturnType
-                wsip = Nothing
+                Dim respuesta As WSAFIPFEC.FECTest.consultarHistorialEstadosCtaCteReturnType
+                respuesta = Nothing
 
                 Try
                     Dim proxyserv As New WSAFIPFEC.FECTest.FECredService
@@ -473,22 +473,22 @@ Partial Public Class Factura
 
                     ' The key here is idctacte, not idComprobante, so that field must be set
                     ' before calling.
-                    wsip = proxyserv.consultarHistorialEstadosCtaCte(wsaut, xfecAceptarCtaCte.idctacte)
-                    xfecRespuestaConsultarHistorialCtaCte = wsip
+                    respuesta = proxyserv.consultarHistorialEstadosCtaCte(wsaut, xfecAceptarCtaCte.idctacte)
+                    xfecRespuestaConsultarHistorialCtaCte = respuesta
 
 
-                    If wsip Is Nothing Then
+                    If respuesta Is Nothing Then
                         blnRetorno = False
                     Else
 
                         blnRetorno = True
 
-                        If Not wsip.arrayErroresFormato Is Nothing Then
-                            fecCargarErrores2(wsip.arrayErroresFormato, 0)
+                        If Not respuesta.arrayErroresFormato Is Nothing Then
+                            fecCargarErrores2(respuesta.arrayErroresFormato, 0)
                         End If
 
-                        If Not wsip.arrayErrores Is Nothing Then
-                            fecCargarErrores(wsip.arrayErrores, 1)
+                        If Not respuesta.arrayErrores Is Nothing Then
+                            fecCargarErrores(respuesta.arrayErrores, 1)
                         End If
 
                     End If
@@ -504,7 +504,7 @@ Partial Public Class Factura
                     Try
                         Dim ser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FECTest.consultarHistorialEstadosCtaCteReturnType))
                         objStreamWriterRecibido = New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        ser.Serialize(objStreamWriterRecibido, wsip)
+                        ser.Serialize(objStreamWriterRecibido, respuesta)
                         objStreamWriterRecibido.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -527,8 +527,8 @@ Partial Public Class Factura
 
             If blnRetorno Then
 
-                Dim wsip As afipFEC.consultarHistorialEstadosCtaCteReturnType
-                wsip = Nothing
+                Dim respuesta As afipFEC.consultarHistorialEstadosCtaCteReturnType
+                respuesta = Nothing
 
                 Try
                     Dim proxyserv As New afipFEC.FECredService
@@ -551,22 +551,22 @@ Partial Public Class Factura
                     End If
 
 
-                    wsip = proxyserv.consultarHistorialEstadosCtaCte(wsaut, xfecRealAceptarCtaCte.idctacte)
-                    xfecRealRespuestaConsultarHistorialCtaCte = wsip
+                    respuesta = proxyserv.consultarHistorialEstadosCtaCte(wsaut, xfecRealAceptarCtaCte.idctacte)
+                    xfecRealRespuestaConsultarHistorialCtaCte = respuesta
 
                     ' A missing response returns False with no error number. Only exceptions set
                     ' 66.
-                    If wsip Is Nothing Then
+                    If respuesta Is Nothing Then
                         blnRetorno = False
                     Else
                         blnRetorno = True
 
-                        If Not wsip.arrayErroresFormato Is Nothing Then
-                            fecRealCargarErrores2(wsip.arrayErroresFormato, 0)
+                        If Not respuesta.arrayErroresFormato Is Nothing Then
+                            fecRealCargarErrores2(respuesta.arrayErroresFormato, 0)
                         End If
 
-                        If Not wsip.arrayErrores Is Nothing Then
-                            fecRealCargarErrores(wsip.arrayErrores, 1)
+                        If Not respuesta.arrayErrores Is Nothing Then
+                            fecRealCargarErrores(respuesta.arrayErrores, 1)
                         End If
 
                     End If
@@ -582,7 +582,7 @@ Partial Public Class Factura
                     Try
                         Dim ser As New System.Xml.Serialization.XmlSerializer(GetType(afipFEC.consultarHistorialEstadosCtaCteReturnType))
                         objStreamWriterRecibido = New System.IO.StreamWriter(ArchivoXMLRecibido)
-                        ser.Serialize(objStreamWriterRecibido, wsip)
+                        ser.Serialize(objStreamWriterRecibido, respuesta)
                         objStreamWriterRecibido.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
