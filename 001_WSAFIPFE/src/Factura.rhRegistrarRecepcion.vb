@@ -86,13 +86,13 @@ Partial Public Class Factura
                         End Try
                 End Select
                 Try
-                    Dim oETicketTest As New rhAFIPTest.RemHarinaService
-                    oETicketTest.Url = rcDireccionServicioTestURL
+                    Dim oServicioTest As New rhAFIPTest.RemHarinaService
+                    oServicioTest.Url = rcDireccionServicioTestURL
                     ' The proxy is set only when a user name is given. With Nothing or "", the
                     ' client's Proxy stays as created.
                     If ProxyUserName = "" Then
                     Else
-                        oETicketTest.Proxy = Me.proxydatos
+                        oServicioTest.Proxy = Me.proxydatos
                     End If
 
                     ' The sent items are logged before the call, so the file exists even when the
@@ -113,7 +113,7 @@ Partial Public Class Factura
                     ' ParseExact throws unless cCategoriaReceptor is exactly eight digits in year,
                     ' month, day order. The Catch below records that as error 66, and no request
                     ' is sent.
-                    oResp = oETicketTest.registrarRecepcion(oAuth, cCodRemito, Date.ParseExact(cCategoriaReceptor, "yyyyMMdd", Nothing), xrhregistrarEstado, xrhRegistrarRecepcionMercaderia)
+                    oResp = oServicioTest.registrarRecepcion(oAuth, cCodRemito, Date.ParseExact(cCategoriaReceptor, "yyyyMMdd", Nothing), xrhregistrarEstado, xrhRegistrarRecepcionMercaderia)
                     xrhRespuestaRegistrar = oResp
                     If oResp Is Nothing Then
                         rc = False
@@ -190,12 +190,12 @@ Partial Public Class Factura
                         End Try
                 End Select
                 Try
-                    Dim oETicket As New rhAFIP.RemHarinaService
-                    oETicket.Url = rcDireccionServicioURL
+                    Dim oServicio As New rhAFIP.RemHarinaService
+                    oServicio.Url = rcDireccionServicioURL
                     ' Same proxy rule as the test branch: only a non-empty user name sets it.
                     If ProxyUserName = "" Then
                     Else
-                        oETicket.Proxy = Me.proxydatos
+                        oServicio.Proxy = Me.proxydatos
                     End If
 
                     If ArchivoXMLEnviado <> "" Then ' Logging del envío del ItemLista
@@ -213,7 +213,7 @@ Partial Public Class Factura
                     End If
                     ' Same date rule as the test branch. A format mismatch becomes error 66 before
                     ' anything is sent.
-                    oResp = oETicket.registrarRecepcion(oAuth, cCodRemito, Date.ParseExact(cCategoriaReceptor, "yyyyMMdd", Nothing), xrhRealregistrarEstado, xrhRealRegistrarRecepcionMercaderia)
+                    oResp = oServicio.registrarRecepcion(oAuth, cCodRemito, Date.ParseExact(cCategoriaReceptor, "yyyyMMdd", Nothing), xrhRealregistrarEstado, xrhRealRegistrarRecepcionMercaderia)
                     xrhRealRespuestaRegistrar = oResp
                     If oResp Is Nothing Then
                         rc = False
@@ -320,11 +320,11 @@ Partial Public Class Factura
                         End Try
                 End Select
                 Try
-                    Dim oETicketTest As New raAFIPTest.RemAzucarService
-                    oETicketTest.Url = rcDireccionServicioTestURL
+                    Dim oServicioTest As New raAFIPTest.RemAzucarService
+                    oServicioTest.Url = rcDireccionServicioTestURL
                     If ProxyUserName = "" Then
                     Else
-                        oETicketTest.Proxy = Me.proxydatos
+                        oServicioTest.Proxy = Me.proxydatos
                     End If
 
                     ' Logged before the call and overwritten each time. A failed write only sets
@@ -344,7 +344,7 @@ Partial Public Class Factura
                     End If
                     ' cCategoriaReceptor goes through unchanged. No format is checked on this
                     ' side.
-                    oResp = oETicketTest.confirmarRecepcionMercaderia(oAuth, cCodRemito, xraRegistrarRecepcionMercaderia, xraregistrarEstado, cCategoriaReceptor)
+                    oResp = oServicioTest.confirmarRecepcionMercaderia(oAuth, cCodRemito, xraRegistrarRecepcionMercaderia, xraregistrarEstado, cCategoriaReceptor)
                     xraRespuestaRegistrar = oResp
                     If oResp Is Nothing Then
                         rc = False
@@ -414,11 +414,11 @@ Partial Public Class Factura
                         End Try
                 End Select
                 Try
-                    Dim oETicket As New raAFIP.RemAzucarService
-                    oETicket.Url = rcDireccionServicioURL
+                    Dim oServicio As New raAFIP.RemAzucarService
+                    oServicio.Url = rcDireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        oETicket.Proxy = Me.proxydatos
+                        oServicio.Proxy = Me.proxydatos
                     End If
 
                     If ArchivoXMLEnviado <> "" Then ' Logging del envío del ItemLista
@@ -436,7 +436,7 @@ Partial Public Class Factura
                     End If
                     ' Any exception from the call, including a transport failure, is caught below
                     ' as error 66.
-                    oResp = oETicket.confirmarRecepcionMercaderia(oAuth, cCodRemito, xraRealRegistrarRecepcionMercaderia, xraRealregistrarEstado, cCategoriaReceptor)
+                    oResp = oServicio.confirmarRecepcionMercaderia(oAuth, cCodRemito, xraRealRegistrarRecepcionMercaderia, xraRealregistrarEstado, cCategoriaReceptor)
                     xraRealRespuestaRegistrar = oResp
                     If oResp Is Nothing Then
                         rc = False
