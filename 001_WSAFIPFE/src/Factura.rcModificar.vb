@@ -94,13 +94,13 @@ Partial Public Class Factura
                         ' exception is caught below as code 66.
                         Try
                             ' Solicita el servicio
-                            Dim arrozWS As New raAFIPTest.RemAzucarService
-                            arrozWS.Url = rcDireccionServicioTestURL
+                            Dim servicio As New raAFIPTest.RemAzucarService
+                            servicio.Url = rcDireccionServicioTestURL
                             ' The proxy is set only when a proxy user name is configured.
                             ' Otherwise the client keeps its default proxy.
                             If ProxyUserName = "" Then
                             Else
-                                arrozWS.Proxy = proxydatos()
+                                servicio.Proxy = proxydatos()
                             End If
                             If Not ArchivoXMLEnviado = "" Then
                                 Try
@@ -121,7 +121,7 @@ Partial Public Class Factura
                             End If
 
                             ' Invoca el servicio
-                            resultado = arrozWS.confirmarExportacionMercaderia(authRequest, cCodRemito, xraRegistrarRecepcionMercaderia, xraregistrarEstado, cCategoriaReceptor, xraRemito.comentarios)
+                            resultado = servicio.confirmarExportacionMercaderia(authRequest, cCodRemito, xraRegistrarRecepcionMercaderia, xraregistrarEstado, cCategoriaReceptor, xraRemito.comentarios)
 
                             ' This is stored before the null check, so after a null response the
                             ' field holds Nothing rather than an older answer.
@@ -212,11 +212,11 @@ finx:
                         ' so xraRemito is not read here.
                         Try
                             ' Solicita el servicio
-                            Dim arrozWS As New raAFIP.RemAzucarService
-                            arrozWS.Url = rcDireccionServicioURL
+                            Dim servicio As New raAFIP.RemAzucarService
+                            servicio.Url = rcDireccionServicioURL
                             If ProxyUserName = "" Then
                             Else
-                                arrozWS.Proxy = proxydatos()
+                                servicio.Proxy = proxydatos()
                             End If
                             If Not ArchivoXMLEnviado = "" Then
                                 Try
@@ -233,7 +233,7 @@ finx:
                                 End Try
                             End If
                             ' Invoca el servicio
-                            resultado = arrozWS.confirmarExportacionMercaderia(authRequest, cCodRemito, xraRealRegistrarRecepcionMercaderia, xraRealregistrarEstado, cCategoriaReceptor, "")
+                            resultado = servicio.confirmarExportacionMercaderia(authRequest, cCodRemito, xraRealRegistrarRecepcionMercaderia, xraRealregistrarEstado, cCategoriaReceptor, "")
 
                             xraRealRespuestaRegistrar = resultado
 
@@ -352,11 +352,11 @@ fin:
                     If bEstado Then
                         Try
                             ' Solicita el servicio
-                            Dim arrozWS As New rcAFIPTest.RemCarneService
-                            arrozWS.Url = rcDireccionServicioTestURL
+                            Dim servicio As New rcAFIPTest.RemCarneService
+                            servicio.Url = rcDireccionServicioTestURL
                             If ProxyUserName = "" Then
                             Else
-                                arrozWS.Proxy = proxydatos()
+                                servicio.Proxy = proxydatos()
                             End If
                             Dim Vehiculo As New rcAFIPTest.VehiculoType
                             Vehiculo.dominioAcoplado = cDominioAcoplado
@@ -364,7 +364,7 @@ fin:
 
                             ' Vehiculo carries both plates exactly as passed, including empty
                             ' strings.
-                            resultado = arrozWS.modificarViaje(authRequest, cCodRemito, cCuitTransportista, cCuitConductor, hayConductor, Vehiculo)
+                            resultado = servicio.modificarViaje(authRequest, cCodRemito, cCuitTransportista, cCuitConductor, hayConductor, Vehiculo)
 
                             ' A null response returns False with error number 0 and an empty
                             ' message. The received XML is still written, holding the null result.
@@ -438,17 +438,17 @@ finx:
                     If bEstado Then
                         Try
                             ' Solicita el servicio
-                            Dim arrozWS As New rcAFIP.RemCarneService
-                            arrozWS.Url = rcDireccionServicioURL
+                            Dim servicio As New rcAFIP.RemCarneService
+                            servicio.Url = rcDireccionServicioURL
                             If ProxyUserName = "" Then
                             Else
-                                arrozWS.Proxy = proxydatos()
+                                servicio.Proxy = proxydatos()
                             End If
                             Dim Vehiculo As New rcAFIP.VehiculoType
                             Vehiculo.dominioAcoplado = cDominioAcoplado
                             Vehiculo.dominioVehiculo = cDominioVehiculo
 
-                            resultado = arrozWS.modificarViaje(authRequest, cCodRemito, cCuitTransportista, cCuitConductor, hayConductor, Vehiculo)
+                            resultado = servicio.modificarViaje(authRequest, cCodRemito, cCuitTransportista, cCuitConductor, hayConductor, Vehiculo)
 
                             If resultado Is Nothing Then
                                 bEstado = False
@@ -553,15 +553,15 @@ fin:
                     If bEstado Then
                         Try
                             ' Solicita el servicio
-                            Dim arrozWS As New raAFIPTest.RemAzucarService
-                            arrozWS.Url = rcDireccionServicioTestURL
+                            Dim servicio As New raAFIPTest.RemAzucarService
+                            servicio.Url = rcDireccionServicioTestURL
                             If ProxyUserName = "" Then
                             Else
-                                arrozWS.Proxy = proxydatos()
+                                servicio.Proxy = proxydatos()
                             End If
                             ' Only the response is saved to file in this method; the request in
                             ' xramodificarconductor is not written.
-                            resultado = arrozWS.modificarConductor(authRequest, xramodificarconductor)
+                            resultado = servicio.modificarConductor(authRequest, xramodificarconductor)
 
                             ' A null response returns False with code 0 and an empty message, and
                             ' still writes the null result to the received XML file.
@@ -629,15 +629,15 @@ fin:
                     If bEstado Then
                         Try
                             ' Solicita el servicio
-                            Dim arrozWS As New raAFIP.RemAzucarService
-                            arrozWS.Url = rcDireccionServicioURL
+                            Dim servicio As New raAFIP.RemAzucarService
+                            servicio.Url = rcDireccionServicioURL
                             If ProxyUserName = "" Then
                             Else
-                                arrozWS.Proxy = proxydatos()
+                                servicio.Proxy = proxydatos()
                             End If
                             ' Production reads xraRealmodificarconductor, not the test field, so
                             ' the production field must be filled when Modo is not Test.
-                            resultado = arrozWS.modificarConductor(authRequest, xraRealmodificarconductor)
+                            resultado = servicio.modificarConductor(authRequest, xraRealmodificarconductor)
 
                             If resultado Is Nothing Then
                                 bEstado = False
