@@ -184,8 +184,7 @@ SalirRCodD:
     End Function
 
     ''' <summary>
-    ''' Same contract as rhConsultarCodigoDomicilio, but against RemAzucarService. The local
-    ''' raRemHarinaService holds that sugar client.
+    ''' Same contract as rhConsultarCodigoDomicilio, but against RemAzucarService.
     ''' </summary>
     Friend Function raConsultarCodigoDomicilio(ByVal strCuit As String) As Boolean
         strUltimoMensajeError = ""
@@ -229,11 +228,11 @@ SalirRCodD:
             If lclBandera Then
                 Dim raConsultarCodigoDomicilioReturnType As raAFIPTest.ConsultarCodigosDomicilioReturnType = Nothing
                 Try
-                    Dim raRemHarinaService As New WSAFIPFE.raAFIPTest.RemAzucarService()
-                    raRemHarinaService.Url = rcDireccionServicioTestURL
+                    Dim raRemAzucarService As New WSAFIPFE.raAFIPTest.RemAzucarService()
+                    raRemAzucarService.Url = rcDireccionServicioTestURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        raRemHarinaService.Proxy = proxydatos()
+                        raRemAzucarService.Proxy = proxydatos()
                     End If
                     ' When a file name for the sent SOAP is set,
                     ' GetRawResponseSoapExtension.intervenido is raised for this one call and
@@ -243,7 +242,7 @@ SalirRCodD:
                         GetRawResponseSoapExtension.intervenido = True
                     End If
 
-                    raConsultarCodigoDomicilioReturnType = raRemHarinaService.consultarCodigosDomicilio(raAFIPreqConsultarCodigoDomicilio, laCuit)
+                    raConsultarCodigoDomicilioReturnType = raRemAzucarService.consultarCodigosDomicilio(raAFIPreqConsultarCodigoDomicilio, laCuit)
                     If ArchivoSOAPEnviado = "" Then
                     Else
                         GetRawResponseSoapExtension.intervenido = False
@@ -302,13 +301,13 @@ SalirCodD:
             If lclBandera Then
                 Dim raConsultarCodigoDomicilioReturnType As raAFIP.ConsultarCodigosDomicilioReturnType = Nothing
                 Try
-                    Dim raRemHarinaService As New WSAFIPFE.raAFIP.RemAzucarService()
-                    raRemHarinaService.Url = rcDireccionServicioURL
+                    Dim raRemAzucarService As New WSAFIPFE.raAFIP.RemAzucarService()
+                    raRemAzucarService.Url = rcDireccionServicioURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        raRemHarinaService.Proxy = proxydatos()
+                        raRemAzucarService.Proxy = proxydatos()
                     End If
-                    raConsultarCodigoDomicilioReturnType = raRemHarinaService.consultarCodigosDomicilio(raAFIPreqConsultarCodigoDomicilio, laCuit)
+                    raConsultarCodigoDomicilioReturnType = raRemAzucarService.consultarCodigosDomicilio(raAFIPreqConsultarCodigoDomicilio, laCuit)
                     xraRealRespuestaConsultarCodigosDomicilio = raConsultarCodigoDomicilioReturnType
 
                     If raConsultarCodigoDomicilioReturnType Is Nothing Then
