@@ -121,16 +121,16 @@ Partial Public Class Factura
             If bRet = True Then
                 Try
                     ' creamos el objeto
-                    Dim rhAuth As New rcAFIPTest.RemCarneService()
+                    Dim rhServicio As New rcAFIPTest.RemCarneService()
                     ' llamamos al WebService
-                    rhAuth.Url = rcDireccionServicioTestURL
+                    rhServicio.Url = rcDireccionServicioTestURL
                     If ProxyUserName = "" Then
                     Else
-                        rhAuth.Proxy = proxydatos()
+                        rhServicio.Proxy = proxydatos()
                     End If
                     ' A non-numeric issuer, or a page outside the Short range of -32768 to 32767,
                     ' throws here and is reported as error 66 like any service failure.
-                    rhret = rhAuth.consultarRemitosAutorizador(rhobjAuth _
+                    rhret = rhServicio.consultarRemitosAutorizador(rhobjAuth _
                                                               , rhdato_RolAutorizador _
                                                               , rhdato_EstadoAutorizacion _
                                                               , rhdato_Rango _
@@ -244,15 +244,15 @@ Partial Public Class Factura
             If bRet = True Then
                 Try
                     ' creamos el objeto
-                    Dim rcAuth As New rcAFIP.RemCarneService()
+                    Dim rcServicio As New rcAFIP.RemCarneService()
                     ' llamamos al WebService
-                    rcAuth.Url = rcDireccionServicioURL
+                    rcServicio.Url = rcDireccionServicioURL
                     ' A proxy is set only when a proxy user name is configured.
                     If ProxyUserName = "" Then
                     Else
-                        rcAuth.Proxy = proxydatos()
+                        rcServicio.Proxy = proxydatos()
                     End If
-                    rcret = rcAuth.consultarRemitosAutorizador(rcobjAuth _
+                    rcret = rcServicio.consultarRemitosAutorizador(rcobjAuth _
                                                               , rcdato_RolAutorizador _
                                                               , rcdato_EstadoAutorizacion _
                                                               , rcdato_Rango _
