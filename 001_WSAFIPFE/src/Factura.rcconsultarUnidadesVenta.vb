@@ -46,15 +46,15 @@ Partial Public Class Factura
         ' rcDireccionServicioURL.
         If Modo = Factura.modoFiscal.Test Then
 
-            Dim lxraAuthRequestType As New rhAFIPTest.AuthRequestType
+            Dim lxAuth As New rhAFIPTest.AuthRequestType
 
             Try
 
                 ' Reads cuit, not strCuit. If cuit cannot be converted to a Long, CLng throws, the
                 ' catch records error 55, and the service is never called.
-                lxraAuthRequestType.cuitRepresentada = CLng(cuit)
-                lxraAuthRequestType.token = rctoken
-                lxraAuthRequestType.sign = rcSign
+                lxAuth.cuitRepresentada = CLng(cuit)
+                lxAuth.token = rctoken
+                lxAuth.sign = rcSign
 
             Catch ex As Exception
 
@@ -72,16 +72,16 @@ Partial Public Class Factura
 
                 Try
 
-                    Dim lxwsfe As New rhAFIPTest.RemHarinaService
-                    lxwsfe.Url = rcDireccionServicioTestURL
+                    Dim lxServicio As New rhAFIPTest.RemHarinaService
+                    lxServicio.Url = rcDireccionServicioTestURL
                     ' With no ProxyUserName the client keeps its default proxy settings. Otherwise
                     ' proxydatos() supplies the proxy.
                     If ProxyUserName = "" Then
                     Else
-                        lxwsfe.Proxy = proxydatos()
+                        lxServicio.Proxy = proxydatos()
                     End If
 
-                    lrta = lxwsfe.consultarTiposEmbalaje(lxraAuthRequestType)
+                    lrta = lxServicio.consultarTiposEmbalaje(lxAuth)
                     ' The response is stored before the Nothing check, so the field can be read
                     ' even when only format errors came back.
                     xrhrespuestaconsultarTiposEmbalaje = lrta
@@ -135,13 +135,13 @@ Partial Public Class Factura
 
             ' Production branch. It matches the test branch step by step but uses the rhAFIP types
             ' and rcDireccionServicioURL.
-            Dim lxraAuthRequestType As New rhAFIP.AuthRequestType
+            Dim lxAuth As New rhAFIP.AuthRequestType
 
             Try
 
-                lxraAuthRequestType.cuitRepresentada = CLng(cuit)
-                lxraAuthRequestType.token = rctoken
-                lxraAuthRequestType.sign = rcSign
+                lxAuth.cuitRepresentada = CLng(cuit)
+                lxAuth.token = rctoken
+                lxAuth.sign = rcSign
 
             Catch ex As Exception
 
@@ -157,14 +157,14 @@ Partial Public Class Factura
 
                 Try
 
-                    Dim lxwsfe As New rhAFIP.RemHarinaService
-                    lxwsfe.Url = rcDireccionServicioURL
+                    Dim lxServicio As New rhAFIP.RemHarinaService
+                    lxServicio.Url = rcDireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        lxwsfe.Proxy = proxydatos()
+                        lxServicio.Proxy = proxydatos()
                     End If
 
-                    lrta = lxwsfe.consultarTiposEmbalaje(lxraAuthRequestType)
+                    lrta = lxServicio.consultarTiposEmbalaje(lxAuth)
                     xrhRealrespuestaconsultarTiposEmbalaje = lrta
 
                     If lrta Is Nothing Then
@@ -236,13 +236,13 @@ Partial Public Class Factura
 
         If Modo = Factura.modoFiscal.Test Then
 
-            Dim lxraAuthRequestType As New raAFIPTest.AuthRequestType
+            Dim lxAuth As New raAFIPTest.AuthRequestType
 
             Try
 
-                lxraAuthRequestType.cuitRepresentada = CLng(cuit)
-                lxraAuthRequestType.token = rctoken
-                lxraAuthRequestType.sign = rcSign
+                lxAuth.cuitRepresentada = CLng(cuit)
+                lxAuth.token = rctoken
+                lxAuth.sign = rcSign
 
             Catch ex As Exception
 
@@ -258,14 +258,14 @@ Partial Public Class Factura
 
                 Try
 
-                    Dim lxwsfe As New raAFIPTest.RemAzucarService
-                    lxwsfe.Url = rcDireccionServicioTestURL
+                    Dim lxServicio As New raAFIPTest.RemAzucarService
+                    lxServicio.Url = rcDireccionServicioTestURL
                     If ProxyUserName = "" Then
                     Else
-                        lxwsfe.Proxy = proxydatos()
+                        lxServicio.Proxy = proxydatos()
                     End If
 
-                    lrta = lxwsfe.consultarTiposEmbalaje(lxraAuthRequestType)
+                    lrta = lxServicio.consultarTiposEmbalaje(lxAuth)
                     xrarespuestaconsultarTiposEmbalaje = lrta
 
                     If lrta Is Nothing Then
@@ -306,13 +306,13 @@ Partial Public Class Factura
 
         Else
 
-            Dim lxraAuthRequestType As New raAFIP.AuthRequestType
+            Dim lxAuth As New raAFIP.AuthRequestType
 
             Try
 
-                lxraAuthRequestType.cuitRepresentada = CLng(cuit)
-                lxraAuthRequestType.token = rctoken
-                lxraAuthRequestType.sign = rcSign
+                lxAuth.cuitRepresentada = CLng(cuit)
+                lxAuth.token = rctoken
+                lxAuth.sign = rcSign
 
             Catch ex As Exception
 
@@ -328,14 +328,14 @@ Partial Public Class Factura
 
                 Try
 
-                    Dim lxwsfe As New raAFIP.RemAzucarService
-                    lxwsfe.Url = rcDireccionServicioURL
+                    Dim lxServicio As New raAFIP.RemAzucarService
+                    lxServicio.Url = rcDireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        lxwsfe.Proxy = proxydatos()
+                        lxServicio.Proxy = proxydatos()
                     End If
 
-                    lrta = lxwsfe.consultarTiposEmbalaje(lxraAuthRequestType)
+                    lrta = lxServicio.consultarTiposEmbalaje(lxAuth)
                     xraRealrespuestaconsultarTiposEmbalaje = lrta
 
                     If lrta Is Nothing Then
@@ -425,13 +425,13 @@ Partial Public Class Factura
 
         If Modo = Factura.modoFiscal.Test Then
 
-            Dim lxraAuthRequestType As New rhAFIPTest.AuthRequestType
+            Dim lxAuth As New rhAFIPTest.AuthRequestType
 
             Try
 
-                lxraAuthRequestType.cuitRepresentada = CLng(cuit)
-                lxraAuthRequestType.token = rctoken
-                lxraAuthRequestType.sign = rcSign
+                lxAuth.cuitRepresentada = CLng(cuit)
+                lxAuth.token = rctoken
+                lxAuth.sign = rcSign
 
             Catch ex As Exception
 
@@ -447,14 +447,14 @@ Partial Public Class Factura
 
                 Try
 
-                    Dim lxwsfe As New rhAFIPTest.RemHarinaService
-                    lxwsfe.Url = rcDireccionServicioTestURL
+                    Dim lxServicio As New rhAFIPTest.RemHarinaService
+                    lxServicio.Url = rcDireccionServicioTestURL
                     If ProxyUserName = "" Then
                     Else
-                        lxwsfe.Proxy = proxydatos()
+                        lxServicio.Proxy = proxydatos()
                     End If
 
-                    lrta = lxwsfe.consultarUnidadesVenta(lxraAuthRequestType)
+                    lrta = lxServicio.consultarUnidadesVenta(lxAuth)
                     xrhrespuestaconsultarUnidadesVenta = lrta
 
                     If lrta Is Nothing Then
@@ -495,13 +495,13 @@ Partial Public Class Factura
 
         Else
 
-            Dim lxraAuthRequestType As New rhAFIP.AuthRequestType
+            Dim lxAuth As New rhAFIP.AuthRequestType
 
             Try
 
-                lxraAuthRequestType.cuitRepresentada = CLng(cuit)
-                lxraAuthRequestType.token = rctoken
-                lxraAuthRequestType.sign = rcSign
+                lxAuth.cuitRepresentada = CLng(cuit)
+                lxAuth.token = rctoken
+                lxAuth.sign = rcSign
 
             Catch ex As Exception
 
@@ -517,14 +517,14 @@ Partial Public Class Factura
 
                 Try
 
-                    Dim lxwsfe As New rhAFIP.RemHarinaService
-                    lxwsfe.Url = rcDireccionServicioURL
+                    Dim lxServicio As New rhAFIP.RemHarinaService
+                    lxServicio.Url = rcDireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        lxwsfe.Proxy = proxydatos()
+                        lxServicio.Proxy = proxydatos()
                     End If
 
-                    lrta = lxwsfe.consultarUnidadesVenta(lxraAuthRequestType)
+                    lrta = lxServicio.consultarUnidadesVenta(lxAuth)
                     xrhRealrespuestaconsultarUnidadesVenta = lrta
 
                     If lrta Is Nothing Then
@@ -596,13 +596,13 @@ Partial Public Class Factura
 
         If Modo = Factura.modoFiscal.Test Then
 
-            Dim lxraAuthRequestType As New raAFIPTest.AuthRequestType
+            Dim lxAuth As New raAFIPTest.AuthRequestType
 
             Try
 
-                lxraAuthRequestType.cuitRepresentada = CLng(cuit)
-                lxraAuthRequestType.token = rctoken
-                lxraAuthRequestType.sign = rcSign
+                lxAuth.cuitRepresentada = CLng(cuit)
+                lxAuth.token = rctoken
+                lxAuth.sign = rcSign
 
             Catch ex As Exception
 
@@ -618,18 +618,18 @@ Partial Public Class Factura
 
                 Try
 
-                    Dim lxwsfe As New raAFIPTest.RemAzucarService
-                    lxwsfe.Url = rcDireccionServicioTestURL
+                    Dim lxServicio As New raAFIPTest.RemAzucarService
+                    lxServicio.Url = rcDireccionServicioTestURL
                     If ProxyUserName = "" Then
                     Else
-                        lxwsfe.Proxy = proxydatos()
+                        lxServicio.Proxy = proxydatos()
                     End If
 
                     ' The sugar client is queried with consultarUnidadesMedida, and the result is
                     ' stored in the UnidadesVenta fields. A caller reading
                     ' xrarespuestaconsultarUnidadesVenta therefore gets measurement units from
                     ' this service.
-                    lrta = lxwsfe.consultarUnidadesMedida(lxraAuthRequestType)
+                    lrta = lxServicio.consultarUnidadesMedida(lxAuth)
                     xrarespuestaconsultarUnidadesVenta = lrta
 
                     If lrta Is Nothing Then
@@ -673,13 +673,13 @@ Partial Public Class Factura
 
         Else
 
-            Dim lxraAuthRequestType As New raAFIP.AuthRequestType
+            Dim lxAuth As New raAFIP.AuthRequestType
 
             Try
 
-                lxraAuthRequestType.cuitRepresentada = CLng(cuit)
-                lxraAuthRequestType.token = rctoken
-                lxraAuthRequestType.sign = rcSign
+                lxAuth.cuitRepresentada = CLng(cuit)
+                lxAuth.token = rctoken
+                lxAuth.sign = rcSign
 
             Catch ex As Exception
 
@@ -695,14 +695,14 @@ Partial Public Class Factura
 
                 Try
 
-                    Dim lxwsfe As New raAFIP.RemAzucarService
-                    lxwsfe.Url = rcDireccionServicioURL
+                    Dim lxServicio As New raAFIP.RemAzucarService
+                    lxServicio.Url = rcDireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        lxwsfe.Proxy = proxydatos()
+                        lxServicio.Proxy = proxydatos()
                     End If
 
-                    lrta = lxwsfe.consultarUnidadesMedida(lxraAuthRequestType)
+                    lrta = lxServicio.consultarUnidadesMedida(lxAuth)
                     xraRealrespuestaconsultarUnidadesVenta = lrta
 
                     If lrta Is Nothing Then
