@@ -35,13 +35,13 @@ Partial Public Class Factura
         Me.xcpe2RealDetalleAutomotorRespuesta = Nothing
         Dim i As Integer = 0
         If Modo = modoFiscal.Test Then
-            Dim cpebin As New WSAFIPFEC.CPE2TEST.Auth
+            Dim cpe2Auth As New WSAFIPFEC.CPE2TEST.Auth
             Try
                 ' CLng throws on an empty, non-numeric or out-of-range cuit. That failure gets
                 ' code 55 and no request is sent.
-                cpebin.cuitRepresentada = CLng(cuit)
-                cpebin.token = cpe2token
-                cpebin.sign = cpe2sign
+                cpe2Auth.cuitRepresentada = CLng(cuit)
+                cpe2Auth.token = cpe2token
+                cpe2Auth.sign = cpe2sign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -89,7 +89,7 @@ Partial Public Class Factura
                     If TimeOut <> 0 Then
                         cpe2cli.Timeout = TimeOut
                     End If
-                    xcpe2DetalleAutomotorRespuesta = cpe2cli.autorizarCPEAutomotor(cpebin, xcpe2AutorizarAutomotorSolicitud)
+                    xcpe2DetalleAutomotorRespuesta = cpe2cli.autorizarCPEAutomotor(cpe2Auth, xcpe2AutorizarAutomotorSolicitud)
                     If ArchivoSOAPEnviado = "" Then
                     Else
                         GetRawResponseSoapExtension.intervenido = False
@@ -178,11 +178,11 @@ Partial Public Class Factura
                 Return False
             End If
 
-            Dim cpebin As New WSAFIPFEC.CPE2.Auth
+            Dim cpe2Auth As New WSAFIPFEC.CPE2.Auth
             Try
-                cpebin.cuitRepresentada = CLng(cuit)
-                cpebin.token = cpe2token
-                cpebin.sign = cpe2sign
+                cpe2Auth.cuitRepresentada = CLng(cuit)
+                cpe2Auth.token = cpe2token
+                cpe2Auth.sign = cpe2sign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -214,7 +214,7 @@ Partial Public Class Factura
                     If TimeOut <> 0 Then
                         cpe2cli.Timeout = TimeOut
                     End If
-                    xcpe2RealDetalleAutomotorRespuesta = cpe2cli.autorizarCPEAutomotor(cpebin, xcpe2RealAutorizarAutomotorSolicitud)
+                    xcpe2RealDetalleAutomotorRespuesta = cpe2cli.autorizarCPEAutomotor(cpe2Auth, xcpe2RealAutorizarAutomotorSolicitud)
                     If ArchivoSOAPEnviado = "" Then
                     Else
                         GetRawResponseSoapExtension.intervenido = False
@@ -307,11 +307,11 @@ Partial Public Class Factura
         Me.xcpe2RealCartaPorteRespuesta = Nothing
         Dim i As Integer = 0
         If Modo = modoFiscal.Test Then
-            Dim cpebin As New WSAFIPFEC.CPE2TEST.Auth
+            Dim cpe2Auth As New WSAFIPFEC.CPE2TEST.Auth
             Try
-                cpebin.cuitRepresentada = CLng(cuit)
-                cpebin.token = cpe2token
-                cpebin.sign = cpe2sign
+                cpe2Auth.cuitRepresentada = CLng(cuit)
+                cpe2Auth.token = cpe2token
+                cpe2Auth.sign = cpe2sign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -346,7 +346,7 @@ Partial Public Class Factura
                     If TimeOut <> 0 Then
                         cpe2cli.Timeout = TimeOut
                     End If
-                    xcpe2CartaPorteRespuesta = cpe2cli.aceptarEmisionDG(cpebin, xcpe2AceptarEmisionDGSolicitud)
+                    xcpe2CartaPorteRespuesta = cpe2cli.aceptarEmisionDG(cpe2Auth, xcpe2AceptarEmisionDGSolicitud)
                     If ArchivoSOAPEnviado = "" Then
                     Else
                         GetRawResponseSoapExtension.intervenido = False
@@ -421,11 +421,11 @@ Partial Public Class Factura
                 Return False
             End If
 
-            Dim cpebin As New WSAFIPFEC.CPE2.Auth
+            Dim cpe2Auth As New WSAFIPFEC.CPE2.Auth
             Try
-                cpebin.cuitRepresentada = CLng(cuit)
-                cpebin.token = cpe2token
-                cpebin.sign = cpe2sign
+                cpe2Auth.cuitRepresentada = CLng(cuit)
+                cpe2Auth.token = cpe2token
+                cpe2Auth.sign = cpe2sign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -457,7 +457,7 @@ Partial Public Class Factura
                     If TimeOut <> 0 Then
                         cpe2cli.Timeout = TimeOut
                     End If
-                    xcpe2RealCartaPorteRespuesta = cpe2cli.aceptarEmisionDG(cpebin, xcpe2RealAceptarEmisionDGSolicitud)
+                    xcpe2RealCartaPorteRespuesta = cpe2cli.aceptarEmisionDG(cpe2Auth, xcpe2RealAceptarEmisionDGSolicitud)
                     If ArchivoSOAPEnviado = "" Then
                     Else
                         GetRawResponseSoapExtension.intervenido = False
