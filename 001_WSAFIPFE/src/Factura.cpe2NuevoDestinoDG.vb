@@ -44,13 +44,13 @@ Partial Public Class Factura
 
         If Modo = modoFiscal.Test Then
 
-            Dim validar As New WSAFIPFEC.CPE2TEST.Auth
+            Dim cpe2Auth As New WSAFIPFEC.CPE2TEST.Auth
             Try
                 'hace el objeto de validacion
-                validar.cuitRepresentada = cuit
+                cpe2Auth.cuitRepresentada = cuit
                 ' An exception while building Auth sets error 55 and skips the service call.
-                validar.token = cpe2token
-                validar.sign = cpe2sign
+                cpe2Auth.token = cpe2token
+                cpe2Auth.sign = cpe2sign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -61,16 +61,16 @@ Partial Public Class Factura
 
             If cpe2NuevoDestinoDG Then
 
-                Dim wsFE As New WSAFIPFEC.CPE2TEST.CpeService
+                Dim cpe2Servicio As New WSAFIPFEC.CPE2TEST.CpeService
 
                 Try
                     'pone las caracteristicas para WSCLIENTE
-                    wsFE.Url = cpe2DireccionServicioTestURL
+                    cpe2Servicio.Url = cpe2DireccionServicioTestURL
 
                     'le pone el proxy
                     If ProxyUserName = "" Then
                     Else
-                        wsFE.Proxy = proxydatos()
+                        cpe2Servicio.Proxy = proxydatos()
                     End If
 
                     ' The request is saved before the call, so the file exists even when the call
@@ -92,7 +92,7 @@ Partial Public Class Factura
                     End If
                     ' Cleared so the error handlers below parse only the raw response of this
                     ' call.
-                    wsFE.ultimoxmlrecibido = ""
+                    cpe2Servicio.ultimoxmlrecibido = ""
                     ' The last argument is False before the call and True after it, so the two
                     ' calls bracket the request.
                     capturarTrafico("", "WSAFIPFEC.CPE2test.CpeService".ToUpper, "nuevoDestinoDestinatarioCPEAutomotor".ToUpper, False)
@@ -106,12 +106,12 @@ Partial Public Class Factura
                     ' A TimeOut of 0 keeps the client's default timeout.
                     If TimeOut = 0 Then
                     Else
-                        wsFE.Timeout = TimeOut
+                        cpe2Servicio.Timeout = TimeOut
                     End If
 
 
                     'lanza la consulta de comprobante
-                    xcpe2CartaPorteRespuesta = wsFE.nuevoDestinoDestinatarioCPEAutomotorDG(validar, xcpe2NuevoDestinoDestinatarioAutmotorDGSolicitud)
+                    xcpe2CartaPorteRespuesta = cpe2Servicio.nuevoDestinoDestinatarioCPEAutomotorDG(cpe2Auth, xcpe2NuevoDestinoDestinatarioAutmotorDGSolicitud)
 
                     If ArchivoSOAPEnviado = "" Then
                     Else
@@ -141,12 +141,12 @@ Partial Public Class Factura
                 Catch ex1 As InvalidOperationException
                     iUltimoNumeroError = 95
                     cpe2NuevoDestinoDG = False
-                    If wsFE.ultimoxmlrecibido = "" Then
+                    If cpe2Servicio.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex1.Message
                     Else
                         ' The captured raw reply is preferred over the exception text because it
                         ' holds the server's own fault message.
-                        strUltimoMensajeError = leerxmlsoaperror(wsFE.ultimoxmlrecibido)
+                        strUltimoMensajeError = leerxmlsoaperror(cpe2Servicio.ultimoxmlrecibido)
 
                     End If
 
@@ -154,7 +154,7 @@ Partial Public Class Factura
                     Else
                         Try
 
-                            File.WriteAllText(ArchivoXMLRecibido, wsFE.ultimoxmlrecibido)
+                            File.WriteAllText(ArchivoXMLRecibido, cpe2Servicio.ultimoxmlrecibido)
 
                         Catch ex2 As Exception
                             strArchivoXMLError = ex2.Message
@@ -168,14 +168,14 @@ Partial Public Class Factura
                     iUltimoNumeroError = 97
                     cpe2NuevoDestinoDG = False
 
-                    strUltimoMensajeError = leerxmlsoaperror(wsFE.ultimoxmlrecibido)
+                    strUltimoMensajeError = leerxmlsoaperror(cpe2Servicio.ultimoxmlrecibido)
 
 
                     If ArchivoXMLRecibido = "" Then
                     Else
                         Try
 
-                            File.WriteAllText(ArchivoXMLRecibido, wsFE.ultimoxmlrecibido)
+                            File.WriteAllText(ArchivoXMLRecibido, cpe2Servicio.ultimoxmlrecibido)
 
                         Catch ex2 As Exception
                             strArchivoXMLError = ex2.Message
@@ -232,12 +232,12 @@ Partial Public Class Factura
 
             ' This block mirrors the test block above, using the CPE2 types,
             ' cpe2DireccionServicioURL and the xcpe2Real fields.
-            Dim validar As New WSAFIPFEC.CPE2.Auth
+            Dim cpe2Auth As New WSAFIPFEC.CPE2.Auth
             Try
                 'hace el objeto de validacion
-                validar.cuitRepresentada = cuit
-                validar.token = cpe2token
-                validar.sign = cpe2sign
+                cpe2Auth.cuitRepresentada = cuit
+                cpe2Auth.token = cpe2token
+                cpe2Auth.sign = cpe2sign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -248,16 +248,16 @@ Partial Public Class Factura
 
             If cpe2NuevoDestinoDG Then
 
-                Dim wsFE As New WSAFIPFEC.CPE2.CpeService
+                Dim cpe2Servicio As New WSAFIPFEC.CPE2.CpeService
 
                 Try
                     'pone las caracteristicas para WSCLIENTE
-                    wsFE.Url = cpe2DireccionServicioURL
+                    cpe2Servicio.Url = cpe2DireccionServicioURL
 
                     'le pone el proxy
                     If ProxyUserName = "" Then
                     Else
-                        wsFE.Proxy = proxydatos()
+                        cpe2Servicio.Proxy = proxydatos()
                     End If
 
                     If ArchivoXMLEnviado = "" Then
@@ -274,7 +274,7 @@ Partial Public Class Factura
                             strArchivoXMLError = ex.Message
                         End Try
                     End If
-                    wsFE.ultimoxmlrecibido = ""
+                    cpe2Servicio.ultimoxmlrecibido = ""
                     ' The operation name passed here differs from the test branch and identifies
                     ' the production call in the captured traffic.
                     capturarTrafico("", "WSAFIPFEC.CPE2.CpeService".ToUpper, "nuevoDestinoDestinatarioCPEAutomotorDG".ToUpper, False)
@@ -286,12 +286,12 @@ Partial Public Class Factura
 
                     If TimeOut = 0 Then
                     Else
-                        wsFE.Timeout = TimeOut
+                        cpe2Servicio.Timeout = TimeOut
                     End If
 
 
                     'lanza la consulta de comprobante
-                    xcpe2RealCartaPorteRespuesta = wsFE.nuevoDestinoDestinatarioCPEAutomotorDG(validar, xcpe2RealNuevoDestinoDestinatarioAutmotorDGSolicitud)
+                    xcpe2RealCartaPorteRespuesta = cpe2Servicio.nuevoDestinoDestinatarioCPEAutomotorDG(cpe2Auth, xcpe2RealNuevoDestinoDestinatarioAutmotorDGSolicitud)
 
                     If ArchivoSOAPEnviado = "" Then
                     Else
@@ -319,10 +319,10 @@ Partial Public Class Factura
                 Catch ex1 As InvalidOperationException
                     iUltimoNumeroError = 95
                     cpe2NuevoDestinoDG = False
-                    If wsFE.ultimoxmlrecibido = "" Then
+                    If cpe2Servicio.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex1.Message
                     Else
-                        strUltimoMensajeError = leerxmlsoaperror(wsFE.ultimoxmlrecibido)
+                        strUltimoMensajeError = leerxmlsoaperror(cpe2Servicio.ultimoxmlrecibido)
 
                     End If
 
@@ -330,7 +330,7 @@ Partial Public Class Factura
                     Else
                         Try
 
-                            File.WriteAllText(ArchivoXMLRecibido, wsFE.ultimoxmlrecibido)
+                            File.WriteAllText(ArchivoXMLRecibido, cpe2Servicio.ultimoxmlrecibido)
 
                         Catch ex2 As Exception
                             strArchivoXMLError = ex2.Message
@@ -342,14 +342,14 @@ Partial Public Class Factura
                     iUltimoNumeroError = 97
                     cpe2NuevoDestinoDG = False
 
-                    strUltimoMensajeError = leerxmlsoaperror(wsFE.ultimoxmlrecibido)
+                    strUltimoMensajeError = leerxmlsoaperror(cpe2Servicio.ultimoxmlrecibido)
 
 
                     If ArchivoXMLRecibido = "" Then
                     Else
                         Try
 
-                            File.WriteAllText(ArchivoXMLRecibido, wsFE.ultimoxmlrecibido)
+                            File.WriteAllText(ArchivoXMLRecibido, cpe2Servicio.ultimoxmlrecibido)
 
                         Catch ex2 As Exception
                             strArchivoXMLError = ex2.Message
@@ -421,12 +421,12 @@ Partial Public Class Factura
         ' reads xcpe2RealNuevoDestinoDestinatarioEmisionDestinoDGSolicitud.
         If Modo = modoFiscal.Test Then
 
-            Dim validar As New WSAFIPFEC.CPE2TEST.Auth
+            Dim cpe2Auth As New WSAFIPFEC.CPE2TEST.Auth
             Try
                 'hace el objeto de validacion
-                validar.cuitRepresentada = cuit
-                validar.token = cpe2token
-                validar.sign = cpe2sign
+                cpe2Auth.cuitRepresentada = cuit
+                cpe2Auth.token = cpe2token
+                cpe2Auth.sign = cpe2sign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -437,16 +437,16 @@ Partial Public Class Factura
 
             If cpeNuevoDestinoEmision Then
 
-                Dim wsFE As New WSAFIPFEC.CPE2TEST.CpeService
+                Dim cpe2Servicio As New WSAFIPFEC.CPE2TEST.CpeService
 
                 Try
                     'pone las caracteristicas para WSCLIENTE
-                    wsFE.Url = cpe2DireccionServicioTestURL
+                    cpe2Servicio.Url = cpe2DireccionServicioTestURL
 
                     'le pone el proxy
                     If ProxyUserName = "" Then
                     Else
-                        wsFE.Proxy = proxydatos()
+                        cpe2Servicio.Proxy = proxydatos()
                     End If
 
                     If ArchivoXMLEnviado = "" Then
@@ -464,7 +464,7 @@ Partial Public Class Factura
                         End Try
                     End If
                     ' Cleared so the error handlers parse only the raw response of this call.
-                    wsFE.ultimoxmlrecibido = ""
+                    cpe2Servicio.ultimoxmlrecibido = ""
                     capturarTrafico("", "WSAFIPFEC.CPE2test.CpeService".ToUpper, "nuevoDestinoDestinatarioCPEEmisionDestinoDG".ToUpper, False)
                     If ArchivoSOAPEnviado = "" Then
                     Else
@@ -474,12 +474,12 @@ Partial Public Class Factura
 
                     If TimeOut = 0 Then
                     Else
-                        wsFE.Timeout = TimeOut
+                        cpe2Servicio.Timeout = TimeOut
                     End If
 
 
                     'lanza la consulta de comprobante
-                    xcpe2CartaPorteRespuesta = wsFE.nuevoDestinoDestinatarioCPEEmisionDestinoDG(validar, xcpe2NuevoDestinoDestinatarioEmisionDestinoDGSolicitud)
+                    xcpe2CartaPorteRespuesta = cpe2Servicio.nuevoDestinoDestinatarioCPEEmisionDestinoDG(cpe2Auth, xcpe2NuevoDestinoDestinatarioEmisionDestinoDGSolicitud)
 
                     If ArchivoSOAPEnviado = "" Then
                     Else
@@ -508,10 +508,10 @@ Partial Public Class Factura
                 Catch ex1 As InvalidOperationException
                     iUltimoNumeroError = 95
                     cpeNuevoDestinoEmision = False
-                    If wsFE.ultimoxmlrecibido = "" Then
+                    If cpe2Servicio.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex1.Message
                     Else
-                        strUltimoMensajeError = leerxmlsoaperror(wsFE.ultimoxmlrecibido)
+                        strUltimoMensajeError = leerxmlsoaperror(cpe2Servicio.ultimoxmlrecibido)
 
                     End If
 
@@ -519,7 +519,7 @@ Partial Public Class Factura
                     Else
                         Try
 
-                            File.WriteAllText(ArchivoXMLRecibido, wsFE.ultimoxmlrecibido)
+                            File.WriteAllText(ArchivoXMLRecibido, cpe2Servicio.ultimoxmlrecibido)
 
                         Catch ex2 As Exception
                             strArchivoXMLError = ex2.Message
@@ -531,14 +531,14 @@ Partial Public Class Factura
                     iUltimoNumeroError = 97
                     cpeNuevoDestinoEmision = False
 
-                    strUltimoMensajeError = leerxmlsoaperror(wsFE.ultimoxmlrecibido)
+                    strUltimoMensajeError = leerxmlsoaperror(cpe2Servicio.ultimoxmlrecibido)
 
 
                     If ArchivoXMLRecibido = "" Then
                     Else
                         Try
 
-                            File.WriteAllText(ArchivoXMLRecibido, wsFE.ultimoxmlrecibido)
+                            File.WriteAllText(ArchivoXMLRecibido, cpe2Servicio.ultimoxmlrecibido)
 
                         Catch ex2 As Exception
                             strArchivoXMLError = ex2.Message
@@ -593,12 +593,12 @@ Partial Public Class Factura
 
             ' This block mirrors the test block above, using the CPE2 types and the xcpe2Real
             ' fields.
-            Dim validar As New WSAFIPFEC.CPE2.Auth
+            Dim cpe2Auth As New WSAFIPFEC.CPE2.Auth
             Try
                 'hace el objeto de validacion
-                validar.cuitRepresentada = cuit
-                validar.token = cpe2token
-                validar.sign = cpe2sign
+                cpe2Auth.cuitRepresentada = cuit
+                cpe2Auth.token = cpe2token
+                cpe2Auth.sign = cpe2sign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -609,15 +609,15 @@ Partial Public Class Factura
 
             If cpeNuevoDestinoEmision Then
 
-                Dim wsFE As New WSAFIPFEC.CPE2.CpeService
+                Dim cpe2Servicio As New WSAFIPFEC.CPE2.CpeService
 
                 Try
                     'pone las caracteristicas para WSCLIENTE
-                    wsFE.Url = cpe2DireccionServicioURL
+                    cpe2Servicio.Url = cpe2DireccionServicioURL
 
                     If ProxyUserName = "" Then
                     Else
-                        wsFE.Proxy = proxydatos()
+                        cpe2Servicio.Proxy = proxydatos()
                     End If
 
                     If ArchivoXMLEnviado = "" Then
@@ -634,7 +634,7 @@ Partial Public Class Factura
                             strArchivoXMLError = ex.Message
                         End Try
                     End If
-                    wsFE.ultimoxmlrecibido = ""
+                    cpe2Servicio.ultimoxmlrecibido = ""
                     capturarTrafico("", "WSAFIPFEC.CPE2.CpeService".ToUpper, "nuevoDestinoDestinatarioCPEEmisionDestinoDG".ToUpper, False)
                     If ArchivoSOAPEnviado = "" Then
                     Else
@@ -644,12 +644,12 @@ Partial Public Class Factura
 
                     If TimeOut = 0 Then
                     Else
-                        wsFE.Timeout = TimeOut
+                        cpe2Servicio.Timeout = TimeOut
                     End If
 
 
                     'lanza la consulta de comprobante
-                    xcpe2RealCartaPorteRespuesta = wsFE.nuevoDestinoDestinatarioCPEEmisionDestinoDG(validar, xcpe2RealNuevoDestinoDestinatarioEmisionDestinoDGSolicitud)
+                    xcpe2RealCartaPorteRespuesta = cpe2Servicio.nuevoDestinoDestinatarioCPEEmisionDestinoDG(cpe2Auth, xcpe2RealNuevoDestinoDestinatarioEmisionDestinoDGSolicitud)
 
                     If ArchivoSOAPEnviado = "" Then
                     Else
@@ -679,10 +679,10 @@ Partial Public Class Factura
                 Catch ex1 As InvalidOperationException
                     iUltimoNumeroError = 95
                     cpeNuevoDestinoEmision = False
-                    If wsFE.ultimoxmlrecibido = "" Then
+                    If cpe2Servicio.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex1.Message
                     Else
-                        strUltimoMensajeError = leerxmlsoaperror(wsFE.ultimoxmlrecibido)
+                        strUltimoMensajeError = leerxmlsoaperror(cpe2Servicio.ultimoxmlrecibido)
 
                     End If
 
@@ -690,7 +690,7 @@ Partial Public Class Factura
                     Else
                         Try
 
-                            File.WriteAllText(ArchivoXMLRecibido, wsFE.ultimoxmlrecibido)
+                            File.WriteAllText(ArchivoXMLRecibido, cpe2Servicio.ultimoxmlrecibido)
 
                         Catch ex2 As Exception
                             strArchivoXMLError = ex2.Message
@@ -702,14 +702,14 @@ Partial Public Class Factura
                     iUltimoNumeroError = 97
                     cpeNuevoDestinoEmision = False
 
-                    strUltimoMensajeError = leerxmlsoaperror(wsFE.ultimoxmlrecibido)
+                    strUltimoMensajeError = leerxmlsoaperror(cpe2Servicio.ultimoxmlrecibido)
 
 
                     If ArchivoXMLRecibido = "" Then
                     Else
                         Try
 
-                            File.WriteAllText(ArchivoXMLRecibido, wsFE.ultimoxmlrecibido)
+                            File.WriteAllText(ArchivoXMLRecibido, cpe2Servicio.ultimoxmlrecibido)
 
                         Catch ex2 As Exception
                             strArchivoXMLError = ex2.Message
