@@ -29,13 +29,13 @@ Partial Public Class Factura
         ' xcpe2RealAutorizarEmisionDestinoDGSolicitud for production.
         If Modo = modoFiscal.Test Then
 
-            Dim au As New WSAFIPFEC.CPE2TEST.Auth
+            Dim cpeAuth As New WSAFIPFEC.CPE2TEST.Auth
             ' Error 55 means the credentials could not be copied into Auth; the service call is
             ' then skipped.
             Try
-                au.cuitRepresentada = cuit
-                au.token = cpe2token
-                au.sign = cpe2sign
+                cpeAuth.cuitRepresentada = cuit
+                cpeAuth.token = cpe2token
+                cpeAuth.sign = cpe2sign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -43,11 +43,11 @@ Partial Public Class Factura
             End Try
 
             If aux Then
-                Dim wp As New WSAFIPFEC.CPE2TEST.CpeService
-                wp.Url = cpe2DireccionServicioTestURL
+                Dim cpeServicio As New WSAFIPFEC.CPE2TEST.CpeService
+                cpeServicio.Url = cpe2DireccionServicioTestURL
                 Try
                     ' A proxy is only applied when a proxy user name is set.
-                    If ProxyUserName = "" Then Else wp.Proxy = proxydatos()
+                    If ProxyUserName = "" Then Else cpeServicio.Proxy = proxydatos()
                     ' The request XML is written before sending, so it exists even if the call
                     ' fails. A file error only sets strArchivoXMLError and never changes the
                     ' result.
@@ -65,7 +65,7 @@ Partial Public Class Factura
                     End If
                     ' Cleared before the call so the catch blocks can tell whether any raw reply
                     ' was captured.
-                    wp.ultimoxmlrecibido = ""
+                    cpeServicio.ultimoxmlrecibido = ""
                     ' Called with False just before the call and True just after, with the same
                     ' upper-cased service and method names.
                     capturarTrafico("", "WSAFIPFEC.CPE2test.CpeService".ToUpper, "autorizarCPEEmisionDestinoDG".ToUpper, False)
@@ -74,8 +74,8 @@ Partial Public Class Factura
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = True
                     ' A TimeOut of 0 keeps the proxy's default timeout; any other value is used as
                     ' given, in milliseconds.
-                    If TimeOut = 0 Then Else wp.Timeout = TimeOut
-                    xcpe2DetalleEmisionDestinoDGRespuesta = wp.autorizarCPEEmisionDestinoDG(au, xcpe2AutorizarEmisionDestinoDGSolicitud)
+                    If TimeOut = 0 Then Else cpeServicio.Timeout = TimeOut
+                    xcpe2DetalleEmisionDestinoDGRespuesta = cpeServicio.autorizarCPEEmisionDestinoDG(cpeAuth, xcpe2AutorizarEmisionDestinoDGSolicitud)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     capturarTrafico("", "WSAFIPFEC.CPE2test.CpeService".ToUpper, "autorizarCPEEmisionDestinoDG".ToUpper, True)
                     ' Error 3 is an empty reply; the message asks the caller to reprocess.
@@ -118,11 +118,11 @@ Partial Public Class Factura
                 strUltimoMensajeError = getLicenciaMal()
                 Return False
             End If
-            Dim au As New WSAFIPFEC.CPE2.Auth
+            Dim cpeAuth As New WSAFIPFEC.CPE2.Auth
             Try
-                au.cuitRepresentada = cuit
-                au.token = cpe2token
-                au.sign = cpe2sign
+                cpeAuth.cuitRepresentada = cuit
+                cpeAuth.token = cpe2token
+                cpeAuth.sign = cpe2sign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -130,10 +130,10 @@ Partial Public Class Factura
             End Try
 
             If aux Then
-                Dim wp As New WSAFIPFEC.CPE2.CpeService
-                wp.Url = cpe2DireccionServicioURL
+                Dim cpeServicio As New WSAFIPFEC.CPE2.CpeService
+                cpeServicio.Url = cpe2DireccionServicioURL
                 Try
-                    If ProxyUserName = "" Then Else wp.Proxy = proxydatos()
+                    If ProxyUserName = "" Then Else cpeServicio.Proxy = proxydatos()
                     If Not ArchivoXMLEnviado = "" Then
                         Try
                             Dim sr_ser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2.AutorizarEmisionDestinoDGSolicitud))
@@ -144,11 +144,11 @@ Partial Public Class Factura
                             strArchivoXMLError = ex.Message
                         End Try
                     End If
-                    wp.ultimoxmlrecibido = ""
+                    cpeServicio.ultimoxmlrecibido = ""
                     capturarTrafico("", "WSAFIPFEC.CPE2.CpeService".ToUpper, "autorizarCPEEmisionDestinoDG".ToUpper, False)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = True
-                    If TimeOut = 0 Then Else wp.Timeout = TimeOut
-                    xcpe2RealDetalleEmisionDestinoDGRespuesta = wp.autorizarCPEEmisionDestinoDG(au, xcpe2RealAutorizarEmisionDestinoDGSolicitud)
+                    If TimeOut = 0 Then Else cpeServicio.Timeout = TimeOut
+                    xcpe2RealDetalleEmisionDestinoDGRespuesta = cpeServicio.autorizarCPEEmisionDestinoDG(cpeAuth, xcpe2RealAutorizarEmisionDestinoDGSolicitud)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     capturarTrafico("", "WSAFIPFEC.CPE2.CpeService".ToUpper, "autorizarCPEEmisionDestinoDG".ToUpper, True)
                     If xcpe2RealDetalleEmisionDestinoDGRespuesta Is Nothing Then
@@ -163,16 +163,16 @@ Partial Public Class Factura
                 Catch ex As InvalidOperationException
                     iUltimoNumeroError = 95
                     aux = False
-                    If wp.ultimoxmlrecibido = "" Then
+                    If cpeServicio.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex.Message
                     Else
-                        strUltimoMensajeError = leerxmlsoaperror(wp.ultimoxmlrecibido)
+                        strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido)
                     End If
                     ' The raw reply text is saved because no typed response exists to serialize
                     ' here.
                     If Not ArchivoXMLRecibido = "" Then
                         Try
-                            System.IO.File.WriteAllText(ArchivoXMLRecibido, wp.ultimoxmlrecibido)
+                            System.IO.File.WriteAllText(ArchivoXMLRecibido, cpeServicio.ultimoxmlrecibido)
                         Catch exfile As Exception
                             strArchivoXMLError = exfile.Message
                         End Try
@@ -181,10 +181,10 @@ Partial Public Class Factura
    System.Web.Services.Protocols.SoapHeaderException
                     iUltimoNumeroError = 97
                     aux = False
-                    strUltimoMensajeError = leerxmlsoaperror(wp.ultimoxmlrecibido) + ex.Message
+                    strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido) + ex.Message
                     If Not ArchivoXMLRecibido = "" Then
                         Try
-                            System.IO.File.WriteAllText(ArchivoXMLRecibido, wp.ultimoxmlrecibido)
+                            System.IO.File.WriteAllText(ArchivoXMLRecibido, cpeServicio.ultimoxmlrecibido)
                         Catch exfile As Exception
                             strArchivoXMLError = exfile.Message
                         End Try
@@ -232,11 +232,11 @@ Partial Public Class Factura
 
         If Modo = modoFiscal.Test Then
 
-            Dim au As New WSAFIPFEC.CPETest.Auth
+            Dim cpeAuth As New WSAFIPFEC.CPETest.Auth
             Try
-                au.cuitRepresentada = cuit
-                au.token = cpetoken
-                au.sign = cpesign
+                cpeAuth.cuitRepresentada = cuit
+                cpeAuth.token = cpetoken
+                cpeAuth.sign = cpesign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -244,10 +244,10 @@ Partial Public Class Factura
             End Try
 
             If aux Then
-                Dim wp As New WSAFIPFEC.CPETest.CpeService
+                Dim cpeServicio As New WSAFIPFEC.CPETest.CpeService
                 Try
-                    wp.Url = cpeDireccionServicioTestURL
-                    If ProxyUserName = "" Then Else wp.Proxy = proxydatos()
+                    cpeServicio.Url = cpeDireccionServicioTestURL
+                    If ProxyUserName = "" Then Else cpeServicio.Proxy = proxydatos()
                     If Not ArchivoXMLEnviado = "" Then
                         Try
                             Dim sr_ser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPETest.AutorizarFerroviariaSolicitud))
@@ -258,11 +258,11 @@ Partial Public Class Factura
                             strArchivoXMLError = ex.Message
                         End Try
                     End If
-                    wp.ultimoxmlrecibido = ""
+                    cpeServicio.ultimoxmlrecibido = ""
                     capturarTrafico("", "WSAFIPFEC.CPEtest.CpeService".ToUpper, "autorizarCPEFerroviaria".ToUpper, False)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = True
-                    If TimeOut = 0 Then Else wp.Timeout = TimeOut
-                    xcpeDetalleFerroviarioRespuesta = wp.autorizarCPEFerroviaria(au, xcpeAutorizarFerroviarioSolicitud)
+                    If TimeOut = 0 Then Else cpeServicio.Timeout = TimeOut
+                    xcpeDetalleFerroviarioRespuesta = cpeServicio.autorizarCPEFerroviaria(cpeAuth, xcpeAutorizarFerroviarioSolicitud)
                     ' Here capture is closed before the SOAP extension is switched off, the
                     ' reverse of the order in cpeAutorizarEmision.
                     capturarTrafico("", "WSAFIPFEC.CPEtest.CpeService".ToUpper, "autorizarCPEFerroviaria".ToUpper, True)
@@ -279,14 +279,14 @@ Partial Public Class Factura
                 Catch ex As InvalidOperationException
                     iUltimoNumeroError = 95
                     aux = False
-                    If wp.ultimoxmlrecibido = "" Then
+                    If cpeServicio.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex.Message
                     Else
-                        strUltimoMensajeError = leerxmlsoaperror(wp.ultimoxmlrecibido)
+                        strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido)
                     End If
                     If Not ArchivoXMLRecibido = "" Then
                         Try
-                            System.IO.File.WriteAllText(ArchivoXMLRecibido, wp.ultimoxmlrecibido)
+                            System.IO.File.WriteAllText(ArchivoXMLRecibido, cpeServicio.ultimoxmlrecibido)
                         Catch exfile As Exception
                             strArchivoXMLError = exfile.Message
                         End Try
@@ -296,10 +296,10 @@ Partial Public Class Factura
                     iUltimoNumeroError = 97
                     aux = False
                     ' Only the parsed SOAP fault is kept; the exception message is not appended.
-                    strUltimoMensajeError = leerxmlsoaperror(wp.ultimoxmlrecibido)
+                    strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido)
                     If Not ArchivoXMLRecibido = "" Then
                         Try
-                            System.IO.File.WriteAllText(ArchivoXMLRecibido, wp.ultimoxmlrecibido)
+                            System.IO.File.WriteAllText(ArchivoXMLRecibido, cpeServicio.ultimoxmlrecibido)
                         Catch exfile As Exception
                             strArchivoXMLError = exfile.Message
                         End Try
@@ -326,11 +326,11 @@ Partial Public Class Factura
         Else
             ' Production credentials use the same cpetoken and cpesign as test mode; only the Auth
             ' type and the URL differ.
-            Dim au As New WSAFIPFEC.CPE.Auth
+            Dim cpeAuth As New WSAFIPFEC.CPE.Auth
             Try
-                au.cuitRepresentada = cuit
-                au.token = cpetoken
-                au.sign = cpesign
+                cpeAuth.cuitRepresentada = cuit
+                cpeAuth.token = cpetoken
+                cpeAuth.sign = cpesign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -338,10 +338,10 @@ Partial Public Class Factura
             End Try
 
             If aux Then
-                Dim wp As New WSAFIPFEC.CPE.CpeService
+                Dim cpeServicio As New WSAFIPFEC.CPE.CpeService
                 Try
-                    wp.Url = cpeDireccionServicioURL
-                    If ProxyUserName = "" Then Else wp.Proxy = proxydatos()
+                    cpeServicio.Url = cpeDireccionServicioURL
+                    If ProxyUserName = "" Then Else cpeServicio.Proxy = proxydatos()
                     If Not ArchivoXMLEnviado = "" Then
                         Try
                             Dim sr_ser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE.AutorizarFerroviariaSolicitud))
@@ -352,11 +352,11 @@ Partial Public Class Factura
                             strArchivoXMLError = ex.Message
                         End Try
                     End If
-                    wp.ultimoxmlrecibido = ""
+                    cpeServicio.ultimoxmlrecibido = ""
                     capturarTrafico("", "WSAFIPFEC.CPE.CpeService".ToUpper, "autorizarCPEFerroviaria".ToUpper, False)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = True
-                    If TimeOut = 0 Then Else wp.Timeout = TimeOut
-                    xcpeRealDetalleFerroviarioRespuesta = wp.autorizarCPEFerroviaria(au, xcpeRealAutorizarFerroviarioSolicitud)
+                    If TimeOut = 0 Then Else cpeServicio.Timeout = TimeOut
+                    xcpeRealDetalleFerroviarioRespuesta = cpeServicio.autorizarCPEFerroviaria(cpeAuth, xcpeRealAutorizarFerroviarioSolicitud)
                     capturarTrafico("", "WSAFIPFEC.CPE.CpeService".ToUpper, "autorizarCPEFerroviaria".ToUpper, True)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     If xcpeRealDetalleFerroviarioRespuesta Is Nothing Then
@@ -369,14 +369,14 @@ Partial Public Class Factura
                 Catch ex As InvalidOperationException
                     iUltimoNumeroError = 95
                     aux = False
-                    If wp.ultimoxmlrecibido = "" Then
+                    If cpeServicio.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex.Message
                     Else
-                        strUltimoMensajeError = leerxmlsoaperror(wp.ultimoxmlrecibido)
+                        strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido)
                     End If
                     If Not ArchivoXMLRecibido = "" Then
                         Try
-                            System.IO.File.WriteAllText(ArchivoXMLRecibido, wp.ultimoxmlrecibido)
+                            System.IO.File.WriteAllText(ArchivoXMLRecibido, cpeServicio.ultimoxmlrecibido)
                         Catch exfile As Exception
                             strArchivoXMLError = exfile.Message
                         End Try
@@ -385,10 +385,10 @@ Partial Public Class Factura
    System.Web.Services.Protocols.SoapHeaderException
                     iUltimoNumeroError = 97
                     aux = False
-                    strUltimoMensajeError = leerxmlsoaperror(wp.ultimoxmlrecibido)
+                    strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido)
                     If Not ArchivoXMLRecibido = "" Then
                         Try
-                            System.IO.File.WriteAllText(ArchivoXMLRecibido, wp.ultimoxmlrecibido)
+                            System.IO.File.WriteAllText(ArchivoXMLRecibido, cpeServicio.ultimoxmlrecibido)
                         Catch exfile As Exception
                             strArchivoXMLError = exfile.Message
                         End Try
