@@ -56,13 +56,13 @@ Partial Public Class Factura
         ' classes and cpeDireccionServicioURL.
         If Modo = modoFiscal.Test Then
 
-            Dim ocpe As New WSAFIPFEC.CPETest.Auth
+            Dim ocpeAuth As New WSAFIPFEC.CPETest.Auth
             Try
                 ' CLng throws on an empty or non-numeric cuit, which lands in the Catch as error
                 ' 55 and skips the service call.
-                ocpe.cuitRepresentada = CLng(cuit)
-                ocpe.token = cpetoken
-                ocpe.sign = cpesign
+                ocpeAuth.cuitRepresentada = CLng(cuit)
+                ocpeAuth.token = cpetoken
+                ocpeAuth.sign = cpesign
             Catch ex As Exception
                 ' 55 marks a failure while building the Auth header, before anything is sent. 66
                 ' marks a failure during the request itself.
@@ -90,7 +90,7 @@ Partial Public Class Factura
 
                     ' The packaging-type calls never apply TimeOut, so they always use the
                     ' service's default timeout.
-                    oRespuesta = ocpeService.consultarTiposEmbalaje(ocpe)
+                    oRespuesta = ocpeService.consultarTiposEmbalaje(ocpeAuth)
 
                     xcpeConsultarTiposEmbalajeRespuesta = oRespuesta
                     ' A Nothing reply returns False but leaves strUltimoMensajeError empty and
@@ -143,11 +143,11 @@ Salir:
         Else
 
 
-            Dim ocpe As New WSAFIPFEC.CPE.Auth
+            Dim ocpeAuth As New WSAFIPFEC.CPE.Auth
             Try
-                ocpe.cuitRepresentada = CLng(cuit)
-                ocpe.token = cpetoken
-                ocpe.sign = cpesign
+                ocpeAuth.cuitRepresentada = CLng(cuit)
+                ocpeAuth.token = cpetoken
+                ocpeAuth.sign = cpesign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -169,7 +169,7 @@ Salir:
                         ocpeService.Proxy = proxydatos()
                     End If
 
-                    oRespuesta = ocpeService.consultarTiposEmbalaje(ocpe)
+                    oRespuesta = ocpeService.consultarTiposEmbalaje(ocpeAuth)
 
                     xcpeRealConsultarTiposEmbalajeRespuesta = oRespuesta
                     If oRespuesta Is Nothing Then
@@ -227,11 +227,11 @@ Salir2:
 
         If Modo = modoFiscal.Test Then
 
-            Dim ocpe As New WSAFIPFEC.CPE2TEST.Auth
+            Dim ocpeAuth As New WSAFIPFEC.CPE2TEST.Auth
             Try
-                ocpe.cuitRepresentada = CLng(cuit)
-                ocpe.token = cpetoken
-                ocpe.sign = cpesign
+                ocpeAuth.cuitRepresentada = CLng(cuit)
+                ocpeAuth.token = cpetoken
+                ocpeAuth.sign = cpesign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -253,7 +253,7 @@ Salir2:
                         ocpeService.Proxy = proxydatos()
                     End If
 
-                    oRespuesta = ocpeService.consultarTiposEmbalaje(ocpe)
+                    oRespuesta = ocpeService.consultarTiposEmbalaje(ocpeAuth)
 
                     xcpe2ConsultarTiposEmbalajeRespuesta = oRespuesta
                     If oRespuesta Is Nothing Then
@@ -292,12 +292,12 @@ Salir:
         Else
 
 
-            Dim ocpe As New WSAFIPFEC.CPE2.Auth
+            Dim ocpeAuth As New WSAFIPFEC.CPE2.Auth
 
             Try
-                ocpe.cuitRepresentada = CLng(cuit)
-                ocpe.token = cpetoken
-                ocpe.sign = cpesign
+                ocpeAuth.cuitRepresentada = CLng(cuit)
+                ocpeAuth.token = cpetoken
+                ocpeAuth.sign = cpesign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -319,7 +319,7 @@ Salir:
                         ocpeService.Proxy = proxydatos()
                     End If
 
-                    oRespuesta = ocpeService.consultarTiposEmbalaje(ocpe)
+                    oRespuesta = ocpeService.consultarTiposEmbalaje(ocpeAuth)
 
                     xcpe2RealConsultarTiposEmbalajeRespuesta = oRespuesta
                     If oRespuesta Is Nothing Then
@@ -393,11 +393,11 @@ Salir2:
 
         If Modo = modoFiscal.Test Then
 
-            Dim ocpe As New WSAFIPFEC.CPETest.Auth
+            Dim ocpeAuth As New WSAFIPFEC.CPETest.Auth
             Try
-                ocpe.cuitRepresentada = CLng(cuit)
-                ocpe.token = cpetoken
-                ocpe.sign = cpesign
+                ocpeAuth.cuitRepresentada = CLng(cuit)
+                ocpeAuth.token = cpetoken
+                ocpeAuth.sign = cpesign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -435,7 +435,7 @@ Salir2:
 
                     ' The reply goes straight into the field, so it stays readable after the call
                     ' even when it carries errors.
-                    xcpeConsultarLocalidadesProductorRespuesta = ocpeService.consultarLocalidadesProductor(ocpe, cpeSolicitud)
+                    xcpeConsultarLocalidadesProductorRespuesta = ocpeService.consultarLocalidadesProductor(ocpeAuth, cpeSolicitud)
                     If xcpeConsultarLocalidadesProductorRespuesta Is Nothing Then
                         bRetorno = False
                         GoTo Salir
@@ -473,11 +473,11 @@ Salir:
         Else
 
 
-            Dim ocpe As New WSAFIPFEC.CPE.Auth
+            Dim ocpeAuth As New WSAFIPFEC.CPE.Auth
             Try
-                ocpe.cuitRepresentada = CLng(cuit)
-                ocpe.token = cpetoken
-                ocpe.sign = cpesign
+                ocpeAuth.cuitRepresentada = CLng(cuit)
+                ocpeAuth.token = cpetoken
+                ocpeAuth.sign = cpesign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -507,7 +507,7 @@ Salir:
                         ocpeService.Timeout = TimeOut
                     End If
 
-                    xcpeRealConsultarLocalidadesProductorRespuesta = ocpeService.consultarLocalidadesProductor(ocpe, cpeSolicitud)
+                    xcpeRealConsultarLocalidadesProductorRespuesta = ocpeService.consultarLocalidadesProductor(ocpeAuth, cpeSolicitud)
                     If xcpeRealConsultarLocalidadesProductorRespuesta Is Nothing Then
                         bRetorno = False
                         GoTo Salir2
@@ -564,11 +564,11 @@ Salir2:
 
         If Modo = modoFiscal.Test Then
 
-            Dim ocpe As New WSAFIPFEC.CPE2TEST.Auth
+            Dim ocpeAuth As New WSAFIPFEC.CPE2TEST.Auth
             Try
-                ocpe.cuitRepresentada = CLng(cuit)
-                ocpe.token = cpe2token
-                ocpe.sign = cpe2sign
+                ocpeAuth.cuitRepresentada = CLng(cuit)
+                ocpeAuth.token = cpe2token
+                ocpeAuth.sign = cpe2sign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -599,7 +599,7 @@ Salir2:
                         ocpeService.Timeout = TimeOut
                     End If
 
-                    xcpe2ConsultarLocalidadesProductorRespuesta = ocpeService.consultarLocalidadesProductor(ocpe, cpe2Solicitud)
+                    xcpe2ConsultarLocalidadesProductorRespuesta = ocpeService.consultarLocalidadesProductor(ocpeAuth, cpe2Solicitud)
                     If xcpe2ConsultarLocalidadesProductorRespuesta Is Nothing Then
                         bRetorno = False
                         GoTo Salir
@@ -637,11 +637,11 @@ Salir:
         Else
 
 
-            Dim ocpe As New WSAFIPFEC.CPE2.Auth
+            Dim ocpeAuth As New WSAFIPFEC.CPE2.Auth
             Try
-                ocpe.cuitRepresentada = CLng(cuit)
-                ocpe.token = cpe2token
-                ocpe.sign = cpe2sign
+                ocpeAuth.cuitRepresentada = CLng(cuit)
+                ocpeAuth.token = cpe2token
+                ocpeAuth.sign = cpe2sign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -671,7 +671,7 @@ Salir:
                         ocpeService.Timeout = TimeOut
                     End If
 
-                    xcpe2RealConsultarLocalidadesProductorRespuesta = ocpeService.consultarLocalidadesProductor(ocpe, cpe2Solicitud)
+                    xcpe2RealConsultarLocalidadesProductorRespuesta = ocpeService.consultarLocalidadesProductor(ocpeAuth, cpe2Solicitud)
                     If xcpe2RealConsultarLocalidadesProductorRespuesta Is Nothing Then
                         bRetorno = False
                         GoTo Salir2
