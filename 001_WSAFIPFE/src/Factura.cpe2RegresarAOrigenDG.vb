@@ -63,14 +63,14 @@ Partial Public Class Factura
 
                     If ArchivoXMLEnviado <> "" Then
                         Try
-                            Dim writerAlt2 As System.IO.StreamWriter
+                            Dim writerSolicitud As System.IO.StreamWriter
                             ' The request is written before it is sent, so the file exists even if
                             ' the call fails. A failed write only records strArchivoXMLError and
                             ' does not stop the request.
-                            Dim serializerAlt2 As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.RegresoOrigenAutomotorDGSolicitud))
-                            writerAlt2 = New System.IO.StreamWriter(ArchivoXMLEnviado)
-                            serializerAlt2.Serialize(writerAlt2, xcpe2RegresoOrigenAutomotorDGSolicitud)
-                            writerAlt2.Close()
+                            Dim serializerSolicitud As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.RegresoOrigenAutomotorDGSolicitud))
+                            writerSolicitud = New System.IO.StreamWriter(ArchivoXMLEnviado)
+                            serializerSolicitud.Serialize(writerSolicitud, xcpe2RegresoOrigenAutomotorDGSolicitud)
+                            writerSolicitud.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
@@ -228,11 +228,11 @@ ging:
 
                 If ArchivoXMLEnviado <> "" Then
                     Try
-                        Dim writerAlt99 As System.IO.StreamWriter
-                        Dim serializerAlt99 As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2.RegresoOrigenAutomotorDGSolicitud))
-                        writerAlt99 = New System.IO.StreamWriter(ArchivoXMLEnviado)
-                        serializerAlt99.Serialize(writerAlt99, xcpe2RealRegresoOrigenautomotorDGSolicitud)
-                        writerAlt99.Close()
+                        Dim writerSolicitud As System.IO.StreamWriter
+                        Dim serializerSolicitud As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2.RegresoOrigenAutomotorDGSolicitud))
+                        writerSolicitud = New System.IO.StreamWriter(ArchivoXMLEnviado)
+                        serializerSolicitud.Serialize(writerSolicitud, xcpe2RealRegresoOrigenautomotorDGSolicitud)
+                        writerSolicitud.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
                     End Try
@@ -381,13 +381,13 @@ cont:
 
                             If ArchivoXMLEnviado <> "" Then
                                 Try
-                                    Dim writerAlt2 As System.IO.StreamWriter
+                                    Dim writerSolicitud As System.IO.StreamWriter
                                     ' The serializer type is the test EmisionDestino request,
                                     ' matching the field written on the next lines.
-                                    Dim serializerAlt2 As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.RegresoOrigenEmisionDestinoDGSolicitud))
-                                    writerAlt2 = New System.IO.StreamWriter(ArchivoXMLEnviado)
-                                    serializerAlt2.Serialize(writerAlt2, xcpe2RegresoOrigenEmisionDestinoDGSolicitud)
-                                    writerAlt2.Close()
+                                    Dim serializerSolicitud As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.RegresoOrigenEmisionDestinoDGSolicitud))
+                                    writerSolicitud = New System.IO.StreamWriter(ArchivoXMLEnviado)
+                                    serializerSolicitud.Serialize(writerSolicitud, xcpe2RegresoOrigenEmisionDestinoDGSolicitud)
+                                    writerSolicitud.Close()
                                 Catch ex As Exception
                                     strArchivoXMLError = ex.Message
                                 End Try
@@ -518,13 +518,13 @@ ging:
                         End If
                         If ArchivoXMLEnviado <> "" Then
                             Try
-                                Dim writerAlt99 As System.IO.StreamWriter
+                                Dim writerSolicitud As System.IO.StreamWriter
                                 ' The serializer type is the production EmisionDestino request,
                                 ' matching xcpe2RealRegresoOrigenEmisionDestinoDGSolicitud.
-                                Dim serializerAlt99 As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2.RegresoOrigenEmisionDestinoDGSolicitud))
-                                writerAlt99 = New System.IO.StreamWriter(ArchivoXMLEnviado)
-                                serializerAlt99.Serialize(writerAlt99, xcpe2RealRegresoOrigenEmisionDestinoDGSolicitud)
-                                writerAlt99.Close()
+                                Dim serializerSolicitud As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.CPE2.RegresoOrigenEmisionDestinoDGSolicitud))
+                                writerSolicitud = New System.IO.StreamWriter(ArchivoXMLEnviado)
+                                serializerSolicitud.Serialize(writerSolicitud, xcpe2RealRegresoOrigenEmisionDestinoDGSolicitud)
+                                writerSolicitud.Close()
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
                             End Try
