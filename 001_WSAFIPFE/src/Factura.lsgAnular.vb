@@ -87,8 +87,8 @@ Partial Public Class Factura
 						' Errors go through lpgCargarErrores here and through lpgCargarErroresReal
 						' in the production branch. The second argument is 0 for errores and 1 for
 						' erroresFormato.
-						If lpgFCR.errores IsNot Nothing Then lpgCargarErrores(lpgFCR.errores, 0)
-						If lpgFCR.erroresFormato IsNot Nothing Then lpgCargarErrores(lpgFCR.erroresFormato, 1)
+						If lpgFCR.errores IsNot Nothing Then lpgCargarErrores(lpgFCR.errores, TipoError.Errores)
+						If lpgFCR.erroresFormato IsNot Nothing Then lpgCargarErrores(lpgFCR.erroresFormato, TipoError.ErroresFormato)
 						' The PDF is written only when a path is set and the service returned
 						' bytes. File.WriteAllBytes overwrites any existing file at that path.
 						If lpgPDF = "" Or lpgFCR.pdf Is Nothing Then
@@ -237,8 +237,8 @@ Partial Public Class Factura
 						blnRetorno = True
 						' Production answers go through lpgCargarErroresReal. The second argument
 						' is 0 for errores and 1 for erroresFormato.
-						If lpgFCR.errores IsNot Nothing Then lpgCargarErroresReal(lpgFCR.errores, 0)
-						If lpgFCR.erroresFormato IsNot Nothing Then lpgCargarErroresReal(lpgFCR.erroresFormato, 1)
+						If lpgFCR.errores IsNot Nothing Then lpgCargarErroresReal(lpgFCR.errores, TipoError.Errores)
+						If lpgFCR.erroresFormato IsNot Nothing Then lpgCargarErroresReal(lpgFCR.erroresFormato, TipoError.ErroresFormato)
 						If lpgPDF = "" Or lpgFCR.pdf Is Nothing Then
 						Else
 							File.WriteAllBytes(lpgPDF, lpgFCR.pdf)

@@ -134,11 +134,11 @@ Partial Public Class Factura
                             ' The second argument tells the two lists apart: 0 for service errors
                             ' and 1 for format errors. Both lists are loaded when both are
                             ' present.
-                            lpgCargarErrores(responseObject.errores, 0)
+                            lpgCargarErrores(responseObject.errores, TipoError.Errores)
                         End If
                         If responseObject.erroresFormato Is Nothing Then
                         Else
-                            lpgCargarErrores(responseObject.erroresFormato, 1)
+                            lpgCargarErrores(responseObject.erroresFormato, TipoError.ErroresFormato)
                         End If
                         ' 07-03-2017 ---------------------------------------------------------------
 
@@ -328,11 +328,11 @@ Partial Public Class Factura
                                 ' The production branch uses lpgCargarErroresReal because its
                                 ' error array comes from a different generated proxy type than the
                                 ' test one.
-                                lpgCargarErroresReal(responseObject.errores, 0)
+                                lpgCargarErroresReal(responseObject.errores, TipoError.Errores)
                             End If
                             If responseObject.erroresFormato Is Nothing Then
                             Else
-                                lpgCargarErroresReal(responseObject.erroresFormato, 1)
+                                lpgCargarErroresReal(responseObject.erroresFormato, TipoError.ErroresFormato)
                             End If
                             ' 07-03-2017 ---------------------------------------------------------------
 
@@ -530,11 +530,11 @@ Partial Public Class Factura
                         ' servidores de la AFIP (Errores de formato)
                         If responseObject.errores Is Nothing Then
                         Else
-                            lpgCargarErrores(responseObject.errores, 0)
+                            lpgCargarErrores(responseObject.errores, TipoError.Errores)
                         End If
                         If responseObject.erroresFormato Is Nothing Then
                         Else
-                            lpgCargarErrores(responseObject.erroresFormato, 1)
+                            lpgCargarErrores(responseObject.erroresFormato, TipoError.ErroresFormato)
                         End If
                         ' 07-03-2017 ---------------------------------------------------------------
 
@@ -618,11 +618,11 @@ Partial Public Class Factura
                         ' servidores de la AFIP (Errores de formato)
                         If responseObject.errores Is Nothing Then
                         Else
-                            lpgCargarErroresReal(responseObject.errores, 0)
+                            lpgCargarErroresReal(responseObject.errores, TipoError.Errores)
                         End If
                         If responseObject.erroresFormato Is Nothing Then
                         Else
-                            lpgCargarErroresReal(responseObject.erroresFormato, 1)
+                            lpgCargarErroresReal(responseObject.erroresFormato, TipoError.ErroresFormato)
                         End If
                         ' 07-03-2017 ---------------------------------------------------------------
 

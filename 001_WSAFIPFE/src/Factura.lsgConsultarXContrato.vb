@@ -72,10 +72,10 @@ Partial Public Class Factura
                         bResultado = True
                         If respuestaTest.errores IsNot Nothing Then
                             ' Business errors are loaded with 0 and format errors with 1.
-                            lpgCargarErrores(respuestaTest.errores, 0)
+                            lpgCargarErrores(respuestaTest.errores, TipoError.Errores)
                         End If
                         If respuestaTest.erroresFormato IsNot Nothing Then
-                            lpgCargarErrores(respuestaTest.erroresFormato, 1)
+                            lpgCargarErrores(respuestaTest.erroresFormato, TipoError.ErroresFormato)
                         End If
                         If respuestaTest.coeRelacionados IsNot Nothing Then
                             iCantidad = respuestaTest.coeRelacionados.Length
@@ -142,10 +142,10 @@ Partial Public Class Factura
                         If respuestaReal.errores IsNot Nothing Then
                             ' The production reply uses the lpgAFIP types, so it goes through
                             ' lpgCargarErroresReal rather than lpgCargarErrores.
-                            lpgCargarErroresReal(respuestaReal.errores, 0)
+                            lpgCargarErroresReal(respuestaReal.errores, TipoError.Errores)
                         End If
                         If respuestaReal.erroresFormato IsNot Nothing Then
-                            lpgCargarErroresReal(respuestaReal.erroresFormato, 1)
+                            lpgCargarErroresReal(respuestaReal.erroresFormato, TipoError.ErroresFormato)
                         End If
                         If respuestaReal.coeRelacionados IsNot Nothing Then
                             iCantidad = respuestaReal.coeRelacionados.Length

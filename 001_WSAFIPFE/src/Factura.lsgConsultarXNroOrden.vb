@@ -123,12 +123,12 @@ Partial Public Class Factura
                     ' both kinds as well as settlement data.
                     If Not (itemLSG.errores Is Nothing) Then
                         'Cargamos el array de errores
-                        lpgCargarErrores(itemLSG.errores, 0)
+                        lpgCargarErrores(itemLSG.errores, TipoError.Errores)
                     End If
 
                     If Not (itemLSG.erroresFormato Is Nothing) Then
                         'Cargamos el array de errores
-                        lpgCargarErrores(itemLSG.erroresFormato, 1)
+                        lpgCargarErrores(itemLSG.erroresFormato, TipoError.ErroresFormato)
                     End If
 
                     ' Only the first settlement in the reply is read; any others are ignored.
@@ -287,12 +287,12 @@ Salir:
                     End If
                     If Not (itemLSG.errores Is Nothing) Then
                         'Cargamos el array de errores
-                        lpgCargarErroresReal(itemLSG.errores, 0)
+                        lpgCargarErroresReal(itemLSG.errores, TipoError.Errores)
                     End If
 
                     If Not (itemLSG.erroresFormato Is Nothing) Then
                         'Cargamos el array de errores
-                        lpgCargarErroresReal(itemLSG.erroresFormato, 1)
+                        lpgCargarErroresReal(itemLSG.erroresFormato, TipoError.ErroresFormato)
                     End If
 
                     If Not (itemLSG.liquidaciones Is Nothing) Then

@@ -136,10 +136,10 @@ Partial Public Class Factura
                         ' Response errors go in with 0 and format errors with 1. Both kinds can
                         ' come from the same response and both are loaded. bRetorno stays True
                         ' either way.
-                        Me.lpgCargarErrores(xLiq.errores, 0)
+                        Me.lpgCargarErrores(xLiq.errores, TipoError.Errores)
                     End If
                     If Not xLiq.erroresFormato Is Nothing Then
-                        Me.lpgCargarErrores(xLiq.erroresFormato, 1)
+                        Me.lpgCargarErrores(xLiq.erroresFormato, TipoError.ErroresFormato)
                     End If
 
 
@@ -293,10 +293,10 @@ Partial Public Class Factura
 
 
                         If Not xLiq.errores Is Nothing Then
-                            Me.lpgCargarErroresReal(xLiq.errores, 0)
+                            Me.lpgCargarErroresReal(xLiq.errores, TipoError.Errores)
                         End If
                         If Not xLiq.erroresFormato Is Nothing Then
-                            Me.lpgCargarErroresReal(xLiq.erroresFormato, 1)
+                            Me.lpgCargarErroresReal(xLiq.erroresFormato, TipoError.ErroresFormato)
                         End If
 
 
@@ -478,10 +478,10 @@ Partial Public Class Factura
 
 
                     If Not xAjuste.errores Is Nothing Then
-                        Me.lpgCargarErrores(xAjuste.errores, 0)
+                        Me.lpgCargarErrores(xAjuste.errores, TipoError.Errores)
                     End If
                     If Not xAjuste.erroresFormato Is Nothing Then
-                        Me.lpgCargarErrores(xAjuste.erroresFormato, 1)
+                        Me.lpgCargarErrores(xAjuste.erroresFormato, TipoError.ErroresFormato)
                     End If
 
 
@@ -633,10 +633,10 @@ Partial Public Class Factura
 
 
                     If Not xAjuste.errores Is Nothing Then
-                        Me.lpgCargarErroresReal(xAjuste.errores, 0)
+                        Me.lpgCargarErroresReal(xAjuste.errores, TipoError.Errores)
                     End If
                     If Not xAjuste.erroresFormato Is Nothing Then
-                        Me.lpgCargarErroresReal(xAjuste.erroresFormato, 1)
+                        Me.lpgCargarErroresReal(xAjuste.erroresFormato, TipoError.ErroresFormato)
                     End If
 
 

@@ -118,10 +118,10 @@ Partial Public Class Factura
                     ' erroresFormato, so callers have to check the loaded error lists as well.
                     lsgconsultaxcoe = True
                     If lsgConsRet.errores IsNot Nothing Then
-                        lpgCargarErrores(lsgConsRet.errores, 0)
+                        lpgCargarErrores(lsgConsRet.errores, TipoError.Errores)
                     End If
                     If lsgConsRet.erroresFormato IsNot Nothing Then
-                        lpgCargarErrores(lsgConsRet.erroresFormato, 1)
+                        lpgCargarErrores(lsgConsRet.erroresFormato, TipoError.ErroresFormato)
                     End If
 
                     ' A reply without settlements, such as one that carries only errors, skips
@@ -285,11 +285,11 @@ Partial Public Class Factura
                     If lsgConsRet.errores IsNot Nothing Then
                         ' Production errors go through lpgCargarErroresReal, with the same 0 and 1
                         ' flags as in test mode.
-                        lpgCargarErroresReal(lsgConsRet.errores, 0)
+                        lpgCargarErroresReal(lsgConsRet.errores, TipoError.Errores)
                     End If
 
                     If lsgConsRet.erroresFormato IsNot Nothing Then
-                        lpgCargarErroresReal(lsgConsRet.erroresFormato, 1)
+                        lpgCargarErroresReal(lsgConsRet.erroresFormato, TipoError.ErroresFormato)
                     End If
 
 

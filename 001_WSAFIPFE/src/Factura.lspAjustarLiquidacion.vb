@@ -555,10 +555,10 @@ Partial Class Factura
 						If Not (xlpgRespuestaCGSolicitarAnulacion.errores Is Nothing) Then
 							' The second argument tells the lists apart: 0 for errores and 1 for
 							' erroresFormato, both going through the same loader.
-							lpgCargarErrores(xlpgRespuestaCGSolicitarAnulacion.errores, 0)
+							lpgCargarErrores(xlpgRespuestaCGSolicitarAnulacion.errores, TipoError.Errores)
 						End If
 						If Not (xlpgRespuestaCGSolicitarAnulacion.erroresFormato Is Nothing) Then
-							lpgCargarErrores(xlpgRespuestaCGSolicitarAnulacion.erroresFormato, 1)
+							lpgCargarErrores(xlpgRespuestaCGSolicitarAnulacion.erroresFormato, TipoError.ErroresFormato)
 						End If
 
 						'DESARMO EL RESULTADO
@@ -639,12 +639,12 @@ Partial Class Factura
 							File.WriteAllBytes(lpgPDF, xlpgRespuestaCGSolicitarAnulacionReal.pdf)
 						End If
 						If Not (xlpgRespuestaCGSolicitarAnulacionReal.errores Is Nothing) Then
-							lpgCargarErroresReal(xlpgRespuestaCGSolicitarAnulacionReal.errores, 0)
+							lpgCargarErroresReal(xlpgRespuestaCGSolicitarAnulacionReal.errores, TipoError.Errores)
 						End If
 						If Not (xlpgRespuestaCGSolicitarAnulacionReal.erroresFormato Is Nothing) Then
 							' The second argument is 1 for format errors, matching the test
 							' branch.
-							lpgCargarErroresReal(xlpgRespuestaCGSolicitarAnulacionReal.erroresFormato, 1)
+							lpgCargarErroresReal(xlpgRespuestaCGSolicitarAnulacionReal.erroresFormato, TipoError.ErroresFormato)
 						End If
 
 						Select Case xlpgRespuestaCGSolicitarAnulacionReal.estadoCertificado
