@@ -44,8 +44,8 @@ Partial Public Class Factura
 			End Try
 
 			If blnRetorno Then
-				Dim lpgxLiteral As lpgAFIPTest.LpgAnulacionBaseType
-				lpgxLiteral = New lpgAFIPTest.LpgAnulacionBaseType
+				Dim anulacion As lpgAFIPTest.LpgAnulacionBaseType
+				anulacion = New lpgAFIPTest.LpgAnulacionBaseType
 				Try
 					Dim myLpgService As lpgAFIPTest.LpgService
 					myLpgService = New lpgAFIPTest.LpgService()
@@ -60,9 +60,9 @@ Partial Public Class Factura
 					If cCOE.Trim = "" Then cCOE = "0"
 					If cNumero.Trim = "" Then cNumero = "0"
 					If cPuntoEmision.Trim = "" Then cPuntoEmision = "0"
-					lpgxLiteral.coeAnular = cCOE
-					lpgxLiteral.nroOrden = cNumero
-					lpgxLiteral.puntoEmision = cPuntoEmision
+					anulacion.coeAnular = cCOE
+					anulacion.nroOrden = cNumero
+					anulacion.puntoEmision = cPuntoEmision
 
 					If ArchivoXMLEnviado <> "" Then
 						Try
@@ -70,60 +70,60 @@ Partial Public Class Factura
 							Dim x As System.Xml.Serialization.XmlSerializer
 							x = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAnulacionBaseType))
 							Writer = New StreamWriter(ArchivoXMLEnviado)
-							x.Serialize(Writer, lpgxLiteral)
+							x.Serialize(Writer, anulacion)
 							Writer.Close()
 						Catch ex As Exception
 							strArchivoXMLError = ex.Message
 						End Try
 					End If
 
-					Dim lpgFCR As lpgAFIPTest.LpgLiqConsReturnType
-					lpgFCR = myLpgService.lsgAnularContraDocumento(lpgxAutorizacion, lpgxLiteral)
+					Dim respuestaAnulacion As lpgAFIPTest.LpgLiqConsReturnType
+					respuestaAnulacion = myLpgService.lsgAnularContraDocumento(lpgxAutorizacion, anulacion)
 
-					If lpgFCR Is Nothing Then
+					If respuestaAnulacion Is Nothing Then
 						blnRetorno = False
 					Else
 						blnRetorno = True
 						' Errors go through lpgCargarErrores here and through lpgCargarErroresReal
 						' in the production branch. The second argument is 0 for errores and 1 for
 						' erroresFormato.
-						If lpgFCR.errores IsNot Nothing Then lpgCargarErrores(lpgFCR.errores, TipoError.Errores)
-						If lpgFCR.erroresFormato IsNot Nothing Then lpgCargarErrores(lpgFCR.erroresFormato, TipoError.ErroresFormato)
+						If respuestaAnulacion.errores IsNot Nothing Then lpgCargarErrores(respuestaAnulacion.errores, TipoError.Errores)
+						If respuestaAnulacion.erroresFormato IsNot Nothing Then lpgCargarErrores(respuestaAnulacion.erroresFormato, TipoError.ErroresFormato)
 						' The PDF is written only when a path is set and the service returned
 						' bytes. File.WriteAllBytes overwrites any existing file at that path.
-						If lpgPDF = "" Or lpgFCR.pdf Is Nothing Then
+						If lpgPDF = "" Or respuestaAnulacion.pdf Is Nothing Then
 						Else
-							File.WriteAllBytes(lpgPDF, lpgFCR.pdf)
+							File.WriteAllBytes(lpgPDF, respuestaAnulacion.pdf)
 						End If
-						If lpgFCR.autorizacion IsNot Nothing Then
-							lpgxRespuesta.codTipoAjuste = lpgFCR.autorizacion.codTipoAjuste
-							lpgxRespuesta.codTipoOperacion = lpgFCR.autorizacion.codTipoOperacion
-							lpgxRespuesta.estado = lpgFCR.autorizacion.estado
-							lpgxRespuesta.nroOrden = lpgFCR.autorizacion.nroOrden
-							lpgxRespuesta.ptoemision = lpgFCR.autorizacion.ptoEmision
-							lpgxRespuesta.numeroContrato = lpgFCR.autorizacion.numeroContrato
+						If respuestaAnulacion.autorizacion IsNot Nothing Then
+							lpgxRespuesta.codTipoAjuste = respuestaAnulacion.autorizacion.codTipoAjuste
+							lpgxRespuesta.codTipoOperacion = respuestaAnulacion.autorizacion.codTipoOperacion
+							lpgxRespuesta.estado = respuestaAnulacion.autorizacion.estado
+							lpgxRespuesta.nroOrden = respuestaAnulacion.autorizacion.nroOrden
+							lpgxRespuesta.ptoemision = respuestaAnulacion.autorizacion.ptoEmision
+							lpgxRespuesta.numeroContrato = respuestaAnulacion.autorizacion.numeroContrato
 							' Each xxxSpecified flag is set by XmlSerializer when the element was
 							' present in the answer. Absent elements leave the default value that
 							' New lpgRespuesta gave.
-							If lpgFCR.autorizacion.coeSpecified Then lpgxRespuesta.coe = lpgFCR.autorizacion.coe
-							If lpgFCR.autorizacion.coeAjustadoSpecified Then lpgxRespuesta.coeAjustado = lpgFCR.autorizacion.coeAjustado
-							If lpgFCR.autorizacion.fechaLiquidacionSpecified Then lpgxRespuesta.fechaLiquidacion = lpgFCR.autorizacion.fechaLiquidacion
-							If lpgFCR.autorizacion.importeIvaSpecified Then lpgxRespuesta.importeiva = lpgFCR.autorizacion.importeIva
-							If lpgFCR.autorizacion.nroOpComercialSpecified Then lpgxRespuesta.nroOpComercial = lpgFCR.autorizacion.nroOpComercial
-							If lpgFCR.autorizacion.operacionConIvaSpecified Then lpgxRespuesta.operacionConIva = lpgFCR.autorizacion.operacionConIva
-							If lpgFCR.autorizacion.precioOperacionSpecified Then lpgxRespuesta.precioOperacion = lpgFCR.autorizacion.precioOperacion
-							If lpgFCR.autorizacion.subTotalSpecified Then lpgxRespuesta.subtotal = lpgFCR.autorizacion.subTotal
-							If lpgFCR.autorizacion.totalDeduccionSpecified Then lpgxRespuesta.totalDeduccion = lpgFCR.autorizacion.totalDeduccion
-							If lpgFCR.autorizacion.totalNetoAPagarSpecified Then lpgxRespuesta.totalNetoAPagar = lpgFCR.autorizacion.totalNetoAPagar
-							If lpgFCR.autorizacion.totalOtrasRetencionesSpecified Then lpgxRespuesta.totalOtrasRetenciones = lpgFCR.autorizacion.totalOtrasRetenciones
-							If lpgFCR.autorizacion.totalPagoSegunCondicionSpecified Then lpgxRespuesta.totalPagoSegunCondicion = lpgFCR.autorizacion.totalPagoSegunCondicion
-							If lpgFCR.autorizacion.totalPesoNetoSpecified Then lpgxRespuesta.totalPesoNeto = lpgFCR.autorizacion.totalPesoNeto
-							If lpgFCR.autorizacion.totalRetencionSpecified Then lpgxRespuesta.totalRetencion = lpgFCR.autorizacion.totalRetencion
-							If lpgFCR.autorizacion.totalRetencionAfipSpecified Then lpgxRespuesta.totalRetencionAfip = lpgFCR.autorizacion.totalRetencionAfip
-							If lpgFCR.autorizacion.deducciones Is Nothing Then
+							If respuestaAnulacion.autorizacion.coeSpecified Then lpgxRespuesta.coe = respuestaAnulacion.autorizacion.coe
+							If respuestaAnulacion.autorizacion.coeAjustadoSpecified Then lpgxRespuesta.coeAjustado = respuestaAnulacion.autorizacion.coeAjustado
+							If respuestaAnulacion.autorizacion.fechaLiquidacionSpecified Then lpgxRespuesta.fechaLiquidacion = respuestaAnulacion.autorizacion.fechaLiquidacion
+							If respuestaAnulacion.autorizacion.importeIvaSpecified Then lpgxRespuesta.importeiva = respuestaAnulacion.autorizacion.importeIva
+							If respuestaAnulacion.autorizacion.nroOpComercialSpecified Then lpgxRespuesta.nroOpComercial = respuestaAnulacion.autorizacion.nroOpComercial
+							If respuestaAnulacion.autorizacion.operacionConIvaSpecified Then lpgxRespuesta.operacionConIva = respuestaAnulacion.autorizacion.operacionConIva
+							If respuestaAnulacion.autorizacion.precioOperacionSpecified Then lpgxRespuesta.precioOperacion = respuestaAnulacion.autorizacion.precioOperacion
+							If respuestaAnulacion.autorizacion.subTotalSpecified Then lpgxRespuesta.subtotal = respuestaAnulacion.autorizacion.subTotal
+							If respuestaAnulacion.autorizacion.totalDeduccionSpecified Then lpgxRespuesta.totalDeduccion = respuestaAnulacion.autorizacion.totalDeduccion
+							If respuestaAnulacion.autorizacion.totalNetoAPagarSpecified Then lpgxRespuesta.totalNetoAPagar = respuestaAnulacion.autorizacion.totalNetoAPagar
+							If respuestaAnulacion.autorizacion.totalOtrasRetencionesSpecified Then lpgxRespuesta.totalOtrasRetenciones = respuestaAnulacion.autorizacion.totalOtrasRetenciones
+							If respuestaAnulacion.autorizacion.totalPagoSegunCondicionSpecified Then lpgxRespuesta.totalPagoSegunCondicion = respuestaAnulacion.autorizacion.totalPagoSegunCondicion
+							If respuestaAnulacion.autorizacion.totalPesoNetoSpecified Then lpgxRespuesta.totalPesoNeto = respuestaAnulacion.autorizacion.totalPesoNeto
+							If respuestaAnulacion.autorizacion.totalRetencionSpecified Then lpgxRespuesta.totalRetencion = respuestaAnulacion.autorizacion.totalRetencion
+							If respuestaAnulacion.autorizacion.totalRetencionAfipSpecified Then lpgxRespuesta.totalRetencionAfip = respuestaAnulacion.autorizacion.totalRetencionAfip
+							If respuestaAnulacion.autorizacion.deducciones Is Nothing Then
 								iCantidad = 0
 							Else
-								iCantidad = lpgFCR.autorizacion.deducciones.Length
+								iCantidad = respuestaAnulacion.autorizacion.deducciones.Length
 							End If
 							' When there are no deductions, iCantidad is 0 and ReDim x(-1) creates
 							' an empty array rather than Nothing. With 3 deductions it creates
@@ -132,33 +132,33 @@ Partial Public Class Factura
 							For ix = 0 To iCantidad - 1
 								' This assumes every entry has a non-null deduccion. A missing one
 								' raises an exception that the outer Catch turns into error 66.
-								lpgxRespuesta.deducciones(ix).alicuotaIva = Convert.ToDouble(lpgFCR.autorizacion.deducciones(ix).deduccion.alicuotaIva)
-								lpgxRespuesta.deducciones(ix).codigoConcepto = lpgFCR.autorizacion.deducciones(ix).deduccion.codigoConcepto
-								lpgxRespuesta.deducciones(ix).detalleAclaratorio = lpgFCR.autorizacion.deducciones(ix).deduccion.detalleAclaratorio
-								lpgxRespuesta.deducciones(ix).importeDeduccion = lpgFCR.autorizacion.deducciones(ix).importeDeduccion
-								lpgxRespuesta.deducciones(ix).importeIva = lpgFCR.autorizacion.deducciones(ix).importeIva
-								If lpgFCR.autorizacion.deducciones(ix).deduccion.baseCalculoSpecified Then lpgxRespuesta.deducciones(ix).baseCalculo = Convert.ToDouble(lpgFCR.autorizacion.deducciones(ix).deduccion.baseCalculo)
-								If lpgFCR.autorizacion.deducciones(ix).deduccion.comisionGastosAdmSpecified Then lpgxRespuesta.deducciones(ix).comisionGastosAdm = Convert.ToDouble(lpgFCR.autorizacion.deducciones(ix).deduccion.comisionGastosAdm)
-								If lpgFCR.autorizacion.deducciones(ix).deduccion.diasAlmacenajeSpecified Then lpgxRespuesta.deducciones(ix).diasAlmacenaje = lpgFCR.autorizacion.deducciones(ix).deduccion.diasAlmacenaje
-								If lpgFCR.autorizacion.deducciones(ix).deduccion.precioPKGdiarioSpecified Then lpgxRespuesta.deducciones(ix).precioPKGdiario = Convert.ToDouble(lpgFCR.autorizacion.deducciones(ix).deduccion.precioPKGdiario)
+								lpgxRespuesta.deducciones(ix).alicuotaIva = Convert.ToDouble(respuestaAnulacion.autorizacion.deducciones(ix).deduccion.alicuotaIva)
+								lpgxRespuesta.deducciones(ix).codigoConcepto = respuestaAnulacion.autorizacion.deducciones(ix).deduccion.codigoConcepto
+								lpgxRespuesta.deducciones(ix).detalleAclaratorio = respuestaAnulacion.autorizacion.deducciones(ix).deduccion.detalleAclaratorio
+								lpgxRespuesta.deducciones(ix).importeDeduccion = respuestaAnulacion.autorizacion.deducciones(ix).importeDeduccion
+								lpgxRespuesta.deducciones(ix).importeIva = respuestaAnulacion.autorizacion.deducciones(ix).importeIva
+								If respuestaAnulacion.autorizacion.deducciones(ix).deduccion.baseCalculoSpecified Then lpgxRespuesta.deducciones(ix).baseCalculo = Convert.ToDouble(respuestaAnulacion.autorizacion.deducciones(ix).deduccion.baseCalculo)
+								If respuestaAnulacion.autorizacion.deducciones(ix).deduccion.comisionGastosAdmSpecified Then lpgxRespuesta.deducciones(ix).comisionGastosAdm = Convert.ToDouble(respuestaAnulacion.autorizacion.deducciones(ix).deduccion.comisionGastosAdm)
+								If respuestaAnulacion.autorizacion.deducciones(ix).deduccion.diasAlmacenajeSpecified Then lpgxRespuesta.deducciones(ix).diasAlmacenaje = respuestaAnulacion.autorizacion.deducciones(ix).deduccion.diasAlmacenaje
+								If respuestaAnulacion.autorizacion.deducciones(ix).deduccion.precioPKGdiarioSpecified Then lpgxRespuesta.deducciones(ix).precioPKGdiario = Convert.ToDouble(respuestaAnulacion.autorizacion.deducciones(ix).deduccion.precioPKGdiario)
 							Next
-							If lpgFCR.autorizacion.retenciones Is Nothing Then
+							If respuestaAnulacion.autorizacion.retenciones Is Nothing Then
 								iCantidad = 0
 							Else
-								iCantidad = lpgFCR.autorizacion.retenciones.Length
+								iCantidad = respuestaAnulacion.autorizacion.retenciones.Length
 							End If
 							' As with deductions, no withholdings gives an empty array, not
 							' Nothing.
 							ReDim lpgxRespuesta.retenciones(iCantidad - 1)
 							For ix = 0 To iCantidad - 1
-								lpgxRespuesta.retenciones(ix).alicuota = Convert.ToDouble(lpgFCR.autorizacion.retenciones(ix).retencion.alicuota)
-								lpgxRespuesta.retenciones(ix).codigoConcepto = lpgFCR.autorizacion.retenciones(ix).retencion.codigoConcepto
-								lpgxRespuesta.retenciones(ix).detalleAclaratorio = lpgFCR.autorizacion.retenciones(ix).retencion.detalleAclaratorio
-								lpgxRespuesta.retenciones(ix).importeretencion = lpgFCR.autorizacion.retenciones(ix).importeRetencion
-								If lpgFCR.autorizacion.retenciones(ix).retencion.baseCalculoSpecified Then lpgxRespuesta.retenciones(ix).baseCalculo = Convert.ToDouble(lpgFCR.autorizacion.retenciones(ix).retencion.baseCalculo)
-								If lpgFCR.autorizacion.retenciones(ix).retencion.fechaCertificadoRetencionSpecified Then lpgxRespuesta.retenciones(ix).fechaCertificadoRetencion = lpgFCR.autorizacion.retenciones(ix).retencion.fechaCertificadoRetencion
-								If lpgFCR.autorizacion.retenciones(ix).retencion.importeCertificadoRetencionSpecified Then lpgxRespuesta.retenciones(ix).importecertificadoretencion = Convert.ToDouble(lpgFCR.autorizacion.retenciones(ix).retencion.importeCertificadoRetencion)
-								If lpgFCR.autorizacion.retenciones(ix).retencion.nroCertificadoRetencionSpecified Then lpgxRespuesta.retenciones(ix).nrocertificadoretencion = lpgFCR.autorizacion.retenciones(ix).retencion.nroCertificadoRetencion
+								lpgxRespuesta.retenciones(ix).alicuota = Convert.ToDouble(respuestaAnulacion.autorizacion.retenciones(ix).retencion.alicuota)
+								lpgxRespuesta.retenciones(ix).codigoConcepto = respuestaAnulacion.autorizacion.retenciones(ix).retencion.codigoConcepto
+								lpgxRespuesta.retenciones(ix).detalleAclaratorio = respuestaAnulacion.autorizacion.retenciones(ix).retencion.detalleAclaratorio
+								lpgxRespuesta.retenciones(ix).importeretencion = respuestaAnulacion.autorizacion.retenciones(ix).importeRetencion
+								If respuestaAnulacion.autorizacion.retenciones(ix).retencion.baseCalculoSpecified Then lpgxRespuesta.retenciones(ix).baseCalculo = Convert.ToDouble(respuestaAnulacion.autorizacion.retenciones(ix).retencion.baseCalculo)
+								If respuestaAnulacion.autorizacion.retenciones(ix).retencion.fechaCertificadoRetencionSpecified Then lpgxRespuesta.retenciones(ix).fechaCertificadoRetencion = respuestaAnulacion.autorizacion.retenciones(ix).retencion.fechaCertificadoRetencion
+								If respuestaAnulacion.autorizacion.retenciones(ix).retencion.importeCertificadoRetencionSpecified Then lpgxRespuesta.retenciones(ix).importecertificadoretencion = Convert.ToDouble(respuestaAnulacion.autorizacion.retenciones(ix).retencion.importeCertificadoRetencion)
+								If respuestaAnulacion.autorizacion.retenciones(ix).retencion.nroCertificadoRetencionSpecified Then lpgxRespuesta.retenciones(ix).nrocertificadoretencion = respuestaAnulacion.autorizacion.retenciones(ix).retencion.nroCertificadoRetencion
 							Next
 						End If
 						' The received answer is written only after it has been copied, so an
@@ -169,7 +169,7 @@ Partial Public Class Factura
 								Dim x As System.Xml.Serialization.XmlSerializer
 								x = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgLiqConsReturnType))
 								Writer = New StreamWriter(ArchivoXMLRecibido)
-								x.Serialize(Writer, lpgFCR)
+								x.Serialize(Writer, respuestaAnulacion)
 								Writer.Close()
 							Catch ex As Exception
 								strArchivoXMLError = ex.Message
@@ -196,8 +196,8 @@ Partial Public Class Factura
 			End Try
 
 			If blnRetorno Then
-				Dim lpgxLiteral As lpgAFIP.LpgAnulacionBaseType
-				lpgxLiteral = New lpgAFIP.LpgAnulacionBaseType
+				Dim anulacion As lpgAFIP.LpgAnulacionBaseType
+				anulacion = New lpgAFIP.LpgAnulacionBaseType
 				Try
 					Dim myLpgService As lpgAFIP.LpgService
 					myLpgService = New lpgAFIP.LpgService()
@@ -209,9 +209,9 @@ Partial Public Class Factura
 					If cCOE.Trim = "" Then cCOE = "0"
 					If cNumero.Trim = "" Then cNumero = "0"
 					If cPuntoEmision.Trim = "" Then cPuntoEmision = "0"
-					lpgxLiteral.coeAnular = cCOE
-					lpgxLiteral.nroOrden = cNumero
-					lpgxLiteral.puntoEmision = cPuntoEmision
+					anulacion.coeAnular = cCOE
+					anulacion.nroOrden = cNumero
+					anulacion.puntoEmision = cPuntoEmision
 
 					' The sent request is written before the call, so the file exists even when
 					' the call itself throws.
@@ -221,87 +221,87 @@ Partial Public Class Factura
 							Dim x As System.Xml.Serialization.XmlSerializer
 							x = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgAnulacionBaseType))
 							Writer = New StreamWriter(ArchivoXMLEnviado)
-							x.Serialize(Writer, lpgxLiteral)
+							x.Serialize(Writer, anulacion)
 							Writer.Close()
 						Catch ex As Exception
 							strArchivoXMLError = ex.Message
 						End Try
 					End If
 
-					Dim lpgFCR As lpgAFIP.LpgLiqConsReturnType
-					lpgFCR = myLpgService.lsgAnularContraDocumento(lpgxAutorizacion, lpgxLiteral)
+					Dim respuestaAnulacion As lpgAFIP.LpgLiqConsReturnType
+					respuestaAnulacion = myLpgService.lsgAnularContraDocumento(lpgxAutorizacion, anulacion)
 
-					If lpgFCR Is Nothing Then
+					If respuestaAnulacion Is Nothing Then
 						blnRetorno = False
 					Else
 						blnRetorno = True
 						' Production answers go through lpgCargarErroresReal. The second argument
 						' is 0 for errores and 1 for erroresFormato.
-						If lpgFCR.errores IsNot Nothing Then lpgCargarErroresReal(lpgFCR.errores, TipoError.Errores)
-						If lpgFCR.erroresFormato IsNot Nothing Then lpgCargarErroresReal(lpgFCR.erroresFormato, TipoError.ErroresFormato)
-						If lpgPDF = "" Or lpgFCR.pdf Is Nothing Then
+						If respuestaAnulacion.errores IsNot Nothing Then lpgCargarErroresReal(respuestaAnulacion.errores, TipoError.Errores)
+						If respuestaAnulacion.erroresFormato IsNot Nothing Then lpgCargarErroresReal(respuestaAnulacion.erroresFormato, TipoError.ErroresFormato)
+						If lpgPDF = "" Or respuestaAnulacion.pdf Is Nothing Then
 						Else
-							File.WriteAllBytes(lpgPDF, lpgFCR.pdf)
+							File.WriteAllBytes(lpgPDF, respuestaAnulacion.pdf)
 						End If
 
-						If lpgFCR.autorizacion IsNot Nothing Then
-							lpgxRespuesta.codTipoAjuste = lpgFCR.autorizacion.codTipoAjuste
-							lpgxRespuesta.codTipoOperacion = lpgFCR.autorizacion.codTipoOperacion
-							lpgxRespuesta.estado = lpgFCR.autorizacion.estado
-							lpgxRespuesta.nroOrden = lpgFCR.autorizacion.nroOrden
-							lpgxRespuesta.ptoemision = lpgFCR.autorizacion.ptoEmision
-							lpgxRespuesta.numeroContrato = lpgFCR.autorizacion.numeroContrato
-							If lpgFCR.autorizacion.coeSpecified Then lpgxRespuesta.coe = lpgFCR.autorizacion.coe
-							If lpgFCR.autorizacion.coeAjustadoSpecified Then lpgxRespuesta.coeAjustado = lpgFCR.autorizacion.coeAjustado
-							If lpgFCR.autorizacion.fechaLiquidacionSpecified Then lpgxRespuesta.fechaLiquidacion = lpgFCR.autorizacion.fechaLiquidacion
-							If lpgFCR.autorizacion.importeIvaSpecified Then lpgxRespuesta.importeiva = lpgFCR.autorizacion.importeIva
-							If lpgFCR.autorizacion.nroOpComercialSpecified Then lpgxRespuesta.nroOpComercial = lpgFCR.autorizacion.nroOpComercial
-							If lpgFCR.autorizacion.operacionConIvaSpecified Then lpgxRespuesta.operacionConIva = lpgFCR.autorizacion.operacionConIva
-							If lpgFCR.autorizacion.precioOperacionSpecified Then lpgxRespuesta.precioOperacion = lpgFCR.autorizacion.precioOperacion
-							If lpgFCR.autorizacion.subTotalSpecified Then lpgxRespuesta.subtotal = lpgFCR.autorizacion.subTotal
-							If lpgFCR.autorizacion.totalDeduccionSpecified Then lpgxRespuesta.totalDeduccion = lpgFCR.autorizacion.totalDeduccion
-							If lpgFCR.autorizacion.totalNetoAPagarSpecified Then lpgxRespuesta.totalNetoAPagar = lpgFCR.autorizacion.totalNetoAPagar
-							If lpgFCR.autorizacion.totalOtrasRetencionesSpecified Then lpgxRespuesta.totalOtrasRetenciones = lpgFCR.autorizacion.totalOtrasRetenciones
-							If lpgFCR.autorizacion.totalPagoSegunCondicionSpecified Then lpgxRespuesta.totalPagoSegunCondicion = lpgFCR.autorizacion.totalPagoSegunCondicion
-							If lpgFCR.autorizacion.totalPesoNetoSpecified Then lpgxRespuesta.totalPesoNeto = lpgFCR.autorizacion.totalPesoNeto
-							If lpgFCR.autorizacion.totalRetencionSpecified Then lpgxRespuesta.totalRetencion = lpgFCR.autorizacion.totalRetencion
-							If lpgFCR.autorizacion.totalRetencionAfipSpecified Then lpgxRespuesta.totalRetencionAfip = lpgFCR.autorizacion.totalRetencionAfip
-							If lpgFCR.autorizacion.deducciones Is Nothing Then
+						If respuestaAnulacion.autorizacion IsNot Nothing Then
+							lpgxRespuesta.codTipoAjuste = respuestaAnulacion.autorizacion.codTipoAjuste
+							lpgxRespuesta.codTipoOperacion = respuestaAnulacion.autorizacion.codTipoOperacion
+							lpgxRespuesta.estado = respuestaAnulacion.autorizacion.estado
+							lpgxRespuesta.nroOrden = respuestaAnulacion.autorizacion.nroOrden
+							lpgxRespuesta.ptoemision = respuestaAnulacion.autorizacion.ptoEmision
+							lpgxRespuesta.numeroContrato = respuestaAnulacion.autorizacion.numeroContrato
+							If respuestaAnulacion.autorizacion.coeSpecified Then lpgxRespuesta.coe = respuestaAnulacion.autorizacion.coe
+							If respuestaAnulacion.autorizacion.coeAjustadoSpecified Then lpgxRespuesta.coeAjustado = respuestaAnulacion.autorizacion.coeAjustado
+							If respuestaAnulacion.autorizacion.fechaLiquidacionSpecified Then lpgxRespuesta.fechaLiquidacion = respuestaAnulacion.autorizacion.fechaLiquidacion
+							If respuestaAnulacion.autorizacion.importeIvaSpecified Then lpgxRespuesta.importeiva = respuestaAnulacion.autorizacion.importeIva
+							If respuestaAnulacion.autorizacion.nroOpComercialSpecified Then lpgxRespuesta.nroOpComercial = respuestaAnulacion.autorizacion.nroOpComercial
+							If respuestaAnulacion.autorizacion.operacionConIvaSpecified Then lpgxRespuesta.operacionConIva = respuestaAnulacion.autorizacion.operacionConIva
+							If respuestaAnulacion.autorizacion.precioOperacionSpecified Then lpgxRespuesta.precioOperacion = respuestaAnulacion.autorizacion.precioOperacion
+							If respuestaAnulacion.autorizacion.subTotalSpecified Then lpgxRespuesta.subtotal = respuestaAnulacion.autorizacion.subTotal
+							If respuestaAnulacion.autorizacion.totalDeduccionSpecified Then lpgxRespuesta.totalDeduccion = respuestaAnulacion.autorizacion.totalDeduccion
+							If respuestaAnulacion.autorizacion.totalNetoAPagarSpecified Then lpgxRespuesta.totalNetoAPagar = respuestaAnulacion.autorizacion.totalNetoAPagar
+							If respuestaAnulacion.autorizacion.totalOtrasRetencionesSpecified Then lpgxRespuesta.totalOtrasRetenciones = respuestaAnulacion.autorizacion.totalOtrasRetenciones
+							If respuestaAnulacion.autorizacion.totalPagoSegunCondicionSpecified Then lpgxRespuesta.totalPagoSegunCondicion = respuestaAnulacion.autorizacion.totalPagoSegunCondicion
+							If respuestaAnulacion.autorizacion.totalPesoNetoSpecified Then lpgxRespuesta.totalPesoNeto = respuestaAnulacion.autorizacion.totalPesoNeto
+							If respuestaAnulacion.autorizacion.totalRetencionSpecified Then lpgxRespuesta.totalRetencion = respuestaAnulacion.autorizacion.totalRetencion
+							If respuestaAnulacion.autorizacion.totalRetencionAfipSpecified Then lpgxRespuesta.totalRetencionAfip = respuestaAnulacion.autorizacion.totalRetencionAfip
+							If respuestaAnulacion.autorizacion.deducciones Is Nothing Then
 								iCantidad = 0
 							Else
-								iCantidad = lpgFCR.autorizacion.deducciones.Length
+								iCantidad = respuestaAnulacion.autorizacion.deducciones.Length
 							End If
 							' An answer with no deductions gives a zero-length array rather than
 							' Nothing.
 							ReDim lpgxRespuesta.deducciones(iCantidad - 1)
 							For ix = 0 To iCantidad - 1
-								lpgxRespuesta.deducciones(ix).alicuotaIva = Convert.ToDouble(lpgFCR.autorizacion.deducciones(ix).deduccion.alicuotaIva)
-								lpgxRespuesta.deducciones(ix).codigoConcepto = lpgFCR.autorizacion.deducciones(ix).deduccion.codigoConcepto
-								lpgxRespuesta.deducciones(ix).detalleAclaratorio = lpgFCR.autorizacion.deducciones(ix).deduccion.detalleAclaratorio
-								lpgxRespuesta.deducciones(ix).importeDeduccion = lpgFCR.autorizacion.deducciones(ix).importeDeduccion
-								lpgxRespuesta.deducciones(ix).importeIva = lpgFCR.autorizacion.deducciones(ix).importeIva
-								If lpgFCR.autorizacion.deducciones(ix).deduccion.baseCalculoSpecified Then lpgxRespuesta.deducciones(ix).baseCalculo = Convert.ToDouble(lpgFCR.autorizacion.deducciones(ix).deduccion.baseCalculo)
-								If lpgFCR.autorizacion.deducciones(ix).deduccion.comisionGastosAdmSpecified Then lpgxRespuesta.deducciones(ix).comisionGastosAdm = Convert.ToDouble(lpgFCR.autorizacion.deducciones(ix).deduccion.comisionGastosAdm)
-								If lpgFCR.autorizacion.deducciones(ix).deduccion.diasAlmacenajeSpecified Then lpgxRespuesta.deducciones(ix).diasAlmacenaje = lpgFCR.autorizacion.deducciones(ix).deduccion.diasAlmacenaje
-								If lpgFCR.autorizacion.deducciones(ix).deduccion.precioPKGdiarioSpecified Then lpgxRespuesta.deducciones(ix).precioPKGdiario = Convert.ToDouble(lpgFCR.autorizacion.deducciones(ix).deduccion.precioPKGdiario)
+								lpgxRespuesta.deducciones(ix).alicuotaIva = Convert.ToDouble(respuestaAnulacion.autorizacion.deducciones(ix).deduccion.alicuotaIva)
+								lpgxRespuesta.deducciones(ix).codigoConcepto = respuestaAnulacion.autorizacion.deducciones(ix).deduccion.codigoConcepto
+								lpgxRespuesta.deducciones(ix).detalleAclaratorio = respuestaAnulacion.autorizacion.deducciones(ix).deduccion.detalleAclaratorio
+								lpgxRespuesta.deducciones(ix).importeDeduccion = respuestaAnulacion.autorizacion.deducciones(ix).importeDeduccion
+								lpgxRespuesta.deducciones(ix).importeIva = respuestaAnulacion.autorizacion.deducciones(ix).importeIva
+								If respuestaAnulacion.autorizacion.deducciones(ix).deduccion.baseCalculoSpecified Then lpgxRespuesta.deducciones(ix).baseCalculo = Convert.ToDouble(respuestaAnulacion.autorizacion.deducciones(ix).deduccion.baseCalculo)
+								If respuestaAnulacion.autorizacion.deducciones(ix).deduccion.comisionGastosAdmSpecified Then lpgxRespuesta.deducciones(ix).comisionGastosAdm = Convert.ToDouble(respuestaAnulacion.autorizacion.deducciones(ix).deduccion.comisionGastosAdm)
+								If respuestaAnulacion.autorizacion.deducciones(ix).deduccion.diasAlmacenajeSpecified Then lpgxRespuesta.deducciones(ix).diasAlmacenaje = respuestaAnulacion.autorizacion.deducciones(ix).deduccion.diasAlmacenaje
+								If respuestaAnulacion.autorizacion.deducciones(ix).deduccion.precioPKGdiarioSpecified Then lpgxRespuesta.deducciones(ix).precioPKGdiario = Convert.ToDouble(respuestaAnulacion.autorizacion.deducciones(ix).deduccion.precioPKGdiario)
 							Next
-							If lpgFCR.autorizacion.retenciones Is Nothing Then
+							If respuestaAnulacion.autorizacion.retenciones Is Nothing Then
 								iCantidad = 0
 							Else
-								iCantidad = lpgFCR.autorizacion.retenciones.Length
+								iCantidad = respuestaAnulacion.autorizacion.retenciones.Length
 							End If
 							' An answer with no withholdings gives a zero-length array rather than
 							' Nothing.
 							ReDim lpgxRespuesta.retenciones(iCantidad - 1)
 							For ix = 0 To iCantidad - 1
-								lpgxRespuesta.retenciones(ix).alicuota = Convert.ToDouble(lpgFCR.autorizacion.retenciones(ix).retencion.alicuota)
-								lpgxRespuesta.retenciones(ix).codigoConcepto = lpgFCR.autorizacion.retenciones(ix).retencion.codigoConcepto
-								lpgxRespuesta.retenciones(ix).detalleAclaratorio = lpgFCR.autorizacion.retenciones(ix).retencion.detalleAclaratorio
-								lpgxRespuesta.retenciones(ix).importeretencion = lpgFCR.autorizacion.retenciones(ix).importeRetencion
-								If lpgFCR.autorizacion.retenciones(ix).retencion.baseCalculoSpecified Then lpgxRespuesta.retenciones(ix).baseCalculo = Convert.ToDouble(lpgFCR.autorizacion.retenciones(ix).retencion.baseCalculo)
-								If lpgFCR.autorizacion.retenciones(ix).retencion.fechaCertificadoRetencionSpecified Then lpgxRespuesta.retenciones(ix).fechaCertificadoRetencion = lpgFCR.autorizacion.retenciones(ix).retencion.fechaCertificadoRetencion
-								If lpgFCR.autorizacion.retenciones(ix).retencion.importeCertificadoRetencionSpecified Then lpgxRespuesta.retenciones(ix).importecertificadoretencion = Convert.ToDouble(lpgFCR.autorizacion.retenciones(ix).retencion.importeCertificadoRetencion)
-								If lpgFCR.autorizacion.retenciones(ix).retencion.nroCertificadoRetencionSpecified Then lpgxRespuesta.retenciones(ix).nrocertificadoretencion = lpgFCR.autorizacion.retenciones(ix).retencion.nroCertificadoRetencion
+								lpgxRespuesta.retenciones(ix).alicuota = Convert.ToDouble(respuestaAnulacion.autorizacion.retenciones(ix).retencion.alicuota)
+								lpgxRespuesta.retenciones(ix).codigoConcepto = respuestaAnulacion.autorizacion.retenciones(ix).retencion.codigoConcepto
+								lpgxRespuesta.retenciones(ix).detalleAclaratorio = respuestaAnulacion.autorizacion.retenciones(ix).retencion.detalleAclaratorio
+								lpgxRespuesta.retenciones(ix).importeretencion = respuestaAnulacion.autorizacion.retenciones(ix).importeRetencion
+								If respuestaAnulacion.autorizacion.retenciones(ix).retencion.baseCalculoSpecified Then lpgxRespuesta.retenciones(ix).baseCalculo = Convert.ToDouble(respuestaAnulacion.autorizacion.retenciones(ix).retencion.baseCalculo)
+								If respuestaAnulacion.autorizacion.retenciones(ix).retencion.fechaCertificadoRetencionSpecified Then lpgxRespuesta.retenciones(ix).fechaCertificadoRetencion = respuestaAnulacion.autorizacion.retenciones(ix).retencion.fechaCertificadoRetencion
+								If respuestaAnulacion.autorizacion.retenciones(ix).retencion.importeCertificadoRetencionSpecified Then lpgxRespuesta.retenciones(ix).importecertificadoretencion = Convert.ToDouble(respuestaAnulacion.autorizacion.retenciones(ix).retencion.importeCertificadoRetencion)
+								If respuestaAnulacion.autorizacion.retenciones(ix).retencion.nroCertificadoRetencionSpecified Then lpgxRespuesta.retenciones(ix).nrocertificadoretencion = respuestaAnulacion.autorizacion.retenciones(ix).retencion.nroCertificadoRetencion
 							Next
 						End If
 						' This runs only after the answer has been copied, so a copy failure
@@ -312,7 +312,7 @@ Partial Public Class Factura
 								Dim x As System.Xml.Serialization.XmlSerializer
 								x = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgLiqConsReturnType))
 								Writer = New StreamWriter(ArchivoXMLRecibido)
-								x.Serialize(Writer, lpgFCR)
+								x.Serialize(Writer, respuestaAnulacion)
 								Writer.Close()
 							Catch ex As Exception
 								strArchivoXMLError = ex.Message
@@ -374,28 +374,28 @@ Partial Public Class Factura
 						lpgImprimir = lpgAFIPTest.LpgSiNoType.S
 						lpgOriginal = False
 					End If
-					Dim lpgFCAEA As lpgAFIPTest.LpgAnulacionReturnType
-					lpgFCAEA = myLpgService.lsgAnular(lpgxAutorizacion, strCOE, lpgImprimir, Not lpgOriginal)
+					Dim respuestaAnulacion As lpgAFIPTest.LpgAnulacionReturnType
+					respuestaAnulacion = myLpgService.lsgAnular(lpgxAutorizacion, strCOE, lpgImprimir, Not lpgOriginal)
 
-					If lpgFCAEA Is Nothing Then
+					If respuestaAnulacion Is Nothing Then
 						blnRetorno = False
 					Else
-						If lpgPDF = "" Or lpgFCAEA.pdf Is Nothing Then
+						If lpgPDF = "" Or respuestaAnulacion.pdf Is Nothing Then
 						Else
-							File.WriteAllBytes(lpgPDF, lpgFCAEA.pdf)
+							File.WriteAllBytes(lpgPDF, respuestaAnulacion.pdf)
 						End If
-						strRetorno = lpgFCAEA.resultado
-						If lpgFCAEA.errores IsNot Nothing Then lpgCargarErrores(lpgFCAEA.errores, 0)
+						strRetorno = respuestaAnulacion.resultado
+						If respuestaAnulacion.errores IsNot Nothing Then lpgCargarErrores(respuestaAnulacion.errores, 0)
 						' Here both errores and erroresFormato are loaded with 0 as the second
 						' argument.
-						If lpgFCAEA.erroresFormato IsNot Nothing Then lpgCargarErrores(lpgFCAEA.erroresFormato, 0)
+						If respuestaAnulacion.erroresFormato IsNot Nothing Then lpgCargarErrores(respuestaAnulacion.erroresFormato, 0)
 						If ArchivoXMLRecibido <> "" Then
 							Try
 								Dim Writer As StreamWriter
 								Dim x As System.Xml.Serialization.XmlSerializer
 								x = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAnulacionReturnType))
 								Writer = New StreamWriter(ArchivoXMLRecibido)
-								x.Serialize(Writer, lpgFCAEA)
+								x.Serialize(Writer, respuestaAnulacion)
 								Writer.Close()
 							Catch ex As Exception
 								strArchivoXMLError = ex.Message
@@ -441,29 +441,29 @@ Partial Public Class Factura
 						lpgImprimir = lpgAFIP.LpgSiNoType.S
 						lpgOriginal = False
 					End If
-					Dim lpgFCAEA As lpgAFIP.LpgAnulacionReturnType
-					lpgFCAEA = myLpgService.lsgAnular(lpgxAutorizacion, strCOE, lpgImprimir, Not lpgOriginal)
+					Dim respuestaAnulacion As lpgAFIP.LpgAnulacionReturnType
+					respuestaAnulacion = myLpgService.lsgAnular(lpgxAutorizacion, strCOE, lpgImprimir, Not lpgOriginal)
 
-					If lpgFCAEA Is Nothing Then
+					If respuestaAnulacion Is Nothing Then
 						blnRetorno = False
 					Else
-						If lpgPDF = "" Or lpgFCAEA.pdf Is Nothing Then
+						If lpgPDF = "" Or respuestaAnulacion.pdf Is Nothing Then
 						Else
-							File.WriteAllBytes(lpgPDF, lpgFCAEA.pdf)
+							File.WriteAllBytes(lpgPDF, respuestaAnulacion.pdf)
 						End If
 						' resultado is taken before errors are loaded, so a failure inside
 						' lpgCargarErroresReal still leaves strRetorno set. That value is returned
 						' even though error 6 is recorded.
-						strRetorno = lpgFCAEA.resultado
-						If lpgFCAEA.errores IsNot Nothing Then lpgCargarErroresReal(lpgFCAEA.errores, 0)
-						If lpgFCAEA.erroresFormato IsNot Nothing Then lpgCargarErroresReal(lpgFCAEA.erroresFormato, 0)
+						strRetorno = respuestaAnulacion.resultado
+						If respuestaAnulacion.errores IsNot Nothing Then lpgCargarErroresReal(respuestaAnulacion.errores, 0)
+						If respuestaAnulacion.erroresFormato IsNot Nothing Then lpgCargarErroresReal(respuestaAnulacion.erroresFormato, 0)
 						If ArchivoXMLRecibido <> "" Then
 							Try
 								Dim Writer As StreamWriter
 								Dim x As System.Xml.Serialization.XmlSerializer
 								x = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgAnulacionReturnType))
 								Writer = New StreamWriter(ArchivoXMLRecibido)
-								x.Serialize(Writer, lpgFCAEA)
+								x.Serialize(Writer, respuestaAnulacion)
 								Writer.Close()
 							Catch ex As Exception
 								strArchivoXMLError = ex.Message
