@@ -50,7 +50,7 @@ Partial Public Class Factura
 
             If bSuccess Then
                 Dim Solicitud As lumAFIPTest.ConsultarLiquidacionPorCaeSolicitud
-                Dim BBLiquidacion As lumAFIPTest.LiquidacionDetalleRespuesta = Nothing
+                Dim respuesta As lumAFIPTest.LiquidacionDetalleRespuesta = Nothing
 
                 Solicitud = New lumAFIPTest.ConsultarLiquidacionPorCaeSolicitud
 
@@ -81,37 +81,37 @@ Partial Public Class Factura
                 End If
 
                 Try
-                    Dim BBService As New lumAFIPTest.LumService
+                    Dim servicio As New lumAFIPTest.LumService
 
-                    BBService.Url = lumDireccionServicioTestURL
+                    servicio.Url = lumDireccionServicioTestURL
                     ' With no proxy user name, the client keeps its default proxy settings.
                     If ProxyUserName = "" Then
                     Else
-                        BBService.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
 
-                    BBLiquidacion = BBService.consultarLiquidacionPorCae(autTest, Solicitud)
+                    respuesta = servicio.consultarLiquidacionPorCae(autTest, Solicitud)
 
                     ' Stored before the Nothing check, so a reply carrying only errores stays
                     ' readable after the call.
-                    xlumRespuestaLiquidacion = BBLiquidacion
-                    If BBLiquidacion Is Nothing Then
+                    xlumRespuestaLiquidacion = respuesta
+                    If respuesta Is Nothing Then
                         bSuccess = False
                     Else
                         bSuccess = True
 
                         ' errores and liquidacion are checked independently, since a reply may
                         ' carry either, both or neither.
-                        If Not BBLiquidacion.errores Is Nothing Then lumCargarErrores(BBLiquidacion.errores, 0)
+                        If Not respuesta.errores Is Nothing Then lumCargarErrores(respuesta.errores, 0)
 
-                        If Not BBLiquidacion.liquidacion Is Nothing Then
+                        If Not respuesta.liquidacion Is Nothing Then
 
                             ' Here the PDF sits inside liquidacion. It is written only when a path
                             ' is set and the reply holds bytes. A write failure goes to
                             ' strArchivoXMLError and leaves the result True.
-                            If lumPDF <> "" And Not BBLiquidacion.liquidacion.pdf Is Nothing Then
+                            If lumPDF <> "" And Not respuesta.liquidacion.pdf Is Nothing Then
                                 Try
-                                    System.IO.File.WriteAllBytes(lumPDF, BBLiquidacion.liquidacion.pdf)
+                                    System.IO.File.WriteAllBytes(lumPDF, respuesta.liquidacion.pdf)
                                 Catch e As Exception
                                     strArchivoXMLError = e.Message
                                 End Try
@@ -129,13 +129,13 @@ Partial Public Class Factura
                 End Try
 
 
-                ' Runs even when the call threw, in which case BBLiquidacion is still Nothing from
+                ' Runs even when the call threw, in which case respuesta is still Nothing from
                 ' its declaration.
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim myMensaje As lumAFIPTest.LiquidacionDetalleRespuesta
 
-                        myMensaje = BBLiquidacion
+                        myMensaje = respuesta
                         Dim writer As System.IO.StreamWriter
                         Dim myXmlSerializer As New System.Xml.Serialization.XmlSerializer(GetType(lumAFIPTest.LiquidacionDetalleRespuesta))
                         writer = New System.IO.StreamWriter(ArchivoXMLRecibido)
@@ -154,12 +154,12 @@ Partial Public Class Factura
             ' call goes out only with a valid ticket, Modo set to Fiscal and a valid license. Any
             ' other mode is reported as "ticket invalido" with code 665.
             If lumTicketValido And (Modo = modoFiscal.Test Or (Modo = modoFiscal.Fiscal And lumLicenciaValida)) Then
-                Dim autlum As lumAFIP.Auth
-                autlum = New lumAFIP.Auth
+                Dim autReal As lumAFIP.Auth
+                autReal = New lumAFIP.Auth
                 Try
-                    autlum.cuit = cuit
-                    autlum.token = lumtoken
-                    autlum.sign = lumSign
+                    autReal.cuit = cuit
+                    autReal.token = lumtoken
+                    autReal.sign = lumSign
                 Catch e As Exception
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = e.Message
@@ -168,7 +168,7 @@ Partial Public Class Factura
 
                 If bSuccess Then
                     Dim Solicitud As lumAFIP.ConsultarLiquidacionPorCaeSolicitud
-                    Dim BBLiquidacion As lumAFIP.LiquidacionDetalleRespuesta = Nothing
+                    Dim respuesta As lumAFIP.LiquidacionDetalleRespuesta = Nothing
 
                     Solicitud = New lumAFIP.ConsultarLiquidacionPorCaeSolicitud
 
@@ -195,31 +195,31 @@ Partial Public Class Factura
                     End If
 
                     Try
-                        Dim BBService As New lumAFIP.LumService
+                        Dim servicio As New lumAFIP.LumService
 
-                        BBService.Url = lumDireccionServicioURL
+                        servicio.Url = lumDireccionServicioURL
                         If ProxyUserName = "" Then
                         Else
-                            BBService.Proxy = proxydatos()
+                            servicio.Proxy = proxydatos()
                         End If
 
-                        BBLiquidacion = BBService.consultarLiquidacionPorCae(autlum, Solicitud)
+                        respuesta = servicio.consultarLiquidacionPorCae(autReal, Solicitud)
 
                         ' Production replies go to the Real field; the test field stays Nothing
                         ' after this call.
-                        xlumRespuestaLiquidacionReal = BBLiquidacion
-                        If BBLiquidacion Is Nothing Then
+                        xlumRespuestaLiquidacionReal = respuesta
+                        If respuesta Is Nothing Then
                             bSuccess = False
                         Else
                             bSuccess = True
-                            If Not BBLiquidacion.errores Is Nothing Then lumCargarErroresReal(BBLiquidacion.errores, 0)
-                            If Not BBLiquidacion.liquidacion Is Nothing Then
+                            If Not respuesta.errores Is Nothing Then lumCargarErroresReal(respuesta.errores, 0)
+                            If Not respuesta.liquidacion Is Nothing Then
 
                                 ' A failed PDF write is recorded in strArchivoXMLError only and
                                 ' does not turn the result to False.
-                                If lumPDF <> "" And Not BBLiquidacion.liquidacion.pdf Is Nothing Then
+                                If lumPDF <> "" And Not respuesta.liquidacion.pdf Is Nothing Then
                                     Try
-                                        System.IO.File.WriteAllBytes(lumPDF, BBLiquidacion.liquidacion.pdf)
+                                        System.IO.File.WriteAllBytes(lumPDF, respuesta.liquidacion.pdf)
                                     Catch e As Exception
                                         strArchivoXMLError = e.Message
                                     End Try
@@ -236,11 +236,11 @@ Partial Public Class Factura
                     End Try
 
 
-                    ' Runs even after a failed call, when BBLiquidacion is still Nothing.
+                    ' Runs even after a failed call, when respuesta is still Nothing.
                     If ArchivoXMLRecibido <> "" Then
                         Try
                             Dim myMensaje As lumAFIP.LiquidacionDetalleRespuesta
-                            myMensaje = BBLiquidacion
+                            myMensaje = respuesta
                             Dim writer As System.IO.StreamWriter
                             Dim myXmlSerializer As New System.Xml.Serialization.XmlSerializer(GetType(lumAFIP.LiquidacionDetalleRespuesta))
                             writer = New System.IO.StreamWriter(ArchivoXMLRecibido)
@@ -304,7 +304,7 @@ Partial Public Class Factura
 
             If bSuccess Then
                 Dim Solicitud As lumAFIPTest.ConsultarLiquidacionPorNroComprobanteSolicitud
-                Dim BBLiquidacion As lumAFIPTest.LiquidacionDetalleRespuesta = Nothing
+                Dim respuesta As lumAFIPTest.LiquidacionDetalleRespuesta = Nothing
 
                 Solicitud = New lumAFIPTest.ConsultarLiquidacionPorNroComprobanteSolicitud
 
@@ -338,30 +338,30 @@ Partial Public Class Factura
                 End If
 
                 Try
-                    Dim BBService As New lumAFIPTest.LumService
+                    Dim servicio As New lumAFIPTest.LumService
 
-                    BBService.Url = lumDireccionServicioTestURL
+                    servicio.Url = lumDireccionServicioTestURL
                     If ProxyUserName = "" Then
                     Else
-                        BBService.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
 
-                    BBLiquidacion = BBService.consultarLiquidacionPorNroComprobante(autTest, Solicitud)
+                    respuesta = servicio.consultarLiquidacionPorNroComprobante(autTest, Solicitud)
 
                     ' Kept before the Nothing check so error-only replies remain readable.
-                    xlumRespuestaLiquidacion = BBLiquidacion
-                    If BBLiquidacion Is Nothing Then
+                    xlumRespuestaLiquidacion = respuesta
+                    If respuesta Is Nothing Then
                         bSuccess = False
                     Else
                         bSuccess = True
 
-                        If Not BBLiquidacion.errores Is Nothing Then lumCargarErrores(BBLiquidacion.errores, 0)
+                        If Not respuesta.errores Is Nothing Then lumCargarErrores(respuesta.errores, 0)
 
-                        If Not BBLiquidacion.liquidacion Is Nothing Then
+                        If Not respuesta.liquidacion Is Nothing Then
 
-                            If lumPDF <> "" And Not BBLiquidacion.liquidacion.pdf Is Nothing Then
+                            If lumPDF <> "" And Not respuesta.liquidacion.pdf Is Nothing Then
                                 Try
-                                    System.IO.File.WriteAllBytes(lumPDF, BBLiquidacion.liquidacion.pdf)
+                                    System.IO.File.WriteAllBytes(lumPDF, respuesta.liquidacion.pdf)
                                 Catch e As Exception
                                     strArchivoXMLError = e.Message
                                 End Try
@@ -379,12 +379,12 @@ Partial Public Class Factura
                 End Try
 
 
-                ' Runs even when the call threw, with BBLiquidacion still Nothing.
+                ' Runs even when the call threw, with respuesta still Nothing.
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim myMensaje As lumAFIPTest.LiquidacionDetalleRespuesta
 
-                        myMensaje = BBLiquidacion
+                        myMensaje = respuesta
                         Dim writer As System.IO.StreamWriter
                         Dim myXmlSerializer As New System.Xml.Serialization.XmlSerializer(GetType(lumAFIPTest.LiquidacionDetalleRespuesta))
                         writer = New System.IO.StreamWriter(ArchivoXMLRecibido)
@@ -400,12 +400,12 @@ Partial Public Class Factura
 
         Else
             If lumTicketValido And (Modo = modoFiscal.Test Or (Modo = modoFiscal.Fiscal And lumLicenciaValida)) Then
-                Dim autlum As lumAFIP.Auth
-                autlum = New lumAFIP.Auth
+                Dim autReal As lumAFIP.Auth
+                autReal = New lumAFIP.Auth
                 Try
-                    autlum.cuit = cuit
-                    autlum.token = lumtoken
-                    autlum.sign = lumSign
+                    autReal.cuit = cuit
+                    autReal.token = lumtoken
+                    autReal.sign = lumSign
                 Catch e As Exception
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = e.Message
@@ -414,7 +414,7 @@ Partial Public Class Factura
 
                 If bSuccess Then
                     Dim Solicitud As lumAFIP.ConsultarLiquidacionPorNroComprobanteSolicitud
-                    Dim BBLiquidacion As lumAFIP.LiquidacionDetalleRespuesta = Nothing
+                    Dim respuesta As lumAFIP.LiquidacionDetalleRespuesta = Nothing
 
                     Solicitud = New lumAFIP.ConsultarLiquidacionPorNroComprobanteSolicitud
 
@@ -446,28 +446,28 @@ Partial Public Class Factura
                     End If
 
                     Try
-                        Dim BBService As New lumAFIP.LumService
+                        Dim servicio As New lumAFIP.LumService
 
-                        BBService.Url = lumDireccionServicioURL
+                        servicio.Url = lumDireccionServicioURL
                         If ProxyUserName = "" Then
                         Else
-                            BBService.Proxy = proxydatos()
+                            servicio.Proxy = proxydatos()
                         End If
 
-                        BBLiquidacion = BBService.consultarLiquidacionPorNroComprobante(autlum, Solicitud)
+                        respuesta = servicio.consultarLiquidacionPorNroComprobante(autReal, Solicitud)
 
                         ' Production replies go to the Real field only.
-                        xlumRespuestaLiquidacionReal = BBLiquidacion
-                        If BBLiquidacion Is Nothing Then
+                        xlumRespuestaLiquidacionReal = respuesta
+                        If respuesta Is Nothing Then
                             bSuccess = False
                         Else
                             bSuccess = True
-                            If Not BBLiquidacion.errores Is Nothing Then lumCargarErroresReal(BBLiquidacion.errores, 0)
-                            If Not BBLiquidacion.liquidacion Is Nothing Then
+                            If Not respuesta.errores Is Nothing Then lumCargarErroresReal(respuesta.errores, 0)
+                            If Not respuesta.liquidacion Is Nothing Then
 
-                                If lumPDF <> "" And Not BBLiquidacion.liquidacion.pdf Is Nothing Then
+                                If lumPDF <> "" And Not respuesta.liquidacion.pdf Is Nothing Then
                                     Try
-                                        System.IO.File.WriteAllBytes(lumPDF, BBLiquidacion.liquidacion.pdf)
+                                        System.IO.File.WriteAllBytes(lumPDF, respuesta.liquidacion.pdf)
                                     Catch e As Exception
                                         strArchivoXMLError = e.Message
                                     End Try
@@ -484,11 +484,11 @@ Partial Public Class Factura
                     End Try
 
 
-                    ' Runs even after a failed call, when BBLiquidacion is still Nothing.
+                    ' Runs even after a failed call, when respuesta is still Nothing.
                     If ArchivoXMLRecibido <> "" Then
                         Try
                             Dim myMensaje As lumAFIP.LiquidacionDetalleRespuesta
-                            myMensaje = BBLiquidacion
+                            myMensaje = respuesta
                             Dim writer As System.IO.StreamWriter
                             Dim myXmlSerializer As New System.Xml.Serialization.XmlSerializer(GetType(lumAFIP.LiquidacionDetalleRespuesta))
                             writer = New System.IO.StreamWriter(ArchivoXMLRecibido)
@@ -550,7 +550,7 @@ Partial Public Class Factura
 
             If bSuccess Then
                 Dim Solicitud As lspAFIPTest.ConsultarLiquidacionPorNroComprobanteSolicitud
-                Dim BBLiquidacion As lspAFIPTest.LiquidacionDetalleRespuesta = Nothing
+                Dim respuesta As lspAFIPTest.LiquidacionDetalleRespuesta = Nothing
 
 
                 ' The lsp request carries no pdf flag. The file is written whenever lspPDF is set
@@ -581,36 +581,36 @@ Partial Public Class Factura
                 End If
 
                 Try
-                    Dim BBService As New lspAFIPTest.LspService
+                    Dim servicio As New lspAFIPTest.LspService
 
-                    BBService.Url = lspDireccionServicioTestURL
+                    servicio.Url = lspDireccionServicioTestURL
                     If ProxyUserName = "" Then
                     Else
-                        BBService.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
 
-                    BBLiquidacion = BBService.consultarLiquidacionPorNroComprobante(autTest, Solicitud)
+                    respuesta = servicio.consultarLiquidacionPorNroComprobante(autTest, Solicitud)
 
                     ' Stored before the Nothing check so an error-only reply stays readable.
-                    xlspRespuestaLiquidacion = BBLiquidacion
-                    If BBLiquidacion Is Nothing Then
+                    xlspRespuestaLiquidacion = respuesta
+                    If respuesta Is Nothing Then
                         bSuccess = False
                     Else
                         bSuccess = True
 
-                        If Not BBLiquidacion.errores Is Nothing Then lspCargarErrores(BBLiquidacion.errores, 0)
+                        If Not respuesta.errores Is Nothing Then lspCargarErrores(respuesta.errores, 0)
 
 
                     End If
 
                     ' In the lsp reply the PDF is a top-level field, not inside a liquidacion
                     ' element.
-                    If Not BBLiquidacion Is Nothing Then
+                    If Not respuesta Is Nothing Then
 
 
-                        If lspPDF <> "" And Not BBLiquidacion.pdf Is Nothing Then
+                        If lspPDF <> "" And Not respuesta.pdf Is Nothing Then
                             Try
-                                System.IO.File.WriteAllBytes(lspPDF, BBLiquidacion.pdf)
+                                System.IO.File.WriteAllBytes(lspPDF, respuesta.pdf)
                             Catch e As Exception
                                 strArchivoXMLError = e.Message
                             End Try
@@ -624,12 +624,12 @@ Partial Public Class Factura
                 End Try
 
 
-                ' Runs even when the call threw, with BBLiquidacion still Nothing.
+                ' Runs even when the call threw, with respuesta still Nothing.
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim myMensaje As lspAFIPTest.LiquidacionDetalleRespuesta
 
-                        myMensaje = BBLiquidacion
+                        myMensaje = respuesta
                         Dim writer As System.IO.StreamWriter
                         Dim myXmlSerializer As New System.Xml.Serialization.XmlSerializer(GetType(lspAFIPTest.LiquidacionDetalleRespuesta))
                         writer = New System.IO.StreamWriter(ArchivoXMLRecibido)
@@ -643,12 +643,12 @@ Partial Public Class Factura
             End If
 
         Else
-            Dim autlum As lspAFIP.Auth
-            autlum = New lspAFIP.Auth
+            Dim autReal As lspAFIP.Auth
+            autReal = New lspAFIP.Auth
             Try
-                autlum.cuit = cuit
-                autlum.token = lsptoken
-                autlum.sign = lspSign
+                autReal.cuit = cuit
+                autReal.token = lsptoken
+                autReal.sign = lspSign
             Catch e As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = e.Message
@@ -657,7 +657,7 @@ Partial Public Class Factura
 
             If bSuccess Then
                 Dim Solicitud As lspAFIP.ConsultarLiquidacionPorNroComprobanteSolicitud
-                Dim BBLiquidacion As lspAFIP.LiquidacionDetalleRespuesta = Nothing
+                Dim respuesta As lspAFIP.LiquidacionDetalleRespuesta = Nothing
 
                 Solicitud = New lspAFIP.ConsultarLiquidacionPorNroComprobanteSolicitud
 
@@ -682,32 +682,32 @@ Partial Public Class Factura
                 End If
 
                 Try
-                    Dim BBService As New lspAFIP.LspService
+                    Dim servicio As New lspAFIP.LspService
 
-                    BBService.Url = lspDireccionServicioURL
+                    servicio.Url = lspDireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        BBService.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
 
-                    BBLiquidacion = BBService.consultarLiquidacionPorNroComprobante(autlum, Solicitud)
+                    respuesta = servicio.consultarLiquidacionPorNroComprobante(autReal, Solicitud)
 
                     ' Production lsp replies are stored in the Real field.
-                    xlspRespuestaRealLiquidacion = BBLiquidacion
-                    If BBLiquidacion Is Nothing Then
+                    xlspRespuestaRealLiquidacion = respuesta
+                    If respuesta Is Nothing Then
                         bSuccess = False
                     Else
                         bSuccess = True
-                        If Not BBLiquidacion.errores Is Nothing Then lspCargarErroresReal(BBLiquidacion.errores, 0)
+                        If Not respuesta.errores Is Nothing Then lspCargarErroresReal(respuesta.errores, 0)
 
                     End If
 
-                    If Not BBLiquidacion Is Nothing Then
+                    If Not respuesta Is Nothing Then
 
                         ' A PDF write failure only sets strArchivoXMLError; the result stays True.
-                        If lspPDF <> "" And Not BBLiquidacion.pdf Is Nothing Then
+                        If lspPDF <> "" And Not respuesta.pdf Is Nothing Then
                             Try
-                                System.IO.File.WriteAllBytes(lspPDF, BBLiquidacion.pdf)
+                                System.IO.File.WriteAllBytes(lspPDF, respuesta.pdf)
                             Catch e As Exception
                                 strArchivoXMLError = e.Message
                             End Try
@@ -721,11 +721,11 @@ Partial Public Class Factura
                 End Try
 
 
-                ' Runs even after a failed call, when BBLiquidacion is still Nothing.
+                ' Runs even after a failed call, when respuesta is still Nothing.
                 If ArchivoXMLRecibido <> "" Then
                     Try
                         Dim myMensaje As lspAFIP.LiquidacionDetalleRespuesta
-                        myMensaje = BBLiquidacion
+                        myMensaje = respuesta
                         Dim writer As System.IO.StreamWriter
                         Dim myXmlSerializer As New System.Xml.Serialization.XmlSerializer(GetType(lspAFIP.LiquidacionDetalleRespuesta))
                         writer = New System.IO.StreamWriter(ArchivoXMLRecibido)
