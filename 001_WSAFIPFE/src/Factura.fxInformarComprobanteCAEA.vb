@@ -90,10 +90,10 @@ Partial Public Class Factura
                         'Asignar los datos
                         Dim actividad(0) As WSAFIPFEC.FXTEST.ActividadType
                         Dim fxcodigositem As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
-                        Dim rtaNOFE1 As WSAFIPFEC.FXTEST.ComprobanteCAEAResponseType = Nothing
+                        Dim rtaComprobanteCAEA As WSAFIPFEC.FXTEST.ComprobanteCAEAResponseType = Nothing
                         Dim fxobservaciones() As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
                         Dim fxEvento() As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
-                        Dim rta2 As WSAFIPFEC.FXTEST.ResultadoSimpleType
+                        Dim rtaResultado As WSAFIPFEC.FXTEST.ResultadoSimpleType
 
                         ' A proxy is attached only when ProxyUserName is not empty; otherwise the
                         ' client keeps its default connection settings.
@@ -426,13 +426,13 @@ Partial Public Class Factura
                         End If
 
                         ' The response, observations, events and the remaining code/description
-                        ' come back through the reference arguments; rta2 is the only return
+                        ' come back through the reference arguments; rtaResultado is the only return
                         ' value. All of them start as Nothing, and the checks below depend on
                         ' that.
-                        rta2 = proxy.informarComprobanteCAEA(fxAuth, objFactura, datFechaEmision, rtaNOFE1, fxobservaciones, fxEvento, fxcodigositem)
+                        rtaResultado = proxy.informarComprobanteCAEA(fxAuth, objFactura, datFechaEmision, rtaComprobanteCAEA, fxobservaciones, fxEvento, fxcodigositem)
 
-                        ' ArchivoXMLRecibido receives rtaNOFE1, and three sibling files receive
-                        ' the first fxEvento entry, the first observation and the rta2 result. If
+                        ' ArchivoXMLRecibido receives rtaComprobanteCAEA, and three sibling files receive
+                        ' the first fxEvento entry, the first observation and rtaResultado. If
                         ' one write fails, strArchivoXMLError is set and the remaining files are
                         ' skipped. The response is still processed either way.
                         If ArchivoXMLRecibido <> "" Then
@@ -440,11 +440,11 @@ Partial Public Class Factura
                             Try
                                 Dim fXMLser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteCAEAResponseType))
                                 Using fSWr1 As New StreamWriter(ArchivoXMLRecibido)
-                                    fXMLser.Serialize(fSWr1, rtaNOFE1)
+                                    fXMLser.Serialize(fSWr1, rtaComprobanteCAEA)
                                 End Using
 
                                 Dim fxcodigositemAConvertir As WSAFIPFEC.FXTEST.CodigoDescripcionType
-                                Dim laux1 As String
+                                Dim cArchivo As String
                                 Dim posPunto As Integer
 
                                 ' Only element 0 is written, so any further entries in the array
@@ -462,14 +462,14 @@ Partial Public Class Factura
                                 posPunto = ArchivoXMLRecibido.LastIndexOf(".")
 
                                 If posPunto < 0 Then
-                                    laux1 = ArchivoXMLRecibido & "Error"
+                                    cArchivo = ArchivoXMLRecibido & "Error"
                                 Else
-                                    laux1 = ArchivoXMLRecibido.Substring(0, posPunto) + "Error." + ArchivoXMLRecibido.Substring(posPunto + 1, ArchivoXMLRecibido.Length - posPunto - 1)
+                                    cArchivo = ArchivoXMLRecibido.Substring(0, posPunto) + "Error." + ArchivoXMLRecibido.Substring(posPunto + 1, ArchivoXMLRecibido.Length - posPunto - 1)
                                 End If
 
 
                                 fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.CodigoDescripcionType))
-                                Using fSWr1 As New StreamWriter(laux1)
+                                Using fSWr1 As New StreamWriter(cArchivo)
                                     fXMLser.Serialize(fSWr1, fxcodigositemAConvertir)
                                 End Using
 
@@ -483,27 +483,27 @@ Partial Public Class Factura
                                 posPunto = ArchivoXMLRecibido.LastIndexOf(".")
 
                                 If posPunto < 0 Then
-                                    laux1 = ArchivoXMLRecibido & "Obs"
+                                    cArchivo = ArchivoXMLRecibido & "Obs"
                                 Else
-                                    laux1 = ArchivoXMLRecibido.Substring(0, posPunto) + "Obs." + ArchivoXMLRecibido.Substring(posPunto + 1, ArchivoXMLRecibido.Length - posPunto - 1)
+                                    cArchivo = ArchivoXMLRecibido.Substring(0, posPunto) + "Obs." + ArchivoXMLRecibido.Substring(posPunto + 1, ArchivoXMLRecibido.Length - posPunto - 1)
                                 End If
 
                                 fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.CodigoDescripcionType))
-                                Using fSWr1 As New StreamWriter(laux1)
+                                Using fSWr1 As New StreamWriter(cArchivo)
                                     fXMLser.Serialize(fSWr1, fxcodigositemAConvertir)
                                 End Using
 
                                 posPunto = ArchivoXMLRecibido.LastIndexOf(".")
 
                                 If posPunto < 0 Then
-                                    laux1 = ArchivoXMLRecibido & "Respuesta"
+                                    cArchivo = ArchivoXMLRecibido & "Respuesta"
                                 Else
-                                    laux1 = ArchivoXMLRecibido.Substring(0, posPunto) + "Respuesta." + ArchivoXMLRecibido.Substring(posPunto + 1, ArchivoXMLRecibido.Length - posPunto - 1)
+                                    cArchivo = ArchivoXMLRecibido.Substring(0, posPunto) + "Respuesta." + ArchivoXMLRecibido.Substring(posPunto + 1, ArchivoXMLRecibido.Length - posPunto - 1)
                                 End If
 
                                 fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.ResultadoSimpleType))
-                                Using fSWr1 As New StreamWriter(laux1)
-                                    fXMLser.Serialize(fSWr1, rta2)
+                                Using fSWr1 As New StreamWriter(cArchivo)
+                                    fXMLser.Serialize(fSWr1, rtaResultado)
                                 End Using
 
                             Catch ex As Exception
@@ -582,12 +582,12 @@ Partial Public Class Factura
                         'fin carga las observaciones
 
 
-                        strfxRespuestaResultado = rta2.ToString
+                        strfxRespuestaResultado = rtaResultado.ToString
 
-                        ' rta2 is an enum, so strfxRespuestaResultado holds the member name. A
-                        ' missing rtaNOFE1 makes the method return False, but the events, errors
+                        ' rtaResultado is an enum, so strfxRespuestaResultado holds the member name. A
+                        ' missing rtaComprobanteCAEA makes the method return False, but the events, errors
                         ' and observations loaded above stay readable.
-                        If rtaNOFE1 Is Nothing Then
+                        If rtaComprobanteCAEA Is Nothing Then
                             lretorno = False
                         Else
 
@@ -595,11 +595,11 @@ Partial Public Class Factura
                             ' filled. Point of sale, number and type are taken from the response,
                             ' not from the request fields.
                             fxIndiceItem = 0
-                            aFxCAEAs(fxIndiceItem).strFxRespuestaCAEA = rtaNOFE1.CAEA
-                            ifxRespuestaNumeroPuntoVenta = rtaNOFE1.numeroPuntoVenta
-                            lfxRespuestaNumeroComprobante = rtaNOFE1.numeroComprobante
+                            aFxCAEAs(fxIndiceItem).strFxRespuestaCAEA = rtaComprobanteCAEA.CAEA
+                            ifxRespuestaNumeroPuntoVenta = rtaComprobanteCAEA.numeroPuntoVenta
+                            lfxRespuestaNumeroComprobante = rtaComprobanteCAEA.numeroComprobante
                             dfxRespuestaFechaEmision = datFechaEmision
-                            ifxRespuestaCodigoTipoComprobante = rtaNOFE1.codigoTipoComprobante
+                            ifxRespuestaCodigoTipoComprobante = rtaComprobanteCAEA.codigoTipoComprobante
                             dfxRespuestaFechaVencimientoCAE = datFechaEmision
 
                             ' carga el QR
@@ -676,8 +676,8 @@ Partial Public Class Factura
                         Dim proxy As New WSAFIPFEC.FXTEST.MTXCAService
                         'Asignar los datos
                         Dim fxcodigositem As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
-                        Dim rtaNOFE1 As WSAFIPFEC.FXTEST.ComprobanteCAEAResponseType = Nothing
-                        Dim rta2 As WSAFIPFEC.FXTEST.ResultadoSimpleType
+                        Dim rtaComprobanteCAEA As WSAFIPFEC.FXTEST.ComprobanteCAEAResponseType = Nothing
+                        Dim rtaResultado As WSAFIPFEC.FXTEST.ResultadoSimpleType
                         Dim fxobservaciones As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
                         Dim fxEvento As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
 
@@ -988,18 +988,18 @@ Partial Public Class Factura
                             proxy.Timeout = TimeOut
                         End If
 
-                        rta2 = proxy.informarComprobanteCAEA(fxAuth, objFactura, datFechaEmision, rtaNOFE1, fxobservaciones, fxEvento, fxcodigositem)
+                        rtaResultado = proxy.informarComprobanteCAEA(fxAuth, objFactura, datFechaEmision, rtaComprobanteCAEA, fxobservaciones, fxEvento, fxcodigositem)
 
                         If ArchivoXMLRecibido <> "" Then
 
                             Try
                                 Dim fXMLser As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.ComprobanteCAEAResponseType))
                                 Using fSWr1 As New StreamWriter(ArchivoXMLRecibido)
-                                    fXMLser.Serialize(fSWr1, rtaNOFE1)
+                                    fXMLser.Serialize(fSWr1, rtaComprobanteCAEA)
                                 End Using
 
                                 Dim fxcodigositemAConvertir As WSAFIPFEC.FXTEST.CodigoDescripcionType
-                                Dim laux1 As String
+                                Dim cArchivo As String
                                 Dim posPunto As Integer
 
 
@@ -1014,13 +1014,13 @@ Partial Public Class Factura
                                 posPunto = ArchivoXMLRecibido.LastIndexOf(".")
 
                                 If posPunto < 0 Then
-                                    laux1 = ArchivoXMLRecibido & "Error"
+                                    cArchivo = ArchivoXMLRecibido & "Error"
                                 Else
-                                    laux1 = ArchivoXMLRecibido.Substring(0, posPunto) + "Error." + ArchivoXMLRecibido.Substring(posPunto + 1, ArchivoXMLRecibido.Length - posPunto - 1)
+                                    cArchivo = ArchivoXMLRecibido.Substring(0, posPunto) + "Error." + ArchivoXMLRecibido.Substring(posPunto + 1, ArchivoXMLRecibido.Length - posPunto - 1)
                                 End If
 
                                 fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.CodigoDescripcionType))
-                                Using fSWr1 As New StreamWriter(laux1)
+                                Using fSWr1 As New StreamWriter(cArchivo)
                                     fXMLser.Serialize(fSWr1, fxcodigositemAConvertir)
                                 End Using
 
@@ -1033,27 +1033,27 @@ Partial Public Class Factura
                                 posPunto = ArchivoXMLRecibido.LastIndexOf(".")
 
                                 If posPunto < 0 Then
-                                    laux1 = ArchivoXMLRecibido & "Obs"
+                                    cArchivo = ArchivoXMLRecibido & "Obs"
                                 Else
-                                    laux1 = ArchivoXMLRecibido.Substring(0, posPunto) + "Obs." + ArchivoXMLRecibido.Substring(posPunto + 1, ArchivoXMLRecibido.Length - posPunto - 1)
+                                    cArchivo = ArchivoXMLRecibido.Substring(0, posPunto) + "Obs." + ArchivoXMLRecibido.Substring(posPunto + 1, ArchivoXMLRecibido.Length - posPunto - 1)
                                 End If
 
                                 fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.CodigoDescripcionType))
-                                Using fSWr1 As New StreamWriter(laux1)
+                                Using fSWr1 As New StreamWriter(cArchivo)
                                     fXMLser.Serialize(fSWr1, fxcodigositemAConvertir)
                                 End Using
 
                                 posPunto = ArchivoXMLRecibido.LastIndexOf(".")
 
                                 If posPunto < 0 Then
-                                    laux1 = ArchivoXMLRecibido & "Respuesta"
+                                    cArchivo = ArchivoXMLRecibido & "Respuesta"
                                 Else
-                                    laux1 = ArchivoXMLRecibido.Substring(0, posPunto) + "Respuesta." + ArchivoXMLRecibido.Substring(posPunto + 1, ArchivoXMLRecibido.Length - posPunto - 1)
+                                    cArchivo = ArchivoXMLRecibido.Substring(0, posPunto) + "Respuesta." + ArchivoXMLRecibido.Substring(posPunto + 1, ArchivoXMLRecibido.Length - posPunto - 1)
                                 End If
 
                                 fXMLser = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.ResultadoSimpleType))
-                                Using fSWr1 As New StreamWriter(laux1)
-                                    fXMLser.Serialize(fSWr1, rta2)
+                                Using fSWr1 As New StreamWriter(cArchivo)
+                                    fXMLser.Serialize(fSWr1, rtaResultado)
                                 End Using
 
                             Catch ex As Exception
@@ -1130,20 +1130,20 @@ Partial Public Class Factura
                         End If
                         'fin carga las observaciones
 
-                        strfxRespuestaResultado = rta2.ToString
+                        strfxRespuestaResultado = rtaResultado.ToString
 
                         ' Without a ComprobanteCAEAResponseType the method returns False, though
                         ' the messages loaded above remain.
-                        If rtaNOFE1 Is Nothing Then
+                        If rtaComprobanteCAEA Is Nothing Then
                             lretorno = False
                         Else
 
                             fxIndiceItem = 0
-                            aFxCAEAs(fxIndiceItem).strFxRespuestaCAEA = rtaNOFE1.CAEA
-                            ifxRespuestaNumeroPuntoVenta = rtaNOFE1.numeroPuntoVenta
-                            lfxRespuestaNumeroComprobante = rtaNOFE1.numeroComprobante
+                            aFxCAEAs(fxIndiceItem).strFxRespuestaCAEA = rtaComprobanteCAEA.CAEA
+                            ifxRespuestaNumeroPuntoVenta = rtaComprobanteCAEA.numeroPuntoVenta
+                            lfxRespuestaNumeroComprobante = rtaComprobanteCAEA.numeroComprobante
                             dfxRespuestaFechaEmision = datFechaEmision
-                            ifxRespuestaCodigoTipoComprobante = rtaNOFE1.codigoTipoComprobante
+                            ifxRespuestaCodigoTipoComprobante = rtaComprobanteCAEA.codigoTipoComprobante
                             dfxRespuestaFechaVencimientoCAE = datFechaEmision
 
                             ' carga el QR
