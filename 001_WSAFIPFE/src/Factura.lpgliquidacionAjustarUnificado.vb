@@ -393,32 +393,32 @@ Partial Public Class Factura
                     If Me.ArchivoXMLEnviado <> "" Then
                         Try
                             Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAjusteUnifBaseType))
-                            Dim texto As New System.IO.StreamWriter(Me.ArchivoXMLEnviado)
-                            serializer.Serialize(texto, xLiquidacionAjusteUnificado)
-                            texto.Close()
+                            Dim writer As New System.IO.StreamWriter(Me.ArchivoXMLEnviado)
+                            serializer.Serialize(writer, xLiquidacionAjusteUnificado)
+                            writer.Close()
                             ' The last dot marks where the digit is inserted. i is reused for the
                             ' credit file name below.
                             Dim i As Integer = ArchivoXMLEnviado.LastIndexOf(".")
-                            Dim strrr As String
+                            Dim cArchivo As String
                             If i < 0 Then
-                                strrr = ArchivoXMLEnviado & "d"
+                                cArchivo = ArchivoXMLEnviado & "d"
                             Else
-                                strrr = Me.ArchivoXMLEnviado.Substring(0, i) & "2." & ArchivoXMLEnviado.Substring(i + 1)
+                                cArchivo = Me.ArchivoXMLEnviado.Substring(0, i) & "2." & ArchivoXMLEnviado.Substring(i + 1)
                             End If
                             serializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAjusteDebitoType))
-                            texto = New System.IO.StreamWriter(strrr)
-                            serializer.Serialize(texto, lpgAjusteDebito)
-                            texto.Close()
+                            writer = New System.IO.StreamWriter(cArchivo)
+                            serializer.Serialize(writer, lpgAjusteDebito)
+                            writer.Close()
                             i = ArchivoXMLEnviado.LastIndexOf(".")
                             If i < 0 Then
-                                strrr = ArchivoXMLEnviado & "c"
+                                cArchivo = ArchivoXMLEnviado & "c"
                             Else
-                                strrr = Me.ArchivoXMLEnviado.Substring(0, i) & "3." & ArchivoXMLEnviado.Substring(i + 1)
+                                cArchivo = Me.ArchivoXMLEnviado.Substring(0, i) & "3." & ArchivoXMLEnviado.Substring(i + 1)
                             End If
                             serializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAjusteCreditoType))
-                            texto = New System.IO.StreamWriter(strrr)
-                            serializer.Serialize(texto, lpgAjusteCredito)
-                            texto.Close()
+                            writer = New System.IO.StreamWriter(cArchivo)
+                            serializer.Serialize(writer, lpgAjusteCredito)
+                            writer.Close()
                         Catch excepcionAfip As Exception
                             strArchivoXMLError = excepcionAfip.Message
                         End Try
@@ -453,9 +453,9 @@ Partial Public Class Factura
                     If ArchivoXMLRecibido <> "" Then
                         Try
                             Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.LpgAjusteUnificadoReturnType))
-                            Dim texto As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                            serializer.Serialize(texto, xRes)
-                            texto.Close()
+                            Dim writer As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                            serializer.Serialize(writer, xRes)
+                            writer.Close()
 
                         Catch excepcionAfip As Exception
                             strArchivoXMLError = excepcionAfip.Message
@@ -802,30 +802,30 @@ Partial Public Class Factura
                     If Me.ArchivoXMLEnviado <> "" Then
                         Try
                             Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgAjusteUnifBaseType))
-                            Dim texto As New System.IO.StreamWriter(Me.ArchivoXMLEnviado)
-                            serializer.Serialize(texto, xLiquidacionAjusteUnificado)
-                            texto.Close()
+                            Dim writer As New System.IO.StreamWriter(Me.ArchivoXMLEnviado)
+                            serializer.Serialize(writer, xLiquidacionAjusteUnificado)
+                            writer.Close()
                             Dim i As Integer = ArchivoXMLEnviado.LastIndexOf(".")
-                            Dim strrr As String
+                            Dim cArchivo As String
                             If i < 0 Then
-                                strrr = ArchivoXMLEnviado & "d"
+                                cArchivo = ArchivoXMLEnviado & "d"
                             Else
-                                strrr = Me.ArchivoXMLEnviado.Substring(0, i) & "2." & ArchivoXMLEnviado.Substring(i + 1)
+                                cArchivo = Me.ArchivoXMLEnviado.Substring(0, i) & "2." & ArchivoXMLEnviado.Substring(i + 1)
                             End If
                             serializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgAjusteDebitoType))
-                            texto = New System.IO.StreamWriter(strrr)
-                            serializer.Serialize(texto, lpgAjusteDebito)
-                            texto.Close()
+                            writer = New System.IO.StreamWriter(cArchivo)
+                            serializer.Serialize(writer, lpgAjusteDebito)
+                            writer.Close()
                             i = ArchivoXMLEnviado.LastIndexOf(".")
                             If i < 0 Then
-                                strrr = ArchivoXMLEnviado & "c"
+                                cArchivo = ArchivoXMLEnviado & "c"
                             Else
-                                strrr = Me.ArchivoXMLEnviado.Substring(0, i) & "3." & ArchivoXMLEnviado.Substring(i + 1)
+                                cArchivo = Me.ArchivoXMLEnviado.Substring(0, i) & "3." & ArchivoXMLEnviado.Substring(i + 1)
                             End If
                             serializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgAjusteCreditoType))
-                            texto = New System.IO.StreamWriter(strrr)
-                            serializer.Serialize(texto, lpgAjusteCredito)
-                            texto.Close()
+                            writer = New System.IO.StreamWriter(cArchivo)
+                            serializer.Serialize(writer, lpgAjusteCredito)
+                            writer.Close()
                         Catch excepcionAfip As Exception
                             strArchivoXMLError = excepcionAfip.Message
                         End Try
@@ -851,9 +851,9 @@ Partial Public Class Factura
                     If ArchivoXMLRecibido <> "" Then
                         Try
                             Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.LpgAjusteUnificadoReturnType))
-                            Dim texto As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                            serializer.Serialize(texto, xRes)
-                            texto.Close()
+                            Dim writer As New System.IO.StreamWriter(ArchivoXMLRecibido)
+                            serializer.Serialize(writer, xRes)
+                            writer.Close()
 
                         Catch excepcionAfip As Exception
                             strArchivoXMLError = excepcionAfip.Message
