@@ -61,7 +61,7 @@ Partial Public Class Factura
             End Try
             If raAutorizarRemito2 = True Then
                 xraAutorizarRemito = New raAFIPTest.AutorizarRemitoTitularType
-                Dim restur As raAFIPTest.AutorizarRemitoReturnType
+                Dim respuesta As raAFIPTest.AutorizarRemitoReturnType
                 ' cEstado must not be Nothing, because ToUpper runs outside any Try. "a", "acp"
                 ' and "si" in any case authorize (S). Any other text, including "", rejects (N).
                 Select Case cEstado.ToUpper
@@ -71,7 +71,7 @@ Partial Public Class Factura
                         xraAutorizarRemito.autorizar = raAFIPTest.SiNoSimpleType.N
                 End Select
                 xraAutorizarRemito.codigoRemito = cCodRemito
-                restur = Nothing
+                respuesta = Nothing
                 Try
                     Dim servicio As New raAFIPTest.RemAzucarService
                     ' The same test URL property serves the meat, sugar and flour clients, so it
@@ -83,24 +83,24 @@ Partial Public Class Factura
                     Else
                         servicio.Proxy = proxydatos()
                     End If
-                    restur = servicio.autorizarRemitoTitular(cAuth, xraAutorizarRemito)
-                    xrarespuestaautorizarremito = restur
+                    respuesta = servicio.autorizarRemitoTitular(cAuth, xraAutorizarRemito)
+                    xrarespuestaautorizarremito = respuesta
                     ' A Nothing reply returns False while the error number stays 0 and the message
                     ' stays empty.
-                    If restur Is Nothing Then
+                    If respuesta Is Nothing Then
                         raAutorizarRemito2 = False
                     Else
                         ' A True result only means a reply arrived. A reply that carries errors or
                         ' format errors still returns True, so callers must check the loaded
                         ' errors as well as the result.
                         raAutorizarRemito2 = True
-                        If restur.arrayErrores IsNot Nothing Then
+                        If respuesta.arrayErrores IsNot Nothing Then
                             ' The source code tells the lists apart: 0 for errors, 2 for format
                             ' errors and, in the meat-note authorization, 3 for observations.
-                            raCargarErrores(restur.arrayErrores, 0)
+                            raCargarErrores(respuesta.arrayErrores, 0)
                         End If
-                        If restur.arrayErroresFormato IsNot Nothing Then
-                            raCargarErrores2(restur.arrayErroresFormato, 2)
+                        If respuesta.arrayErroresFormato IsNot Nothing Then
+                            raCargarErrores2(respuesta.arrayErroresFormato, 2)
                         End If
                     End If
                 Catch s As Exception
@@ -108,7 +108,7 @@ Partial Public Class Factura
                     iUltimoNumeroError = 66
                     raAutorizarRemito2 = False
                 End Try
-                ' The reply file is written even when the call threw, in which case restur is
+                ' The reply file is written even when the call threw, in which case respuesta is
                 ' still Nothing. A new StreamWriter on an existing path overwrites the file. A
                 ' failure here only sets strArchivoXMLError and never changes the result.
                 If ArchivoXMLRecibido <> "" Then
@@ -117,7 +117,7 @@ Partial Public Class Factura
                         Dim writer As StreamWriter
                         x = New System.Xml.Serialization.XmlSerializer(GetType(raAFIPTest.AutorizarRemitoReturnType))
                         writer = New StreamWriter(ArchivoXMLRecibido)
-                        x.Serialize(writer, restur)
+                        x.Serialize(writer, respuesta)
                         writer.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -139,7 +139,7 @@ Partial Public Class Factura
             End Try
             If raAutorizarRemito2 = True Then
                 xraRealAutorizarRemito = New raAFIP.AutorizarRemitoTitularType
-                Dim restur As raAFIP.AutorizarRemitoReturnType
+                Dim respuesta As raAFIP.AutorizarRemitoReturnType
 
                 Select Case cEstado.ToUpper
                     Case "A", "ACP", "SI"
@@ -150,7 +150,7 @@ Partial Public Class Factura
 
                 xraRealAutorizarRemito.codigoRemito = cCodRemito
 
-                restur = Nothing
+                respuesta = Nothing
                 Try
                     Dim servicio As New raAFIP.RemAzucarService
                     ' The production URL property is likewise shared by the meat, sugar and flour
@@ -160,17 +160,17 @@ Partial Public Class Factura
                     Else
                         servicio.Proxy = proxydatos()
                     End If
-                    restur = servicio.autorizarRemitoTitular(cAuth, xraRealAutorizarRemito)
-                    xraRealrespuestaautorizarremito = restur
-                    If restur Is Nothing Then
+                    respuesta = servicio.autorizarRemitoTitular(cAuth, xraRealAutorizarRemito)
+                    xraRealrespuestaautorizarremito = respuesta
+                    If respuesta Is Nothing Then
                         raAutorizarRemito2 = False
                     Else
                         raAutorizarRemito2 = True
-                        If restur.arrayErrores IsNot Nothing Then
-                            raRealCargarErrores(restur.arrayErrores, 0)
+                        If respuesta.arrayErrores IsNot Nothing Then
+                            raRealCargarErrores(respuesta.arrayErrores, 0)
                         End If
-                        If restur.arrayErroresFormato IsNot Nothing Then
-                            raRealCargarErrores2(restur.arrayErroresFormato, 2)
+                        If respuesta.arrayErroresFormato IsNot Nothing Then
+                            raRealCargarErrores2(respuesta.arrayErroresFormato, 2)
                         End If
                     End If
                 Catch s As Exception
@@ -184,7 +184,7 @@ Partial Public Class Factura
                         Dim writer As StreamWriter
                         x = New System.Xml.Serialization.XmlSerializer(GetType(raAFIP.AutorizarRemitoReturnType))
                         writer = New StreamWriter(ArchivoXMLRecibido)
-                        x.Serialize(writer, restur)
+                        x.Serialize(writer, respuesta)
                         writer.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -232,8 +232,8 @@ Partial Public Class Factura
                 rcAutorizarRemito = False
             End Try
             If rcAutorizarRemito = True Then
-                Dim restur As rcAFIPTest.AutorizarRemitoReturnType
-                restur = Nothing
+                Dim respuesta As rcAFIPTest.AutorizarRemitoReturnType
+                respuesta = Nothing
                 Try
                     Dim servicio As New rcAFIPTest.RemCarneService
                     servicio.Url = rcDireccionServicioTestURL
@@ -243,21 +243,21 @@ Partial Public Class Factura
                     End If
                     ' xrcAutorizarRemito is sent as it stands. This method does not fill it, so
                     ' the caller must set it before calling.
-                    restur = servicio.autorizarRemito(cAuth, cCodRemito, xrcAutorizarRemito)
-                    xrcRespuestaAutorizar = restur
-                    If restur Is Nothing Then
+                    respuesta = servicio.autorizarRemito(cAuth, cCodRemito, xrcAutorizarRemito)
+                    xrcRespuestaAutorizar = respuesta
+                    If respuesta Is Nothing Then
                         rcAutorizarRemito = False
                     Else
                         rcAutorizarRemito = True
-                        If restur.arrayErrores IsNot Nothing Then
-                            rcCargarErrores(restur.arrayErrores, 0)
+                        If respuesta.arrayErrores IsNot Nothing Then
+                            rcCargarErrores(respuesta.arrayErrores, 0)
                         End If
-                        If restur.arrayErroresFormato IsNot Nothing Then
-                            rcCargarErrores2(restur.arrayErroresFormato, 2)
+                        If respuesta.arrayErroresFormato IsNot Nothing Then
+                            rcCargarErrores2(respuesta.arrayErroresFormato, 2)
                         End If
                         ' Observations are loaded with the same routine as errors, under source 3.
-                        If restur.arrayObservaciones IsNot Nothing Then
-                            rcCargarErrores(restur.arrayObservaciones, 3)
+                        If respuesta.arrayObservaciones IsNot Nothing Then
+                            rcCargarErrores(respuesta.arrayObservaciones, 3)
                         End If
                     End If
                 Catch s As Exception
@@ -271,7 +271,7 @@ Partial Public Class Factura
                         Dim writer As StreamWriter
                         x = New System.Xml.Serialization.XmlSerializer(GetType(rcAFIPTest.AutorizarRemitoReturnType))
                         writer = New StreamWriter(ArchivoXMLRecibido)
-                        x.Serialize(writer, restur)
+                        x.Serialize(writer, respuesta)
                         writer.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -292,8 +292,8 @@ Partial Public Class Factura
                 rcAutorizarRemito = False
             End Try
             If rcAutorizarRemito = True Then
-                Dim restur As rcAFIP.AutorizarRemitoReturnType
-                restur = Nothing
+                Dim respuesta As rcAFIP.AutorizarRemitoReturnType
+                respuesta = Nothing
                 Try
                     Dim servicio As New rcAFIP.RemCarneService
                     servicio.Url = rcDireccionServicioURL
@@ -303,20 +303,20 @@ Partial Public Class Factura
                     End If
                     ' xrcRealAutorizarRemito is sent as it stands. This method does not fill it,
                     ' so the caller must set it before calling.
-                    restur = servicio.autorizarRemito(cAuth, cCodRemito, xrcRealAutorizarRemito)
-                    xrcRealRespuestaAutorizar = restur
-                    If restur Is Nothing Then
+                    respuesta = servicio.autorizarRemito(cAuth, cCodRemito, xrcRealAutorizarRemito)
+                    xrcRealRespuestaAutorizar = respuesta
+                    If respuesta Is Nothing Then
                         rcAutorizarRemito = False
                     Else
                         rcAutorizarRemito = True
-                        If restur.arrayErrores IsNot Nothing Then
-                            rcRealCargarErrores(restur.arrayErrores, 0)
+                        If respuesta.arrayErrores IsNot Nothing Then
+                            rcRealCargarErrores(respuesta.arrayErrores, 0)
                         End If
-                        If restur.arrayErroresFormato IsNot Nothing Then
-                            rcRealCargarErrores2(restur.arrayErroresFormato, 2)
+                        If respuesta.arrayErroresFormato IsNot Nothing Then
+                            rcRealCargarErrores2(respuesta.arrayErroresFormato, 2)
                         End If
-                        If restur.arrayObservaciones IsNot Nothing Then
-                            rcRealCargarErrores(restur.arrayObservaciones, 3)
+                        If respuesta.arrayObservaciones IsNot Nothing Then
+                            rcRealCargarErrores(respuesta.arrayObservaciones, 3)
                         End If
                     End If
                 Catch s As Exception
@@ -330,7 +330,7 @@ Partial Public Class Factura
                         Dim writer As StreamWriter
                         x = New System.Xml.Serialization.XmlSerializer(GetType(rcAFIP.AutorizarRemitoReturnType))
                         writer = New StreamWriter(ArchivoXMLRecibido)
-                        x.Serialize(writer, restur)
+                        x.Serialize(writer, respuesta)
                         writer.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -378,8 +378,8 @@ Partial Public Class Factura
                 rcAnularRemito = False
             End Try
             If rcAnularRemito = True Then
-                Dim restur As rcAFIPTest.AnularRemitoReturnType
-                restur = Nothing
+                Dim respuesta As rcAFIPTest.AnularRemitoReturnType
+                respuesta = Nothing
                 Try
                     Dim servicio As New rcAFIPTest.RemCarneService
                     servicio.Url = rcDireccionServicioTestURL
@@ -387,17 +387,17 @@ Partial Public Class Factura
                     Else
                         servicio.Proxy = proxydatos()
                     End If
-                    restur = servicio.anularRemito(cAuth, cCodRemito)
-                    xrcRespuestaAnularRemito = restur
-                    If restur Is Nothing Then
+                    respuesta = servicio.anularRemito(cAuth, cCodRemito)
+                    xrcRespuestaAnularRemito = respuesta
+                    If respuesta Is Nothing Then
                         rcAnularRemito = False
                     Else
                         rcAnularRemito = True
-                        If restur.arrayErrores IsNot Nothing Then
-                            rcCargarErrores(restur.arrayErrores, 0)
+                        If respuesta.arrayErrores IsNot Nothing Then
+                            rcCargarErrores(respuesta.arrayErrores, 0)
                         End If
-                        If restur.arrayErroresFormato IsNot Nothing Then
-                            rcCargarErrores2(restur.arrayErroresFormato, 2)
+                        If respuesta.arrayErroresFormato IsNot Nothing Then
+                            rcCargarErrores2(respuesta.arrayErroresFormato, 2)
                         End If
                     End If
                 Catch s As Exception
@@ -411,7 +411,7 @@ Partial Public Class Factura
                         Dim writer As StreamWriter
                         x = New System.Xml.Serialization.XmlSerializer(GetType(rcAFIPTest.AnularRemitoReturnType))
                         writer = New StreamWriter(ArchivoXMLRecibido)
-                        x.Serialize(writer, restur)
+                        x.Serialize(writer, respuesta)
                         writer.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -432,8 +432,8 @@ Partial Public Class Factura
                 rcAnularRemito = False
             End Try
             If rcAnularRemito = True Then
-                Dim restur As rcAFIP.AnularRemitoReturnType
-                restur = Nothing
+                Dim respuesta As rcAFIP.AnularRemitoReturnType
+                respuesta = Nothing
                 Try
                     Dim servicio As New rcAFIP.RemCarneService
                     servicio.Url = rcDireccionServicioURL
@@ -441,17 +441,17 @@ Partial Public Class Factura
                     Else
                         servicio.Proxy = proxydatos()
                     End If
-                    restur = servicio.anularRemito(cAuth, cCodRemito)
-                    xrcRealRespuestaAnularRemito = restur
-                    If restur Is Nothing Then
+                    respuesta = servicio.anularRemito(cAuth, cCodRemito)
+                    xrcRealRespuestaAnularRemito = respuesta
+                    If respuesta Is Nothing Then
                         rcAnularRemito = False
                     Else
                         rcAnularRemito = True
-                        If restur.arrayErrores IsNot Nothing Then
-                            rcRealCargarErrores(restur.arrayErrores, 0)
+                        If respuesta.arrayErrores IsNot Nothing Then
+                            rcRealCargarErrores(respuesta.arrayErrores, 0)
                         End If
-                        If restur.arrayErroresFormato IsNot Nothing Then
-                            rcRealCargarErrores2(restur.arrayErroresFormato, 2)
+                        If respuesta.arrayErroresFormato IsNot Nothing Then
+                            rcRealCargarErrores2(respuesta.arrayErroresFormato, 2)
                         End If
                     End If
                 Catch s As Exception
@@ -465,7 +465,7 @@ Partial Public Class Factura
                         Dim writer As StreamWriter
                         x = New System.Xml.Serialization.XmlSerializer(GetType(rcAFIP.AnularRemitoReturnType))
                         writer = New StreamWriter(ArchivoXMLRecibido)
-                        x.Serialize(writer, restur)
+                        x.Serialize(writer, respuesta)
                         writer.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -504,8 +504,8 @@ Partial Public Class Factura
                 rhAnularRemito = False
             End Try
             If rhAnularRemito = True Then
-                Dim restur As rhAFIPTest.OperacionReturnType
-                restur = Nothing
+                Dim respuesta As rhAFIPTest.OperacionReturnType
+                respuesta = Nothing
                 Try
                     Dim servicio As New rhAFIPTest.RemHarinaService
                     servicio.Url = rcDireccionServicioTestURL
@@ -513,17 +513,17 @@ Partial Public Class Factura
                     Else
                         servicio.Proxy = proxydatos()
                     End If
-                    restur = servicio.anularRemito(cAuth, cCodRemito, cObservacion)
-                    xrhRespuestaAnularRemito = restur
-                    If restur Is Nothing Then
+                    respuesta = servicio.anularRemito(cAuth, cCodRemito, cObservacion)
+                    xrhRespuestaAnularRemito = respuesta
+                    If respuesta Is Nothing Then
                         rhAnularRemito = False
                     Else
                         rhAnularRemito = True
-                        If restur.arrayErrores IsNot Nothing Then
-                            rhCargarErrores(restur.arrayErrores, 0)
+                        If respuesta.arrayErrores IsNot Nothing Then
+                            rhCargarErrores(respuesta.arrayErrores, 0)
                         End If
-                        If restur.arrayErroresFormato IsNot Nothing Then
-                            rhCargarErrores2(restur.arrayErroresFormato, 2)
+                        If respuesta.arrayErroresFormato IsNot Nothing Then
+                            rhCargarErrores2(respuesta.arrayErroresFormato, 2)
                         End If
                     End If
                 Catch s As Exception
@@ -537,7 +537,7 @@ Partial Public Class Factura
                         Dim writer As StreamWriter
                         x = New System.Xml.Serialization.XmlSerializer(GetType(rhAFIPTest.OperacionReturnType))
                         writer = New StreamWriter(ArchivoXMLRecibido)
-                        x.Serialize(writer, restur)
+                        x.Serialize(writer, respuesta)
                         writer.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -558,8 +558,8 @@ Partial Public Class Factura
                 rhAnularRemito = False
             End Try
             If rhAnularRemito = True Then
-                Dim restur As rhAFIP.OperacionReturnType
-                restur = Nothing
+                Dim respuesta As rhAFIP.OperacionReturnType
+                respuesta = Nothing
                 Try
                     Dim servicio As New rhAFIP.RemHarinaService
                     servicio.Url = rcDireccionServicioURL
@@ -567,17 +567,17 @@ Partial Public Class Factura
                     Else
                         servicio.Proxy = proxydatos()
                     End If
-                    restur = servicio.anularRemito(cAuth, cCodRemito, cObservacion)
-                    xrhRealRespuestaAnularRemito = restur
-                    If restur Is Nothing Then
+                    respuesta = servicio.anularRemito(cAuth, cCodRemito, cObservacion)
+                    xrhRealRespuestaAnularRemito = respuesta
+                    If respuesta Is Nothing Then
                         rhAnularRemito = False
                     Else
                         rhAnularRemito = True
-                        If restur.arrayErrores IsNot Nothing Then
-                            rhRealCargarErrores(restur.arrayErrores, 0)
+                        If respuesta.arrayErrores IsNot Nothing Then
+                            rhRealCargarErrores(respuesta.arrayErrores, 0)
                         End If
-                        If restur.arrayErroresFormato IsNot Nothing Then
-                            rhRealCargarErrores2(restur.arrayErroresFormato, 2)
+                        If respuesta.arrayErroresFormato IsNot Nothing Then
+                            rhRealCargarErrores2(respuesta.arrayErroresFormato, 2)
                         End If
                     End If
                 Catch s As Exception
@@ -591,7 +591,7 @@ Partial Public Class Factura
                         Dim writer As StreamWriter
                         x = New System.Xml.Serialization.XmlSerializer(GetType(rhAFIP.OperacionReturnType))
                         writer = New StreamWriter(ArchivoXMLRecibido)
-                        x.Serialize(writer, restur)
+                        x.Serialize(writer, respuesta)
                         writer.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
