@@ -138,8 +138,8 @@ Partial Public Class Factura
                                     ' set. A value of 0 leaves gasto as Nothing. A non-numeric
                                     ' value makes CInt throw, which ends as error 199.
                                     Case "ITEMCANTIDAD"
-                                        Dim columnas As Integer = CInt(cValor)
-                                        If columnas = 0 Then
+                                        Dim nCantidad As Integer = CInt(cValor)
+                                        If nCantidad = 0 Then
                                             xlspAjustarLiquidacion.ajusteFinanciero.gasto = Nothing
                                         Else
                                             Dim Objetos As WSAFIPFE.lspAFIPTest.GastoSolicitud() = New WSAFIPFE.lspAFIPTest.GastoSolicitud(CInt(cValor) - 1) {}
@@ -224,8 +224,8 @@ Partial Public Class Factura
                                     ' rebuilt empty, 0 removes it, and it has to come before any
                                     ' tributo field.
                                     Case "ITEMCANTIDAD"
-                                        Dim columnas As Integer = CInt(cValor)
-                                        If columnas = 0 Then
+                                        Dim nCantidad As Integer = CInt(cValor)
+                                        If nCantidad = 0 Then
                                             xlspAjustarLiquidacion.ajusteFinanciero.tributo = Nothing
                                         Else
                                             Dim Objetos As WSAFIPFE.lspAFIPTest.TributoSolicitud() = New WSAFIPFE.lspAFIPTest.TributoSolicitud(CInt(cValor) - 1) {}
@@ -495,8 +495,8 @@ Partial Public Class Factura
                                     ' nSubIndice 0, 1 and 2. Earlier entries are lost, and 0
                                     ' leaves the list as Nothing.
                                     Case "ITEMCANTIDAD"
-                                        Dim columnas As Integer = CInt(cValor)
-                                        If columnas = 0 Then
+                                        Dim nCantidad As Integer = CInt(cValor)
+                                        If nCantidad = 0 Then
                                             xlspAjustarLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteCompraAsociada = Nothing
                                         Else
                                             Dim Objetos As WSAFIPFE.lspAFIPTest.LiquidacionCompraAsociada() = New WSAFIPFE.lspAFIPTest.LiquidacionCompraAsociada(CInt(cValor) - 1) {}
@@ -548,8 +548,8 @@ Partial Public Class Factura
                             ' removes the list. A non-numeric value makes CInt throw, which ends
                             ' as error 199.
                             Case "ITEMCANTIDAD"
-                                Dim columnas As Integer = CInt(cValor)
-                                If columnas = 0 Then
+                                Dim nCantidad As Integer = CInt(cValor)
+                                If nCantidad = 0 Then
                                     xlspAjustarLiquidacion.itemDetalleAjusteLiquidacion = Nothing
                                 Else
                                     Dim Objetos As WSAFIPFE.lspAFIPTest.ItemDetalleAjusteSolicitud() = New WSAFIPFE.lspAFIPTest.ItemDetalleAjusteSolicitud(CInt(cValor) - 1) {}
@@ -672,8 +672,8 @@ Partial Public Class Factura
                                     ' As in the test branch, this rebuilds gasto, discards entries
                                     ' already set, and 0 removes the list.
                                     Case "ITEMCANTIDAD"
-                                        Dim columnas As Integer = CInt(cValor)
-                                        If columnas = 0 Then
+                                        Dim nCantidad As Integer = CInt(cValor)
+                                        If nCantidad = 0 Then
                                             xlspAjustarRealLiquidacion.ajusteFinanciero.gasto = Nothing
                                         Else
                                             Dim Objetos As WSAFIPFE.lspAFIP.GastoSolicitud() = New WSAFIPFE.lspAFIP.GastoSolicitud(CInt(cValor) - 1) {}
@@ -720,8 +720,8 @@ Partial Public Class Factura
                             Case "tributo".ToUpper
                                 Select Case cMiObjeto1
                                     Case "ITEMCANTIDAD"
-                                        Dim columnas As Integer = CInt(cValor)
-                                        If columnas = 0 Then
+                                        Dim nCantidad As Integer = CInt(cValor)
+                                        If nCantidad = 0 Then
                                             xlspAjustarRealLiquidacion.ajusteFinanciero.tributo = Nothing
                                         Else
                                             Dim Objetos As WSAFIPFE.lspAFIP.TributoSolicitud() = New WSAFIPFE.lspAFIP.TributoSolicitud(CInt(cValor) - 1) {}
@@ -969,8 +969,8 @@ Partial Public Class Factura
                             Case "liquidacioncompraasociada".ToUpper, "ajusteCompraAsociada".ToUpper
                                 Select Case cMiObjeto1
                                     Case "ITEMCANTIDAD"
-                                        Dim columnas As Integer = CInt(cValor)
-                                        If columnas = 0 Then
+                                        Dim nCantidad As Integer = CInt(cValor)
+                                        If nCantidad = 0 Then
                                             xlspAjustarRealLiquidacion.itemDetalleAjusteLiquidacion(nIndice).ajusteCompraAsociada = Nothing
                                         Else
                                             Dim Objetos As WSAFIPFE.lspAFIP.LiquidacionCompraAsociada() = New WSAFIPFE.lspAFIP.LiquidacionCompraAsociada(CInt(cValor) - 1) {}
@@ -1016,8 +1016,8 @@ Partial Public Class Factura
                             ' its sub-objects, so it goes first. A value of 0 leaves the list as
                             ' Nothing.
                             Case "ITEMCANTIDAD"
-                                Dim columnas As Integer = CInt(cValor)
-                                If columnas = 0 Then
+                                Dim nCantidad As Integer = CInt(cValor)
+                                If nCantidad = 0 Then
                                     xlspAjustarRealLiquidacion.itemDetalleAjusteLiquidacion = Nothing
                                 Else
                                     Dim Objetos As WSAFIPFE.lspAFIP.ItemDetalleAjusteSolicitud() = New WSAFIPFE.lspAFIP.ItemDetalleAjusteSolicitud(CInt(cValor) - 1) {}
