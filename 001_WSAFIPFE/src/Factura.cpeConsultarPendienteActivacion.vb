@@ -59,12 +59,12 @@ Partial Public Class Factura
         ' and URL.
         If Modo = Factura.modoFiscal.Test Then
 
-            Dim cceConsultaCPEDGPendAct As New CPE2TEST.Auth
+            Dim cceConsultaCPEDGPendienteActAutorizacion As New CPE2TEST.Auth
 
             Try
-                cceConsultaCPEDGPendAct.cuitRepresentada = cuit
-                cceConsultaCPEDGPendAct.token = cpe2token
-                cceConsultaCPEDGPendAct.sign = cpe2sign
+                cceConsultaCPEDGPendienteActAutorizacion.cuitRepresentada = cuit
+                cceConsultaCPEDGPendienteActAutorizacion.token = cpe2token
+                cceConsultaCPEDGPendienteActAutorizacion.sign = cpe2sign
             Catch ex As Exception
                 ' Error 55 means the Auth object could not be filled from cuit, token and sign.
                 ' When this happens the service is never called and no XML file is written.
@@ -103,7 +103,7 @@ Partial Public Class Factura
                         CpeServicio.Timeout = TimeOut
                     End If
 
-                    xcpe2ConsultarCPEDGPendienteActivacionRespuesta = CpeServicio.consultarCPEDGPendienteActivacion(cceConsultaCPEDGPendAct, cceConsultaCPEDGPendienteActSolicitud)
+                    xcpe2ConsultarCPEDGPendienteActivacionRespuesta = CpeServicio.consultarCPEDGPendienteActivacion(cceConsultaCPEDGPendienteActAutorizacion, cceConsultaCPEDGPendienteActSolicitud)
 
                     ' A Nothing response skips error loading, but it still goes through the XML
                     ' file step.
@@ -162,12 +162,12 @@ Salida:
             End If
         Else
 
-            Dim cceConsultaCPEDGPendAct As New CPE2.Auth
+            Dim cceConsultaCPEDGPendienteActAutorizacion As New CPE2.Auth
 
             Try
-                cceConsultaCPEDGPendAct.cuitRepresentada = cuit
-                cceConsultaCPEDGPendAct.token = cpe2token
-                cceConsultaCPEDGPendAct.sign = cpe2sign
+                cceConsultaCPEDGPendienteActAutorizacion.cuitRepresentada = cuit
+                cceConsultaCPEDGPendienteActAutorizacion.token = cpe2token
+                cceConsultaCPEDGPendienteActAutorizacion.sign = cpe2sign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -200,7 +200,7 @@ Salida:
                         CpeServicio.Timeout = TimeOut
                     End If
 
-                    xcpe2RealConsultarCPEDGPendienteActivacionRespuesta = CpeServicio.consultarCPEDGPendienteActivacion(cceConsultaCPEDGPendAct, cceConsultaCPEDGPendienteActSolicitud)
+                    xcpe2RealConsultarCPEDGPendienteActivacionRespuesta = CpeServicio.consultarCPEDGPendienteActivacion(cceConsultaCPEDGPendienteActAutorizacion, cceConsultaCPEDGPendienteActSolicitud)
 
                     If IsNothing(xcpe2RealConsultarCPEDGPendienteActivacionRespuesta) Then
                         bOut = False
@@ -281,12 +281,12 @@ Salida2:
 
         If Modo = Factura.modoFiscal.Test Then
 
-            Dim cceConsultaCPEEmitDestDGPendAct As New CPE2TEST.Auth
+            Dim cceConsultaCPEEmitDestDGPendienteActAutorizacion As New CPE2TEST.Auth
 
             Try
-                cceConsultaCPEEmitDestDGPendAct.cuitRepresentada = cuit
-                cceConsultaCPEEmitDestDGPendAct.token = cpe2token
-                cceConsultaCPEEmitDestDGPendAct.sign = cpe2sign
+                cceConsultaCPEEmitDestDGPendienteActAutorizacion.cuitRepresentada = cuit
+                cceConsultaCPEEmitDestDGPendienteActAutorizacion.token = cpe2token
+                cceConsultaCPEEmitDestDGPendienteActAutorizacion.sign = cpe2sign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -318,7 +318,7 @@ Salida2:
                         CpeServicio.Timeout = TimeOut
                     End If
 
-                    xcpe2ConsultarCPEEmitidasDestinoDGPendientesActivacionRespuesta = CpeServicio.consultarCPEEmitidasDestinoDGPendientesActivacion(cceConsultaCPEEmitDestDGPendAct, cceConsultaCPEEmitDestDGPendienteActSolicitud)
+                    xcpe2ConsultarCPEEmitidasDestinoDGPendientesActivacionRespuesta = CpeServicio.consultarCPEEmitidasDestinoDGPendientesActivacion(cceConsultaCPEEmitDestDGPendienteActAutorizacion, cceConsultaCPEEmitDestDGPendienteActSolicitud)
 
                     If IsNothing(xcpe2ConsultarCPEEmitidasDestinoDGPendientesActivacionRespuesta) Then
                         bOut = False
@@ -360,12 +360,12 @@ Salida:
             End If
         Else
 
-            Dim cceConsultaCPEEmitDestDGPendAct As New CPE2.Auth
+            Dim cceConsultaCPEEmitDestDGPendienteActAutorizacion As New CPE2.Auth
 
             Try
-                cceConsultaCPEEmitDestDGPendAct.cuitRepresentada = cuit
-                cceConsultaCPEEmitDestDGPendAct.token = cpe2token
-                cceConsultaCPEEmitDestDGPendAct.sign = cpe2sign
+                cceConsultaCPEEmitDestDGPendienteActAutorizacion.cuitRepresentada = cuit
+                cceConsultaCPEEmitDestDGPendienteActAutorizacion.token = cpe2token
+                cceConsultaCPEEmitDestDGPendienteActAutorizacion.sign = cpe2sign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -396,7 +396,7 @@ Salida:
                         CpeServicio.Timeout = TimeOut
                     End If
 
-                    xcpe2RealConsultarCPEEmitidasDestinoDGPendientesActivacionRespuesta = CpeServicio.consultarCPEEmitidasDestinoDGPendientesActivacion(cceConsultaCPEEmitDestDGPendAct, cceConsultaCPEEmitDestDGPendienteActSolicitud)
+                    xcpe2RealConsultarCPEEmitidasDestinoDGPendientesActivacionRespuesta = CpeServicio.consultarCPEEmitidasDestinoDGPendientesActivacion(cceConsultaCPEEmitDestDGPendienteActAutorizacion, cceConsultaCPEEmitDestDGPendienteActSolicitud)
 
                     If IsNothing(xcpe2RealConsultarCPEEmitidasDestinoDGPendientesActivacionRespuesta) Then
                         bOut = False
