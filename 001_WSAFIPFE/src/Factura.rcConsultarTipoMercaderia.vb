@@ -239,7 +239,7 @@ Partial Public Class Factura
                 strUltimoMensajeError = ex.Message
                 Return False
             End Try
-            Dim rhConsultarProvinciasRetorno As rhAFIPTest.ConsultarCodigoDescripcionReturnType = Nothing
+            Dim rhConsultarTiposMercaderiaRetorno As rhAFIPTest.ConsultarCodigoDescripcionReturnType = Nothing
             Try
                 Dim rhService As New rhAFIPTest.RemHarinaService
                 rhService.Url = rcDireccionServicioTestURL
@@ -248,10 +248,10 @@ Partial Public Class Factura
                     Case Else
                         rhService.Proxy = proxydatos()
                 End Select
-                rhConsultarProvinciasRetorno = rhService.consultarTiposMercaderia(rhAuth)
-                Me.xrhRespuestaConsultarTipoMercaderia = rhConsultarProvinciasRetorno
+                rhConsultarTiposMercaderiaRetorno = rhService.consultarTiposMercaderia(rhAuth)
+                Me.xrhRespuestaConsultarTipoMercaderia = rhConsultarTiposMercaderiaRetorno
 
-                If rhConsultarProvinciasRetorno Is Nothing Then
+                If rhConsultarTiposMercaderiaRetorno Is Nothing Then
                     rhconsultarTiposMercaderia = False
                     Exit Try
                 Else
@@ -259,8 +259,8 @@ Partial Public Class Factura
                 End If
                 ' Only format errors are read from this reply, and they do not change the return
                 ' value.
-                If rhConsultarProvinciasRetorno.arrayErroresFormato IsNot Nothing Then
-                    rhCargarErrores2(rhConsultarProvinciasRetorno.arrayErroresFormato, 0)
+                If rhConsultarTiposMercaderiaRetorno.arrayErroresFormato IsNot Nothing Then
+                    rhCargarErrores2(rhConsultarTiposMercaderiaRetorno.arrayErroresFormato, 0)
                 End If
             Catch e As Exception
                 strUltimoMensajeError = e.Message
@@ -272,7 +272,7 @@ Partial Public Class Factura
                     Dim mySerializer As XmlSerializer = _
                     New XmlSerializer(GetType(rhAFIPTest.ConsultarCodigoDescripcionReturnType))
                     Dim myWriter As New StreamWriter(ArchivoXMLRecibido)
-                    mySerializer.Serialize(myWriter, rhConsultarProvinciasRetorno)
+                    mySerializer.Serialize(myWriter, rhConsultarTiposMercaderiaRetorno)
                     myWriter.Close()
                 Catch exxml As Exception
                     strArchivoXMLError = exxml.Message
@@ -289,7 +289,7 @@ Partial Public Class Factura
                 strUltimoMensajeError = ex.Message
                 Return False
             End Try
-            Dim rhConsultarProvinciasRetorno As rhAFIP.ConsultarCodigoDescripcionReturnType = Nothing
+            Dim rhConsultarTiposMercaderiaRetorno As rhAFIP.ConsultarCodigoDescripcionReturnType = Nothing
             Try
                 Dim rhService As New rhAFIP.RemHarinaService
                 rhService.Url = rcDireccionServicioURL
@@ -298,16 +298,16 @@ Partial Public Class Factura
                     Case Else
                         rhService.Proxy = proxydatos()
                 End Select
-                rhConsultarProvinciasRetorno = rhService.consultarTiposMercaderia(rhAuth)
-                Me.xrhRealRespuestaConsultarTipoMercaderia = rhConsultarProvinciasRetorno
-                If rhConsultarProvinciasRetorno Is Nothing Then
+                rhConsultarTiposMercaderiaRetorno = rhService.consultarTiposMercaderia(rhAuth)
+                Me.xrhRealRespuestaConsultarTipoMercaderia = rhConsultarTiposMercaderiaRetorno
+                If rhConsultarTiposMercaderiaRetorno Is Nothing Then
                     rhconsultarTiposMercaderia = False
                     Exit Try
                 Else
                     rhconsultarTiposMercaderia = True
                 End If
-                If rhConsultarProvinciasRetorno.arrayErroresFormato IsNot Nothing Then
-                    rhRealCargarErrores2(rhConsultarProvinciasRetorno.arrayErroresFormato, 0)
+                If rhConsultarTiposMercaderiaRetorno.arrayErroresFormato IsNot Nothing Then
+                    rhRealCargarErrores2(rhConsultarTiposMercaderiaRetorno.arrayErroresFormato, 0)
                 End If
             Catch e As Exception
 
@@ -320,7 +320,7 @@ Partial Public Class Factura
                     Dim mySerializer As XmlSerializer = _
                     New XmlSerializer(GetType(rhAFIP.ConsultarCodigoDescripcionReturnType))
                     Dim myWriter As New StreamWriter(ArchivoXMLRecibido)
-                    mySerializer.Serialize(myWriter, rhConsultarProvinciasRetorno)
+                    mySerializer.Serialize(myWriter, rhConsultarTiposMercaderiaRetorno)
                     myWriter.Close()
                 Catch exxml As Exception
                     strArchivoXMLError = exxml.Message
@@ -362,7 +362,7 @@ Partial Public Class Factura
                 strUltimoMensajeError = ex.Message
                 Return False
             End Try
-            Dim raConsultarProvinciasRetorno As WSAFIPFE.raAFIPTest.ConsultarCodigoDescripcionReturnType = Nothing
+            Dim raConsultarTiposMercaderiaRetorno As WSAFIPFE.raAFIPTest.ConsultarCodigoDescripcionReturnType = Nothing
             Try
                 Dim raService As New WSAFIPFE.raAFIPTest.RemAzucarService
                 raService.Url = rcDireccionServicioTestURL
@@ -371,17 +371,17 @@ Partial Public Class Factura
                     Case Else
                         raService.Proxy = proxydatos()
                 End Select
-                raConsultarProvinciasRetorno = raService.consultarTiposMercaderia(raAuth)
-                Me.xraRespuestaConsultarTipoMercaderia = raConsultarProvinciasRetorno
+                raConsultarTiposMercaderiaRetorno = raService.consultarTiposMercaderia(raAuth)
+                Me.xraRespuestaConsultarTipoMercaderia = raConsultarTiposMercaderiaRetorno
 
-                If raConsultarProvinciasRetorno Is Nothing Then
+                If raConsultarTiposMercaderiaRetorno Is Nothing Then
                     raconsultarTiposMercaderia = False
                     Exit Try
                 Else
                     raconsultarTiposMercaderia = True
                 End If
-                If raConsultarProvinciasRetorno.arrayErroresFormato IsNot Nothing Then
-                    raCargarErrores2(raConsultarProvinciasRetorno.arrayErroresFormato, 0)
+                If raConsultarTiposMercaderiaRetorno.arrayErroresFormato IsNot Nothing Then
+                    raCargarErrores2(raConsultarTiposMercaderiaRetorno.arrayErroresFormato, 0)
                 End If
             Catch e As Exception
                 strUltimoMensajeError = e.Message
@@ -393,7 +393,7 @@ Partial Public Class Factura
                     Dim mySerializer As XmlSerializer = _
                     New XmlSerializer(GetType(raAFIPTest.ConsultarCodigoDescripcionReturnType))
                     Dim myWriter As New StreamWriter(ArchivoXMLRecibido)
-                    mySerializer.Serialize(myWriter, raConsultarProvinciasRetorno)
+                    mySerializer.Serialize(myWriter, raConsultarTiposMercaderiaRetorno)
                     myWriter.Close()
                 Catch exxml As Exception
                     strArchivoXMLError = exxml.Message
@@ -410,7 +410,7 @@ Partial Public Class Factura
                 strUltimoMensajeError = ex.Message
                 Return False
             End Try
-            Dim raConsultarProvinciasRetorno As WSAFIPFE.raAFIP.ConsultarCodigoDescripcionReturnType = Nothing
+            Dim raConsultarTiposMercaderiaRetorno As WSAFIPFE.raAFIP.ConsultarCodigoDescripcionReturnType = Nothing
             Try
                 Dim raService As New WSAFIPFE.raAFIP.RemAzucarService
                 raService.Url = rcDireccionServicioURL
@@ -419,17 +419,17 @@ Partial Public Class Factura
                     Case Else
                         raService.Proxy = proxydatos()
                 End Select
-                raConsultarProvinciasRetorno = raService.consultarTiposMercaderia(raAuth)
-                Me.xraRealRespuestaConsultarTipoMercaderia = raConsultarProvinciasRetorno
+                raConsultarTiposMercaderiaRetorno = raService.consultarTiposMercaderia(raAuth)
+                Me.xraRealRespuestaConsultarTipoMercaderia = raConsultarTiposMercaderiaRetorno
 
-                If raConsultarProvinciasRetorno Is Nothing Then
+                If raConsultarTiposMercaderiaRetorno Is Nothing Then
                     raconsultarTiposMercaderia = False
                     Exit Try
                 Else
                     raconsultarTiposMercaderia = True
                 End If
-                If raConsultarProvinciasRetorno.arrayErroresFormato IsNot Nothing Then
-                    raRealCargarErrores2(raConsultarProvinciasRetorno.arrayErroresFormato, 0)
+                If raConsultarTiposMercaderiaRetorno.arrayErroresFormato IsNot Nothing Then
+                    raRealCargarErrores2(raConsultarTiposMercaderiaRetorno.arrayErroresFormato, 0)
                 End If
 
             Catch e As Exception
@@ -442,7 +442,7 @@ Partial Public Class Factura
                     Dim mySerializer As XmlSerializer = _
                     New XmlSerializer(GetType(raAFIP.ConsultarCodigoDescripcionReturnType))
                     Dim myWriter As New StreamWriter(ArchivoXMLRecibido)
-                    mySerializer.Serialize(myWriter, raConsultarProvinciasRetorno)
+                    mySerializer.Serialize(myWriter, raConsultarTiposMercaderiaRetorno)
                     myWriter.Close()
                 Catch exxml As Exception
                     strArchivoXMLError = exxml.Message
