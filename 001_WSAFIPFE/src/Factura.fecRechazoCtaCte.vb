@@ -65,7 +65,7 @@ Partial Public Class Factura
             End Try
 
             If blnSalida = True Then
-                Dim informarfactura As WSAFIPFEC.FECTest.OperacionFECredReturnType = Nothing
+                Dim respuesta As WSAFIPFEC.FECTest.OperacionFECredReturnType = Nothing
                 Try
 
                     Dim wsfe As New WSAFIPFEC.FECTest.FECredService
@@ -98,13 +98,13 @@ Partial Public Class Factura
                     ' In test mode the request values come only from xfecAceptarCtaCte, which must
                     ' be set before calling. If it is not set, this access throws and is reported
                     ' as error 66.
-                    informarfactura = wsfe.informarFacturaAgtDptoCltv(authRequest, xfecAceptarCtaCte.idctacte, xfecAceptarCtaCte.ctacomitente)
+                    respuesta = wsfe.informarFacturaAgtDptoCltv(authRequest, xfecAceptarCtaCte.idctacte, xfecAceptarCtaCte.ctacomitente)
 
-                    xfecRespuestaOperacionFeCred = informarfactura
+                    xfecRespuestaOperacionFeCred = respuesta
 
                     ' A Nothing response returns False without setting an error number or message,
                     ' unlike the exception path, which sets 66.
-                    If informarfactura Is Nothing Then
+                    If respuesta Is Nothing Then
                         blnSalida = False
                         GoTo SalidaError
                     Else
@@ -115,12 +115,12 @@ Partial Public Class Factura
                     ' The return value stays True even when the service answers with format or
                     ' business errors. It only means a response arrived, so callers must check the
                     ' loaded errors. Format errors are loaded before business errors.
-                    If informarfactura.arrayErroresFormato Is Nothing = False Then
-                        fecCargarErrores2(informarfactura.arrayErroresFormato, 0)
+                    If respuesta.arrayErroresFormato Is Nothing = False Then
+                        fecCargarErrores2(respuesta.arrayErroresFormato, 0)
                     End If
 
-                    If informarfactura.arrayErrores Is Nothing = False Then
-                        fecCargarErrores(informarfactura.arrayErrores, 1)
+                    If respuesta.arrayErrores Is Nothing = False Then
+                        fecCargarErrores(respuesta.arrayErrores, 1)
                     End If
 
                 Catch ex As Exception
@@ -133,7 +133,7 @@ Partial Public Class Factura
 
 
 ' Reached on success, on a Nothing response and after an exception, so the received file is
-' written for every call that was attempted. After an exception, informarfactura is still Nothing
+' written for every call that was attempted. After an exception, respuesta is still Nothing
 ' when it is serialized.
 SalidaError:
 
@@ -141,7 +141,7 @@ SalidaError:
                     Try
                         Dim serializer As New XmlSerializer(GetType(WSAFIPFEC.FECTest.OperacionFECredReturnType))
                         Dim writer As New StreamWriter(ArchivoXMLRecibido)
-                        serializer.Serialize(writer, informarfactura)
+                        serializer.Serialize(writer, respuesta)
                         writer.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -167,7 +167,7 @@ SalidaError:
             End Try
 
             If blnSalida = True Then
-                Dim informarfactura As WSAFIPFE.afipFEC.OperacionFECredReturnType = Nothing
+                Dim respuesta As WSAFIPFE.afipFEC.OperacionFECredReturnType = Nothing
                 Try
 
                     Dim wsfe As New WSAFIPFE.afipFEC.FECredService
@@ -193,22 +193,22 @@ SalidaError:
 
                     ' In production the request values come only from xfecRealAceptarCtaCte, which
                     ' must be set before calling.
-                    informarfactura = wsfe.informarFacturaAgtDptoCltv(authRequest, xfecRealAceptarCtaCte.idctacte, xfecRealAceptarCtaCte.ctacomitente)
-                    xfecRealRespuestaOperacionFeCred = informarfactura
+                    respuesta = wsfe.informarFacturaAgtDptoCltv(authRequest, xfecRealAceptarCtaCte.idctacte, xfecRealAceptarCtaCte.ctacomitente)
+                    xfecRealRespuestaOperacionFeCred = respuesta
 
-                    If informarfactura Is Nothing Then
+                    If respuesta Is Nothing Then
                         blnSalida = False
                         GoTo SalidaError2
                     Else
                         blnSalida = True
                     End If
 
-                    If informarfactura.arrayErroresFormato Is Nothing = False Then
-                        fecRealCargarErrores2(informarfactura.arrayErroresFormato, 0)
+                    If respuesta.arrayErroresFormato Is Nothing = False Then
+                        fecRealCargarErrores2(respuesta.arrayErroresFormato, 0)
                     End If
 
-                    If informarfactura.arrayErrores Is Nothing = False Then
-                        fecRealCargarErrores(informarfactura.arrayErrores, 1)
+                    If respuesta.arrayErrores Is Nothing = False Then
+                        fecRealCargarErrores(respuesta.arrayErrores, 1)
                     End If
 
 
@@ -229,7 +229,7 @@ SalidaError2:
                     Try
                         Dim serializer As New XmlSerializer(GetType(WSAFIPFE.afipFEC.OperacionFECredReturnType))
                         Dim writer As New StreamWriter(ArchivoXMLRecibido)
-                        serializer.Serialize(writer, informarfactura)
+                        serializer.Serialize(writer, respuesta)
                         writer.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -298,7 +298,7 @@ SalidaError2:
             End Try
 
             If blnSalida = True Then
-                Dim informarfactura As WSAFIPFEC.FECTest.OperacionFECredReturnType = Nothing
+                Dim respuesta As WSAFIPFEC.FECTest.OperacionFECredReturnType = Nothing
                 Try
 
                     Dim wsfe As New WSAFIPFEC.FECTest.FECredService
@@ -326,11 +326,11 @@ SalidaError2:
 
                     ' The rejection sends motivoRechazo instead of ctacomitente. The rest of the
                     ' handling matches the report operation.
-                    informarfactura = wsfe.rechazarFECred(authRequest, xfecAceptarCtaCte.idctacte, xfecAceptarCtaCte.motivoRechazo)
+                    respuesta = wsfe.rechazarFECred(authRequest, xfecAceptarCtaCte.idctacte, xfecAceptarCtaCte.motivoRechazo)
 
-                    xfecRespuestaOperacionFeCred = informarfactura
+                    xfecRespuestaOperacionFeCred = respuesta
 
-                    If informarfactura Is Nothing Then
+                    If respuesta Is Nothing Then
                         blnSalida = False
                         GoTo SalidaError
                     Else
@@ -338,12 +338,12 @@ SalidaError2:
                     End If
 
 
-                    If informarfactura.arrayErroresFormato Is Nothing = False Then
-                        fecCargarErrores2(informarfactura.arrayErroresFormato, 0)
+                    If respuesta.arrayErroresFormato Is Nothing = False Then
+                        fecCargarErrores2(respuesta.arrayErroresFormato, 0)
                     End If
 
-                    If informarfactura.arrayErrores Is Nothing = False Then
-                        fecCargarErrores(informarfactura.arrayErrores, 1)
+                    If respuesta.arrayErrores Is Nothing = False Then
+                        fecCargarErrores(respuesta.arrayErrores, 1)
                     End If
 
                 Catch ex As Exception
@@ -361,7 +361,7 @@ SalidaError:
                     Try
                         Dim serializer As New XmlSerializer(GetType(WSAFIPFEC.FECTest.OperacionFECredReturnType))
                         Dim writer As New StreamWriter(ArchivoXMLRecibido)
-                        serializer.Serialize(writer, informarfactura)
+                        serializer.Serialize(writer, respuesta)
                         writer.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -396,7 +396,7 @@ SalidaError:
         End Try
 
         If blnSalida = True Then
-            Dim informarfactura0 As WSAFIPFE.afipFEC.OperacionFECredReturnType = Nothing
+            Dim respuesta As WSAFIPFE.afipFEC.OperacionFECredReturnType = Nothing
             Try
 
                 Dim wsfe As New WSAFIPFE.afipFEC.FECredService
@@ -420,23 +420,23 @@ SalidaError:
                 End If
 
                 ' In production the values come only from xfecRealAceptarCtaCte.
-                informarfactura0 = wsfe.rechazarFECred(authRequest2, xfecRealAceptarCtaCte.idctacte, xfecRealAceptarCtaCte.motivoRechazo)
+                respuesta = wsfe.rechazarFECred(authRequest2, xfecRealAceptarCtaCte.idctacte, xfecRealAceptarCtaCte.motivoRechazo)
 
-                xfecRealRespuestaOperacionFeCred = informarfactura0
+                xfecRealRespuestaOperacionFeCred = respuesta
 
-                If informarfactura0 Is Nothing Then
+                If respuesta Is Nothing Then
                     blnSalida = False
                     GoTo SalidaErrorReal
                 Else
                     blnSalida = True
                 End If
 
-                If informarfactura0.arrayErroresFormato Is Nothing = False Then
-                    fecRealCargarErrores2(informarfactura0.arrayErroresFormato, 0)
+                If respuesta.arrayErroresFormato Is Nothing = False Then
+                    fecRealCargarErrores2(respuesta.arrayErroresFormato, 0)
                 End If
 
-                If informarfactura0.arrayErrores Is Nothing = False Then
-                    fecRealCargarErrores(informarfactura0.arrayErrores, 1)
+                If respuesta.arrayErrores Is Nothing = False Then
+                    fecRealCargarErrores(respuesta.arrayErrores, 1)
                 End If
 
             Catch ex As Exception
@@ -456,7 +456,7 @@ SalidaErrorReal:
                 Try
                     Dim serializer As New XmlSerializer(GetType(WSAFIPFE.afipFEC.OperacionFECredReturnType))
                     Dim writer As New StreamWriter(ArchivoXMLRecibido)
-                    serializer.Serialize(writer, informarfactura0)
+                    serializer.Serialize(writer, respuesta)
                     writer.Close()
                 Catch ex As Exception
                     strArchivoXMLError = ex.Message
@@ -510,7 +510,7 @@ SalidaErrorReal:
             End Try
 
             If blnSalida = True Then
-                Dim informarfactura As WSAFIPFEC.FECTest.OperacionFECredReturnType = Nothing
+                Dim respuesta As WSAFIPFEC.FECTest.OperacionFECredReturnType = Nothing
                 Try
 
                     Dim wsfe As New WSAFIPFEC.FECTest.FECredService
@@ -534,23 +534,23 @@ SalidaErrorReal:
                         End Try
                     End If
 
-                    informarfactura = wsfe.informarCancelacionTotalFECred(authRequest, xfecAceptarCtaCte.idctacte, xfecAceptarCtaCte.arrayFromasCancelacion, xfecAceptarCtaCte.importecancelado)
+                    respuesta = wsfe.informarCancelacionTotalFECred(authRequest, xfecAceptarCtaCte.idctacte, xfecAceptarCtaCte.arrayFromasCancelacion, xfecAceptarCtaCte.importecancelado)
 
-                    xfecRespuestaOperacionFeCred = informarfactura
+                    xfecRespuestaOperacionFeCred = respuesta
 
-                    If informarfactura Is Nothing Then
+                    If respuesta Is Nothing Then
                         blnSalida = False
                         GoTo SalidaError
                     Else
                         blnSalida = True
                     End If
 
-                    If informarfactura.arrayErroresFormato Is Nothing = False Then
-                        fecCargarErrores2(informarfactura.arrayErroresFormato, 0)
+                    If respuesta.arrayErroresFormato Is Nothing = False Then
+                        fecCargarErrores2(respuesta.arrayErroresFormato, 0)
                     End If
 
-                    If informarfactura.arrayErrores Is Nothing = False Then
-                        fecCargarErrores(informarfactura.arrayErrores, 1)
+                    If respuesta.arrayErrores Is Nothing = False Then
+                        fecCargarErrores(respuesta.arrayErrores, 1)
                     End If
 
 
@@ -570,7 +570,7 @@ SalidaError:
                     Try
                         Dim serializer As New XmlSerializer(GetType(WSAFIPFEC.FECTest.OperacionFECredReturnType))
                         Dim writer As New StreamWriter(ArchivoXMLRecibido)
-                        serializer.Serialize(writer, informarfactura)
+                        serializer.Serialize(writer, respuesta)
                         writer.Close()
                     Catch ex As Exception
                         strArchivoXMLError = ex.Message
@@ -605,7 +605,7 @@ SalidaError:
         End Try
 
         If blnSalida = True Then
-            Dim informarfactura0 As WSAFIPFE.afipFEC.OperacionFECredReturnType = Nothing
+            Dim respuesta As WSAFIPFE.afipFEC.OperacionFECredReturnType = Nothing
             Try
 
                 Dim wsfe As New WSAFIPFE.afipFEC.FECredService
@@ -628,23 +628,23 @@ SalidaError:
                     End Try
                 End If
 
-                informarfactura0 = wsfe.informarCancelacionTotalFECred(authRequest2, xfecRealAceptarCtaCte.idctacte, xfecRealAceptarCtaCte.arrayFromasCancelacion, xfecRealAceptarCtaCte.importecancelado)
+                respuesta = wsfe.informarCancelacionTotalFECred(authRequest2, xfecRealAceptarCtaCte.idctacte, xfecRealAceptarCtaCte.arrayFromasCancelacion, xfecRealAceptarCtaCte.importecancelado)
 
-                xfecRealRespuestaOperacionFeCred = informarfactura0
+                xfecRealRespuestaOperacionFeCred = respuesta
 
-                If informarfactura0 Is Nothing Then
+                If respuesta Is Nothing Then
                     blnSalida = False
                     GoTo SalidaErrorReal
                 Else
                     blnSalida = True
                 End If
 
-                If informarfactura0.arrayErroresFormato Is Nothing = False Then
-                    fecRealCargarErrores2(informarfactura0.arrayErroresFormato, 0)
+                If respuesta.arrayErroresFormato Is Nothing = False Then
+                    fecRealCargarErrores2(respuesta.arrayErroresFormato, 0)
                 End If
 
-                If informarfactura0.arrayErrores Is Nothing = False Then
-                    fecRealCargarErrores(informarfactura0.arrayErrores, 1)
+                If respuesta.arrayErrores Is Nothing = False Then
+                    fecRealCargarErrores(respuesta.arrayErrores, 1)
                 End If
 
 
@@ -664,7 +664,7 @@ SalidaErrorReal:
                 Try
                     Dim serializer As New XmlSerializer(GetType(WSAFIPFE.afipFEC.OperacionFECredReturnType))
                     Dim writer As New StreamWriter(ArchivoXMLRecibido)
-                    serializer.Serialize(writer, informarfactura0)
+                    serializer.Serialize(writer, respuesta)
                     writer.Close()
                 Catch ex As Exception
                     strArchivoXMLError = ex.Message
