@@ -81,15 +81,15 @@ Partial Public Class Factura
 
 
                 Try
-                    Dim xlpgSalidaTest As New lpgAFIPTest.LpgService
-                    xlpgSalidaTest.Url = Me.lpgDireccionServicioTestURL
+                    Dim xlpgService As New lpgAFIPTest.LpgService
+                    xlpgService.Url = Me.lpgDireccionServicioTestURL
 
                     ' A proxy is set only when a proxy user name is configured. Otherwise the
                     ' service object keeps its own default.
                     If Me.ProxyUserName = "" Then
 
                     Else
-                        xlpgSalidaTest.Proxy = proxydatos()
+                        xlpgService.Proxy = proxydatos()
                     End If
 
 
@@ -119,7 +119,7 @@ Partial Public Class Factura
 
                     xlngcoe = cCoe
 
-                    xLiq = xlpgSalidaTest.lsgAsociarAContrato(xlpgAuth, xlngcoe, cnroContrato, xlngcuitcomprador, xlngcuitvendedor, xlngcuitcorredor, silaquidacorredor, codGrano)
+                    xLiq = xlpgService.lsgAsociarAContrato(xlpgAuth, xlngcoe, cnroContrato, xlngcuitcomprador, xlngcuitvendedor, xlngcuitcorredor, silaquidacorredor, codGrano)
                     ' A Nothing response returns False but leaves the error number at 0 and the
                     ' message empty. Callers cannot tell it apart from a failure that has no
                     ' message.
@@ -253,13 +253,13 @@ Partial Public Class Factura
                     ' Same steps as the test branch, but with the production proxy types, the
                     ' production URL and lpgCargarErroresReal.
                     Try
-                        Dim xlpgSalidaTest As New lpgAFIP.LpgService
-                        xlpgSalidaTest.Url = Me.lpgDireccionServicioURL
+                        Dim xlpgService As New lpgAFIP.LpgService
+                        xlpgService.Url = Me.lpgDireccionServicioURL
 
                         If Me.ProxyUserName = "" Then
 
                         Else
-                            xlpgSalidaTest.Proxy = proxydatos()
+                            xlpgService.Proxy = proxydatos()
                         End If
 
 
@@ -282,7 +282,7 @@ Partial Public Class Factura
 
                         xlngcoe = cCoe
 
-                        xLiq = xlpgSalidaTest.lsgAsociarAContrato(xlpgAuth, xlngcoe, cnroContrato, xlngcuitcomprador, xlngcuitvendedor, xlngcuitcorredor, silaquidacorredor, codGrano)
+                        xLiq = xlpgService.lsgAsociarAContrato(xlpgAuth, xlngcoe, cnroContrato, xlngcuitcomprador, xlngcuitvendedor, xlngcuitcorredor, silaquidacorredor, codGrano)
                         If xLiq Is Nothing Then
                             bRetorno = False
 
@@ -430,14 +430,14 @@ Partial Public Class Factura
 
 
                 Try
-                    Dim xlpgSalidaTest As New lpgAFIPTest.LpgService
-                    xlpgSalidaTest.Url = Me.lpgDireccionServicioTestURL
+                    Dim xlpgService As New lpgAFIPTest.LpgService
+                    xlpgService.Url = Me.lpgDireccionServicioTestURL
 
 
                     If Me.ProxyUserName = "" Then
 
                     Else
-                        xlpgSalidaTest.Proxy = proxydatos()
+                        xlpgService.Proxy = proxydatos()
                     End If
                     Dim pdf As lpgAFIPTest.LpgSiNoType
                     Dim xlngCOE As Long
@@ -458,7 +458,7 @@ Partial Public Class Factura
                     End If
 
 
-                    xAjuste = xlpgSalidaTest.ajusteXCoeConsultar(xlpgAuth, xlngCOE, pdf, Not bImprimirPDF)
+                    xAjuste = xlpgService.ajusteXCoeConsultar(xlpgAuth, xlngCOE, pdf, Not bImprimirPDF)
                     If xAjuste Is Nothing Then
                         bRetorno = False
 
@@ -593,13 +593,13 @@ Partial Public Class Factura
                 ' Production counterpart of the test branch. Here bRetorno is set to True before
                 ' the PDF is written, but a write failure still ends as False through the Catch.
                 Try
-                    Dim xlpgSalidaTest As New lpgAFIP.LpgService
-                    xlpgSalidaTest.Url = Me.lpgDireccionServicioURL
+                    Dim xlpgService As New lpgAFIP.LpgService
+                    xlpgService.Url = Me.lpgDireccionServicioURL
 
                     If Me.ProxyUserName = "" Then
 
                     Else
-                        xlpgSalidaTest.Proxy = proxydatos()
+                        xlpgService.Proxy = proxydatos()
                     End If
                     Dim pdf As lpgAFIP.LpgSiNoType
                     Dim xlngCOE As Long
@@ -616,7 +616,7 @@ Partial Public Class Factura
                     End If
 
 
-                    xAjuste = xlpgSalidaTest.ajusteXCoeConsultar(xlpgAuth, xlngCOE, pdf, Not bImprimirPDF)
+                    xAjuste = xlpgService.ajusteXCoeConsultar(xlpgAuth, xlngCOE, pdf, Not bImprimirPDF)
                     If xAjuste Is Nothing Then
                         bRetorno = False
 
