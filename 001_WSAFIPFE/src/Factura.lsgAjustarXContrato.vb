@@ -31,11 +31,11 @@ Partial Public Class Factura
         lsgRespuestaAjusteReal = Nothing
         If Modo = modoFiscal.Test Then
             ' cargar autenticacion
-            Dim lpgAutTest As New lpgAFIPTest.LpgAuthType
+            Dim lpgAuth As New lpgAFIPTest.LpgAuthType
             Try
-                lpgAutTest.cuit = cuit
-                lpgAutTest.token = lpgtoken
-                lpgAutTest.sign = lpgSign
+                lpgAuth.cuit = cuit
+                lpgAuth.token = lpgtoken
+                lpgAuth.sign = lpgSign
             Catch ex1 As Exception
                 ' Code 55 marks a failure while filling the authentication object, before any
                 ' request is built.
@@ -48,13 +48,13 @@ Partial Public Class Factura
                 ' servicio
                 Dim objreqTypeAJ As New lpgAFIPTest.LsgAjusteBaseReqType
                 Dim objreqTypeAJC As New lpgAFIPTest.LsgAjusteBaseReqType
-                Dim objWSLgpTest As New lpgAFIPTest.LpgService
-                objWSLgpTest.Url = lpgDireccionServicioTestURL
+                Dim lpgService As New lpgAFIPTest.LpgService
+                lpgService.Url = lpgDireccionServicioTestURL
                 ' The proxy is assigned only when ProxyUserName is not empty. Otherwise the
                 ' service object keeps its own default.
                 If ProxyUserName = "" Then
                 Else
-                    objWSLgpTest.Proxy = proxydatos()
+                    lpgService.Proxy = proxydatos()
                 End If
                 ' definir ajuste
                 If lpgdebitoItemcantidad = 0 Then
@@ -200,7 +200,7 @@ Partial Public Class Factura
                 Dim cuitvendedor As Long
                 Dim cuitcorredor As Long
                 Dim cuitcorredornoe As Boolean
-                Dim lsgat As lpgAFIPTest.LsgAjustarXCoeContratoReturnType
+                Dim respuesta As lpgAFIPTest.LsgAjustarXCoeContratoReturnType
                 ' escribir lanzar
                 nrocontrato = lpgnumerContrato
                 cuitcomprador = CLng(lpgcuitComprador)
@@ -215,7 +215,7 @@ Partial Public Class Factura
                 ' numeric string passes through CLng, and a non-numeric value throws. The province
                 ' code is narrowed with CShort, so a value above 32767 overflows. Both cases end
                 ' in the catch below with error 7.
-                lsgat = objWSLgpTest.lsgAjustarXContrato(lpgAutTest,
+                respuesta = lpgService.lsgAjustarXContrato(lpgAuth,
                                                     nrocontrato,
                                                     CLng(lpgptoEmision),
                                                     CLng(lpgnroOrden),
@@ -228,20 +228,20 @@ Partial Public Class Factura
                                                     codigograno,
                                                     objreqTypeAJ, objreqTypeAJC)
 
-                lsgRespuestaAjuste = lsgat
+                lsgRespuestaAjuste = respuesta
                 ' An empty reply returns False but sets no error number or message, so
                 ' iUltimoNumeroError stays 0 in this case.
-                If lsgat Is Nothing Then
+                If respuesta Is Nothing Then
                     lsgAjustarXContrato = False
                     Exit Function
                 End If
                 ' Business errors and format errors go into the same list, each loaded with 0 as
                 ' the second argument. The numeric error state is not changed by them.
-                If Not lsgat.errores Is Nothing Then
-                    lpgCargarErrores(lsgat.errores, 0)
+                If Not respuesta.errores Is Nothing Then
+                    lpgCargarErrores(respuesta.errores, 0)
                 End If
-                If Not lsgat.erroresFormato Is Nothing Then
-                    lpgCargarErrores(lsgat.erroresFormato, 0)
+                If Not respuesta.erroresFormato Is Nothing Then
+                    lpgCargarErrores(respuesta.erroresFormato, 0)
                 End If
                 ' The reply is saved after its errors are loaded and before any values are copied.
                 ' A save failure only sets strArchivoXMLError.
@@ -250,73 +250,73 @@ Partial Public Class Factura
                     Try
                         Dim mySerializer As XmlSerializer = New XmlSerializer(GetType(lpgAFIPTest.LsgAjustarXCoeContratoReturnType))
                         Dim myWriter As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
-                        mySerializer.Serialize(myWriter, lsgat)
+                        mySerializer.Serialize(myWriter, respuesta)
                         myWriter.Close()
                     Catch ex4 As Exception
                         strArchivoXMLError = ex4.Message
                     End Try
                 End If
                 ' devolucion de datos
-                lpgxRespuesta.estado = lsgat.estado
-                lpgxRespuesta.numeroContrato = lsgat.nroContrato
-                lpgRespuestaAjuste.nroContrato = lsgat.nroContrato
-                lpgRespuestaAjuste.nroOrden = lsgat.nroOrden
+                lpgxRespuesta.estado = respuesta.estado
+                lpgxRespuesta.numeroContrato = respuesta.nroContrato
+                lpgRespuestaAjuste.nroContrato = respuesta.nroContrato
+                lpgRespuestaAjuste.nroOrden = respuesta.nroOrden
                 ' nroOrden is copied to lpgRespuestaAjuste without checking its flag, but it
                 ' reaches lpgxRespuesta only when nroOrdenSpecified is True.
-                If lsgat.nroOrdenSpecified Then
-                    lpgxRespuesta.nroOrden = lsgat.nroOrden
+                If respuesta.nroOrdenSpecified Then
+                    lpgxRespuesta.nroOrden = respuesta.nroOrden
                 Else
                 End If
-                If lsgat.ptoEmisionSpecified Then
-                    lpgxRespuesta.ptoemision = lsgat.ptoEmision
+                If respuesta.ptoEmisionSpecified Then
+                    lpgxRespuesta.ptoemision = respuesta.ptoEmision
                 Else
                 End If
-                If lsgat.coeSpecified Then
-                    lpgRespuestaAjuste.coe = lsgat.coe
-                    lpgxRespuesta.coe = lsgat.coe
+                If respuesta.coeSpecified Then
+                    lpgRespuestaAjuste.coe = respuesta.coe
+                    lpgxRespuesta.coe = respuesta.coe
                 End If
-                If lsgat.coeSpecified Then
-                    lpgRespuestaAjuste.coe = lsgat.coe
+                If respuesta.coeSpecified Then
+                    lpgRespuestaAjuste.coe = respuesta.coe
                 End If
-                lpgRespuestaAjuste.estado = lsgat.estado
-                lpgRespuestaAjuste.nroContrato = lsgat.nroContrato
-                lpgRespuestaAjuste.nroOrden = lsgat.nroOrden
-                If lsgat.ptoEmisionSpecified Then
-                    lpgRespuestaAjuste.ptoEmision = lsgat.ptoEmision
+                lpgRespuestaAjuste.estado = respuesta.estado
+                lpgRespuestaAjuste.nroContrato = respuesta.nroContrato
+                lpgRespuestaAjuste.nroOrden = respuesta.nroOrden
+                If respuesta.ptoEmisionSpecified Then
+                    lpgRespuestaAjuste.ptoEmision = respuesta.ptoEmision
                 Else
                 End If
                 ' Only totals whose Specified flag is True are copied. Any other total keeps the
                 ' value of the fresh object created at the start of the call, not a value from an
                 ' earlier call.
-                If lsgat.totalesUnificados Is Nothing Then
+                If respuesta.totalesUnificados Is Nothing Then
                 Else
-                    If lsgat.totalesUnificados.importeNetoSpecified Then
-                        lpgRespuestaAjuste.totalesUnificados.importeNeto = lsgat.totalesUnificados.importeNeto
+                    If respuesta.totalesUnificados.importeNetoSpecified Then
+                        lpgRespuestaAjuste.totalesUnificados.importeNeto = respuesta.totalesUnificados.importeNeto
                     End If
-                    If lsgat.totalesUnificados.iva105Specified Then
-                        lpgRespuestaAjuste.totalesUnificados.iva105 = lsgat.totalesUnificados.iva105
+                    If respuesta.totalesUnificados.iva105Specified Then
+                        lpgRespuestaAjuste.totalesUnificados.iva105 = respuesta.totalesUnificados.iva105
                     End If
-                    If lsgat.totalesUnificados.iva21Specified Then
-                        lpgRespuestaAjuste.totalesUnificados.iva21 = lsgat.totalesUnificados.iva21
+                    If respuesta.totalesUnificados.iva21Specified Then
+                        lpgRespuestaAjuste.totalesUnificados.iva21 = respuesta.totalesUnificados.iva21
                     End If
-                    If lsgat.totalesUnificados.pagoSegunCondicionSpecified Then
-                        lpgRespuestaAjuste.totalesUnificados.pagoSCondicion = lsgat.totalesUnificados.pagoSegunCondicion
+                    If respuesta.totalesUnificados.pagoSegunCondicionSpecified Then
+                        lpgRespuestaAjuste.totalesUnificados.pagoSCondicion = respuesta.totalesUnificados.pagoSegunCondicion
                     End If
-                    If lsgat.totalesUnificados.subtotalGeneralSpecified Then
-                        lpgRespuestaAjuste.totalesUnificados.subTotalGeneral = lsgat.totalesUnificados.subtotalGeneral
+                    If respuesta.totalesUnificados.subtotalGeneralSpecified Then
+                        lpgRespuestaAjuste.totalesUnificados.subTotalGeneral = respuesta.totalesUnificados.subtotalGeneral
                     End If
-                    If lsgat.totalesUnificados.subtotalCredDebSpecified Then
-                        lpgRespuestaAjuste.totalesUnificados.subTotalDebCred = lsgat.totalesUnificados.subtotalCredDeb
+                    If respuesta.totalesUnificados.subtotalCredDebSpecified Then
+                        lpgRespuestaAjuste.totalesUnificados.subTotalDebCred = respuesta.totalesUnificados.subtotalCredDeb
                     End If
 
-                    If lsgat.totalesUnificados.totalBasePercepcionesSpecified Then
+                    If respuesta.totalesUnificados.totalBasePercepcionesSpecified Then
                         ' The reply's totalBasePercepciones is stored as totalBaseDeducciones, and
                         ' subtotalCredDeb as subTotalDebCred. The names differ between the two
                         ' types.
-                        lpgRespuestaAjuste.totalesUnificados.totalBaseDeducciones = lsgat.totalesUnificados.totalBasePercepciones
+                        lpgRespuestaAjuste.totalesUnificados.totalBaseDeducciones = respuesta.totalesUnificados.totalBasePercepciones
                     End If
-                    If lsgat.totalesUnificados.importeNetoSpecified Then
-                        lpgRespuestaAjuste.totalesUnificados.importeNeto = lsgat.totalesUnificados.importeNeto
+                    If respuesta.totalesUnificados.importeNetoSpecified Then
+                        lpgRespuestaAjuste.totalesUnificados.importeNeto = respuesta.totalesUnificados.importeNeto
                     End If
                 End If
             Catch ex5 As Exception
@@ -331,11 +331,11 @@ Partial Public Class Factura
             ' value set at the start.
             If lsgLicenciaValida = True Then
                 ' cargar autenticacion
-                Dim lpgAutTest As New lpgAFIP.LpgAuthType
+                Dim lpgAuth As New lpgAFIP.LpgAuthType
                 Try
-                    lpgAutTest.cuit = cuit
-                    lpgAutTest.token = lpgtoken
-                    lpgAutTest.sign = lpgSign
+                    lpgAuth.cuit = cuit
+                    lpgAuth.token = lpgtoken
+                    lpgAuth.sign = lpgSign
                 Catch ex1 As Exception
                     iUltimoNumeroError = 55
                     strUltimoMensajeError = ex1.Message
@@ -346,11 +346,11 @@ Partial Public Class Factura
                     ' servicio
                     Dim objreqTypeAJ As New lpgAFIP.LsgAjusteBaseReqType
                     Dim objreqTypeAJC As New lpgAFIP.LsgAjusteBaseReqType
-                    Dim objWSLgpTest As New lpgAFIP.LpgService
-                    objWSLgpTest.Url = lpgDireccionServicioURL
+                    Dim lpgService As New lpgAFIP.LpgService
+                    lpgService.Url = lpgDireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        objWSLgpTest.Proxy = proxydatos()
+                        lpgService.Proxy = proxydatos()
                     End If
                     ' definir ajuste
                     If lpgdebitoItemcantidad = 0 Then
@@ -470,7 +470,7 @@ Partial Public Class Factura
                     Dim cuitvendedor As Long
                     Dim cuitcorredor As Long
                     Dim cuitcorredornoe As Boolean
-                    Dim lsgat As lpgAFIP.LsgAjustarXCoeContratoReturnType
+                    Dim respuesta As lpgAFIP.LsgAjustarXCoeContratoReturnType
                     ' escribir lanzar
                     nrocontrato = lpgnumerContrato
                     cuitcomprador = CLng(lpgcuitComprador)
@@ -480,7 +480,7 @@ Partial Public Class Factura
                     codigograno = CLng(lpgcodGrano)
                     ' Same argument order and conversions as the test call: credit before debit,
                     ' and the province code narrowed to Short, which throws above 32767.
-                    lsgat = objWSLgpTest.lsgAjustarXContrato(lpgAutTest,
+                    respuesta = lpgService.lsgAjustarXContrato(lpgAuth,
                                                         nrocontrato,
                                                         CLng(lpgptoEmision),
                                                         CLng(lpgnroOrden),
@@ -493,81 +493,81 @@ Partial Public Class Factura
                                                         codigograno,
                                                         objreqTypeAJ, objreqTypeAJC)
 
-                    lsgRespuestaAjusteReal = lsgat
-                    If lsgat Is Nothing Then
+                    lsgRespuestaAjusteReal = respuesta
+                    If respuesta Is Nothing Then
                         lsgAjustarXContrato = False
                         Exit Function
                     End If
-                    If Not lsgat.errores Is Nothing Then
-                        lpgCargarErroresReal(lsgat.errores, 0)
+                    If Not respuesta.errores Is Nothing Then
+                        lpgCargarErroresReal(respuesta.errores, 0)
                     End If
-                    If Not lsgat.erroresFormato Is Nothing Then
-                        lpgCargarErroresReal(lsgat.erroresFormato, 0)
+                    If Not respuesta.erroresFormato Is Nothing Then
+                        lpgCargarErroresReal(respuesta.erroresFormato, 0)
                     End If
                     If ArchivoXMLRecibido = "" Then
                     Else
                         Try
                             Dim mySerializer As XmlSerializer = New XmlSerializer(GetType(lpgAFIP.LsgAjustarXCoeContratoReturnType))
                             Dim myWriter As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
-                            mySerializer.Serialize(myWriter, lsgat)
+                            mySerializer.Serialize(myWriter, respuesta)
                             myWriter.Close()
                         Catch ex4 As Exception
                             strArchivoXMLError = ex4.Message
                         End Try
                     End If
                     ' devolucion de datos
-                    lpgxRespuesta.estado = lsgat.estado
-                    lpgxRespuesta.numeroContrato = lsgat.nroContrato
-                    lpgRespuestaAjusteReal.nroContrato = lsgat.nroContrato
-                    lpgRespuestaAjusteReal.nroOrden = lsgat.nroOrden
-                    If lsgat.nroOrdenSpecified Then
-                        lpgxRespuesta.nroOrden = lsgat.nroOrden
+                    lpgxRespuesta.estado = respuesta.estado
+                    lpgxRespuesta.numeroContrato = respuesta.nroContrato
+                    lpgRespuestaAjusteReal.nroContrato = respuesta.nroContrato
+                    lpgRespuestaAjusteReal.nroOrden = respuesta.nroOrden
+                    If respuesta.nroOrdenSpecified Then
+                        lpgxRespuesta.nroOrden = respuesta.nroOrden
                     Else
                     End If
-                    If lsgat.ptoEmisionSpecified Then
-                        lpgxRespuesta.ptoemision = lsgat.ptoEmision
+                    If respuesta.ptoEmisionSpecified Then
+                        lpgxRespuesta.ptoemision = respuesta.ptoEmision
                     Else
                     End If
-                    If lsgat.coeSpecified Then
-                        lpgRespuestaAjusteReal.coe = lsgat.coe
-                        lpgxRespuesta.coe = lsgat.coe
+                    If respuesta.coeSpecified Then
+                        lpgRespuestaAjusteReal.coe = respuesta.coe
+                        lpgxRespuesta.coe = respuesta.coe
                     End If
-                    If lsgat.coeSpecified Then
-                        lpgRespuestaAjusteReal.coe = lsgat.coe
+                    If respuesta.coeSpecified Then
+                        lpgRespuestaAjusteReal.coe = respuesta.coe
                     End If
-                    lpgRespuestaAjusteReal.estado = lsgat.estado
-                    lpgRespuestaAjusteReal.nroContrato = lsgat.nroContrato
-                    lpgRespuestaAjusteReal.nroOrden = lsgat.nroOrden
-                    If lsgat.ptoEmisionSpecified Then
-                        lpgRespuestaAjusteReal.ptoEmision = lsgat.ptoEmision
+                    lpgRespuestaAjusteReal.estado = respuesta.estado
+                    lpgRespuestaAjusteReal.nroContrato = respuesta.nroContrato
+                    lpgRespuestaAjusteReal.nroOrden = respuesta.nroOrden
+                    If respuesta.ptoEmisionSpecified Then
+                        lpgRespuestaAjusteReal.ptoEmision = respuesta.ptoEmision
                     Else
                     End If
-                    If lsgat.totalesUnificados Is Nothing Then
+                    If respuesta.totalesUnificados Is Nothing Then
                     Else
-                        If lsgat.totalesUnificados.importeNetoSpecified Then
-                            lpgRespuestaAjusteReal.totalesUnificados.importeNeto = lsgat.totalesUnificados.importeNeto
+                        If respuesta.totalesUnificados.importeNetoSpecified Then
+                            lpgRespuestaAjusteReal.totalesUnificados.importeNeto = respuesta.totalesUnificados.importeNeto
                         End If
-                        If lsgat.totalesUnificados.iva105Specified Then
-                            lpgRespuestaAjusteReal.totalesUnificados.iva105 = lsgat.totalesUnificados.iva105
+                        If respuesta.totalesUnificados.iva105Specified Then
+                            lpgRespuestaAjusteReal.totalesUnificados.iva105 = respuesta.totalesUnificados.iva105
                         End If
-                        If lsgat.totalesUnificados.iva21Specified Then
-                            lpgRespuestaAjusteReal.totalesUnificados.iva21 = lsgat.totalesUnificados.iva21
+                        If respuesta.totalesUnificados.iva21Specified Then
+                            lpgRespuestaAjusteReal.totalesUnificados.iva21 = respuesta.totalesUnificados.iva21
                         End If
-                        If lsgat.totalesUnificados.pagoSegunCondicionSpecified Then
-                            lpgRespuestaAjusteReal.totalesUnificados.pagoSCondicion = lsgat.totalesUnificados.pagoSegunCondicion
+                        If respuesta.totalesUnificados.pagoSegunCondicionSpecified Then
+                            lpgRespuestaAjusteReal.totalesUnificados.pagoSCondicion = respuesta.totalesUnificados.pagoSegunCondicion
                         End If
-                        If lsgat.totalesUnificados.subtotalGeneralSpecified Then
-                            lpgRespuestaAjusteReal.totalesUnificados.subTotalGeneral = lsgat.totalesUnificados.subtotalGeneral
+                        If respuesta.totalesUnificados.subtotalGeneralSpecified Then
+                            lpgRespuestaAjusteReal.totalesUnificados.subTotalGeneral = respuesta.totalesUnificados.subtotalGeneral
                         End If
-                        If lsgat.totalesUnificados.subtotalCredDebSpecified Then
-                            lpgRespuestaAjusteReal.totalesUnificados.subTotalDebCred = lsgat.totalesUnificados.subtotalCredDeb
+                        If respuesta.totalesUnificados.subtotalCredDebSpecified Then
+                            lpgRespuestaAjusteReal.totalesUnificados.subTotalDebCred = respuesta.totalesUnificados.subtotalCredDeb
                         End If
 
-                        If lsgat.totalesUnificados.totalBasePercepcionesSpecified Then
-                            lpgRespuestaAjusteReal.totalesUnificados.totalBaseDeducciones = lsgat.totalesUnificados.totalBasePercepciones
+                        If respuesta.totalesUnificados.totalBasePercepcionesSpecified Then
+                            lpgRespuestaAjusteReal.totalesUnificados.totalBaseDeducciones = respuesta.totalesUnificados.totalBasePercepciones
                         End If
-                        If lsgat.totalesUnificados.importeNetoSpecified Then
-                            lpgRespuestaAjusteReal.totalesUnificados.importeNeto = lsgat.totalesUnificados.importeNeto
+                        If respuesta.totalesUnificados.importeNetoSpecified Then
+                            lpgRespuestaAjusteReal.totalesUnificados.importeNeto = respuesta.totalesUnificados.importeNeto
                         End If
                     End If
                 Catch ex5 As Exception
