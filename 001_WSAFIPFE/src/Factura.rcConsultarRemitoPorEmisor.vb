@@ -65,7 +65,7 @@ Partial Public Class Factura
         If Modo = modoFiscal.Test Then
 
             Dim datosAuth As New WSAFIPFE.raAFIPTest.AuthRequestType
-            Dim respuestaRaConsultarRemito As WSAFIPFE.raAFIPTest.ConsultarRemitoReturnType = Nothing
+            Dim respuestaConsultarRemito As WSAFIPFE.raAFIPTest.ConsultarRemitoReturnType = Nothing
             Try
                 ' Me.cuit must be plain digits within the Long range. Any other text, hyphens
                 ' included, fails here as error 55 before the service is contacted.
@@ -83,23 +83,23 @@ Partial Public Class Factura
             ' Nothing.
             If blnResultado Then
                 Try
-                    Dim svcRaRemito As New WSAFIPFE.raAFIPTest.RemAzucarService
+                    Dim svcRemito As New WSAFIPFE.raAFIPTest.RemAzucarService
                     ' The endpoint always comes from this property, which overrides the address
                     ' built into the proxy class. The test and production branches read different
                     ' properties.
-                    svcRaRemito.Url = Me.rcDireccionServicioTestURL
+                    svcRemito.Url = Me.rcDireccionServicioTestURL
                     ' A proxy is applied only when a proxy user name is set; otherwise the client
                     ' keeps its own proxy setting.
                     If Me.ProxyUserName = "" Then
                     Else
-                        svcRaRemito.Proxy = proxydatos()
+                        svcRemito.Proxy = proxydatos()
                     End If
                     ' Each value travels with a flag that says whether it was given, so a blank
                     ' argument goes as 0 with its flag False. Text that is not numeric or does not
                     ' fit the target type throws here and is reported as error 66. For example,
                     ' "40000" as the receipt type overflows CShort, whose maximum is 32767.
-                    respuestaRaConsultarRemito = svcRaRemito.consultarRemito(datosAuth, CLng(cCodRemito), raCodRemito, CLng(cIdCliente), raIdCliente, CShort(cTipoComprobante), raTipoComprobante, CInt(cPuntoEmision), raPuntoEmision, CLng(cNumero), raNumero, CLng(cCuit), raCuit)
-                    If respuestaRaConsultarRemito Is Nothing Then
+                    respuestaConsultarRemito = svcRemito.consultarRemito(datosAuth, CLng(cCodRemito), raCodRemito, CLng(cIdCliente), raIdCliente, CShort(cTipoComprobante), raTipoComprobante, CInt(cPuntoEmision), raPuntoEmision, CLng(cNumero), raNumero, CLng(cCuit), raCuit)
+                    If respuestaConsultarRemito Is Nothing Then
                         blnResultado = False
                         ' A Nothing response ends the query as False with no message and error
                         ' number 0, since both were cleared on entry. The error-loading calls
@@ -107,17 +107,17 @@ Partial Public Class Factura
                         Exit Try
                     Else
                         blnResultado = True
-                        xraRespuestaConsultarRemito = respuestaRaConsultarRemito
+                        xraRespuestaConsultarRemito = respuestaConsultarRemito
                     End If
-                    If respuestaRaConsultarRemito.arrayErrores Is Nothing Then
+                    If respuestaConsultarRemito.arrayErrores Is Nothing Then
                     Else
                         ' Both error lists are loaded when present, so one response can add
                         ' entries from each.
-                        raCargarErrores(respuestaRaConsultarRemito.arrayErrores, 0)
+                        raCargarErrores(respuestaConsultarRemito.arrayErrores, 0)
                     End If
-                    If respuestaRaConsultarRemito.arrayErroresFormato Is Nothing Then
+                    If respuestaConsultarRemito.arrayErroresFormato Is Nothing Then
                     Else
-                        raCargarErrores2(respuestaRaConsultarRemito.arrayErroresFormato, 2)
+                        raCargarErrores2(respuestaConsultarRemito.arrayErroresFormato, 2)
                     End If
                 Catch expec As Exception
                     strUltimoMensajeError = expec.Message
@@ -135,7 +135,7 @@ Partial Public Class Factura
                         ' The file at ArchivoXMLRecibido is overwritten on every query. A write
                         ' failure is kept only in strArchivoXMLError and does not change the
                         ' returned result.
-                        mySerializer.Serialize(myWriter, respuestaRaConsultarRemito)
+                        mySerializer.Serialize(myWriter, respuestaConsultarRemito)
                     Catch expec As Exception
                         strArchivoXMLError = expec.Message
                     Finally
@@ -146,7 +146,7 @@ Partial Public Class Factura
             End If
         Else
             Dim datosAuth As New WSAFIPFE.raAFIP.AuthRequestType
-            Dim respuestaRaConsultarRemito As WSAFIPFE.raAFIP.ConsultarRemitoReturnType = Nothing
+            Dim respuestaConsultarRemito As WSAFIPFE.raAFIP.ConsultarRemitoReturnType = Nothing
 
             Try
                 datosAuth.cuitRepresentada = CLng(Me.cuit)
@@ -160,29 +160,29 @@ Partial Public Class Factura
 
             If blnResultado Then
                 Try
-                    Dim svcRaRemito As New WSAFIPFE.raAFIP.RemAzucarService
-                    svcRaRemito.Url = Me.rcDireccionServicioURL
+                    Dim svcRemito As New WSAFIPFE.raAFIP.RemAzucarService
+                    svcRemito.Url = Me.rcDireccionServicioURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        svcRaRemito.Proxy = proxydatos()
+                        svcRemito.Proxy = proxydatos()
                     End If
                     ' Same contract as the test call: flagged values, and conversion failures
                     ' reported as error 66.
-                    respuestaRaConsultarRemito = svcRaRemito.consultarRemito(datosAuth, CLng(cCodRemito), raCodRemito, CLng(cIdCliente), raIdCliente, CShort(cTipoComprobante), raTipoComprobante, CInt(cPuntoEmision), raPuntoEmision, CLng(cNumero), raNumero, CLng(cCuit), raCuit)
-                    If respuestaRaConsultarRemito Is Nothing Then
+                    respuestaConsultarRemito = svcRemito.consultarRemito(datosAuth, CLng(cCodRemito), raCodRemito, CLng(cIdCliente), raIdCliente, CShort(cTipoComprobante), raTipoComprobante, CInt(cPuntoEmision), raPuntoEmision, CLng(cNumero), raNumero, CLng(cCuit), raCuit)
+                    If respuestaConsultarRemito Is Nothing Then
                         blnResultado = False
                         Exit Try
                     Else
                         blnResultado = True
-                        xraRealRespuestaConsultarRemito = respuestaRaConsultarRemito
+                        xraRealRespuestaConsultarRemito = respuestaConsultarRemito
                     End If
-                    If respuestaRaConsultarRemito.arrayErrores Is Nothing Then
+                    If respuestaConsultarRemito.arrayErrores Is Nothing Then
                     Else
-                        raRealCargarErrores(respuestaRaConsultarRemito.arrayErrores, 0)
+                        raRealCargarErrores(respuestaConsultarRemito.arrayErrores, 0)
                     End If
-                    If respuestaRaConsultarRemito.arrayErroresFormato Is Nothing Then
+                    If respuestaConsultarRemito.arrayErroresFormato Is Nothing Then
                     Else
-                        raRealCargarErrores2(respuestaRaConsultarRemito.arrayErroresFormato, 2)
+                        raRealCargarErrores2(respuestaConsultarRemito.arrayErroresFormato, 2)
                     End If
                 Catch expec As Exception
                     strUltimoMensajeError = expec.Message
@@ -199,7 +199,7 @@ Partial Public Class Factura
                         mySerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.raAFIP.ConsultarRemitoReturnType))
                         ' To write to a file, create a StreamWriter object.
                         myWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                        mySerializer.Serialize(myWriter, respuestaRaConsultarRemito)
+                        mySerializer.Serialize(myWriter, respuestaConsultarRemito)
                     Catch expec As Exception
                         strArchivoXMLError = expec.Message
                     Finally
@@ -267,7 +267,7 @@ Partial Public Class Factura
         If Modo = modoFiscal.Test Then
 
             Dim datosAuth As New WSAFIPFE.rcAFIPTest.AuthRequestType
-            Dim respuestaRaConsultarRemito As WSAFIPFE.rcAFIPTest.ConsultarRemitosReturnType = Nothing
+            Dim respuestaConsultarRemito As WSAFIPFE.rcAFIPTest.ConsultarRemitosReturnType = Nothing
             raVehiculo = New WSAFIPFE.rcAFIPTest.VehiculoType
             Try
                 ' A blank bound becomes the current date and time, time of day included. A given
@@ -301,30 +301,30 @@ Partial Public Class Factura
             End Try
             If blnResultado Then
                 Try
-                    Dim svcRaRemito As New WSAFIPFE.rcAFIPTest.RemCarneService
-                    svcRaRemito.Url = Me.rcDireccionServicioTestURL
+                    Dim svcRemito As New WSAFIPFE.rcAFIPTest.RemCarneService
+                    svcRemito.Url = Me.rcDireccionServicioTestURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        svcRaRemito.Proxy = proxydatos()
+                        svcRemito.Proxy = proxydatos()
                     End If
                     ' Receipt type and page number are converted to Short and point of issue to
                     ' Integer. Out-of-range or non-numeric text throws and becomes error 66.
                     ' cEstado is passed unchanged even when blank, and it has no flag.
-                    respuestaRaConsultarRemito = svcRaRemito.consultarRemitosEmisor(datosAuth, rangoFechas, CInt(cpuntoemision), CShort(ctipoComprobante), bandtipocomprobante, cEstado, CShort(cnropagina), bandnropagina)
-                    If respuestaRaConsultarRemito Is Nothing Then
+                    respuestaConsultarRemito = svcRemito.consultarRemitosEmisor(datosAuth, rangoFechas, CInt(cpuntoemision), CShort(ctipoComprobante), bandtipocomprobante, cEstado, CShort(cnropagina), bandnropagina)
+                    If respuestaConsultarRemito Is Nothing Then
                         blnResultado = False
                         Exit Try
                     Else
                         blnResultado = True
-                        xrcrespuestaconsultarremitoemisor = respuestaRaConsultarRemito
+                        xrcrespuestaconsultarremitoemisor = respuestaConsultarRemito
                     End If
-                    If respuestaRaConsultarRemito.arrayErrores Is Nothing Then
+                    If respuestaConsultarRemito.arrayErrores Is Nothing Then
                     Else
-                        rcCargarErrores(respuestaRaConsultarRemito.arrayErrores, 0)
+                        rcCargarErrores(respuestaConsultarRemito.arrayErrores, 0)
                     End If
-                    If respuestaRaConsultarRemito.arrayErroresFormato Is Nothing Then
+                    If respuestaConsultarRemito.arrayErroresFormato Is Nothing Then
                     Else
-                        rcCargarErrores2(respuestaRaConsultarRemito.arrayErroresFormato, 2)
+                        rcCargarErrores2(respuestaConsultarRemito.arrayErroresFormato, 2)
                     End If
                 Catch expec As Exception
                     strUltimoMensajeError = expec.Message
@@ -343,7 +343,7 @@ Partial Public Class Factura
                     mySerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.rcAFIPTest.ConsultarRemitosReturnType))
                     ' To write to a file, create a StreamWriter object.
                     myWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                    mySerializer.Serialize(myWriter, respuestaRaConsultarRemito)
+                    mySerializer.Serialize(myWriter, respuestaConsultarRemito)
                     ' Closing the appropriate file.
                     myWriter.Close()
                 Catch expec As Exception
@@ -352,7 +352,7 @@ Partial Public Class Factura
             End If
         Else
             Dim datosAuth As New WSAFIPFE.rcAFIP.AuthRequestType
-            Dim respuestaRaConsultarRemito As WSAFIPFE.rcAFIP.ConsultarRemitosReturnType = Nothing
+            Dim respuestaConsultarRemito As WSAFIPFE.rcAFIP.ConsultarRemitosReturnType = Nothing
 
             rcraVehiculo = New WSAFIPFE.rcAFIP.VehiculoType
             Try
@@ -381,28 +381,28 @@ Partial Public Class Factura
             End Try
             If blnResultado Then
                 Try
-                    Dim svcRaRemito As New WSAFIPFE.rcAFIP.RemCarneService
-                    svcRaRemito.Url = Me.rcDireccionServicioURL
+                    Dim svcRemito As New WSAFIPFE.rcAFIP.RemCarneService
+                    svcRemito.Url = Me.rcDireccionServicioURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        svcRaRemito.Proxy = proxydatos()
+                        svcRemito.Proxy = proxydatos()
                     End If
                     ' Same conversions and flags as the test call; cEstado is sent unchanged.
-                    respuestaRaConsultarRemito = svcRaRemito.consultarRemitosEmisor(datosAuth, rcRangoFechas, CInt(cpuntoemision), CShort(ctipoComprobante), bandtipocomprobante, cEstado, CShort(cnropagina), bandnropagina)
-                    If respuestaRaConsultarRemito Is Nothing Then
+                    respuestaConsultarRemito = svcRemito.consultarRemitosEmisor(datosAuth, rcRangoFechas, CInt(cpuntoemision), CShort(ctipoComprobante), bandtipocomprobante, cEstado, CShort(cnropagina), bandnropagina)
+                    If respuestaConsultarRemito Is Nothing Then
                         blnResultado = False
                         Exit Try
                     Else
                         blnResultado = True
-                        xrcRealrespuestaconsultarremitoemisor = respuestaRaConsultarRemito
+                        xrcRealrespuestaconsultarremitoemisor = respuestaConsultarRemito
                     End If
-                    If respuestaRaConsultarRemito.arrayErrores Is Nothing Then
+                    If respuestaConsultarRemito.arrayErrores Is Nothing Then
                     Else
-                        rcRealCargarErrores(respuestaRaConsultarRemito.arrayErrores, 0)
+                        rcRealCargarErrores(respuestaConsultarRemito.arrayErrores, 0)
                     End If
-                    If respuestaRaConsultarRemito.arrayErroresFormato Is Nothing Then
+                    If respuestaConsultarRemito.arrayErroresFormato Is Nothing Then
                     Else
-                        rcRealCargarErrores2(respuestaRaConsultarRemito.arrayErroresFormato, 2)
+                        rcRealCargarErrores2(respuestaConsultarRemito.arrayErroresFormato, 2)
                     End If
                 Catch expec As Exception
                     strUltimoMensajeError = expec.Message
@@ -419,7 +419,7 @@ Partial Public Class Factura
                     mySerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.rcAFIP.ConsultarRemitosReturnType))
                     ' To write to a file, create a StreamWriter object.
                     myWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                    mySerializer.Serialize(myWriter, respuestaRaConsultarRemito)
+                    mySerializer.Serialize(myWriter, respuestaConsultarRemito)
                     ' Closing the appropriate file.
                     myWriter.Close()
                 Catch expec As Exception
@@ -472,7 +472,7 @@ Partial Public Class Factura
         If Modo = modoFiscal.Test Then
 
             Dim datosAuth As New WSAFIPFE.rhAFIPTest.AuthRequestType
-            Dim respuestaRaConsultarRemito As WSAFIPFE.rhAFIPTest.ConsultarRemitosReturnType = Nothing
+            Dim respuestaConsultarRemito As WSAFIPFE.rhAFIPTest.ConsultarRemitosReturnType = Nothing
             raVehiculo = New WSAFIPFE.rhAFIPTest.VehiculoType
             Try
                 ' A blank bound becomes the current date and time. A given bound must be exactly
@@ -504,29 +504,29 @@ Partial Public Class Factura
             End Try
             If blnResultado Then
                 Try
-                    Dim svcRaRemito As New WSAFIPFE.rhAFIPTest.RemHarinaService
-                    svcRaRemito.Url = Me.rcDireccionServicioTestURL
+                    Dim svcRemito As New WSAFIPFE.rhAFIPTest.RemHarinaService
+                    svcRemito.Url = Me.rcDireccionServicioTestURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        svcRaRemito.Proxy = proxydatos()
+                        svcRemito.Proxy = proxydatos()
                     End If
                     ' Non-numeric or out-of-range values for point of issue, receipt type or page
                     ' throw here and are reported as error 66.
-                    respuestaRaConsultarRemito = svcRaRemito.consultarRemitosEmisor(datosAuth, rangoFechas, CInt(cpuntoemision), CShort(ctipoComprobante), bandtipocomprobante, cEstado, CShort(cnropagina), bandnropagina)
-                    If respuestaRaConsultarRemito Is Nothing Then
+                    respuestaConsultarRemito = svcRemito.consultarRemitosEmisor(datosAuth, rangoFechas, CInt(cpuntoemision), CShort(ctipoComprobante), bandtipocomprobante, cEstado, CShort(cnropagina), bandnropagina)
+                    If respuestaConsultarRemito Is Nothing Then
                         blnResultado = False
                         Exit Try
                     Else
                         blnResultado = True
-                        xrhrespuestaconsultarremitoemisor = respuestaRaConsultarRemito
+                        xrhrespuestaconsultarremitoemisor = respuestaConsultarRemito
                     End If
-                    If respuestaRaConsultarRemito.arrayErrores Is Nothing Then
+                    If respuestaConsultarRemito.arrayErrores Is Nothing Then
                     Else
-                        rhCargarErrores(respuestaRaConsultarRemito.arrayErrores, 0)
+                        rhCargarErrores(respuestaConsultarRemito.arrayErrores, 0)
                     End If
-                    If respuestaRaConsultarRemito.arrayErroresFormato Is Nothing Then
+                    If respuestaConsultarRemito.arrayErroresFormato Is Nothing Then
                     Else
-                        rhCargarErrores2(respuestaRaConsultarRemito.arrayErroresFormato, 2)
+                        rhCargarErrores2(respuestaConsultarRemito.arrayErroresFormato, 2)
                     End If
                 Catch expec As Exception
                     strUltimoMensajeError = expec.Message
@@ -545,7 +545,7 @@ Partial Public Class Factura
                     mySerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.rhAFIPTest.ConsultarRemitosReturnType))
                     ' To write to a file, create a StreamWriter object.
                     myWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                    mySerializer.Serialize(myWriter, respuestaRaConsultarRemito)
+                    mySerializer.Serialize(myWriter, respuestaConsultarRemito)
                     ' Closing the appropriate file.
                     myWriter.Close()
                 Catch expec As Exception
@@ -554,7 +554,7 @@ Partial Public Class Factura
             End If
         Else
             Dim datosAuth As New WSAFIPFE.rhAFIP.AuthRequestType
-            Dim respuestaRaConsultarRemito As WSAFIPFE.rhAFIP.ConsultarRemitosReturnType = Nothing
+            Dim respuestaConsultarRemito As WSAFIPFE.rhAFIP.ConsultarRemitosReturnType = Nothing
 
             rcraVehiculo = New WSAFIPFE.rhAFIP.VehiculoType
             Try
@@ -583,28 +583,28 @@ Partial Public Class Factura
             End Try
             If blnResultado Then
                 Try
-                    Dim svcRaRemito As New WSAFIPFE.rhAFIP.RemHarinaService
-                    svcRaRemito.Url = Me.rcDireccionServicioURL
+                    Dim svcRemito As New WSAFIPFE.rhAFIP.RemHarinaService
+                    svcRemito.Url = Me.rcDireccionServicioURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        svcRaRemito.Proxy = proxydatos()
+                        svcRemito.Proxy = proxydatos()
                     End If
                     ' Same conversions and flags as the test call; cEstado is sent unchanged.
-                    respuestaRaConsultarRemito = svcRaRemito.consultarRemitosEmisor(datosAuth, rcRangoFechas, CInt(cpuntoemision), CShort(ctipoComprobante), bandtipocomprobante, cEstado, CShort(cnropagina), bandnropagina)
-                    If respuestaRaConsultarRemito Is Nothing Then
+                    respuestaConsultarRemito = svcRemito.consultarRemitosEmisor(datosAuth, rcRangoFechas, CInt(cpuntoemision), CShort(ctipoComprobante), bandtipocomprobante, cEstado, CShort(cnropagina), bandnropagina)
+                    If respuestaConsultarRemito Is Nothing Then
                         blnResultado = False
                         Exit Try
                     Else
                         blnResultado = True
-                        xrhRealrespuestaconsultarremitoemisor = respuestaRaConsultarRemito
+                        xrhRealrespuestaconsultarremitoemisor = respuestaConsultarRemito
                     End If
-                    If respuestaRaConsultarRemito.arrayErrores Is Nothing Then
+                    If respuestaConsultarRemito.arrayErrores Is Nothing Then
                     Else
-                        rhRealCargarErrores(respuestaRaConsultarRemito.arrayErrores, 0)
+                        rhRealCargarErrores(respuestaConsultarRemito.arrayErrores, 0)
                     End If
-                    If respuestaRaConsultarRemito.arrayErroresFormato Is Nothing Then
+                    If respuestaConsultarRemito.arrayErroresFormato Is Nothing Then
                     Else
-                        rhRealCargarErrores2(respuestaRaConsultarRemito.arrayErroresFormato, 2)
+                        rhRealCargarErrores2(respuestaConsultarRemito.arrayErroresFormato, 2)
                     End If
                 Catch expec As Exception
                     strUltimoMensajeError = expec.Message
@@ -621,7 +621,7 @@ Partial Public Class Factura
                     mySerializer = New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.rhAFIP.ConsultarRemitosReturnType))
                     ' To write to a file, create a StreamWriter object.
                     myWriter = New StreamWriter(Me.ArchivoXMLRecibido)
-                    mySerializer.Serialize(myWriter, respuestaRaConsultarRemito)
+                    mySerializer.Serialize(myWriter, respuestaConsultarRemito)
                     ' Closing the appropriate file.
                     myWriter.Close()
                 Catch expec As Exception
