@@ -85,8 +85,7 @@ Partial Public Class Factura
                                 ' The second segment names a field of totalesUnificados directly;
                                 ' nIndice is ignored.
                                 Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgTotalesUnificadosType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.totalesUnificados, Nothing)
-                                txtresultado = valor.ToString()
+                                txtresultado = infoPropiedad.GetValue(lsgRespuestaAjuste.totalesUnificados, Nothing).ToString()
                             Case "AJUSTECREDITO"
                                 Select Case propiedad2
                                     ' All four spellings address the same percepcion array.
@@ -98,16 +97,14 @@ Partial Public Class Factura
                                             ' third segment is itself the field name.
                                             Case "RETENCION"
                                                 Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgPercepcionType).GetProperty(propiedad4, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteCredito.percepcion(nIndice), Nothing)
-                                                txtresultado = valor.ToString()
+                                                txtresultado = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteCredito.percepcion(nIndice), Nothing).ToString()
                                             ' The count ignores nIndice. If the array is Nothing,
                                             ' this throws and sets 199 instead of returning "0".
                                             Case "CANTIDAD"
                                                 txtresultado = lsgRespuestaAjuste.ajusteCredito.percepcion.Length.ToString()
                                             Case Else
                                                 Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgPercepcionType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteCredito.percepcion(nIndice), Nothing)
-                                                txtresultado = valor.ToString()
+                                                txtresultado = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteCredito.percepcion(nIndice), Nothing).ToString()
                                         End Select
                                     ' The third segment is either CANTIDAD or a field of
                                     ' importe(nIndice).
@@ -117,15 +114,13 @@ Partial Public Class Factura
                                                 txtresultado = lsgRespuestaAjuste.ajusteCredito.importe.Length.ToString()
                                             Case Else
                                                 Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LpgImportesNetoAjustadoType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteCredito.importe(nIndice), Nothing)
-                                                txtresultado = valor.ToString()
+                                                txtresultado = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteCredito.importe(nIndice), Nothing).ToString()
                                         End Select
                                     Case Else
                                         ' Any other second segment is a property of the credit
                                         ' adjustment itself, not of an array element.
                                         Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgAjusteCredDebRespType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                        Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteCredito, Nothing)
-                                        txtresultado = valor.ToString()
+                                        txtresultado = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteCredito, Nothing).ToString()
                                 End Select
                             Case "AJUSTEDEBITO"
                                 Select Case propiedad2
@@ -134,14 +129,12 @@ Partial Public Class Factura
 
                                             Case "RETENCION"
                                                 Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgPercepcionType).GetProperty(propiedad4, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteDebito.percepcion(nIndice), Nothing)
-                                                txtresultado = valor.ToString()
+                                                txtresultado = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteDebito.percepcion(nIndice), Nothing).ToString()
                                             Case "CANTIDAD"
                                                 txtresultado = lsgRespuestaAjuste.ajusteDebito.percepcion.Length.ToString()
                                             Case Else
                                                 Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgPercepcionType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteDebito.percepcion(nIndice), Nothing)
-                                                txtresultado = valor.ToString()
+                                                txtresultado = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteDebito.percepcion(nIndice), Nothing).ToString()
                                         End Select
                                     Case "IMPORTES", "IMPORTE"
                                         Select Case propiedad3
@@ -149,13 +142,11 @@ Partial Public Class Factura
                                                 txtresultado = lsgRespuestaAjuste.ajusteDebito.importe.Length.ToString()
                                             Case Else
                                                 Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LpgImportesNetoAjustadoType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteDebito.importe(nIndice), Nothing)
-                                                txtresultado = valor.ToString()
+                                                txtresultado = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteDebito.importe(nIndice), Nothing).ToString()
                                         End Select
                                     Case Else
                                         Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgAjusteCredDebRespType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                        Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteDebito, Nothing)
-                                        txtresultado = valor.ToString()
+                                        txtresultado = infoPropiedad.GetValue(lsgRespuestaAjuste.ajusteDebito, Nothing).ToString()
                                 End Select
                             Case Else
                                 ' A single segment, or an unmatched first segment, reads a
@@ -163,8 +154,7 @@ Partial Public Class Factura
                                 ' override ToString comes back as its type name rather than its
                                 ' contents.
                                 Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIPTest.LsgAjustarXCoeContratoReturnType).GetProperty(propiedad1, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjuste, Nothing)
-                                txtresultado = valor.ToString()
+                                txtresultado = infoPropiedad.GetValue(lsgRespuestaAjuste, Nothing).ToString()
                         End Select
                     Catch ex As Exception
                         ' 199 is the only code this method sets; ex.Message carries the specific
@@ -182,22 +172,19 @@ Partial Public Class Factura
                         Select Case propiedad1
                             Case "TOTALESUNIFICADOS"
                                 Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LpgTotalesUnifcadosType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.totalesUnificados, Nothing)
-                                txtresultado = valor.ToString()
+                                txtresultado = infoPropiedad.GetValue(lsgRespuestaAjusteReal.totalesUnificados, Nothing).ToString()
                             Case "AJUSTECREDITO"
                                 Select Case propiedad2
                                     Case "RETENCIONES", "PERCEPCIONES", "RETENCION", "PERCEPCION"
                                         Select Case propiedad3
                                             Case "RETENCION"
                                                 Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgPercepcionType).GetProperty(propiedad4, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteCredito.percepcion(nIndice), Nothing)
-                                                txtresultado = valor.ToString()
+                                                txtresultado = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteCredito.percepcion(nIndice), Nothing).ToString()
                                             Case "CANTIDAD"
                                                 txtresultado = lsgRespuestaAjusteReal.ajusteCredito.percepcion.Length.ToString()
                                             Case Else
                                                 Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgPercepcionType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteCredito.percepcion(nIndice), Nothing)
-                                                txtresultado = valor.ToString()
+                                                txtresultado = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteCredito.percepcion(nIndice), Nothing).ToString()
                                         End Select
                                     Case "IMPORTES", "IMPORTE"
                                         Select Case propiedad3
@@ -205,13 +192,11 @@ Partial Public Class Factura
                                                 txtresultado = lsgRespuestaAjusteReal.ajusteCredito.importe.Length.ToString()
                                             Case Else
                                                 Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LpgImportesNetoAjustadoType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteCredito.importe(nIndice), Nothing)
-                                                txtresultado = valor.ToString()
+                                                txtresultado = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteCredito.importe(nIndice), Nothing).ToString()
                                         End Select
                                     Case Else
                                         Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgAjusteCredDebRespType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                        Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteCredito, Nothing)
-                                        txtresultado = valor.ToString()
+                                        txtresultado = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteCredito, Nothing).ToString()
                                 End Select
                             Case "AJUSTEDEBITO"
                                 Select Case propiedad2
@@ -220,14 +205,12 @@ Partial Public Class Factura
 
                                             Case "RETENCION"
                                                 Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgPercepcionType).GetProperty(propiedad4, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteDebito.percepcion(nIndice), Nothing)
-                                                txtresultado = valor.ToString()
+                                                txtresultado = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteDebito.percepcion(nIndice), Nothing).ToString()
                                             Case "CANTIDAD"
                                                 txtresultado = lsgRespuestaAjusteReal.ajusteDebito.percepcion.Length.ToString()
                                             Case Else
                                                 Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgPercepcionType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteDebito.percepcion(nIndice), Nothing)
-                                                txtresultado = valor.ToString()
+                                                txtresultado = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteDebito.percepcion(nIndice), Nothing).ToString()
                                         End Select
                                     Case "IMPORTES", "IMPORTE"
                                         Select Case propiedad3
@@ -235,18 +218,15 @@ Partial Public Class Factura
                                                 txtresultado = lsgRespuestaAjusteReal.ajusteDebito.importe.Length.ToString()
                                             Case Else
                                                 Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LpgImportesNetoAjustadoType).GetProperty(propiedad3, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteDebito.importe(nIndice), Nothing)
-                                                txtresultado = valor.ToString()
+                                                txtresultado = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteDebito.importe(nIndice), Nothing).ToString()
                                         End Select
                                     Case Else
                                         Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgAjusteCredDebRespType).GetProperty(propiedad2, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                        Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteDebito, Nothing)
-                                        txtresultado = valor.ToString()
+                                        txtresultado = infoPropiedad.GetValue(lsgRespuestaAjusteReal.ajusteDebito, Nothing).ToString()
                                 End Select
                             Case Else
                                 Dim infoPropiedad As System.Reflection.PropertyInfo = GetType(lpgAFIP.LsgAjustarXCoeContratoReturnType).GetProperty(propiedad1, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                                Dim valor = infoPropiedad.GetValue(lsgRespuestaAjusteReal, Nothing)
-                                txtresultado = valor.ToString()
+                                txtresultado = infoPropiedad.GetValue(lsgRespuestaAjusteReal, Nothing).ToString()
                         End Select
                     Catch ex As Exception
                         iUltimoNumeroError = 199
