@@ -91,11 +91,9 @@ Partial Public Class Factura
                             Dim writer As StreamWriter
                             Dim serializer As XmlSerializer
                             serializer = New XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.ConsultarAutomotorDGSolicitud))
-                            Dim pathSol As String
-                            pathSol = ArchivoXMLEnviado
 
                             ' Crear archivo de request
-                            writer = New StreamWriter(pathSol)
+                            writer = New StreamWriter(ArchivoXMLEnviado)
                             serializer.Serialize(writer, xSolicitud)
                             writer.Close()
 
@@ -142,11 +140,9 @@ Partial Public Class Factura
                         Dim writer As StreamWriter
                         Dim serializer As XmlSerializer
                         serializer = New XmlSerializer(GetType(WSAFIPFEC.CPE2TEST.DetalleAutomotorDGRespuesta))
-                        Dim pathSol As String
-                        pathSol = ArchivoXMLRecibido
 
                         ' Crear archivo de respuesta
-                        writer = New StreamWriter(pathSol)
+                        writer = New StreamWriter(ArchivoXMLRecibido)
                         serializer.Serialize(writer, xcpe2DetalleAutomotorDGRespuesta)
                         writer.Close()
 
@@ -205,11 +201,9 @@ Partial Public Class Factura
                             Dim writer As StreamWriter
                             Dim serializer As XmlSerializer
                             serializer = New XmlSerializer(GetType(WSAFIPFEC.CPE2.ConsultarAutomotorDGSolicitud))
-                            Dim pathSol As String
-                            pathSol = ArchivoXMLEnviado
 
                             ' Crear archivo de request
-                            writer = New StreamWriter(pathSol)
+                            writer = New StreamWriter(ArchivoXMLEnviado)
                             serializer.Serialize(writer, xSolicitud)
                             writer.Close()
 
@@ -248,11 +242,9 @@ Partial Public Class Factura
                         Dim writer As StreamWriter
                         Dim serializer As XmlSerializer
                         serializer = New XmlSerializer(GetType(WSAFIPFEC.CPE2.DetalleAutomotorDGRespuesta))
-                        Dim pathSol As String
-                        pathSol = ArchivoXMLRecibido
 
                         ' Crear archivo de respuesta
-                        writer = New StreamWriter(pathSol)
+                        writer = New StreamWriter(ArchivoXMLRecibido)
                         serializer.Serialize(writer, xcpe2RealDetalleautomotorDGRespuesta)
                         writer.Close()
 
@@ -382,11 +374,9 @@ Partial Public Class Factura
                                 Dim writer As StreamWriter
                                 Dim serializer As XmlSerializer
                                 serializer = New XmlSerializer(GetType(WSAFIPFEC.CPETest.ConsultarCPEPorDestinoSolicitud))
-                                Dim pathSol As String
-                                pathSol = ArchivoXMLEnviado
 
                                 ' Crear archivo de request
-                                writer = New StreamWriter(pathSol)
+                                writer = New StreamWriter(ArchivoXMLEnviado)
                                 serializer.Serialize(writer, xSolicitud)
                                 writer.Close()
 
@@ -427,11 +417,9 @@ Partial Public Class Factura
                             Dim writer As StreamWriter
                             Dim serializer As XmlSerializer
                             serializer = New XmlSerializer(GetType(WSAFIPFEC.CPETest.ConsultarCPEPorDestinoRespuesta))
-                            Dim pathSol As String
-                            pathSol = ArchivoXMLRecibido
 
                             ' Crear archivo de respuesta
-                            writer = New StreamWriter(pathSol)
+                            writer = New StreamWriter(ArchivoXMLRecibido)
                             serializer.Serialize(writer, xcpeConsultarCPEPorDestinoRespuesta)
                             writer.Close()
 
@@ -494,11 +482,9 @@ Partial Public Class Factura
                                 Dim writer As StreamWriter
                                 Dim serializer As XmlSerializer
                                 serializer = New XmlSerializer(GetType(WSAFIPFEC.CPE.ConsultarCPEPorDestinoSolicitud))
-                                Dim pathSol As String
-                                pathSol = ArchivoXMLEnviado
 
                                 ' Crear archivo de request
-                                writer = New StreamWriter(pathSol)
+                                writer = New StreamWriter(ArchivoXMLEnviado)
                                 serializer.Serialize(writer, xSolicitud)
                                 writer.Close()
 
@@ -539,11 +525,9 @@ Partial Public Class Factura
                             Dim writer As StreamWriter
                             Dim serializer As XmlSerializer
                             serializer = New XmlSerializer(GetType(WSAFIPFEC.CPE.ConsultarCPEPorDestinoRespuesta))
-                            Dim pathSol As String
-                            pathSol = ArchivoXMLRecibido
 
                             ' Crear archivo de respuesta
-                            writer = New StreamWriter(pathSol)
+                            writer = New StreamWriter(ArchivoXMLRecibido)
                             serializer.Serialize(writer, xcpeRealConsultarCPEPorDestinoRespuesta)
                             writer.Close()
 
