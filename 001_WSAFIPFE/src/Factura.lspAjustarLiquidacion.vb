@@ -24,7 +24,7 @@ Partial Class Factura
 
 		strUltimoMensajeError = ""
 		iUltimoNumeroError = 0
-		Dim bAuth As Boolean = True
+		Dim bResultado As Boolean = True
 		' The count is reset so that it reflects only the errors from this call.
 		lspErrorItemCantidad = 0
 
@@ -48,23 +48,23 @@ Partial Class Factura
 				' called.
 				iUltimoNumeroError = 55
 				strUltimoMensajeError = ex.Message
-				bAuth = False
+				bResultado = False
 			End Try
 
-			If bAuth Then
+			If bResultado Then
 				Dim respuesta As lspAFIPTest.LiquidacionDetalleRespuesta = Nothing
 				Try
-					Dim liquidar As lspAFIPTest.LspService
+					Dim servicio As lspAFIPTest.LspService
 
 					'INSTANCIO EL SERVICIO DE LIQUIDACION
 					'_________________________________________________________________________________
-					liquidar = New lspAFIPTest.LspService()
-					liquidar.Url = lspDireccionServicioTestURL
+					servicio = New lspAFIPTest.LspService()
+					servicio.Url = lspDireccionServicioTestURL
 
 					'VERIFICO SI EXISTE PROXY
 					'_________________________________________________________________________________
 					If Not ProxyUserName = "" Then
-						liquidar.Proxy = proxydatos()
+						servicio.Proxy = proxydatos()
 					End If
 
 					'GUARDO EL XML ENVIADO
@@ -97,19 +97,19 @@ Partial Class Factura
 
 					' A value of 0 leaves the client's default timeout in place.
 					If TimeOut <> 0 Then
-						liquidar.Timeout = TimeOut
+						servicio.Timeout = TimeOut
 					End If
 
 					'RECIBO LA RESPUESTA DEL SERVICIO
 					'_________________________________________________________________________________
-					respuesta = liquidar.generarAjuste(authTEST, xlspAjustarLiquidacion)
+					respuesta = servicio.generarAjuste(authTEST, xlspAjustarLiquidacion)
 					' The reply is stored before it is inspected, so callers can read it even when
 					' it only carries errors.
 					xlspRespuestaLiquidacion = respuesta
 					If respuesta Is Nothing Then
-						bAuth = False
+						bResultado = False
 					Else
-						bAuth = True
+						bResultado = True
 
 						'CARGO ERRORES
 						'_________________________________________________________________________________
@@ -125,11 +125,11 @@ Partial Class Factura
 					' Error 66 covers any failure of the call or of handling its reply. Both
 					' handlers set the same values.
 					iUltimoNumeroError = 66
-					bAuth = False
+					bResultado = False
 				Catch ex As Exception
 					strUltimoMensajeError = ex.Message
 					iUltimoNumeroError = 66
-					bAuth = False
+					bResultado = False
 				End Try
 				' This runs after the service Try, so the file is still written when the call
 				' threw. In that case respuesta is still Nothing.
@@ -157,16 +157,16 @@ Partial Class Factura
 			Catch ex As Exception
 				iUltimoNumeroError = 55
 				strUltimoMensajeError = ex.Message
-				bAuth = False
+				bResultado = False
 			End Try
-			If bAuth Then
+			If bResultado Then
 				Dim respuesta As lspAFIP.LiquidacionDetalleRespuesta = Nothing
 				Try
-					Dim liquidar As lspAFIP.LspService
-					liquidar = New lspAFIP.LspService()
-					liquidar.Url = lspDireccionServicioURL
+					Dim servicio As lspAFIP.LspService
+					servicio = New lspAFIP.LspService()
+					servicio.Url = lspDireccionServicioURL
 					If Not ProxyUserName = "" Then
-						liquidar.Proxy = proxydatos()
+						servicio.Proxy = proxydatos()
 					End If
 					If Not ArchivoXMLEnviado = "" Then
 						Try
@@ -189,14 +189,14 @@ Partial Class Factura
 						End Try
 					End If
 					If TimeOut <> 0 Then
-						liquidar.Timeout = TimeOut
+						servicio.Timeout = TimeOut
 					End If
-					respuesta = liquidar.generarAjuste(auth, xlspAjustarRealLiquidacion)
+					respuesta = servicio.generarAjuste(auth, xlspAjustarRealLiquidacion)
 					xlspRespuestaRealLiquidacion = respuesta
 					If respuesta Is Nothing Then
-						bAuth = False
+						bResultado = False
 					Else
-						bAuth = True
+						bResultado = True
 						If Not (respuesta.errores Is Nothing) Then
 							lspCargarErroresReal(respuesta.errores, 0)
 						End If
@@ -218,11 +218,11 @@ Partial Class Factura
 				Catch ex As SoapHeaderException
 					strUltimoMensajeError = ex.Message
 					iUltimoNumeroError = 66
-					bAuth = False
+					bResultado = False
 				Catch ex As Exception
 					strUltimoMensajeError = ex.Message
 					iUltimoNumeroError = 66
-					bAuth = False
+					bResultado = False
 				End Try
 				If Not ArchivoXMLRecibido = "" Then
 					Try
@@ -238,7 +238,7 @@ Partial Class Factura
 			End If
 		End If
 
-		Return bAuth
+		Return bResultado
 
 	End Function
 
@@ -255,7 +255,7 @@ Partial Class Factura
 
 		strUltimoMensajeError = ""
 		iUltimoNumeroError = 0
-		Dim bAuth As Boolean = True
+		Dim bResultado As Boolean = True
 		' The count is reset so that it reflects only the errors from this call.
 		lspErrorItemCantidad = 0
 
@@ -277,23 +277,23 @@ Partial Class Factura
 			Catch ex As Exception
 				iUltimoNumeroError = 55
 				strUltimoMensajeError = ex.Message
-				bAuth = False
+				bResultado = False
 			End Try
 
-			If bAuth Then
+			If bResultado Then
 				Dim respuesta As lspAFIPTest.LiquidacionAvicolaDetalleRespuesta = Nothing
 				Try
-					Dim liquidar As lspAFIPTest.LspService
+					Dim servicio As lspAFIPTest.LspService
 
 					'INSTANCIO EL SERVICIO DE LIQUIDACION
 					'_________________________________________________________________________________
-					liquidar = New lspAFIPTest.LspService()
-					liquidar.Url = lspDireccionServicioTestURL
+					servicio = New lspAFIPTest.LspService()
+					servicio.Url = lspDireccionServicioTestURL
 
 					'VERIFICO SI EXISTE PROXY
 					'_________________________________________________________________________________
 					If Not ProxyUserName = "" Then
-						liquidar.Proxy = proxydatos()
+						servicio.Proxy = proxydatos()
 					End If
 
 					'GUARDO EL XML ENVIADO
@@ -322,17 +322,17 @@ Partial Class Factura
 					End If
 
 					If TimeOut <> 0 Then
-						liquidar.Timeout = TimeOut
+						servicio.Timeout = TimeOut
 					End If
 
 					'RECIBO LA RESPUESTA DEL SERVICIO
 					'_________________________________________________________________________________
-					respuesta = liquidar.generarAjusteAvicola(authTEST, xlspGenerarAjusteAvicola)
+					respuesta = servicio.generarAjusteAvicola(authTEST, xlspGenerarAjusteAvicola)
 					xlspRespuestaLiquidacionAvicola = respuesta
 					If respuesta Is Nothing Then
-						bAuth = False
+						bResultado = False
 					Else
-						bAuth = True
+						bResultado = True
 
 						'CARGO ERRORES
 						'_________________________________________________________________________________
@@ -343,11 +343,11 @@ Partial Class Factura
 				Catch ex As SoapHeaderException
 					strUltimoMensajeError = ex.Message
 					iUltimoNumeroError = 66
-					bAuth = False
+					bResultado = False
 				Catch ex As Exception
 					strUltimoMensajeError = ex.Message
 					iUltimoNumeroError = 66
-					bAuth = False
+					bResultado = False
 				End Try
 				' This runs after the service Try, so a file is still attempted when the call
 				' threw and respuesta is Nothing.
@@ -373,16 +373,16 @@ Partial Class Factura
 			Catch ex As Exception
 				iUltimoNumeroError = 55
 				strUltimoMensajeError = ex.Message
-				bAuth = False
+				bResultado = False
 			End Try
-			If bAuth Then
+			If bResultado Then
 				Dim respuesta As lspAFIP.LiquidacionAvicolaDetalleRespuesta = Nothing
 				Try
-					Dim liquidar As lspAFIP.LspService
-					liquidar = New lspAFIP.LspService()
-					liquidar.Url = lspDireccionServicioURL
+					Dim servicio As lspAFIP.LspService
+					servicio = New lspAFIP.LspService()
+					servicio.Url = lspDireccionServicioURL
 					If Not ProxyUserName = "" Then
-						liquidar.Proxy = proxydatos()
+						servicio.Proxy = proxydatos()
 					End If
 					If Not ArchivoXMLEnviado = "" Then
 						Try
@@ -407,14 +407,14 @@ Partial Class Factura
 						End Try
 					End If
 					If TimeOut <> 0 Then
-						liquidar.Timeout = TimeOut
+						servicio.Timeout = TimeOut
 					End If
-					respuesta = liquidar.generarAjusteAvicola(auth, xlspGenerarAjusterRealAvicola)
+					respuesta = servicio.generarAjusteAvicola(auth, xlspGenerarAjusterRealAvicola)
 					xlspRespuestaLiquidacionRealAvicola = respuesta
 					If respuesta Is Nothing Then
-						bAuth = False
+						bResultado = False
 					Else
-						bAuth = True
+						bResultado = True
 						If Not (respuesta.errores Is Nothing) Then
 							' The second argument is 0 because only the errores list is loaded
 							' here.
@@ -424,11 +424,11 @@ Partial Class Factura
 				Catch ex As SoapHeaderException
 					strUltimoMensajeError = ex.Message
 					iUltimoNumeroError = 66
-					bAuth = False
+					bResultado = False
 				Catch ex As Exception
 					strUltimoMensajeError = ex.Message
 					iUltimoNumeroError = 66
-					bAuth = False
+					bResultado = False
 				End Try
 				If Not ArchivoXMLRecibido = "" Then
 					Try
@@ -444,7 +444,7 @@ Partial Class Factura
 			End If
 		End If
 
-		Return bAuth
+		Return bResultado
 
 	End Function
 
@@ -476,7 +476,7 @@ Partial Class Factura
 		' reply arrived, even if that reply holds errors.
 		strUltimoMensajeError = ""
 		iUltimoNumeroError = 0
-		Dim bAuth As Boolean = True
+		Dim bResultado As Boolean = True
 		' Both counters are reset so that the lists reflect only this call.
 		lpgListaItemCantidad = 0
 		lpgErrorItemCantidad = 0
@@ -500,22 +500,22 @@ Partial Class Factura
 			Catch ex As Exception
 				iUltimoNumeroError = 55
 				strUltimoMensajeError = ex.Message
-				bAuth = False
+				bResultado = False
 			End Try
 
-			If bAuth Then
+			If bResultado Then
 				Try
-					Dim liquidar As lpgAFIPTest.LpgService
+					Dim servicio As lpgAFIPTest.LpgService
 
 					'INSTANCIO EL SERVICIO DE LIQUIDACION
 					'_________________________________________________________________________________
-					liquidar = New lpgAFIPTest.LpgService()
-					liquidar.Url = lpgDireccionServicioTestURL
+					servicio = New lpgAFIPTest.LpgService()
+					servicio.Url = lpgDireccionServicioTestURL
 
 					'VERIFICO SI EXISTE PROXY
 					'_________________________________________________________________________________
 					If Not ProxyUserName = "" Then
-						liquidar.Proxy = proxydatos()
+						servicio.Proxy = proxydatos()
 					End If
 
 					'SELECCIONO SI LA AFIP DEVUELVE EL PDF
@@ -532,14 +532,14 @@ Partial Class Factura
 
 					'RECIBO LA RESPUESTA DEL SERVICIO
 					'_________________________________________________________________________________
-					xlpgRespuestaCGSolicitarAnulacion = liquidar.cgConfirmarAnulacion(authTEST,
+					xlpgRespuestaCGSolicitarAnulacion = servicio.cgConfirmarAnulacion(authTEST,
 							strCOE,
 							lgParametro,
 							Not bPrint)
 					If xlpgRespuestaCGSolicitarAnulacion Is Nothing Then
-						bAuth = False
+						bResultado = False
 					Else
-						bAuth = True
+						bResultado = True
 
 						'GUARDO EL PDF RECIBIDO CUANDO SE ELIGE QUE LOS CREE LA AFIP
 						'_________________________________________________________________________________
@@ -577,7 +577,7 @@ Partial Class Factura
 				Catch ex As Exception
 					strUltimoMensajeError = ex.Message
 					iUltimoNumeroError = 66
-					bAuth = False
+					bResultado = False
 				End Try
 				' This runs after the service Try, so a file is attempted even when the call threw
 				' and the reply is still Nothing.
@@ -603,15 +603,15 @@ Partial Class Factura
 			Catch ex As Exception
 				iUltimoNumeroError = 55
 				strUltimoMensajeError = ex.Message
-				bAuth = False
+				bResultado = False
 			End Try
-			If bAuth Then
+			If bResultado Then
 				Try
-					Dim liquidar As lpgAFIP.LpgService
-					liquidar = New lpgAFIP.LpgService()
-					liquidar.Url = lpgDireccionServicioURL
+					Dim servicio As lpgAFIP.LpgService
+					servicio = New lpgAFIP.LpgService()
+					servicio.Url = lpgDireccionServicioURL
 					If Not ProxyUserName = "" Then
-						liquidar.Proxy = proxydatos()
+						servicio.Proxy = proxydatos()
 					End If
 					Dim bPrint As Boolean = False
 					Dim lgParametro As lpgAFIP.LpgSiNoType = Nothing
@@ -624,15 +624,15 @@ Partial Class Factura
 					End If
 					' The production reply is kept in the Real field, separate from the test
 					' reply, because the proxy types differ.
-					xlpgRespuestaCGSolicitarAnulacionReal = liquidar.cgConfirmarAnulacion(
+					xlpgRespuestaCGSolicitarAnulacionReal = servicio.cgConfirmarAnulacion(
 							auth,
 							strCOE,
 							lgParametro,
 							Not bPrint)
 					If xlpgRespuestaCGSolicitarAnulacionReal Is Nothing Then
-						bAuth = False
+						bResultado = False
 					Else
-						bAuth = True
+						bResultado = True
 						If Not (lpgPDF = "" Or xlpgRespuestaCGSolicitarAnulacionReal.pdf Is Nothing) Then
 							' This write has no handler of its own. If it fails, the outer Catch
 							' sets error 66 and returns False, and neither error list is loaded.
@@ -661,7 +661,7 @@ Partial Class Factura
 				Catch ex As Exception
 					strUltimoMensajeError = ex.Message
 					iUltimoNumeroError = 66
-					bAuth = False
+					bResultado = False
 				End Try
 				If Not ArchivoXMLRecibido = "" Then
 					Try
@@ -677,7 +677,7 @@ Partial Class Factura
 			End If
 		End If
 
-		Return bAuth
+		Return bResultado
 
 	End Function
 
