@@ -43,12 +43,12 @@ Partial Public Class Factura
 
             Case Else
 
-                Dim intervino As Boolean
+                Dim bResultado As Boolean
                 Dim errorEmisor As Integer
                 strUltimoMensajeError = ""
                 iUltimoNumeroError = 0
 
-                intervino = True
+                bResultado = True
                 Me.cpeErrorItemCantidad = 0
                 ' Both responses are cleared so no reply from an earlier call survives. The block
                 ' after the label writes the response only when it is not Nothing, and a stale one
@@ -73,10 +73,10 @@ Partial Public Class Factura
                         ' is then never sent.
                         Me.iUltimoNumeroError = 55
                         Me.strUltimoMensajeError = ex.Message
-                        intervino = False
+                        bResultado = False
                     End Try
 
-                    If intervino Then
+                    If bResultado Then
 
                         Dim servicio As New WSAFIPFEC.CPETest.CpeService
 
@@ -141,11 +141,11 @@ Partial Public Class Factura
                                 ' error number stays 0 and the message stays empty. The jump skips
                                 ' error loading but still runs the file step after the label,
                                 ' which writes nothing because the response is Nothing.
-                                intervino = False
+                                bResultado = False
                                 GoTo intervenidoConError
                             End If
 
-                            intervino = True
+                            bResultado = True
 
                             ' Errors reported inside the response are loaded here and do not
                             ' change the return value. True means only that a response arrived,
@@ -161,7 +161,7 @@ Partial Public Class Factura
                             ' 95 is set when the client raised InvalidOperationException while
                             ' handling the reply.
                             Me.iUltimoNumeroError = 95
-                            intervino = False
+                            bResultado = False
                             If servicio.ultimoxmlrecibido = "" Then
                                 Me.strUltimoMensajeError = ex.Message
                             Else
@@ -178,7 +178,7 @@ Partial Public Class Factura
                             ' A SOAP fault gives number 97 and the message parsed from the raw
                             ' reply.
                             Me.iUltimoNumeroError = 97
-                            intervino = False
+                            bResultado = False
                             Me.strUltimoMensajeError = leerxmlsoaperror(servicio.ultimoxmlrecibido)
                             If Not Me.ArchivoXMLRecibido = "" Then
                                 Try
@@ -193,7 +193,7 @@ Partial Public Class Factura
                             ' False and number 66.
                             Me.strUltimoMensajeError = ex.Message
                             Me.iUltimoNumeroError = 66
-                            intervino = False
+                            bResultado = False
                         End Try
                         If ArchivoSOAPEnviado <> "" Then
                             GetRawResponseSoapExtension.intervenido = False
@@ -241,10 +241,10 @@ intervenidoConError:
                     Catch ex As Exception
                         Me.iUltimoNumeroError = 55
                         Me.strUltimoMensajeError = ex.Message
-                        intervino = False
+                        bResultado = False
                     End Try
 
-                    If intervino Then
+                    If bResultado Then
 
                         Dim servicio As New WSAFIPFEC.CPE.CpeService
 
@@ -294,11 +294,11 @@ intervenidoConError:
 
                             'Agregado el 04052015
                             If Me.xcpeRealCartaPorteRespuesta Is Nothing Then
-                                intervino = False
+                                bResultado = False
                                 GoTo intervenidoConErrorR
                             End If
 
-                            intervino = True
+                            bResultado = True
 
                             If Me.xcpeRealCartaPorteRespuesta.errores Is Nothing Then
 
@@ -309,7 +309,7 @@ intervenidoConError:
 
                         Catch ex As System.InvalidOperationException
                             Me.iUltimoNumeroError = 95
-                            intervino = False
+                            bResultado = False
                             If servicio.ultimoxmlrecibido = "" Then
                                 Me.strUltimoMensajeError = ex.Message
                             Else
@@ -324,7 +324,7 @@ intervenidoConError:
                             End If
                         Catch ex As SoapHeaderException
                             Me.iUltimoNumeroError = 97
-                            intervino = False
+                            bResultado = False
                             Me.strUltimoMensajeError = leerxmlsoaperror(servicio.ultimoxmlrecibido)
                             If Not Me.ArchivoXMLRecibido = "" Then
                                 Try
@@ -337,7 +337,7 @@ intervenidoConError:
                         Catch ex As Exception
                             Me.strUltimoMensajeError = ex.Message
                             Me.iUltimoNumeroError = 66
-                            intervino = False
+                            bResultado = False
                         End Try
                         If ArchivoSOAPEnviado <> "" Then
                             GetRawResponseSoapExtension.intervenido = False
@@ -366,7 +366,7 @@ intervenidoConErrorR:
                     End If
                 End If
 
-                Return intervino
+                Return bResultado
         End Select
     End Function
 
@@ -377,12 +377,12 @@ intervenidoConErrorR:
     ''' </summary>
     Friend Function cpe2Editar() As Boolean
 
-        Dim intervino As Boolean
+        Dim bResultado As Boolean
         Dim errorEmisor As Integer
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
 
-        intervino = True
+        bResultado = True
         Me.cpe2ErrorItemCantidad = 0
         Me.xcpe2CartaPorteRespuesta = Nothing
         Me.xcpe2RealCartaPorteRespuesta = Nothing
@@ -403,10 +403,10 @@ intervenidoConErrorR:
             Catch ex As Exception
                 Me.iUltimoNumeroError = 55
                 Me.strUltimoMensajeError = ex.Message
-                intervino = False
+                bResultado = False
             End Try
 
-            If intervino Then
+            If bResultado Then
 
                 Dim servicio As New WSAFIPFEC.CPE2TEST.CpeService
 
@@ -458,13 +458,13 @@ intervenidoConErrorR:
 
                     'Agregado el 04052015
                     If Me.xcpe2CartaPorteRespuesta Is Nothing Then
-                        intervino = False
+                        bResultado = False
                         ' This label belongs to cpe2Editar; labels are scoped per method, so the
                         ' same name in cpeEditar does not clash.
                         GoTo intervenidoConError
                     End If
 
-                    intervino = True
+                    bResultado = True
 
                     If Me.xcpe2CartaPorteRespuesta.errores Is Nothing Then
 
@@ -475,7 +475,7 @@ intervenidoConErrorR:
 
                 Catch ex As System.InvalidOperationException
                     Me.iUltimoNumeroError = 95
-                    intervino = False
+                    bResultado = False
                     If servicio.ultimoxmlrecibido = "" Then
                         Me.strUltimoMensajeError = ex.Message
                     Else
@@ -490,7 +490,7 @@ intervenidoConErrorR:
                     End If
                 Catch ex As SoapHeaderException
                     Me.iUltimoNumeroError = 97
-                    intervino = False
+                    bResultado = False
                     Me.strUltimoMensajeError = leerxmlsoaperror(servicio.ultimoxmlrecibido)
                     If Not Me.ArchivoXMLRecibido = "" Then
                         Try
@@ -503,7 +503,7 @@ intervenidoConErrorR:
                 Catch ex As Exception
                     Me.strUltimoMensajeError = ex.Message
                     Me.iUltimoNumeroError = 66
-                    intervino = False
+                    bResultado = False
                 End Try
                 If ArchivoSOAPEnviado <> "" Then
                     GetRawResponseSoapExtension.intervenido = False
@@ -555,10 +555,10 @@ intervenidoConError:
             Catch ex As Exception
                 Me.iUltimoNumeroError = 55
                 Me.strUltimoMensajeError = ex.Message
-                intervino = False
+                bResultado = False
             End Try
 
-            If intervino Then
+            If bResultado Then
 
                 Dim servicio As New WSAFIPFEC.CPE2.CpeService
 
@@ -610,11 +610,11 @@ intervenidoConError:
 
                     'Agregado el 04052015
                     If Me.xcpe2RealCartaPorteRespuesta Is Nothing Then
-                        intervino = False
+                        bResultado = False
                         GoTo intervenidoConErrorR
                     End If
 
-                    intervino = True
+                    bResultado = True
 
                     If Me.xcpe2RealCartaPorteRespuesta.errores Is Nothing Then
 
@@ -625,7 +625,7 @@ intervenidoConError:
 
                 Catch ex As System.InvalidOperationException
                     Me.iUltimoNumeroError = 95
-                    intervino = False
+                    bResultado = False
                     If servicio.ultimoxmlrecibido = "" Then
                         Me.strUltimoMensajeError = ex.Message
                     Else
@@ -640,7 +640,7 @@ intervenidoConError:
                     End If
                 Catch ex As SoapHeaderException
                     Me.iUltimoNumeroError = 97
-                    intervino = False
+                    bResultado = False
                     Me.strUltimoMensajeError = leerxmlsoaperror(servicio.ultimoxmlrecibido)
                     If Not Me.ArchivoXMLRecibido = "" Then
                         Try
@@ -653,7 +653,7 @@ intervenidoConError:
                 Catch ex As Exception
                     Me.strUltimoMensajeError = ex.Message
                     Me.iUltimoNumeroError = 66
-                    intervino = False
+                    bResultado = False
                 End Try
                 If ArchivoSOAPEnviado <> "" Then
                     GetRawResponseSoapExtension.intervenido = False
@@ -684,7 +684,7 @@ intervenidoConErrorR:
 
         ' True also covers responses that carry errores; credential failures, a missing response,
         ' the license check, the 95 and 97 cases and other exceptions return False.
-        Return intervino
+        Return bResultado
 
     End Function
 
