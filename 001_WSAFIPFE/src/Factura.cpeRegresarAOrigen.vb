@@ -56,14 +56,14 @@ Partial Public Class Factura
 
         End Select
         '================
-        Dim blnTemporal As Boolean
+        Dim blnResultado As Boolean
         Dim iIdx As Integer
 
         ' Clearing the last error and the error item count first means the values read after this
         ' call belong to this request only.
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        blnTemporal = True
+        blnResultado = True
         cpeErrorItemCantidad = 0
 
         ' Both responses are cleared so that a failed call leaves Nothing rather than the previous
@@ -85,12 +85,12 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                blnTemporal = False
+                blnResultado = False
             End Try
 
             ' In test mode the service is only called when the credentials were built without
             ' error.
-            If blnTemporal = True Then
+            If blnResultado = True Then
                 Dim xcpeinnerCpeService As WSAFIPFEC.CPETest.CpeService = New WSAFIPFEC.CPETest.CpeService
                 xcpeinnerCpeService.Url = cpeDireccionServicioTestURL
 
@@ -163,9 +163,9 @@ Partial Public Class Factura
                     ' A Nothing response gives False. A response with errors still gives True; its
                     ' errors are loaded into the error list for the caller to read.
                     If xcpeCartaPorteRespuesta Is Nothing Then
-                        blnTemporal = False
+                        blnResultado = False
                     Else
-                        blnTemporal = True
+                        blnResultado = True
 
                         If Not (xcpeCartaPorteRespuesta.errores Is Nothing) Then
                             cpeCargarErrores(xcpeCartaPorteRespuesta.errores, 0)
@@ -177,7 +177,7 @@ Partial Public Class Factura
                     ' text was captured, the SOAP fault parsed from it becomes the message;
                     ' otherwise the exception text is used.
                     iUltimoNumeroError = 95
-                    blnTemporal = False
+                    blnResultado = False
                     If xcpeinnerCpeService.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ioex.Message
                     Else
@@ -197,7 +197,7 @@ Partial Public Class Factura
                 Catch iex As System.Web.Services.Protocols.SoapHeaderException 'error de validacion o parseo del XML
                     ' Error 97 always takes its message from the captured SOAP fault text.
                     iUltimoNumeroError = 97
-                    blnTemporal = False
+                    blnResultado = False
                     strUltimoMensajeError = leerxmlsoaperror(xcpeinnerCpeService.ultimoxmlrecibido)
                     If ArchivoXMLRecibido <> "" Then
                         Try
@@ -210,7 +210,7 @@ Partial Public Class Factura
                     ' Any other failure is error 66 and makes the method return False.
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
-                    blnTemporal = False
+                    blnResultado = False
                 End Try
                 If ArchivoSOAPEnviado <> "" Then
                     GetRawResponseSoapExtension.intervenido = False
@@ -242,7 +242,7 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                blnTemporal = False
+                blnResultado = False
                 Return False
             End Try
 
@@ -297,9 +297,9 @@ Partial Public Class Factura
 
 
                 If xcpeRealCartaPorteRespuesta Is Nothing Then
-                    blnTemporal = False
+                    blnResultado = False
                 Else
-                    blnTemporal = True
+                    blnResultado = True
 
                     If Not (xcpeRealCartaPorteRespuesta.errores Is Nothing) Then
                         cpeRealCargarErrores(xcpeRealCartaPorteRespuesta.errores, 0)
@@ -308,7 +308,7 @@ Partial Public Class Factura
 
             Catch ioex As System.InvalidOperationException 'este error se da cuando el retorno del XML no es el que se espera (error post 01/07/2013)
                 iUltimoNumeroError = 95
-                blnTemporal = False
+                blnResultado = False
                 If xcpeinnerRealCpeService.ultimoxmlrecibido = "" Then
                     strUltimoMensajeError = ioex.Message
                 Else
@@ -324,7 +324,7 @@ Partial Public Class Factura
                 End If
             Catch iex As System.Web.Services.Protocols.SoapHeaderException 'error de validacion o parseo del XML
                 iUltimoNumeroError = 97
-                blnTemporal = False
+                blnResultado = False
                 strUltimoMensajeError = leerxmlsoaperror(xcpeinnerRealCpeService.ultimoxmlrecibido)
                 If ArchivoXMLRecibido <> "" Then
                     Try
@@ -336,7 +336,7 @@ Partial Public Class Factura
             Catch ex As Exception
                 strUltimoMensajeError = ex.Message
                 iUltimoNumeroError = 66
-                blnTemporal = False
+                blnResultado = False
             End Try
             If ArchivoSOAPEnviado <> "" Then
                 GetRawResponseSoapExtension.intervenido = False
@@ -356,7 +356,7 @@ Partial Public Class Factura
         End If
 
 
-        Return blnTemporal
+        Return blnResultado
     End Function
 
 
@@ -364,7 +364,7 @@ Partial Public Class Factura
     Friend Function cpe2RegresarAOrigen() As Boolean
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        Dim blnTemporal As Boolean = True
+        Dim blnResultado As Boolean = True
         cpe2ErrorItemCantidad = 0
 
         ' Clearing both responses means a failed call leaves Nothing, both for readers and for the
@@ -384,10 +384,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                blnTemporal = False
+                blnResultado = False
             End Try
 
-            If blnTemporal = True Then
+            If blnResultado = True Then
                 Dim xcpeinnerCpeService As WSAFIPFEC.CPE2TEST.CpeService = New WSAFIPFEC.CPE2TEST.CpeService
 
                 Try
@@ -443,9 +443,9 @@ Partial Public Class Factura
                     ' As in version 1, a response carrying errors still returns True, with the
                     ' errors loaded into the cpe2 error list.
                     If xcpe2CartaPorteRespuesta Is Nothing Then
-                        blnTemporal = False
+                        blnResultado = False
                     Else
-                        blnTemporal = True
+                        blnResultado = True
 
                         If Not (xcpe2CartaPorteRespuesta.errores Is Nothing) Then
                             cpe2CargarErrores(xcpe2CartaPorteRespuesta.errores, 0)
@@ -454,7 +454,7 @@ Partial Public Class Factura
 
                 Catch ioex As System.InvalidOperationException 'este error se da cuando el retorno del XML no es el que se espera (error post 01/07/2013)
                     iUltimoNumeroError = 95
-                    blnTemporal = False
+                    blnResultado = False
                     If xcpeinnerCpeService.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ioex.Message
                     Else
@@ -471,7 +471,7 @@ Partial Public Class Factura
 
                 Catch iex As System.Web.Services.Protocols.SoapHeaderException 'error de validacion o parseo del XML
                     iUltimoNumeroError = 97
-                    blnTemporal = False
+                    blnResultado = False
                     strUltimoMensajeError = leerxmlsoaperror(xcpeinnerCpeService.ultimoxmlrecibido)
                     If ArchivoXMLRecibido <> "" Then
                         Try
@@ -483,7 +483,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
-                    blnTemporal = False
+                    blnResultado = False
                 End Try
                 If ArchivoSOAPEnviado <> "" Then
                     GetRawResponseSoapExtension.intervenido = False
@@ -524,7 +524,7 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                blnTemporal = False
+                blnResultado = False
                 Return False
             End Try
 
@@ -581,9 +581,9 @@ Partial Public Class Factura
 
 
                 If xcpe2RealCartaPorteRespuesta Is Nothing Then
-                    blnTemporal = False
+                    blnResultado = False
                 Else
-                    blnTemporal = True
+                    blnResultado = True
 
                     If Not (xcpe2RealCartaPorteRespuesta.errores Is Nothing) Then
                         cpe2RealCargarErrores(xcpe2RealCartaPorteRespuesta.errores, 0)
@@ -592,7 +592,7 @@ Partial Public Class Factura
 
             Catch ioex As System.InvalidOperationException 'este error se da cuando el retorno del XML no es el que se espera (error post 01/07/2013)
                 iUltimoNumeroError = 95
-                blnTemporal = False
+                blnResultado = False
                 If xcpeinnerRealCpeService.ultimoxmlrecibido = "" Then
                     strUltimoMensajeError = ioex.Message
                 Else
@@ -608,7 +608,7 @@ Partial Public Class Factura
                 End If
             Catch iex As System.Web.Services.Protocols.SoapHeaderException 'error de validacion o parseo del XML
                 iUltimoNumeroError = 97
-                blnTemporal = False
+                blnResultado = False
                 strUltimoMensajeError = leerxmlsoaperror(xcpeinnerRealCpeService.ultimoxmlrecibido)
                 If ArchivoXMLRecibido <> "" Then
                     Try
@@ -620,7 +620,7 @@ Partial Public Class Factura
             Catch ex As Exception
                 strUltimoMensajeError = ex.Message
                 iUltimoNumeroError = 66
-                blnTemporal = False
+                blnResultado = False
             End Try
             If ArchivoSOAPEnviado <> "" Then
                 GetRawResponseSoapExtension.intervenido = False
@@ -640,7 +640,7 @@ Partial Public Class Factura
         End If
 
 
-        Return blnTemporal
+        Return blnResultado
     End Function
 
 End Class
