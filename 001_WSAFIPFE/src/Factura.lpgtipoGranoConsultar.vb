@@ -2,7 +2,7 @@ Partial Public Class Factura
 
     ''' <summary>
     ''' Returns the last order number as text. The result is "0" when the call fails, when the
-    ''' response is null, or when nroOrden is not specified. lauth is never returned here, so
+    ''' response is null, or when nroOrden is not specified. bResultado is never returned here, so
     ''' callers must read iUltimoNumeroError to tell a real zero from a failure.
     ''' </summary>
     Public Function lpgliquidacionUltimoNroOrdenConsultarS(ByVal strPtoEmision As String) As String
@@ -22,7 +22,7 @@ Partial Public Class Factura
 
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        Dim lauth As Boolean = True
+        Dim bResultado As Boolean = True
 
         'AFIP - 20150626 - No traigo la lista por aplicar solo el último número de orden de liquidación
         lpgListaItemCantidad = 0
@@ -43,10 +43,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                lauth = False
+                bResultado = False
             End Try
             ' ejecutamos
-            If lauth = True Then
+            If bResultado = True Then
                 Try
                     Dim lpgFE As New lpgAFIPTest.LpgService
                     Dim respuesta As lpgAFIPTest.LpgLiqUltNroOrdenReturnType
@@ -65,7 +65,7 @@ Partial Public Class Factura
                     ' A null response sets no error number, so the function returns "0" with
                     ' iUltimoNumeroError still at 0.
                     If respuesta Is Nothing Then
-                        lauth = False
+                        bResultado = False
                         Exit Try
                     End If
 
@@ -77,7 +77,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    lauth = False
+                    bResultado = False
                 End Try
             End If
         Else
@@ -90,10 +90,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                lauth = False
+                bResultado = False
             End Try
             ' ejecutamos
-            If lauth = True Then
+            If bResultado = True Then
                 Try
                     Dim lpgFE As New lpgAFIP.LpgService
                     Dim respuesta As lpgAFIP.LpgLiqUltNroOrdenReturnType
@@ -108,7 +108,7 @@ Partial Public Class Factura
                     respuesta = lpgFE.liquidacionUltimoNroOrdenConsultar(lauthentype, CLng(strPtoEmision))
 
                     If respuesta Is Nothing Then
-                        lauth = False
+                        bResultado = False
                         Exit Try
                     End If
 
@@ -120,7 +120,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    lauth = False
+                    bResultado = False
                 End Try
             End If
         End If
@@ -139,7 +139,7 @@ Partial Public Class Factura
 
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        Dim lauth As Boolean = True
+        Dim bResultado As Boolean = True
 
         ' Both counters are cleared before any work, so a call that fails at any point reports
         ' empty lists.
@@ -158,10 +158,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                lauth = False
+                bResultado = False
             End Try
             ' ejecutamos
-            If lauth = True Then
+            If bResultado = True Then
                 Try
                     Dim lpgFE As New lpgAFIPTest.LpgService
                     Dim respuesta As lpgAFIPTest.LpgCampaniaReturnType
@@ -174,7 +174,7 @@ Partial Public Class Factura
                     respuesta = lpgFE.campaniasConsultar(lauthentype)
 
                     If respuesta Is Nothing Then
-                        lauth = False
+                        bResultado = False
                         ' Exit Try skips loading both the list and the errors, so both counters
                         ' stay at 0 and the function returns False.
                         Exit Try
@@ -203,7 +203,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    lauth = False
+                    bResultado = False
                 End Try
             End If
         Else
@@ -216,10 +216,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                lauth = False
+                bResultado = False
             End Try
             ' ejecutamos
-            If lauth = True Then
+            If bResultado = True Then
                 Try
                     Dim lpgFE As New lpgAFIP.LpgService
                     Dim respuesta As lpgAFIP.LpgCampaniaReturnType
@@ -232,7 +232,7 @@ Partial Public Class Factura
                     respuesta = lpgFE.campaniasConsultar(lauthentype)
 
                     If respuesta Is Nothing Then
-                        lauth = False
+                        bResultado = False
                         Exit Try
                     End If
 
@@ -255,14 +255,14 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    lauth = False
+                    bResultado = False
                 End Try
             End If
         End If
 
         ' True only means the service answered with a non-null response. Check the error list too,
         ' because errors reported by the service leave this True.
-        lpgcampaniasConsultar = lauth
+        lpgcampaniasConsultar = bResultado
     End Function
 
 
@@ -274,7 +274,7 @@ Partial Public Class Factura
 
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        Dim lauth As Boolean = True
+        Dim bResultado As Boolean = True
 
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
@@ -289,10 +289,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                lauth = False
+                bResultado = False
             End Try
             ' ejecutamos
-            If lauth = True Then
+            If bResultado = True Then
                 Try
                     Dim lpgFE As New lpgAFIPTest.LpgService
                     Dim respuesta As lpgAFIPTest.LpgTipoGranoReturnType
@@ -305,7 +305,7 @@ Partial Public Class Factura
                     respuesta = lpgFE.tipoGranoConsultar(lauthentype)
 
                     If respuesta Is Nothing Then
-                        lauth = False
+                        bResultado = False
                         Exit Try
                     End If
 
@@ -325,7 +325,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    lauth = False
+                    bResultado = False
                 End Try
             End If
         Else
@@ -338,10 +338,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                lauth = False
+                bResultado = False
             End Try
             ' ejecutamos
-            If lauth = True Then
+            If bResultado = True Then
                 Try
                     Dim lpgFE As New lpgAFIP.LpgService
                     Dim respuesta As lpgAFIP.LpgTipoGranoReturnType
@@ -354,7 +354,7 @@ Partial Public Class Factura
                     respuesta = lpgFE.tipoGranoConsultar(lauthentype)
 
                     If respuesta Is Nothing Then
-                        lauth = False
+                        bResultado = False
                         Exit Try
                     End If
 
@@ -374,12 +374,12 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    lauth = False
+                    bResultado = False
                 End Try
             End If
         End If
 
-        lpgtipoGranoConsultar = lauth
+        lpgtipoGranoConsultar = bResultado
     End Function
 
     ''' <summary>
@@ -390,7 +390,7 @@ Partial Public Class Factura
 
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        Dim lauth As Boolean = True
+        Dim bResultado As Boolean = True
 
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
@@ -405,10 +405,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                lauth = False
+                bResultado = False
             End Try
             ' ejecutamos
-            If lauth = True Then
+            If bResultado = True Then
                 Try
                     Dim lpgFE As New lpgAFIPTest.LpgService
                     Dim respuesta As lpgAFIPTest.LpgGradoRefReturnType
@@ -421,7 +421,7 @@ Partial Public Class Factura
                     respuesta = lpgFE.codigoGradoReferenciaConsultar(lauthentype)
 
                     If respuesta Is Nothing Then
-                        lauth = False
+                        bResultado = False
                         Exit Try
                     End If
 
@@ -441,7 +441,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    lauth = False
+                    bResultado = False
                 End Try
             End If
         Else
@@ -454,10 +454,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                lauth = False
+                bResultado = False
             End Try
             ' ejecutamos
-            If lauth = True Then
+            If bResultado = True Then
                 Try
                     Dim lpgFE As New lpgAFIP.LpgService
                     Dim respuesta As lpgAFIP.LpgGradoRefReturnType
@@ -470,7 +470,7 @@ Partial Public Class Factura
                     respuesta = lpgFE.codigoGradoReferenciaConsultar(lauthentype)
 
                     If respuesta Is Nothing Then
-                        lauth = False
+                        bResultado = False
                         Exit Try
                     End If
 
@@ -490,12 +490,12 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    lauth = False
+                    bResultado = False
                 End Try
             End If
         End If
 
-        lpgcodigoGradoReferenciaConsultar = lauth
+        lpgcodigoGradoReferenciaConsultar = bResultado
     End Function
 
     ''' <summary>
@@ -506,7 +506,7 @@ Partial Public Class Factura
 
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        Dim lauth As Boolean = True
+        Dim bResultado As Boolean = True
 
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
@@ -521,10 +521,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                lauth = False
+                bResultado = False
             End Try
             ' ejecutamos
-            If lauth = True Then
+            If bResultado = True Then
                 Try
                     Dim lpgFE As New lpgAFIPTest.LpgService
                     Dim respuesta As lpgAFIPTest.LpgGradoEntReturnType
@@ -539,7 +539,7 @@ Partial Public Class Factura
                     respuesta = lpgFE.codigoGradoEntregadoXTipoGranoConsultar(lauthentype, CLng(strcodGrano))
 
                     If respuesta Is Nothing Then
-                        lauth = False
+                        bResultado = False
                         Exit Try
                     End If
 
@@ -563,7 +563,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    lauth = False
+                    bResultado = False
                 End Try
             End If
         Else
@@ -576,10 +576,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                lauth = False
+                bResultado = False
             End Try
             ' ejecutamos
-            If lauth = True Then
+            If bResultado = True Then
                 Try
                     Dim lpgFE As New lpgAFIP.LpgService
                     Dim respuesta As lpgAFIP.LpgGradoEntReturnType
@@ -592,7 +592,7 @@ Partial Public Class Factura
                     respuesta = lpgFE.codigoGradoEntregadoXTipoGranoConsultar(lauthentype, CLng(strcodGrano))
 
                     If respuesta Is Nothing Then
-                        lauth = False
+                        bResultado = False
                         Exit Try
                     End If
 
@@ -613,12 +613,12 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    lauth = False
+                    bResultado = False
                 End Try
             End If
         End If
 
-        lpgcodigoGradoEntregadoXTipoGranoConsultar = lauth
+        lpgcodigoGradoEntregadoXTipoGranoConsultar = bResultado
     End Function
 
     ''' <summary>
@@ -629,7 +629,7 @@ Partial Public Class Factura
 
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        Dim lauth As Boolean = True
+        Dim bResultado As Boolean = True
 
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
@@ -644,10 +644,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                lauth = False
+                bResultado = False
             End Try
             ' ejecutamos
-            If lauth = True Then
+            If bResultado = True Then
                 Try
                     Dim lpgFE As New lpgAFIPTest.LpgService
                     Dim respuesta As lpgAFIPTest.LpgTipoCertDepReturnType
@@ -660,7 +660,7 @@ Partial Public Class Factura
                     respuesta = lpgFE.tipoCertificadoDepositoConsultar(lauthentype)
 
                     If respuesta Is Nothing Then
-                        lauth = False
+                        bResultado = False
                         Exit Try
                     End If
 
@@ -680,7 +680,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    lauth = False
+                    bResultado = False
                 End Try
             End If
         Else
@@ -693,10 +693,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                lauth = False
+                bResultado = False
             End Try
             ' ejecutamos
-            If lauth = True Then
+            If bResultado = True Then
                 Try
                     Dim lpgFE As New lpgAFIP.LpgService
                     Dim respuesta As lpgAFIP.LpgTipoCertDepReturnType
@@ -709,7 +709,7 @@ Partial Public Class Factura
                     respuesta = lpgFE.tipoCertificadoDepositoConsultar(lauthentype)
 
                     If respuesta Is Nothing Then
-                        lauth = False
+                        bResultado = False
                         Exit Try
                     End If
 
@@ -729,12 +729,12 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    lauth = False
+                    bResultado = False
                 End Try
             End If
         End If
 
-        lpgtipoCertificadoDepositoConsultar = lauth
+        lpgtipoCertificadoDepositoConsultar = bResultado
     End Function
 
 End Class
