@@ -29,7 +29,7 @@ Partial Public Class Factura
         ' The result is True only if the authorization, the province call and every locality call
         ' succeeded without exception.
         Dim iLocalidad As Integer = 0
-        Dim obj As Boolean
+        Dim bResultado As Boolean
         Dim ix As Integer
         Dim ix2 As Integer
         Dim strCodigoProvincia As String
@@ -38,7 +38,7 @@ Partial Public Class Factura
         ' The error state is cleared first, so a True result always comes with 0 and "".
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        obj = True
+        bResultado = True
 
         ' The counts are reset before any call, so a failed call never reports counts left by an
         ' earlier query.
@@ -62,26 +62,26 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                obj = False
+                bResultado = False
             End Try
             ' The service is called only if the credentials could be assigned. A failure there is
             ' reported with 55 instead of 6.
-            If obj = True Then
+            If bResultado = True Then
                 Try
                     ''lpgAFIPTest
-                    Dim obj1 As New lpgAFIPTest.LpgService
-                    obj1.Url = lpgDireccionServicioTestURL
+                    Dim servicio As New lpgAFIPTest.LpgService
+                    servicio.Url = lpgDireccionServicioTestURL
                     ' The proxy is used only when ProxyUserName is set. A host and port with an
                     ' empty user name leave the client's default connection unchanged.
                     If ProxyUserName = "" Then
                         '' nada
                     Else
-                        obj1.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
 
-                    oRes = obj1.provinciasConsultar(objFeAuth)
+                    oRes = servicio.provinciasConsultar(objFeAuth)
                     If oRes Is Nothing Then
-                        obj = False
+                        bResultado = False
                         ' This leaves the function early with False while the error number and
                         ' message are still 0 and "". A caller can therefore tell a Nothing reply
                         ' from an exception by the error number.
@@ -93,12 +93,12 @@ Partial Public Class Factura
                     For ix = 0 To oRes.provincias.Length - 1
                         strCodigoProvincia = oRes.provincias(ix).codigo
 
-                        oRes2 = obj1.localidadXProvinciaConsultar(objFeAuth, strCodigoProvincia)
+                        oRes2 = servicio.localidadXProvinciaConsultar(objFeAuth, strCodigoProvincia)
                         If oRes2 Is Nothing Then
                             ' A Nothing reply for one province makes the result False, but the
                             ' loop goes on with the remaining provinces. Localities already stored
                             ' are kept.
-                            obj = False
+                            bResultado = False
                         Else
                             ''======  Agregado 12/12/2017   
                             iCantidadTotal = iCantidadTotal + oRes2.localidades.Length
@@ -126,7 +126,7 @@ Partial Public Class Factura
                     ' Any exception from the calls or the loops ends the whole query with 6 and
                     ' that exception's message. Localities stored before it stay in alpgLista.
                     iUltimoNumeroError = 6
-                    obj = False
+                    bResultado = False
                 End Try
             End If
         Else
@@ -143,22 +143,22 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                obj = False
+                bResultado = False
             End Try
-            If obj = True Then
+            If bResultado = True Then
                 Try
                     ''lpgAFIP
-                    Dim obj1 As New lpgAFIP.LpgService
-                    obj1.Url = lpgDireccionServicioURL
+                    Dim servicio As New lpgAFIP.LpgService
+                    servicio.Url = lpgDireccionServicioURL
                     If ProxyUserName = "" Then
                         '' nada
                     Else
-                        obj1.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
 
-                    oRes = obj1.provinciasConsultar(objFeAuth)
+                    oRes = servicio.provinciasConsultar(objFeAuth)
                     If oRes Is Nothing Then
-                        obj = False
+                        bResultado = False
                         GoTo ErrSub
                     End If
 
@@ -167,9 +167,9 @@ Partial Public Class Factura
 
                         ' This is the same per-province loop as the test branch, against the
                         ' production URL.
-                        oRes2 = obj1.localidadXProvinciaConsultar(objFeAuth, strCodigoProvincia)
+                        oRes2 = servicio.localidadXProvinciaConsultar(objFeAuth, strCodigoProvincia)
                         If oRes2 Is Nothing Then
-                            obj = False
+                            bResultado = False
                         Else
                             ''======  Agregado 12/12/2017   
                             iCantidadTotal = iCantidadTotal + oRes2.localidades.Length
@@ -186,13 +186,13 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    obj = False
+                    bResultado = False
                 End Try
             End If
         End If
 
 ErrSub:
-        Return obj
+        Return bResultado
     End Function
 
     ''' <summary>
@@ -207,11 +207,11 @@ ErrSub:
         ' Only one call is made. alpgLista is filled from index 0 and lpgListaItemCantidad tells
         ' how many entries belong to this query.
         Dim ix As Integer
-        Dim obj As Boolean
+        Dim bResultado As Boolean
 
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        obj = True
+        bResultado = True
 
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
@@ -229,24 +229,24 @@ ErrSub:
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                obj = False
+                bResultado = False
             End Try
-            If obj = True Then
+            If bResultado = True Then
                 Try
                     ''lpgAFIPTest
-                    Dim obj1 As New lpgAFIPTest.LpgService
-                    obj1.Url = lpgDireccionServicioTestURL
+                    Dim servicio As New lpgAFIPTest.LpgService
+                    servicio.Url = lpgDireccionServicioTestURL
                     If ProxyUserName = "" Then
                         '' nada
                     Else
-                        obj1.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
 
                     ' A Nothing reply returns False with no error number set. A reply with errores
                     ' still returns True, and its errors are read from alpgErrores.
-                    oRes = obj1.localidadXProvinciaConsultar(objFeAuth, strCodigoProvincia)
+                    oRes = servicio.localidadXProvinciaConsultar(objFeAuth, strCodigoProvincia)
                     If oRes Is Nothing Then
-                        obj = False
+                        bResultado = False
                         GoTo ErrSub
                     End If
 
@@ -274,7 +274,7 @@ ErrSub:
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    obj = False
+                    bResultado = False
                 End Try
             End If
         Else
@@ -289,22 +289,22 @@ ErrSub:
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                obj = False
+                bResultado = False
             End Try
-            If obj = True Then
+            If bResultado = True Then
                 Try
                     ''lpgAFIP
-                    Dim obj1 As New lpgAFIP.LpgService
-                    obj1.Url = lpgDireccionServicioURL
+                    Dim servicio As New lpgAFIP.LpgService
+                    servicio.Url = lpgDireccionServicioURL
                     If ProxyUserName = "" Then
                         '' nada
                     Else
-                        obj1.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
 
-                    oRes = obj1.localidadXProvinciaConsultar(objFeAuth, strCodigoProvincia)
+                    oRes = servicio.localidadXProvinciaConsultar(objFeAuth, strCodigoProvincia)
                     If oRes Is Nothing Then
-                        obj = False
+                        bResultado = False
                         GoTo ErrSub
                     End If
 
@@ -329,13 +329,13 @@ ErrSub:
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    obj = False
+                    bResultado = False
                 End Try
             End If
         End If
 
 ErrSub:
-        Return obj
+        Return bResultado
     End Function
     ''' <summary>
     ''' Dada una Actividad en el Rubro Granos, recupera los tipos de operación 
@@ -349,11 +349,11 @@ ErrSub:
         ' The flow is the same as the locality query: one call, results from index 0 of alpgLista,
         ' errors appended with tipo 0.
         Dim ix As Integer
-        Dim obj As Boolean
+        Dim bResultado As Boolean
 
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
-        obj = True
+        bResultado = True
 
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
@@ -370,22 +370,22 @@ ErrSub:
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                obj = False
+                bResultado = False
             End Try
-            If obj = True Then
+            If bResultado = True Then
                 Try
                     ''lpgAFIPTest
-                    Dim obj1 As New lpgAFIPTest.LpgService
-                    obj1.Url = lpgDireccionServicioTestURL
+                    Dim servicio As New lpgAFIPTest.LpgService
+                    servicio.Url = lpgDireccionServicioTestURL
                     If ProxyUserName = "" Then
                         '' nada
                     Else
-                        obj1.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
 
-                    oRes = obj1.tipoOperacionXActividadConsultar(objFeAuth, srtNroActividad)
+                    oRes = servicio.tipoOperacionXActividadConsultar(objFeAuth, srtNroActividad)
                     If oRes Is Nothing Then
-                        obj = False
+                        bResultado = False
                         GoTo ErrSub
                     End If
 
@@ -410,7 +410,7 @@ ErrSub:
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    obj = False
+                    bResultado = False
                 End Try
             End If
         Else
@@ -425,22 +425,22 @@ ErrSub:
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                obj = False
+                bResultado = False
             End Try
-            If obj = True Then
+            If bResultado = True Then
                 Try
                     ''lpgAFIP
-                    Dim obj1 As New lpgAFIP.LpgService
-                    obj1.Url = lpgDireccionServicioURL
+                    Dim servicio As New lpgAFIP.LpgService
+                    servicio.Url = lpgDireccionServicioURL
                     If ProxyUserName = "" Then
                         '' nada
                     Else
-                        obj1.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
 
-                    oRes = obj1.tipoOperacionXActividadConsultar(objFeAuth, srtNroActividad)
+                    oRes = servicio.tipoOperacionXActividadConsultar(objFeAuth, srtNroActividad)
                     If oRes Is Nothing Then
-                        obj = False
+                        bResultado = False
                         GoTo ErrSub
                     End If
 
@@ -463,13 +463,13 @@ ErrSub:
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    obj = False
+                    bResultado = False
                 End Try
             End If
         End If
 
 ErrSub:
-        Return obj
+        Return bResultado
     End Function
 
 #End Region
@@ -480,13 +480,13 @@ ErrSub:
     ''' NetworkCredential with domain, user name and password.
     ''' </summary>
     Friend Function proxydatos() As WebProxy
-        Dim obj As New System.Net.NetworkCredential
+        Dim credenciales As New System.Net.NetworkCredential
         Dim proxy As System.Net.WebProxy = New System.Net.WebProxy(ProxyHost, ProxyPort)
 
-        obj.Domain = ProxyDomain
-        obj.Password = ProxyUserPassword
-        obj.UserName = ProxyUserName
-        proxy.Credentials = obj
+        credenciales.Domain = ProxyDomain
+        credenciales.Password = ProxyUserPassword
+        credenciales.UserName = ProxyUserName
+        proxy.Credentials = credenciales
 
         Return proxy
     End Function
