@@ -15,8 +15,8 @@ Partial Public Class Factura
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
 
-        Dim aux As Boolean
-        aux = True
+        Dim bResultado As Boolean
+        bResultado = True
         ' Both test and production responses are cleared, so the later "Is Nothing" checks show
         ' whether this call produced a reply.
         cpe2ErrorItemCantidad = 0
@@ -39,10 +39,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                aux = False
+                bResultado = False
             End Try
 
-            If aux Then
+            If bResultado Then
                 Dim cpeServicio As New WSAFIPFEC.CPE2TEST.CpeService
                 cpeServicio.Url = cpe2DireccionServicioTestURL
                 Try
@@ -80,20 +80,20 @@ Partial Public Class Factura
                     capturarTrafico("", "WSAFIPFEC.CPE2test.CpeService".ToUpper, "autorizarCPEEmisionDestinoDG".ToUpper, True)
                     ' Error 3 is an empty reply; the message asks the caller to reprocess.
                     If xcpe2DetalleEmisionDestinoDGRespuesta Is Nothing Then
-                        aux = False
+                        bResultado = False
                         iUltimoNumeroError = 3
                         strUltimoMensajeError = "el servidor envió una respuesta vacia, aplicar reproceso"
                     Else
                         ' A reply carrying errors still returns True; the errors are loaded into
                         ' the error item list for the caller to inspect.
-                        aux = True
+                        bResultado = True
                         If Not xcpe2DetalleEmisionDestinoDGRespuesta.errores Is Nothing _
                            Then cpe2CargarErrores(xcpe2DetalleEmisionDestinoDGRespuesta.errores, 0)
                     End If
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
-                    aux = False
+                    bResultado = False
                 End Try
                 If ArchivoSOAPEnviado <> "" Then
                     GetRawResponseSoapExtension.intervenido = False
@@ -126,10 +126,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                aux = False
+                bResultado = False
             End Try
 
-            If aux Then
+            If bResultado Then
                 Dim cpeServicio As New WSAFIPFEC.CPE2.CpeService
                 cpeServicio.Url = cpe2DireccionServicioURL
                 Try
@@ -152,17 +152,17 @@ Partial Public Class Factura
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     capturarTrafico("", "WSAFIPFEC.CPE2.CpeService".ToUpper, "autorizarCPEEmisionDestinoDG".ToUpper, True)
                     If xcpe2RealDetalleEmisionDestinoDGRespuesta Is Nothing Then
-                        aux = False
+                        bResultado = False
                         iUltimoNumeroError = 3
                         strUltimoMensajeError = "el servidor envió una respuesta vacia, aplicarreproceso"
                     Else
-                        aux = True
+                        bResultado = True
                         If Not xcpe2RealDetalleEmisionDestinoDGRespuesta.errores Is Nothing _
                            Then cpe2RealCargarErrores(xcpe2RealDetalleEmisionDestinoDGRespuesta.errores, 0)
                     End If
                 Catch ex As InvalidOperationException
                     iUltimoNumeroError = 95
-                    aux = False
+                    bResultado = False
                     If cpeServicio.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex.Message
                     Else
@@ -180,7 +180,7 @@ Partial Public Class Factura
                 Catch ex As _
    System.Web.Services.Protocols.SoapHeaderException
                     iUltimoNumeroError = 97
-                    aux = False
+                    bResultado = False
                     strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido) + ex.Message
                     If Not ArchivoXMLRecibido = "" Then
                         Try
@@ -192,7 +192,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
-                    aux = False
+                    bResultado = False
                 End Try
                 If ArchivoSOAPEnviado <> "" Then
                     GetRawResponseSoapExtension.intervenido = False
@@ -209,7 +209,7 @@ Partial Public Class Factura
                 End If
             End If
         End If
-        Return aux
+        Return bResultado
     End Function
 
 
@@ -221,8 +221,8 @@ Partial Public Class Factura
         strUltimoMensajeError = ""
         iUltimoNumeroError = 0
 
-        Dim aux As Boolean
-        aux = True
+        Dim bResultado As Boolean
+        bResultado = True
         ' Uses the cpe error counter, token and sign, kept separately from the cpe2 ones used for
         ' grain waybills.
         cpeErrorItemCantidad = 0
@@ -240,10 +240,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                aux = False
+                bResultado = False
             End Try
 
-            If aux Then
+            If bResultado Then
                 Dim cpeServicio As New WSAFIPFEC.CPETest.CpeService
                 Try
                     cpeServicio.Url = cpeDireccionServicioTestURL
@@ -270,15 +270,15 @@ Partial Public Class Factura
                     ' An empty reply returns False with error number 0 and an empty message,
                     ' because no code is set here.
                     If xcpeDetalleFerroviarioRespuesta Is Nothing Then
-                        aux = False
+                        bResultado = False
                     Else
-                        aux = True
+                        bResultado = True
                         If Not xcpeDetalleFerroviarioRespuesta.errores Is Nothing _
                            Then cpeCargarErrores(xcpeDetalleFerroviarioRespuesta.errores, 0)
                     End If
                 Catch ex As InvalidOperationException
                     iUltimoNumeroError = 95
-                    aux = False
+                    bResultado = False
                     If cpeServicio.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex.Message
                     Else
@@ -294,7 +294,7 @@ Partial Public Class Factura
                 Catch ex As _
    System.Web.Services.Protocols.SoapHeaderException
                     iUltimoNumeroError = 97
-                    aux = False
+                    bResultado = False
                     ' Only the parsed SOAP fault is kept; the exception message is not appended.
                     strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido)
                     If Not ArchivoXMLRecibido = "" Then
@@ -307,7 +307,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
-                    aux = False
+                    bResultado = False
                 End Try
                 If ArchivoSOAPEnviado <> "" Then
                     GetRawResponseSoapExtension.intervenido = False
@@ -334,10 +334,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                aux = False
+                bResultado = False
             End Try
 
-            If aux Then
+            If bResultado Then
                 Dim cpeServicio As New WSAFIPFEC.CPE.CpeService
                 Try
                     cpeServicio.Url = cpeDireccionServicioURL
@@ -360,15 +360,15 @@ Partial Public Class Factura
                     capturarTrafico("", "WSAFIPFEC.CPE.CpeService".ToUpper, "autorizarCPEFerroviaria".ToUpper, True)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     If xcpeRealDetalleFerroviarioRespuesta Is Nothing Then
-                        aux = False
+                        bResultado = False
                     Else
-                        aux = True
+                        bResultado = True
                         If Not xcpeRealDetalleFerroviarioRespuesta.errores Is Nothing _
                            Then cpeRealCargarErrores(xcpeRealDetalleFerroviarioRespuesta.errores, 0)
                     End If
                 Catch ex As InvalidOperationException
                     iUltimoNumeroError = 95
-                    aux = False
+                    bResultado = False
                     If cpeServicio.ultimoxmlrecibido = "" Then
                         strUltimoMensajeError = ex.Message
                     Else
@@ -384,7 +384,7 @@ Partial Public Class Factura
                 Catch ex As _
    System.Web.Services.Protocols.SoapHeaderException
                     iUltimoNumeroError = 97
-                    aux = False
+                    bResultado = False
                     strUltimoMensajeError = leerxmlsoaperror(cpeServicio.ultimoxmlrecibido)
                     If Not ArchivoXMLRecibido = "" Then
                         Try
@@ -396,7 +396,7 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
-                    aux = False
+                    bResultado = False
                 End Try
                 If ArchivoSOAPEnviado <> "" Then
                     GetRawResponseSoapExtension.intervenido = False
@@ -413,7 +413,7 @@ Partial Public Class Factura
                 End If
             End If
         End If
-        Return aux
+        Return bResultado
     End Function
 
 End Class
