@@ -74,21 +74,21 @@ Partial Public Class Factura
                     End If
 
                     Dim strPdf As lpgAFIPTest.LpgSiNoType
-                    Dim ArchivoPDFSolicitud As Boolean
+                    Dim pdfVacio As Boolean
 
                     strPdf = Nothing
-                    ' The fourth argument gets Not ArchivoPDFSolicitud, so it is True only when a
+                    ' The fourth argument gets Not pdfVacio, so it is True only when a
                     ' PDF path is set. Both flags flip together: an empty path gives N and False,
                     ' a set path gives S and True.
                     If lpgPDF = "" Then
                         strPdf = lpgAFIPTest.LpgSiNoType.N
-                        ArchivoPDFSolicitud = True
+                        pdfVacio = True
                     Else
                         strPdf = lpgAFIPTest.LpgSiNoType.S
-                        ArchivoPDFSolicitud = False
+                        pdfVacio = False
                     End If
                     'CONSULTA XCOE
-                    ResultadoGet = lpgWSProxy.cgConsultarXCoe(lpgAuth, strCOE, strPdf, Not ArchivoPDFSolicitud)
+                    ResultadoGet = lpgWSProxy.cgConsultarXCoe(lpgAuth, strCOE, strPdf, Not pdfVacio)
                     ' Campos de Salida que se generaran en el archivo de Retorno
                     xlpgRespuestaCGConsultar = ResultadoGet
                     ' True here means a reply arrived, not that the certificate was found. Service
@@ -175,18 +175,18 @@ Partial Public Class Factura
                     End If
 
                     Dim strPdf As lpgAFIP.LpgSiNoType
-                    Dim ArchivoPDFSolicitud As Boolean
+                    Dim pdfVacio As Boolean
 
                     strPdf = Nothing
                     If lpgPDF = "" Then
                         strPdf = lpgAFIP.LpgSiNoType.N
-                        ArchivoPDFSolicitud = True
+                        pdfVacio = True
                     Else
                         strPdf = lpgAFIP.LpgSiNoType.S
-                        ArchivoPDFSolicitud = False
+                        pdfVacio = False
                     End If
                     'CONSULTA XCOE
-                    ResultadoGet = lpgWSProxy.cgConsultarXCoe(lpgAuth, strCOE, strPdf, Not ArchivoPDFSolicitud)
+                    ResultadoGet = lpgWSProxy.cgConsultarXCoe(lpgAuth, strCOE, strPdf, Not pdfVacio)
                     ' Campos de Salida que se generaran en el archivo de Retorno
                     xlpgRespuestaCGConsultarReal = ResultadoGet
                     If ResultadoGet Is Nothing Then
@@ -282,21 +282,21 @@ Partial Public Class Factura
                     End If
 
                     Dim strPdf As lpgAFIPTest.LpgSiNoType
-                    Dim ArchivoPDFSolicitud As Boolean
+                    Dim pdfVacio As Boolean
 
                     strPdf = Nothing
                     If lpgPDF = "" Then
                         strPdf = lpgAFIPTest.LpgSiNoType.N
-                        ArchivoPDFSolicitud = True
+                        pdfVacio = True
                     Else
                         strPdf = lpgAFIPTest.LpgSiNoType.S
-                        ArchivoPDFSolicitud = False
+                        pdfVacio = False
                     End If
                     '-----------------
                     ' CgSolicitarAnulacion
                     '-----------------
                     Dim ResultadoCgAnulacion As lpgAFIPTest.CgSolicitarAnulacionReturnType
-                    ResultadoCgAnulacion = lpgWSProxy.cgSolicitarAnulacion(lpgAuth, strCOE, strPdf, Not ArchivoPDFSolicitud)
+                    ResultadoCgAnulacion = lpgWSProxy.cgSolicitarAnulacion(lpgAuth, strCOE, strPdf, Not pdfVacio)
                     ' Campos de Salida que se generaran en el archivo de Retorno
 
                     xlpgRespuestaCGSolicitarAnulacion = ResultadoCgAnulacion
@@ -376,21 +376,21 @@ Partial Public Class Factura
                     End If
 
                     Dim strPdf As lpgAFIP.LpgSiNoType
-                    Dim ArchivoPDFSolicitud As Boolean
+                    Dim pdfVacio As Boolean
 
                     strPdf = Nothing
                     If lpgPDF = "" Then
                         strPdf = lpgAFIP.LpgSiNoType.N
-                        ArchivoPDFSolicitud = True
+                        pdfVacio = True
                     Else
                         strPdf = lpgAFIP.LpgSiNoType.S
-                        ArchivoPDFSolicitud = False
+                        pdfVacio = False
                     End If
                     '-----------------
                     ' CgSolicitarAnulacion
                     '-----------------
                     Dim ResultadoCgAnulacion As lpgAFIP.CgSolicitarAnulacionReturnType
-                    ResultadoCgAnulacion = lpgWSProxy.cgSolicitarAnulacion(lpgAuth, strCOE, strPdf, Not ArchivoPDFSolicitud)
+                    ResultadoCgAnulacion = lpgWSProxy.cgSolicitarAnulacion(lpgAuth, strCOE, strPdf, Not pdfVacio)
                     ' Campos de Salida que se generaran en el archivo de Retorno
 
                     xlpgRespuestaCGSolicitarAnulacionReal = ResultadoCgAnulacion
