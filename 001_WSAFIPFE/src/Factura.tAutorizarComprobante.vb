@@ -26,7 +26,7 @@ Partial Public Class Factura
         nUltimoNum = "0"
         If Modo = modoFiscal.Test Then
             Dim AuthRequest As New turismoTest.AuthRequestType
-            Dim AuthResponse As turismoTest.ConsultarUltimoComprobanteAutorizadoReturnType = Nothing
+            Dim respuesta As turismoTest.ConsultarUltimoComprobanteAutorizadoReturnType = Nothing
             Try
                 ' CLng throws on a non-numeric cuit. That is why the request is built in its own
                 ' Try and marked as error 55 before any network call.
@@ -41,33 +41,33 @@ Partial Public Class Factura
 
             If bReturn Then
                 Try
-                    Dim wsfiservice As New turismoTest.CTService()
-                    wsfiservice.Url = tDireccionServicioTestURL
+                    Dim servicio As New turismoTest.CTService()
+                    servicio.Url = tDireccionServicioTestURL
                     ' A proxy is set only when ProxyUserName is filled. With it empty, the client
                     ' keeps its default proxy setting.
                     If Me.ProxyUserName = "" Then
                     Else
-                        wsfiservice.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
                     ' CShort accepts only -32768 to 32767 for the type and sale point. A larger
                     ' value, say 40000, throws OverflowException, which the Catch below reports as
                     ' error 66, and the method then returns "0".
-                    AuthResponse = wsfiservice.consultarUltimoComprobanteAutorizado(AuthRequest, CShort(nTipoComprobante), CShort(nPuntoVenta))
-                    If AuthResponse Is Nothing Then
+                    respuesta = servicio.consultarUltimoComprobanteAutorizado(AuthRequest, CShort(nTipoComprobante), CShort(nPuntoVenta))
+                    If respuesta Is Nothing Then
                     Else
                         ' Service errors are loaded, but the number is still read from the same
                         ' response, so a reply with errors still yields a number.
-                        If (Not AuthResponse.arrayErrores Is Nothing) Then
-                            tCargarErrores(AuthResponse.arrayErrores, 0)
+                        If (Not respuesta.arrayErrores Is Nothing) Then
+                            tCargarErrores(respuesta.arrayErrores, 0)
                         End If
-                        nUltimoNum = CInt(AuthResponse.numeroComprobante)
+                        nUltimoNum = CInt(respuesta.numeroComprobante)
                     End If
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 66
                     bReturn = False
                 End Try
-                ' This runs whether or not the call succeeded, so after a failure AuthResponse may
+                ' This runs whether or not the call succeeded, so after a failure respuesta may
                 ' still be Nothing when it is serialized. A write failure only sets
                 ' strArchivoXMLError and leaves bReturn and the error number alone. StreamWriter
                 ' with a path overwrites any earlier file of that name.
@@ -77,7 +77,7 @@ Partial Public Class Factura
 
                         serializer = New XmlSerializer(GetType(turismoTest.ConsultarUltimoComprobanteAutorizadoReturnType))
                         Dim sw As New StreamWriter(ArchivoXMLRecibido)
-                        serializer.Serialize(sw, AuthResponse)
+                        serializer.Serialize(sw, respuesta)
                         sw.Close()
 
                     Catch ex As Exception
@@ -87,7 +87,7 @@ Partial Public Class Factura
             End If
         Else
             Dim AuthRequest As New turismo.AuthRequestType
-            Dim AuthResponse As turismo.ConsultarUltimoComprobanteAutorizadoReturnType = Nothing
+            Dim respuesta As turismo.ConsultarUltimoComprobanteAutorizadoReturnType = Nothing
             Try
                 AuthRequest.cuitRepresentada = CLng(cuit)
                 AuthRequest.token = ttoken
@@ -100,19 +100,19 @@ Partial Public Class Factura
 
             If bReturn Then
                 Try
-                    Dim wsfiservice As New turismo.CTService()
-                    wsfiservice.Url = tDireccionServicioURL
+                    Dim servicio As New turismo.CTService()
+                    servicio.Url = tDireccionServicioURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        wsfiservice.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
-                    AuthResponse = wsfiservice.consultarUltimoComprobanteAutorizado(AuthRequest, CShort(nTipoComprobante), CShort(nPuntoVenta))
-                    If AuthResponse Is Nothing Then
+                    respuesta = servicio.consultarUltimoComprobanteAutorizado(AuthRequest, CShort(nTipoComprobante), CShort(nPuntoVenta))
+                    If respuesta Is Nothing Then
                     Else
-                        If (Not AuthResponse.arrayErrores Is Nothing) Then
-                            tCargarErroresReal(AuthResponse.arrayErrores, 0)
+                        If (Not respuesta.arrayErrores Is Nothing) Then
+                            tCargarErroresReal(respuesta.arrayErrores, 0)
                         End If
-                        nUltimoNum = CInt(AuthResponse.numeroComprobante)
+                        nUltimoNum = CInt(respuesta.numeroComprobante)
                     End If
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
@@ -125,7 +125,7 @@ Partial Public Class Factura
 
                         serializer = New XmlSerializer(GetType(turismo.ConsultarUltimoComprobanteAutorizadoReturnType))
                         Dim sw As New StreamWriter(ArchivoXMLRecibido)
-                        serializer.Serialize(sw, AuthResponse)
+                        serializer.Serialize(sw, respuesta)
                         sw.Close()
 
                     Catch ex As Exception
@@ -159,7 +159,7 @@ Partial Public Class Factura
         nResCostoId = 0
         If Modo = modoFiscal.Test Then
             Dim AuthRequest As New turismoTest.AuthRequestType
-            Dim AuthResponse As turismoTest.AutorizarComprobanteReturnType = Nothing
+            Dim respuesta As turismoTest.AutorizarComprobanteReturnType = Nothing
             Try
                 AuthRequest.cuitRepresentada = CLng(cuit)
                 AuthRequest.token = ttoken
@@ -172,11 +172,11 @@ Partial Public Class Factura
 
             If bReturn Then
                 Try
-                    Dim wsfiservice As New turismoTest.CTService()
-                    wsfiservice.Url = tDireccionServicioTestURL
+                    Dim servicio As New turismoTest.CTService()
+                    servicio.Url = tDireccionServicioTestURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        wsfiservice.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
                     ' The sent files are written before the service call, so they exist even when
                     ' the call fails. ArchivoXMLEnviado holds the invoice, and the same name with
@@ -208,26 +208,26 @@ Partial Public Class Factura
                     End If
                     ' A TimeOut of 0 leaves the client's default timeout in place.
                     If Me.TimeOut <> 0 Then
-                        wsfiservice.Timeout = Me.TimeOut
+                        servicio.Timeout = Me.TimeOut
                     End If
                     If Me.TimeOut <> 0 Then
-                        wsfiservice.Timeout = Me.TimeOut
+                        servicio.Timeout = Me.TimeOut
                     End If
-                    AuthResponse = wsfiservice.autorizarComprobante(AuthRequest, xtcomprobante)
+                    respuesta = servicio.autorizarComprobante(AuthRequest, xtcomprobante)
                     ' Stored before the Nothing check so the caller can read the raw answer,
                     ' errors included.
-                    xtrespuestacomprobante = AuthResponse
-                    If AuthResponse Is Nothing Then
+                    xtrespuestacomprobante = respuesta
+                    If respuesta Is Nothing Then
                         bReturn = False
                     Else
                         bReturn = True
                         ' arrayErrores is loaded before arrayErroresFormato. Production uses the
                         ' Real loaders because its response types differ.
-                        If (Not AuthResponse.arrayErrores Is Nothing) Then
-                            tCargarErrores(AuthResponse.arrayErrores, 0)
+                        If (Not respuesta.arrayErrores Is Nothing) Then
+                            tCargarErrores(respuesta.arrayErrores, 0)
                         End If
-                        If (Not AuthResponse.arrayErroresFormato Is Nothing) Then
-                            tCargarErrores2(AuthResponse.arrayErroresFormato, 0)
+                        If (Not respuesta.arrayErroresFormato Is Nothing) Then
+                            tCargarErrores2(respuesta.arrayErroresFormato, 0)
                         End If
 
 
@@ -249,7 +249,7 @@ Partial Public Class Factura
 
                         serializer = New XmlSerializer(GetType(turismoTest.AutorizarComprobanteReturnType))
                         Dim sw As New StreamWriter(ArchivoXMLRecibido)
-                        serializer.Serialize(sw, AuthResponse)
+                        serializer.Serialize(sw, respuesta)
                         sw.Close()
 
                     Catch ex As Exception
@@ -259,7 +259,7 @@ Partial Public Class Factura
             End If
         ElseIf Me.tTicketValido And (Modo = modoFiscal.Test Or (Modo = modoFiscal.Fiscal And Me.tLicenciaValida)) Then
             Dim AuthRequest As New turismo.AuthRequestType
-            Dim AuthResponse As turismo.AutorizarComprobanteReturnType = Nothing
+            Dim respuesta As turismo.AutorizarComprobanteReturnType = Nothing
             Try
                 AuthRequest.cuitRepresentada = CLng(cuit)
                 AuthRequest.token = ttoken
@@ -272,11 +272,11 @@ Partial Public Class Factura
 
             If bReturn Then
                 Try
-                    Dim wsfiservice As New turismo.CTService()
-                    wsfiservice.Url = tDireccionServicioURL
+                    Dim servicio As New turismo.CTService()
+                    servicio.Url = tDireccionServicioURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        wsfiservice.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
                     If ArchivoXMLEnviado <> "" Then
                         Try
@@ -303,22 +303,22 @@ Partial Public Class Factura
                         End Try
                     End If
                     If Me.TimeOut <> 0 Then
-                        wsfiservice.Timeout = Me.TimeOut
+                        servicio.Timeout = Me.TimeOut
                     End If
                     If Me.TimeOut <> 0 Then
-                        wsfiservice.Timeout = Me.TimeOut
+                        servicio.Timeout = Me.TimeOut
                     End If
-                    AuthResponse = wsfiservice.autorizarComprobante(AuthRequest, xtRealcomprobante)
-                    xtRealrespuestacomprobante = AuthResponse
-                    If AuthResponse Is Nothing Then
+                    respuesta = servicio.autorizarComprobante(AuthRequest, xtRealcomprobante)
+                    xtRealrespuestacomprobante = respuesta
+                    If respuesta Is Nothing Then
                         bReturn = False
                     Else
                         bReturn = True
-                        If (Not AuthResponse.arrayErrores Is Nothing) Then
-                            tCargarErroresReal(AuthResponse.arrayErrores, 0)
+                        If (Not respuesta.arrayErrores Is Nothing) Then
+                            tCargarErroresReal(respuesta.arrayErrores, 0)
                         End If
-                        If (Not AuthResponse.arrayErroresFormato Is Nothing) Then
-                            tCargarErrores2Real(AuthResponse.arrayErroresFormato, 0)
+                        If (Not respuesta.arrayErroresFormato Is Nothing) Then
+                            tCargarErrores2Real(respuesta.arrayErroresFormato, 0)
                         End If
 
 
@@ -338,7 +338,7 @@ Partial Public Class Factura
 
                         serializer = New XmlSerializer(GetType(turismo.AutorizarComprobanteReturnType))
                         Dim sw As New StreamWriter(ArchivoXMLRecibido)
-                        serializer.Serialize(sw, AuthResponse)
+                        serializer.Serialize(sw, respuesta)
                         sw.Close()
 
                     Catch ex As Exception
@@ -392,7 +392,7 @@ Partial Public Class Factura
 
                 If Modo = modoFiscal.Test Then
                     Dim AuthRequest As New rcAFIPTest.AuthRequestType
-                    Dim AuthResponse As rcAFIPTest.ConsultarCodigosDomicilioReturnType = Nothing
+                    Dim respuesta As rcAFIPTest.ConsultarCodigosDomicilioReturnType = Nothing
 
                     Try
                         AuthRequest.cuitRepresentada = CLng(cuit)
@@ -406,27 +406,27 @@ Partial Public Class Factura
 
                     If (bReturn) Then
                         Try
-                            Dim wsfiservice As New rcAFIPTest.RemCarneService
-                            wsfiservice.Url = rcDireccionServicioTestURL
+                            Dim servicio As New rcAFIPTest.RemCarneService
+                            servicio.Url = rcDireccionServicioTestURL
                             If Me.ProxyUserName = "" Then
                             Else
-                                wsfiservice.Proxy = proxydatos()
+                                servicio.Proxy = proxydatos()
                             End If
 
-                            AuthResponse = wsfiservice.consultarCodigosDomicilio(AuthRequest, nCuit)
-                            xrcRespuestaConsultarCodigosDomicilio = AuthResponse
-                            If AuthResponse Is Nothing Then
+                            respuesta = servicio.consultarCodigosDomicilio(AuthRequest, nCuit)
+                            xrcRespuestaConsultarCodigosDomicilio = respuesta
+                            If respuesta Is Nothing Then
                                 bReturn = False
                             Else
                                 bReturn = True
                                 ' The test answer goes to rcCargarErrores and the production
                                 ' answer below goes to rcRealCargarErrores, because the generated
                                 ' rcAFIPTest and rcAFIP types are distinct.
-                                If (Not AuthResponse.arrayErrores Is Nothing) Then
-                                    rcCargarErrores(AuthResponse.arrayErrores, 0)
+                                If (Not respuesta.arrayErrores Is Nothing) Then
+                                    rcCargarErrores(respuesta.arrayErrores, 0)
                                 End If
-                                If (Not AuthResponse.arrayErroresFormato Is Nothing) Then
-                                    rcCargarErrores2(AuthResponse.arrayErroresFormato, 0)
+                                If (Not respuesta.arrayErroresFormato Is Nothing) Then
+                                    rcCargarErrores2(respuesta.arrayErroresFormato, 0)
                                 End If
                             End If
                         Catch ex As Exception
@@ -440,7 +440,7 @@ Partial Public Class Factura
 
                                 serializer = New XmlSerializer(GetType(rcAFIPTest.ConsultarCodigosDomicilioReturnType))
                                 Dim sw As New StreamWriter(ArchivoXMLRecibido)
-                                serializer.Serialize(sw, AuthResponse)
+                                serializer.Serialize(sw, respuesta)
                                 sw.Close()
 
                             Catch ex As Exception
@@ -450,7 +450,7 @@ Partial Public Class Factura
                     End If
                 Else
                     Dim AuthRequest As New rcAFIP.AuthRequestType
-                    Dim AuthResponse As rcAFIP.ConsultarCodigosDomicilioReturnType = Nothing
+                    Dim respuesta As rcAFIP.ConsultarCodigosDomicilioReturnType = Nothing
 
                     Try
                         AuthRequest.cuitRepresentada = CLng(cuit)
@@ -464,27 +464,27 @@ Partial Public Class Factura
 
                     If (bReturn) Then
                         Try
-                            Dim wsfiservice As New rcAFIP.RemCarneService
-                            wsfiservice.Url = rcDireccionServicioURL
+                            Dim servicio As New rcAFIP.RemCarneService
+                            servicio.Url = rcDireccionServicioURL
                             If Me.ProxyUserName = "" Then
                             Else
-                                wsfiservice.Proxy = proxydatos()
+                                servicio.Proxy = proxydatos()
                             End If
 
-                            AuthResponse = wsfiservice.consultarCodigosDomicilio(AuthRequest, nCuit)
+                            respuesta = servicio.consultarCodigosDomicilio(AuthRequest, nCuit)
                             ' Kept in its own field, apart from the test answer, because the
                             ' production response is a different generated type. The field is set
                             ' before the Nothing check so the caller can read it.
-                            xrcRealRespuestaConsultarCodigosDomicilio = AuthResponse
-                            If AuthResponse Is Nothing Then
+                            xrcRealRespuestaConsultarCodigosDomicilio = respuesta
+                            If respuesta Is Nothing Then
                                 bReturn = False
                             Else
                                 bReturn = True
-                                If (Not AuthResponse.arrayErrores Is Nothing) Then
-                                    rcRealCargarErrores(AuthResponse.arrayErrores, 0)
+                                If (Not respuesta.arrayErrores Is Nothing) Then
+                                    rcRealCargarErrores(respuesta.arrayErrores, 0)
                                 End If
-                                If (Not AuthResponse.arrayErroresFormato Is Nothing) Then
-                                    rcRealCargarErrores2(AuthResponse.arrayErroresFormato, 0)
+                                If (Not respuesta.arrayErroresFormato Is Nothing) Then
+                                    rcRealCargarErrores2(respuesta.arrayErroresFormato, 0)
                                 End If
                             End If
                         Catch ex As Exception
@@ -498,7 +498,7 @@ Partial Public Class Factura
 
                                 serializer = New XmlSerializer(GetType(rcAFIP.ConsultarCodigosDomicilioReturnType))
                                 Dim sw As New StreamWriter(ArchivoXMLRecibido)
-                                serializer.Serialize(sw, AuthResponse)
+                                serializer.Serialize(sw, respuesta)
                                 sw.Close()
 
                             Catch ex As Exception
@@ -539,7 +539,7 @@ Partial Public Class Factura
 
                 If Modo = modoFiscal.Test Then
                     Dim AuthRequest As New rcAFIPTest.AuthRequestType
-                    Dim AuthResponse As rcAFIPTest.consultarReceptoresValidosReturnType = Nothing
+                    Dim respuesta As rcAFIPTest.consultarReceptoresValidosReturnType = Nothing
 
                     Try
                         AuthRequest.cuitRepresentada = CLng(cuit)
@@ -553,26 +553,26 @@ Partial Public Class Factura
 
                     If (bReturn) Then
                         Try
-                            Dim wsfiservice As New rcAFIPTest.RemCarneService
-                            wsfiservice.Url = rcDireccionServicioTestURL
+                            Dim servicio As New rcAFIPTest.RemCarneService
+                            servicio.Url = rcDireccionServicioTestURL
                             If Me.ProxyUserName = "" Then
                             Else
-                                wsfiservice.Proxy = proxydatos()
+                                servicio.Proxy = proxydatos()
                             End If
 
                             ' Sends Me.xrcReceptores as they stand, so the list must be set before
                             ' the call. Production sends xrcRealReceptores instead.
-                            AuthResponse = wsfiservice.consultarReceptoresValidos(AuthRequest, Me.xrcReceptores)
-                            xrcRespuestaConsultarReceptoresValidos = AuthResponse
-                            If AuthResponse Is Nothing Then
+                            respuesta = servicio.consultarReceptoresValidos(AuthRequest, Me.xrcReceptores)
+                            xrcRespuestaConsultarReceptoresValidos = respuesta
+                            If respuesta Is Nothing Then
                                 bReturn = False
                             Else
                                 bReturn = True
-                                If (Not AuthResponse.arrayErrores Is Nothing) Then
-                                    rcCargarErrores(AuthResponse.arrayErrores, 0)
+                                If (Not respuesta.arrayErrores Is Nothing) Then
+                                    rcCargarErrores(respuesta.arrayErrores, 0)
                                 End If
-                                If (Not AuthResponse.arrayErroresFormato Is Nothing) Then
-                                    rcCargarErrores2(AuthResponse.arrayErroresFormato, 0)
+                                If (Not respuesta.arrayErroresFormato Is Nothing) Then
+                                    rcCargarErrores2(respuesta.arrayErroresFormato, 0)
                                 End If
                             End If
                         Catch ex As Exception
@@ -586,7 +586,7 @@ Partial Public Class Factura
 
                                 serializer = New XmlSerializer(GetType(rcAFIPTest.consultarReceptoresValidosReturnType))
                                 Dim sw As New StreamWriter(ArchivoXMLRecibido)
-                                serializer.Serialize(sw, AuthResponse)
+                                serializer.Serialize(sw, respuesta)
                                 sw.Close()
 
                             Catch ex As Exception
@@ -596,7 +596,7 @@ Partial Public Class Factura
                     End If
                 Else
                     Dim AuthRequest As New rcAFIP.AuthRequestType
-                    Dim AuthResponse As rcAFIP.consultarReceptoresValidosReturnType = Nothing
+                    Dim respuesta As rcAFIP.consultarReceptoresValidosReturnType = Nothing
 
                     Try
                         AuthRequest.cuitRepresentada = CLng(cuit)
@@ -610,24 +610,24 @@ Partial Public Class Factura
 
                     If (bReturn) Then
                         Try
-                            Dim wsfiservice As New rcAFIP.RemCarneService
-                            wsfiservice.Url = rcDireccionServicioURL
+                            Dim servicio As New rcAFIP.RemCarneService
+                            servicio.Url = rcDireccionServicioURL
                             If Me.ProxyUserName = "" Then
                             Else
-                                wsfiservice.Proxy = proxydatos()
+                                servicio.Proxy = proxydatos()
                             End If
 
-                            AuthResponse = wsfiservice.consultarReceptoresValidos(AuthRequest, Me.xrcRealReceptores)
-                            xrcRealRespuestaConsultarReceptoresValidos = AuthResponse
-                            If AuthResponse Is Nothing Then
+                            respuesta = servicio.consultarReceptoresValidos(AuthRequest, Me.xrcRealReceptores)
+                            xrcRealRespuestaConsultarReceptoresValidos = respuesta
+                            If respuesta Is Nothing Then
                                 bReturn = False
                             Else
                                 bReturn = True
-                                If (Not AuthResponse.arrayErrores Is Nothing) Then
-                                    rcRealCargarErrores(AuthResponse.arrayErrores, 0)
+                                If (Not respuesta.arrayErrores Is Nothing) Then
+                                    rcRealCargarErrores(respuesta.arrayErrores, 0)
                                 End If
-                                If (Not AuthResponse.arrayErroresFormato Is Nothing) Then
-                                    rcRealCargarErrores2(AuthResponse.arrayErroresFormato, 0)
+                                If (Not respuesta.arrayErroresFormato Is Nothing) Then
+                                    rcRealCargarErrores2(respuesta.arrayErroresFormato, 0)
                                 End If
                             End If
                         Catch ex As Exception
@@ -641,7 +641,7 @@ Partial Public Class Factura
 
                                 serializer = New XmlSerializer(GetType(rcAFIP.consultarReceptoresValidosReturnType))
                                 Dim sw As New StreamWriter(ArchivoXMLRecibido)
-                                serializer.Serialize(sw, AuthResponse)
+                                serializer.Serialize(sw, respuesta)
                                 sw.Close()
 
                             Catch ex As Exception
