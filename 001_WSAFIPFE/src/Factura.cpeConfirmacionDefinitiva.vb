@@ -51,14 +51,14 @@ Partial Public Class Factura
         xcpeRealCartaPorteRespuesta = Nothing
         Dim error_autorizacion As Integer = 0
         If Modo = modoFiscal.Test Then
-            Dim t As New CPETest.Auth
+            Dim cpeAuth As New CPETest.Auth
             Try
                 ' CLng throws on a non-numeric or out-of-range cuit. That gives error 55, the
                 ' service is not called, and no received file is written because that block sits
                 ' inside If resultado.
-                t.cuitRepresentada = CLng(cuit)
-                t.token = cpetoken
-                t.sign = cpesign
+                cpeAuth.cuitRepresentada = CLng(cuit)
+                cpeAuth.token = cpetoken
+                cpeAuth.sign = cpesign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -69,12 +69,12 @@ Partial Public Class Factura
             If resultado Then
 
                 Try
-                    Dim wsC As New CPETest.CpeService
-                    wsC.Url = cpeDireccionServicioTestURL
+                    Dim cpeServicio As New CPETest.CpeService
+                    cpeServicio.Url = cpeDireccionServicioTestURL
                     ' A proxy is applied only when ProxyUserName is not empty.
                     If ProxyUserName = "" Then
                     Else
-                        wsC.Proxy = proxydatos()
+                        cpeServicio.Proxy = proxydatos()
                     End If
                     ' The request is written before the call, so the file exists even if the call
                     ' fails. A write failure only sets strArchivoXMLError and does not stop the
@@ -93,7 +93,7 @@ Partial Public Class Factura
 
                     ' Clearing this before the call keeps it from showing the response of an
                     ' earlier request.
-                    wsC.ultimoxmlrecibido = ""
+                    cpeServicio.ultimoxmlrecibido = ""
                     ' The traffic capture brackets the call: False before it and True after, with
                     ' the upper-cased service and method names.
                     capturarTrafico("", "WSAFIPFEC.CPEtest.CpeService".ToUpper, "confirmacionDefinitivaCPEAutomotor".ToUpper, False)
@@ -102,8 +102,8 @@ Partial Public Class Factura
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = True
                     ' A TimeOut of 0 keeps the proxy's default timeout, which is 100000 ms for a
                     ' SOAP client. Any other value is passed in milliseconds.
-                    If Me.TimeOut <> 0 Then wsC.Timeout = Me.TimeOut
-                    xcpeCartaPorteRespuesta = wsC.confirmacionDefinitivaCPEAutomotor(t, xcpeConfirmacionAutomotorSolicitud)
+                    If Me.TimeOut <> 0 Then cpeServicio.Timeout = Me.TimeOut
+                    xcpeCartaPorteRespuesta = cpeServicio.confirmacionDefinitivaCPEAutomotor(cpeAuth, xcpeConfirmacionAutomotorSolicitud)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     capturarTrafico("", "WSAFIPFEC.CPEtest.CpeService".ToUpper, "confirmacionDefinitivaCPEAutomotor".ToUpper, True)
                     ' A missing response gives False with error code 0 and an empty message. The
@@ -144,11 +144,11 @@ salir:
             End If
         Else
             ' This production path has no licence check, unlike the CPE2 functions.
-            Dim t As New CPE.Auth
+            Dim cpeAuth As New CPE.Auth
             Try
-                t.cuitRepresentada = CLng(cuit)
-                t.token = cpetoken
-                t.sign = cpesign
+                cpeAuth.cuitRepresentada = CLng(cuit)
+                cpeAuth.token = cpetoken
+                cpeAuth.sign = cpesign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -159,11 +159,11 @@ salir:
             If resultado Then
 
                 Try
-                    Dim wsC As New CPE.CpeService
-                    wsC.Url = cpeDireccionServicioURL
+                    Dim cpeServicio As New CPE.CpeService
+                    cpeServicio.Url = cpeDireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        wsC.Proxy = proxydatos()
+                        cpeServicio.Proxy = proxydatos()
                     End If
                     If ArchivoXMLEnviado <> "" Then
                         Try
@@ -180,11 +180,11 @@ salir:
 
                     End If
 
-                    wsC.ultimoxmlrecibido = ""
+                    cpeServicio.ultimoxmlrecibido = ""
                     capturarTrafico("", "WSAFIPFEC.CPE.CpeService".ToUpper, "confirmacionDefinitivaCPEAutomotor".ToUpper, False)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = True
-                    If Me.TimeOut <> 0 Then wsC.Timeout = Me.TimeOut
-                    xcpeRealCartaPorteRespuesta = wsC.confirmacionDefinitivaCPEAutomotor(t, xcpeRealConfirmacionAutomotorSolicitud)
+                    If Me.TimeOut <> 0 Then cpeServicio.Timeout = Me.TimeOut
+                    xcpeRealCartaPorteRespuesta = cpeServicio.confirmacionDefinitivaCPEAutomotor(cpeAuth, xcpeRealConfirmacionAutomotorSolicitud)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     capturarTrafico("", "WSAFIPFEC.CPE.CpeService".ToUpper, "confirmacionDefinitivaCPEAutomotor".ToUpper, True)
                     If xcpeRealCartaPorteRespuesta Is Nothing Then
@@ -233,11 +233,11 @@ salir2:
         xcpe2RealCartaPorteRespuesta = Nothing
         Dim error_autorizacion As Integer = 0
         If Modo = modoFiscal.Test Then
-            Dim t As New CPE2TEST.Auth
+            Dim cpeAuth As New CPE2TEST.Auth
             Try
-                t.cuitRepresentada = CLng(cuit)
-                t.token = cpe2token
-                t.sign = cpe2sign
+                cpeAuth.cuitRepresentada = CLng(cuit)
+                cpeAuth.token = cpe2token
+                cpeAuth.sign = cpe2sign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -248,11 +248,11 @@ salir2:
             If resultado Then
 
                 Try
-                    Dim wsC As New CPE2TEST.CpeService
-                    wsC.Url = cpe2DireccionServicioTestURL
+                    Dim cpeServicio As New CPE2TEST.CpeService
+                    cpeServicio.Url = cpe2DireccionServicioTestURL
                     If ProxyUserName = "" Then
                     Else
-                        wsC.Proxy = proxydatos()
+                        cpeServicio.Proxy = proxydatos()
                     End If
                     If ArchivoXMLEnviado <> "" Then
                         Try
@@ -266,13 +266,13 @@ salir2:
 
                     End If
 
-                    wsC.ultimoxmlrecibido = ""
+                    cpeServicio.ultimoxmlrecibido = ""
                     capturarTrafico("", "WSAFIPFEC.CPE2test.CpeService".ToUpper, "confirmacionDefinitivaCPEAutomotor".ToUpper, False)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = True
-                    If Me.TimeOut <> 0 Then wsC.Timeout = Me.TimeOut
+                    If Me.TimeOut <> 0 Then cpeServicio.Timeout = Me.TimeOut
                     ' The test request object is xcpe2ConfirmacionAutomotorSolicitud. Production
                     ' uses xcpe2RealConfirmacionAutomotorSolicitud instead.
-                    xcpe2CartaPorteRespuesta = wsC.confirmacionDefinitivaCPEAutomotor(t, xcpe2ConfirmacionAutomotorSolicitud)
+                    xcpe2CartaPorteRespuesta = cpeServicio.confirmacionDefinitivaCPEAutomotor(cpeAuth, xcpe2ConfirmacionAutomotorSolicitud)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     capturarTrafico("", "WSAFIPFEC.CPE2test.CpeService".ToUpper, "confirmacionDefinitivaCPEAutomotor".ToUpper, True)
                     If xcpe2CartaPorteRespuesta Is Nothing Then
@@ -311,11 +311,11 @@ salir:
                 strUltimoMensajeError = getLicenciaMal()
                 Return False
             End If
-            Dim t As New CPE2.Auth
+            Dim cpeAuth As New CPE2.Auth
             Try
-                t.cuitRepresentada = CLng(cuit)
-                t.token = cpe2token
-                t.sign = cpe2sign
+                cpeAuth.cuitRepresentada = CLng(cuit)
+                cpeAuth.token = cpe2token
+                cpeAuth.sign = cpe2sign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -326,11 +326,11 @@ salir:
             If resultado Then
 
                 Try
-                    Dim wsC As New CPE2.CpeService
-                    wsC.Url = cpe2DireccionServicioURL
+                    Dim cpeServicio As New CPE2.CpeService
+                    cpeServicio.Url = cpe2DireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        wsC.Proxy = proxydatos()
+                        cpeServicio.Proxy = proxydatos()
                     End If
                     If ArchivoXMLEnviado <> "" Then
                         Try
@@ -344,13 +344,13 @@ salir:
 
                     End If
 
-                    wsC.ultimoxmlrecibido = ""
+                    cpeServicio.ultimoxmlrecibido = ""
                     capturarTrafico("", "WSAFIPFEC.CPE2.CpeService".ToUpper, "confirmacionDefinitivaCPEAutomotor".ToUpper, False)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = True
-                    If Me.TimeOut <> 0 Then wsC.Timeout = Me.TimeOut
+                    If Me.TimeOut <> 0 Then cpeServicio.Timeout = Me.TimeOut
                     ' The production response is stored apart from the test one, so
                     ' xcpe2CartaPorteRespuesta stays Nothing after this call.
-                    xcpe2RealCartaPorteRespuesta = wsC.confirmacionDefinitivaCPEAutomotor(t, xcpe2RealConfirmacionAutomotorSolicitud)
+                    xcpe2RealCartaPorteRespuesta = cpeServicio.confirmacionDefinitivaCPEAutomotor(cpeAuth, xcpe2RealConfirmacionAutomotorSolicitud)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     capturarTrafico("", "WSAFIPFEC.CPE2.CpeService".ToUpper, "confirmacionDefinitivaCPEAutomotor".ToUpper, True)
                     If xcpe2RealCartaPorteRespuesta Is Nothing Then
@@ -396,11 +396,11 @@ salir2:
         xcpe2RealCartaPorteRespuesta = Nothing
         Dim error_autorizacion As Integer = 0
         If Modo = modoFiscal.Test Then
-            Dim t As New CPE2TEST.Auth
+            Dim cpeAuth As New CPE2TEST.Auth
             Try
-                t.cuitRepresentada = CLng(cuit)
-                t.token = cpe2token
-                t.sign = cpe2sign
+                cpeAuth.cuitRepresentada = CLng(cuit)
+                cpeAuth.token = cpe2token
+                cpeAuth.sign = cpe2sign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -411,11 +411,11 @@ salir2:
             If resultado Then
 
                 Try
-                    Dim wsC As New CPE2TEST.CpeService
-                    wsC.Url = cpe2DireccionServicioTestURL
+                    Dim cpeServicio As New CPE2TEST.CpeService
+                    cpeServicio.Url = cpe2DireccionServicioTestURL
                     If ProxyUserName = "" Then
                     Else
-                        wsC.Proxy = proxydatos()
+                        cpeServicio.Proxy = proxydatos()
                     End If
                     If ArchivoXMLEnviado <> "" Then
                         Try
@@ -429,11 +429,11 @@ salir2:
 
                     End If
 
-                    wsC.ultimoxmlrecibido = ""
+                    cpeServicio.ultimoxmlrecibido = ""
                     capturarTrafico("", "WSAFIPFEC.CPE2test.CpeService".ToUpper, "confirmacionDefinitivaCPEAutomotorDG".ToUpper, False)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = True
-                    If Me.TimeOut <> 0 Then wsC.Timeout = Me.TimeOut
-                    xcpe2CartaPorteRespuesta = wsC.confirmacionDefinitivaCPEAutomotorDG(t, xcpe2ConfirmacionAutomotorDGSolicitud)
+                    If Me.TimeOut <> 0 Then cpeServicio.Timeout = Me.TimeOut
+                    xcpe2CartaPorteRespuesta = cpeServicio.confirmacionDefinitivaCPEAutomotorDG(cpeAuth, xcpe2ConfirmacionAutomotorDGSolicitud)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     capturarTrafico("", "WSAFIPFEC.CPE2test.CpeService".ToUpper, "confirmacionDefinitivaCPEAutomotorDG".ToUpper, True)
                     If xcpe2CartaPorteRespuesta Is Nothing Then
@@ -472,11 +472,11 @@ salir:
                 strUltimoMensajeError = getLicenciaMal()
                 Return False
             End If
-            Dim t As New CPE2.Auth
+            Dim cpeAuth As New CPE2.Auth
             Try
-                t.cuitRepresentada = CLng(cuit)
-                t.token = cpe2token
-                t.sign = cpe2sign
+                cpeAuth.cuitRepresentada = CLng(cuit)
+                cpeAuth.token = cpe2token
+                cpeAuth.sign = cpe2sign
 
             Catch ex As Exception
                 iUltimoNumeroError = 55
@@ -487,11 +487,11 @@ salir:
             If resultado Then
 
                 Try
-                    Dim wsC As New CPE2.CpeService
-                    wsC.Url = cpe2DireccionServicioURL
+                    Dim cpeServicio As New CPE2.CpeService
+                    cpeServicio.Url = cpe2DireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        wsC.Proxy = proxydatos()
+                        cpeServicio.Proxy = proxydatos()
                     End If
                     If ArchivoXMLEnviado <> "" Then
                         Try
@@ -505,11 +505,11 @@ salir:
 
                     End If
 
-                    wsC.ultimoxmlrecibido = ""
+                    cpeServicio.ultimoxmlrecibido = ""
                     capturarTrafico("", "WSAFIPFEC.CPE2.CpeService".ToUpper, "confirmacionDefinitivaCPEAutomotor".ToUpper, False)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = True
-                    If Me.TimeOut <> 0 Then wsC.Timeout = Me.TimeOut
-                    xcpe2RealCartaPorteRespuesta = wsC.confirmacionDefinitivaCPEAutomotorDG(t, xcpe2RealConfirmacionautomotorDGSolicitud)
+                    If Me.TimeOut <> 0 Then cpeServicio.Timeout = Me.TimeOut
+                    xcpe2RealCartaPorteRespuesta = cpeServicio.confirmacionDefinitivaCPEAutomotorDG(cpeAuth, xcpe2RealConfirmacionautomotorDGSolicitud)
                     If ArchivoSOAPEnviado = "" Then Else GetRawResponseSoapExtension.intervenido = False
                     capturarTrafico("", "WSAFIPFEC.CPE2.CpeService".ToUpper, "confirmacionDefinitivaCPEAutomotor".ToUpper, True)
                     If xcpe2RealCartaPorteRespuesta Is Nothing Then
