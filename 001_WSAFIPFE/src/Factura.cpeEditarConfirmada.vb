@@ -48,14 +48,14 @@ Partial Public Class Factura
         If Modo = modoFiscal.Test Then
 
             'CARATULA  
-            Dim xArg As New CPETest.Auth
+            Dim xAuth As New CPETest.Auth
 
             Try
                 ' Fails when cuit is not numeric or does not fit in Int64. This records error 55,
                 ' and the service is not called.
-                xArg.cuitRepresentada = CType(cuit, Int64)
-                xArg.token = cpetoken
-                xArg.sign = cpesign
+                xAuth.cuitRepresentada = CType(cuit, Int64)
+                xAuth.token = cpetoken
+                xAuth.sign = cpesign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -109,7 +109,7 @@ Partial Public Class Factura
                     If TimeOut <> 0 Then
                         xcpeService.Timeout = TimeOut
                     End If
-                    xcpeCartaPorteRespuesta = xcpeService.editarCPEConfirmadaAutomotor(xArg, xcpeEditarCPEConfirmadaAutomotorSolicitud)
+                    xcpeCartaPorteRespuesta = xcpeService.editarCPEConfirmadaAutomotor(xAuth, xcpeEditarCPEConfirmadaAutomotorSolicitud)
                     If ArchivoSOAPEnviado <> "" Then
                         GetRawResponseSoapExtension.intervenido = False
                     End If
@@ -188,12 +188,12 @@ Partial Public Class Factura
             End If
         Else
             'CARATULA  
-            Dim xArg As New CPE.Auth
+            Dim xAuth As New CPE.Auth
 
             Try
-                xArg.cuitRepresentada = CType(cuit, Int64)
-                xArg.token = cpetoken
-                xArg.sign = cpesign
+                xAuth.cuitRepresentada = CType(cuit, Int64)
+                xAuth.token = cpetoken
+                xAuth.sign = cpesign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -237,7 +237,7 @@ Partial Public Class Factura
                     If TimeOut <> 0 Then
                         xcpeService.Timeout = TimeOut
                     End If
-                    xcpeRealCartaPorteRespuesta = xcpeService.editarCPEConfirmadaAutomotor(xArg, xcpeRealEditarCPEConfirmadaAutomotorSolicitud)
+                    xcpeRealCartaPorteRespuesta = xcpeService.editarCPEConfirmadaAutomotor(xAuth, xcpeRealEditarCPEConfirmadaAutomotorSolicitud)
                     If ArchivoSOAPEnviado <> "" Then
                         GetRawResponseSoapExtension.intervenido = False
                     End If
@@ -327,12 +327,12 @@ Partial Public Class Factura
         If Modo = modoFiscal.Test Then
 
             'CARATULA  
-            Dim xArg As New CPE2TEST.Auth
+            Dim xAuth As New CPE2TEST.Auth
 
             Try
-                xArg.cuitRepresentada = CType(cuit, Int64)
-                xArg.token = cpe2token
-                xArg.sign = cpe2sign
+                xAuth.cuitRepresentada = CType(cuit, Int64)
+                xAuth.token = cpe2token
+                xAuth.sign = cpe2sign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -373,7 +373,7 @@ Partial Public Class Factura
                     If TimeOut <> 0 Then
                         xcpe2Service.Timeout = TimeOut
                     End If
-                    xcpe2CartaPorteRespuesta = xcpe2Service.editarCPEConfirmadaAutomotor(xArg, xcpe2EditarcpeConfirmadaAutomotorSolicitud)
+                    xcpe2CartaPorteRespuesta = xcpe2Service.editarCPEConfirmadaAutomotor(xAuth, xcpe2EditarcpeConfirmadaAutomotorSolicitud)
                     If ArchivoSOAPEnviado <> "" Then
                         GetRawResponseSoapExtension.intervenido = False
                     End If
@@ -451,12 +451,12 @@ Partial Public Class Factura
                 Exit Function
             End If
             'CARATULA  
-            Dim xArg As New CPE2.Auth
+            Dim xAuth As New CPE2.Auth
 
             Try
-                xArg.cuitRepresentada = CType(cuit, Int64)
-                xArg.token = cpe2token
-                xArg.sign = cpe2sign
+                xAuth.cuitRepresentada = CType(cuit, Int64)
+                xAuth.token = cpe2token
+                xAuth.sign = cpe2sign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -497,7 +497,7 @@ Partial Public Class Factura
                     If TimeOut <> 0 Then
                         xcpe2Service.Timeout = TimeOut
                     End If
-                    xcpe2RealCartaPorteRespuesta = xcpe2Service.editarCPEConfirmadaAutomotor(xArg, xcpe2RealEditarcpeConfirmadaAutomotorSolicitud)
+                    xcpe2RealCartaPorteRespuesta = xcpe2Service.editarCPEConfirmadaAutomotor(xAuth, xcpe2RealEditarcpeConfirmadaAutomotorSolicitud)
                     If ArchivoSOAPEnviado <> "" Then
                         GetRawResponseSoapExtension.intervenido = False
                     End If
