@@ -74,20 +74,20 @@ Partial Public Class Factura
                 Dim lCuit As Long
                 Try
                     lCuit = cCuit
-                    Dim xProxy As New WSAFIPFEC.CPE2TEST.CpeService
-                    xProxy.Url = Me.cpe2DireccionServicioTestURL
+                    Dim xCpeService As New WSAFIPFEC.CPE2TEST.CpeService
+                    xCpeService.Url = Me.cpe2DireccionServicioTestURL
                     ' With no proxy user name the service proxy keeps its default settings.
                     ' Otherwise proxydatos() supplies the proxy.
                     If Me.ProxyUserName = "" Then
                     Else
-                        xProxy.Proxy = proxydatos()
+                        xCpeService.Proxy = proxydatos()
                     End If
                     ' A TimeOut of zero leaves the proxy's default timeout in place.
                     If Me.TimeOut <> 0 Then
-                        xProxy.Timeout = Me.TimeOut
+                        xCpeService.Timeout = Me.TimeOut
                     End If
 
-                    xcpe2ConsultarDomiciliosPorCUITRespuesta = xProxy.consultarDomiciliosPorCUIT(xAuth, lCuit)
+                    xcpe2ConsultarDomiciliosPorCUITRespuesta = xCpeService.consultarDomiciliosPorCUIT(xAuth, lCuit)
                     ' A null response jumps straight to the label, which skips loading errors but
                     ' still writes the received-XML file.
                     If xcpe2ConsultarDomiciliosPorCUITRespuesta Is Nothing Then
@@ -160,17 +160,17 @@ finx:
                 Dim lCuit As Long
                 Try
                     lCuit = cCuit
-                    Dim xProxy As New WSAFIPFEC.CPE2.CpeService
-                    xProxy.Url = Me.cpe2DireccionServicioURL
+                    Dim xCpeService As New WSAFIPFEC.CPE2.CpeService
+                    xCpeService.Url = Me.cpe2DireccionServicioURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        xProxy.Proxy = proxydatos()
+                        xCpeService.Proxy = proxydatos()
                     End If
                     If Me.TimeOut <> 0 Then
-                        xProxy.Timeout = Me.TimeOut
+                        xCpeService.Timeout = Me.TimeOut
                     End If
 
-                    xcpe2RealConsultarDomiciliosPorCUITRespuesta = xProxy.consultarDomiciliosPorCUIT(xAuth, lCuit)
+                    xcpe2RealConsultarDomiciliosPorCUITRespuesta = xCpeService.consultarDomiciliosPorCUIT(xAuth, lCuit)
                     ' A null production response also jumps to the label, so the received-XML file
                     ' is written whatever the outcome of the call.
                     If xcpe2RealConsultarDomiciliosPorCUITRespuesta Is Nothing Then
@@ -295,11 +295,11 @@ fin:
                 End If
 
                 Try
-                    Dim xProxy As New WSAFIPFEC.CPE2TEST.CpeService
-                    xProxy.Url = Me.cpe2DireccionServicioTestURL
+                    Dim xCpeService As New WSAFIPFEC.CPE2TEST.CpeService
+                    xCpeService.Url = Me.cpe2DireccionServicioTestURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        xProxy.Proxy = proxydatos()
+                        xCpeService.Proxy = proxydatos()
                     End If
 
                     ' The request is written before the call, so the sent XML exists even when the
@@ -320,10 +320,10 @@ fin:
                     End If
 
                     If Me.TimeOut <> 0 Then
-                        xProxy.Timeout = Me.TimeOut
+                        xCpeService.Timeout = Me.TimeOut
                     End If
 
-                    xcpe2DetalleEmisionDestinoDGRespuesta = xProxy.consultarCPEEmisionDestinoDG(xAuth, xDetalle)
+                    xcpe2DetalleEmisionDestinoDGRespuesta = xCpeService.consultarCPEEmisionDestinoDG(xAuth, xDetalle)
                     If xcpe2DetalleEmisionDestinoDGRespuesta Is Nothing Then
                         bRet = False
                         GoTo fin
@@ -417,11 +417,11 @@ fin:
                 End If
 
                 Try
-                    Dim xProxy As New WSAFIPFEC.CPE2.CpeService
-                    xProxy.Url = Me.cpe2DireccionServicioURL
+                    Dim xCpeService As New WSAFIPFEC.CPE2.CpeService
+                    xCpeService.Url = Me.cpe2DireccionServicioURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        xProxy.Proxy = proxydatos()
+                        xCpeService.Proxy = proxydatos()
                     End If
 
                     If Me.ArchivoXMLEnviado <> "" Then
@@ -440,10 +440,10 @@ fin:
                     End If
 
                     If Me.TimeOut <> 0 Then
-                        xProxy.Timeout = Me.TimeOut
+                        xCpeService.Timeout = Me.TimeOut
                     End If
 
-                    xcpe2RealDetalleEmisionDestinoDGRespuesta = xProxy.consultarCPEEmisionDestinoDG(xAuth, xDetalle)
+                    xcpe2RealDetalleEmisionDestinoDGRespuesta = xCpeService.consultarCPEEmisionDestinoDG(xAuth, xDetalle)
                     If xcpe2RealDetalleEmisionDestinoDGRespuesta Is Nothing Then
                         bRet = False
                         GoTo fin2
@@ -544,11 +544,11 @@ fin2:
                 xDetalle.nroCTGSpecified = False
 
                 Try
-                    Dim xProxy As New WSAFIPFEC.CPETest.CpeService
-                    xProxy.Url = Me.cpeDireccionServicioTestURL
+                    Dim xCpeService As New WSAFIPFEC.CPETest.CpeService
+                    xCpeService.Url = Me.cpeDireccionServicioTestURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        xProxy.Proxy = proxydatos()
+                        xCpeService.Proxy = proxydatos()
                     End If
 
                     If Me.ArchivoXMLEnviado <> "" Then
@@ -567,10 +567,10 @@ fin2:
                     End If
 
                     If Me.TimeOut <> 0 Then
-                        xProxy.Timeout = Me.TimeOut
+                        xCpeService.Timeout = Me.TimeOut
                     End If
 
-                    xcpeDetalleFerroviarioRespuesta = xProxy.consultarCPEFerroviaria(xAuth, xDetalle)
+                    xcpeDetalleFerroviarioRespuesta = xCpeService.consultarCPEFerroviaria(xAuth, xDetalle)
                     If xcpeDetalleFerroviarioRespuesta Is Nothing Then
                         bRet = False
                         GoTo fin
@@ -641,11 +641,11 @@ fin:
                 xDetalle.nroCTGSpecified = False
 
                 Try
-                    Dim xProxy As New WSAFIPFEC.CPE.CpeService
-                    xProxy.Url = Me.cpeDireccionServicioURL
+                    Dim xCpeService As New WSAFIPFEC.CPE.CpeService
+                    xCpeService.Url = Me.cpeDireccionServicioURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        xProxy.Proxy = proxydatos()
+                        xCpeService.Proxy = proxydatos()
                     End If
 
                     If Me.ArchivoXMLEnviado <> "" Then
@@ -664,10 +664,10 @@ fin:
                     End If
 
                     If Me.TimeOut <> 0 Then
-                        xProxy.Timeout = Me.TimeOut
+                        xCpeService.Timeout = Me.TimeOut
                     End If
 
-                    xcpeRealDetalleFerroviarioRespuesta = xProxy.consultarCPEFerroviaria(xAuth, xDetalle)
+                    xcpeRealDetalleFerroviarioRespuesta = xCpeService.consultarCPEFerroviaria(xAuth, xDetalle)
                     If xcpeRealDetalleFerroviarioRespuesta Is Nothing Then
                         bRet = False
                         GoTo fin2
