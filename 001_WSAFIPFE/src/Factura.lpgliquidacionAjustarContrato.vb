@@ -71,13 +71,13 @@ Partial Public Class Factura
                     Dim vListaRetencion() As WSAFIPFE.lpgAFIPTest.LpgRetencionType
                     Dim i As Integer
 
-                    Dim op As New lpgAFIPTest.LpgService
-                    op.Url = lpgDireccionServicioTestURL
+                    Dim servicio As New lpgAFIPTest.LpgService
+                    servicio.Url = lpgDireccionServicioTestURL
                     ' A proxy is set only when ProxyUserName is not empty. Otherwise the client's
                     ' default proxy handling applies.
                     If ProxyUserName = "" Then
                     Else
-                        op.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
 
 
@@ -379,7 +379,7 @@ Partial Public Class Factura
                     ' Credit is passed before debit. Both parts share one type, so swapping the
                     ' two arguments would still compile and would send each part in the other's
                     ' place.
-                    Dim ajusteret As lpgAFIPTest.LpgAjusteContratoReturnType = op.liquidacionAjustarContrato(TAuth, liquidacion, vAjusteCredito, vAjusteDebito)
+                    Dim ajusteret As lpgAFIPTest.LpgAjusteContratoReturnType = servicio.liquidacionAjustarContrato(TAuth, liquidacion, vAjusteCredito, vAjusteDebito)
                     ' A Nothing result returns False but leaves iUltimoNumeroError at 0 and
                     ' strUltimoMensajeError empty, as cleared at the start.
                     If ajusteret Is Nothing Then
@@ -479,11 +479,11 @@ Partial Public Class Factura
                     Dim vListaRetencion() As WSAFIPFE.lpgAFIP.LpgRetencionType
                     Dim i As Integer
 
-                    Dim op As New lpgAFIP.LpgService
-                    op.Url = lpgDireccionServicioURL
+                    Dim servicio As New lpgAFIP.LpgService
+                    servicio.Url = lpgDireccionServicioURL
                     If ProxyUserName = "" Then
                     Else
-                        op.Proxy = proxydatos()
+                        servicio.Proxy = proxydatos()
                     End If
 
 
@@ -757,7 +757,7 @@ Partial Public Class Factura
 
                     ' Credit goes before debit here too. Both arguments share one type, so the
                     ' compiler cannot catch a swap.
-                    Dim ajusteret As lpgAFIP.LpgAjusteContratoReturnType = op.liquidacionAjustarContrato(TAuth, liquidacion, vAjusteCredito, vAjusteDebito)
+                    Dim ajusteret As lpgAFIP.LpgAjusteContratoReturnType = servicio.liquidacionAjustarContrato(TAuth, liquidacion, vAjusteCredito, vAjusteDebito)
                     ' A Nothing result returns False with no error number or message set.
                     If ajusteret Is Nothing Then
                         lpgliquidacionAjustarContrato = False
