@@ -495,7 +495,7 @@ Partial Public Class Factura
         Dim bContinuar As Boolean = True
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
-        Dim anular As String = ""
+        Dim resultadoAnulacion As String = ""
         If Modo = modoFiscal.Test Then
             Dim authReq As lpgAFIPTest.LpgAuthType = New lpgAFIPTest.LpgAuthType
             Try
@@ -519,11 +519,11 @@ Partial Public Class Factura
                     res = ws.liquidacionAnular(authReq, strCOE)
                     If res Is Nothing Then
                         bContinuar = False
-                        Return anular
+                        Return resultadoAnulacion
                     End If
                     ' The result is taken before any errors are loaded. A reply that carries
                     ' errors still returns its resultado.
-                    anular = res.resultado
+                    resultadoAnulacion = res.resultado
                     If res.errores Is Nothing = False Then
                         ' The test branch loads errors with lpgCargarErrores and production uses
                         ' lpgCargarErroresReal. Each takes the error type of its own proxy
@@ -581,9 +581,9 @@ Partial Public Class Factura
                     res = ws.liquidacionAnular(authReq, strCOE)
                     If res Is Nothing Then
                         bContinuar = False
-                        Return anular
+                        Return resultadoAnulacion
                     End If
-                    anular = res.resultado
+                    resultadoAnulacion = res.resultado
                     If res.errores Is Nothing = False Then
                         lpgCargarErroresReal(res.errores, 0)
                     End If
@@ -608,7 +608,7 @@ Partial Public Class Factura
             End If
 
         End If
-        Return anular
+        Return resultadoAnulacion
 
     End Function
 
