@@ -36,7 +36,7 @@ Partial Public Class Factura
                 lumConsultarPuntosDeVenta = False
             End Try
             If lumConsultarPuntosDeVenta Then
-                Dim ltr As lumAFIPTest.ConsultarPuntosVentaRespuesta = Nothing
+                Dim respuesta As lumAFIPTest.ConsultarPuntosVentaRespuesta = Nothing
                 Try
                     Dim lumserviceWS As lumAFIPTest.LumService = New lumAFIPTest.LumService
                     lumserviceWS.Url = lumDireccionServicioTestURL
@@ -44,14 +44,14 @@ Partial Public Class Factura
                     Else
                         lumserviceWS.Proxy = proxydatos()
                     End If
-                    ltr = lumserviceWS.consultarPuntosVenta(auth)
-                    xlumRespuestaConsultarPuntosVentaRespuesta = ltr
-                    If ltr Is Nothing Then
+                    respuesta = lumserviceWS.consultarPuntosVenta(auth)
+                    xlumRespuestaConsultarPuntosVentaRespuesta = respuesta
+                    If respuesta Is Nothing Then
                         lumConsultarPuntosDeVenta = False
                     Else
                         lumConsultarPuntosDeVenta = True
-                        If Not ltr.errores Is Nothing Then
-                            lumCargarErrores(ltr.errores, 0)
+                        If Not respuesta.errores Is Nothing Then
+                            lumCargarErrores(respuesta.errores, 0)
                         End If
                     End If
                 Catch ex As Exception
@@ -63,7 +63,7 @@ Partial Public Class Factura
                     Try
                         Dim ser As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lumAFIPTest.ConsultarPuntosVentaRespuesta))
                         Dim writer As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
-                        ser.Serialize(writer, ltr)
+                        ser.Serialize(writer, respuesta)
                         writer.Close()
                     Catch ex2 As Exception
                         strArchivoXMLError = ex2.Message
@@ -81,7 +81,7 @@ Partial Public Class Factura
                 strUltimoMensajeError = ex.Message
                 lumConsultarPuntosDeVenta = False
             End Try
-            Dim ltr As lumAFIP.ConsultarPuntosVentaRespuesta = Nothing
+            Dim respuesta As lumAFIP.ConsultarPuntosVentaRespuesta = Nothing
             Try
                 Dim lumserviceWS As lumAFIP.LumService = New lumAFIP.LumService
                 lumserviceWS.Url = lumDireccionServicioURL
@@ -89,14 +89,14 @@ Partial Public Class Factura
                 Else
                     lumserviceWS.Proxy = proxydatos()
                 End If
-                ltr = lumserviceWS.consultarPuntosVenta(auth)
-                xlumRespuestaConsultarPuntosVentaRespuestaReal = ltr
-                If ltr Is Nothing Then
+                respuesta = lumserviceWS.consultarPuntosVenta(auth)
+                xlumRespuestaConsultarPuntosVentaRespuestaReal = respuesta
+                If respuesta Is Nothing Then
                     lumConsultarPuntosDeVenta = False
                 Else
                     lumConsultarPuntosDeVenta = True
-                    If Not ltr.errores Is Nothing Then
-                        lumCargarErroresReal(ltr.errores, 0)
+                    If Not respuesta.errores Is Nothing Then
+                        lumCargarErroresReal(respuesta.errores, 0)
                     End If
                 End If
             Catch ex As Exception
@@ -108,7 +108,7 @@ Partial Public Class Factura
                 Try
                     Dim ser As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lumAFIP.ConsultarPuntosVentaRespuesta))
                     Dim writer As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
-                    ser.Serialize(writer, ltr)
+                    ser.Serialize(writer, respuesta)
                     writer.Close()
                 Catch ex2 As Exception
                     strArchivoXMLError = ex2.Message
@@ -141,7 +141,7 @@ Partial Public Class Factura
                 lumConsultarConceptos = False
             End Try
             If lumConsultarConceptos Then
-                Dim ltr As lumAFIPTest.ConsultarBonificacionesPenalizacionesRespuesta = Nothing
+                Dim respuesta As lumAFIPTest.ConsultarBonificacionesPenalizacionesRespuesta = Nothing
                 Try
                     Dim lumserviceWS As lumAFIPTest.LumService = New lumAFIPTest.LumService
                     lumserviceWS.Url = lumDireccionServicioTestURL
@@ -149,14 +149,14 @@ Partial Public Class Factura
                     Else
                         lumserviceWS.Proxy = proxydatos()
                     End If
-                    ltr = lumserviceWS.consultarBonificacionesPenalizaciones(auth)
-                    xlumRespuestaConsultarConceptos = ltr
-                    If ltr Is Nothing Then
+                    respuesta = lumserviceWS.consultarBonificacionesPenalizaciones(auth)
+                    xlumRespuestaConsultarConceptos = respuesta
+                    If respuesta Is Nothing Then
                         lumConsultarConceptos = False
                     Else
                         lumConsultarConceptos = True
-                        If Not ltr.errores Is Nothing Then
-                            lumCargarErrores(ltr.errores, 0)
+                        If Not respuesta.errores Is Nothing Then
+                            lumCargarErrores(respuesta.errores, 0)
                         End If
                     End If
                 Catch ex As Exception
@@ -168,7 +168,7 @@ Partial Public Class Factura
                     Try
                         Dim ser As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lumAFIPTest.ConsultarBonificacionesPenalizacionesRespuesta))
                         Dim writer As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
-                        ser.Serialize(writer, ltr)
+                        ser.Serialize(writer, respuesta)
                         writer.Close()
                     Catch ex2 As Exception
                         strArchivoXMLError = ex2.Message
@@ -187,7 +187,7 @@ Partial Public Class Factura
                 lumConsultarConceptos = False
             End Try
             If lumConsultarConceptos Then
-                Dim ltr As lumAFIP.ConsultarBonificacionesPenalizacionesRespuesta = Nothing
+                Dim respuesta As lumAFIP.ConsultarBonificacionesPenalizacionesRespuesta = Nothing
                 Try
                     Dim lumserviceWS As lumAFIP.LumService = New lumAFIP.LumService
                     lumserviceWS.Url = lumDireccionServicioURL
@@ -195,14 +195,14 @@ Partial Public Class Factura
                     Else
                         lumserviceWS.Proxy = proxydatos()
                     End If
-                    ltr = lumserviceWS.consultarBonificacionesPenalizaciones(auth)
-                    xlumRespuestaConsultarConceptosReal = ltr
-                    If ltr Is Nothing Then
+                    respuesta = lumserviceWS.consultarBonificacionesPenalizaciones(auth)
+                    xlumRespuestaConsultarConceptosReal = respuesta
+                    If respuesta Is Nothing Then
                         lumConsultarConceptos = False
                     Else
                         lumConsultarConceptos = True
-                        If Not ltr.errores Is Nothing Then
-                            lumCargarErroresReal(ltr.errores, 0)
+                        If Not respuesta.errores Is Nothing Then
+                            lumCargarErroresReal(respuesta.errores, 0)
                         End If
                     End If
                 Catch ex As Exception
@@ -214,7 +214,7 @@ Partial Public Class Factura
                     Try
                         Dim ser As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lumAFIP.ConsultarBonificacionesPenalizacionesRespuesta))
                         Dim writer As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
-                        ser.Serialize(writer, ltr)
+                        ser.Serialize(writer, respuesta)
                         writer.Close()
                     Catch ex2 As Exception
                         strArchivoXMLError = ex2.Message
@@ -250,7 +250,7 @@ Partial Public Class Factura
                 lumGenerarLiquidacion = False
             End Try
             If lumGenerarLiquidacion Then
-                Dim ltr As lumAFIPTest.LiquidacionDetalleRespuesta = Nothing
+                Dim respuesta As lumAFIPTest.LiquidacionDetalleRespuesta = Nothing
                 Try
                     Dim lumserviceWS As lumAFIPTest.LumService = New lumAFIPTest.LumService
                     lumserviceWS.Url = lumDireccionServicioTestURL
@@ -279,19 +279,19 @@ Partial Public Class Factura
 
                     If Not TimeOut = 0 Then lumserviceWS.Timeout = TimeOut
 
-                    ltr = lumserviceWS.generarLiquidacion(auth, xlumGenerarLiquidacion)
-                    xlumRespuestaLiquidacion = ltr
-                    If ltr Is Nothing Then
+                    respuesta = lumserviceWS.generarLiquidacion(auth, xlumGenerarLiquidacion)
+                    xlumRespuestaLiquidacion = respuesta
+                    If respuesta Is Nothing Then
                         lumGenerarLiquidacion = False
                     Else
                         lumGenerarLiquidacion = True
-                        If Not ltr.errores Is Nothing Then
-                            lumCargarErrores(ltr.errores, 0)
+                        If Not respuesta.errores Is Nothing Then
+                            lumCargarErrores(respuesta.errores, 0)
                         End If
-                        If Not ltr.liquidacion Is Nothing Then
-                            If Not lumPDF = "" And Not ltr.liquidacion.pdf Is Nothing Then
+                        If Not respuesta.liquidacion Is Nothing Then
+                            If Not lumPDF = "" And Not respuesta.liquidacion.pdf Is Nothing Then
                                 Try
-                                    System.IO.File.WriteAllBytes(lumPDF, ltr.liquidacion.pdf)
+                                    System.IO.File.WriteAllBytes(lumPDF, respuesta.liquidacion.pdf)
                                 Catch ex As Exception
                                     strArchivoXMLError = ex.Message
                                 End Try
@@ -312,7 +312,7 @@ Partial Public Class Factura
                     Try
                         Dim ser As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lumAFIPTest.LiquidacionDetalleRespuesta))
                         Dim writer As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
-                        ser.Serialize(writer, ltr)
+                        ser.Serialize(writer, respuesta)
                         writer.Close()
                     Catch ex2 As Exception
                         strArchivoXMLError = ex2.Message
@@ -331,7 +331,7 @@ Partial Public Class Factura
                 strUltimoMensajeError = ex.Message
                 lumGenerarLiquidacion = False
             End Try
-            Dim ltr As lumAFIP.LiquidacionDetalleRespuesta = Nothing
+            Dim respuesta As lumAFIP.LiquidacionDetalleRespuesta = Nothing
             If Not ArchivoXMLEnviado = "" Then
                 Try
                     Dim ser As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lumAFIP.GenerarLiquidacionSolicitud))
@@ -360,19 +360,19 @@ Partial Public Class Factura
 
                 If Not TimeOut = 0 Then lumserviceWS.Timeout = TimeOut
 
-                ltr = lumserviceWS.generarLiquidacion(auth, xlumGenerarLiquidacionReal)
-                xlumRespuestaLiquidacionReal = ltr
-                If ltr Is Nothing Then
+                respuesta = lumserviceWS.generarLiquidacion(auth, xlumGenerarLiquidacionReal)
+                xlumRespuestaLiquidacionReal = respuesta
+                If respuesta Is Nothing Then
                     lumGenerarLiquidacion = False
                 Else
                     lumGenerarLiquidacion = True
-                    If Not ltr.errores Is Nothing Then
-                        lumCargarErroresReal(ltr.errores, 0)
+                    If Not respuesta.errores Is Nothing Then
+                        lumCargarErroresReal(respuesta.errores, 0)
                     End If
-                    If Not ltr.liquidacion Is Nothing Then
-                        If Not lumPDF = "" And Not ltr.liquidacion.pdf Is Nothing Then
+                    If Not respuesta.liquidacion Is Nothing Then
+                        If Not lumPDF = "" And Not respuesta.liquidacion.pdf Is Nothing Then
                             Try
-                                System.IO.File.WriteAllBytes(lumPDF, ltr.liquidacion.pdf)
+                                System.IO.File.WriteAllBytes(lumPDF, respuesta.liquidacion.pdf)
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
                             End Try
@@ -389,7 +389,7 @@ Partial Public Class Factura
                 Try
                     Dim ser As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lumAFIP.LiquidacionDetalleRespuesta))
                     Dim writer As StreamWriter = New StreamWriter(ArchivoXMLRecibido)
-                    ser.Serialize(writer, ltr)
+                    ser.Serialize(writer, respuesta)
                     writer.Close()
                 Catch ex2 As Exception
                     strArchivoXMLError = ex2.Message
