@@ -82,7 +82,7 @@ Partial Public Class Factura
                             ' The quality data comes from the template filled before this call; if
                             ' no template is loaded, the resulting exception is reported as error
                             ' 66.
-                            Dim _lpgDeposito As lpgAFIPTest.CgCalidadType = xlpgplantadepositoelevador.calidad
+                            Dim calidad As lpgAFIPTest.CgCalidadType = xlpgplantadepositoelevador.calidad
                             ' A failure writing the sent XML is only kept in strArchivoXMLError
                             ' and never changes the result or stops the request.
                             If Me.ArchivoXMLEnviado <> "" Then
@@ -91,14 +91,14 @@ Partial Public Class Factura
                                     Dim aSerializer As System.Xml.Serialization.XmlSerializer
                                     aSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIPTest.CgCalidadType))
                                     writer = New StreamWriter(Me.ArchivoXMLEnviado)
-                                    aSerializer.Serialize(writer, _lpgDeposito)
+                                    aSerializer.Serialize(writer, calidad)
                                     writer.Close()
                                 Catch ex As Exception
                                     Me.strArchivoXMLError = ex.Message
                                 End Try
                             End If
 
-                            xlpgRespuestaCGConsultar = oServicio.cgInformarCalidad(oAuth, lpgnumero, _lpgDeposito)
+                            xlpgRespuestaCGConsultar = oServicio.cgInformarCalidad(oAuth, lpgnumero, calidad)
 
                             ' A missing response counts as a failure, but control still jumps to
                             ' SalidaCG so the received-XML file is written.
@@ -190,14 +190,14 @@ SalidaCG:
                                     strCOE = "0"
                                 End If
                                 lpgnumero = strCOE
-                                Dim _lpgDeposito As lpgAFIP.CgCalidadType = xlpgplantadepositoelevadorReal.calidad
+                                Dim calidad As lpgAFIP.CgCalidadType = xlpgplantadepositoelevadorReal.calidad
                                 If Me.ArchivoXMLEnviado <> "" Then
                                     Try
                                         Dim writer As StreamWriter
                                         Dim aSerializer As System.Xml.Serialization.XmlSerializer
                                         aSerializer = New System.Xml.Serialization.XmlSerializer(GetType(lpgAFIP.CgCalidadType))
                                         writer = New StreamWriter(Me.ArchivoXMLEnviado)
-                                        aSerializer.Serialize(writer, _lpgDeposito)
+                                        aSerializer.Serialize(writer, calidad)
                                         writer.Close()
                                     Catch ex As Exception
                                         Me.strArchivoXMLError = ex.Message
@@ -206,7 +206,7 @@ SalidaCG:
 
                                 ' Same steps as the test branch, using the production proxy types
                                 ' and lpgDireccionServicioURL.
-                                xlpgRespuestaCGConsultarReal = oServicio.cgInformarCalidad(oAuth, lpgnumero, _lpgDeposito)
+                                xlpgRespuestaCGConsultarReal = oServicio.cgInformarCalidad(oAuth, lpgnumero, calidad)
 
                                 If xlpgRespuestaCGConsultarReal Is Nothing Then
                                     cgInformarCalidad = False
