@@ -160,11 +160,11 @@ salida:
                         ' The serializer type must match this mode's response type. A production
                         ' response could not be written with the test serializer, or the other way
                         ' round.
-                        Dim xmlTA As New XmlSerializer(GetType(WSAFIPFE.raAFIPTest.ConvalidarEmisorReturnType))
-                        Dim writerTA As StreamWriter
-                        writerTA = New StreamWriter(ArchivoXMLRecibido)
-                        xmlTA.Serialize(writerTA, vRespuesta)
-                        writerTA.Close()
+                        Dim serializer As New XmlSerializer(GetType(WSAFIPFE.raAFIPTest.ConvalidarEmisorReturnType))
+                        Dim writer As StreamWriter
+                        writer = New StreamWriter(ArchivoXMLRecibido)
+                        serializer.Serialize(writer, vRespuesta)
+                        writer.Close()
                     Catch exxml As Exception
                         ' error al actualizar el archivo xml
                         strArchivoXMLError = exxml.Message
@@ -251,11 +251,11 @@ salida1:
                 If ArchivoXMLRecibido <> "" Then
                     ' procesa el xml
                     Try
-                        Dim xmlTA As New XmlSerializer(GetType(WSAFIPFE.raAFIP.ConvalidarEmisorReturnType))
-                        Dim writerTA As StreamWriter
-                        writerTA = New StreamWriter(ArchivoXMLRecibido)
-                        xmlTA.Serialize(writerTA, vRespuesta)
-                        writerTA.Close()
+                        Dim serializer As New XmlSerializer(GetType(WSAFIPFE.raAFIP.ConvalidarEmisorReturnType))
+                        Dim writer As StreamWriter
+                        writer = New StreamWriter(ArchivoXMLRecibido)
+                        serializer.Serialize(writer, vRespuesta)
+                        writer.Close()
                     Catch exxml As Exception
                         ' error al actualizar el archivo xml
                         strArchivoXMLError = exxml.Message
@@ -370,11 +370,11 @@ salida:
                 If ArchivoXMLRecibido <> "" Then
                     ' procesa el xml
                     Try
-                        Dim xmlTA As New XmlSerializer(GetType(WSAFIPFE.raAFIPTest.ConvalidarEmisorReturnType))
-                        Dim writerTA As StreamWriter
-                        writerTA = New StreamWriter(ArchivoXMLRecibido)
-                        xmlTA.Serialize(writerTA, vRespuesta)
-                        writerTA.Close()
+                        Dim serializer As New XmlSerializer(GetType(WSAFIPFE.raAFIPTest.ConvalidarEmisorReturnType))
+                        Dim writer As StreamWriter
+                        writer = New StreamWriter(ArchivoXMLRecibido)
+                        serializer.Serialize(writer, vRespuesta)
+                        writer.Close()
                     Catch exxml As Exception
                         ' error al actualizar el archivo xml
                         strArchivoXMLError = exxml.Message
@@ -448,11 +448,11 @@ salida1:
                 If ArchivoXMLRecibido <> "" Then
                     ' procesa el xml
                     Try
-                        Dim xmlTA As New XmlSerializer(GetType(WSAFIPFE.raAFIP.ConvalidarEmisorReturnType))
-                        Dim writerTA As StreamWriter
-                        writerTA = New StreamWriter(ArchivoXMLRecibido)
-                        xmlTA.Serialize(writerTA, vRespuesta)
-                        writerTA.Close()
+                        Dim serializer As New XmlSerializer(GetType(WSAFIPFE.raAFIP.ConvalidarEmisorReturnType))
+                        Dim writer As StreamWriter
+                        writer = New StreamWriter(ArchivoXMLRecibido)
+                        serializer.Serialize(writer, vRespuesta)
+                        writer.Close()
                     Catch exxml As Exception
                         ' error al actualizar el archivo xml
                         strArchivoXMLError = exxml.Message
@@ -549,15 +549,15 @@ salida1:
                     If ArchivoXMLEnviado <> "" Then
                         ' procesa el xml
                         Try
-                            Dim xmlTA As New XmlSerializer(GetType(WSAFIPFE.rhAFIPTest.ViajeType))
-                            Dim writerTA As StreamWriter
-                            writerTA = New StreamWriter(ArchivoXMLEnviado)
+                            Dim serializer As New XmlSerializer(GetType(WSAFIPFE.rhAFIPTest.ViajeType))
+                            Dim writer As StreamWriter
+                            writer = New StreamWriter(ArchivoXMLEnviado)
                             ' The trip is written before the request, so the sent XML is on disk
                             ' even when the call fails. StreamWriter on a path replaces any
                             ' earlier file of that name. A failure here only sets
                             ' strArchivoXMLError and does not stop the call.
-                            xmlTA.Serialize(writerTA, xrhRemito.viaje)
-                            writerTA.Close()
+                            serializer.Serialize(writer, xrhRemito.viaje)
+                            writer.Close()
                         Catch exxml As Exception
                             ' error al actualizar el archivo xml
                             strArchivoXMLError = exxml.Message
@@ -605,11 +605,11 @@ salida:
                 If ArchivoXMLRecibido <> "" Then
                     ' procesa el xml
                     Try
-                        Dim xmlTA As New XmlSerializer(GetType(WSAFIPFE.rhAFIPTest.OperacionReturnType))
-                        Dim writerTA As StreamWriter
-                        writerTA = New StreamWriter(ArchivoXMLRecibido)
-                        xmlTA.Serialize(writerTA, vRespuesta)
-                        writerTA.Close()
+                        Dim serializer As New XmlSerializer(GetType(WSAFIPFE.rhAFIPTest.OperacionReturnType))
+                        Dim writer As StreamWriter
+                        writer = New StreamWriter(ArchivoXMLRecibido)
+                        serializer.Serialize(writer, vRespuesta)
+                        writer.Close()
                     Catch exxml As Exception
                         ' error al actualizar el archivo xml
                         strArchivoXMLError = exxml.Message
@@ -658,11 +658,11 @@ salida:
                     If ArchivoXMLEnviado <> "" Then
                         ' procesa el xml
                         Try
-                            Dim xmlTA As New XmlSerializer(GetType(WSAFIPFE.rhAFIP.ViajeType))
-                            Dim writerTA As StreamWriter
-                            writerTA = New StreamWriter(ArchivoXMLEnviado)
-                            xmlTA.Serialize(writerTA, xrhRealRemito.viaje)
-                            writerTA.Close()
+                            Dim serializer As New XmlSerializer(GetType(WSAFIPFE.rhAFIP.ViajeType))
+                            Dim writer As StreamWriter
+                            writer = New StreamWriter(ArchivoXMLEnviado)
+                            serializer.Serialize(writer, xrhRealRemito.viaje)
+                            writer.Close()
                         Catch exxml As Exception
                             ' error al actualizar el archivo xml
                             strArchivoXMLError = exxml.Message
@@ -706,11 +706,11 @@ salida1:
                 If ArchivoXMLRecibido <> "" Then
                     ' procesa el xml
                     Try
-                        Dim xmlTA As New XmlSerializer(GetType(WSAFIPFE.rhAFIP.OperacionReturnType))
-                        Dim writerTA As StreamWriter
-                        writerTA = New StreamWriter(ArchivoXMLRecibido)
-                        xmlTA.Serialize(writerTA, vRespuesta)
-                        writerTA.Close()
+                        Dim serializer As New XmlSerializer(GetType(WSAFIPFE.rhAFIP.OperacionReturnType))
+                        Dim writer As StreamWriter
+                        writer = New StreamWriter(ArchivoXMLRecibido)
+                        serializer.Serialize(writer, vRespuesta)
+                        writer.Close()
                     Catch exxml As Exception
                         ' error al actualizar el archivo xml
                         strArchivoXMLError = exxml.Message
