@@ -84,7 +84,7 @@ Partial Public Class Factura
                     Dim requestTest As New g1AFIPTest.cambiarDestinoDestinatarioCTGRechazadoRequestType
                     Dim datosSolicitudTest As New g1AFIPTest.datosCambiarDestinoDestinatarioCTGRechazadoType
                     Dim serviceTest As New g1AFIPTest.CTGService_v11()
-                    Dim reponseTest As g1AFIPTest.operacionCTGReturnType
+                    Dim responseTest As g1AFIPTest.operacionCTGReturnType
 
                     serviceTest.Url = g1DireccionServicioTestURL
                     ' A proxy is assigned only when a proxy user name is set. Otherwise the client
@@ -118,11 +118,11 @@ Partial Public Class Factura
                     End If
 
 
-                    reponseTest = serviceTest.cambiarDestinoDestinatarioCTGRechazado(requestTest)
+                    responseTest = serviceTest.cambiarDestinoDestinatarioCTGRechazado(requestTest)
 
                     ' No response gives error 101. The GoTo skips writing the received file and
                     ' reading fields, so the response fields keep their reset values.
-                    If reponseTest Is Nothing Then
+                    If responseTest Is Nothing Then
                         g1cambiarDestinoDestinatarioCTGRechazado = False
                         iUltimoNumeroError = 101
                         strUltimoMensajeError = "sin respuesta"
@@ -135,7 +135,7 @@ Partial Public Class Factura
                         Try
                             Dim xmlSerializerOriginal As New XmlSerializer(GetType(g1AFIPTest.operacionCTGReturnType))
                             Dim streamWriterOriginal As New StreamWriter(Me.ArchivoXMLRecibido)
-                            xmlSerializerOriginal.Serialize(streamWriterOriginal, reponseTest)
+                            xmlSerializerOriginal.Serialize(streamWriterOriginal, responseTest)
                             streamWriterOriginal.Close()
                         Catch ex As Exception
                             Me.strArchivoXMLError = ex.Message
@@ -145,27 +145,27 @@ Partial Public Class Factura
                     ' A missing datosResponse makes the result False without setting an error
                     ' number. Execution still goes on to copy arrayErrores, so the service's
                     ' reasons are available to the caller.
-                    If reponseTest.datosResponse Is Nothing Then
+                    If responseTest.datosResponse Is Nothing Then
                         g1cambiarDestinoDestinatarioCTGRechazado = False
                     Else
-                        Me.g1lRespuestaCTGCartaPorte = reponseTest.datosResponse.cartaPorte.ToString
-                        Me.g1lRespuestaCTG = reponseTest.datosResponse.ctg.ToString
-                        Me.g1lRespuestaCTGCodigoOperacion = reponseTest.datosResponse.codigoOperacion.ToString
+                        Me.g1lRespuestaCTGCartaPorte = responseTest.datosResponse.cartaPorte.ToString
+                        Me.g1lRespuestaCTG = responseTest.datosResponse.ctg.ToString
+                        Me.g1lRespuestaCTGCodigoOperacion = responseTest.datosResponse.codigoOperacion.ToString
                         ' Only the date is filled by this operation. FechaEmision and the Vigencia
                         ' fields stay empty after the reset.
-                        Me.g1strRespuestaCTGFecha = reponseTest.datosResponse.fechaHora
+                        Me.g1strRespuestaCTGFecha = responseTest.datosResponse.fechaHora
                     End If
 
 
                     ' If arrayErrores is Nothing, the count keeps its reset value of 0.
-                    If reponseTest.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = reponseTest.arrayErrores.Length
+                    If responseTest.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = responseTest.arrayErrores.Length
                     ' With no errors the array keeps the single element left by the reset, and the
                     ' count stays 0, so callers must go by the count. For example, 3 errors give
                     ' ReDim(2) with indexes 0 to 2.
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i As Integer = 0 To Me.g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(i).descripcion = reponseTest.arrayErrores(i)
+                            ag1RespuestaCTGErrores(i).descripcion = responseTest.arrayErrores(i)
                         Next
                     End If
 
@@ -204,30 +204,30 @@ errorControlado:
 
                 Try
 
-                    Dim requestTest As New g1AFIP.cambiarDestinoDestinatarioCTGRechazadoRequestType
-                    Dim datosSolicitudTest As New g1AFIP.datosCambiarDestinoDestinatarioCTGRechazadoType
-                    Dim serviceTest As New g1AFIP.CTGService_v11()
-                    Dim reponseTest As g1AFIP.operacionCTGReturnType
+                    Dim request As New g1AFIP.cambiarDestinoDestinatarioCTGRechazadoRequestType
+                    Dim datosSolicitud As New g1AFIP.datosCambiarDestinoDestinatarioCTGRechazadoType
+                    Dim service As New g1AFIP.CTGService_v11()
+                    Dim response As g1AFIP.operacionCTGReturnType
 
-                    serviceTest.Url = g1DireccionServicioURL
+                    service.Url = g1DireccionServicioURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        serviceTest.Proxy = Me.proxydatos
+                        service.Proxy = Me.proxydatos
                     End If
 
-                    requestTest.auth = auth
-                    datosSolicitudTest.cartaPorte = CLng(strCartaPorte)
-                    datosSolicitudTest.codigoLocalidadDestino = nCodigoLocalidad
-                    datosSolicitudTest.ctg = CLng(strCTG)
-                    datosSolicitudTest.cuitDestino = CLng(strCUITDestino)
-                    datosSolicitudTest.cuitDestinatario = CLng(strCUITDestinatario)
-                    requestTest.datosCambiarDestinoDestinatarioCTGRechazado = datosSolicitudTest
+                    request.auth = auth
+                    datosSolicitud.cartaPorte = CLng(strCartaPorte)
+                    datosSolicitud.codigoLocalidadDestino = nCodigoLocalidad
+                    datosSolicitud.ctg = CLng(strCTG)
+                    datosSolicitud.cuitDestino = CLng(strCUITDestino)
+                    datosSolicitud.cuitDestinatario = CLng(strCUITDestinatario)
+                    request.datosCambiarDestinoDestinatarioCTGRechazado = datosSolicitud
 
                     If Me.ArchivoXMLEnviado <> "" Then
                         Try
                             Dim xmlSerializerOriginal As New XmlSerializer(GetType(g1AFIP.cambiarDestinoDestinatarioCTGRechazadoRequestType))
                             Dim streamWriterOriginal As New StreamWriter(Me.ArchivoXMLEnviado)
-                            xmlSerializerOriginal.Serialize(streamWriterOriginal, requestTest)
+                            xmlSerializerOriginal.Serialize(streamWriterOriginal, request)
                             streamWriterOriginal.Close()
 
                         Catch ex As Exception
@@ -236,9 +236,9 @@ errorControlado:
                     End If
 
 
-                    reponseTest = serviceTest.cambiarDestinoDestinatarioCTGRechazado(requestTest)
+                    response = service.cambiarDestinoDestinatarioCTGRechazado(request)
 
-                    If reponseTest Is Nothing Then
+                    If response Is Nothing Then
                         g1cambiarDestinoDestinatarioCTGRechazado = False
                         iUltimoNumeroError = 101
                         strUltimoMensajeError = "sin respuesta"
@@ -249,28 +249,28 @@ errorControlado:
                         Try
                             Dim xmlSerializerOriginal As New XmlSerializer(GetType(g1AFIP.operacionCTGReturnType))
                             Dim streamWriterOriginal As New StreamWriter(Me.ArchivoXMLRecibido)
-                            xmlSerializerOriginal.Serialize(streamWriterOriginal, reponseTest)
+                            xmlSerializerOriginal.Serialize(streamWriterOriginal, response)
                             streamWriterOriginal.Close()
                         Catch ex As Exception
                             Me.strArchivoXMLError = ex.Message
                         End Try
                     End If
 
-                    If reponseTest.datosResponse Is Nothing Then
+                    If response.datosResponse Is Nothing Then
                         g1cambiarDestinoDestinatarioCTGRechazado = False
                     Else
-                        Me.g1lRespuestaCTGCartaPorte = reponseTest.datosResponse.cartaPorte.ToString
-                        Me.g1lRespuestaCTG = reponseTest.datosResponse.ctg.ToString
-                        Me.g1lRespuestaCTGCodigoOperacion = reponseTest.datosResponse.codigoOperacion.ToString
-                        Me.g1strRespuestaCTGFecha = reponseTest.datosResponse.fechaHora
+                        Me.g1lRespuestaCTGCartaPorte = response.datosResponse.cartaPorte.ToString
+                        Me.g1lRespuestaCTG = response.datosResponse.ctg.ToString
+                        Me.g1lRespuestaCTGCodigoOperacion = response.datosResponse.codigoOperacion.ToString
+                        Me.g1strRespuestaCTGFecha = response.datosResponse.fechaHora
                     End If
 
 
-                    If reponseTest.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = reponseTest.arrayErrores.Length
+                    If response.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = response.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i As Integer = 0 To Me.g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(i).descripcion = reponseTest.arrayErrores(i)
+                            ag1RespuestaCTGErrores(i).descripcion = response.arrayErrores(i)
                         Next
                     End If
 
@@ -348,7 +348,7 @@ errorControladoProduccion:
                     Dim requestTest As New g2AFIPTest.cambiarDestinoDestinatarioCTGRechazadoRequestType
                     Dim datosSolicitudTest As New g2AFIPTest.datosCambiarDestinoDestinatarioCTGRechazadoType
                     Dim serviceTest As New g2AFIPTest.CTGService_v30()
-                    Dim reponseTest As g2AFIPTest.operacionCTGReturnType
+                    Dim responseTest As g2AFIPTest.operacionCTGReturnType
 
                     serviceTest.Url = g2DireccionServicioTestURL
                     If Me.ProxyUserName = "" Then
@@ -379,9 +379,9 @@ errorControladoProduccion:
                     End If
 
 
-                    reponseTest = serviceTest.cambiarDestinoDestinatarioCTGRechazado(requestTest)
+                    responseTest = serviceTest.cambiarDestinoDestinatarioCTGRechazado(requestTest)
 
-                    If reponseTest Is Nothing Then
+                    If responseTest Is Nothing Then
                         g2cambiarDestinoDestinatarioCTGRechazado = False
                         iUltimoNumeroError = 101
                         strUltimoMensajeError = "sin respuesta"
@@ -394,30 +394,30 @@ errorControladoProduccion:
                         Try
                             Dim xmlSerializerOriginal As New XmlSerializer(GetType(g2AFIPTest.operacionCTGReturnType))
                             Dim streamWriterOriginal As New StreamWriter(Me.ArchivoXMLRecibido)
-                            xmlSerializerOriginal.Serialize(streamWriterOriginal, reponseTest)
+                            xmlSerializerOriginal.Serialize(streamWriterOriginal, responseTest)
                             streamWriterOriginal.Close()
                         Catch ex As Exception
                             Me.strArchivoXMLError = ex.Message
                         End Try
                     End If
 
-                    If reponseTest.datosResponse Is Nothing Then
+                    If responseTest.datosResponse Is Nothing Then
                         g2cambiarDestinoDestinatarioCTGRechazado = False
                     Else
-                        Me.g1lRespuestaCTGCartaPorte = reponseTest.datosResponse.cartaPorte.ToString
-                        Me.g1lRespuestaCTG = reponseTest.datosResponse.ctg.ToString
-                        Me.g1lRespuestaCTGCodigoOperacion = reponseTest.datosResponse.codigoOperacion.ToString
-                        Me.g1strRespuestaCTGFecha = reponseTest.datosResponse.fechaHora
+                        Me.g1lRespuestaCTGCartaPorte = responseTest.datosResponse.cartaPorte.ToString
+                        Me.g1lRespuestaCTG = responseTest.datosResponse.ctg.ToString
+                        Me.g1lRespuestaCTGCodigoOperacion = responseTest.datosResponse.codigoOperacion.ToString
+                        Me.g1strRespuestaCTGFecha = responseTest.datosResponse.fechaHora
                     End If
 
 
                     ' Errors are copied into the g1 array shared with the other method, so a
                     ' caller reads results the same way whichever version ran.
-                    If reponseTest.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = reponseTest.arrayErrores.Length
+                    If responseTest.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = responseTest.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i As Integer = 0 To Me.g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(i).descripcion = reponseTest.arrayErrores(i)
+                            ag1RespuestaCTGErrores(i).descripcion = responseTest.arrayErrores(i)
                         Next
                     End If
 
@@ -455,31 +455,31 @@ errorControlado:
 
                 Try
 
-                    Dim requestTest As New g2AFIP.cambiarDestinoDestinatarioCTGRechazadoRequestType
-                    Dim datosSolicitudTest As New g2AFIP.datosCambiarDestinoDestinatarioCTGRechazadoType
-                    Dim serviceTest As New g2AFIP.CTGService_v30()
-                    Dim reponseTest As g2AFIP.operacionCTGReturnType
+                    Dim request As New g2AFIP.cambiarDestinoDestinatarioCTGRechazadoRequestType
+                    Dim datosSolicitud As New g2AFIP.datosCambiarDestinoDestinatarioCTGRechazadoType
+                    Dim service As New g2AFIP.CTGService_v30()
+                    Dim response As g2AFIP.operacionCTGReturnType
 
-                    serviceTest.Url = g2DireccionServicioURL
+                    service.Url = g2DireccionServicioURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        serviceTest.Proxy = Me.proxydatos
+                        service.Proxy = Me.proxydatos
                     End If
 
-                    requestTest.auth = auth
-                    datosSolicitudTest.cartaPorte = CLng(strCartaPorte)
-                    datosSolicitudTest.codigoLocalidadDestino = nCodigoLocalidad
-                    datosSolicitudTest.ctg = CLng(strCTG)
-                    datosSolicitudTest.cuitDestino = CLng(strCUITDestino)
-                    datosSolicitudTest.kmARecorrer = nKMARecorrer
-                    datosSolicitudTest.cuitDestinatario = CLng(strCUITDestinatario)
-                    requestTest.datosCambiarDestinoDestinatarioCTGRechazado = datosSolicitudTest
+                    request.auth = auth
+                    datosSolicitud.cartaPorte = CLng(strCartaPorte)
+                    datosSolicitud.codigoLocalidadDestino = nCodigoLocalidad
+                    datosSolicitud.ctg = CLng(strCTG)
+                    datosSolicitud.cuitDestino = CLng(strCUITDestino)
+                    datosSolicitud.kmARecorrer = nKMARecorrer
+                    datosSolicitud.cuitDestinatario = CLng(strCUITDestinatario)
+                    request.datosCambiarDestinoDestinatarioCTGRechazado = datosSolicitud
 
                     If Me.ArchivoXMLEnviado <> "" Then
                         Try
                             Dim xmlSerializerOriginal As New XmlSerializer(GetType(g2AFIP.cambiarDestinoDestinatarioCTGRechazadoRequestType))
                             Dim streamWriterOriginal As New StreamWriter(Me.ArchivoXMLEnviado)
-                            xmlSerializerOriginal.Serialize(streamWriterOriginal, requestTest)
+                            xmlSerializerOriginal.Serialize(streamWriterOriginal, request)
                             streamWriterOriginal.Close()
 
                         Catch ex As Exception
@@ -488,9 +488,9 @@ errorControlado:
                     End If
 
 
-                    reponseTest = serviceTest.cambiarDestinoDestinatarioCTGRechazado(requestTest)
+                    response = service.cambiarDestinoDestinatarioCTGRechazado(request)
 
-                    If reponseTest Is Nothing Then
+                    If response Is Nothing Then
                         g2cambiarDestinoDestinatarioCTGRechazado = False
                         iUltimoNumeroError = 101
                         strUltimoMensajeError = "sin respuesta"
@@ -503,28 +503,28 @@ errorControlado:
                         Try
                             Dim xmlSerializerOriginal As New XmlSerializer(GetType(g2AFIP.operacionCTGReturnType))
                             Dim streamWriterOriginal As New StreamWriter(Me.ArchivoXMLRecibido)
-                            xmlSerializerOriginal.Serialize(streamWriterOriginal, reponseTest)
+                            xmlSerializerOriginal.Serialize(streamWriterOriginal, response)
                             streamWriterOriginal.Close()
                         Catch ex As Exception
                             Me.strArchivoXMLError = ex.Message
                         End Try
                     End If
 
-                    If reponseTest.datosResponse Is Nothing Then
+                    If response.datosResponse Is Nothing Then
                         g2cambiarDestinoDestinatarioCTGRechazado = False
                     Else
-                        Me.g1lRespuestaCTGCartaPorte = reponseTest.datosResponse.cartaPorte.ToString
-                        Me.g1lRespuestaCTG = reponseTest.datosResponse.ctg.ToString
-                        Me.g1lRespuestaCTGCodigoOperacion = reponseTest.datosResponse.codigoOperacion.ToString
-                        Me.g1strRespuestaCTGFecha = reponseTest.datosResponse.fechaHora
+                        Me.g1lRespuestaCTGCartaPorte = response.datosResponse.cartaPorte.ToString
+                        Me.g1lRespuestaCTG = response.datosResponse.ctg.ToString
+                        Me.g1lRespuestaCTGCodigoOperacion = response.datosResponse.codigoOperacion.ToString
+                        Me.g1strRespuestaCTGFecha = response.datosResponse.fechaHora
                     End If
 
 
-                    If reponseTest.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = reponseTest.arrayErrores.Length
+                    If response.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = response.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i As Integer = 0 To Me.g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(i).descripcion = reponseTest.arrayErrores(i)
+                            ag1RespuestaCTGErrores(i).descripcion = response.arrayErrores(i)
                         Next
                     End If
 
