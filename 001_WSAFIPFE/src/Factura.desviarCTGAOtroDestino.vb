@@ -269,9 +269,9 @@ Partial Public Class Factura
 
                             Try
                                 'graba los datos recibidos de AFIP en un archivo xml
-                                Dim sreponse As New XmlSerializer(GetType(WSAFIPFE.g2AFIP.operacionCTGReturnType))
+                                Dim srespuesta As New XmlSerializer(GetType(WSAFIPFE.g2AFIP.operacionCTGReturnType))
                                 Dim f As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                                sreponse.Serialize(f, [or])
+                                srespuesta.Serialize(f, [or])
                                 f.Close()
                             Catch exc
                                 Me.strArchivoXMLError = exc.Message
@@ -551,9 +551,9 @@ Partial Public Class Factura
 
                             Try
                                 'graba los datos recibidos de AFIP en un archivo xml
-                                Dim sreponse As New XmlSerializer(GetType(WSAFIPFE.g4AFIP.operacionCTGReturnType))
+                                Dim srespuesta As New XmlSerializer(GetType(WSAFIPFE.g4AFIP.operacionCTGReturnType))
                                 Dim f As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                                sreponse.Serialize(f, [or])
+                                srespuesta.Serialize(f, [or])
                                 f.Close()
                             Catch exc
                                 Me.strArchivoXMLError = exc.Message
