@@ -66,19 +66,19 @@ Partial Public Class Factura
         If Modo = modoFiscal.Test Then
 
             '-----------Declaración de las Variables AFIP----------
-            Dim g4lta As WSAFIPFEC.G4Test.authType
-            Dim g4lrr As WSAFIPFEC.G4Test.consultarDetalleCTGRequestType
-            Dim g4lrs As WSAFIPFEC.G4Test.consultarDetalleCTGReturnType
-            Dim g4lcliTestCTGE As WSAFIPFEC.G4Test.CTGService_v40
+            Dim g4Auth As WSAFIPFEC.G4Test.authType
+            Dim g4Request As WSAFIPFEC.G4Test.consultarDetalleCTGRequestType
+            Dim g4Respuesta As WSAFIPFEC.G4Test.consultarDetalleCTGReturnType
+            Dim g4Servicio As WSAFIPFEC.G4Test.CTGService_v40
             '----Fin Declaración de las Variables AFIP
-            g4lta = New WSAFIPFEC.G4Test.authType
+            g4Auth = New WSAFIPFEC.G4Test.authType
 
             ' Header assignment failures report code 55, and the request is never built.
             Try
                 'Carga encabezado
-                g4lta.cuitRepresentado = strCUITRepresentado
-                g4lta.token = gtoken
-                g4lta.sign = gsign
+                g4Auth.cuitRepresentado = strCUITRepresentado
+                g4Auth.token = gtoken
+                g4Auth.sign = gsign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -89,22 +89,22 @@ Partial Public Class Factura
                 Try
 
                     '----------- Facturacion AFIP ----------
-                    g4lrr = New WSAFIPFEC.G4Test.consultarDetalleCTGRequestType
-                    g4lcliTestCTGE = New WSAFIPFEC.G4Test.CTGService_v40
-                    g4lcliTestCTGE.Url = g4DireccionServicioTestURL
+                    g4Request = New WSAFIPFEC.G4Test.consultarDetalleCTGRequestType
+                    g4Servicio = New WSAFIPFEC.G4Test.CTGService_v40
+                    g4Servicio.Url = g4DireccionServicioTestURL
 
                     ' A proxy is set only when a proxy user name is configured; otherwise the
                     ' system default connection is used.
                     If ProxyUserName = "" Then
                         'NO utiliza proxy
                     Else
-                        g4lcliTestCTGE.Proxy = proxydatos()
+                        g4Servicio.Proxy = proxydatos()
                     End If
 
-                    g4lrr.auth = g4lta
+                    g4Request.auth = g4Auth
                     ' A blank, non-numeric or out-of-range CTG makes CLng throw here, before any
                     ' request is sent; the general handler then reports code 7.
-                    g4lrr.ctg = CLng(strCTG)
+                    g4Request.ctg = CLng(strCTG)
 
                     ' The request file is written before the call, so it exists even when the
                     ' service then fails. Save errors go only to strArchivoXMLError and never
@@ -113,7 +113,7 @@ Partial Public Class Factura
                         Try
                             Dim g1serializerFE As XmlSerializer = New XmlSerializer(GetType(WSAFIPFEC.G4Test.consultarDetalleCTGRequestType))
                             Dim g1tw As TextWriter = New StreamWriter(ArchivoXMLEnviado)
-                            g1serializerFE.Serialize(g1tw, g4lrr)
+                            g1serializerFE.Serialize(g1tw, g4Request)
                             g1tw.Close()
                         Catch exm As Exception
                             strArchivoXMLError = exm.Message
@@ -121,9 +121,9 @@ Partial Public Class Factura
                     End If
 
 
-                    g4lrs = g4lcliTestCTGE.consultarDetalleCTG(g4lrr)
+                    g4Respuesta = g4Servicio.consultarDetalleCTG(g4Request)
 
-                    If g4lrs Is Nothing Then
+                    If g4Respuesta Is Nothing Then
                         g4ConsultarDetalleCTG = False
                         iUltimoNumeroError = 101
                         strUltimoMensajeError = "sin respuesta"
@@ -138,7 +138,7 @@ Partial Public Class Factura
                         Try
                             Dim g1serializerFE As XmlSerializer = New XmlSerializer(GetType(WSAFIPFEC.G4Test.consultarDetalleCTGReturnType))
                             Dim g1tw As TextWriter = New StreamWriter(ArchivoXMLRecibido)
-                            g1serializerFE.Serialize(g1tw, g4lrs)
+                            g1serializerFE.Serialize(g1tw, g4Respuesta)
                             g1tw.Close()
                         Catch exm As Exception
                             strArchivoXMLError = exm.Message
@@ -147,7 +147,7 @@ Partial Public Class Factura
 
                     ' A missing record makes the call return False, but the error list below is
                     ' still copied, so the service's own reasons reach ag1RespuestaCTGErrores.
-                    If g4lrs.consultarDetalleCTGDatos Is Nothing Then
+                    If g4Respuesta.consultarDetalleCTGDatos Is Nothing Then
                         g4ConsultarDetalleCTG = False
                     Else
                         g1CTGConsultaItemCantidad = 1
@@ -159,69 +159,69 @@ Partial Public Class Factura
                         For gi5 = 0 To g1CTGConsultaItemCantidad - 1
 
 
-                            ag1Consulta(gi5).cartaporte = g4lrs.consultarDetalleCTGDatos.cartaPorte
-                            ag1Consulta(gi5).cantidadhoras = g4lrs.consultarDetalleCTGDatos.cantidadHoras
-                            ag1Consulta(gi5).cosecha = g4lrs.consultarDetalleCTGDatos.cosecha
-                            ag1Consulta(gi5).ctg = g4lrs.consultarDetalleCTGDatos.ctg.ToString
+                            ag1Consulta(gi5).cartaporte = g4Respuesta.consultarDetalleCTGDatos.cartaPorte
+                            ag1Consulta(gi5).cantidadhoras = g4Respuesta.consultarDetalleCTGDatos.cantidadHoras
+                            ag1Consulta(gi5).cosecha = g4Respuesta.consultarDetalleCTGDatos.cosecha
+                            ag1Consulta(gi5).ctg = g4Respuesta.consultarDetalleCTGDatos.ctg.ToString
 
                             ' ToString is called only when the value is not Nothing.
-                            If g4lrs.consultarDetalleCTGDatos.cuitCanjeador Is Nothing Then
+                            If g4Respuesta.consultarDetalleCTGDatos.cuitCanjeador Is Nothing Then
                             Else
-                                ag1Consulta(gi5).cuitcanjeador = g4lrs.consultarDetalleCTGDatos.cuitCanjeador.ToString
+                                ag1Consulta(gi5).cuitcanjeador = g4Respuesta.consultarDetalleCTGDatos.cuitCanjeador.ToString
                             End If
 
-                            ag1Consulta(gi5).cuitdestintario = g4lrs.consultarDetalleCTGDatos.cuitDestinatario
-                            ag1Consulta(gi5).cuitdestino = g4lrs.consultarDetalleCTGDatos.cuitDestino
-                            ag1Consulta(gi5).cuittranportista = g4lrs.consultarDetalleCTGDatos.cuitTransportista
+                            ag1Consulta(gi5).cuitdestintario = g4Respuesta.consultarDetalleCTGDatos.cuitDestinatario
+                            ag1Consulta(gi5).cuitdestino = g4Respuesta.consultarDetalleCTGDatos.cuitDestino
+                            ag1Consulta(gi5).cuittranportista = g4Respuesta.consultarDetalleCTGDatos.cuitTransportista
 
                             ' For optional numeric elements the proxy sets a Specified flag; when
                             ' it is False the value is not from the reply, so 0 is stored instead.
-                            If g4lrs.consultarDetalleCTGDatos.establecimientoSpecified = True Then
-                                ag1Consulta(gi5).establecimiento = g4lrs.consultarDetalleCTGDatos.establecimiento
+                            If g4Respuesta.consultarDetalleCTGDatos.establecimientoSpecified = True Then
+                                ag1Consulta(gi5).establecimiento = g4Respuesta.consultarDetalleCTGDatos.establecimiento
                             Else
                                 ag1Consulta(gi5).establecimiento = 0
 
                             End If
 
 
-                            ag1Consulta(gi5).estado = g4lrs.consultarDetalleCTGDatos.estado
-                            ag1Consulta(gi5).fechaemision = g4lrs.consultarDetalleCTGDatos.fechaEmision
-                            ag1Consulta(gi5).fechavigenciadesde = g4lrs.consultarDetalleCTGDatos.fechaVigenciaDesde
-                            ag1Consulta(gi5).fechaviigenciahasta = g4lrs.consultarDetalleCTGDatos.fechaVigenciaHasta
-                            ag1Consulta(gi5).localidadorigen = g4lrs.consultarDetalleCTGDatos.localidadOrigen
-                            ag1Consulta(gi5).localidaddestino = g4lrs.consultarDetalleCTGDatos.localidadDestino
-                            ag1Consulta(gi5).especie = g4lrs.consultarDetalleCTGDatos.especie
-                            ag1Consulta(gi5).pantente = g4lrs.consultarDetalleCTGDatos.patenteVehiculo
-                            ag1Consulta(gi5).pesoneto = g4lrs.consultarDetalleCTGDatos.pesoNetoCarga
-                            ag1Consulta(gi5).solicitante = g4lrs.consultarDetalleCTGDatos.solicitante
+                            ag1Consulta(gi5).estado = g4Respuesta.consultarDetalleCTGDatos.estado
+                            ag1Consulta(gi5).fechaemision = g4Respuesta.consultarDetalleCTGDatos.fechaEmision
+                            ag1Consulta(gi5).fechavigenciadesde = g4Respuesta.consultarDetalleCTGDatos.fechaVigenciaDesde
+                            ag1Consulta(gi5).fechaviigenciahasta = g4Respuesta.consultarDetalleCTGDatos.fechaVigenciaHasta
+                            ag1Consulta(gi5).localidadorigen = g4Respuesta.consultarDetalleCTGDatos.localidadOrigen
+                            ag1Consulta(gi5).localidaddestino = g4Respuesta.consultarDetalleCTGDatos.localidadDestino
+                            ag1Consulta(gi5).especie = g4Respuesta.consultarDetalleCTGDatos.especie
+                            ag1Consulta(gi5).pantente = g4Respuesta.consultarDetalleCTGDatos.patenteVehiculo
+                            ag1Consulta(gi5).pesoneto = g4Respuesta.consultarDetalleCTGDatos.pesoNetoCarga
+                            ag1Consulta(gi5).solicitante = g4Respuesta.consultarDetalleCTGDatos.solicitante
 
-                            ag1Consulta(gi5).cuitcanjeador = g4lrs.consultarDetalleCTGDatos.cuitCanjeador
-                            ag1Consulta(gi5).cuitdestino = g4lrs.consultarDetalleCTGDatos.cuitDestino
+                            ag1Consulta(gi5).cuitcanjeador = g4Respuesta.consultarDetalleCTGDatos.cuitCanjeador
+                            ag1Consulta(gi5).cuitdestino = g4Respuesta.consultarDetalleCTGDatos.cuitDestino
 
-                            ag1Consulta(gi5).cuitdestintario = g4lrs.consultarDetalleCTGDatos.cuitDestinatario
+                            ag1Consulta(gi5).cuitdestintario = g4Respuesta.consultarDetalleCTGDatos.cuitDestinatario
 
-                            ag1Consulta(gi5).detalle = g4lrs.consultarDetalleCTGDatos.detalle
+                            ag1Consulta(gi5).detalle = g4Respuesta.consultarDetalleCTGDatos.detalle
                             ' If kmARecorrer does not fit in an Integer, CInt throws and the whole
                             ' call fails with code 7 after part of the record is filled.
-                            ag1Consulta(gi5).kmrecorridos = CInt(g4lrs.consultarDetalleCTGDatos.kmARecorrer)
+                            ag1Consulta(gi5).kmrecorridos = CInt(g4Respuesta.consultarDetalleCTGDatos.kmARecorrer)
 
-                            ag1Consulta(gi5).canjeadorComoRemitenteComercial = g4lrs.consultarDetalleCTGDatos.canjeadorComoRemitenteComercial
+                            ag1Consulta(gi5).canjeadorComoRemitenteComercial = g4Respuesta.consultarDetalleCTGDatos.canjeadorComoRemitenteComercial
 
-                            ag1Consulta(gi5).cantidadhoras = g4lrs.consultarDetalleCTGDatos.cantidadHoras
-                            ag1Consulta(gi5).cosecha = g4lrs.consultarDetalleCTGDatos.cosecha
-                            ag1Consulta(gi5).turno = g4lrs.consultarDetalleCTGDatos.turno
-                            ag1Consulta(gi5).cuitCorredor = g4lrs.consultarDetalleCTGDatos.cuitCorredor
+                            ag1Consulta(gi5).cantidadhoras = g4Respuesta.consultarDetalleCTGDatos.cantidadHoras
+                            ag1Consulta(gi5).cosecha = g4Respuesta.consultarDetalleCTGDatos.cosecha
+                            ag1Consulta(gi5).turno = g4Respuesta.consultarDetalleCTGDatos.turno
+                            ag1Consulta(gi5).cuitCorredor = g4Respuesta.consultarDetalleCTGDatos.cuitCorredor
 
                             ' When the reference rate is absent the stored rate is 0, not an
                             ' absent value.
-                            If g4lrs.consultarDetalleCTGDatos.tarifaReferenciaSpecified = True Then
-                                ag1Consulta(gi5).tarifaReferenciada = Convert.ToDouble(g4lrs.consultarDetalleCTGDatos.tarifaReferencia)
+                            If g4Respuesta.consultarDetalleCTGDatos.tarifaReferenciaSpecified = True Then
+                                ag1Consulta(gi5).tarifaReferenciada = Convert.ToDouble(g4Respuesta.consultarDetalleCTGDatos.tarifaReferencia)
                             Else
                                 ag1Consulta(gi5).tarifaReferenciada = 0
                             End If
 
-                            If g4lrs.consultarDetalleCTGDatos.establecimientoSpecified = True Then
-                                ag1Consulta(gi5).establecimiento = g4lrs.consultarDetalleCTGDatos.establecimiento
+                            If g4Respuesta.consultarDetalleCTGDatos.establecimientoSpecified = True Then
+                                ag1Consulta(gi5).establecimiento = g4Respuesta.consultarDetalleCTGDatos.establecimiento
                             Else
                                 ag1Consulta(gi5).establecimiento = 0
                             End If
@@ -230,7 +230,7 @@ Partial Public Class Factura
 
                     End If
 
-                    If g4lrs.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g4lrs.arrayErrores.Length
+                    If g4Respuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g4Respuesta.arrayErrores.Length
 
                     Dim gi4 As Integer = g1iRespuestaCTGErrorItemCantidad - 1
                     ' With no errors gi4 is -1 and the array keeps the single blank slot from the
@@ -238,7 +238,7 @@ Partial Public Class Factura
                     If gi4 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(gi4)
                         For gi3 = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(gi3).descripcion = g4lrs.arrayErrores(gi3)
+                            ag1RespuestaCTGErrores(gi3).descripcion = g4Respuesta.arrayErrores(gi3)
                         Next
                     End If
 
@@ -261,18 +261,18 @@ eg4ConsultarDetalleCTG:
 
             ' Production branch: same flow as the test branch, using the g4AFIP proxy types and
             ' g4DireccionServicioURL.
-            Dim g4lta As WSAFIPFE.g4AFIP.authType
-            Dim g4lrr As WSAFIPFE.g4AFIP.consultarDetalleCTGRequestType
-            Dim g4lrs As WSAFIPFE.g4AFIP.consultarDetalleCTGReturnType
-            Dim g4lcliTestCTGE As WSAFIPFE.g4AFIP.CTGService_v40
+            Dim g4Auth As WSAFIPFE.g4AFIP.authType
+            Dim g4Request As WSAFIPFE.g4AFIP.consultarDetalleCTGRequestType
+            Dim g4Respuesta As WSAFIPFE.g4AFIP.consultarDetalleCTGReturnType
+            Dim g4Servicio As WSAFIPFE.g4AFIP.CTGService_v40
             '----Fin Declaración de las Variables AFIP
-            g4lta = New WSAFIPFE.g4AFIP.authType
+            g4Auth = New WSAFIPFE.g4AFIP.authType
 
             Try
                 'Carga encabezado
-                g4lta.cuitRepresentado = strCUITRepresentado
-                g4lta.token = gtoken
-                g4lta.sign = gsign
+                g4Auth.cuitRepresentado = strCUITRepresentado
+                g4Auth.token = gtoken
+                g4Auth.sign = gsign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -283,35 +283,35 @@ eg4ConsultarDetalleCTG:
                 Try
 
                     '----------- Facturacion AFIP ----------
-                    g4lrr = New WSAFIPFE.g4AFIP.consultarDetalleCTGRequestType
-                    g4lcliTestCTGE = New WSAFIPFE.g4AFIP.CTGService_v40
-                    g4lcliTestCTGE.Url = g4DireccionServicioURL
+                    g4Request = New WSAFIPFE.g4AFIP.consultarDetalleCTGRequestType
+                    g4Servicio = New WSAFIPFE.g4AFIP.CTGService_v40
+                    g4Servicio.Url = g4DireccionServicioURL
 
                     If ProxyUserName = "" Then
                         'NO utiliza proxy
                     Else
 
-                        g4lcliTestCTGE.Proxy = proxydatos()
+                        g4Servicio.Proxy = proxydatos()
 
                     End If
 
-                    g4lrr.auth = g4lta
-                    g4lrr.ctg = CLng(strCTG)
+                    g4Request.auth = g4Auth
+                    g4Request.ctg = CLng(strCTG)
 
                     If ArchivoXMLEnviado <> "" Then
                         Try
                             Dim g1serializerFE As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.g4AFIP.consultarDetalleCTGRequestType))
                             Dim g1tw As TextWriter = New StreamWriter(ArchivoXMLEnviado)
-                            g1serializerFE.Serialize(g1tw, g4lrr)
+                            g1serializerFE.Serialize(g1tw, g4Request)
                             g1tw.Close()
                         Catch exm As Exception
                             strArchivoXMLError = exm.Message
                         End Try
                     End If
 
-                    g4lrs = g4lcliTestCTGE.consultarDetalleCTG(g4lrr)
+                    g4Respuesta = g4Servicio.consultarDetalleCTG(g4Request)
 
-                    If g4lrs Is Nothing Then
+                    If g4Respuesta Is Nothing Then
                         g4ConsultarDetalleCTG = False
                         iUltimoNumeroError = 101
                         strUltimoMensajeError = "sin respuesta"
@@ -322,14 +322,14 @@ eg4ConsultarDetalleCTG:
                         Try
                             Dim g1serializerFE As XmlSerializer = New XmlSerializer(GetType(WSAFIPFE.g4AFIP.consultarDetalleCTGReturnType))
                             Dim g1tw As TextWriter = New StreamWriter(ArchivoXMLRecibido)
-                            g1serializerFE.Serialize(g1tw, g4lrs)
+                            g1serializerFE.Serialize(g1tw, g4Respuesta)
                             g1tw.Close()
                         Catch exm As Exception
                             strArchivoXMLError = exm.Message
                         End Try
                     End If
 
-                    If g4lrs.consultarDetalleCTGDatos Is Nothing Then
+                    If g4Respuesta.consultarDetalleCTGDatos Is Nothing Then
                         g4ConsultarDetalleCTG = False
                     Else
                         g1CTGConsultaItemCantidad = 1
@@ -339,62 +339,62 @@ eg4ConsultarDetalleCTG:
                         For gi5 = 0 To g1CTGConsultaItemCantidad - 1
 
 
-                            ag1Consulta(gi5).cartaporte = g4lrs.consultarDetalleCTGDatos.cartaPorte
-                            ag1Consulta(gi5).cantidadhoras = g4lrs.consultarDetalleCTGDatos.cantidadHoras
-                            ag1Consulta(gi5).cosecha = g4lrs.consultarDetalleCTGDatos.cosecha
-                            ag1Consulta(gi5).ctg = g4lrs.consultarDetalleCTGDatos.ctg.ToString
+                            ag1Consulta(gi5).cartaporte = g4Respuesta.consultarDetalleCTGDatos.cartaPorte
+                            ag1Consulta(gi5).cantidadhoras = g4Respuesta.consultarDetalleCTGDatos.cantidadHoras
+                            ag1Consulta(gi5).cosecha = g4Respuesta.consultarDetalleCTGDatos.cosecha
+                            ag1Consulta(gi5).ctg = g4Respuesta.consultarDetalleCTGDatos.ctg.ToString
 
-                            If g4lrs.consultarDetalleCTGDatos.cuitCanjeador Is Nothing Then
+                            If g4Respuesta.consultarDetalleCTGDatos.cuitCanjeador Is Nothing Then
                             Else
-                                ag1Consulta(gi5).cuitcanjeador = g4lrs.consultarDetalleCTGDatos.cuitCanjeador.ToString
+                                ag1Consulta(gi5).cuitcanjeador = g4Respuesta.consultarDetalleCTGDatos.cuitCanjeador.ToString
                             End If
 
-                            ag1Consulta(gi5).cuitdestintario = g4lrs.consultarDetalleCTGDatos.cuitDestinatario
-                            ag1Consulta(gi5).cuitdestino = g4lrs.consultarDetalleCTGDatos.cuitDestino
-                            ag1Consulta(gi5).cuittranportista = g4lrs.consultarDetalleCTGDatos.cuitTransportista
+                            ag1Consulta(gi5).cuitdestintario = g4Respuesta.consultarDetalleCTGDatos.cuitDestinatario
+                            ag1Consulta(gi5).cuitdestino = g4Respuesta.consultarDetalleCTGDatos.cuitDestino
+                            ag1Consulta(gi5).cuittranportista = g4Respuesta.consultarDetalleCTGDatos.cuitTransportista
 
-                            If g4lrs.consultarDetalleCTGDatos.establecimientoSpecified = True Then
-                                ag1Consulta(gi5).establecimiento = g4lrs.consultarDetalleCTGDatos.establecimiento
+                            If g4Respuesta.consultarDetalleCTGDatos.establecimientoSpecified = True Then
+                                ag1Consulta(gi5).establecimiento = g4Respuesta.consultarDetalleCTGDatos.establecimiento
                             Else
                                 ag1Consulta(gi5).establecimiento = 0
 
                             End If
 
 
-                            ag1Consulta(gi5).estado = g4lrs.consultarDetalleCTGDatos.estado
-                            ag1Consulta(gi5).fechaemision = g4lrs.consultarDetalleCTGDatos.fechaEmision
-                            ag1Consulta(gi5).fechavigenciadesde = g4lrs.consultarDetalleCTGDatos.fechaVigenciaDesde
-                            ag1Consulta(gi5).fechaviigenciahasta = g4lrs.consultarDetalleCTGDatos.fechaVigenciaHasta
-                            ag1Consulta(gi5).localidadorigen = g4lrs.consultarDetalleCTGDatos.localidadOrigen
-                            ag1Consulta(gi5).localidaddestino = g4lrs.consultarDetalleCTGDatos.localidadDestino
-                            ag1Consulta(gi5).especie = g4lrs.consultarDetalleCTGDatos.especie
-                            ag1Consulta(gi5).pantente = g4lrs.consultarDetalleCTGDatos.patenteVehiculo
-                            ag1Consulta(gi5).pesoneto = g4lrs.consultarDetalleCTGDatos.pesoNetoCarga
-                            ag1Consulta(gi5).solicitante = g4lrs.consultarDetalleCTGDatos.solicitante
+                            ag1Consulta(gi5).estado = g4Respuesta.consultarDetalleCTGDatos.estado
+                            ag1Consulta(gi5).fechaemision = g4Respuesta.consultarDetalleCTGDatos.fechaEmision
+                            ag1Consulta(gi5).fechavigenciadesde = g4Respuesta.consultarDetalleCTGDatos.fechaVigenciaDesde
+                            ag1Consulta(gi5).fechaviigenciahasta = g4Respuesta.consultarDetalleCTGDatos.fechaVigenciaHasta
+                            ag1Consulta(gi5).localidadorigen = g4Respuesta.consultarDetalleCTGDatos.localidadOrigen
+                            ag1Consulta(gi5).localidaddestino = g4Respuesta.consultarDetalleCTGDatos.localidadDestino
+                            ag1Consulta(gi5).especie = g4Respuesta.consultarDetalleCTGDatos.especie
+                            ag1Consulta(gi5).pantente = g4Respuesta.consultarDetalleCTGDatos.patenteVehiculo
+                            ag1Consulta(gi5).pesoneto = g4Respuesta.consultarDetalleCTGDatos.pesoNetoCarga
+                            ag1Consulta(gi5).solicitante = g4Respuesta.consultarDetalleCTGDatos.solicitante
 
-                            ag1Consulta(gi5).cuitcanjeador = g4lrs.consultarDetalleCTGDatos.cuitCanjeador
-                            ag1Consulta(gi5).cuitdestino = g4lrs.consultarDetalleCTGDatos.cuitDestino
+                            ag1Consulta(gi5).cuitcanjeador = g4Respuesta.consultarDetalleCTGDatos.cuitCanjeador
+                            ag1Consulta(gi5).cuitdestino = g4Respuesta.consultarDetalleCTGDatos.cuitDestino
 
-                            ag1Consulta(gi5).cuitdestintario = g4lrs.consultarDetalleCTGDatos.cuitDestinatario
+                            ag1Consulta(gi5).cuitdestintario = g4Respuesta.consultarDetalleCTGDatos.cuitDestinatario
 
-                            ag1Consulta(gi5).detalle = g4lrs.consultarDetalleCTGDatos.detalle
-                            ag1Consulta(gi5).kmrecorridos = CInt(g4lrs.consultarDetalleCTGDatos.kmARecorrer)
+                            ag1Consulta(gi5).detalle = g4Respuesta.consultarDetalleCTGDatos.detalle
+                            ag1Consulta(gi5).kmrecorridos = CInt(g4Respuesta.consultarDetalleCTGDatos.kmARecorrer)
 
-                            ag1Consulta(gi5).canjeadorComoRemitenteComercial = g4lrs.consultarDetalleCTGDatos.canjeadorComoRemitenteComercial
+                            ag1Consulta(gi5).canjeadorComoRemitenteComercial = g4Respuesta.consultarDetalleCTGDatos.canjeadorComoRemitenteComercial
 
-                            ag1Consulta(gi5).cantidadhoras = g4lrs.consultarDetalleCTGDatos.cantidadHoras
-                            ag1Consulta(gi5).cosecha = g4lrs.consultarDetalleCTGDatos.cosecha
-                            ag1Consulta(gi5).turno = g4lrs.consultarDetalleCTGDatos.turno
-                            ag1Consulta(gi5).cuitCorredor = g4lrs.consultarDetalleCTGDatos.cuitCorredor
+                            ag1Consulta(gi5).cantidadhoras = g4Respuesta.consultarDetalleCTGDatos.cantidadHoras
+                            ag1Consulta(gi5).cosecha = g4Respuesta.consultarDetalleCTGDatos.cosecha
+                            ag1Consulta(gi5).turno = g4Respuesta.consultarDetalleCTGDatos.turno
+                            ag1Consulta(gi5).cuitCorredor = g4Respuesta.consultarDetalleCTGDatos.cuitCorredor
 
-                            If g4lrs.consultarDetalleCTGDatos.tarifaReferenciaSpecified = True Then
-                                ag1Consulta(gi5).tarifaReferenciada = Convert.ToDouble(g4lrs.consultarDetalleCTGDatos.tarifaReferencia)
+                            If g4Respuesta.consultarDetalleCTGDatos.tarifaReferenciaSpecified = True Then
+                                ag1Consulta(gi5).tarifaReferenciada = Convert.ToDouble(g4Respuesta.consultarDetalleCTGDatos.tarifaReferencia)
                             Else
                                 ag1Consulta(gi5).tarifaReferenciada = 0
                             End If
 
-                            If g4lrs.consultarDetalleCTGDatos.establecimientoSpecified = True Then
-                                ag1Consulta(gi5).establecimiento = g4lrs.consultarDetalleCTGDatos.establecimiento
+                            If g4Respuesta.consultarDetalleCTGDatos.establecimientoSpecified = True Then
+                                ag1Consulta(gi5).establecimiento = g4Respuesta.consultarDetalleCTGDatos.establecimiento
                             Else
                                 ag1Consulta(gi5).establecimiento = 0
                             End If
@@ -403,12 +403,12 @@ eg4ConsultarDetalleCTG:
 
 
                     End If
-                    If g4lrs.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g4lrs.arrayErrores.Length
+                    If g4Respuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = g4Respuesta.arrayErrores.Length
                     Dim gi4 As Integer = g1iRespuestaCTGErrorItemCantidad - 1
                     If gi4 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(gi4)
                         For gi3 = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(gi3).descripcion = g4lrs.arrayErrores(gi3)
+                            ag1RespuestaCTGErrores(gi3).descripcion = g4Respuesta.arrayErrores(gi3)
                         Next
                     End If
 
