@@ -112,11 +112,11 @@ Partial Public Class Factura
 
                     ' Network, timeout and non-SOAP errors from this call land in the general
                     ' handler below with error 7.
-                    Dim objRecer As g2AFIPTest.consultarConstanciaCTGPDFReturnType = Service.consultarConstanciaCTGPDF(gFET)
+                    Dim objRespuesta As g2AFIPTest.consultarConstanciaCTGPDFReturnType = Service.consultarConstanciaCTGPDF(gFET)
 
                     ' Exit Try skips the reply log, the PDF and the error list. The catch blocks
                     ' do not run.
-                    If objRecer Is Nothing Then
+                    If objRespuesta Is Nothing Then
                         g2ConsultarConstanciaCTGPDF = False
                         iUltimoNumeroError = 101
                         strUltimoMensajeError = "sin respuesta"
@@ -128,7 +128,7 @@ Partial Public Class Factura
                             Dim writerRecibido As StreamWriter
                             Dim SerializerRecibido As New XmlSerializer(GetType(g2AFIPTest.consultarConstanciaCTGPDFReturnType))
                             writerRecibido = New StreamWriter(Me.ArchivoXMLRecibido)
-                            SerializerRecibido.Serialize(writerRecibido, objRecer)
+                            SerializerRecibido.Serialize(writerRecibido, objRespuesta)
                             writerRecibido.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -137,7 +137,7 @@ Partial Public Class Factura
 
                     ' A reply without a file returns False but sets no error number or message.
                     ' Any reasons come only from the error list read below.
-                    If objRecer.archivo Is Nothing Then
+                    If objRespuesta.archivo Is Nothing Then
                         g2ConsultarConstanciaCTGPDF = False
                     Else
                         Dim bits() As Byte
@@ -145,7 +145,7 @@ Partial Public Class Factura
                             ' A value that is not valid Base64 throws FormatException here. The
                             ' catch below keeps its message, and no file is created because the
                             ' decode comes before the open.
-                            bits = Convert.FromBase64String(objRecer.archivo)
+                            bits = Convert.FromBase64String(objRespuesta.archivo)
                             ' FileMode.Create overwrites an existing file at this path.
                             Using fstr As System.IO.FileStream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create _
                                                                                         , System.IO.FileAccess.ReadWrite)
@@ -160,13 +160,13 @@ Partial Public Class Factura
 
                     ' The error list is read after the PDF is written. If a failure happens from
                     ' here on, the file can stay on disk while the function returns False.
-                    If objRecer.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objRecer.arrayErrores.Length
+                    If objRespuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objRespuesta.arrayErrores.Length
                     ' True only when there is at least one error. With none, the blank
                     ' single-element array from the reset stays.
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(i).descripcion = objRecer.arrayErrores(i)
+                            ag1RespuestaCTGErrores(i).descripcion = objRespuesta.arrayErrores(i)
                         Next
                     End If
 
@@ -228,9 +228,9 @@ Partial Public Class Factura
                         End Try
                     End If
 
-                    Dim objRecer As g2AFIP.consultarConstanciaCTGPDFReturnType = Service.consultarConstanciaCTGPDF(gFEP)
+                    Dim objRespuesta As g2AFIP.consultarConstanciaCTGPDFReturnType = Service.consultarConstanciaCTGPDF(gFEP)
 
-                    If objRecer Is Nothing Then
+                    If objRespuesta Is Nothing Then
                         g2ConsultarConstanciaCTGPDF = False
                         iUltimoNumeroError = 101
                         strUltimoMensajeError = "sin respuesta"
@@ -243,19 +243,19 @@ Partial Public Class Factura
                             Dim SerializerRecibido As New XmlSerializer(GetType(g2AFIP.consultarConstanciaCTGPDFReturnType))
 
                             writerRecibido = New StreamWriter(Me.ArchivoXMLRecibido)
-                            SerializerRecibido.Serialize(writerRecibido, objRecer)
+                            SerializerRecibido.Serialize(writerRecibido, objRespuesta)
                             writerRecibido.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
                     End If
 
-                    If objRecer.archivo Is Nothing Then
+                    If objRespuesta.archivo Is Nothing Then
                         g2ConsultarConstanciaCTGPDF = False
                     Else
                         Dim bits() As Byte
                         Try
-                            bits = Convert.FromBase64String(objRecer.archivo)
+                            bits = Convert.FromBase64String(objRespuesta.archivo)
                             Using fstr As System.IO.FileStream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create _
                                                                                         , System.IO.FileAccess.ReadWrite)
                                 fstr.Write(bits, 0, bits.Length)
@@ -267,11 +267,11 @@ Partial Public Class Factura
                         End Try
                     End If
 
-                    If objRecer.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objRecer.arrayErrores.Length
+                    If objRespuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objRespuesta.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(i).descripcion = objRecer.arrayErrores(i)
+                            ag1RespuestaCTGErrores(i).descripcion = objRespuesta.arrayErrores(i)
                         Next
                     End If
 
@@ -366,10 +366,10 @@ Partial Public Class Factura
                         End Try
                     End If
 
-                    Dim objRecer As WSAFIPFEC.G4Test.consultarConstanciaCTGPDFReturnType = Service.consultarConstanciaCTGPDF(gFET)
+                    Dim objRespuesta As WSAFIPFEC.G4Test.consultarConstanciaCTGPDFReturnType = Service.consultarConstanciaCTGPDF(gFET)
 
                     ' Error 101, and the log, PDF and error list are skipped.
-                    If objRecer Is Nothing Then
+                    If objRespuesta Is Nothing Then
                         g4ConsultarConstanciaCTGPDF = False
                         iUltimoNumeroError = 101
                         strUltimoMensajeError = "sin respuesta"
@@ -381,7 +381,7 @@ Partial Public Class Factura
                             Dim writerRecibido As StreamWriter
                             Dim SerializerRecibido As New XmlSerializer(GetType(WSAFIPFEC.G4Test.consultarConstanciaCTGPDFReturnType))
                             writerRecibido = New StreamWriter(Me.ArchivoXMLRecibido)
-                            SerializerRecibido.Serialize(writerRecibido, objRecer)
+                            SerializerRecibido.Serialize(writerRecibido, objRespuesta)
                             writerRecibido.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
@@ -390,12 +390,12 @@ Partial Public Class Factura
 
                     ' False with no error number or message. Reasons, if any, come from the error
                     ' list.
-                    If objRecer.archivo Is Nothing Then
+                    If objRespuesta.archivo Is Nothing Then
                         g4ConsultarConstanciaCTGPDF = False
                     Else
                         Dim bits() As Byte
                         Try
-                            bits = Convert.FromBase64String(objRecer.archivo)
+                            bits = Convert.FromBase64String(objRespuesta.archivo)
                             Using fstr As System.IO.FileStream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create _
                                                                                         , System.IO.FileAccess.ReadWrite)
                                 fstr.Write(bits, 0, bits.Length)
@@ -409,11 +409,11 @@ Partial Public Class Factura
 
                     ' Read after the PDF is written, so a failure here can leave the file on disk
                     ' while the function returns False.
-                    If objRecer.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objRecer.arrayErrores.Length
+                    If objRespuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objRespuesta.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(i).descripcion = objRecer.arrayErrores(i)
+                            ag1RespuestaCTGErrores(i).descripcion = objRespuesta.arrayErrores(i)
                         Next
                     End If
 
@@ -471,9 +471,9 @@ Partial Public Class Factura
                         End Try
                     End If
 
-                    Dim objRecer As g4AFIP.consultarConstanciaCTGPDFReturnType = Service.consultarConstanciaCTGPDF(gFEP)
+                    Dim objRespuesta As g4AFIP.consultarConstanciaCTGPDFReturnType = Service.consultarConstanciaCTGPDF(gFEP)
 
-                    If objRecer Is Nothing Then
+                    If objRespuesta Is Nothing Then
                         g4ConsultarConstanciaCTGPDF = False
                         iUltimoNumeroError = 101
                         strUltimoMensajeError = "sin respuesta"
@@ -486,19 +486,19 @@ Partial Public Class Factura
                             Dim SerializerRecibido As New XmlSerializer(GetType(g4AFIP.consultarConstanciaCTGPDFReturnType))
 
                             writerRecibido = New StreamWriter(Me.ArchivoXMLRecibido)
-                            SerializerRecibido.Serialize(writerRecibido, objRecer)
+                            SerializerRecibido.Serialize(writerRecibido, objRespuesta)
                             writerRecibido.Close()
                         Catch ex As Exception
                             strArchivoXMLError = ex.Message
                         End Try
                     End If
 
-                    If objRecer.archivo Is Nothing Then
+                    If objRespuesta.archivo Is Nothing Then
                         g4ConsultarConstanciaCTGPDF = False
                     Else
                         Dim bits() As Byte
                         Try
-                            bits = Convert.FromBase64String(objRecer.archivo)
+                            bits = Convert.FromBase64String(objRespuesta.archivo)
                             Using fstr As System.IO.FileStream = System.IO.File.Open(strRutaArchivo, System.IO.FileMode.Create _
                                                                                         , System.IO.FileAccess.ReadWrite)
                                 fstr.Write(bits, 0, bits.Length)
@@ -510,11 +510,11 @@ Partial Public Class Factura
                         End Try
                     End If
 
-                    If objRecer.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objRecer.arrayErrores.Length
+                    If objRespuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = objRespuesta.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(i).descripcion = objRecer.arrayErrores(i)
+                            ag1RespuestaCTGErrores(i).descripcion = objRespuesta.arrayErrores(i)
                         Next
                     End If
 
