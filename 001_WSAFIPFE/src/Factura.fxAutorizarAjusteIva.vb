@@ -244,29 +244,29 @@ Partial Public Class Factura
                             ii = fxItemsItemCantidad
                             ReDim aItemsT(ii - 1)
                             For x = 0 To fxItemsItemCantidad - 1
-                                Dim fxItemToerT As New FXTEST.ItemType
+                                Dim fxItemT As New FXTEST.ItemType
                                 fxIndiceItem = x
                                 ' Each item's Specified flags are also read after fxIndiceItem is
                                 ' set, so they are taken per pass together with the values below.
-                                fxItemToerT.cantidadSpecified = Not fxItemCantidadNO
-                                fxItemToerT.importeBonificacionSpecified = Not fxItemImporteBonificacionNO
-                                fxItemToerT.importeIVASpecified = Not fxItemImporteIvaNO
-                                fxItemToerT.precioUnitarioSpecified = Not fxItemPrecioUnitarioNO
-                                fxItemToerT.unidadesMtxSpecified = Not fxItemUnidadesMtxNO
+                                fxItemT.cantidadSpecified = Not fxItemCantidadNO
+                                fxItemT.importeBonificacionSpecified = Not fxItemImporteBonificacionNO
+                                fxItemT.importeIVASpecified = Not fxItemImporteIvaNO
+                                fxItemT.precioUnitarioSpecified = Not fxItemPrecioUnitarioNO
+                                fxItemT.unidadesMtxSpecified = Not fxItemUnidadesMtxNO
 
-                                fxItemToerT.cantidad = fxItemCantidad
-                                fxItemToerT.codigo = fxItemCodigo
-                                fxItemToerT.codigoCondicionIVA = fxItemCodigoCondicionIva
-                                fxItemToerT.codigoMtx = fxItemCodigoMtx
-                                fxItemToerT.codigoUnidadMedida = fxItemCodigoUnidadMedida
-                                fxItemToerT.descripcion = fxItemDescripcion
-                                fxItemToerT.importeBonificacion = fxItemImporteBonificacion
-                                fxItemToerT.importeItem = fxItemImporteItem
-                                fxItemToerT.importeIVA = fxItemImporteIva
-                                fxItemToerT.precioUnitario = fxItemPrecioUnitario
-                                fxItemToerT.unidadesMtx = fxItemUnidadesMtx
+                                fxItemT.cantidad = fxItemCantidad
+                                fxItemT.codigo = fxItemCodigo
+                                fxItemT.codigoCondicionIVA = fxItemCodigoCondicionIva
+                                fxItemT.codigoMtx = fxItemCodigoMtx
+                                fxItemT.codigoUnidadMedida = fxItemCodigoUnidadMedida
+                                fxItemT.descripcion = fxItemDescripcion
+                                fxItemT.importeBonificacion = fxItemImporteBonificacion
+                                fxItemT.importeItem = fxItemImporteItem
+                                fxItemT.importeIVA = fxItemImporteIva
+                                fxItemT.precioUnitario = fxItemPrecioUnitario
+                                fxItemT.unidadesMtx = fxItemUnidadesMtx
 
-                                aItemsT(x) = fxItemToerT
+                                aItemsT(x) = fxItemT
                             Next
                         End If
                         FEFacturaT.arrayItems = aItemsT
@@ -585,27 +585,27 @@ Partial Public Class Factura
                             ii = fxItemsItemCantidad
                             ReDim aItems(ii - 1)
                             For x = 0 To fxItemsItemCantidad - 1
-                                Dim fxItemToer As New WSAFIPFEC.FXTEST.ItemType
+                                Dim fxItem As New WSAFIPFEC.FXTEST.ItemType
                                 fxIndiceItem = x
-                                fxItemToer.cantidadSpecified = Not fxItemCantidadNO
-                                fxItemToer.importeBonificacionSpecified = Not fxItemImporteBonificacionNO
-                                fxItemToer.importeIVASpecified = Not fxItemImporteIvaNO
-                                fxItemToer.precioUnitarioSpecified = Not fxItemPrecioUnitarioNO
-                                fxItemToer.unidadesMtxSpecified = Not fxItemUnidadesMtxNO
+                                fxItem.cantidadSpecified = Not fxItemCantidadNO
+                                fxItem.importeBonificacionSpecified = Not fxItemImporteBonificacionNO
+                                fxItem.importeIVASpecified = Not fxItemImporteIvaNO
+                                fxItem.precioUnitarioSpecified = Not fxItemPrecioUnitarioNO
+                                fxItem.unidadesMtxSpecified = Not fxItemUnidadesMtxNO
 
-                                fxItemToer.cantidad = fxItemCantidad
-                                fxItemToer.codigo = fxItemCodigo
-                                fxItemToer.codigoCondicionIVA = fxItemCodigoCondicionIva
-                                fxItemToer.codigoMtx = fxItemCodigoMtx
-                                fxItemToer.codigoUnidadMedida = fxItemCodigoUnidadMedida
-                                fxItemToer.descripcion = fxItemDescripcion
-                                fxItemToer.importeBonificacion = fxItemImporteBonificacion
-                                fxItemToer.importeItem = fxItemImporteItem
-                                fxItemToer.importeIVA = fxItemImporteIva
-                                fxItemToer.precioUnitario = fxItemPrecioUnitario
-                                fxItemToer.unidadesMtx = fxItemUnidadesMtx
+                                fxItem.cantidad = fxItemCantidad
+                                fxItem.codigo = fxItemCodigo
+                                fxItem.codigoCondicionIVA = fxItemCodigoCondicionIva
+                                fxItem.codigoMtx = fxItemCodigoMtx
+                                fxItem.codigoUnidadMedida = fxItemCodigoUnidadMedida
+                                fxItem.descripcion = fxItemDescripcion
+                                fxItem.importeBonificacion = fxItemImporteBonificacion
+                                fxItem.importeItem = fxItemImporteItem
+                                fxItem.importeIVA = fxItemImporteIva
+                                fxItem.precioUnitario = fxItemPrecioUnitario
+                                fxItem.unidadesMtx = fxItemUnidadesMtx
 
-                                aItems(x) = fxItemToer
+                                aItems(x) = fxItem
                             Next
                         End If
                         FEFactura.arrayItems = aItems
