@@ -64,7 +64,7 @@ Partial Public Class Factura
                         ' Define the variables
                         Dim t As FXTEST.ComprobanteType = New FXTEST.ComprobanteType()
                         Dim srv As FXTEST.MTXCAService = New FXTEST.MTXCAService()
-                        Dim ids() As FXTEST.CompradorType = New FXTEST.CompradorType(0) {}
+                        Dim compradores() As FXTEST.CompradorType = New FXTEST.CompradorType(0) {}
                         Dim actividades() As FXTEST.ActividadType = New FXTEST.ActividadType(0) {}
                         Dim evento As FXTEST.CodigoDescripcionType = Nothing
                         Dim fi As FXTEST.ComprobanteCAEResponseType = Nothing
@@ -80,11 +80,11 @@ Partial Public Class Factura
                         ' and indexPermisoItemCantidad is always 0. Every loop therefore runs from
                         ' 0 to count - 1.
                         iPermisoCantidadItemsOriginal = fxItemsItemCantidad
-                        Dim asociados As FXTEST.ComprobanteAsociadoType
+                        Dim asociado As FXTEST.ComprobanteAsociadoType
                         ' Each array starts with one null slot. Each section below either replaces
                         ' it with count elements or drops it, so the request never carries that
                         ' empty slot.
-                        Dim asociado() As FXTEST.ComprobanteAsociadoType = New FXTEST.ComprobanteAsociadoType(0) {}
+                        Dim asociados() As FXTEST.ComprobanteAsociadoType = New FXTEST.ComprobanteAsociadoType(0) {}
 
                         Dim subtotal As FXTEST.SubtotalIVAType
                         Dim subtotales() As FXTEST.SubtotalIVAType = New FXTEST.SubtotalIVAType(0) {}
@@ -204,30 +204,30 @@ Partial Public Class Factura
                         If fxComprobantesAsociadosItemCantidad = 0 Then
                             ' With no related vouchers the array becomes Nothing, so the element
                             ' is left out instead of holding the initial null slot.
-                            asociado = Nothing
+                            asociados = Nothing
                         Else
                             iPermisoCantidadItemsOriginal = fxComprobantesAsociadosItemCantidad
                             ' ReDim takes the upper bound, so a count of 3 gives slots 0 to 2.
-                            ReDim asociado(iPermisoCantidadItemsOriginal - 1)
+                            ReDim asociados(iPermisoCantidadItemsOriginal - 1)
                             indexPermisoItemCantidad = 0
                             For index = indexPermisoItemCantidad To fxComprobantesAsociadosItemCantidad - 1
                                 ' cada Comprobante Asociado del banco de asociados
-                                asociados = New FXTEST.ComprobanteAsociadoType()
+                                asociado = New FXTEST.ComprobanteAsociadoType()
                                 ' Each pass sets fxIndiceItem to the current position before
                                 ' reading the element values. Every list below follows the same
                                 ' pattern.
                                 fxIndiceItem = index
-                                asociados.codigoTipoComprobante = fxComprobanteAsosiadoCodigoTipoComprobante
-                                asociados.numeroComprobante = fxComprobanteAsosiadoNumeroComprobante
-                                asociados.numeroPuntoVenta = fxComprobanteAsosiadoNumeroPuntoVenta
-                                asociados.cuit = fxComprobanteAsosiadoCUIT
+                                asociado.codigoTipoComprobante = fxComprobanteAsosiadoCodigoTipoComprobante
+                                asociado.numeroComprobante = fxComprobanteAsosiadoNumeroComprobante
+                                asociado.numeroPuntoVenta = fxComprobanteAsosiadoNumeroPuntoVenta
+                                asociado.cuit = fxComprobanteAsosiadoCUIT
                                 ' When the related voucher has no CUIT, cuitSpecified is False and
                                 ' the CUIT element is omitted.
-                                asociados.cuitSpecified = Not fxComprobanteAsosiadoCUITNO
-                                asociado(index) = asociados
+                                asociado.cuitSpecified = Not fxComprobanteAsosiadoCUITNO
+                                asociados(index) = asociado
                             Next
                         End If
-                        t.arrayComprobantesAsociados = asociado
+                        t.arrayComprobantesAsociados = asociados
 
                         ' The period object is created only when the start date is given. A
                         ' non-empty end date therefore needs a non-empty start date; otherwise
@@ -318,7 +318,7 @@ Partial Public Class Factura
                                 comprador = Nothing
                             Else
                                 iPermisoCantidadItemsOriginal = F1DetalleCompradorItemCantidad
-                                ReDim ids(iPermisoCantidadItemsOriginal - 1)
+                                ReDim compradores(iPermisoCantidadItemsOriginal - 1)
                                 indexPermisoItemCantidad = 0
                                 For index = indexPermisoItemCantidad To F1DetalleCompradorItemCantidad - 1
                                     ' cada comprador del banco de compradores
@@ -329,9 +329,9 @@ Partial Public Class Factura
                                     comprador.numeroDocumento = F1DetalleCompradorDocNro
                                     comprador.codigoTipoDocumento = F1DetalleCompradorDocTipo
                                     comprador.porcentaje = F1DetalleCompradorPorcentaje
-                                    ids(index) = comprador
+                                    compradores(index) = comprador
                                 Next
-                                t.arrayCompradores = ids
+                                t.arrayCompradores = compradores
                             End If
                         Catch ex As Exception
                         End Try
@@ -610,7 +610,7 @@ Partial Public Class Factura
                         ' Define the variables
                         Dim t As WSAFIPFEC.FXTEST.ComprobanteType = New WSAFIPFEC.FXTEST.ComprobanteType()
                         Dim srv As WSAFIPFEC.FXTEST.MTXCAService = New WSAFIPFEC.FXTEST.MTXCAService()
-                        Dim ids() As WSAFIPFEC.FXTEST.CompradorType = New WSAFIPFEC.FXTEST.CompradorType(0) {}
+                        Dim compradores() As WSAFIPFEC.FXTEST.CompradorType = New WSAFIPFEC.FXTEST.CompradorType(0) {}
                         Dim evento As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
                         Dim fi As WSAFIPFEC.FXTEST.ComprobanteCAEResponseType = Nothing
                         Dim observaciones() As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
@@ -625,8 +625,8 @@ Partial Public Class Factura
                         srv.Url = fxDireccionServicioURL
 
                         iPermisoCantidadItemsOriginal = fxItemsItemCantidad
-                        Dim asociados As WSAFIPFEC.FXTEST.ComprobanteAsociadoType
-                        Dim asociado() As WSAFIPFEC.FXTEST.ComprobanteAsociadoType = New WSAFIPFEC.FXTEST.ComprobanteAsociadoType(0) {}
+                        Dim asociado As WSAFIPFEC.FXTEST.ComprobanteAsociadoType
+                        Dim asociados() As WSAFIPFEC.FXTEST.ComprobanteAsociadoType = New WSAFIPFEC.FXTEST.ComprobanteAsociadoType(0) {}
 
                         Dim subtotal As WSAFIPFEC.FXTEST.SubtotalIVAType
                         Dim subtotales() As WSAFIPFEC.FXTEST.SubtotalIVAType = New WSAFIPFEC.FXTEST.SubtotalIVAType(0) {}
@@ -744,24 +744,24 @@ Partial Public Class Factura
                         ' BANCO DE COMPROBANTES ASOCIADOS
 
                         If fxComprobantesAsociadosItemCantidad = 0 Then
-                            asociado = Nothing
+                            asociados = Nothing
                         Else
                             iPermisoCantidadItemsOriginal = fxComprobantesAsociadosItemCantidad
-                            ReDim asociado(iPermisoCantidadItemsOriginal - 1)
+                            ReDim asociados(iPermisoCantidadItemsOriginal - 1)
                             indexPermisoItemCantidad = 0
                             For index = indexPermisoItemCantidad To fxComprobantesAsociadosItemCantidad - 1
                                 ' cada Comprobante Asociado del banco de asociados
-                                asociados = New WSAFIPFEC.FXTEST.ComprobanteAsociadoType()
+                                asociado = New WSAFIPFEC.FXTEST.ComprobanteAsociadoType()
                                 fxIndiceItem = index
-                                asociados.codigoTipoComprobante = fxComprobanteAsosiadoCodigoTipoComprobante
-                                asociados.numeroComprobante = fxComprobanteAsosiadoNumeroComprobante
-                                asociados.numeroPuntoVenta = fxComprobanteAsosiadoNumeroPuntoVenta
-                                asociados.cuitSpecified = Not fxComprobanteAsosiadoCUITNO
-                                asociados.cuit = fxComprobanteAsosiadoCUIT
-                                asociado(index) = asociados
+                                asociado.codigoTipoComprobante = fxComprobanteAsosiadoCodigoTipoComprobante
+                                asociado.numeroComprobante = fxComprobanteAsosiadoNumeroComprobante
+                                asociado.numeroPuntoVenta = fxComprobanteAsosiadoNumeroPuntoVenta
+                                asociado.cuitSpecified = Not fxComprobanteAsosiadoCUITNO
+                                asociado.cuit = fxComprobanteAsosiadoCUIT
+                                asociados(index) = asociado
                             Next
                         End If
-                        t.arrayComprobantesAsociados = asociado
+                        t.arrayComprobantesAsociados = asociados
 
                         ' As in test mode, an end date needs a start date, because only the
                         ' start-date branch creates the period object.
@@ -845,7 +845,7 @@ Partial Public Class Factura
                             comprador = Nothing
                         Else
                             iPermisoCantidadItemsOriginal = F1DetalleCompradorItemCantidad
-                            ReDim ids(iPermisoCantidadItemsOriginal - 1)
+                            ReDim compradores(iPermisoCantidadItemsOriginal - 1)
                             indexPermisoItemCantidad = 0
                             For index = indexPermisoItemCantidad To F1DetalleCompradorItemCantidad - 1
                                 ' cada comprador del banco de compradores
@@ -854,9 +854,9 @@ Partial Public Class Factura
                                 comprador.numeroDocumento = F1DetalleCompradorDocNro
                                 comprador.codigoTipoDocumento = F1DetalleCompradorDocTipo
                                 comprador.porcentaje = F1DetalleCompradorPorcentaje
-                                ids(index) = comprador
+                                compradores(index) = comprador
                             Next
-                            t.arrayCompradores = ids
+                            t.arrayCompradores = compradores
                         End If
 
                         If fxItemsItemCantidad = 0 Then
