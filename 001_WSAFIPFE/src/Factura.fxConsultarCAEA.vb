@@ -78,7 +78,7 @@ Partial Public Class Factura
                     Dim miResultadoGet3 As WSAFIPFEC.FXTEST.CAEAResponseType = Nothing
                     Dim miResultadoError3 As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
                     Dim miResultadoEvents3 As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
-                    Dim lngConsultarCAEAStr As Long
+                    Dim lngCAEA As Long
                     Dim miResultadoService3 As New WSAFIPFEC.FXTEST.MTXCAService
                     ' An empty ProxyUserName leaves the client's default proxy in place. Otherwise
                     ' the proxy comes from proxydatos.
@@ -91,9 +91,9 @@ Partial Public Class Factura
                     ' A strCAEA that does not convert to Long throws here, before the Try below.
                     ' The exception reaches the caller instead of setting error 516 or the error
                     ' list.
-                    lngConsultarCAEAStr = CType(strCAEA, Long)
+                    lngCAEA = CType(strCAEA, Long)
                     Try
-                        miResultadoGet3 = miResultadoService3.consultarCAEA(objAuth, lngConsultarCAEAStr, miResultadoError3, miResultadoEvents3)
+                        miResultadoGet3 = miResultadoService3.consultarCAEA(objAuth, lngCAEA, miResultadoError3, miResultadoEvents3)
                         ' Saving the response file is optional and cannot fail the query. Any
                         ' write error goes only to strArchivoXMLError, and the result still
                         ' depends on the service response.
@@ -113,22 +113,22 @@ Partial Public Class Factura
                         ' from 0 To -1, which gives an empty array.
                         If miResultadoError3 Is Nothing Then
                             ifxErrorItemCantidad = 0
-                            Dim lupk As Integer
+                            Dim i As Integer
                             ReDim afxError(0 To fxErrorItemCantidad - 1)
-                            For lupk = 0 To fxErrorItemCantidad - 1
-                                afxError(lupk).code = CInt(miResultadoError3(lupk).codigo)
-                                afxError(lupk).msg = miResultadoError3(lupk).descripcion
+                            For i = 0 To fxErrorItemCantidad - 1
+                                afxError(i).code = CInt(miResultadoError3(i).codigo)
+                                afxError(i).msg = miResultadoError3(i).descripcion
                             Next
                         Else
                             ' One afxError entry per returned error. A codigo that does not fit
                             ' CInt throws and ends up as error 516.
                             ifxErrorItemCantidad = miResultadoError3.Length
-                            Dim lupk As Integer
+                            Dim i As Integer
                             ReDim afxError(0 To fxErrorItemCantidad - 1)
 
-                            For lupk = 0 To fxErrorItemCantidad - 1
-                                afxError(lupk).code = CInt(miResultadoError3(lupk).codigo)
-                                afxError(lupk).msg = miResultadoError3(lupk).descripcion
+                            For i = 0 To fxErrorItemCantidad - 1
+                                afxError(i).code = CInt(miResultadoError3(i).codigo)
+                                afxError(i).msg = miResultadoError3(i).descripcion
                             Next
                         End If
                         ' Set only after afxError has been rebuilt from this response. A success
@@ -138,21 +138,21 @@ Partial Public Class Factura
                         iUltimoNumeroError = fxErrorCode1
                         If miResultadoEvents3 Is Nothing Then
                             ifxEventItemCantidad = 0
-                            Dim lupk As Integer
+                            Dim i As Integer
                             ReDim afxEvent(0 To fxEventItemCantidad - 1)
-                            For lupk = 0 To fxEventItemCantidad - 1
-                                afxEvent(lupk).code = CInt(miResultadoEvents3.codigo)
-                                afxEvent(lupk).msg = miResultadoEvents3.descripcion
+                            For i = 0 To fxEventItemCantidad - 1
+                                afxEvent(i).code = CInt(miResultadoEvents3.codigo)
+                                afxEvent(i).msg = miResultadoEvents3.descripcion
                             Next
                         Else
                             ' The service returns at most one event object, not an array. The
                             ' event list therefore has either zero or one entry.
                             ifxEventItemCantidad = 1
-                            Dim lupk As Integer
+                            Dim i As Integer
                             ReDim afxEvent(0 To fxEventItemCantidad - 1)
-                            For lupk = 0 To fxEventItemCantidad - 1
-                                afxEvent(lupk).code = CInt(miResultadoEvents3.codigo)
-                                afxEvent(lupk).msg = miResultadoEvents3.descripcion
+                            For i = 0 To fxEventItemCantidad - 1
+                                afxEvent(i).code = CInt(miResultadoEvents3.codigo)
+                                afxEvent(i).msg = miResultadoEvents3.descripcion
                             Next
 
                         End If
@@ -177,11 +177,11 @@ Partial Public Class Factura
                     Catch ex As SoapException
                         fxConsultarCAEA = False
                         ifxErrorItemCantidad = 1
-                        Dim lupk As Integer
+                        Dim i As Integer
                         ReDim afxError(0 To fxErrorItemCantidad - 1)
-                        For lupk = 0 To fxErrorItemCantidad - 1
-                            afxError(lupk).msg = ex.Message
-                            afxError(lupk).code = 0
+                        For i = 0 To fxErrorItemCantidad - 1
+                            afxError(i).msg = ex.Message
+                            afxError(i).code = 0
                         Next
                         strUltimoMensajeError = ex.Message + "." + ex.Code.ToString()
                         iUltimoNumeroError = 13
@@ -218,7 +218,7 @@ Partial Public Class Factura
                     Dim miResultadoGet3 As WSAFIPFEC.FXTEST.CAEAResponseType = Nothing
                     Dim miResultadoError3 As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
                     Dim miResultadoEvents3 As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
-                    Dim lngConsultarCAEAStr As Long
+                    Dim lngCAEA As Long
                     Dim miResultadoService3 As New WSAFIPFEC.FXTEST.MTXCAService
                     If ProxyUserName = "" Then
 
@@ -232,9 +232,9 @@ Partial Public Class Factura
                     ' A strCAEA that does not convert to Long throws here, before the Try below.
                     ' The exception reaches the caller instead of setting error 516 or the error
                     ' list.
-                    lngConsultarCAEAStr = CType(strCAEA, Long)
+                    lngCAEA = CType(strCAEA, Long)
                     Try
-                        miResultadoGet3 = miResultadoService3.consultarCAEA(objAuth2, lngConsultarCAEAStr, miResultadoError3, miResultadoEvents3)
+                        miResultadoGet3 = miResultadoService3.consultarCAEA(objAuth2, lngCAEA, miResultadoError3, miResultadoEvents3)
                         ' Saving the response file is optional and cannot fail the query. Any
                         ' write error goes only to strArchivoXMLError, and the result still
                         ' depends on the service response.
@@ -254,22 +254,22 @@ Partial Public Class Factura
                         ' from 0 To -1, which gives an empty array.
                         If miResultadoError3 Is Nothing Then
                             ifxErrorItemCantidad = 0
-                            Dim lupk As Integer
+                            Dim i As Integer
                             ReDim afxError(0 To fxErrorItemCantidad - 1)
-                            For lupk = 0 To fxErrorItemCantidad - 1
-                                afxError(lupk).code = CInt(miResultadoError3(lupk).codigo)
-                                afxError(lupk).msg = miResultadoError3(lupk).descripcion
+                            For i = 0 To fxErrorItemCantidad - 1
+                                afxError(i).code = CInt(miResultadoError3(i).codigo)
+                                afxError(i).msg = miResultadoError3(i).descripcion
                             Next
                         Else
                             ' One afxError entry per returned error. A codigo that does not fit
                             ' CInt throws and ends up as error 516.
                             ifxErrorItemCantidad = miResultadoError3.Length
-                            Dim lupk As Integer
+                            Dim i As Integer
                             ReDim afxError(0 To fxErrorItemCantidad - 1)
 
-                            For lupk = 0 To fxErrorItemCantidad - 1
-                                afxError(lupk).code = CInt(miResultadoError3(lupk).codigo)
-                                afxError(lupk).msg = miResultadoError3(lupk).descripcion
+                            For i = 0 To fxErrorItemCantidad - 1
+                                afxError(i).code = CInt(miResultadoError3(i).codigo)
+                                afxError(i).msg = miResultadoError3(i).descripcion
                             Next
                         End If
                         ' Set only after afxError has been rebuilt from this response. A success
@@ -279,21 +279,21 @@ Partial Public Class Factura
                         iUltimoNumeroError = fxErrorCode1
                         If miResultadoEvents3 Is Nothing Then
                             ifxEventItemCantidad = 0
-                            Dim lupk As Integer
+                            Dim i As Integer
                             ReDim afxEvent(0 To fxEventItemCantidad - 1)
-                            For lupk = 0 To fxEventItemCantidad - 1
-                                afxEvent(lupk).code = CInt(miResultadoEvents3.codigo)
-                                afxEvent(lupk).msg = miResultadoEvents3.descripcion
+                            For i = 0 To fxEventItemCantidad - 1
+                                afxEvent(i).code = CInt(miResultadoEvents3.codigo)
+                                afxEvent(i).msg = miResultadoEvents3.descripcion
                             Next
                         Else
                             ' The service returns at most one event object, not an array. The
                             ' event list therefore has either zero or one entry.
                             ifxEventItemCantidad = 1
-                            Dim lupk As Integer
+                            Dim i As Integer
                             ReDim afxEvent(0 To fxEventItemCantidad - 1)
-                            For lupk = 0 To fxEventItemCantidad - 1
-                                afxEvent(lupk).code = CInt(miResultadoEvents3.codigo)
-                                afxEvent(lupk).msg = miResultadoEvents3.descripcion
+                            For i = 0 To fxEventItemCantidad - 1
+                                afxEvent(i).code = CInt(miResultadoEvents3.codigo)
+                                afxEvent(i).msg = miResultadoEvents3.descripcion
                             Next
 
                         End If
@@ -318,11 +318,11 @@ Partial Public Class Factura
                     Catch ex As SoapException
                         fxConsultarCAEA = False
                         ifxErrorItemCantidad = 1
-                        Dim lupk As Integer
+                        Dim i As Integer
                         ReDim afxError(0 To fxErrorItemCantidad - 1)
-                        For lupk = 0 To fxErrorItemCantidad - 1
-                            afxError(lupk).msg = ex.Message
-                            afxError(lupk).code = 0
+                        For i = 0 To fxErrorItemCantidad - 1
+                            afxError(i).msg = ex.Message
+                            afxError(i).code = 0
                         Next
                         strUltimoMensajeError = ex.Message + "." + ex.Code.ToString()
                         iUltimoNumeroError = 13
@@ -398,11 +398,11 @@ Partial Public Class Factura
                     Dim miResultado2 As WSAFIPFEC.FXTEST.ResultadoSimpleType
                     Dim miResultadoError3 As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
                     Dim miResultadoEvents3 As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
-                    Dim lngAutorizadoHasta3 As Long
+                    Dim lngCAEA As Long
                     Dim miResultadoService3 As New WSAFIPFEC.FXTEST.MTXCAService
                     ' A strCAEA that does not convert to Long throws here, outside the Try that
                     ' wraps the service call, so the exception reaches the caller.
-                    lngAutorizadoHasta3 = CType(strCAEA, Long)
+                    lngCAEA = CType(strCAEA, Long)
                     If ProxyUserName = "" Then
 
                     Else
@@ -410,7 +410,7 @@ Partial Public Class Factura
                     End If
                     Try
 
-                        miResultado2 = miResultadoService3.informarCAEANoUtilizado(objAuth, lngAutorizadoHasta3, miFecha, miResultadoError3, miResultadoEvents3)
+                        miResultado2 = miResultadoService3.informarCAEANoUtilizado(objAuth, lngCAEA, miFecha, miResultadoError3, miResultadoEvents3)
                         ' The emission date comes back through the out parameter. It is copied
                         ' before the response file and error handling, so it is set even when the
                         ' result is R.
@@ -431,20 +431,20 @@ Partial Public Class Factura
                         End If
                         If miResultadoError3 Is Nothing Then
                             ifxErrorItemCantidad = 0
-                            Dim lupk As Integer
+                            Dim i As Integer
                             ReDim afxError(0 To fxErrorItemCantidad - 1)
-                            For lupk = 0 To fxErrorItemCantidad - 1
-                                afxError(lupk).code = CInt(miResultadoError3(lupk).codigo)
-                                afxError(lupk).msg = miResultadoError3(lupk).descripcion
+                            For i = 0 To fxErrorItemCantidad - 1
+                                afxError(i).code = CInt(miResultadoError3(i).codigo)
+                                afxError(i).msg = miResultadoError3(i).descripcion
                             Next
                         Else
                             ifxErrorItemCantidad = miResultadoError3.Length
-                            Dim lupk As Integer
+                            Dim i As Integer
                             ReDim afxError(0 To fxErrorItemCantidad - 1)
 
-                            For lupk = 0 To fxErrorItemCantidad - 1
-                                afxError(lupk).code = CInt(miResultadoError3(lupk).codigo)
-                                afxError(lupk).msg = miResultadoError3(lupk).descripcion
+                            For i = 0 To fxErrorItemCantidad - 1
+                                afxError(i).code = CInt(miResultadoError3(i).codigo)
+                                afxError(i).msg = miResultadoError3(i).descripcion
                             Next
                         End If
                         ' Set only after afxError has been rebuilt from this response.
@@ -452,21 +452,21 @@ Partial Public Class Factura
                         iUltimoNumeroError = fxErrorCode1
                         If miResultadoEvents3 Is Nothing Then
                             ifxEventItemCantidad = 0
-                            Dim lupk As Integer
+                            Dim i As Integer
                             ReDim afxEvent(0 To fxEventItemCantidad - 1)
-                            For lupk = 0 To fxEventItemCantidad - 1
-                                afxEvent(lupk).code = CInt(miResultadoEvents3.codigo)
-                                afxEvent(lupk).msg = miResultadoEvents3.descripcion
+                            For i = 0 To fxEventItemCantidad - 1
+                                afxEvent(i).code = CInt(miResultadoEvents3.codigo)
+                                afxEvent(i).msg = miResultadoEvents3.descripcion
                             Next
                         Else
                             ' The service returns at most one event object, so the event list has
                             ' zero or one entry.
                             ifxEventItemCantidad = 1
-                            Dim lupk As Integer
+                            Dim i As Integer
                             ReDim afxEvent(0 To fxEventItemCantidad - 1)
-                            For lupk = 0 To fxEventItemCantidad - 1
-                                afxEvent(lupk).code = CInt(miResultadoEvents3.codigo)
-                                afxEvent(lupk).msg = miResultadoEvents3.descripcion
+                            For i = 0 To fxEventItemCantidad - 1
+                                afxEvent(i).code = CInt(miResultadoEvents3.codigo)
+                                afxEvent(i).msg = miResultadoEvents3.descripcion
                             Next
 
                         End If
@@ -482,11 +482,11 @@ Partial Public Class Factura
                     Catch ex As SoapException
                         fxInformarCAEANoUtilizado = False
                         ifxErrorItemCantidad = 1
-                        Dim lupk As Integer
+                        Dim i As Integer
                         ReDim afxError(0 To fxErrorItemCantidad - 1)
-                        For lupk = 0 To fxErrorItemCantidad - 1
-                            afxError(lupk).msg = ex.Message
-                            afxError(lupk).code = 0
+                        For i = 0 To fxErrorItemCantidad - 1
+                            afxError(i).msg = ex.Message
+                            afxError(i).code = 0
                         Next
                         strUltimoMensajeError = ex.Message + "." + ex.Code.ToString()
                         iUltimoNumeroError = 13
@@ -531,11 +531,11 @@ Partial Public Class Factura
                     Dim miResultado2 As WSAFIPFEC.FXTEST.ResultadoSimpleType = WSAFIPFEC.FXTEST.ResultadoSimpleType.A
                     Dim miResultadoError3 As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
                     Dim miResultadoEvents3 As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
-                    Dim lngAutorizadoHasta3 As Long
+                    Dim lngCAEA As Long
                     Dim miResultadoService3 As New WSAFIPFEC.FXTEST.MTXCAService
                     ' A strCAEA that does not convert to Long throws here, outside the Try that
                     ' wraps the service call, so the exception reaches the caller.
-                    lngAutorizadoHasta3 = CType(strCAEA, Long)
+                    lngCAEA = CType(strCAEA, Long)
                     If ProxyUserName = "" Then
 
                     Else
@@ -546,7 +546,7 @@ Partial Public Class Factura
                     miResultadoService3.Url = fxDireccionServicioURL
                     Try
 
-                        miResultado2 = miResultadoService3.informarCAEANoUtilizado(objAuth2, lngAutorizadoHasta3, miFecha, miResultadoError3, miResultadoEvents3)
+                        miResultado2 = miResultadoService3.informarCAEANoUtilizado(objAuth2, lngCAEA, miFecha, miResultadoError3, miResultadoEvents3)
                         ' The emission date comes back through the out parameter. It is copied
                         ' before the response file and error handling, so it is set even when the
                         ' result is R.
@@ -567,20 +567,20 @@ Partial Public Class Factura
                         End If
                         If miResultadoError3 Is Nothing Then
                             ifxErrorItemCantidad = 0
-                            Dim lupk As Integer
+                            Dim i As Integer
                             ReDim afxError(0 To fxErrorItemCantidad - 1)
-                            For lupk = 0 To fxErrorItemCantidad - 1
-                                afxError(lupk).code = CInt(miResultadoError3(lupk).codigo)
-                                afxError(lupk).msg = miResultadoError3(lupk).descripcion
+                            For i = 0 To fxErrorItemCantidad - 1
+                                afxError(i).code = CInt(miResultadoError3(i).codigo)
+                                afxError(i).msg = miResultadoError3(i).descripcion
                             Next
                         Else
                             ifxErrorItemCantidad = miResultadoError3.Length
-                            Dim lupk As Integer
+                            Dim i As Integer
                             ReDim afxError(0 To fxErrorItemCantidad - 1)
 
-                            For lupk = 0 To fxErrorItemCantidad - 1
-                                afxError(lupk).code = CInt(miResultadoError3(lupk).codigo)
-                                afxError(lupk).msg = miResultadoError3(lupk).descripcion
+                            For i = 0 To fxErrorItemCantidad - 1
+                                afxError(i).code = CInt(miResultadoError3(i).codigo)
+                                afxError(i).msg = miResultadoError3(i).descripcion
                             Next
                         End If
                         ' Set only after afxError has been rebuilt from this response.
@@ -588,21 +588,21 @@ Partial Public Class Factura
                         iUltimoNumeroError = fxErrorCode1
                         If miResultadoEvents3 Is Nothing Then
                             ifxEventItemCantidad = 0
-                            Dim lupk As Integer
+                            Dim i As Integer
                             ReDim afxEvent(0 To fxEventItemCantidad - 1)
-                            For lupk = 0 To fxEventItemCantidad - 1
-                                afxEvent(lupk).code = CInt(miResultadoEvents3.codigo)
-                                afxEvent(lupk).msg = miResultadoEvents3.descripcion
+                            For i = 0 To fxEventItemCantidad - 1
+                                afxEvent(i).code = CInt(miResultadoEvents3.codigo)
+                                afxEvent(i).msg = miResultadoEvents3.descripcion
                             Next
                         Else
                             ' The service returns at most one event object, so the event list has
                             ' zero or one entry.
                             ifxEventItemCantidad = 1
-                            Dim lupk As Integer
+                            Dim i As Integer
                             ReDim afxEvent(0 To fxEventItemCantidad - 1)
-                            For lupk = 0 To fxEventItemCantidad - 1
-                                afxEvent(lupk).code = CInt(miResultadoEvents3.codigo)
-                                afxEvent(lupk).msg = miResultadoEvents3.descripcion
+                            For i = 0 To fxEventItemCantidad - 1
+                                afxEvent(i).code = CInt(miResultadoEvents3.codigo)
+                                afxEvent(i).msg = miResultadoEvents3.descripcion
                             Next
 
                         End If
@@ -618,11 +618,11 @@ Partial Public Class Factura
                     Catch ex As SoapException
                         fxInformarCAEANoUtilizado = False
                         ifxErrorItemCantidad = 1
-                        Dim lupk As Integer
+                        Dim i As Integer
                         ReDim afxError(0 To fxErrorItemCantidad - 1)
-                        For lupk = 0 To fxErrorItemCantidad - 1
-                            afxError(lupk).msg = ex.Message
-                            afxError(lupk).code = 0
+                        For i = 0 To fxErrorItemCantidad - 1
+                            afxError(i).msg = ex.Message
+                            afxError(i).code = 0
                         Next
                         strUltimoMensajeError = ex.Message + "." + ex.Code.ToString()
                         iUltimoNumeroError = 13
