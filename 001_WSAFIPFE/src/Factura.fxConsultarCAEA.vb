@@ -169,10 +169,10 @@ Partial Public Class Factura
                         aFxCAEAs(fxIndiceItem).strFxRespuestaCAEA = CStr(miResultadoGet3.caea)
                         aFxCAEAs(fxIndiceItem).iFxRespuestaCAEAPeriodo = miResultadoGet3.periodo
                         aFxCAEAs(fxIndiceItem).iFxRespuestaCAEAOrden = CInt(miResultadoGet3.orden)
-                        aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaHasta = CDate(miResultadoGet3.fechaHasta)
-                        aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaDesde = CDate(miResultadoGet3.fechaDesde)
-                        aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaTopeInforme = CDate(miResultadoGet3.fechaTopeInforme)
-                        aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaProceso = CDate(miResultadoGet3.fechaProceso)
+                        aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaHasta = miResultadoGet3.fechaHasta
+                        aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaDesde = miResultadoGet3.fechaDesde
+                        aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaTopeInforme = miResultadoGet3.fechaTopeInforme
+                        aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaProceso = miResultadoGet3.fechaProceso
                         fxConsultarCAEA = True
                     Catch ex As SoapException
                         fxConsultarCAEA = False
@@ -310,10 +310,10 @@ Partial Public Class Factura
                         aFxCAEAs(fxIndiceItem).strFxRespuestaCAEA = CStr(miResultadoGet3.caea)
                         aFxCAEAs(fxIndiceItem).iFxRespuestaCAEAPeriodo = miResultadoGet3.periodo
                         aFxCAEAs(fxIndiceItem).iFxRespuestaCAEAOrden = CInt(miResultadoGet3.orden)
-                        aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaHasta = CDate(miResultadoGet3.fechaHasta)
-                        aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaDesde = CDate(miResultadoGet3.fechaDesde)
-                        aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaTopeInforme = CDate(miResultadoGet3.fechaTopeInforme)
-                        aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaProceso = CDate(miResultadoGet3.fechaProceso)
+                        aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaHasta = miResultadoGet3.fechaHasta
+                        aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaDesde = miResultadoGet3.fechaDesde
+                        aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaTopeInforme = miResultadoGet3.fechaTopeInforme
+                        aFxCAEAs(fxIndiceItem).dFxRespuestaCAEAFechaProceso = miResultadoGet3.fechaProceso
                         fxConsultarCAEA = True
                     Catch ex As SoapException
                         fxConsultarCAEA = False
