@@ -207,7 +207,7 @@ Partial Public Class Factura
                                 fxIndiceItem = intFor
                                 FXTestComprobanteAsociado.codigoTipoComprobante = CShort(fxComprobanteAsosiadoCodigoTipoComprobante)
                                 FXTestComprobanteAsociado.numeroComprobante = CLng(fxComprobanteAsosiadoNumeroComprobante)
-                                FXTestComprobanteAsociado.numeroPuntoVenta = CInt(fxComprobanteAsosiadoNumeroPuntoVenta)
+                                FXTestComprobanteAsociado.numeroPuntoVenta = fxComprobanteAsosiadoNumeroPuntoVenta
                                 FXTestComprobanteAsociado.cuit = CLng(fxComprobanteAsosiadoCUIT)
                                 FXTestComprobanteAsociado.cuitSpecified = Not fxComprobanteAsosiadoCUITNO
                                 FXTestComprobantesAsociados(intFor) = FXTestComprobanteAsociado
