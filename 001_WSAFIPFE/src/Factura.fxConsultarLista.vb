@@ -89,7 +89,7 @@ Partial Public Class Factura
                     Try
                         Dim oServicio As New FXTEST.MTXCAService
                         Dim oErr As FXTEST.CodigoDescripcionType = Nothing
-                        Dim optAdi As FXTEST.PuntoVentaType() = Nothing
+                        Dim puntosVenta As FXTEST.PuntoVentaType() = Nothing
                         Dim moneda As FXTEST.CodigoDescripcionStringType() = Nothing
                         Dim salida As FXTEST.CodigoDescripcionType() = Nothing
                         Dim CondicionIVA As FXTEST.CodigoDescripcionType() = Nothing
@@ -116,11 +116,11 @@ Partial Public Class Factura
                             Case "MONEDAS"
                                 moneda = oServicio.consultarMonedas(oTok, oErr)
                             Case "PUNTOSVENTA"
-                                optAdi = oServicio.consultarPuntosVenta(oTok, oErr)
+                                puntosVenta = oServicio.consultarPuntosVenta(oTok, oErr)
                             Case "PUNTOSVENTACAE"
-                                optAdi = oServicio.consultarPuntosVentaCAE(oTok, oErr)
+                                puntosVenta = oServicio.consultarPuntosVentaCAE(oTok, oErr)
                             Case "PUNTOSVENTACAEA"
-                                optAdi = oServicio.consultarPuntosVentaCAEA(oTok, oErr)
+                                puntosVenta = oServicio.consultarPuntosVentaCAEA(oTok, oErr)
                             Case "TIPOSTRIBUTO"
                                 salida = oServicio.consultarTiposTributo(oTok, oErr)
                             Case "TIPOSDATOSADICIONALES"
@@ -185,9 +185,9 @@ Partial Public Class Factura
                                         If moneda IsNot Nothing Then
                                             x = New XmlSerializer(GetType(FXTEST.CodigoDescripcionStringType()))
                                             oRespuesta = moneda
-                                        ElseIf optAdi IsNot Nothing Then
+                                        ElseIf puntosVenta IsNot Nothing Then
                                             x = New XmlSerializer(GetType(FXTEST.PuntoVentaType()))
-                                            oRespuesta = optAdi
+                                            oRespuesta = puntosVenta
                                         End If
                                         writer = New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
                                         x.Serialize(writer, oRespuesta)
@@ -224,14 +224,14 @@ Partial Public Class Factura
                         If salida Is Nothing Then
                             'Array 2
                             If moneda Is Nothing Then
-                                If optAdi Is Nothing Then
+                                If puntosVenta Is Nothing Then
                                     ifxListaItemCantidad = 0
                                     iAUX = fxListaItemCantidad
                                     ' The count stays 0 while the array keeps one empty
                                     ' element. Callers must loop on fxListaItemCantidad.
                                     ReDim afxLista(0)
                                 Else
-                                    ifxListaItemCantidad = optAdi.Length
+                                    ifxListaItemCantidad = puntosVenta.Length
                                     iAUX = fxListaItemCantidad
                                     ' ReDim takes the upper bound, so n entries need n - 1.
                                     ' For example, 3 points of sale give ReDim afxLista(2),
@@ -244,10 +244,10 @@ Partial Public Class Factura
                                         ' "False". fecha1 holds the end date as text in the
                                         ' current culture's format. fecha2 says whether that
                                         ' date was sent at all.
-                                        afxLista(i).codigo = optAdi(i).numeroPuntoVenta
-                                        afxLista(i).descripcion = optAdi(i).bloqueado.ToString
-                                        afxLista(i).fecha1 = optAdi(i).fechaBaja.ToString
-                                        afxLista(i).fecha2 = optAdi(i).fechaBajaSpecified.ToString
+                                        afxLista(i).codigo = puntosVenta(i).numeroPuntoVenta
+                                        afxLista(i).descripcion = puntosVenta(i).bloqueado.ToString
+                                        afxLista(i).fecha1 = puntosVenta(i).fechaBaja.ToString
+                                        afxLista(i).fecha2 = puntosVenta(i).fechaBajaSpecified.ToString
                                     Next
                                 End If
                             Else
@@ -315,7 +315,7 @@ Partial Public Class Factura
                         Dim oServicio As New WSAFIPFEC.FXTEST.MTXCAService
                         Dim oErr As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
                         Dim CondicionIVA As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
-                        Dim optAdi As WSAFIPFEC.FXTEST.PuntoVentaType() = Nothing
+                        Dim puntosVenta As WSAFIPFEC.FXTEST.PuntoVentaType() = Nothing
                         Dim moneda As WSAFIPFEC.FXTEST.CodigoDescripcionStringType() = Nothing
                         Dim salida As WSAFIPFEC.FXTEST.CodigoDescripcionType() = Nothing
                         Dim oActividad As WSAFIPFEC.FXTEST.ActividadVigenteType()
@@ -343,11 +343,11 @@ Partial Public Class Factura
                             Case "MONEDAS"
                                 moneda = oServicio.consultarMonedas(oTok, oErr)
                             Case "PUNTOSVENTA"
-                                optAdi = oServicio.consultarPuntosVenta(oTok, oErr)
+                                puntosVenta = oServicio.consultarPuntosVenta(oTok, oErr)
                             Case "PUNTOSVENTACAE"
-                                optAdi = oServicio.consultarPuntosVentaCAE(oTok, oErr)
+                                puntosVenta = oServicio.consultarPuntosVentaCAE(oTok, oErr)
                             Case "PUNTOSVENTACAEA"
-                                optAdi = oServicio.consultarPuntosVentaCAEA(oTok, oErr)
+                                puntosVenta = oServicio.consultarPuntosVentaCAEA(oTok, oErr)
                             Case "TIPOSTRIBUTO"
                                 salida = oServicio.consultarTiposTributo(oTok, oErr)
                             Case "TIPOSDATOSADICIONALES"
@@ -404,19 +404,19 @@ Partial Public Class Factura
                         If salida Is Nothing Then
                             'Array 2
                             If moneda Is Nothing Then
-                                If optAdi Is Nothing Then
+                                If puntosVenta Is Nothing Then
                                     ifxListaItemCantidad = 0
                                     iAUX = fxListaItemCantidad
                                     ReDim afxLista(0)
                                 Else
-                                    ifxListaItemCantidad = optAdi.Length
+                                    ifxListaItemCantidad = puntosVenta.Length
                                     iAUX = fxListaItemCantidad
                                     ReDim afxLista(iAUX - 1)
                                     For i = 0 To fxListaItemCantidad - 1
-                                        afxLista(i).codigo = optAdi(i).numeroPuntoVenta
-                                        afxLista(i).descripcion = optAdi(i).bloqueado.ToString
-                                        afxLista(i).fecha1 = optAdi(i).fechaBaja.ToString
-                                        afxLista(i).fecha2 = optAdi(i).fechaBajaSpecified.ToString
+                                        afxLista(i).codigo = puntosVenta(i).numeroPuntoVenta
+                                        afxLista(i).descripcion = puntosVenta(i).bloqueado.ToString
+                                        afxLista(i).fecha1 = puntosVenta(i).fechaBaja.ToString
+                                        afxLista(i).fecha2 = puntosVenta(i).fechaBajaSpecified.ToString
                                     Next
                                 End If
                             Else
