@@ -129,14 +129,12 @@ Partial Public Class Factura
                                 oActividad = oServicio.consultarActividadesVigentes(oTok, Nothing, oErr)
                             Case "CONDICIONIVARECEPTOR"
                                 Dim oClase As New FXTEST.ConsultaCondicionesIVARequestType
-                                Dim iCLASE As Integer
                                 Try
                                     ' cDato is only read for CONDICIONIVARECEPTOR. An empty or
                                     ' non-numeric value makes CInt throw, and the voucher type
                                     ' falls back to 0. For example, "6" sends 6 and "abc"
                                     ' sends 0.
-                                    iCLASE = CInt(cDato)
-                                    oClase.codigoTipoComprobante = iCLASE
+                                    oClase.codigoTipoComprobante = CInt(cDato)
                                 Catch ex As Exception
                                     oClase.codigoTipoComprobante = 0
                                 End Try
@@ -369,10 +367,8 @@ Partial Public Class Factura
                                 oActividad = oServicio.consultarActividadesVigentes(oTok, Nothing, oErr)
                             Case "CONDICIONIVARECEPTOR"
                                 Dim oClase As New WSAFIPFEC.FXTEST.ConsultaCondicionesIVARequestType
-                                Dim iCLASE As Integer
                                 Try
-                                    iCLASE = CInt(cDato)
-                                    oClase.codigoTipoComprobante = iCLASE
+                                    oClase.codigoTipoComprobante = CInt(cDato)
                                 Catch ex As Exception
                                     oClase.codigoTipoComprobante = 0
                                 End Try
