@@ -32,7 +32,7 @@ Partial Public Class Factura
         strUltimoMensajeError = ""
         strArchivoXMLError = ""
         iUltimoNumeroError = 0
-        Dim lpgConn As Boolean = True
+        Dim bResultado As Boolean = True
         lpgListaItemCantidad = 0
         lpgErrorItemCantidad = 0
         ' A fresh lpgRespuesta means fields the service does not return keep their default values
@@ -64,10 +64,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                lpgConn = False
+                bResultado = False
             End Try
 
-            If lpgConn Then
+            If bResultado Then
                 Try
 
                     ' liquidacion has to exist before any of its fields or its opcionales are
@@ -236,9 +236,9 @@ Partial Public Class Factura
                         ' A Nothing response counts as a failure but sets no error number or
                         ' message, so the caller sees False with an empty error.
                         If lpgResLiq Is Nothing Then
-                            lpgConn = False
+                            bResultado = False
                         Else
-                            lpgConn = True
+                            bResultado = True
                             ' Service errors and format errors are loaded separately. Loading them
                             ' does not change the return value.
                             If Not lpgResLiq.errores Is Nothing Then
@@ -324,7 +324,7 @@ Partial Public Class Factura
                         ' already copied into lpgxRespuesta before the exception stays there.
                         strUltimoMensajeError = ex.Message
                         iUltimoNumeroError = 66
-                        lpgConn = False
+                        bResultado = False
                     End Try
 
 
@@ -348,7 +348,7 @@ Partial Public Class Factura
                     ' anything is sent.
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    lpgConn = False
+                    bResultado = False
                 End Try
             End If
         Else
@@ -371,10 +371,10 @@ Partial Public Class Factura
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
-                lpgConn = False
+                bResultado = False
             End Try
 
-            If lpgConn Then
+            If bResultado Then
                 Try
                     Dim lpgActiAnt As New lpgAFIP.LpgAutorizarAnticipoType
                     lpgActiAnt.liquidacion = New lpgAFIP.LpgLiquidacionAnticipoBaseType
@@ -517,9 +517,9 @@ Partial Public Class Factura
                         lpgResLiq = lpgWS.lpgAutorizarAnticipo(lpgAuth, lpgActiAnt)
 
                         If lpgResLiq Is Nothing Then
-                            lpgConn = False
+                            bResultado = False
                         Else
-                            lpgConn = True
+                            bResultado = True
 
                             If Not lpgResLiq.errores Is Nothing Then
                                 ' The production error arrays go to lpgCargarErroresReal.
@@ -595,7 +595,7 @@ Partial Public Class Factura
                     Catch ex As Exception
                         strUltimoMensajeError = ex.Message
                         iUltimoNumeroError = 66
-                        lpgConn = False
+                        bResultado = False
                     End Try
 
                     ' Also runs after a failed call, when lpgResLiq may still be Nothing.
@@ -613,14 +613,14 @@ Partial Public Class Factura
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
                     iUltimoNumeroError = 6
-                    lpgConn = False
+                    bResultado = False
                 End Try
             End If
         End If
 
         ' True only when the service call returned a response object, whatever errors that
         ' response contains.
-        Return lpgConn
+        Return bResultado
 
     End Function
 
