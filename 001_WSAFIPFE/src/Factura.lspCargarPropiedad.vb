@@ -361,8 +361,8 @@ Partial Public Class Factura
                     Case "remito".ToUpper
 
                         If xlspGenerarLiquidacion.remito Is Nothing Then
-                            Dim rein(0) As lspAFIPTest.RemitoSolicitud
-                            xlspGenerarLiquidacion.remito = rein
+                            Dim aItems(0) As lspAFIPTest.RemitoSolicitud
+                            xlspGenerarLiquidacion.remito = aItems
 
                         End If
                         Select Case cPropiedad
@@ -372,8 +372,8 @@ Partial Public Class Factura
                                 If CType(cValor, Integer) = 0 Then
                                     xlspGenerarLiquidacion.remito = Nothing
                                 Else
-                                    Dim rein(CType(cValor, Integer) - 1) As lspAFIPTest.RemitoSolicitud
-                                    xlspGenerarLiquidacion.remito = rein
+                                    Dim aItems(CType(cValor, Integer) - 1) As lspAFIPTest.RemitoSolicitud
+                                    xlspGenerarLiquidacion.remito = aItems
 
                                     For X = 0 To CType(cValor, Integer) - 1
                                         xlspGenerarLiquidacion.remito(X) = New lspAFIPTest.RemitoSolicitud
@@ -434,8 +434,8 @@ Partial Public Class Factura
                     Case "tributo".ToUpper
 
                         If xlspGenerarLiquidacion.tributo Is Nothing Then
-                            Dim rein(0) As lspAFIPTest.TributoSolicitud
-                            xlspGenerarLiquidacion.tributo = rein
+                            Dim aItems(0) As lspAFIPTest.TributoSolicitud
+                            xlspGenerarLiquidacion.tributo = aItems
 
                         End If
                         Select Case cPropiedad
@@ -445,8 +445,8 @@ Partial Public Class Factura
                                 If CType(cValor, Integer) = 0 Then
                                     xlspGenerarLiquidacion.tributo = Nothing
                                 Else
-                                    Dim rein(CType(cValor, Integer) - 1) As lspAFIPTest.TributoSolicitud
-                                    xlspGenerarLiquidacion.tributo = rein
+                                    Dim aItems(CType(cValor, Integer) - 1) As lspAFIPTest.TributoSolicitud
+                                    xlspGenerarLiquidacion.tributo = aItems
 
                                     For X = 0 To CType(cValor, Integer) - 1
                                         xlspGenerarLiquidacion.tributo(X) = New lspAFIPTest.TributoSolicitud
@@ -568,8 +568,8 @@ Partial Public Class Factura
                     Case "gasto".ToUpper
 
                         If xlspGenerarLiquidacion.gasto Is Nothing Then
-                            Dim rein(0) As lspAFIPTest.GastoSolicitud
-                            xlspGenerarLiquidacion.gasto = rein
+                            Dim aItems(0) As lspAFIPTest.GastoSolicitud
+                            xlspGenerarLiquidacion.gasto = aItems
 
                         End If
                         Select Case cPropiedad
@@ -579,8 +579,8 @@ Partial Public Class Factura
                                 If CType(cValor, Integer) = 0 Then
                                     xlspGenerarLiquidacion.gasto = Nothing
                                 Else
-                                    Dim rein(CType(cValor, Integer) - 1) As lspAFIPTest.GastoSolicitud
-                                    xlspGenerarLiquidacion.gasto = rein
+                                    Dim aItems(CType(cValor, Integer) - 1) As lspAFIPTest.GastoSolicitud
+                                    xlspGenerarLiquidacion.gasto = aItems
 
                                     For X = 0 To CType(cValor, Integer) - 1
                                         xlspGenerarLiquidacion.gasto(X) = New lspAFIPTest.GastoSolicitud
@@ -664,8 +664,8 @@ Partial Public Class Factura
                     Case "guia".ToUpper
 
                         If xlspGenerarLiquidacion.guia Is Nothing Then
-                            Dim rein(0) As lspAFIPTest.GuiaSolicitud
-                            xlspGenerarLiquidacion.guia = rein
+                            Dim aItems(0) As lspAFIPTest.GuiaSolicitud
+                            xlspGenerarLiquidacion.guia = aItems
 
                         End If
                         Select Case cPropiedad
@@ -674,8 +674,8 @@ Partial Public Class Factura
                                 If CType(cValor, Integer) = 0 Then
                                     xlspGenerarLiquidacion.guia = Nothing
                                 Else
-                                    Dim rein(CType(cValor, Integer) - 1) As lspAFIPTest.GuiaSolicitud
-                                    xlspGenerarLiquidacion.guia = rein
+                                    Dim aItems(CType(cValor, Integer) - 1) As lspAFIPTest.GuiaSolicitud
+                                    xlspGenerarLiquidacion.guia = aItems
 
                                     For X = 0 To CType(cValor, Integer) - 1
                                         xlspGenerarLiquidacion.guia(X) = New lspAFIPTest.GuiaSolicitud
@@ -1313,8 +1313,8 @@ Partial Public Class Factura
                     Case "remito".ToUpper
 
                         If xlspGenerarRealLiquidacion.remito Is Nothing Then
-                            Dim rein(0) As lspAFIP.RemitoSolicitud
-                            xlspGenerarRealLiquidacion.remito = rein
+                            Dim aItems(0) As lspAFIP.RemitoSolicitud
+                            xlspGenerarRealLiquidacion.remito = aItems
 
                         End If
                         Select Case cPropiedad
@@ -1324,8 +1324,8 @@ Partial Public Class Factura
                                 If CType(cValor, Integer) = 0 Then
                                     xlspGenerarRealLiquidacion.remito = Nothing
                                 Else
-                                    Dim rein(CType(cValor, Integer) - 1) As lspAFIP.RemitoSolicitud
-                                    xlspGenerarRealLiquidacion.remito = rein
+                                    Dim aItems(CType(cValor, Integer) - 1) As lspAFIP.RemitoSolicitud
+                                    xlspGenerarRealLiquidacion.remito = aItems
 
                                     For X = 0 To CType(cValor, Integer) - 1
                                         xlspGenerarRealLiquidacion.remito(X) = New lspAFIP.RemitoSolicitud
@@ -1384,8 +1384,8 @@ Partial Public Class Factura
                     Case "tributo".ToUpper
 
                         If xlspGenerarRealLiquidacion.tributo Is Nothing Then
-                            Dim rein(0) As lspAFIP.TributoSolicitud
-                            xlspGenerarRealLiquidacion.tributo = rein
+                            Dim aItems(0) As lspAFIP.TributoSolicitud
+                            xlspGenerarRealLiquidacion.tributo = aItems
 
                         End If
                         Select Case cPropiedad
@@ -1394,8 +1394,8 @@ Partial Public Class Factura
                                 If CType(cValor, Integer) = 0 Then
                                     xlspGenerarRealLiquidacion.tributo = Nothing
                                 Else
-                                    Dim rein(CType(cValor, Integer) - 1) As lspAFIP.TributoSolicitud
-                                    xlspGenerarRealLiquidacion.tributo = rein
+                                    Dim aItems(CType(cValor, Integer) - 1) As lspAFIP.TributoSolicitud
+                                    xlspGenerarRealLiquidacion.tributo = aItems
 
                                     For X = 0 To CType(cValor, Integer) - 1
                                         xlspGenerarRealLiquidacion.tributo(X) = New lspAFIP.TributoSolicitud
@@ -1516,8 +1516,8 @@ Partial Public Class Factura
                     Case "gasto".ToUpper
 
                         If xlspGenerarRealLiquidacion.gasto Is Nothing Then
-                            Dim rein(0) As lspAFIP.GastoSolicitud
-                            xlspGenerarRealLiquidacion.gasto = rein
+                            Dim aItems(0) As lspAFIP.GastoSolicitud
+                            xlspGenerarRealLiquidacion.gasto = aItems
 
                         End If
                         Select Case cPropiedad
@@ -1527,8 +1527,8 @@ Partial Public Class Factura
                                 If CType(cValor, Integer) = 0 Then
                                     xlspGenerarRealLiquidacion.gasto = Nothing
                                 Else
-                                    Dim rein(CType(cValor, Integer) - 1) As lspAFIP.GastoSolicitud
-                                    xlspGenerarRealLiquidacion.gasto = rein
+                                    Dim aItems(CType(cValor, Integer) - 1) As lspAFIP.GastoSolicitud
+                                    xlspGenerarRealLiquidacion.gasto = aItems
 
                                     For X = 0 To CType(cValor, Integer) - 1
                                         xlspGenerarRealLiquidacion.gasto(X) = New lspAFIP.GastoSolicitud
@@ -1609,8 +1609,8 @@ Partial Public Class Factura
                     Case "guia".ToUpper
 
                         If xlspGenerarRealLiquidacion.guia Is Nothing Then
-                            Dim rein(0) As lspAFIP.GuiaSolicitud
-                            xlspGenerarRealLiquidacion.guia = rein
+                            Dim aItems(0) As lspAFIP.GuiaSolicitud
+                            xlspGenerarRealLiquidacion.guia = aItems
 
                         End If
                         Select Case cPropiedad
@@ -1619,8 +1619,8 @@ Partial Public Class Factura
                                 If CType(cValor, Integer) = 0 Then
                                     xlspGenerarRealLiquidacion.guia = Nothing
                                 Else
-                                    Dim rein(CType(cValor, Integer) - 1) As lspAFIP.GuiaSolicitud
-                                    xlspGenerarRealLiquidacion.guia = rein
+                                    Dim aItems(CType(cValor, Integer) - 1) As lspAFIP.GuiaSolicitud
+                                    xlspGenerarRealLiquidacion.guia = aItems
 
                                     For X = 0 To CType(cValor, Integer) - 1
                                         xlspGenerarRealLiquidacion.guia(X) = New lspAFIP.GuiaSolicitud
