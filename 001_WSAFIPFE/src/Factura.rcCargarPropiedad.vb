@@ -50,7 +50,7 @@ Partial Public Class Factura
             Dim cTipo As String
             Dim bValor As Boolean
             Dim oPropiedad As Reflection.PropertyInfo
-            Dim oFortmatnfoR As System.Globalization.NumberFormatInfo
+            Dim oFormatInfo As System.Globalization.NumberFormatInfo
             '*-----------------------------------------------------------------------------------------------*
 
             ' *-----------------------------------------------------------------------------------------------*
@@ -250,8 +250,8 @@ Partial Public Class Factura
                                     ' en-US is fixed so the point is always the decimal separator,
                                     ' whatever the thread culture. "1234.56" gives 1234.56, but
                                     ' "1,5" reads the comma as a thousands separator and gives 15.
-                                    oFortmatnfoR = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                    oPropiedad.SetValue(Me.xrcReceptores(nIndice), System.Convert.ToDecimal(cValor, oFortmatnfoR), Nothing)
+                                    oFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                    oPropiedad.SetValue(Me.xrcReceptores(nIndice), System.Convert.ToDecimal(cValor, oFormatInfo), Nothing)
                                 Case "System.DateTime".ToUpper
                                     ' The value must be exactly eight digits, year then month then
                                     ' day. Dashes, slashes or a time part make ParseExact throw.
@@ -319,8 +319,8 @@ Partial Public Class Factura
                                 Case "System.Int16".ToUpper
                                     oPropiedad.SetValue(Me.xrcRegistrarRecepcionMercaderia(nIndice), CShort(cValor), Nothing)
                                 Case "System.Decimal".ToUpper
-                                    oFortmatnfoR = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                    oPropiedad.SetValue(Me.xrcRegistrarRecepcionMercaderia(nIndice), System.Convert.ToDecimal(cValor, oFortmatnfoR), Nothing)
+                                    oFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                    oPropiedad.SetValue(Me.xrcRegistrarRecepcionMercaderia(nIndice), System.Convert.ToDecimal(cValor, oFormatInfo), Nothing)
                                 Case "System.DateTime".ToUpper
                                     oPropiedad.SetValue(Me.xrcRegistrarRecepcionMercaderia(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                 Case "System.Boolean".ToUpper
@@ -406,8 +406,8 @@ Partial Public Class Factura
                                 Case "System.Int16".ToUpper
                                     oPropiedad.SetValue(Me.xrcRemito.arrayMercaderias(nIndice), CShort(cValor), Nothing)
                                 Case "System.Decimal".ToUpper
-                                    oFortmatnfoR = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                    oPropiedad.SetValue(Me.xrcRemito.arrayMercaderias(nIndice), System.Convert.ToDecimal(cValor, oFortmatnfoR), Nothing)
+                                    oFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                    oPropiedad.SetValue(Me.xrcRemito.arrayMercaderias(nIndice), System.Convert.ToDecimal(cValor, oFormatInfo), Nothing)
                                 Case "System.DateTime".ToUpper
                                     oPropiedad.SetValue(Me.xrcRemito.arrayMercaderias(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                 Case "System.Boolean".ToUpper
@@ -469,8 +469,8 @@ Partial Public Class Factura
                                 Case "System.Int16".ToUpper
                                     oPropiedad.SetValue(Me.xrcRemito.arrayContingencias(nIndice), CShort(cValor), Nothing)
                                 Case "System.Decimal".ToUpper
-                                    oFortmatnfoR = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                    oPropiedad.SetValue(Me.xrcRemito.arrayContingencias(nIndice), System.Convert.ToDecimal(cValor, oFortmatnfoR), Nothing)
+                                    oFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                    oPropiedad.SetValue(Me.xrcRemito.arrayContingencias(nIndice), System.Convert.ToDecimal(cValor, oFormatInfo), Nothing)
                                 Case "System.DateTime".ToUpper
                                     oPropiedad.SetValue(Me.xrcRemito.arrayContingencias(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                 Case "System.Boolean".ToUpper
@@ -523,8 +523,8 @@ Partial Public Class Factura
                                 Case "System.Int16".ToUpper
                                     oPropiedad.SetValue(Me.xrcRemito.datosEmision, CShort(cValor), Nothing)
                                 Case "System.Decimal".ToUpper
-                                    oFortmatnfoR = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                    oPropiedad.SetValue(Me.xrcRemito.datosEmision, System.Convert.ToDecimal(cValor, oFortmatnfoR), Nothing)
+                                    oFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                    oPropiedad.SetValue(Me.xrcRemito.datosEmision, System.Convert.ToDecimal(cValor, oFormatInfo), Nothing)
                                 Case "System.DateTime".ToUpper
                                     oPropiedad.SetValue(Me.xrcRemito.datosEmision, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                 Case "System.Boolean".ToUpper
@@ -587,8 +587,8 @@ Partial Public Class Factura
                                         Case "System.Int16".ToUpper
                                             oPropiedad.SetValue(Me.xrcRemito.viaje.vehiculo, CShort(cValor), Nothing)
                                         Case "System.Decimal".ToUpper
-                                            oFortmatnfoR = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                            oPropiedad.SetValue(Me.xrcRemito.viaje.vehiculo, System.Convert.ToDecimal(cValor, oFortmatnfoR), Nothing)
+                                            oFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                            oPropiedad.SetValue(Me.xrcRemito.viaje.vehiculo, System.Convert.ToDecimal(cValor, oFormatInfo), Nothing)
                                         Case "System.DateTime".ToUpper
                                             oPropiedad.SetValue(Me.xrcRemito.viaje.vehiculo, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                         Case "System.Boolean".ToUpper
@@ -632,8 +632,8 @@ Partial Public Class Factura
                                         Case "System.Int16".ToUpper
                                             oPropiedad.SetValue(Me.xrcRemito.viaje, CShort(cValor), Nothing)
                                         Case "System.Decimal".ToUpper
-                                            oFortmatnfoR = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                            oPropiedad.SetValue(Me.xrcRemito.viaje, System.Convert.ToDecimal(cValor, oFortmatnfoR), Nothing)
+                                            oFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                            oPropiedad.SetValue(Me.xrcRemito.viaje, System.Convert.ToDecimal(cValor, oFormatInfo), Nothing)
                                         Case "System.DateTime".ToUpper
                                             oPropiedad.SetValue(Me.xrcRemito.viaje, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                         Case "System.Boolean".ToUpper
@@ -724,8 +724,8 @@ Partial Public Class Factura
                                 Case "System.Int16".ToUpper
                                     oPropiedad.SetValue(Me.xrcRemito, CShort(cValor), Nothing)
                                 Case "System.Decimal".ToUpper
-                                    oFortmatnfoR = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                    oPropiedad.SetValue(Me.xrcRemito, System.Convert.ToDecimal(cValor, oFortmatnfoR), Nothing)
+                                    oFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                    oPropiedad.SetValue(Me.xrcRemito, System.Convert.ToDecimal(cValor, oFormatInfo), Nothing)
                                 Case "System.DateTime".ToUpper
                                     oPropiedad.SetValue(Me.xrcRemito, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                 Case "System.Boolean".ToUpper
@@ -811,8 +811,8 @@ Partial Public Class Factura
                                 Case "System.Decimal".ToUpper
                                     ' The separator is fixed to the point as in the test branch.
                                     ' "1,5" gives 15, not 1.5.
-                                    oFortmatnfoR = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                    oPropiedad.SetValue(Me.xrcRealReceptores(nIndice), System.Convert.ToDecimal(cValor, oFortmatnfoR), Nothing)
+                                    oFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                    oPropiedad.SetValue(Me.xrcRealReceptores(nIndice), System.Convert.ToDecimal(cValor, oFormatInfo), Nothing)
                                 Case "System.DateTime".ToUpper
                                     oPropiedad.SetValue(Me.xrcRealReceptores(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                 Case "System.Boolean".ToUpper
@@ -875,8 +875,8 @@ Partial Public Class Factura
                                 Case "System.Int16".ToUpper
                                     oPropiedad.SetValue(Me.xrcRealRegistrarRecepcionMercaderia(nIndice), CShort(cValor), Nothing)
                                 Case "System.Decimal".ToUpper
-                                    oFortmatnfoR = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                    oPropiedad.SetValue(Me.xrcRealRegistrarRecepcionMercaderia(nIndice), System.Convert.ToDecimal(cValor, oFortmatnfoR), Nothing)
+                                    oFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                    oPropiedad.SetValue(Me.xrcRealRegistrarRecepcionMercaderia(nIndice), System.Convert.ToDecimal(cValor, oFormatInfo), Nothing)
                                 Case "System.DateTime".ToUpper
                                     oPropiedad.SetValue(Me.xrcRealRegistrarRecepcionMercaderia(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                 Case "System.Boolean".ToUpper
@@ -950,8 +950,8 @@ Partial Public Class Factura
                                 Case "System.Int16".ToUpper
                                     oPropiedad.SetValue(Me.xrcRealRemito.arrayMercaderias(nIndice), CShort(cValor), Nothing)
                                 Case "System.Decimal".ToUpper
-                                    oFortmatnfoR = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                    oPropiedad.SetValue(Me.xrcRealRemito.arrayMercaderias(nIndice), System.Convert.ToDecimal(cValor, oFortmatnfoR), Nothing)
+                                    oFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                    oPropiedad.SetValue(Me.xrcRealRemito.arrayMercaderias(nIndice), System.Convert.ToDecimal(cValor, oFormatInfo), Nothing)
                                 Case "System.DateTime".ToUpper
                                     oPropiedad.SetValue(Me.xrcRealRemito.arrayMercaderias(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                 Case "System.Boolean".ToUpper
@@ -1013,8 +1013,8 @@ Partial Public Class Factura
                                 Case "System.Int16".ToUpper
                                     oPropiedad.SetValue(Me.xrcRealRemito.arrayContingencias(nIndice), CShort(cValor), Nothing)
                                 Case "System.Decimal".ToUpper
-                                    oFortmatnfoR = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                    oPropiedad.SetValue(Me.xrcRealRemito.arrayContingencias(nIndice), System.Convert.ToDecimal(cValor, oFortmatnfoR), Nothing)
+                                    oFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                    oPropiedad.SetValue(Me.xrcRealRemito.arrayContingencias(nIndice), System.Convert.ToDecimal(cValor, oFormatInfo), Nothing)
                                 Case "System.DateTime".ToUpper
                                     oPropiedad.SetValue(Me.xrcRealRemito.arrayContingencias(nIndice), Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                 Case "System.Boolean".ToUpper
@@ -1065,8 +1065,8 @@ Partial Public Class Factura
                                 Case "System.Int16".ToUpper
                                     oPropiedad.SetValue(Me.xrcRealRemito.datosEmision, CShort(cValor), Nothing)
                                 Case "System.Decimal".ToUpper
-                                    oFortmatnfoR = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                    oPropiedad.SetValue(Me.xrcRealRemito.datosEmision, System.Convert.ToDecimal(cValor, oFortmatnfoR), Nothing)
+                                    oFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                    oPropiedad.SetValue(Me.xrcRealRemito.datosEmision, System.Convert.ToDecimal(cValor, oFormatInfo), Nothing)
                                 Case "System.DateTime".ToUpper
                                     oPropiedad.SetValue(Me.xrcRealRemito.datosEmision, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                 Case "System.Boolean".ToUpper
@@ -1127,8 +1127,8 @@ Partial Public Class Factura
                                         Case "System.Int16".ToUpper
                                             oPropiedad.SetValue(Me.xrcRealRemito.viaje.vehiculo, CShort(cValor), Nothing)
                                         Case "System.Decimal".ToUpper
-                                            oFortmatnfoR = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                            oPropiedad.SetValue(Me.xrcRealRemito.viaje.vehiculo, System.Convert.ToDecimal(cValor, oFortmatnfoR), Nothing)
+                                            oFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                            oPropiedad.SetValue(Me.xrcRealRemito.viaje.vehiculo, System.Convert.ToDecimal(cValor, oFormatInfo), Nothing)
                                         Case "System.DateTime".ToUpper
                                             oPropiedad.SetValue(Me.xrcRealRemito.viaje.vehiculo, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                         Case "System.Boolean".ToUpper
@@ -1170,8 +1170,8 @@ Partial Public Class Factura
                                         Case "System.Int16".ToUpper
                                             oPropiedad.SetValue(Me.xrcRealRemito.viaje, CShort(cValor), Nothing)
                                         Case "System.Decimal".ToUpper
-                                            oFortmatnfoR = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                            oPropiedad.SetValue(Me.xrcRealRemito.viaje, System.Convert.ToDecimal(cValor, oFortmatnfoR), Nothing)
+                                            oFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                            oPropiedad.SetValue(Me.xrcRealRemito.viaje, System.Convert.ToDecimal(cValor, oFormatInfo), Nothing)
                                         Case "System.DateTime".ToUpper
                                             oPropiedad.SetValue(Me.xrcRealRemito.viaje, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                         Case "System.Boolean".ToUpper
@@ -1255,8 +1255,8 @@ Partial Public Class Factura
                                 Case "System.Int16".ToUpper
                                     oPropiedad.SetValue(Me.xrcRealRemito, CShort(cValor), Nothing)
                                 Case "System.Decimal".ToUpper
-                                    oFortmatnfoR = New System.Globalization.CultureInfo("en-US", False).NumberFormat
-                                    oPropiedad.SetValue(Me.xrcRealRemito, System.Convert.ToDecimal(cValor, oFortmatnfoR), Nothing)
+                                    oFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+                                    oPropiedad.SetValue(Me.xrcRealRemito, System.Convert.ToDecimal(cValor, oFormatInfo), Nothing)
                                 Case "System.DateTime".ToUpper
                                     oPropiedad.SetValue(Me.xrcRealRemito, Date.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                                 Case "System.Boolean".ToUpper
