@@ -81,9 +81,9 @@ Partial Public Class Factura
                             ' strArchivoXMLError. It does not change the return value or the last
                             ' error number.
                             Try
-                                Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.CAEAResponseType))
+                                Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.CAEAResponseType))
                                 Dim file As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                                writer.Serialize(file, res(0))
+                                serializer.Serialize(file, res(0))
                                 file.Close()
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
@@ -218,9 +218,9 @@ Salida:
                         res = COCService.consultarCAEAEntreFechas(ocAuth, dDesde, dHasta, Ferror, y)
                         If ArchivoXMLRecibido <> "" Then
                             Try
-                                Dim writer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.CAEAResponseType))
+                                Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.FXTEST.CAEAResponseType))
                                 Dim file As New System.IO.StreamWriter(ArchivoXMLRecibido)
-                                writer.Serialize(file, res(0))
+                                serializer.Serialize(file, res(0))
                                 file.Close()
                             Catch ex As Exception
                                 strArchivoXMLError = ex.Message
