@@ -319,10 +319,10 @@ Partial Public Class Factura
                                 lpgEnv.deducciones = xlpgSDedO
                                 lpgEnv.retenciones = xlpgSRetOp
                                 lpgEnv.percepciones = xlpgPercepsO
-                                Dim writer2 As System.Xml.Serialization.XmlSerializer
-                                writer2 = New System.Xml.Serialization.XmlSerializer(lpgEnv.GetType)
+                                Dim serializer As System.Xml.Serialization.XmlSerializer
+                                serializer = New System.Xml.Serialization.XmlSerializer(lpgEnv.GetType)
                                 Dim file As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                                writer2.Serialize(file, lpgEnv)
+                                serializer.Serialize(file, lpgEnv)
                                 file.Close()
                             Catch e As Exception
                                 strArchivoXMLError = e.Message
@@ -792,10 +792,10 @@ Partial Public Class Factura
                                 lpgEnv.deducciones = xlpgSDedO
                                 lpgEnv.retenciones = xlpgSRetOp
                                 lpgEnv.percepciones = xlpgPercepsO
-                                Dim writer2 As System.Xml.Serialization.XmlSerializer
-                                writer2 = New System.Xml.Serialization.XmlSerializer(lpgEnv.GetType)
+                                Dim serializer As System.Xml.Serialization.XmlSerializer
+                                serializer = New System.Xml.Serialization.XmlSerializer(lpgEnv.GetType)
                                 Dim file As New System.IO.StreamWriter(ArchivoXMLEnviado)
-                                writer2.Serialize(file, lpgEnv)
+                                serializer.Serialize(file, lpgEnv)
                                 file.Close()
                             Catch e As Exception
                                 strArchivoXMLError = e.Message
