@@ -79,7 +79,7 @@ Partial Public Class Factura
         Dim respuestaCTG As g1AFIP.consultarDetalleCTGReturnType
         Dim respuestaCTGTest As g1AFIPTest.consultarDetalleCTGReturnType
         Dim archivoXML As StreamWriter
-        Dim strSerializo As XmlSerializer
+        Dim serializer As XmlSerializer
 
         ' Results are cleared before the call so that a failed lookup cannot return values from an
         ' earlier one.
@@ -145,9 +145,9 @@ Partial Public Class Factura
                         ' change the result.
                         If Not ArchivoXMLEnviado = "" Then
                             Try
-                                strSerializo = New XmlSerializer(GetType(g1AFIPTest.consultarDetalleCTGRequestType))
+                                serializer = New XmlSerializer(GetType(g1AFIPTest.consultarDetalleCTGRequestType))
                                 archivoXML = New StreamWriter(ArchivoXMLEnviado)
-                                strSerializo.Serialize(archivoXML, ConsultaRequestTest)
+                                serializer.Serialize(archivoXML, ConsultaRequestTest)
                                 archivoXML.Close()
                             Catch errorXML As Exception
                                 strArchivoXMLError = errorXML.Message
@@ -171,9 +171,9 @@ Partial Public Class Factura
                         ' only errors is still written out.
                         If Not ArchivoXMLRecibido = "" Then
                             Try
-                                strSerializo = New XmlSerializer(GetType(g1AFIPTest.consultarDetalleCTGReturnType))
+                                serializer = New XmlSerializer(GetType(g1AFIPTest.consultarDetalleCTGReturnType))
                                 archivoXML = New StreamWriter(ArchivoXMLRecibido)
-                                strSerializo.Serialize(archivoXML, respuestaCTGTest)
+                                serializer.Serialize(archivoXML, respuestaCTGTest)
                                 archivoXML.Close()
 
                             Catch errorXML As Exception
@@ -307,9 +307,9 @@ Partial Public Class Factura
 
                         If Not ArchivoXMLEnviado = "" Then
                             Try
-                                strSerializo = New XmlSerializer(GetType(g1AFIP.consultarDetalleCTGRequestType))
+                                serializer = New XmlSerializer(GetType(g1AFIP.consultarDetalleCTGRequestType))
                                 archivoXML = New StreamWriter(ArchivoXMLEnviado)
-                                strSerializo.Serialize(archivoXML, ConsultaRequest)
+                                serializer.Serialize(archivoXML, ConsultaRequest)
                                 archivoXML.Close()
                             Catch errorXML As Exception
                                 strArchivoXMLError = errorXML.Message
@@ -329,9 +329,9 @@ Partial Public Class Factura
 
                         If Not ArchivoXMLRecibido = "" Then
                             Try
-                                strSerializo = New XmlSerializer(GetType(g1AFIP.consultarDetalleCTGReturnType))
+                                serializer = New XmlSerializer(GetType(g1AFIP.consultarDetalleCTGReturnType))
                                 archivoXML = New StreamWriter(ArchivoXMLRecibido)
-                                strSerializo.Serialize(archivoXML, respuestaCTG)
+                                serializer.Serialize(archivoXML, respuestaCTG)
                                 archivoXML.Close()
 
                             Catch errorXML As Exception
