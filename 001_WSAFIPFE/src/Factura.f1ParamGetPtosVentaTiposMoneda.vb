@@ -14,7 +14,7 @@ Partial Public Class Factura
         Dim bRetorno As Boolean = True
         Me.IndiceItem = 0
         Dim iIndice As Integer
-        Dim iCantidadErrores As Integer = 0
+        Dim iCantidad As Integer = 0
         iIndice = 0
         ' Counts are zeroed before the ticket check. An early False leaves every list reading as
         ' empty, although the arrays keep their previous contents.
@@ -41,7 +41,7 @@ Partial Public Class Factura
             End Try
             If bRetorno Then
                 Try
-                    Dim oFEAuthResponse1 As rpAFIPTest.ConstanciaType()
+                    Dim oRespuesta As rpAFIPTest.ConstanciaType()
                     ' The batch call takes an array, but this method always sends exactly one
                     ' transaction.
                     Dim oTransacciones(0) As rpAFIPTest.DatosTransaccionType
@@ -76,10 +76,10 @@ Partial Public Class Factura
                     End If
                     'Fin Debug (en el buscador poner Debug)
 
-                    oFEAuthResponse1 = oServicio.consultarConstanciaPorLote_v2(oAuth, oTransacciones)
+                    oRespuesta = oServicio.consultarConstanciaPorLote_v2(oAuth, oTransacciones)
                     ' A Nothing reply is not treated as an error. The method still clears the last
                     ' error below and returns True.
-                    If oFEAuthResponse1 Is Nothing Then
+                    If oRespuesta Is Nothing Then
                         'Nada
                     Else
                         'Inicio Debug (en el buscador poner Debug)
@@ -90,7 +90,7 @@ Partial Public Class Factura
                                     ' Only the first ConstanciaType of the reply is written. An
                                     ' empty reply array throws here, which lands in
                                     ' strArchivoXMLError and does not make the call fail.
-                                    oSerial.Serialize(oStream, oFEAuthResponse1(0))
+                                    oSerial.Serialize(oStream, oRespuesta(0))
                                 End Using
                             Catch ex As Exception
                                 Me.strArchivoXMLError = ex.Message
@@ -122,7 +122,7 @@ Partial Public Class Factura
         Dim bRetorno As Boolean = True
         Me.IndiceItem = 0
         Dim iIndice As Integer
-        Dim iCantidadErrores As Integer = 0
+        Dim iCantidad As Integer = 0
 
         iIndice = 0
         ' Same early reset as the other methods: a failed ticket check leaves the point-of-sale,
@@ -150,47 +150,47 @@ Partial Public Class Factura
                 Try
                     ' The Test client keeps its own default Url. Only the production branch
                     ' assigns one.
-                    Dim oReq As New f1AFIPTest.Service
+                    Dim oServicio As New f1AFIPTest.Service
                     If Me.ProxyUserName = "" Then
                     Else
-                        oReq.Proxy = Me.proxydatos()
+                        oServicio.Proxy = Me.proxydatos()
                     End If
-                    Dim oFEAuthResponse1 As f1AFIPTest.FEPtoVentaResponse = oReq.FEParamGetPtosVenta(oAuth)
-                    If oFEAuthResponse1.Errors Is Nothing Then
+                    Dim oRespuesta As f1AFIPTest.FEPtoVentaResponse = oServicio.FEParamGetPtosVenta(oAuth)
+                    If oRespuesta.Errors Is Nothing Then
                         Me.if1ErrorItemCantidad = 0
-                        iCantidadErrores = Me.f1ErrorItemCantidad
+                        iCantidad = Me.f1ErrorItemCantidad
                         ' With a count of 0, ReDim to -1 gives a zero-length array and the loop
                         ' does not run. A Nothing list from the service therefore reads as empty
                         ' instead of failing.
-                        ReDim Me.af1Error(iCantidadErrores - 1)
+                        ReDim Me.af1Error(iCantidad - 1)
                         For iIndice = 0 To Me.f1ErrorItemCantidad - 1
-                            Me.af1Error(iIndice).code = oFEAuthResponse1.Errors(iIndice).Code
-                            Me.af1Error(iIndice).msg = oFEAuthResponse1.Errors(iIndice).Msg
+                            Me.af1Error(iIndice).code = oRespuesta.Errors(iIndice).Code
+                            Me.af1Error(iIndice).msg = oRespuesta.Errors(iIndice).Msg
                         Next iIndice
                     Else
-                        Me.if1ErrorItemCantidad = oFEAuthResponse1.Errors.Length
-                        iCantidadErrores = Me.f1ErrorItemCantidad
-                        ReDim Me.af1Error(iCantidadErrores - 1)
+                        Me.if1ErrorItemCantidad = oRespuesta.Errors.Length
+                        iCantidad = Me.f1ErrorItemCantidad
+                        ReDim Me.af1Error(iCantidad - 1)
                         For iIndice = 0 To Me.f1ErrorItemCantidad - 1
-                            Me.af1Error(iIndice).code = oFEAuthResponse1.Errors(iIndice).Code
-                            Me.af1Error(iIndice).msg = oFEAuthResponse1.Errors(iIndice).Msg
+                            Me.af1Error(iIndice).code = oRespuesta.Errors(iIndice).Code
+                            Me.af1Error(iIndice).msg = oRespuesta.Errors(iIndice).Msg
                         Next iIndice
                     End If
-                    If oFEAuthResponse1.Events Is Nothing Then
+                    If oRespuesta.Events Is Nothing Then
                         Me.if1EventItemCantidad = 0
-                        iCantidadErrores = Me.f1EventItemCantidad
-                        ReDim Me.af1Event(iCantidadErrores - 1)
+                        iCantidad = Me.f1EventItemCantidad
+                        ReDim Me.af1Event(iCantidad - 1)
                         For iIndice = 0 To Me.f1EventItemCantidad - 1
-                            Me.af1Event(iIndice).code = oFEAuthResponse1.Events(iIndice).Code
-                            Me.af1Event(iIndice).msg = oFEAuthResponse1.Events(iIndice).Msg
+                            Me.af1Event(iIndice).code = oRespuesta.Events(iIndice).Code
+                            Me.af1Event(iIndice).msg = oRespuesta.Events(iIndice).Msg
                         Next iIndice
                     Else
-                        Me.if1EventItemCantidad = oFEAuthResponse1.Events.Length
-                        iCantidadErrores = Me.f1EventItemCantidad
-                        ReDim Me.af1Event(iCantidadErrores - 1)
+                        Me.if1EventItemCantidad = oRespuesta.Events.Length
+                        iCantidad = Me.f1EventItemCantidad
+                        ReDim Me.af1Event(iCantidad - 1)
                         For iIndice = 0 To Me.f1EventItemCantidad - 1
-                            Me.af1Event(iIndice).code = oFEAuthResponse1.Events(iIndice).Code
-                            Me.af1Event(iIndice).msg = oFEAuthResponse1.Events(iIndice).Msg
+                            Me.af1Event(iIndice).code = oRespuesta.Events(iIndice).Code
+                            Me.af1Event(iIndice).msg = oRespuesta.Events(iIndice).Msg
                         Next iIndice
                     End If
                     ' Set only after af1Error and af1Event hold this reply's lists. An error
@@ -201,27 +201,25 @@ Partial Public Class Factura
 
                     ' Points of sale get the same Nothing-to-empty handling. A taxpayer with no
                     ' registered points of sale gives a count of 0 and True.
-                    If oFEAuthResponse1.ResultGet Is Nothing Then
+                    If oRespuesta.ResultGet Is Nothing Then
                         Me.if1PtosVentaItemCantidad = 0
-                        ' iCantidadErrores is reused here as a plain item count, not an error
-                        ' count.
-                        iCantidadErrores = Me.f1PtosVentaItemCantidad
-                        ReDim Me.af1PtosVenta(iCantidadErrores - 1)
+                        iCantidad = Me.f1PtosVentaItemCantidad
+                        ReDim Me.af1PtosVenta(iCantidad - 1)
                         For iIndice = 0 To Me.f1PtosVentaItemCantidad - 1
-                            Me.af1PtosVenta(iIndice).nro = oFEAuthResponse1.ResultGet(iIndice).Nro
-                            Me.af1PtosVenta(iIndice).EmisionTipo = oFEAuthResponse1.ResultGet(iIndice).EmisionTipo
-                            Me.af1PtosVenta(iIndice).Bloqueado = oFEAuthResponse1.ResultGet(iIndice).Bloqueado
-                            Me.af1PtosVenta(iIndice).fchBaja = oFEAuthResponse1.ResultGet(iIndice).FchBaja
+                            Me.af1PtosVenta(iIndice).nro = oRespuesta.ResultGet(iIndice).Nro
+                            Me.af1PtosVenta(iIndice).EmisionTipo = oRespuesta.ResultGet(iIndice).EmisionTipo
+                            Me.af1PtosVenta(iIndice).Bloqueado = oRespuesta.ResultGet(iIndice).Bloqueado
+                            Me.af1PtosVenta(iIndice).fchBaja = oRespuesta.ResultGet(iIndice).FchBaja
                         Next iIndice
                     Else
-                        Me.if1PtosVentaItemCantidad = oFEAuthResponse1.ResultGet.Length
-                        iCantidadErrores = Me.f1PtosVentaItemCantidad
-                        ReDim Me.af1PtosVenta(iCantidadErrores - 1)
+                        Me.if1PtosVentaItemCantidad = oRespuesta.ResultGet.Length
+                        iCantidad = Me.f1PtosVentaItemCantidad
+                        ReDim Me.af1PtosVenta(iCantidad - 1)
                         For iIndice = 0 To Me.f1PtosVentaItemCantidad - 1
-                            Me.af1PtosVenta(iIndice).nro = oFEAuthResponse1.ResultGet(iIndice).Nro
-                            Me.af1PtosVenta(iIndice).EmisionTipo = oFEAuthResponse1.ResultGet(iIndice).EmisionTipo
-                            Me.af1PtosVenta(iIndice).Bloqueado = oFEAuthResponse1.ResultGet(iIndice).Bloqueado
-                            Me.af1PtosVenta(iIndice).fchBaja = oFEAuthResponse1.ResultGet(iIndice).FchBaja
+                            Me.af1PtosVenta(iIndice).nro = oRespuesta.ResultGet(iIndice).Nro
+                            Me.af1PtosVenta(iIndice).EmisionTipo = oRespuesta.ResultGet(iIndice).EmisionTipo
+                            Me.af1PtosVenta(iIndice).Bloqueado = oRespuesta.ResultGet(iIndice).Bloqueado
+                            Me.af1PtosVenta(iIndice).fchBaja = oRespuesta.ResultGet(iIndice).FchBaja
                         Next iIndice
                     End If
                 Catch xex As Exception
@@ -245,47 +243,47 @@ Partial Public Class Factura
             End Try
             If bRetorno Then
                 Try
-                    Dim oReq As New f1AFIPTest.Service
+                    Dim oServicio As New f1AFIPTest.Service
                     If Me.ProxyUserName = "" Then
                     Else
-                        oReq.Proxy = Me.proxydatos()
+                        oServicio.Proxy = Me.proxydatos()
                     End If
                     ' Set after the proxy and before the call, so the request goes to the
                     ' configured endpoint and not the client's default.
-                    oReq.Url = Me.f1DireccionServicioURL
-                    Dim oFEAuthResponse1 As f1AFIPTest.FEPtoVentaResponse = oReq.FEParamGetPtosVenta(oAuth)
-                    If oFEAuthResponse1.Errors Is Nothing Then
+                    oServicio.Url = Me.f1DireccionServicioURL
+                    Dim oRespuesta As f1AFIPTest.FEPtoVentaResponse = oServicio.FEParamGetPtosVenta(oAuth)
+                    If oRespuesta.Errors Is Nothing Then
                         Me.if1ErrorItemCantidad = 0
-                        iCantidadErrores = Me.f1ErrorItemCantidad
-                        ReDim Me.af1Error(iCantidadErrores - 1)
+                        iCantidad = Me.f1ErrorItemCantidad
+                        ReDim Me.af1Error(iCantidad - 1)
                         For iIndice = 0 To Me.f1ErrorItemCantidad - 1
-                            Me.af1Error(iIndice).code = oFEAuthResponse1.Errors(iIndice).Code
-                            Me.af1Error(iIndice).msg = oFEAuthResponse1.Errors(iIndice).Msg
+                            Me.af1Error(iIndice).code = oRespuesta.Errors(iIndice).Code
+                            Me.af1Error(iIndice).msg = oRespuesta.Errors(iIndice).Msg
                         Next iIndice
                     Else
-                        Me.if1ErrorItemCantidad = oFEAuthResponse1.Errors.Length
-                        iCantidadErrores = Me.f1ErrorItemCantidad
-                        ReDim Me.af1Error(iCantidadErrores - 1)
+                        Me.if1ErrorItemCantidad = oRespuesta.Errors.Length
+                        iCantidad = Me.f1ErrorItemCantidad
+                        ReDim Me.af1Error(iCantidad - 1)
                         For iIndice = 0 To Me.f1ErrorItemCantidad - 1
-                            Me.af1Error(iIndice).code = oFEAuthResponse1.Errors(iIndice).Code
-                            Me.af1Error(iIndice).msg = oFEAuthResponse1.Errors(iIndice).Msg
+                            Me.af1Error(iIndice).code = oRespuesta.Errors(iIndice).Code
+                            Me.af1Error(iIndice).msg = oRespuesta.Errors(iIndice).Msg
                         Next iIndice
                     End If
-                    If oFEAuthResponse1.Events Is Nothing Then
+                    If oRespuesta.Events Is Nothing Then
                         Me.if1EventItemCantidad = 0
-                        iCantidadErrores = Me.f1EventItemCantidad
-                        ReDim Me.af1Event(iCantidadErrores - 1)
+                        iCantidad = Me.f1EventItemCantidad
+                        ReDim Me.af1Event(iCantidad - 1)
                         For iIndice = 0 To Me.f1EventItemCantidad - 1
-                            Me.af1Event(iIndice).code = oFEAuthResponse1.Events(iIndice).Code
-                            Me.af1Event(iIndice).msg = oFEAuthResponse1.Events(iIndice).Msg
+                            Me.af1Event(iIndice).code = oRespuesta.Events(iIndice).Code
+                            Me.af1Event(iIndice).msg = oRespuesta.Events(iIndice).Msg
                         Next iIndice
                     Else
-                        Me.if1EventItemCantidad = oFEAuthResponse1.Events.Length
-                        iCantidadErrores = Me.f1EventItemCantidad
-                        ReDim Me.af1Event(iCantidadErrores - 1)
+                        Me.if1EventItemCantidad = oRespuesta.Events.Length
+                        iCantidad = Me.f1EventItemCantidad
+                        ReDim Me.af1Event(iCantidad - 1)
                         For iIndice = 0 To Me.f1EventItemCantidad - 1
-                            Me.af1Event(iIndice).code = oFEAuthResponse1.Events(iIndice).Code
-                            Me.af1Event(iIndice).msg = oFEAuthResponse1.Events(iIndice).Msg
+                            Me.af1Event(iIndice).code = oRespuesta.Events(iIndice).Code
+                            Me.af1Event(iIndice).msg = oRespuesta.Events(iIndice).Msg
                         Next iIndice
                     End If
                     ' As in the Test branch, this is read only after both lists are refilled from
@@ -293,25 +291,25 @@ Partial Public Class Factura
                     Me.strUltimoMensajeError = Me.f1ErrorMsg1
                     Me.iUltimoNumeroError = Me.f1ErrorCode1
 
-                    If oFEAuthResponse1.ResultGet Is Nothing Then
+                    If oRespuesta.ResultGet Is Nothing Then
                         Me.if1PtosVentaItemCantidad = 0
-                        iCantidadErrores = Me.f1PtosVentaItemCantidad
-                        ReDim Me.af1PtosVenta(iCantidadErrores - 1)
+                        iCantidad = Me.f1PtosVentaItemCantidad
+                        ReDim Me.af1PtosVenta(iCantidad - 1)
                         For iIndice = 0 To Me.f1PtosVentaItemCantidad - 1
-                            Me.af1PtosVenta(iIndice).nro = oFEAuthResponse1.ResultGet(iIndice).Nro
-                            Me.af1PtosVenta(iIndice).EmisionTipo = oFEAuthResponse1.ResultGet(iIndice).EmisionTipo
-                            Me.af1PtosVenta(iIndice).Bloqueado = oFEAuthResponse1.ResultGet(iIndice).Bloqueado
-                            Me.af1PtosVenta(iIndice).fchBaja = oFEAuthResponse1.ResultGet(iIndice).FchBaja
+                            Me.af1PtosVenta(iIndice).nro = oRespuesta.ResultGet(iIndice).Nro
+                            Me.af1PtosVenta(iIndice).EmisionTipo = oRespuesta.ResultGet(iIndice).EmisionTipo
+                            Me.af1PtosVenta(iIndice).Bloqueado = oRespuesta.ResultGet(iIndice).Bloqueado
+                            Me.af1PtosVenta(iIndice).fchBaja = oRespuesta.ResultGet(iIndice).FchBaja
                         Next iIndice
                     Else
-                        Me.if1PtosVentaItemCantidad = oFEAuthResponse1.ResultGet.Length
-                        iCantidadErrores = Me.f1PtosVentaItemCantidad
-                        ReDim Me.af1PtosVenta(iCantidadErrores - 1)
+                        Me.if1PtosVentaItemCantidad = oRespuesta.ResultGet.Length
+                        iCantidad = Me.f1PtosVentaItemCantidad
+                        ReDim Me.af1PtosVenta(iCantidad - 1)
                         For iIndice = 0 To Me.f1PtosVentaItemCantidad - 1
-                            Me.af1PtosVenta(iIndice).nro = oFEAuthResponse1.ResultGet(iIndice).Nro
-                            Me.af1PtosVenta(iIndice).EmisionTipo = oFEAuthResponse1.ResultGet(iIndice).EmisionTipo
-                            Me.af1PtosVenta(iIndice).Bloqueado = oFEAuthResponse1.ResultGet(iIndice).Bloqueado
-                            Me.af1PtosVenta(iIndice).fchBaja = oFEAuthResponse1.ResultGet(iIndice).FchBaja
+                            Me.af1PtosVenta(iIndice).nro = oRespuesta.ResultGet(iIndice).Nro
+                            Me.af1PtosVenta(iIndice).EmisionTipo = oRespuesta.ResultGet(iIndice).EmisionTipo
+                            Me.af1PtosVenta(iIndice).Bloqueado = oRespuesta.ResultGet(iIndice).Bloqueado
+                            Me.af1PtosVenta(iIndice).fchBaja = oRespuesta.ResultGet(iIndice).FchBaja
                         Next iIndice
                     End If
                 Catch xex As Exception
@@ -333,7 +331,7 @@ Partial Public Class Factura
         Dim bRetorno As Boolean = True
         Me.IndiceItem = 0
         Dim iIndice As Integer
-        Dim iCantidadErrores As Integer = 0
+        Dim iCantidad As Integer = 0
         iIndice = 0
         ' Zeroed before the ticket check, so a False from it leaves the currency count at 0 while
         ' af1TiposMoneda keeps its old contents.
@@ -356,44 +354,44 @@ Partial Public Class Factura
             End Try
             If bRetorno Then
                 Try
-                    Dim oReq As New f1AFIPTest.Service
+                    Dim oServicio As New f1AFIPTest.Service
                     If Me.ProxyUserName = "" Then
                     Else
-                        oReq.Proxy = Me.proxydatos()
+                        oServicio.Proxy = Me.proxydatos()
                     End If
-                    Dim oFEAuthResponse1 As f1AFIPTest.MonedaResponse = oReq.FEParamGetTiposMonedas(oAuth)
-                    If oFEAuthResponse1.Errors Is Nothing Then
+                    Dim oRespuesta As f1AFIPTest.MonedaResponse = oServicio.FEParamGetTiposMonedas(oAuth)
+                    If oRespuesta.Errors Is Nothing Then
                         Me.if1ErrorItemCantidad = 0
-                        iCantidadErrores = Me.f1ErrorItemCantidad
-                        ReDim Me.af1Error(iCantidadErrores - 1)
+                        iCantidad = Me.f1ErrorItemCantidad
+                        ReDim Me.af1Error(iCantidad - 1)
                         For iIndice = 0 To Me.f1ErrorItemCantidad - 1
-                            Me.af1Error(iIndice).code = oFEAuthResponse1.Errors(iIndice).Code
-                            Me.af1Error(iIndice).msg = oFEAuthResponse1.Errors(iIndice).Msg
+                            Me.af1Error(iIndice).code = oRespuesta.Errors(iIndice).Code
+                            Me.af1Error(iIndice).msg = oRespuesta.Errors(iIndice).Msg
                         Next iIndice
                     Else
-                        Me.if1ErrorItemCantidad = oFEAuthResponse1.Errors.Length
-                        iCantidadErrores = Me.f1ErrorItemCantidad
-                        ReDim Me.af1Error(iCantidadErrores - 1)
+                        Me.if1ErrorItemCantidad = oRespuesta.Errors.Length
+                        iCantidad = Me.f1ErrorItemCantidad
+                        ReDim Me.af1Error(iCantidad - 1)
                         For iIndice = 0 To Me.f1ErrorItemCantidad - 1
-                            Me.af1Error(iIndice).code = oFEAuthResponse1.Errors(iIndice).Code
-                            Me.af1Error(iIndice).msg = oFEAuthResponse1.Errors(iIndice).Msg
+                            Me.af1Error(iIndice).code = oRespuesta.Errors(iIndice).Code
+                            Me.af1Error(iIndice).msg = oRespuesta.Errors(iIndice).Msg
                         Next iIndice
                     End If
-                    If oFEAuthResponse1.Events Is Nothing Then
+                    If oRespuesta.Events Is Nothing Then
                         Me.if1EventItemCantidad = 0
-                        iCantidadErrores = Me.f1EventItemCantidad
-                        ReDim Me.af1Event(iCantidadErrores - 1)
+                        iCantidad = Me.f1EventItemCantidad
+                        ReDim Me.af1Event(iCantidad - 1)
                         For iIndice = 0 To Me.f1EventItemCantidad - 1
-                            Me.af1Event(iIndice).code = oFEAuthResponse1.Events(iIndice).Code
-                            Me.af1Event(iIndice).msg = oFEAuthResponse1.Events(iIndice).Msg
+                            Me.af1Event(iIndice).code = oRespuesta.Events(iIndice).Code
+                            Me.af1Event(iIndice).msg = oRespuesta.Events(iIndice).Msg
                         Next iIndice
                     Else
-                        Me.if1EventItemCantidad = oFEAuthResponse1.Events.Length
-                        iCantidadErrores = Me.f1EventItemCantidad
-                        ReDim Me.af1Event(iCantidadErrores - 1)
+                        Me.if1EventItemCantidad = oRespuesta.Events.Length
+                        iCantidad = Me.f1EventItemCantidad
+                        ReDim Me.af1Event(iCantidad - 1)
                         For iIndice = 0 To Me.f1EventItemCantidad - 1
-                            Me.af1Event(iIndice).code = oFEAuthResponse1.Events(iIndice).Code
-                            Me.af1Event(iIndice).msg = oFEAuthResponse1.Events(iIndice).Msg
+                            Me.af1Event(iIndice).code = oRespuesta.Events(iIndice).Code
+                            Me.af1Event(iIndice).msg = oRespuesta.Events(iIndice).Msg
                         Next iIndice
                     End If
                     Me.strUltimoMensajeError = Me.f1ErrorMsg1
@@ -401,14 +399,14 @@ Partial Public Class Factura
                     ' ResultGet is read without a Nothing check. A reply with no currency list
                     ' therefore throws here, and the method ends with error 516 and False, while
                     ' the error and event lists copied above stay filled.
-                    Me.if1TiposMonedaItemCantidad = oFEAuthResponse1.ResultGet.Length
-                    iCantidadErrores = Me.f1TiposMonedaItemCantidad
-                    ReDim Me.af1TiposMoneda(iCantidadErrores - 1)
+                    Me.if1TiposMonedaItemCantidad = oRespuesta.ResultGet.Length
+                    iCantidad = Me.f1TiposMonedaItemCantidad
+                    ReDim Me.af1TiposMoneda(iCantidad - 1)
                     For iIndice = 0 To Me.f1TiposMonedaItemCantidad - 1
-                        Me.af1TiposMoneda(iIndice).id = oFEAuthResponse1.ResultGet(iIndice).Id
-                        Me.af1TiposMoneda(iIndice).desc = oFEAuthResponse1.ResultGet(iIndice).Desc
-                        Me.af1TiposMoneda(iIndice).fchDesde = oFEAuthResponse1.ResultGet(iIndice).FchDesde
-                        Me.af1TiposMoneda(iIndice).fchHasta = oFEAuthResponse1.ResultGet(iIndice).FchHasta
+                        Me.af1TiposMoneda(iIndice).id = oRespuesta.ResultGet(iIndice).Id
+                        Me.af1TiposMoneda(iIndice).desc = oRespuesta.ResultGet(iIndice).Desc
+                        Me.af1TiposMoneda(iIndice).fchDesde = oRespuesta.ResultGet(iIndice).FchDesde
+                        Me.af1TiposMoneda(iIndice).fchHasta = oRespuesta.ResultGet(iIndice).FchHasta
                     Next iIndice
                 Catch xex As Exception
                     Me.strUltimoMensajeError = xex.Message
@@ -429,61 +427,61 @@ Partial Public Class Factura
             End Try
             If bRetorno Then
                 Try
-                    Dim oReq As New f1AFIPTest.Service
+                    Dim oServicio As New f1AFIPTest.Service
                     If Me.ProxyUserName = "" Then
                     Else
-                        oReq.Proxy = Me.proxydatos()
+                        oServicio.Proxy = Me.proxydatos()
                     End If
                     ' The endpoint comes from f1DireccionServicioURL only in this branch. Test
                     ' mode uses the Test client's own default Url.
-                    oReq.Url = Me.f1DireccionServicioURL
-                    Dim oFEAuthResponse1 As f1AFIPTest.MonedaResponse = oReq.FEParamGetTiposMonedas(oAuth)
-                    If oFEAuthResponse1.Errors Is Nothing Then
+                    oServicio.Url = Me.f1DireccionServicioURL
+                    Dim oRespuesta As f1AFIPTest.MonedaResponse = oServicio.FEParamGetTiposMonedas(oAuth)
+                    If oRespuesta.Errors Is Nothing Then
                         Me.if1ErrorItemCantidad = 0
-                        iCantidadErrores = Me.f1ErrorItemCantidad
-                        ReDim Me.af1Error(iCantidadErrores - 1)
+                        iCantidad = Me.f1ErrorItemCantidad
+                        ReDim Me.af1Error(iCantidad - 1)
                         For iIndice = 0 To Me.f1ErrorItemCantidad - 1
-                            Me.af1Error(iIndice).code = oFEAuthResponse1.Errors(iIndice).Code
-                            Me.af1Error(iIndice).msg = oFEAuthResponse1.Errors(iIndice).Msg
+                            Me.af1Error(iIndice).code = oRespuesta.Errors(iIndice).Code
+                            Me.af1Error(iIndice).msg = oRespuesta.Errors(iIndice).Msg
                         Next iIndice
                     Else
-                        Me.if1ErrorItemCantidad = oFEAuthResponse1.Errors.Length
-                        iCantidadErrores = Me.f1ErrorItemCantidad
-                        ReDim Me.af1Error(iCantidadErrores - 1)
+                        Me.if1ErrorItemCantidad = oRespuesta.Errors.Length
+                        iCantidad = Me.f1ErrorItemCantidad
+                        ReDim Me.af1Error(iCantidad - 1)
                         For iIndice = 0 To Me.f1ErrorItemCantidad - 1
-                            Me.af1Error(iIndice).code = oFEAuthResponse1.Errors(iIndice).Code
-                            Me.af1Error(iIndice).msg = oFEAuthResponse1.Errors(iIndice).Msg
+                            Me.af1Error(iIndice).code = oRespuesta.Errors(iIndice).Code
+                            Me.af1Error(iIndice).msg = oRespuesta.Errors(iIndice).Msg
                         Next iIndice
                     End If
-                    If oFEAuthResponse1.Events Is Nothing Then
+                    If oRespuesta.Events Is Nothing Then
                         Me.if1EventItemCantidad = 0
-                        iCantidadErrores = Me.f1EventItemCantidad
-                        ReDim Me.af1Event(iCantidadErrores - 1)
+                        iCantidad = Me.f1EventItemCantidad
+                        ReDim Me.af1Event(iCantidad - 1)
                         For iIndice = 0 To Me.f1EventItemCantidad - 1
-                            Me.af1Event(iIndice).code = oFEAuthResponse1.Events(iIndice).Code
-                            Me.af1Event(iIndice).msg = oFEAuthResponse1.Events(iIndice).Msg
+                            Me.af1Event(iIndice).code = oRespuesta.Events(iIndice).Code
+                            Me.af1Event(iIndice).msg = oRespuesta.Events(iIndice).Msg
                         Next iIndice
                     Else
-                        Me.if1EventItemCantidad = oFEAuthResponse1.Events.Length
-                        iCantidadErrores = Me.f1EventItemCantidad
-                        ReDim Me.af1Event(iCantidadErrores - 1)
+                        Me.if1EventItemCantidad = oRespuesta.Events.Length
+                        iCantidad = Me.f1EventItemCantidad
+                        ReDim Me.af1Event(iCantidad - 1)
                         For iIndice = 0 To Me.f1EventItemCantidad - 1
-                            Me.af1Event(iIndice).code = oFEAuthResponse1.Events(iIndice).Code
-                            Me.af1Event(iIndice).msg = oFEAuthResponse1.Events(iIndice).Msg
+                            Me.af1Event(iIndice).code = oRespuesta.Events(iIndice).Code
+                            Me.af1Event(iIndice).msg = oRespuesta.Events(iIndice).Msg
                         Next iIndice
                     End If
                     Me.strUltimoMensajeError = Me.f1ErrorMsg1
                     Me.iUltimoNumeroError = Me.f1ErrorCode1
                     ' Same Nothing handling as the Test branch: a missing ResultGet throws, giving
                     ' 516 and False after the error and event lists are already set.
-                    Me.if1TiposMonedaItemCantidad = oFEAuthResponse1.ResultGet.Length
-                    iCantidadErrores = Me.f1TiposMonedaItemCantidad
-                    ReDim Me.af1TiposMoneda(iCantidadErrores - 1)
+                    Me.if1TiposMonedaItemCantidad = oRespuesta.ResultGet.Length
+                    iCantidad = Me.f1TiposMonedaItemCantidad
+                    ReDim Me.af1TiposMoneda(iCantidad - 1)
                     For iIndice = 0 To Me.f1TiposMonedaItemCantidad - 1
-                        Me.af1TiposMoneda(iIndice).id = oFEAuthResponse1.ResultGet(iIndice).Id
-                        Me.af1TiposMoneda(iIndice).desc = oFEAuthResponse1.ResultGet(iIndice).Desc
-                        Me.af1TiposMoneda(iIndice).fchDesde = oFEAuthResponse1.ResultGet(iIndice).FchDesde
-                        Me.af1TiposMoneda(iIndice).fchHasta = oFEAuthResponse1.ResultGet(iIndice).FchHasta
+                        Me.af1TiposMoneda(iIndice).id = oRespuesta.ResultGet(iIndice).Id
+                        Me.af1TiposMoneda(iIndice).desc = oRespuesta.ResultGet(iIndice).Desc
+                        Me.af1TiposMoneda(iIndice).fchDesde = oRespuesta.ResultGet(iIndice).FchDesde
+                        Me.af1TiposMoneda(iIndice).fchHasta = oRespuesta.ResultGet(iIndice).FchHasta
                     Next iIndice
                 Catch xex As Exception
                     Me.strUltimoMensajeError = xex.Message
