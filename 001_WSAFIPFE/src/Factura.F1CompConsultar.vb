@@ -88,12 +88,12 @@ Partial Public Class Factura
             ' Without a valid access ticket nothing is sent, and the call ends with error 15.
             If f1TicketValido = True Then
                 'Se define el ticket de acceso-----------------------------------------------------------------------------
-                Dim TokenGuid As New WSAFIPFE.f1AFIPTest.FEAuthRequest
+                Dim f1AuthRequest As New WSAFIPFE.f1AFIPTest.FEAuthRequest
                 ' A failure while building the ticket gives error 20 and skips the service call.
                 Try
-                    TokenGuid.Cuit = cuit
-                    TokenGuid.Token = f1token
-                    TokenGuid.Sign = f1sign
+                    f1AuthRequest.Cuit = cuit
+                    f1AuthRequest.Token = f1token
+                    f1AuthRequest.Sign = f1sign
                 Catch ex As Exception
                     iUltimoNumeroError = 20
                     strUltimoMensajeError = ex.Message
@@ -141,7 +141,7 @@ Partial Public Class Factura
                     ' into error 99 with a Nothing reply. The code below relies on this and
                     ' reports False.
                     Try
-                        f1CompConsultarResponse = service.FECompConsultar(TokenGuid, f1CompConsultaReq)
+                        f1CompConsultarResponse = service.FECompConsultar(f1AuthRequest, f1CompConsultaReq)
                     Catch ex As Exception
                         f1CompConsultarResponse = Nothing
                         iUltimoNumeroError = 99
@@ -504,12 +504,12 @@ Partial Public Class Factura
             ' The production branch mirrors the test branch with the f1AFIP types.
             If f1TicketValido = True Then
                 'Se define el ticket de acceso-----------------------------------------------------------------------------
-                Dim TokenGuid As New WSAFIPFE.f1AFIPTest.FEAuthRequest
+                Dim f1AuthRequest As New WSAFIPFE.f1AFIPTest.FEAuthRequest
                 ' A failure while building the ticket gives error 20 and skips the service call.
                 Try
-                    TokenGuid.Cuit = cuit
-                    TokenGuid.Token = f1token
-                    TokenGuid.Sign = f1sign
+                    f1AuthRequest.Cuit = cuit
+                    f1AuthRequest.Token = f1token
+                    f1AuthRequest.Sign = f1sign
                 Catch ex As Exception
                     iUltimoNumeroError = 20
                     strUltimoMensajeError = ex.Message
@@ -555,7 +555,7 @@ Partial Public Class Factura
 
                     ' Any exception from the call becomes error 99 with a Nothing reply.
                     Try
-                        f1CompConsultarResponse = service.FECompConsultar(TokenGuid, f1CompConsultaReq)
+                        f1CompConsultarResponse = service.FECompConsultar(f1AuthRequest, f1CompConsultaReq)
                     Catch ex As Exception
                         f1CompConsultarResponse = Nothing
                         iUltimoNumeroError = 99
