@@ -23,16 +23,16 @@ Partial Public Class Factura
     ''' </summary>
     Public Function F1ParamGetCotizacion2(ByVal strMonId As String, ByVal cFecha As String) As Double
 
-        Dim blnError As Boolean
+        Dim blnOk As Boolean
 
         ' The counts are reset before any check, so a call that stops early reports no errors or
         ' events left over from a previous call.
         if1ErrorItemCantidad = 0
         if1EventItemCantidad = 0
 
-        ' blnError means "no failure so far": True lets the next step run, and False marks a
+        ' blnOk means "no failure so far": True lets the next step run, and False marks a
         ' failure and skips the request.
-        blnError = True
+        blnOk = True
         iUltimoNumeroError = 0
         strUltimoMensajeError = ""
 
@@ -57,10 +57,10 @@ Partial Public Class Factura
                 Catch ex As Exception
                     iUltimoNumeroError = 20
                     strUltimoMensajeError = ex.Message
-                    blnError = False
+                    blnOk = False
                 End Try
 
-                If blnError Then
+                If blnOk Then
 
                     Dim origenf1 As New WSAFIPFE.f1AFIPTest.Service
                     ' A proxy is set only when ProxyUserName is non-empty. Otherwise the client
@@ -97,7 +97,7 @@ Partial Public Class Factura
 
 
                     If reciboResponsef1 Is Nothing Then
-                        blnError = False
+                        blnOk = False
                         iUltimoNumeroError = 100
                         strUltimoMensajeError = "Sin respuesta"
                     Else
@@ -139,7 +139,7 @@ Partial Public Class Factura
                         If reciboResponsef1.ResultGet Is Nothing Then
                             iUltimoNumeroError = 101
                             strUltimoMensajeError = "Sin detalle en la respuesta"
-                            blnError = False
+                            blnOk = False
                         Else
                             ' MonCotiz is the returned exchange rate. FchCotiz and MonId are kept
                             ' alongside it so callers can see which date and currency the rate
@@ -159,7 +159,7 @@ Partial Public Class Factura
                     strUltimoMensajeError = f1ErrorMsg1
                 End If
             Else
-                blnError = False
+                blnOk = False
                 iUltimoNumeroError = 15
                 strUltimoMensajeError = "Ticket inválido"
             End If
@@ -175,10 +175,10 @@ Partial Public Class Factura
                 Catch ex As Exception
                     iUltimoNumeroError = 20
                     strUltimoMensajeError = ex.Message
-                    blnError = False
+                    blnOk = False
                 End Try
 
-                If blnError Then
+                If blnOk Then
 
                     Dim origenf1 As New WSAFIPFE.f1AFIPTest.Service
                     If ProxyUserName = "" Then
@@ -207,7 +207,7 @@ Partial Public Class Factura
 
 
                     If reciboResponsef1 Is Nothing Then
-                        blnError = False
+                        blnOk = False
                         iUltimoNumeroError = 100
                         strUltimoMensajeError = "Sin respuesta"
                     Else
@@ -246,7 +246,7 @@ Partial Public Class Factura
                         If reciboResponsef1.ResultGet Is Nothing Then
                             iUltimoNumeroError = 101
                             strUltimoMensajeError = "Sin detalle en la respuesta"
-                            blnError = False
+                            blnOk = False
                         Else
                             iF1RespuestaMonedaCotiz = reciboResponsef1.ResultGet.MonCotiz
                             strF1RespuestaMonedaFchCotiz = reciboResponsef1.ResultGet.FchCotiz
@@ -259,7 +259,7 @@ Partial Public Class Factura
                     strUltimoMensajeError = f1ErrorMsg1
                 End If
             Else
-                blnError = False
+                blnOk = False
                 iUltimoNumeroError = 15
                 strUltimoMensajeError = "Ticket inválido"
             End If
@@ -272,12 +272,12 @@ Partial Public Class Factura
     ''' </summary>
     Public Function F1CompUltimoAutorizado(ByVal iPtoVta As Integer, ByVal iCbteTipo As Integer) As Integer
 
-        Dim blnError As Boolean
+        Dim blnOk As Boolean
 
         if1ErrorItemCantidad = 0
         if1EventItemCantidad = 0
 
-        blnError = True
+        blnOk = True
         iUltimoNumeroError = 0
         strUltimoMensajeError = ""
 
@@ -294,10 +294,10 @@ Partial Public Class Factura
                 Catch ex As Exception
                     iUltimoNumeroError = 20
                     strUltimoMensajeError = ex.Message
-                    blnError = False
+                    blnOk = False
                 End Try
 
-                If blnError Then
+                If blnOk Then
 
 
                     Dim origenf1 As New WSAFIPFE.f1AFIPTest.Service
@@ -337,7 +337,7 @@ Partial Public Class Factura
                     If reciboResponsef1 Is Nothing Then
                         ' No error number is set here. When the request threw, the 99 set in the
                         ' Catch above stays as the result.
-                        blnError = False
+                        blnOk = False
                     Else
 
 
@@ -375,7 +375,7 @@ Partial Public Class Factura
                         ' On any failure path this function returns Integer's default 0. A 0 is
                         ' only a real last number when iUltimoNumeroError is 0.
                         F1CompUltimoAutorizado = reciboResponsef1.CbteNro
-                        blnError = True
+                        blnOk = True
 
                     End If
                     ' The message is filled from f1ErrorMsg1 only when nothing is set yet, so the
@@ -383,7 +383,7 @@ Partial Public Class Factura
                     If strUltimoMensajeError.Trim = "" Then strUltimoMensajeError = f1ErrorMsg1
                 End If
             Else
-                blnError = False
+                blnOk = False
                 iUltimoNumeroError = 15
                 strUltimoMensajeError = "Ticket inválido"
             End If
@@ -398,10 +398,10 @@ Partial Public Class Factura
                 Catch ex As Exception
                     iUltimoNumeroError = 20
                     strUltimoMensajeError = ex.Message
-                    blnError = False
+                    blnOk = False
                 End Try
 
-                If blnError Then
+                If blnOk Then
 
 
                     Dim origenf1 As New WSAFIPFE.f1AFIPTest.Service
@@ -437,7 +437,7 @@ Partial Public Class Factura
 
 
                     If reciboResponsef1 Is Nothing Then
-                        blnError = False
+                        blnOk = False
                     Else
 
 
@@ -473,13 +473,13 @@ Partial Public Class Factura
                             Next
                         End If
                         F1CompUltimoAutorizado = reciboResponsef1.CbteNro
-                        blnError = True
+                        blnOk = True
 
                     End If
                     If strUltimoMensajeError.Trim = "" Then strUltimoMensajeError = f1ErrorMsg1
                 End If
             Else
-                blnError = False
+                blnOk = False
                 iUltimoNumeroError = 15
                 strUltimoMensajeError = "Ticket inválido"
             End If
@@ -494,12 +494,12 @@ Partial Public Class Factura
     Public Function sriEmitir(ByVal cCodigoSeguridad As String) As Boolean
 
 
-        Dim blnError As Boolean
+        Dim blnOk As Boolean
 
         if1ErrorItemCantidad = 0
         if1EventItemCantidad = 0
 
-        blnError = True
+        blnOk = True
         iUltimoNumeroError = 0
         strUltimoMensajeError = ""
         ' Both replies are cleared first, so a failed call never leaves the reply from an earlier
@@ -512,7 +512,7 @@ Partial Public Class Factura
             If sriTicketValido Then
 
 
-                If blnError Then
+                If blnOk Then
 
                     Dim reciboTest As New WSAFIPFEC.sri.certificado
                     Dim responsesri As String
@@ -583,9 +583,9 @@ Partial Public Class Factura
                     GetRawResponseSoapExtension.intervenido = False
                     capturarTrafico("", "WSAFIPFEC.SRITEST.C2005SOAPSERVICE", "EMITIR", True)
 
-                    ' blnError is set from iUltimoNumeroError, so sriEmitir returns False when a
+                    ' blnOk is set from iUltimoNumeroError, so sriEmitir returns False when a
                     ' Catch above recorded code 95 or 99, as it does for code 15.
-                    blnError = (iUltimoNumeroError = 0)
+                    blnOk = (iUltimoNumeroError = 0)
 
 
 
@@ -597,7 +597,7 @@ Partial Public Class Factura
 
                 End If
             Else
-                blnError = False
+                blnOk = False
                 iUltimoNumeroError = 15
                 strUltimoMensajeError = "Ticket inválido"
             End If
@@ -607,7 +607,7 @@ Partial Public Class Factura
             If sriTicketValido Then
 
 
-                If blnError Then
+                If blnOk Then
 
                     Dim reciboReal As New WSAFIPFEC.sri.certificado
                     Dim responsesri As String
@@ -665,7 +665,7 @@ Partial Public Class Factura
                     capturarTrafico("", "WSAFIPFEC.SRI.C2005SOAPSERVICE", "EMITIR", True)
 
                     ' As in the test branch, the return value reflects the outcome of emitir.
-                    blnError = (iUltimoNumeroError = 0)
+                    blnOk = (iUltimoNumeroError = 0)
 
 
 
@@ -676,14 +676,14 @@ Partial Public Class Factura
 
                 End If
             Else
-                blnError = False
+                blnOk = False
                 iUltimoNumeroError = 15
                 strUltimoMensajeError = "Ticket inválido"
             End If
         End If
 
 
-        Return blnError
+        Return blnOk
     End Function
 
 End Class
