@@ -59,7 +59,7 @@ Partial Public Class Factura
         ' Names are upper-cased and trimmed, so " cuit" and "CUIT" are the same entry. A Nothing
         ' name throws here, before any Try.
         strCampo = strCampo.ToUpper.Trim
-        Dim pError As Boolean = False
+        Dim bExiste As Boolean = False
 
         If ccfxNoEspecificar Is Nothing Then
             ccfxNoEspecificar = New Collection
@@ -83,11 +83,11 @@ Partial Public Class Factura
                 ' Item throws for a missing key, and the Catch turns that into False.
                 value = ccfxNoEspecificar.Item(strCampo)
                 If value = strCampo Then
-                    pError = True
+                    bExiste = True
                 End If
 
             Catch ex As Exception
-                pError = False
+                bExiste = False
 
             End Try
 
@@ -102,7 +102,7 @@ Partial Public Class Factura
         End If
 
         ' This is True only when mode 2 finds the name. Adding and removing always return False.
-        Return pError
+        Return bExiste
     End Function
 
 #End Region
@@ -117,7 +117,7 @@ Partial Public Class Factura
     Public Function g1NoEspecificar(ByVal strCampo As String, ByVal nInformar As Integer) As Boolean
         ' The same add, query and remove rules as fxNoEspecificar apply, on a separate list.
         strCampo = strCampo.ToUpper.Trim
-        Dim pError As Boolean = False
+        Dim bExiste As Boolean = False
 
         ' Unlike fxNoEspecificar, this clears the last error number and message on every call,
         ' including a query.
@@ -143,11 +143,11 @@ Partial Public Class Factura
             Try
                 value = g1ccNoEspecificar.Item(strCampo)
                 If value = strCampo Then
-                    pError = True
+                    bExiste = True
                 End If
 
             Catch ex As Exception
-                pError = False
+                bExiste = False
 
             End Try
 
@@ -159,7 +159,7 @@ Partial Public Class Factura
             End Try
         End If
 
-        Return pError
+        Return bExiste
     End Function
 
 #End Region
@@ -174,7 +174,7 @@ Partial Public Class Factura
     Public Function fxNoEspecificarItem(ByVal strCampo As String, ByVal nInformar As Integer) As Boolean
 
         strCampo = strCampo.ToUpper.Trim
-        Dim pError As Boolean = False
+        Dim bExiste As Boolean = False
 
         ' aFxItems must already be dimensioned and fxIndiceItem must be within its bounds.
         ' Otherwise this access throws outside any Try. Each item gets its own list, created on
@@ -198,11 +198,11 @@ Partial Public Class Factura
             Try
                 value = aFxItems(Me.fxIndiceItem).ccNoEspecificado.Item(strCampo)
                 If value = strCampo Then
-                    pError = True
+                    bExiste = True
                 End If
 
             Catch ex As Exception
-                pError = False
+                bExiste = False
 
             End Try
 
@@ -214,7 +214,7 @@ Partial Public Class Factura
             End Try
         End If
 
-        Return pError
+        Return bExiste
     End Function
 
     ''' <summary>
@@ -225,7 +225,7 @@ Partial Public Class Factura
     Public Function fxNoEspecificarItemAsociado(ByVal strCampo As String, ByVal nInformar As Integer) As Boolean
 
         strCampo = strCampo.ToUpper.Trim
-        Dim pError As Boolean = False
+        Dim bExiste As Boolean = False
 
         ' This uses the same fxIndiceItem as the items array. aFxComprobantesAsociados must
         ' therefore have an element at that index, or this access throws outside any Try.
@@ -248,11 +248,11 @@ Partial Public Class Factura
             Try
                 value = aFxComprobantesAsociados(Me.fxIndiceItem).ccNoEspecificado.Item(strCampo)
                 If value = strCampo Then
-                    pError = True
+                    bExiste = True
                 End If
 
             Catch ex As Exception
-                pError = False
+                bExiste = False
 
             End Try
 
@@ -264,7 +264,7 @@ Partial Public Class Factura
             End Try
         End If
 
-        Return pError
+        Return bExiste
     End Function
 
 #End Region
@@ -278,9 +278,9 @@ Partial Public Class Factura
         Me.ifxErrorItemCantidad = 0
         Me.ifxEventItemCantidad = 0
 
-        ' lError stays True while nothing has failed. Each failure sets it False, and that skips
+        ' lOk stays True while nothing has failed. Each failure sets it False, and that skips
         ' the request.
-        Dim lError As Boolean = True
+        Dim lOk As Boolean = True
         Me.iUltimoNumeroError = 0
         Me.strUltimoMensajeError = ""
         Dim iCbteNro As Long = 0
@@ -305,10 +305,10 @@ Partial Public Class Factura
                 Catch ex As Exception
                     Me.iUltimoNumeroError = 20
                     Me.strUltimoMensajeError = ex.Message
-                    lError = False
+                    lOk = False
                 End Try
 
-                If lError Then
+                If lOk Then
                     Dim fxconsul As New WSAFIPFEC.FXTEST.ConsultaUltimoComprobanteAutorizadoRequestType()
                     Dim fxEvent As New WSAFIPFEC.FXTEST.CodigoDescripcionType
                     Dim fxEvento() As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
@@ -329,7 +329,7 @@ Partial Public Class Factura
                         fxMT.consultarUltimoComprobanteAutorizado(fxAuth, fxconsul, iCbteNro, bResultado, fxEvento, fxEvent)
                     Catch ex As SoapException
 
-                        lError = False
+                        lOk = False
                         Me.ifxErrorItemCantidad = 1
                         ' A count of 1 makes ReDim(0) create one slot, which holds the fault text
                         ' with code 0.
@@ -342,12 +342,12 @@ Partial Public Class Factura
                         ' The fault text and fault code are joined with a dot.
                         Me.strUltimoMensajeError = ex.Message & "." & ex.Code.ToString
                         Me.iUltimoNumeroError = 13
-                        lError = False
+                        lOk = False
 
                     Catch ex As Exception
                         Me.strUltimoMensajeError = ex.Message
                         Me.iUltimoNumeroError = 516
-                        lError = False
+                        lOk = False
                     End Try
 
                     ' This step also runs after either Catch.
@@ -400,13 +400,13 @@ Partial Public Class Factura
 
                     ' This runs only when nothing failed, so the messages set in the Catch
                     ' blocks stay. iUltimoNumeroError keeps 13 or 516.
-                    If lError Then Me.strUltimoMensajeError = fxErrorMsg1
+                    If lOk Then Me.strUltimoMensajeError = fxErrorMsg1
 
                 End If
 
 
             Else
-                lError = False
+                lOk = False
                 ' Error 15 means no request is sent and 0 is returned.
                 Me.iUltimoNumeroError = 15
                 Me.strUltimoMensajeError = "Ticket inválido"
@@ -426,10 +426,10 @@ Partial Public Class Factura
                 Catch ex As Exception
                     Me.iUltimoNumeroError = 20
                     Me.strUltimoMensajeError = ex.Message
-                    lError = False
+                    lOk = False
                 End Try
 
-                If lError Then
+                If lOk Then
                     Dim fxconsul As New WSAFIPFEC.FXTEST.ConsultaUltimoComprobanteAutorizadoRequestType()
                     Dim fxEvent As New WSAFIPFEC.FXTEST.CodigoDescripcionType
                     Dim fxEvento() As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
@@ -453,7 +453,7 @@ Partial Public Class Factura
                         fxMT.consultarUltimoComprobanteAutorizado(fxAuth, fxconsul, iCbteNro, bResultado, fxEvento, fxEvent)
                     Catch ex As SoapException
 
-                        lError = False
+                        lOk = False
                         Me.ifxErrorItemCantidad = 1
                         ReDim Me.afxError(Me.fxErrorItemCantidad - 1)
                         For i As Integer = 0 To Me.fxErrorItemCantidad - 1
@@ -463,12 +463,12 @@ Partial Public Class Factura
 
                         Me.strUltimoMensajeError = ex.Message & "." & ex.Code.ToString
                         Me.iUltimoNumeroError = 13
-                        lError = False
+                        lOk = False
 
                     Catch ex As Exception
                         Me.strUltimoMensajeError = ex.Message
                         Me.iUltimoNumeroError = 516
-                        lError = False
+                        lOk = False
                     End Try
 
                     'Chequemos si tenemos observaciones para informar
@@ -516,14 +516,14 @@ Partial Public Class Factura
                     End If
 
                     ' As in test mode, this keeps any message set by the Catch blocks.
-                    If lError Then Me.strUltimoMensajeError = fxErrorMsg1
+                    If lOk Then Me.strUltimoMensajeError = fxErrorMsg1
 
 
                 End If
 
 
             Else
-                lError = False
+                lOk = False
                 Me.iUltimoNumeroError = 15
                 Me.strUltimoMensajeError = "Ticket inválido"
             End If
@@ -550,7 +550,7 @@ Partial Public Class Factura
         Me.ifxErrorItemCantidad = 0
         Me.ifxEventItemCantidad = 0
 
-        Dim lError As Boolean = True
+        Dim lOk As Boolean = True
         Me.iUltimoNumeroError = 0
         Me.strUltimoMensajeError = ""
         Dim iCbteNro As Long = 0
@@ -570,10 +570,10 @@ Partial Public Class Factura
                 Catch ex As Exception
                     Me.iUltimoNumeroError = 20
                     Me.strUltimoMensajeError = ex.Message
-                    lError = False
+                    lOk = False
                 End Try
 
-                If lError Then
+                If lOk Then
                     Dim fxconsul As New WSAFIPFEC.FXTEST.ConsultaUltimoComprobanteAutorizadoRequestType()
                     Dim fxEvent As New WSAFIPFEC.FXTEST.CodigoDescripcionType
                     Dim fxEvento() As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
@@ -592,7 +592,7 @@ Partial Public Class Factura
                         fxMT.consultarUltimoComprobanteAutorizado(fxAuth, fxconsul, iCbteNro, bResultado, fxEvento, fxEvent)
                     Catch ex As SoapException
 
-                        lError = False
+                        lOk = False
                         Me.ifxErrorItemCantidad = 1
                         ReDim Me.afxError(Me.fxErrorItemCantidad - 1)
                         For i As Integer = 0 To Me.fxErrorItemCantidad - 1
@@ -602,12 +602,12 @@ Partial Public Class Factura
 
                         Me.strUltimoMensajeError = ex.Message & "." & ex.Code.ToString
                         Me.iUltimoNumeroError = 13
-                        lError = False
+                        lOk = False
 
                     Catch ex As Exception
                         Me.strUltimoMensajeError = ex.Message
                         Me.iUltimoNumeroError = 516
-                        lError = False
+                        lOk = False
                     End Try
 
                     If fxEvent Is Nothing Then
@@ -652,13 +652,13 @@ Partial Public Class Factura
 
                     ' As in the Integer version, this keeps the Catch messages and the
                     ' error number.
-                    If lError Then Me.strUltimoMensajeError = fxErrorMsg1
+                    If lOk Then Me.strUltimoMensajeError = fxErrorMsg1
 
                 End If
 
 
             Else
-                lError = False
+                lOk = False
                 Me.iUltimoNumeroError = 15
                 Me.strUltimoMensajeError = "Ticket inválido"
             End If
@@ -676,10 +676,10 @@ Partial Public Class Factura
                 Catch ex As Exception
                     Me.iUltimoNumeroError = 20
                     Me.strUltimoMensajeError = ex.Message
-                    lError = False
+                    lOk = False
                 End Try
 
-                If lError Then
+                If lOk Then
                     Dim fxconsul As New WSAFIPFEC.FXTEST.ConsultaUltimoComprobanteAutorizadoRequestType()
                     Dim fxEvent As New WSAFIPFEC.FXTEST.CodigoDescripcionType
                     Dim fxEvento() As WSAFIPFEC.FXTEST.CodigoDescripcionType = Nothing
@@ -701,7 +701,7 @@ Partial Public Class Factura
                         fxMT.consultarUltimoComprobanteAutorizado(fxAuth, fxconsul, iCbteNro, bResultado, fxEvento, fxEvent)
                     Catch ex As SoapException
 
-                        lError = False
+                        lOk = False
                         Me.ifxErrorItemCantidad = 1
                         ReDim Me.afxError(Me.fxErrorItemCantidad - 1)
                         For i As Integer = 0 To Me.fxErrorItemCantidad - 1
@@ -711,12 +711,12 @@ Partial Public Class Factura
 
                         Me.strUltimoMensajeError = ex.Message & "." & ex.Code.ToString
                         Me.iUltimoNumeroError = 13
-                        lError = False
+                        lOk = False
 
                     Catch ex As Exception
                         Me.strUltimoMensajeError = ex.Message
                         Me.iUltimoNumeroError = 516
-                        lError = False
+                        lOk = False
                     End Try
 
                     'Chequemos si tenemos observaciones para informar
@@ -763,14 +763,14 @@ Partial Public Class Factura
 
                     ' As in the Integer version, this keeps the Catch messages and the
                     ' error number.
-                    If lError Then Me.strUltimoMensajeError = fxErrorMsg1
+                    If lOk Then Me.strUltimoMensajeError = fxErrorMsg1
 
 
                 End If
 
 
             Else
-                lError = False
+                lOk = False
                 Me.iUltimoNumeroError = 15
                 Me.strUltimoMensajeError = "Ticket inválido"
             End If
