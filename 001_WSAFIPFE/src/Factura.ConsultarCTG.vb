@@ -103,13 +103,13 @@ Partial Public Class Factura
                     Dim gc1consultarCTGDatos As New g2AFIPTest.consultarCTGDatosType
 
                     ' declaro el proxy hacia el servicio
-                    Dim FE3 As New g2AFIPTest.CTGService_v30 ' Proxy
-                    FE3.Url = g2DireccionServicioTestURL
+                    Dim gc1servicio As New g2AFIPTest.CTGService_v30 ' Proxy
+                    gc1servicio.Url = g2DireccionServicioTestURL
                     ' A proxy is assigned only when a proxy user name is set. Otherwise the
                     ' generated client keeps its own proxy setting.
                     If Me.ProxyUserName = "" Then
                     Else
-                        FE3.Proxy = proxydatos()
+                        gc1servicio.Proxy = proxydatos()
                     End If
 
                     gc1consultarctgrequest.auth = gc1authreq
@@ -148,7 +148,7 @@ Partial Public Class Factura
 
 
                     ' obtengo la respuesta del método consultarCTG
-                    Dim gc1consultaResponseConsult As g2AFIPTest.consultarCTGReturnType = FE3.consultarCTG(gc1consultarctgrequest)
+                    Dim gc1consultaResponseConsult As g2AFIPTest.consultarCTGReturnType = gc1servicio.consultarCTG(gc1consultarctgrequest)
 
                     ' si no me devolvió respuesta entonces no conecto
                     If gc1consultaResponseConsult Is Nothing Then
@@ -255,15 +255,15 @@ Partial Public Class Factura
                     Dim gc1consultarCTGDatos As New g2AFIP.consultarCTGDatosType
 
                     ' declaro el proxy hacia el servicio
-                    Dim FE3 As New g2AFIP.CTGService_v30 ' Proxy
+                    Dim gc1servicio As New g2AFIP.CTGService_v30 ' Proxy
 
                     ' The production branch uses g2DireccionServicioURL, while the test branch
                     ' uses g2DireccionServicioTestURL. Each proxy type gets its own address.
-                    FE3.Url = g2DireccionServicioURL
+                    gc1servicio.Url = g2DireccionServicioURL
 
                     If Me.ProxyUserName = "" Then
                     Else
-                        FE3.Proxy = proxydatos()
+                        gc1servicio.Proxy = proxydatos()
                     End If
 
                     gc1consultarctgrequest.auth = gc1authreq
@@ -304,7 +304,7 @@ Partial Public Class Factura
 
                     ' Exceptions from this call skip straight to the Catch blocks, as in test
                     ' mode.
-                    gc1RespuestaCTG = FE3.consultarCTG(gc1consultarctgrequest)
+                    gc1RespuestaCTG = gc1servicio.consultarCTG(gc1consultarctgrequest)
                     '-----======  R E S P U E S T A  D E  L O S  D A T O S ======------
 
                     ' si no me devolvió respuesta entonces no conecto
@@ -454,11 +454,11 @@ Partial Public Class Factura
                     Dim gc1consultarCTGDatos As New WSAFIPFEC.G4Test.consultarCTGDatosType
 
                     ' declaro el proxy hacia el servicio
-                    Dim FE3 As New WSAFIPFEC.G4Test.CTGService_v40 ' Proxy
-                    FE3.Url = g4DireccionServicioTestURL
+                    Dim gc1servicio As New WSAFIPFEC.G4Test.CTGService_v40 ' Proxy
+                    gc1servicio.Url = g4DireccionServicioTestURL
                     If Me.ProxyUserName = "" Then
                     Else
-                        FE3.Proxy = proxydatos()
+                        gc1servicio.Proxy = proxydatos()
                     End If
 
                     gc1consultarctgrequest.auth = gc1authreq
@@ -495,7 +495,7 @@ Partial Public Class Factura
 
 
                     ' obtengo la respuesta del método consultarCTG
-                    Dim gc1consultaResponseConsult As WSAFIPFEC.G4Test.consultarCTGReturnType = FE3.consultarCTG(gc1consultarctgrequest)
+                    Dim gc1consultaResponseConsult As WSAFIPFEC.G4Test.consultarCTGReturnType = gc1servicio.consultarCTG(gc1consultarctgrequest)
 
                     ' si no me devolvió respuesta entonces no conecto
                     If gc1consultaResponseConsult Is Nothing Then
@@ -591,13 +591,13 @@ Partial Public Class Factura
                     Dim gc1consultarCTGDatos As New g4AFIP.consultarCTGDatosType
 
                     ' declaro el proxy hacia el servicio
-                    Dim FE3 As New g4AFIP.CTGService_v40 ' Proxy
+                    Dim gc1servicio As New g4AFIP.CTGService_v40 ' Proxy
 
-                    FE3.Url = g4DireccionServicioURL
+                    gc1servicio.Url = g4DireccionServicioURL
 
                     If Me.ProxyUserName = "" Then
                     Else
-                        FE3.Proxy = proxydatos()
+                        gc1servicio.Proxy = proxydatos()
                     End If
 
                     gc1consultarctgrequest.auth = gc1authreq
@@ -638,7 +638,7 @@ Partial Public Class Factura
 
                     ' Exceptions from the call go to the Catch blocks, skipping the saving of
                     ' the received XML.
-                    gc1RespuestaCTG = FE3.consultarCTG(gc1consultarctgrequest)
+                    gc1RespuestaCTG = gc1servicio.consultarCTG(gc1consultarctgrequest)
                     '-----======  R E S P U E S T A  D E  L O S  D A T O S ======------
 
                     ' si no me devolvió respuesta entonces no conecto
