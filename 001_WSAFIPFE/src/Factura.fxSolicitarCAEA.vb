@@ -74,18 +74,18 @@ Partial Public Class Factura
 
 				'Parámetros
 				' Cargamos el objeto AuthRequest de WSAA.
-				Dim ACT As New WSAFIPFEC.FXTEST.AuthRequestType
-				Dim SOCT As WSAFIPFEC.FXTEST.SolicitudCAEAType
+				Dim fxAuth As New WSAFIPFEC.FXTEST.AuthRequestType
+				Dim fxSolicitud As WSAFIPFEC.FXTEST.SolicitudCAEAType
 				Dim fxRta As WSAFIPFEC.FXTEST.CAEAResponseType
-				Dim f1EventoResp As WSAFIPFEC.FXTEST.CodigoDescripcionType
-				Dim f1ErrorResp() As WSAFIPFEC.FXTEST.CodigoDescripcionType
+				Dim fxEventoResp As WSAFIPFEC.FXTEST.CodigoDescripcionType
+				Dim fxErrorResp() As WSAFIPFEC.FXTEST.CodigoDescripcionType
 				Dim servicio As WSAFIPFEC.FXTEST.MTXCAService
 
 				' If the auth data can't be filled, the error is 20 and nothing is sent.
 				Try
-					ACT.cuitRepresentada = cuit
-					ACT.token = fxtoken
-					ACT.sign = fxsign
+					fxAuth.cuitRepresentada = cuit
+					fxAuth.token = fxtoken
+					fxAuth.sign = fxsign
 				Catch exc As Exception
 					iUltimoNumeroError = 20
 					strUltimoMensajeError = exc.Message
@@ -99,10 +99,10 @@ Partial Public Class Factura
 
 					' Parámetros del método
 
-					SOCT = New WSAFIPFEC.FXTEST.SolicitudCAEAType
+					fxSolicitud = New WSAFIPFEC.FXTEST.SolicitudCAEAType
 					fxRta = Nothing
-					f1EventoResp = Nothing
-					f1ErrorResp = Nothing
+					fxEventoResp = Nothing
+					fxErrorResp = Nothing
 					servicio = New WSAFIPFEC.FXTEST.MTXCAService
 
 					' A proxy is assigned only when ProxyUserName is set. Otherwise the client's
@@ -112,8 +112,8 @@ Partial Public Class Factura
 						servicio.Proxy = proxydatos()
 					End If
 
-					SOCT.orden = iOrden
-					SOCT.periodo = iPeriodo
+					fxSolicitud.orden = iOrden
+					fxSolicitud.periodo = iPeriodo
 
 					' Failures saving the XML only go to strArchivoXMLError. They never change the
 					' result or stop the request.
@@ -123,7 +123,7 @@ Partial Public Class Factura
 						Try
 							ss = New XmlSerializer(GetType(WSAFIPFEC.FXTEST.SolicitudCAEAType))
 							objStreamWriterEnviado = New System.IO.StreamWriter(ArchivoXMLEnviado)
-							ss.Serialize(objStreamWriterEnviado, SOCT)
+							ss.Serialize(objStreamWriterEnviado, fxSolicitud)
 							objStreamWriterEnviado.Close()
 						Catch ex1 As Exception
 							strArchivoXMLError = ex1.Message
@@ -131,7 +131,7 @@ Partial Public Class Factura
 
 					End If
 					Try
-						fxRta = servicio.solicitarCAEA(ACT, SOCT, f1ErrorResp, f1EventoResp)
+						fxRta = servicio.solicitarCAEA(fxAuth, fxSolicitud, fxErrorResp, fxEventoResp)
 
 						If ArchivoXMLRecibido <> "" Then
 							Dim ss As XmlSerializer
@@ -151,20 +151,20 @@ Partial Public Class Factura
 
 						' When the reply has no errors the count is 0. ReDim to -1 then gives an
 						' empty array and the loop never runs, so the Nothing array is not read.
-						If f1ErrorResp Is Nothing Then
+						If fxErrorResp Is Nothing Then
 							ifxErrorItemCantidad = 0
 							ReDim afxError(fxErrorItemCantidad - 1)
 
 							For i = 0 To fxErrorItemCantidad - 1
-								afxError(i).code = f1ErrorResp(i).codigo
-								afxError(i).msg = f1ErrorResp(i).descripcion
+								afxError(i).code = fxErrorResp(i).codigo
+								afxError(i).msg = fxErrorResp(i).descripcion
 							Next
 						Else
-							ifxErrorItemCantidad = f1ErrorResp.Length
+							ifxErrorItemCantidad = fxErrorResp.Length
 							ReDim afxError(fxErrorItemCantidad - 1)
 							For i = 0 To fxErrorItemCantidad - 1
-								afxError(i).code = f1ErrorResp(i).codigo
-								afxError(i).msg = f1ErrorResp(i).descripcion
+								afxError(i).code = fxErrorResp(i).codigo
+								afxError(i).msg = fxErrorResp(i).descripcion
 							Next
 						End If
 						' This overwrites the reset from the start even on success. The 15008
@@ -173,12 +173,12 @@ Partial Public Class Factura
 						iUltimoNumeroError = fxErrorCode1
 
 
-						If f1EventoResp Is Nothing Then
+						If fxEventoResp Is Nothing Then
 							ifxEventItemCantidad = 0
 							ReDim afxEvent(fxEventItemCantidad - 1)
 							For i = 0 To fxEventItemCantidad - 1
-								afxEvent(i).code = f1EventoResp.codigo
-								afxEvent(i).msg = f1EventoResp.descripcion
+								afxEvent(i).code = fxEventoResp.codigo
+								afxEvent(i).msg = fxEventoResp.descripcion
 							Next
 
 						Else
@@ -187,8 +187,8 @@ Partial Public Class Factura
 							ifxEventItemCantidad = 1
 							ReDim afxEvent(fxEventItemCantidad - 1)
 							For i = 0 To fxEventItemCantidad - 1
-								afxEvent(i).code = f1EventoResp.codigo
-								afxEvent(i).msg = f1EventoResp.descripcion
+								afxEvent(i).code = fxEventoResp.codigo
+								afxEvent(i).msg = fxEventoResp.descripcion
 							Next
 
 						End If
@@ -260,17 +260,17 @@ Partial Public Class Factura
 
 				'Parámetros
 				' Cargamos el objeto AuthRequest de WSAA.
-				Dim ACT As New WSAFIPFEC.FXTEST.AuthRequestType
-				Dim SOCT As WSAFIPFEC.FXTEST.SolicitudCAEAType
+				Dim fxAuth As New WSAFIPFEC.FXTEST.AuthRequestType
+				Dim fxSolicitud As WSAFIPFEC.FXTEST.SolicitudCAEAType
 				Dim fxRta As WSAFIPFEC.FXTEST.CAEAResponseType
-				Dim f1EventoResp As WSAFIPFEC.FXTEST.CodigoDescripcionType
-				Dim f1ErrorResp() As WSAFIPFEC.FXTEST.CodigoDescripcionType
+				Dim fxEventoResp As WSAFIPFEC.FXTEST.CodigoDescripcionType
+				Dim fxErrorResp() As WSAFIPFEC.FXTEST.CodigoDescripcionType
 				Dim servicio As WSAFIPFEC.FXTEST.MTXCAService
 
 				Try
-					ACT.cuitRepresentada = cuit
-					ACT.token = fxtoken
-					ACT.sign = fxsign
+					fxAuth.cuitRepresentada = cuit
+					fxAuth.token = fxtoken
+					fxAuth.sign = fxsign
 				Catch exc As Exception
 					iUltimoNumeroError = 20
 					strUltimoMensajeError = exc.Message
@@ -282,10 +282,10 @@ Partial Public Class Factura
 
 					' Parámetros del método
 
-					SOCT = New WSAFIPFEC.FXTEST.SolicitudCAEAType
+					fxSolicitud = New WSAFIPFEC.FXTEST.SolicitudCAEAType
 					fxRta = Nothing
-					f1EventoResp = Nothing
-					f1ErrorResp = Nothing
+					fxEventoResp = Nothing
+					fxErrorResp = Nothing
 					servicio = New WSAFIPFEC.FXTEST.MTXCAService
 
 					If ProxyUserName = "" Then
@@ -296,8 +296,8 @@ Partial Public Class Factura
 					' Only production sets the URL. The test branch uses the address built into
 					' its generated client.
 					servicio.Url = fxDireccionServicioURL
-					SOCT.orden = iOrden
-					SOCT.periodo = iPeriodo
+					fxSolicitud.orden = iOrden
+					fxSolicitud.periodo = iPeriodo
 
 					If ArchivoXMLEnviado <> "" Then
 						Dim ss As XmlSerializer
@@ -305,7 +305,7 @@ Partial Public Class Factura
 						Try
 							ss = New XmlSerializer(GetType(WSAFIPFEC.FXTEST.SolicitudCAEAType))
 							objStreamWriterEnviado = New System.IO.StreamWriter(ArchivoXMLEnviado)
-							ss.Serialize(objStreamWriterEnviado, SOCT)
+							ss.Serialize(objStreamWriterEnviado, fxSolicitud)
 							objStreamWriterEnviado.Close()
 						Catch ex1 As Exception
 							strArchivoXMLError = ex1.Message
@@ -313,7 +313,7 @@ Partial Public Class Factura
 
 					End If
 					Try
-						fxRta = servicio.solicitarCAEA(ACT, SOCT, f1ErrorResp, f1EventoResp)
+						fxRta = servicio.solicitarCAEA(fxAuth, fxSolicitud, fxErrorResp, fxEventoResp)
 
 						If ArchivoXMLRecibido <> "" Then
 							Dim ss As XmlSerializer
@@ -331,40 +331,40 @@ Partial Public Class Factura
 
 						Dim i As Integer
 
-						If f1ErrorResp Is Nothing Then
+						If fxErrorResp Is Nothing Then
 							ifxErrorItemCantidad = 0
 							ReDim afxError(fxErrorItemCantidad - 1)
 
 							For i = 0 To fxErrorItemCantidad - 1
-								afxError(i).code = f1ErrorResp(i).codigo
-								afxError(i).msg = f1ErrorResp(i).descripcion
+								afxError(i).code = fxErrorResp(i).codigo
+								afxError(i).msg = fxErrorResp(i).descripcion
 							Next
 						Else
-							ifxErrorItemCantidad = f1ErrorResp.Length
+							ifxErrorItemCantidad = fxErrorResp.Length
 							ReDim afxError(fxErrorItemCantidad - 1)
 							For i = 0 To fxErrorItemCantidad - 1
-								afxError(i).code = f1ErrorResp(i).codigo
-								afxError(i).msg = f1ErrorResp(i).descripcion
+								afxError(i).code = fxErrorResp(i).codigo
+								afxError(i).msg = fxErrorResp(i).descripcion
 							Next
 						End If
 						strUltimoMensajeError = fxErrorMsg1
 						iUltimoNumeroError = fxErrorCode1
 
 
-						If f1EventoResp Is Nothing Then
+						If fxEventoResp Is Nothing Then
 							ifxEventItemCantidad = 0
 							ReDim afxEvent(fxEventItemCantidad - 1)
 							For i = 0 To fxEventItemCantidad - 1
-								afxEvent(i).code = f1EventoResp.codigo
-								afxEvent(i).msg = f1EventoResp.descripcion
+								afxEvent(i).code = fxEventoResp.codigo
+								afxEvent(i).msg = fxEventoResp.descripcion
 							Next
 
 						Else
 							ifxEventItemCantidad = 1
 							ReDim afxEvent(fxEventItemCantidad - 1)
 							For i = 0 To fxEventItemCantidad - 1
-								afxEvent(i).code = f1EventoResp.codigo
-								afxEvent(i).msg = f1EventoResp.descripcion
+								afxEvent(i).code = fxEventoResp.codigo
+								afxEvent(i).msg = fxEventoResp.descripcion
 							Next
 
 						End If
