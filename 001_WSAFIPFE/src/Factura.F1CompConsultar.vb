@@ -187,10 +187,9 @@ Partial Public Class Factura
 
                             If f1CompConsultarResponse.Errors Is Nothing Then
                                 If1ErrorItemCantidad = 0
-                                Dim arrlength As Integer = f1ErrorItemCantidad
                                 ' ReDim to -1 leaves af1Error as an empty array rather than
                                 ' Nothing, so callers can still take its length.
-                                ReDim af1Error(arrlength - 1)
+                                ReDim af1Error(f1ErrorItemCantidad - 1)
                                 For i As Integer = 0 To f1ErrorItemCantidad - 1
                                     af1Error(i).code = f1CompConsultarResponse.Errors(i).Code
                                     af1Error(i).msg = f1CompConsultarResponse.Errors(i).Msg
@@ -200,8 +199,7 @@ Partial Public Class Factura
                                 ' the same member as if1ErrorItemCantidad. The array is sized
                                 ' count - 1, so 3 errors give indexes 0 to 2.
                                 If1ErrorItemCantidad = f1CompConsultarResponse.Errors.Length
-                                Dim arrlength As Integer = f1ErrorItemCantidad
-                                ReDim af1Error(arrlength - 1)
+                                ReDim af1Error(f1ErrorItemCantidad - 1)
                                 For i As Integer = 0 To f1ErrorItemCantidad - 1
                                     af1Error(i).code = f1CompConsultarResponse.Errors(i).Code
                                     af1Error(i).msg = f1CompConsultarResponse.Errors(i).Msg
@@ -209,8 +207,7 @@ Partial Public Class Factura
                             End If
                             If f1CompConsultarResponse.Events Is Nothing Then
                                 if1EventItemCantidad = 0
-                                Dim arrlength As Integer = f1EventItemCantidad
-                                ReDim af1Event(arrlength - 1)
+                                ReDim af1Event(f1EventItemCantidad - 1)
                                 For i As Integer = 0 To f1EventItemCantidad - 1
                                     af1Event(i).code = f1CompConsultarResponse.Events(i).Code
                                     af1Event(i).msg = f1CompConsultarResponse.Events(i).Msg
@@ -219,8 +216,7 @@ Partial Public Class Factura
                                 ' Events are copied the same way as errors. Two events give
                                 ' af1Event indexes 0 and 1.
                                 if1EventItemCantidad = f1CompConsultarResponse.Events.Length
-                                Dim arrlength As Integer = f1EventItemCantidad
-                                ReDim af1Event(arrlength - 1)
+                                ReDim af1Event(f1EventItemCantidad - 1)
                                 For i As Integer = 0 To f1EventItemCantidad - 1
                                     af1Event(i).code = f1CompConsultarResponse.Events(i).Code
                                     af1Event(i).msg = f1CompConsultarResponse.Events(i).Msg
@@ -243,10 +239,9 @@ Partial Public Class Factura
                                 strF1RespuestaFchProceso = f1CompConsultarResponse.ResultGet.FchProceso
                                 strF1RespuestaResultado = f1CompConsultarResponse.ResultGet.Resultado
                                 Dim ResultGet As WSAFIPFE.f1AFIPTest.FECompConsResponse = f1CompConsultarResponse.ResultGet
-                                Dim arrlength2 As Integer = F1RespuestaCantidadReg
 
                                 ' Only index 0 of the detail array is filled below.
-                                ReDim aF1RespuestaDetalle(arrlength2 - 1)
+                                ReDim aF1RespuestaDetalle(F1RespuestaCantidadReg - 1)
                                 Dim i As Integer = 0
                                 ' Both codes are cleared first, so only the field that matches
                                 ' EmisionTipo holds the authorization code and the other stays
@@ -600,16 +595,14 @@ Partial Public Class Factura
                             ' gives an empty array, not Nothing.
                             If f1CompConsultarResponse.Errors Is Nothing Then
                                 if1ErrorItemCantidad = 0
-                                Dim arrlength As Integer = f1ErrorItemCantidad
-                                ReDim af1Error(arrlength - 1)
+                                ReDim af1Error(f1ErrorItemCantidad - 1)
                                 For i As Integer = 0 To f1ErrorItemCantidad - 1
                                     af1Error(i).code = f1CompConsultarResponse.Errors(i).Code
                                     af1Error(i).msg = f1CompConsultarResponse.Errors(i).Msg
                                 Next i
                             Else
                                 if1ErrorItemCantidad = f1CompConsultarResponse.Errors.Length
-                                Dim arrlength As Integer = f1ErrorItemCantidad
-                                ReDim af1Error(arrlength - 1)
+                                ReDim af1Error(f1ErrorItemCantidad - 1)
                                 For i As Integer = 0 To f1ErrorItemCantidad - 1
                                     af1Error(i).code = f1CompConsultarResponse.Errors(i).Code
                                     af1Error(i).msg = f1CompConsultarResponse.Errors(i).Msg
@@ -617,8 +610,7 @@ Partial Public Class Factura
                             End If
                             If f1CompConsultarResponse.Events Is Nothing Then
                                 if1EventItemCantidad = 0
-                                Dim arrlength As Integer = f1EventItemCantidad
-                                ReDim af1Event(arrlength - 1)
+                                ReDim af1Event(f1EventItemCantidad - 1)
                                 For i As Integer = 0 To f1EventItemCantidad - 1
                                     af1Event(i).code = f1CompConsultarResponse.Events(i).Code
                                     af1Event(i).msg = f1CompConsultarResponse.Events(i).Msg
@@ -626,8 +618,7 @@ Partial Public Class Factura
                             Else
                                 ' Events are copied the same way as errors.
                                 if1EventItemCantidad = f1CompConsultarResponse.Events.Length
-                                Dim arrlength As Integer = f1EventItemCantidad
-                                ReDim af1Event(arrlength - 1)
+                                ReDim af1Event(f1EventItemCantidad - 1)
                                 For i As Integer = 0 To f1EventItemCantidad - 1
                                     af1Event(i).code = f1CompConsultarResponse.Events(i).Code
                                     af1Event(i).msg = f1CompConsultarResponse.Events(i).Msg
@@ -649,9 +640,8 @@ Partial Public Class Factura
                                 strF1RespuestaFchProceso = f1CompConsultarResponse.ResultGet.FchProceso
                                 strF1RespuestaResultado = f1CompConsultarResponse.ResultGet.Resultado
                                 Dim ResultGet As WSAFIPFE.f1AFIPTest.FECompConsResponse = f1CompConsultarResponse.ResultGet
-                                Dim arrlength2 As Integer = F1RespuestaCantidadReg
 
-                                ReDim aF1RespuestaDetalle(arrlength2 - 1)
+                                ReDim aF1RespuestaDetalle(F1RespuestaCantidadReg - 1)
                                 Dim i As Integer = 0
                                 ' Both codes are cleared first, so only the field that matches
                                 ' EmisionTipo holds the code.
