@@ -153,8 +153,7 @@ Partial Public Class Factura
                         g1CTGConsultaItemCantidad = 1
                         ' With a count of 1 the upper bound is 0, so ReDim gives exactly one slot
                         ' and the loop runs once.
-                        Dim gi6 As Integer = g1CTGConsultaItemCantidad - 1
-                        ReDim ag1Consulta(gi6)
+                        ReDim ag1Consulta(g1CTGConsultaItemCantidad - 1)
 
                         For gi5 = 0 To g1CTGConsultaItemCantidad - 1
 
@@ -333,8 +332,7 @@ eg4ConsultarDetalleCTG:
                         g4ConsultarDetalleCTG = False
                     Else
                         g1CTGConsultaItemCantidad = 1
-                        Dim gi6 As Integer = g1CTGConsultaItemCantidad - 1
-                        ReDim ag1Consulta(gi6)
+                        ReDim ag1Consulta(g1CTGConsultaItemCantidad - 1)
 
                         For gi5 = 0 To g1CTGConsultaItemCantidad - 1
 
