@@ -446,8 +446,7 @@ Partial Public Class Factura
 	''' day with no separators, and returns whatever F1ParamGetCotizacion2 returns.
 	''' </summary>
 	Public Function F1ParamGetCotizacion(ByVal strMonId As String) As Double
-		Dim strFecha As String = Now.ToString("yyyyMMdd")
-		F1ParamGetCotizacion = F1ParamGetCotizacion2(strMonId, strFecha)
+		F1ParamGetCotizacion = F1ParamGetCotizacion2(strMonId, Now.ToString("yyyyMMdd"))
 	End Function
 
 #End Region
