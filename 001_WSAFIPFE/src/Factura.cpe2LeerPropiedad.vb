@@ -151,9 +151,7 @@ Partial Public Class Factura
                                     ' spaces instead of being read through reflection. Two entries
                                     ' "X" and "Y" come back as "X Y".
                                     Case "dominio".ToUpper
-                                        Dim propiedad1 As CPE2TEST.TransporteAutomotorRespuesta = xcpe2DetalleAutomotorRespuesta.transporte
-                                        Dim texto As String = Join(propiedad1.dominio, " ")
-                                        cValorRetorno = texto
+                                        cValorRetorno = Join(xcpe2DetalleAutomotorRespuesta.transporte.dominio, " ")
                                     Case Else
                                         Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2TEST.TransporteAutomotorRespuesta).GetProperty(cPropiedad, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         Dim valor As Object
@@ -166,8 +164,7 @@ Partial Public Class Factura
                             ' "" on success. A missing pdf array makes WriteAllBytes throw
                             ' ArgumentNullException, which is reported as error 199.
                             Case "PDF".ToUpper
-                                Dim textoArchivo As String = cValor
-                                System.IO.File.WriteAllBytes(textoArchivo, xcpe2DetalleAutomotorRespuesta.pdf)
+                                System.IO.File.WriteAllBytes(cValor, xcpe2DetalleAutomotorRespuesta.pdf)
                             Case Else
                                 ' Single-segment paths fall here and read a top-level property of
                                 ' the whole detail response, using the section name as the
@@ -248,9 +245,7 @@ Partial Public Class Factura
                                 Select Case cPropiedad
                                     ' Same joining of the dominio array as in test mode.
                                     Case "dominio".ToUpper
-                                        Dim propiedad1 As CPE2.TransporteAutomotorRespuesta = xcpe2RealDetalleAutomotorRespuesta.transporte
-                                        Dim texto As String = Join(propiedad1.dominio, " ")
-                                        cValorRetorno = texto
+                                        cValorRetorno = Join(xcpe2RealDetalleAutomotorRespuesta.transporte.dominio, " ")
                                     Case Else
                                         Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2.TransporteAutomotorRespuesta).GetProperty(cPropiedad, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                         Dim valor As Object
@@ -258,8 +253,7 @@ Partial Public Class Factura
                                         cValorRetorno = valor.ToString
                                 End Select
                             Case "PDF".ToUpper
-                                Dim textoArchivo As String = cValor
-                                System.IO.File.WriteAllBytes(textoArchivo, xcpe2RealDetalleAutomotorRespuesta.pdf)
+                                System.IO.File.WriteAllBytes(cValor, xcpe2RealDetalleAutomotorRespuesta.pdf)
                             Case Else
                                 Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2.DetalleAutomotorRespuesta).GetProperty(cApartado, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                 Dim valor As Object
@@ -332,8 +326,7 @@ Partial Public Class Factura
                             ' cValor is the file path, and the return value stays "" after
                             ' writing.
                             Case "PDF".ToUpper
-                                Dim textoArchivo As String = cValor
-                                System.IO.File.WriteAllBytes(textoArchivo, xcpe2DetalleFerroviarioRespuesta.pdf)
+                                System.IO.File.WriteAllBytes(cValor, xcpe2DetalleFerroviarioRespuesta.pdf)
                             Case Else
                                 Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2TEST.DetalleFerroviariaRespuesta).GetProperty(cApartado, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                 Dim valor As Object
@@ -400,8 +393,7 @@ Partial Public Class Factura
                                         cValorRetorno = valor.ToString
                                 End Select
                             Case "PDF".ToUpper
-                                Dim textoArchivo As String = cValor
-                                System.IO.File.WriteAllBytes(textoArchivo, xcpe2RealDetalleFerroviarioRespuesta.pdf)
+                                System.IO.File.WriteAllBytes(cValor, xcpe2RealDetalleFerroviarioRespuesta.pdf)
                             Case Else
                                 Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2.DetalleFerroviariaRespuesta).GetProperty(cApartado, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                 Dim valor As Object
@@ -711,8 +703,7 @@ Partial Public Class Factura
                             ' Same PDF handling as the detail responses: cValor is the file path
                             ' and "" is returned on success.
                             Case "PDF".ToUpper
-                                Dim textoArchivo As String = cValor
-                                System.IO.File.WriteAllBytes(textoArchivo, xcpe2CartaPorteFerroviarioResumenRespuesta.pdf)
+                                System.IO.File.WriteAllBytes(cValor, xcpe2CartaPorteFerroviarioResumenRespuesta.pdf)
                             Case Else
                                 ' A single section names a top-level property of the summary
                                 ' response.
@@ -740,8 +731,7 @@ Partial Public Class Factura
                                         cValorRetorno = valor.ToString
                                 End Select
                             Case "PDF".ToUpper
-                                Dim textoArchivo As String = cValor
-                                System.IO.File.WriteAllBytes(textoArchivo, xcpe2RealCartaPorteFerroviarioResumenRespuesta.pdf)
+                                System.IO.File.WriteAllBytes(cValor, xcpe2RealCartaPorteFerroviarioResumenRespuesta.pdf)
                             Case Else
                                 Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2.CartaPorteFerroviariaResumenRespuesta).GetProperty(cApartado, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                 Dim valor As Object
@@ -876,8 +866,7 @@ Partial Public Class Factura
                                 valor = propiedad1.GetValue(xcpe2CartaPorteRespuesta.cabecera, Nothing)
                                 cValorRetorno = valor.ToString
                             Case "PDF".ToUpper
-                                Dim textoArchivo As String = cValor
-                                System.IO.File.WriteAllBytes(textoArchivo, xcpe2CartaPorteRespuesta.pdf)
+                                System.IO.File.WriteAllBytes(cValor, xcpe2CartaPorteRespuesta.pdf)
                             ' Any other single section names a top-level property of the shared
                             ' CartaPorteRespuesta.
                             Case Else
@@ -901,8 +890,7 @@ Partial Public Class Factura
                                 valor = propiedad1.GetValue(xcpe2RealCartaPorteRespuesta.cabecera, Nothing)
                                 cValorRetorno = valor.ToString
                             Case "PDF".ToUpper
-                                Dim textoArchivo As String = cValor
-                                System.IO.File.WriteAllBytes(textoArchivo, xcpe2RealCartaPorteRespuesta.pdf)
+                                System.IO.File.WriteAllBytes(cValor, xcpe2RealCartaPorteRespuesta.pdf)
                             Case Else
                                 Dim propiedad1 As System.Reflection.PropertyInfo = GetType(CPE2.CartaPorteRespuesta).GetProperty(cApartado, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
                                 Dim valor As Object
