@@ -124,8 +124,7 @@ Partial Public Class Factura
                             Dim i1 = g1iRespuestaCTGErrorItemCantidad - 1
                             If i1 >= 0 Then
                                 ReDim ag1RespuestaCTGErrores(i1)
-                                Dim i2 As Integer = 0
-                                For i As Integer = i2 To g1iRespuestaCTGErrorItemCantidad - 1
+                                For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
                                     ag1RespuestaCTGErrores(i).descripcion = oRD.arrayErrores(i)
                                 Next
                             End If
@@ -212,8 +211,7 @@ Partial Public Class Factura
                             Dim i1 = g1iRespuestaCTGErrorItemCantidad - 1
                             If i1 >= 0 Then
                                 ReDim ag1RespuestaCTGErrores(i1)
-                                Dim i2 As Integer = 0
-                                For i As Integer = i2 To g1iRespuestaCTGErrorItemCantidad - 1
+                                For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
                                     ag1RespuestaCTGErrores(i).descripcion = oRD.arrayErrores(i)
                                 Next
                             End If
@@ -329,8 +327,7 @@ Partial Public Class Factura
                         Dim i1 = g1iRespuestaCTGErrorItemCantidad - 1
                         If i1 >= 0 Then
                             ReDim ag1RespuestaCTGErrores(i1)
-                            Dim i2 As Integer = 0
-                            For i As Integer = i2 To g1iRespuestaCTGErrorItemCantidad - 1
+                            For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
                                 ag1RespuestaCTGErrores(i).descripcion = oRD.arrayErrores(i)
                             Next
                         End If
@@ -414,8 +411,7 @@ Partial Public Class Factura
                         Dim i1 = g1iRespuestaCTGErrorItemCantidad - 1
                         If i1 >= 0 Then
                             ReDim ag1RespuestaCTGErrores(i1)
-                            Dim i2 As Integer = 0
-                            For i As Integer = i2 To g1iRespuestaCTGErrorItemCantidad - 1
+                            For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
                                 ag1RespuestaCTGErrores(i).descripcion = oRD.arrayErrores(i)
                             Next
                         End If
