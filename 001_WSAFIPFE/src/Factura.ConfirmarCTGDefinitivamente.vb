@@ -47,14 +47,14 @@ Partial Public Class Factura
         ' Both branches run the same steps.
         If Modo = modoFiscal.Test Then
             'Defino la Autorización
-            Dim gCodigoAutorizacionOperacion As WSAFIPFE.g2AFIPTest.authType
-            gCodigoAutorizacionOperacion = New WSAFIPFE.g2AFIPTest.authType
+            Dim gAuth As WSAFIPFE.g2AFIPTest.authType
+            gAuth = New WSAFIPFE.g2AFIPTest.authType
             ' An exception while building the authorization is error 55 and blocks the call
             ' below.
             Try
-                gCodigoAutorizacionOperacion.cuitRepresentado = strCUITRepresentado
-                gCodigoAutorizacionOperacion.token = gtoken
-                gCodigoAutorizacionOperacion.sign = gsign
+                gAuth.cuitRepresentado = strCUITRepresentado
+                gAuth.token = gtoken
+                gAuth.sign = gsign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -78,7 +78,7 @@ Partial Public Class Factura
                     End If
 
                     'ahora el llamado al webservice
-                    confirmarDefinitivoRequest.auth = gCodigoAutorizacionOperacion
+                    confirmarDefinitivoRequest.auth = gAuth
 
                     'ahora los parametros del llamado
                     confirmarDefinitivoConsulta.cartaPorte = strCartaPorte
@@ -198,12 +198,12 @@ o2:
         Else
 
             'Defino la Autorización
-            Dim gCodigoAutorizacionOperacion As WSAFIPFE.g2AFIP.authType
-            gCodigoAutorizacionOperacion = New WSAFIPFE.g2AFIP.authType
+            Dim gAuth As WSAFIPFE.g2AFIP.authType
+            gAuth = New WSAFIPFE.g2AFIP.authType
             Try
-                gCodigoAutorizacionOperacion.cuitRepresentado = strCUITRepresentado
-                gCodigoAutorizacionOperacion.token = gtoken
-                gCodigoAutorizacionOperacion.sign = gsign
+                gAuth.cuitRepresentado = strCUITRepresentado
+                gAuth.token = gtoken
+                gAuth.sign = gsign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -226,7 +226,7 @@ o2:
                     End If
 
                     'ahora el llamado al webservice
-                    confirmarDefinitivoRequest.auth = gCodigoAutorizacionOperacion
+                    confirmarDefinitivoRequest.auth = gAuth
 
                     'ahora los parametros del llamado
                     confirmarDefinitivoConsulta.cartaPorte = strCartaPorte
@@ -351,12 +351,12 @@ o1:
 
         If Modo = modoFiscal.Test Then
             'Defino la Autorización
-            Dim gCodigoAutorizacionOperacion As WSAFIPFEC.G4Test.authType
-            gCodigoAutorizacionOperacion = New WSAFIPFEC.G4Test.authType
+            Dim gAuth As WSAFIPFEC.G4Test.authType
+            gAuth = New WSAFIPFEC.G4Test.authType
             Try
-                gCodigoAutorizacionOperacion.cuitRepresentado = strCUITRepresentado
-                gCodigoAutorizacionOperacion.token = gtoken
-                gCodigoAutorizacionOperacion.sign = gsign
+                gAuth.cuitRepresentado = strCUITRepresentado
+                gAuth.token = gtoken
+                gAuth.sign = gsign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -381,7 +381,7 @@ o1:
                     End If
 
                     'ahora el llamado al webservice
-                    confirmarDefinitivoRequest.auth = gCodigoAutorizacionOperacion
+                    confirmarDefinitivoRequest.auth = gAuth
 
                     'ahora los parametros del llamado
                     confirmarDefinitivoConsulta.cartaPorte = strCartaPorte
@@ -481,12 +481,12 @@ o2:
         Else
 
             'Defino la Autorización
-            Dim gCodigoAutorizacionOperacion As WSAFIPFE.g4AFIP.authType
-            gCodigoAutorizacionOperacion = New WSAFIPFE.g4AFIP.authType
+            Dim gAuth As WSAFIPFE.g4AFIP.authType
+            gAuth = New WSAFIPFE.g4AFIP.authType
             Try
-                gCodigoAutorizacionOperacion.cuitRepresentado = strCUITRepresentado
-                gCodigoAutorizacionOperacion.token = gtoken
-                gCodigoAutorizacionOperacion.sign = gsign
+                gAuth.cuitRepresentado = strCUITRepresentado
+                gAuth.token = gtoken
+                gAuth.sign = gsign
             Catch ex As Exception
                 iUltimoNumeroError = 55
                 strUltimoMensajeError = ex.Message
@@ -509,7 +509,7 @@ o2:
                     End If
 
                     'ahora el llamado al webservice
-                    confirmarDefinitivoRequest.auth = gCodigoAutorizacionOperacion
+                    confirmarDefinitivoRequest.auth = gAuth
 
                     'ahora los parametros del llamado
                     confirmarDefinitivoConsulta.cartaPorte = strCartaPorte
