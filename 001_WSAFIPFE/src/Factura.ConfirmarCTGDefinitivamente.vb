@@ -114,10 +114,8 @@ Partial Public Class Factura
                     ' in strArchivoXMLError and does not change the result.
                     If Not ArchivoXMLEnviado = "" Then
                         Dim objStreamWriter As StreamWriter
-                        Dim x As Type
                         Try
-                            x = GetType(WSAFIPFE.g2AFIPTest.confirmarDefinitivoRequestType)
-                            Dim s As New System.Xml.Serialization.XmlSerializer(x)
+                            Dim s As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.g2AFIPTest.confirmarDefinitivoRequestType))
                             ' StreamWriter with only a path overwrites an existing file, so
                             ' each call replaces the previous saved request.
                             objStreamWriter = New StreamWriter(ArchivoXMLEnviado)
@@ -144,10 +142,8 @@ Partial Public Class Factura
                         GoTo o2
                     ElseIf Not ArchivoXMLRecibido = "" Then
                         Dim objStreamWriter As StreamWriter
-                        Dim x As Type
                         Try
-                            x = GetType(WSAFIPFE.g2AFIPTest.confirmarDefinitivoReturnType)
-                            Dim s As New System.Xml.Serialization.XmlSerializer(x)
+                            Dim s As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.g2AFIPTest.confirmarDefinitivoReturnType))
                             objStreamWriter = New StreamWriter(ArchivoXMLRecibido)
                             s.Serialize(objStreamWriter, confirmarDefinitivoReturn)
                             objStreamWriter.Close()
@@ -251,10 +247,8 @@ o2:
 
                     If Not ArchivoXMLEnviado = "" Then
                         Dim objStreamWriter As StreamWriter
-                        Dim x As Type
                         Try
-                            x = GetType(WSAFIPFE.g2AFIP.confirmarDefinitivoRequestType)
-                            Dim s As New System.Xml.Serialization.XmlSerializer(x)
+                            Dim s As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.g2AFIP.confirmarDefinitivoRequestType))
                             objStreamWriter = New StreamWriter(ArchivoXMLEnviado)
                             s.Serialize(objStreamWriter, confirmarDefinitivoRequest)
                             objStreamWriter.Close()
@@ -276,10 +270,8 @@ o2:
                         GoTo o1
                     ElseIf Not ArchivoXMLRecibido = "" Then
                         Dim objStreamWriter As StreamWriter
-                        Dim x As Type
                         Try
-                            x = GetType(WSAFIPFE.g2AFIP.confirmarDefinitivoReturnType)
-                            Dim s As New System.Xml.Serialization.XmlSerializer(x)
+                            Dim s As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.g2AFIP.confirmarDefinitivoReturnType))
                             objStreamWriter = New StreamWriter(ArchivoXMLRecibido)
                             s.Serialize(objStreamWriter, confirmarDefinitivoReturn)
                             objStreamWriter.Close()
@@ -409,10 +401,8 @@ o1:
                     ' Saving the request is optional and cannot change the result.
                     If Not ArchivoXMLEnviado = "" Then
                         Dim objStreamWriter As StreamWriter
-                        Dim x As Type
                         Try
-                            x = GetType(WSAFIPFEC.G4Test.confirmarDefinitivoRequestType)
-                            Dim s As New System.Xml.Serialization.XmlSerializer(x)
+                            Dim s As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.G4Test.confirmarDefinitivoRequestType))
                             objStreamWriter = New StreamWriter(ArchivoXMLEnviado)
                             s.Serialize(objStreamWriter, confirmarDefinitivoRequest)
                             objStreamWriter.Close()
@@ -436,10 +426,8 @@ o1:
                         GoTo o2
                     ElseIf Not ArchivoXMLRecibido = "" Then
                         Dim objStreamWriter As StreamWriter
-                        Dim x As Type
                         Try
-                            x = GetType(WSAFIPFEC.G4Test.confirmarDefinitivoReturnType)
-                            Dim s As New System.Xml.Serialization.XmlSerializer(x)
+                            Dim s As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFEC.G4Test.confirmarDefinitivoReturnType))
                             objStreamWriter = New StreamWriter(ArchivoXMLRecibido)
                             s.Serialize(objStreamWriter, confirmarDefinitivoReturn)
                             objStreamWriter.Close()
@@ -534,10 +522,8 @@ o2:
 
                     If Not ArchivoXMLEnviado = "" Then
                         Dim objStreamWriter As StreamWriter
-                        Dim x As Type
                         Try
-                            x = GetType(WSAFIPFE.g4AFIP.confirmarDefinitivoRequestType)
-                            Dim s As New System.Xml.Serialization.XmlSerializer(x)
+                            Dim s As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.g4AFIP.confirmarDefinitivoRequestType))
                             objStreamWriter = New StreamWriter(ArchivoXMLEnviado)
                             s.Serialize(objStreamWriter, confirmarDefinitivoRequest)
                             objStreamWriter.Close()
@@ -558,10 +544,8 @@ o2:
                         GoTo o1
                     ElseIf Not ArchivoXMLRecibido = "" Then
                         Dim objStreamWriter As StreamWriter
-                        Dim x As Type
                         Try
-                            x = GetType(WSAFIPFE.g4AFIP.confirmarDefinitivoReturnType)
-                            Dim s As New System.Xml.Serialization.XmlSerializer(x)
+                            Dim s As New System.Xml.Serialization.XmlSerializer(GetType(WSAFIPFE.g4AFIP.confirmarDefinitivoReturnType))
                             objStreamWriter = New StreamWriter(ArchivoXMLRecibido)
                             s.Serialize(objStreamWriter, confirmarDefinitivoReturn)
                             objStreamWriter.Close()
