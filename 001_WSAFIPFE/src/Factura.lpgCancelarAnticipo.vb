@@ -236,11 +236,9 @@ Partial Public Class Factura
                             Try
                                 Dim x As XmlSerializer
                                 Dim X1 As StreamWriter
-                                Dim T As Type
                                 ' The serializer type must be the proxy type of this branch. Any
                                 ' other type makes Serialize throw for this object.
-                                T = GetType(lpgAFIPTest.LpgLiqConsReturnType)
-                                x = New XmlSerializer(T)
+                                x = New XmlSerializer(GetType(lpgAFIPTest.LpgLiqConsReturnType))
                                 X1 = New StreamWriter(ArchivoXMLRecibido)
                                 x.Serialize(X1, liquidor)
                                 X1.Close()
@@ -431,11 +429,9 @@ Partial Public Class Factura
                             Try
                                 Dim x As XmlSerializer
                                 Dim X1 As StreamWriter
-                                Dim T As Type
                                 ' Must stay the lpgAFIP type to match the reply object in this
                                 ' branch.
-                                T = GetType(lpgAFIP.LpgLiqConsReturnType)
-                                x = New XmlSerializer(T)
+                                x = New XmlSerializer(GetType(lpgAFIP.LpgLiqConsReturnType))
                                 X1 = New StreamWriter(ArchivoXMLRecibido)
                                 x.Serialize(X1, liquidor)
                                 X1.Close()
