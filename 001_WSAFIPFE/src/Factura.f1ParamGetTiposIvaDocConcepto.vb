@@ -57,16 +57,16 @@ Partial Public Class Factura
                     Try
                         ' Test mode keeps the client's built-in endpoint. Only the production
                         ' branch assigns Url.
-                        Dim fc As New f1AFIPTest.Service
+                        Dim serv As New f1AFIPTest.Service
                         ' A proxy is applied only when a proxy user name is set. Otherwise the
                         ' client's default connection settings are used.
                         If ProxyUserName = "" Then
                         Else
-                            fc.Proxy = proxydatos()
+                            serv.Proxy = proxydatos()
                         End If
 
                         Dim wsFEParamGetTiposIva As f1AFIPTest.IvaTipoResponse
-                        wsFEParamGetTiposIva = fc.FEParamGetTiposIva(objFeAuthRequest)
+                        wsFEParamGetTiposIva = serv.FEParamGetTiposIva(objFeAuthRequest)
                         'Errores---------------------------------------------------------------
                         If wsFEParamGetTiposIva.Errors Is Nothing Then
                             ' When Errors is Nothing the count is zero. ReDim to upper bound -1
@@ -147,11 +147,11 @@ Partial Public Class Factura
                 End If
 
             Else
-                Dim fc As New f1AFIPTest.FEAuthRequest
+                Dim objFeAuthRequest As New f1AFIPTest.FEAuthRequest
                 Try
-                    fc.Cuit = CLng(cuit)
-                    fc.Token = Me.f1token
-                    fc.Sign = Me.f1sign
+                    objFeAuthRequest.Cuit = CLng(cuit)
+                    objFeAuthRequest.Token = Me.f1token
+                    objFeAuthRequest.Sign = Me.f1sign
                 Catch ex As Exception
 
                     ' Same as test mode: a non-numeric cuit stops here with error 55.
@@ -174,7 +174,7 @@ Partial Public Class Factura
                         serv.Url = f1DireccionServicioURL
 
                         Dim wsFEParamGetTiposIva As f1AFIPTest.IvaTipoResponse
-                        wsFEParamGetTiposIva = serv.FEParamGetTiposIva(fc)
+                        wsFEParamGetTiposIva = serv.FEParamGetTiposIva(objFeAuthRequest)
                         'Errores---------------------------------------------------------------
                         If wsFEParamGetTiposIva.Errors Is Nothing Then
                             Me.if1ErrorItemCantidad = 0
@@ -286,14 +286,14 @@ Partial Public Class Factura
 
                 If blnRetorno Then
                     Try
-                        Dim fc As New f1AFIPTest.Service
+                        Dim serv As New f1AFIPTest.Service
                         If ProxyUserName = "" Then
                         Else
-                            fc.Proxy = proxydatos()
+                            serv.Proxy = proxydatos()
                         End If
 
                         Dim wsFEParamGetTiposDoc As f1AFIPTest.DocTipoResponse
-                        wsFEParamGetTiposDoc = fc.FEParamGetTiposDoc(objFeAuthRequest)
+                        wsFEParamGetTiposDoc = serv.FEParamGetTiposDoc(objFeAuthRequest)
 
                         'Errores---------------------------------------------------------------
                         If wsFEParamGetTiposDoc.Errors Is Nothing Then
@@ -366,11 +366,11 @@ Partial Public Class Factura
             Else
 
                 'REALIZAR LA AUTENTIFICACION
-                Dim fc As New f1AFIPTest.FEAuthRequest
+                Dim objFeAuthRequest As New f1AFIPTest.FEAuthRequest
                 Try
-                    fc.Cuit = CLng(cuit)
-                    fc.Token = Me.f1token
-                    fc.Sign = Me.f1sign
+                    objFeAuthRequest.Cuit = CLng(cuit)
+                    objFeAuthRequest.Token = Me.f1token
+                    objFeAuthRequest.Sign = Me.f1sign
                 Catch ex As Exception
 
                     ' A conversion failure on cuit is reported as 55, and the request is never
@@ -395,7 +395,7 @@ Partial Public Class Factura
 
                         Dim wsFEParamGetTiposDoc As f1AFIPTest.DocTipoResponse
 
-                        wsFEParamGetTiposDoc = serv.FEParamGetTiposDoc(fc)
+                        wsFEParamGetTiposDoc = serv.FEParamGetTiposDoc(objFeAuthRequest)
 
                         'Errores---------------------------------------------------------------
                         If wsFEParamGetTiposDoc.Errors Is Nothing Then
@@ -508,14 +508,14 @@ Partial Public Class Factura
 
                 If blnRetorno Then
                     Try
-                        Dim fc As New f1AFIPTest.Service
+                        Dim serv As New f1AFIPTest.Service
                         If ProxyUserName = "" Then
                         Else
-                            fc.Proxy = proxydatos()
+                            serv.Proxy = proxydatos()
                         End If
 
                         Dim wsFEParamGetTiposConcepto As f1AFIPTest.ConceptoTipoResponse
-                        wsFEParamGetTiposConcepto = fc.FEParamGetTiposConcepto(objFeAuthRequest)
+                        wsFEParamGetTiposConcepto = serv.FEParamGetTiposConcepto(objFeAuthRequest)
 
                         'Errores---------------------------------------------------------------
                         If wsFEParamGetTiposConcepto.Errors Is Nothing Then
@@ -584,11 +584,11 @@ Partial Public Class Factura
                     End Try
                 End If
             Else
-                Dim fc As New f1AFIPTest.FEAuthRequest
+                Dim objFeAuthRequest As New f1AFIPTest.FEAuthRequest
                 Try
-                    fc.Cuit = CLng(cuit)
-                    fc.Token = Me.f1token
-                    fc.Sign = Me.f1sign
+                    objFeAuthRequest.Cuit = CLng(cuit)
+                    objFeAuthRequest.Token = Me.f1token
+                    objFeAuthRequest.Sign = Me.f1sign
                 Catch ex As Exception
 
                     ' A non-numeric cuit is reported as 55 before the service object is created.
@@ -611,7 +611,7 @@ Partial Public Class Factura
                         serv.Url = f1DireccionServicioURL
 
                         Dim wsFEParamGetTiposConcepto As f1AFIPTest.ConceptoTipoResponse
-                        wsFEParamGetTiposConcepto = serv.FEParamGetTiposConcepto(fc)
+                        wsFEParamGetTiposConcepto = serv.FEParamGetTiposConcepto(objFeAuthRequest)
 
                         'Errores---------------------------------------------------------------
                         If wsFEParamGetTiposConcepto.Errors Is Nothing Then
