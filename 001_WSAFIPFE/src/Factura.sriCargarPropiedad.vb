@@ -143,12 +143,12 @@ Partial Public Class Factura
                                 cpropSriTest.SetValue(xsriCertificadoAnulacion, DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                             Case Is = "SYSTEM.BOOLEAN"
 
-                                Dim [cbool] As Boolean = False
+                                Dim bValor As Boolean = False
                                 ' Anything outside these four spellings, including an empty
                                 ' string, is stored as False without error.
-                                If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then [cbool] = True
+                                If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then bValor = True
 
-                                cpropSriTest.SetValue(xsriCertificadoAnulacion, [cbool], Nothing)
+                                cpropSriTest.SetValue(xsriCertificadoAnulacion, bValor, Nothing)
                             Case Else
                                 ' Strings go in as given. A property of any other type,
                                 ' including a nullable or enum one, rejects the string and
@@ -189,10 +189,10 @@ Partial Public Class Factura
                                 cpropSriTest.SetValue(xsriCertificado, DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                             Case Is = "SYSTEM.BOOLEAN"
 
-                                Dim [cbool] As Boolean = False
-                                If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then [cbool] = True
+                                Dim bValor As Boolean = False
+                                If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then bValor = True
 
-                                cpropSriTest.SetValue(xsriCertificado, [cbool], Nothing)
+                                cpropSriTest.SetValue(xsriCertificado, bValor, Nothing)
                             Case Else
                                 cpropSriTest.SetValue(xsriCertificado, cValor, Nothing)
                         End Select
@@ -250,10 +250,10 @@ Partial Public Class Factura
                                 cpropSri.SetValue(xsrirealCertificadoAnulacion, DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                             Case Is = "SYSTEM.BOOLEAN"
 
-                                Dim [cbool] As Boolean = False
-                                If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then [cbool] = True
+                                Dim bValor As Boolean = False
+                                If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then bValor = True
 
-                                cpropSri.SetValue(xsrirealCertificadoAnulacion, [cbool], Nothing)
+                                cpropSri.SetValue(xsrirealCertificadoAnulacion, bValor, Nothing)
                             Case Else
                                 cpropSri.SetValue(xsrirealCertificadoAnulacion, cValor, Nothing)
                         End Select
@@ -292,10 +292,10 @@ Partial Public Class Factura
                                 cpropSri.SetValue(xsrirealCertificado, DateTime.ParseExact(cValor, "yyyyMMdd", Nothing), Nothing)
                             Case Is = "SYSTEM.BOOLEAN"
 
-                                Dim [cbool] As Boolean = False
-                                If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then [cbool] = True
+                                Dim bValor As Boolean = False
+                                If cValor.ToUpper = "VERDADERO" Or cValor = "1" Or cValor.ToUpper = "V" Or cValor.ToUpper = "T" Then bValor = True
 
-                                cpropSri.SetValue(xsrirealCertificado, [cbool], Nothing)
+                                cpropSri.SetValue(xsrirealCertificado, bValor, Nothing)
                             Case Else
                                 cpropSri.SetValue(xsrirealCertificado, cValor, Nothing)
                         End Select
