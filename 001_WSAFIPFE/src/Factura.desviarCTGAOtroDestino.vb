@@ -32,8 +32,8 @@ Partial Public Class Factura
         Dim d As WSAFIPFE.g2AFIP.desviarCTGAOtroDestinoRequestType
         Dim d2inner As WSAFIPFE.g2AFIPTest.datosDesviarCTGType
         Dim dinner As WSAFIPFE.g2AFIP.datosDesviarCTGType
-        Dim or2 As WSAFIPFE.g2AFIPTest.operacionCTGReturnType
-        Dim [or] As WSAFIPFE.g2AFIP.operacionCTGReturnType
+        Dim respuesta2 As WSAFIPFE.g2AFIPTest.operacionCTGReturnType
+        Dim respuesta As WSAFIPFE.g2AFIP.operacionCTGReturnType
 
         Dim s2 As WSAFIPFE.g2AFIPTest.CTGService_v30
         Dim s As WSAFIPFE.g2AFIP.CTGService_v30
@@ -125,11 +125,11 @@ Partial Public Class Factura
 
                     End If
 
-                    or2 = s2.desviarCTGAOtroDestino(d2)
+                    respuesta2 = s2.desviarCTGAOtroDestino(d2)
 
                     ' Exit Try leaves the whole block, skipping the received-file write and the
                     ' response reading; the result stays False with number 101.
-                    If or2 Is Nothing Then
+                    If respuesta2 Is Nothing Then
 
                         g2desviarCTGAOtroDestino = False
                         iUltimoNumeroError = 101
@@ -145,7 +145,7 @@ Partial Public Class Factura
                                 'graba los datos recibidos de AFIP en un archivo xml
                                 Dim s2respuesta As New XmlSerializer(GetType(WSAFIPFE.g2AFIPTest.operacionCTGReturnType))
                                 Dim f2 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                                s2respuesta.Serialize(f2, or2)
+                                s2respuesta.Serialize(f2, respuesta2)
                                 f2.Close()
                             Catch exc2
                                 Me.strArchivoXMLError = exc2.Message
@@ -158,26 +158,26 @@ Partial Public Class Factura
                     ' A response without datosResponse counts as failure, yet the error list below
                     ' is still copied, so the service's reasons stay available even when the
                     ' result is False.
-                    If or2.datosResponse Is Nothing Then
+                    If respuesta2.datosResponse Is Nothing Then
                         g2desviarCTGAOtroDestino = False
                     Else
                         ' Each value goes through ToString and CLng, so it lands in a Long field
                         ' whatever numeric type the response declares.
-                        g1lRespuestaCTGCartaPorte = CLng(or2.datosResponse.cartaPorte.ToString())
-                        g1lRespuestaCTG = CLng(or2.datosResponse.ctg.ToString())
-                        g1lRespuestaCTGCodigoOperacion = CLng(or2.datosResponse.codigoOperacion.ToString())
-                        g1strRespuestaCTGFecha = or2.datosResponse.fechaHora
+                        g1lRespuestaCTGCartaPorte = CLng(respuesta2.datosResponse.cartaPorte.ToString())
+                        g1lRespuestaCTG = CLng(respuesta2.datosResponse.ctg.ToString())
+                        g1lRespuestaCTGCodigoOperacion = CLng(respuesta2.datosResponse.codigoOperacion.ToString())
+                        g1strRespuestaCTGFecha = respuesta2.datosResponse.fechaHora
 
                     End If
 
-                    If or2.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = or2.arrayErrores.Length
+                    If respuesta2.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuesta2.arrayErrores.Length
                     ' This is the same as a count above zero. With no errors the array keeps the
                     ' single blank element left by the reset, so callers must read the count, not
                     ' the array length. ReDim without Preserve discards that blank element.
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(i).descripcion = or2.arrayErrores(i)
+                            ag1RespuestaCTGErrores(i).descripcion = respuesta2.arrayErrores(i)
                         Next
                     End If
 
@@ -254,9 +254,9 @@ Partial Public Class Factura
 
                     End If
 
-                    [or] = s.desviarCTGAOtroDestino(d)
+                    respuesta = s.desviarCTGAOtroDestino(d)
 
-                    If [or] Is Nothing Then
+                    If respuesta Is Nothing Then
 
                         g2desviarCTGAOtroDestino = False
                         iUltimoNumeroError = 101
@@ -271,7 +271,7 @@ Partial Public Class Factura
                                 'graba los datos recibidos de AFIP en un archivo xml
                                 Dim srespuesta As New XmlSerializer(GetType(WSAFIPFE.g2AFIP.operacionCTGReturnType))
                                 Dim f As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                                srespuesta.Serialize(f, [or])
+                                srespuesta.Serialize(f, respuesta)
                                 f.Close()
                             Catch exc
                                 Me.strArchivoXMLError = exc.Message
@@ -281,20 +281,20 @@ Partial Public Class Factura
 
                     End If
 
-                    If [or].datosResponse Is Nothing Then
+                    If respuesta.datosResponse Is Nothing Then
                         g2desviarCTGAOtroDestino = False
                     Else
-                        g1lRespuestaCTGCartaPorte = CLng([or].datosResponse.cartaPorte.ToString())
-                        g1lRespuestaCTG = CLng([or].datosResponse.ctg.ToString())
-                        g1lRespuestaCTGCodigoOperacion = CLng([or].datosResponse.codigoOperacion.ToString())
-                        g1strRespuestaCTGFecha = [or].datosResponse.fechaHora
+                        g1lRespuestaCTGCartaPorte = CLng(respuesta.datosResponse.cartaPorte.ToString())
+                        g1lRespuestaCTG = CLng(respuesta.datosResponse.ctg.ToString())
+                        g1lRespuestaCTGCodigoOperacion = CLng(respuesta.datosResponse.codigoOperacion.ToString())
+                        g1strRespuestaCTGFecha = respuesta.datosResponse.fechaHora
                     End If
 
-                    If [or].arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = [or].arrayErrores.Length
+                    If respuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(i).descripcion = [or].arrayErrores(i)
+                            ag1RespuestaCTGErrores(i).descripcion = respuesta.arrayErrores(i)
                         Next
                     End If
 
@@ -344,8 +344,8 @@ Partial Public Class Factura
         Dim d As WSAFIPFE.g4AFIP.desviarCTGAOtroDestinoRequestType
         Dim d2inner As WSAFIPFEC.G4Test.datosDesviarCTGType
         Dim dinner As WSAFIPFE.g4AFIP.datosDesviarCTGType
-        Dim or2 As WSAFIPFEC.G4Test.operacionCTGReturnType
-        Dim [or] As WSAFIPFE.g4AFIP.operacionCTGReturnType
+        Dim respuesta2 As WSAFIPFEC.G4Test.operacionCTGReturnType
+        Dim respuesta As WSAFIPFE.g4AFIP.operacionCTGReturnType
 
         Dim s2 As WSAFIPFEC.G4Test.CTGService_v40
         Dim s As WSAFIPFE.g4AFIP.CTGService_v40
@@ -422,9 +422,9 @@ Partial Public Class Factura
 
                     End If
 
-                    or2 = s2.desviarCTGAOtroDestino(d2)
+                    respuesta2 = s2.desviarCTGAOtroDestino(d2)
 
-                    If or2 Is Nothing Then
+                    If respuesta2 Is Nothing Then
 
                         g4desviarCTGAOtroDestino = False
                         iUltimoNumeroError = 101
@@ -439,7 +439,7 @@ Partial Public Class Factura
                                 'graba los datos recibidos de AFIP en un archivo xml
                                 Dim s2respuesta As New XmlSerializer(GetType(WSAFIPFEC.G4Test.operacionCTGReturnType))
                                 Dim f2 As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                                s2respuesta.Serialize(f2, or2)
+                                s2respuesta.Serialize(f2, respuesta2)
                                 f2.Close()
                             Catch exc2
                                 Me.strArchivoXMLError = exc2.Message
@@ -449,21 +449,21 @@ Partial Public Class Factura
 
                     End If
 
-                    If or2.datosResponse Is Nothing Then
+                    If respuesta2.datosResponse Is Nothing Then
                         g4desviarCTGAOtroDestino = False
                     Else
-                        g1lRespuestaCTGCartaPorte = CLng(or2.datosResponse.cartaPorte.ToString())
-                        g1lRespuestaCTG = CLng(or2.datosResponse.ctg.ToString())
-                        g1lRespuestaCTGCodigoOperacion = CLng(or2.datosResponse.codigoOperacion.ToString())
-                        g1strRespuestaCTGFecha = or2.datosResponse.fechaHora
+                        g1lRespuestaCTGCartaPorte = CLng(respuesta2.datosResponse.cartaPorte.ToString())
+                        g1lRespuestaCTG = CLng(respuesta2.datosResponse.ctg.ToString())
+                        g1lRespuestaCTGCodigoOperacion = CLng(respuesta2.datosResponse.codigoOperacion.ToString())
+                        g1strRespuestaCTGFecha = respuesta2.datosResponse.fechaHora
 
                     End If
 
-                    If or2.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = or2.arrayErrores.Length
+                    If respuesta2.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuesta2.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(i).descripcion = or2.arrayErrores(i)
+                            ag1RespuestaCTGErrores(i).descripcion = respuesta2.arrayErrores(i)
                         Next
                     End If
 
@@ -536,9 +536,9 @@ Partial Public Class Factura
 
                     End If
 
-                    [or] = s.desviarCTGAOtroDestino(d)
+                    respuesta = s.desviarCTGAOtroDestino(d)
 
-                    If [or] Is Nothing Then
+                    If respuesta Is Nothing Then
 
                         g4desviarCTGAOtroDestino = False
                         iUltimoNumeroError = 101
@@ -553,7 +553,7 @@ Partial Public Class Factura
                                 'graba los datos recibidos de AFIP en un archivo xml
                                 Dim srespuesta As New XmlSerializer(GetType(WSAFIPFE.g4AFIP.operacionCTGReturnType))
                                 Dim f As New System.IO.StreamWriter(Me.ArchivoXMLRecibido)
-                                srespuesta.Serialize(f, [or])
+                                srespuesta.Serialize(f, respuesta)
                                 f.Close()
                             Catch exc
                                 Me.strArchivoXMLError = exc.Message
@@ -563,20 +563,20 @@ Partial Public Class Factura
 
                     End If
 
-                    If [or].datosResponse Is Nothing Then
+                    If respuesta.datosResponse Is Nothing Then
                         g4desviarCTGAOtroDestino = False
                     Else
-                        g1lRespuestaCTGCartaPorte = CLng([or].datosResponse.cartaPorte.ToString())
-                        g1lRespuestaCTG = CLng([or].datosResponse.ctg.ToString())
-                        g1lRespuestaCTGCodigoOperacion = CLng([or].datosResponse.codigoOperacion.ToString())
-                        g1strRespuestaCTGFecha = [or].datosResponse.fechaHora
+                        g1lRespuestaCTGCartaPorte = CLng(respuesta.datosResponse.cartaPorte.ToString())
+                        g1lRespuestaCTG = CLng(respuesta.datosResponse.ctg.ToString())
+                        g1lRespuestaCTGCodigoOperacion = CLng(respuesta.datosResponse.codigoOperacion.ToString())
+                        g1strRespuestaCTGFecha = respuesta.datosResponse.fechaHora
                     End If
 
-                    If [or].arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = [or].arrayErrores.Length
+                    If respuesta.arrayErrores IsNot Nothing Then g1iRespuestaCTGErrorItemCantidad = respuesta.arrayErrores.Length
                     If g1iRespuestaCTGErrorItemCantidad - 1 >= 0 Then
                         ReDim ag1RespuestaCTGErrores(g1iRespuestaCTGErrorItemCantidad - 1)
                         For i As Integer = 0 To g1iRespuestaCTGErrorItemCantidad - 1
-                            ag1RespuestaCTGErrores(i).descripcion = [or].arrayErrores(i)
+                            ag1RespuestaCTGErrores(i).descripcion = respuesta.arrayErrores(i)
                         Next
                     End If
 
