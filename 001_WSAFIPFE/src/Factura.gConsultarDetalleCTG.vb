@@ -72,8 +72,8 @@ Partial Public Class Factura
 
         Dim AuthF As g1AFIP.authType
         Dim AuthFTest As g1AFIPTest.authType
-        Dim [oF] As g1AFIP.CTGService_v11
-        Dim oFTest As g1AFIPTest.CTGService_v11
+        Dim servicio As g1AFIP.CTGService_v11
+        Dim servicioTest As g1AFIPTest.CTGService_v11
         Dim ConsultaRequest As g1AFIP.consultarDetalleCTGRequestType
         Dim ConsultaRequestTest As g1AFIPTest.consultarDetalleCTGRequestType
         Dim respuestaCTG As g1AFIP.consultarDetalleCTGReturnType
@@ -124,9 +124,9 @@ Partial Public Class Factura
                 If blnResultadoOK Then
                     Try
                         ConsultaRequestTest = New g1AFIPTest.consultarDetalleCTGRequestType
-                        oFTest = New g1AFIPTest.CTGService_v11
+                        servicioTest = New g1AFIPTest.CTGService_v11
 
-                        oFTest.Url = g1DireccionServicioTestURL
+                        servicioTest.Url = g1DireccionServicioTestURL
 
                         ' A proxy is set only when a proxy user name is given. Otherwise the
                         ' default connection is used.
@@ -134,7 +134,7 @@ Partial Public Class Factura
 
                         Else
                             ' iNet Proxy
-                            oFTest.Proxy = proxydatos()
+                            servicioTest.Proxy = proxydatos()
                         End If
 
                         ConsultaRequestTest.auth = AuthFTest
@@ -154,7 +154,7 @@ Partial Public Class Factura
                             End Try
                         End If
 
-                        respuestaCTGTest = oFTest.consultarDetalleCTG(ConsultaRequestTest)
+                        respuestaCTGTest = servicioTest.consultarDetalleCTG(ConsultaRequestTest)
 
                         ' A missing reply is reported as error 101.
                         If respuestaCTGTest Is Nothing Then
@@ -290,15 +290,15 @@ Partial Public Class Factura
                 If blnResultadoOK Then
                     Try
                         ConsultaRequest = New g1AFIP.consultarDetalleCTGRequestType
-                        [oF] = New g1AFIP.CTGService_v11
+                        servicio = New g1AFIP.CTGService_v11
 
-                        [oF].Url = g1DireccionServicioURL
+                        servicio.Url = g1DireccionServicioURL
 
                         If ProxyUserName = "" Then
 
                         Else
                             ' iNet Proxy
-                            [oF].Proxy = proxydatos()
+                            servicio.Proxy = proxydatos()
                         End If
 
 
@@ -316,7 +316,7 @@ Partial Public Class Factura
                             End Try
                         End If
 
-                        respuestaCTG = [oF].consultarDetalleCTG(ConsultaRequest)
+                        respuestaCTG = servicio.consultarDetalleCTG(ConsultaRequest)
 
                         If respuestaCTG Is Nothing Then
                             blnResultadoOK = False
