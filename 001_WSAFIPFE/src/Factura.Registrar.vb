@@ -226,7 +226,7 @@ Partial Public Class Factura
                             strFERespuestaResultado = objFECabeceraResponse.resultado
 
                             Dim objFEDetalleResponse As afipTest.FEDetalleResponse
-                            For i = 0 To objFEResponse.FedResp.Length - 1
+                            For i = 0 To Math.Min(If(objFEResponse.FedResp Is Nothing, 0, objFEResponse.FedResp.Length), iCantidadReg1) - 1
                                 objFEDetalleResponse = objFEResponse.FedResp(i)
                                 aFERespuestaDetalle(i).cae = objFEDetalleResponse.cae
                                 ' The literal text "NULL" as a CAE means that record got no
@@ -470,7 +470,7 @@ Partial Public Class Factura
                             strFERespuestaResultado = objFECabeceraResponse.resultado
 
                             Dim objFEDetalleResponse As afipTest.FEDetalleResponse
-                            For i = 0 To objFEResponse.FedResp.Length - 1
+                            For i = 0 To Math.Min(If(objFEResponse.FedResp Is Nothing, 0, objFEResponse.FedResp.Length), iCantidadReg1) - 1
                                 objFEDetalleResponse = objFEResponse.FedResp(i)
 
                                 aFERespuestaDetalle(i).cae = objFEDetalleResponse.cae
