@@ -259,7 +259,7 @@ Partial Public Class Factura
                             strFERespuestaMotivo = fecresp.motivo
                             strFERespuestaReproceso = fecresp.reproceso
                             strFERespuestaResultado = fecresp.resultado
-                            For i = 0 To feresp.FedResp.Length - 1
+                            For i = 0 To Math.Min(If(feresp.FedResp Is Nothing, 0, feresp.FedResp.Length), cantidadreg1) - 1
                                 Dim fedetresp As afipTest.FEDetalleResponse
                                 fedetresp = feresp.FedResp(i)
                                 aFERespuestaDetalle(i).cae = fedetresp.cae
@@ -429,7 +429,7 @@ Partial Public Class Factura
                             strFERespuestaMotivo = fecresp.motivo
                             strFERespuestaReproceso = fecresp.reproceso
                             strFERespuestaResultado = fecresp.resultado
-                            For i = 0 To feresp.FedResp.Length - 1
+                            For i = 0 To Math.Min(If(feresp.FedResp Is Nothing, 0, feresp.FedResp.Length), cantidadreg1) - 1
                                 Dim fedetresp As afipTest.FEDetalleResponse
                                 fedetresp = feresp.FedResp(i)
                                 aFERespuestaDetalle(i).cae = fedetresp.cae
