@@ -181,8 +181,8 @@ Partial Public Class Factura
 
                             ' The array is sized from the header count, not from FedResp. For
                             ' example, cantidadreg 3 gives indices 0 to 2, and 0 gives an empty
-                            ' array. The loop below runs over FedResp.Length, so the header count
-                            ' must be at least that length.
+                            ' array. The loop below copies no more lines than both FedResp and the
+                            ' header count hold, and none when FedResp is missing.
                             ReDim aFERespuestaDetalle(iCantRegRespuesta - 1)
 
 
@@ -196,7 +196,7 @@ Partial Public Class Factura
                             Me.strFERespuestaReproceso = FECabeceraResponse.reproceso
                             Me.strFERespuestaResultado = FECabeceraResponse.resultado
 
-                            For iIndice = 0 To FEResponse.FedResp.Length - 1
+                            For iIndice = 0 To Math.Min(If(FEResponse.FedResp Is Nothing, 0, FEResponse.FedResp.Length), iCantRegRespuesta) - 1
 
                                 Dim FEDetalleResponse As afipTest.FEDetalleResponse
                                 FEDetalleResponse = FEResponse.FedResp(iIndice)
@@ -426,7 +426,7 @@ Partial Public Class Factura
                             Me.strFERespuestaReproceso = FECabeceraResponse.reproceso
                             Me.strFERespuestaResultado = FECabeceraResponse.resultado
 
-                            For iIndice = 0 To FEResponse.FedResp.Length - 1
+                            For iIndice = 0 To Math.Min(If(FEResponse.FedResp Is Nothing, 0, FEResponse.FedResp.Length), iCantRegRespuesta) - 1
 
                                 Dim FEDetalleResponse As afipTest.FEDetalleResponse
                                 FEDetalleResponse = FEResponse.FedResp(iIndice)
