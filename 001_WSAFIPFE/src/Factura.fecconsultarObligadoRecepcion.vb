@@ -105,9 +105,9 @@ Public Function fecconsultarObligadoRecepcion(ByVal cCuit As String) As Boolean
             End If
 
         Else
-            ' Outside test mode no request is made. The result stays True and only the message is
-            ' set.
+            ' Outside test mode no request is made: the result is False and the message says why.
             strUltimoMensajeError = "modo real WSFEcred no soportado en esta versión"
+            res = False
         End If
 
         Return res

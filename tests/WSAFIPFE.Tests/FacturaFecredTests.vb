@@ -131,6 +131,15 @@ Public Class FacturaFecredTests
         Assert.Equal("N", fe.fecLeerPropiedad("fecconsultarObligadoRecepcion", "respuesta", "", 0, 0))
     End Sub
 
+    ' Outside test mode no request is sent, so the call does not report success.
+    <Fact>
+    Public Sub fecconsultarObligadoRecepcion_EnModoFiscal_NoSeEnviaYDaFalso()
+        Dim fiscal As New Factura
+        Assert.False(fiscal.iniciar(Factura.modoFiscal.Fiscal, Cuit, "", IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".lic")))
+        Assert.False(fiscal.fecconsultarObligadoRecepcion(Cuit))
+        Assert.Contains("no soportado", fiscal.UltimoMensajeError)
+    End Sub
+
     <Fact>
     Public Sub fecconsultarMontoObligadoRecepcion_SegunLaFechaDeEmision()
         Assert.True(fe.fecconsultarMontoObligadoRecepcion("30744444443", "20210331"), fe.UltimoMensajeError)
