@@ -75,10 +75,10 @@ Partial Public Class Factura
                         iUltimoNumeroError = 519
                     Else
                         strUltimoMensajeError = FEResultGet.SEGErr.ErrMsg
-                        iberrcode = FEResultGet.SEGErr.ErrCode
-                        strberrmsg = FEResultGet.SEGErr.ErrMsg
-                        iberrcode = FEResultGet.SEGEvents.EventCode
-                        strberrmsg = FEResultGet.SEGEvents.EventMsg
+                        iserrcode = FEResultGet.SEGErr.ErrCode
+                        strserrmsg = FEResultGet.SEGErr.ErrMsg
+                        isEventCode = FEResultGet.SEGEvents.EventCode
+                        strsEventMsg = FEResultGet.SEGEvents.EventMsg
                         ' From here iUltimoNumeroError is 520 and strUltimoMensajeError holds
                         ' SEGErr.ErrMsg even when the voucher is read successfully. Callers
                         ' must go by the Boolean result, not by the error number.
@@ -207,10 +207,10 @@ Partial Public Class Factura
                         iUltimoNumeroError = 519
                     Else
                         strUltimoMensajeError = FEResultGet.SEGErr.ErrMsg
-                        iberrcode = FEResultGet.SEGErr.ErrCode
-                        strberrmsg = FEResultGet.SEGErr.ErrMsg
-                        iberrcode = FEResultGet.SEGEvents.EventCode
-                        strberrmsg = FEResultGet.SEGEvents.EventMsg
+                        iserrcode = FEResultGet.SEGErr.ErrCode
+                        strserrmsg = FEResultGet.SEGErr.ErrMsg
+                        isEventCode = FEResultGet.SEGEvents.EventCode
+                        strsEventMsg = FEResultGet.SEGEvents.EventMsg
                         iUltimoNumeroError = 520
                         sItemCantidad = 0
                         strsRespuestaCAE = ""

@@ -73,6 +73,9 @@ Public Class FacturaWssegTests
         Assert.Equal(2, s.Fe.sItemCantidad)
         s.Fe.IndiceItem = 1
         Assert.Equal("PC-1002", s.Fe.sItemPoliza)
+
+        Assert.False(s.Fe.SEGGetCMP(2, 1, ultimo + 1000))
+        Assert.Equal(1030, s.Fe.serrcode)
     End Sub
 
     <Fact>
