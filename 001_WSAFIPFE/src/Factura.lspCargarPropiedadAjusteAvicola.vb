@@ -18,9 +18,10 @@ Partial Public Class Factura
         If cTexto.ToUpper = "LIMPIAR" Then
             iUltimoNumeroError = 0
             Me.strUltimoMensajeError = ""
-            ' This discards every field set so far on the test request. Later calls rebuild the
-            ' nested objects and placeholder arrays on demand.
+            ' This discards every field set so far on the test and production requests. Later
+            ' calls rebuild the nested objects and placeholder arrays on demand.
             xlspGenerarAjusteAvicola = New lspAFIPTest.GenerarAjusteAvicolaSolicitud
+            xlspGenerarAjusterRealAvicola = New lspAFIP.GenerarAjusteAvicolaSolicitud
             Return True
         End If
         Dim ok As Boolean
