@@ -113,6 +113,11 @@ Public Class FacturaLspTests
         s.Fe.IndiceItem = 0
         Assert.Equal(1, s.Fe.lspErrorItemCantidad)
         Assert.Equal("2030", s.Fe.lspErrorCodigo)
+
+        ' The poultry query too, called twice.
+        s.Fe.lspconsultarLiquidacionPorNroComprobanteAvicola(PtoVta, 192, "999999")
+        Assert.True(s.Fe.lspconsultarLiquidacionPorNroComprobanteAvicola(PtoVta, 192, "999999"))
+        Assert.Equal(1, s.Fe.lspErrorItemCantidad)
     End Sub
 
     <Fact>
