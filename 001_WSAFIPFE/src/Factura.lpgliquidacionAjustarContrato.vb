@@ -249,16 +249,16 @@ Partial Public Class Factura
                         vAjusteCredito = Nothing
                     Else
                         lpgImputacion = -1
-                        vAjusteCredito.conceptoImporteIva0 = xlpgDebito.conceptoImporteIva0
-                        vAjusteCredito.conceptoImporteIva105 = xlpgDebito.conceptoImporteIva105
-                        vAjusteCredito.conceptoImporteIva21 = xlpgDebito.conceptoImporteIva21
-                        vAjusteCredito.datosAdicionales = xlpgDebito.datosadicionales
-                        vAjusteCredito.importeAjustarIva0 = xlpgDebito.importeAjustarIva0
-                        vAjusteCredito.importeAjustarIva21 = xlpgDebito.importeAjustarIva21
-                        vAjusteCredito.importeAjustarIva105 = xlpgDebito.importeAjustarIva105
-                        vAjusteCredito.importeAjustarIva0Specified = Not xlpgDebito.importeAjustarIva0No
-                        vAjusteCredito.importeAjustarIva105Specified = Not xlpgDebito.importeAjustarIva105No
-                        vAjusteCredito.importeAjustarIva21Specified = Not xlpgDebito.importeAjustarIva21No
+                        vAjusteCredito.conceptoImporteIva0 = xlpgCredito.conceptoImporteIva0
+                        vAjusteCredito.conceptoImporteIva105 = xlpgCredito.conceptoImporteIva105
+                        vAjusteCredito.conceptoImporteIva21 = xlpgCredito.conceptoImporteIva21
+                        vAjusteCredito.datosAdicionales = xlpgCredito.datosadicionales
+                        vAjusteCredito.importeAjustarIva0 = xlpgCredito.importeAjustarIva0
+                        vAjusteCredito.importeAjustarIva21 = xlpgCredito.importeAjustarIva21
+                        vAjusteCredito.importeAjustarIva105 = xlpgCredito.importeAjustarIva105
+                        vAjusteCredito.importeAjustarIva0Specified = Not xlpgCredito.importeAjustarIva0No
+                        vAjusteCredito.importeAjustarIva105Specified = Not xlpgCredito.importeAjustarIva105No
+                        vAjusteCredito.importeAjustarIva21Specified = Not xlpgCredito.importeAjustarIva21No
 
                         If lpgopcionalesItemCantidad = 0 Then
                             vListaOpcional = Nothing
@@ -628,16 +628,16 @@ Partial Public Class Factura
                         vAjusteCredito = Nothing
                     Else
                         lpgImputacion = -1
-                        vAjusteCredito.conceptoImporteIva0 = xlpgDebito.conceptoImporteIva0
-                        vAjusteCredito.conceptoImporteIva105 = xlpgDebito.conceptoImporteIva105
-                        vAjusteCredito.conceptoImporteIva21 = xlpgDebito.conceptoImporteIva21
-                        vAjusteCredito.datosAdicionales = xlpgDebito.datosadicionales
-                        vAjusteCredito.importeAjustarIva0 = xlpgDebito.importeAjustarIva0
-                        vAjusteCredito.importeAjustarIva21 = xlpgDebito.importeAjustarIva21
-                        vAjusteCredito.importeAjustarIva105 = xlpgDebito.importeAjustarIva105
-                        vAjusteCredito.importeAjustarIva0Specified = Not xlpgDebito.importeAjustarIva0No
-                        vAjusteCredito.importeAjustarIva105Specified = Not xlpgDebito.importeAjustarIva105No
-                        vAjusteCredito.importeAjustarIva21Specified = Not xlpgDebito.importeAjustarIva21No
+                        vAjusteCredito.conceptoImporteIva0 = xlpgCredito.conceptoImporteIva0
+                        vAjusteCredito.conceptoImporteIva105 = xlpgCredito.conceptoImporteIva105
+                        vAjusteCredito.conceptoImporteIva21 = xlpgCredito.conceptoImporteIva21
+                        vAjusteCredito.datosAdicionales = xlpgCredito.datosadicionales
+                        vAjusteCredito.importeAjustarIva0 = xlpgCredito.importeAjustarIva0
+                        vAjusteCredito.importeAjustarIva21 = xlpgCredito.importeAjustarIva21
+                        vAjusteCredito.importeAjustarIva105 = xlpgCredito.importeAjustarIva105
+                        vAjusteCredito.importeAjustarIva0Specified = Not xlpgCredito.importeAjustarIva0No
+                        vAjusteCredito.importeAjustarIva105Specified = Not xlpgCredito.importeAjustarIva105No
+                        vAjusteCredito.importeAjustarIva21Specified = Not xlpgCredito.importeAjustarIva21No
 
                         If lpgopcionalesItemCantidad = 0 Then
                             vListaOpcional = Nothing

@@ -169,6 +169,27 @@ Public Class FacturaLpgTests
         Assert.Equal("1302", fe.lpgErrorCodigo)
     End Sub
 
+    ' A credit by amounts on the settlements of a contract goes out with the credit's own figures.
+    <Fact>
+    Public Sub lpgliquidacionAjustarContrato_EnviaLosImportesDelCredito()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+        fe.lpgnumerContrato = "4711"
+        Try
+            Autorizar()
+            fe.lpgnroOrden = (fe.lpgliquidacionUltimoNroOrdenConsultar(PtoEmision) + 1).ToString()
+            fe.lpgImputacion = -1
+            fe.lpgimporteAjustarIva105 = 1000
+            fe.lpgcreditoItemcantidad = 1
+            fe.lpgdebitoItemcantidad = 0
+            Assert.True(fe.lpgliquidacionAjustarContrato(), fe.UltimoMensajeError)
+        Finally
+            fe.lpgcreditoItemcantidad = 0
+            fe.lpgnumerContrato = ""
+        End Try
+        Assert.Equal(0, fe.lpgErrorItemCantidad)
+        Assert.Equal(-1000.0, fe.lpgRespuestasubtotal)
+    End Sub
+
     <Fact>
     Public Sub lpgliquidacionAnular_LaAnulaYNoDosVeces()
         Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
