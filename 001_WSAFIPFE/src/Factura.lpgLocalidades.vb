@@ -190,6 +190,8 @@ Partial Public Class Factura
                 End Try
             End If
         End If
+        ' Set through the field: the property's setter would empty alpgLista.
+        ilpgListaItemCantidad = iLocalidad
 
 ErrSub:
         Return bResultado

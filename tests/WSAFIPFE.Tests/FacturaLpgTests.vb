@@ -287,6 +287,17 @@ Public Class FacturaLpgTests
         Assert.Contains("23 SOJA", granos)
     End Sub
 
+    ' One list holds the localities of every province, each with its province's code.
+    <Fact>
+    Public Sub lpgObtenerLocalidadesTodas_DevuelveLasDeTodasLasProvincias()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+
+        Assert.True(fe.lpgObtenerLocalidadesTodas(), fe.UltimoMensajeError)
+        Assert.Equal(9, fe.lpgListaItemCantidad)
+        fe.IndiceItem = 8
+        Assert.Equal("2002 VENADO TUERTO 12", fe.lpgListaCodigo & " " & fe.lpgListaDescripcion & " " & fe.lpgListaOtros)
+    End Sub
+
     <Fact>
     Public Sub cgConsultarUltimoNroOrden_LlevaSuPropiaNumeracion()
         Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
