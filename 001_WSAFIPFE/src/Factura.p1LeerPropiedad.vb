@@ -453,7 +453,7 @@ Partial Public Class Factura
                             Case Else
                                 Dim propInfo As Reflection.PropertyInfo
                                 Dim Valor As Object
-                                propInfo = GetType(WSAFIPFE.afippadron100.parameterCollection).GetProperty(cPropiedad, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public)
+                                propInfo = GetType(WSAFIPFE.afipPadronTest100.parameterCollectionReturn).GetProperty(cPropiedad, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public)
                                 Valor = propInfo.GetValue(Me.xp100RespuestaTest, Nothing)
                                 Return Valor.ToString
                         End Select
