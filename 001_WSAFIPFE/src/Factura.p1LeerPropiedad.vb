@@ -398,10 +398,10 @@ Partial Public Class Factura
                 If (Modo = Factura.modoFiscal.Test) Then
                     Try
                         Select Case cPropiedad
-                            Case UCase("metada")
+                            Case UCase("metadata")
                                 Dim propInfo As Reflection.PropertyInfo
                                 Dim Valor As Object
-                                propInfo = GetType(WSAFIPFE.afipPadronTest100.metadata).GetProperty(cPropiedad, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public)
+                                propInfo = GetType(WSAFIPFE.afipPadronTest100.metadata).GetProperty(cPropiedad1, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public)
                                 Valor = propInfo.GetValue(Me.xp100RespuestaTest.metadata, Nothing)
                                 Return Valor.ToString
                             Case UCase("lista")
