@@ -105,13 +105,17 @@ Partial Public Class Factura
 
                                 Select Case cPropiedad2
                                     Case "itemcantidad".ToUpper
+                                        cRes = xrarespuestaconsultarEstadoremito.arrayEstadosRemito.Length.ToString
                                     Case Else
+                                        Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIPTest.HistorialRemitoType).GetProperty(cPropiedad2, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                        rr = propertyInfo.GetValue(xrarespuestaconsultarEstadoremito.arrayEstadosRemito(nIndice), Nothing)
                                         cRes = rr.ToString
                                 End Select
 
 
                             Case Else
-                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIPTest.ConsultarRemitosReturnType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIPTest.ConsultarEstadosRemitoReturnType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                rr = propertyInfo.GetValue(xrarespuestaconsultarEstadoremito, Nothing)
                                 cRes = rr.ToString
                         End Select
                     Catch ex As Exception
@@ -127,7 +131,10 @@ Partial Public Class Factura
 
                                 Select Case cPropiedad2
                                     Case "itemcantidad".ToUpper
+                                        cRes = xraRealrespuestaconsultarEstadoremito.arrayEstadosRemito.Length.ToString
                                     Case Else
+                                        Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIP.HistorialRemitoType).GetProperty(cPropiedad2, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                        rr = propertyInfo.GetValue(xraRealrespuestaconsultarEstadoremito.arrayEstadosRemito(nIndice), Nothing)
                                         cRes = rr.ToString
                                 End Select
 

@@ -305,6 +305,17 @@ Public Class FacturaRemitosTests
     End Sub
 
     <Fact>
+    Public Sub RemitoAzucar_ConsultarEstado_LeeSusEstados()
+        CargarRemitoAzucar(34)
+        Assert.True(fe.rcGenerarRemito("3401"), fe.UltimoMensajeError)
+        Dim codigo As String = Leer("rcGenerarRemito", "remitoDatosAutorizacion.codigoRemito")
+
+        Assert.True(fe.rcConsultarRemitoEstado(codigo, "", "", "", "", ""), fe.UltimoMensajeError)
+        Assert.Equal("1", Leer("rcConsultarRemitoEstado", "estados.itemcantidad"))
+        Assert.Equal("PENDIENTE_EMISION", Leer("rcConsultarRemitoEstado", "estados.estado"))
+    End Sub
+
+    <Fact>
     Public Sub RemitoAzucar_TramoConTransporteExtranjero_SeGenera()
         CargarRemitoAzucar(32)
         Cargar("viaje.tramo.itemcantidad", "1")
