@@ -30,10 +30,10 @@ Partial Public Class Factura
             Return "0"
         End If
 
-        ' Only versions 20 and 21 use the cpe2 service. Every other value, including ones
-        ' cpeConsultar routes elsewhere, uses the first-generation service below.
+        ' Versions 20, 21, 220, 221 and 240 use the cpe2 service. Every other value uses the
+        ' first-generation service below.
         Select Case cpeVersion
-            Case 20, 21
+            Case 20, 21, 220, 221, 240
                 Return cpe2consultarUltNroOrden2S(nTipoComprobante, cPuntoVenta, cCuitSolicitante)
             Case Else
                 ' Reset per call so a message or error count from an earlier call is not reported
@@ -529,8 +529,7 @@ Partial Public Class Factura
         End If
 
         ' Version 21 goes to the second rail query here, while the last-order query sends 21 to
-        ' the cpe2 service. Versions 220, 221 and 240 have a handler here but fall to the
-        ' first-generation service in the last-order query.
+        ' the cpe2 service.
         Select Case cpeVersion
             Case 1
                 Return cpeConsultarCPEFerroviario(cCuitSolicitante, nTipoComprobante, cPuntoVenta, cNumero)

@@ -199,6 +199,21 @@ Public Class FacturaCpeTests
         Assert.Contains(ctg, Enumerable.Range(0, cantidad).Select(Function(i) fe.CPELeerPropiedad("cpeconsultarcpePPendientesDeResolucion", "cartaporte.nroCTG", "", i, 0)))
     End Sub
 
+    ' Versions 220, 221 and 240 ask the cpe2 service, not the first-generation address.
+    <Fact>
+    Public Sub cpeconsultarUltNroOrden2S_Version240_PreguntaAlServicioCpe2()
+        Dim ultimo As String = fe.cpeconsultarUltNroOrdenS(Automotor, Sucursal.ToString())
+        Dim direccion As String = fe.cpeDireccionServicioTestURL
+        fe.cpeVersion = 240
+        fe.cpeDireccionServicioTestURL = direccion & "/no-existe"
+        Try
+            Assert.Equal(ultimo, fe.cpeconsultarUltNroOrden2S(Automotor, Sucursal.ToString(), ""))
+            Assert.Equal(0, fe.UltimoNumeroError)
+        Finally
+            fe.cpeDireccionServicioTestURL = direccion
+        End Try
+    End Sub
+
     <Fact>
     Public Sub cpeConfirmacionDefinitiva_Version221_DiceQueNoEstaSoportada()
         Assert.False(fe.CPECargarPropiedad("cpeAutorizar", "cabecera.noExiste", "1", 0))
