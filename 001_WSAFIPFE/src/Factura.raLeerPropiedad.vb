@@ -1056,7 +1056,7 @@ Partial Public Class Factura
 
 
                             Case Else
-                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIPTest.ConsultarPaisesReturnType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIPTest.PaisType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
                                 rr = propertyInfo.GetValue(xraRespuestaConsultarPais.arrayPaises(nIndice), Nothing)
                                 cRes = rr.ToString
                         End Select
@@ -1078,7 +1078,7 @@ Partial Public Class Factura
 
 
                             Case Else
-                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIP.ConsultarPaisesReturnType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIP.PaisType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
                                 rr = propertyInfo.GetValue(xraRealRespuestaConsultarPais.arrayPaises(nIndice), Nothing)
                                 cRes = rr.ToString
                         End Select
@@ -1337,7 +1337,7 @@ Partial Public Class Factura
 
 
                             Case Else
-                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIPTest.ConsultarCodigosDomicilioReturnType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIPTest.CodigoDescripcionType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
                                 rr = propertyInfo.GetValue(xraRespuestaConsultarTipoTitular.arrayCodigoDescripcion(nIndice), Nothing)
                                 cRes = rr.ToString
                         End Select
@@ -1359,7 +1359,7 @@ Partial Public Class Factura
 
 
                             Case Else
-                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIP.ConsultarCodigosDomicilioReturnType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIP.CodigoDescripcionType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
                                 rr = propertyInfo.GetValue(xraRealRespuestaConsultarTipoTitular.arrayCodigoDescripcion(nIndice), Nothing)
                                 cRes = rr.ToString
                         End Select
@@ -1386,7 +1386,7 @@ Partial Public Class Factura
 
 
                             Case Else
-                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIPTest.ConsultarCodigoDescripcionReturnType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIPTest.CodigoDescripcionType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
                                 rr = propertyInfo.GetValue(xraRespuestaConsultarAduana.arrayCodigoDescripcion(nIndice), Nothing)
                                 cRes = rr.ToString
                         End Select
@@ -1408,7 +1408,7 @@ Partial Public Class Factura
 
 
                             Case Else
-                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIP.ConsultarCodigoDescripcionReturnType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(raAFIP.CodigoDescripcionType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
                                 rr = propertyInfo.GetValue(xraRealRespuestaConsultarAduana.arrayCodigoDescripcion(nIndice), Nothing)
                                 cRes = rr.ToString
                         End Select

@@ -343,6 +343,18 @@ Public Class FacturaRemitosTests
         Assert.Equal("RECHAZADO", Leer("rcConsultarRemito", "remito.estado"))
     End Sub
 
+    <Fact>
+    Public Sub RemitoAzucar_Listas_SeLeePorIndice()
+        fe.rcVersion = Azucar
+        Assert.True(fe.rcConsultarPaises(), fe.UltimoMensajeError)
+        Assert.Equal("CHILE", fe.rcLeerPropiedad("raConsultarPaises", "nombre", "", 1, 0))
+        Assert.True(fe.rcConsultarAduanas(fe.rcSign, Certificados.Cuit), fe.UltimoMensajeError)
+        Assert.Equal("Rosario", fe.rcLeerPropiedad("raConsultarAduana", "descripcion", "", 1, 0))
+        Assert.True(fe.rcConsultarTiposTitular(fe.rcSign, Certificados.Cuit), fe.UltimoMensajeError)
+        Assert.Equal("1", fe.rcLeerPropiedad("raConsultarTiposTitular", "codigo", "", 0, 0))
+        Assert.Equal(0, fe.UltimoNumeroError)
+    End Sub
+
     ' ---- All three ------------------------------------------------------------------------
 
     ' A CUIT written with its dashes is no number: each kind's voucher-type query ends with error
