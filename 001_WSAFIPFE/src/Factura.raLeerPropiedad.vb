@@ -225,8 +225,8 @@ Partial Public Class Factura
                                         cRes = rr.ToString
                                 End Select
                             Case Else
-                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(rhAFIPTest.ConsultarRemitosReturnType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
-                                rr = propertyInfo.GetValue(xrhrespuestaconsultarremitoemisor, Nothing)
+                                Dim propertyInfo As System.Reflection.PropertyInfo = GetType(rhAFIP.ConsultarRemitosReturnType).GetProperty(cPropiedad1, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
+                                rr = propertyInfo.GetValue(xrhRealrespuestaconsultarremitoemisor, Nothing)
                                 cRes = rr.ToString
                         End Select
                     Catch ex As Exception
