@@ -213,7 +213,11 @@ Partial Public Class valrolio
                     Case "RUTAARCHIVO"
                         xApiEnvio.rutaarchivo = cValor
 
-                        xApiEnvio.autorizacion.Add(GrupoPropiedad, cValor)
+                        ' The send reads a file route only from datos, under a RUTAARCHIVO key.
+                        If xApiEnvio.datos Is Nothing Then
+                            xApiEnvio.datos = New Dictionary(Of String, String)()
+                        End If
+                        xApiEnvio.datos(GrupoPropiedad) = cValor
                     Case "DATOS"
                         If xApiEnvio.datos Is Nothing Then
                             xApiEnvio.datos = New Dictionary(Of String, String)()

@@ -168,6 +168,16 @@ Public Class ValrolioApiTests
         Assert.Equal("0", v.UltimoNumeroError)
     End Sub
 
+    ' The file route goes with the data; no authorization entry need come first, and a second
+    ' route replaces the first.
+    <Fact>
+    Public Sub apiCargarPropiedad_RutaDelArchivoSinAutorizacionYOtraVez()
+        Dim v As New WSAFIPFE.valrolio()
+        Assert.True(v.apiCargarPropiedad("limpiar", "", 0, 0))
+        Assert.True(v.apiCargarPropiedad("valrolio.rutaarchivo", Temporal(".pdf"), 0, 0))
+        Assert.True(v.apiCargarPropiedad("valrolio.rutaarchivo", Temporal(".pdf"), 0, 0))
+    End Sub
+
     <Fact>
     Public Sub apiEjecutar_RemitoSinLicenciaDaError6()
         Dim v As New WSAFIPFE.valrolio()
