@@ -216,6 +216,19 @@ Public Class FacturaCtgTests
     End Sub
 
     <Fact>
+    Public Sub g1cambiarDestinoDestinatarioCTGRechazado_EnviaElDestinoYElDestinatario()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+        Dim cartaPorte As String = Solicitar()
+        Dim ctg As String = fe.g1CTGRespuesta
+        Assert.True(fe.g1RechazarCTG(Cuit, cartaPorte, ctg, "humedad"), fe.UltimoMensajeError)
+
+        Assert.True(fe.g1cambiarDestinoDestinatarioCTGRechazado(Cuit, cartaPorte, ctg, 2000, Destinatario, Cuit), fe.UltimoMensajeError)
+        Assert.Equal("Otorgado", Estado(ctg))
+        Assert.Equal(Destinatario, fe.g1CTGConsultaCUITDestino)
+        Assert.Equal(Cuit, fe.g1CTGConsultaCUITDestinatario)
+    End Sub
+
+    <Fact>
     Public Sub g1ConsultarCTG_ListaElCTGDeLaCartaDePorteYNadaParaOtra()
         Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
         Dim cartaPorte As String = Solicitar()
