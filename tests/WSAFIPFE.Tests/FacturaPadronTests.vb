@@ -161,6 +161,16 @@ Public Class FacturaPadronTests
     End Sub
 
     <Fact>
+    Public Sub p100GetPersona_LeeLosMetadatosYUnaPropiedadDeLaRespuesta()
+        Dim fe As Factura = Sesion(100)
+
+        Assert.True(fe.p100GetPersona("SUPA.TIPO_EMPRESA_JURIDICA"), fe.UltimoMensajeError)
+        Assert.Equal("standin-padron", fe.p100LeerPropiedad("getpersona", "metadata.servidor", "", 0, 0))
+        Assert.NotEqual("", fe.p100LeerPropiedad("getpersona", "parameterCollection", "", 0, 0))
+        Assert.Equal(0, fe.UltimoNumeroError)
+    End Sub
+
+    <Fact>
     Public Sub rpConsultarCUIT_GuardaLaConstanciaConLaLeyendaDelContribuyente()
         Dim fe As Factura = Certificados.FacturaEnTest()
         Assert.False(fe.rpConsultarCUIT(Inscripto, 1))
