@@ -315,7 +315,7 @@ Public Class FacturaLpgTests
     End Sub
 
     <Fact>
-    Public Sub cgAutorizar_DaElCOEDelCertificadoQueLaConsultaMuestra()
+    Public Sub cgAutorizar_DaElCOEDelCertificadoQueLaConsultaMuestraYQueSeAnulaEnDosPasos()
         Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
         Const Pto As String = "4"
         Dim nro As Integer = fe.cgConsultarUltimoNroOrden(Pto) + 1
@@ -342,6 +342,12 @@ Public Class FacturaLpgTests
         Assert.True(fe.cgConsultarXCOE(coe), fe.UltimoMensajeError)
         Assert.Equal(coe, fe.cgLeerPropiedad("cgConsultarXCOE", "autorizacion.coe", "", 0))
         Assert.Equal("AC", fe.cgLeerPropiedad("cgConsultarXCOE", "autorizacion.estado", "", 0))
+
+        Assert.Equal("PA", fe.lpgSolicitarAnulacion(coe))
+        Assert.True(fe.lpgConfirmarAnulacion(coe), fe.UltimoMensajeError)
+        Assert.Equal(0, fe.lpgErrorItemCantidad)
+        Assert.True(fe.cgConsultarXCOE(coe), fe.UltimoMensajeError)
+        Assert.Equal("AN", fe.cgLeerPropiedad("cgConsultarXCOE", "autorizacion.estado", "", 0))
     End Sub
 
 End Class
