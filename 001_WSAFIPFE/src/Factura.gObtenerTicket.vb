@@ -203,8 +203,8 @@ Partial Public Class Factura
     ''' <summary>
     ''' Logs in for the fixed service name "wsctg" and stores gtoken and gsign. The times go to
     ''' tgTicketHora and tgTicketHoraVencimiento, and the result goes to bgTicketValido.
-    ''' g1ObtenerTicket and ocObtenerTicket also write these times and this flag, so whichever runs
-    ''' last decides them.
+    ''' g1ObtenerTicket also writes these times and this flag, so whichever runs last decides
+    ''' them.
     ''' </summary>
     Friend Function gObtenerTicket() As Boolean
         strUltimaRespuestaXML = ""
@@ -253,7 +253,7 @@ Partial Public Class Factura
                     Identificador = MiSolicitudAcceso.UniqueId.ToString
                     gtoken = MiSolicitudAcceso.Token
                     gsign = MiSolicitudAcceso.Sign
-                    ' Shared with g1ObtenerTicket and ocObtenerTicket.
+                    ' Shared with g1ObtenerTicket.
                     tgTicketHora = MiSolicitudAcceso.GenerationTime
                     tgTicketHoraVencimiento = MiSolicitudAcceso.ExpirationTime
 
@@ -275,13 +275,13 @@ Partial Public Class Factura
             gObtenerTicket = False
             strUltimoMensajeError = getLicenciaMal()
         End If
-        ' The same flag that g1ObtenerTicket and ocObtenerTicket set.
+        ' The same flag that g1ObtenerTicket sets.
         bgTicketValido = gObtenerTicket
     End Function
 
     ''' <summary>
     ''' Uses the same service "wsctg" as gObtenerTicket, but the token and sign go to g1token and
-    ''' g1sign. The times and the validity flag are shared with gObtenerTicket and ocObtenerTicket.
+    ''' g1sign. The times and the validity flag are shared with gObtenerTicket.
     ''' </summary>
     Friend Function g1ObtenerTicket() As Boolean
         strUltimaRespuestaXML = ""
