@@ -83,10 +83,8 @@ Partial Public Class Factura
                         strUltimoMensajeError = varRespuesta.BFEErr.ErrMsg
                         iberrcode = varRespuesta.BFEErr.ErrCode
                         strberrmsg = varRespuesta.BFEErr.ErrMsg
-                        ' The event code and message overwrite the error code and message just
-                        ' read. After this call iberrcode and strberrmsg hold the event values.
-                        iberrcode = varRespuesta.BFEEvents.EventCode
-                        strberrmsg = varRespuesta.BFEEvents.EventMsg
+                        iBEventCode = varRespuesta.BFEEvents.EventCode
+                        strBEventMsg = varRespuesta.BFEEvents.EventMsg
                         ' Set to 520 whenever a response arrives, even a successful one. Callers
                         ' should rely on the return value.
                         iUltimoNumeroError = 520
@@ -349,8 +347,8 @@ Partial Public Class Factura
             End If
         End If
 
-        ' True means a result with items was obtained. The error fields may still have been
-        ' overwritten.
+        ' True means a result with items was obtained. In production mode the error fields may
+        ' still have been overwritten.
         Return bloqueoError
     End Function
 

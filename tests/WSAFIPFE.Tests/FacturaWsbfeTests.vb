@@ -215,4 +215,19 @@ Public Class FacturaWsbfeTests
         Assert.Equal(3, fe.bMonedaItemCantidad)
     End Sub
 
+    ' Version 1: a number never issued is answered with error 1030 and no event.
+    <Fact>
+    Public Sub bVersion1_bFEGetCMPDeUnNumeroNoEmitido_DevuelveElErrorDelServicio()
+        Assert.True(s.TicketObtenido, s.Fe.UltimoMensajeError)
+        Try
+            s.Fe.bVersion = 1
+            Dim ultimo As Integer = s.Fe.BFEGetLastCMP(7, 1)
+            Assert.False(s.Fe.bFEGetCMP(7, 1, ultimo + 1))
+            Assert.Equal(1030, s.Fe.berrcode)
+            Assert.Equal("No existe el comprobante para los parametros ingresados.", s.Fe.berrmsg)
+        Finally
+            s.Fe.bVersion = 0
+        End Try
+    End Sub
+
 End Class
