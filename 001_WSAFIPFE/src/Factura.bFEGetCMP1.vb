@@ -237,8 +237,8 @@ Partial Public Class Factura
                         strUltimoMensajeError = varRespuesta.BFEErr.ErrMsg
                         iberrcode = varRespuesta.BFEErr.ErrCode
                         strberrmsg = varRespuesta.BFEErr.ErrMsg
-                        iberrcode = varRespuesta.BFEEvents.EventCode
-                        strberrmsg = varRespuesta.BFEEvents.EventMsg
+                        iBEventCode = varRespuesta.BFEEvents.EventCode
+                        strBEventMsg = varRespuesta.BFEEvents.EventMsg
                         iUltimoNumeroError = 520
                         bItemCantidad = 0
                         strbRespuestaCAE = ""
@@ -347,8 +347,7 @@ Partial Public Class Factura
             End If
         End If
 
-        ' True means a result with items was obtained. In production mode the error fields may
-        ' still have been overwritten.
+        ' True means a result with items was obtained.
         Return bloqueoError
     End Function
 
