@@ -388,6 +388,8 @@ Salida2:
                             ReDim aocError(0)
                             GoTo Salida
                         Else
+                            x = cocReturn.arrayTiposEstadoSolicitud
+                            y = cocReturn.arrayErroresFormato
                             If y Is Nothing Then
                                 iocErrorItemCantidad = 0
                                 iCuantos = ocErrorItemCantidad
@@ -412,12 +414,14 @@ Salida2:
                             iCuantos = ocListaItemCantidad
                             ReDim aocLista(0)
                         Else
-                            iocListaItemCantidad = y.Length
+                            iocListaItemCantidad = x.Length
                             iCuantos = ocListaItemCantidad
                             ReDim aocLista(iCuantos - 1)
 
                             For i = 0 To ocListaItemCantidad - 1
-                                aocLista(i).codigo = CInt(x(i).codigo.ToString)
+                                ' State codes are text, so they go into codigo2.
+                                ' codigo is left at its default.
+                                aocLista(i).codigo2 = x(i).codigo
                                 aocLista(i).descripcion = x(i).descripcion
                             Next
 
