@@ -14,10 +14,10 @@ Partial Public Class Factura
         End Get
         Set(ByVal value As Integer)
             iTErrorItemCantidad = value
-            ' Setting the count recreates the array with indexes 0 to value-1 and throws away what
-            ' it held, so set the count first and fill the entries afterwards. A count of 0 gives
-            ' an empty array. A negative count fails, because the upper bound would fall below -1.
-            ReDim atErrores(value - 1)
+            ' Setting the count resizes the array to indexes 0 to value-1 and keeps the entries below
+            ' it, so the loaders grow it list by list. A count of 0 gives an empty array. A negative
+            ' count fails, because the upper bound would fall below -1.
+            ReDim Preserve atErrores(value - 1)
         End Set
     End Property
 
@@ -29,9 +29,9 @@ Partial Public Class Factura
         End Get
         Set(ByVal value As Integer)
             ircErrorItemCantidad = value
-            ' This follows the same rule as TErrorItemCantidad: arcErrores is rebuilt empty at the
-            ' new size.
-            ReDim arcErrores(value - 1)
+            ' This follows the same rule as TErrorItemCantidad: arcErrores is resized and keeps the
+            ' entries below the new size.
+            ReDim Preserve arcErrores(value - 1)
         End Set
     End Property
     'ERRORES fecha 
@@ -42,8 +42,8 @@ Partial Public Class Factura
         End Get
         Set(ByVal value As Integer)
             ifecErrorItemCantidad = value
-            ' afecErrores is rebuilt empty at the new size, and previous entries are lost.
-            ReDim afecErrores(value - 1)
+            ' afecErrores is resized to the new count, and the entries below it are kept.
+            ReDim Preserve afecErrores(value - 1)
         End Set
     End Property
     'ERRORES LUM 
@@ -54,8 +54,8 @@ Partial Public Class Factura
         End Get
         Set(ByVal value As Integer)
             ilumErrorItemCantidad = value
-            ' alumErrores is rebuilt empty at the new size, and previous entries are lost.
-            ReDim alumErrores(value - 1)
+            ' alumErrores is resized to the new count, and the entries below it are kept.
+            ReDim Preserve alumErrores(value - 1)
         End Set
     End Property
 
@@ -66,9 +66,9 @@ Partial Public Class Factura
             Return icpeErrorItemCantidad
         End Get
         Set(ByVal value As Integer)
-            ' acpeErrores is rebuilt empty at the new size, and previous entries are lost.
+            ' acpeErrores is resized to the new count, and the entries below it are kept.
             icpeErrorItemCantidad = value
-            ReDim acpeErrores(value - 1)
+            ReDim Preserve acpeErrores(value - 1)
         End Set
     End Property
     Friend Property cpe2ErrorItemCantidad() As Integer
@@ -77,9 +77,9 @@ Partial Public Class Factura
         End Get
         Set(ByVal value As Integer)
             ' This shares icpeErrorItemCantidad and acpeErrores with cpeErrorItemCantidad. Setting
-            ' either one discards and resizes the same error array.
+            ' either one resizes the same error array and keeps its entries below the new count.
             icpeErrorItemCantidad = value
-            ReDim acpeErrores(value - 1)
+            ReDim Preserve acpeErrores(value - 1)
         End Set
     End Property
 
@@ -90,9 +90,9 @@ Partial Public Class Factura
             Return iccErrorItemCantidad
         End Get
         Set(ByVal value As Integer)
-            ' accErrores is rebuilt empty at the new size, and previous entries are lost.
+            ' accErrores is resized to the new count, and the entries below it are kept.
             iccErrorItemCantidad = value
-            ReDim accErrores(value - 1)
+            ReDim Preserve accErrores(value - 1)
         End Set
     End Property
 

@@ -1647,7 +1647,7 @@ Partial Public Class Factura
         End Get
         Set(ByVal Value As Integer)
             ilpgErrorItemCantidad = Value
-            ReDim alpgErrores(Value - 1)
+            ReDim Preserve alpgErrores(Value - 1)
         End Set
 
     End Property
@@ -1658,7 +1658,7 @@ Partial Public Class Factura
         End Get
         Set(ByVal Value As Integer)
             ilspErrorItemCantidad = Value
-            ReDim alspErrores(Value - 1)
+            ReDim Preserve alspErrores(Value - 1)
         End Set
 
     End Property
