@@ -15,7 +15,7 @@
 // same count. And dummy. Every call but dummy must carry in auth a token and sign issued by the
 // stand-in login service for "wslpg" and the CUIT of that certificate. COEs, order numbers, states
 // and the kilos left on a certificate come from this process's own state; refusals come back in
-// errores as the service gives them.
+// errores as the service gives them, a settlement's malformed seller CUIT in erroresFormato.
 using System.Globalization;
 using System.Text.Json;
 using System.Xml.Linq;
@@ -190,6 +190,9 @@ public sealed class Wslpg : IStandInService
         long pto = Long(liq, "ptoEmision"), nro = Long(liq, "nroOrden");
         string tipoOp = Soap.Text(liq, "codTipoOperacion"), grano = Soap.Text(liq, "codGrano");
         if (liq == null) return [Errores(("1100", "No se informo la liquidacion"))];
+        // A seller CUIT that is not one of eleven digits is a format fault, answered in erroresFormato next to errores.
+        var formato = Long(liq, "cuitVendedor") is < 20_000_000_000 or > 34_999_999_999
+            ? new XElement("erroresFormato", Errores(("cuitVendedor", "La CUIT del vendedor no es valida")).Elements()) : null;
         if (Long(liq, "cuitComprador") != cuit)
             errors.Add(("1101", "La CUIT del comprador debe ser la CUIT representada"));
         if (!d.GetProperty("tiposOperacion").EnumerateArray().Any(e => e.GetString() == tipoOp))
@@ -207,7 +210,7 @@ public sealed class Wslpg : IStandInService
         lock (Gate)
         {
             if (Orden(cuit, pto, nro) is { } e) errors.Add(e);
-            if (errors.Count > 0) return [Errores([.. errors])];
+            if (errors.Count > 0 || formato != null) return [errors.Count > 0 ? Errores([.. errors]) : null, formato];
 
             // Price per tonne from the reference price, its grade factor (percent) and the freight.
             decimal factor = Soap.Child(liq, "factorEnt") != null ? Dec(liq, "factorEnt") / 100m : 1m;

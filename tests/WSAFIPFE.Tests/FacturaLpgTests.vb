@@ -126,6 +126,25 @@ Public Class FacturaLpgTests
         Assert.Equal(ultimo, fe.lpgliquidacionUltimoNroOrdenConsultar(PtoEmision))
     End Sub
 
+    ' A business error (errores) and a format error (erroresFormato) in one reply: both are kept, in that order.
+    <Fact>
+    Public Sub lpgliquidacionAutorizar_GranoDesconocidoYCuitDelVendedorMalFormada_DevuelveAmbasListas()
+        Assert.True(s.TicketObtenido, fe.UltimoMensajeError)
+        Dim ultimo As Integer = fe.lpgliquidacionUltimoNroOrdenConsultar(PtoEmision)
+
+        CargarLiquidacion(ultimo + 1)
+        fe.lpgcodGrano = "999"
+        fe.lpgcuitVendedor = "3050001091"
+        Assert.True(fe.lpgliquidacionAutorizar(), fe.UltimoMensajeError)
+        Assert.Equal(2, fe.lpgErrorItemCantidad)
+        fe.IndiceItem = 0
+        Assert.Equal("1103 0", fe.lpgErrorCodigo & " " & fe.lpgErrorTipo)
+        Assert.Contains("grano 999", fe.lpgErrorDescripcion)
+        fe.IndiceItem = 1
+        Assert.Equal("cuitVendedor 1", fe.lpgErrorCodigo & " " & fe.lpgErrorTipo)
+        Assert.Equal(ultimo, fe.lpgliquidacionUltimoNroOrdenConsultar(PtoEmision))
+    End Sub
+
     <Fact>
     Public Sub lpgliquidacionAutorizar_SinTicket_DevuelveElErrorDeAutenticacion()
         Dim sinTicket As New Factura
