@@ -193,6 +193,7 @@ Partial Public Class Factura
             End Try
 
         End If
+        capturarTrafico = True
 
     End Function
 

@@ -106,6 +106,7 @@ Public Class FacturaUtilidadesTests
         dominio.SetData("archivo", Temporal(".xml"))
         dominio.DoCallBack(AddressOf CapturarYApagar)
 
+        Assert.True(dominio.GetData("capturando"))
         Assert.Contains("FECompUltimoAutorizadoResponse", dominio.GetData("capturado"))
         Assert.True(dominio.GetData("apagado"))
         Assert.False(dominio.GetData("capturadoAlApagar"))
@@ -115,7 +116,7 @@ Public Class FacturaUtilidadesTests
         Dim archivo As String = AppDomain.CurrentDomain.GetData("archivo")
         Dim fe As Factura = Certificados.FacturaEnTest()
         fe.f1ObtenerTicketAcceso()
-        fe.capturarTrafico(archivo, "TODOS", "TODOS", False)
+        AppDomain.CurrentDomain.SetData("capturando", fe.capturarTrafico(archivo, "TODOS", "TODOS", False))
         fe.registrarTrafico(True)
         fe.F1CompUltimoAutorizado(5, 6)
         AppDomain.CurrentDomain.SetData("capturado", File.ReadAllText(archivo))
