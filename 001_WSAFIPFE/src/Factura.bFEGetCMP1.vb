@@ -284,9 +284,7 @@ Partial Public Class Factura
 
                             strbRespuestaCAE = varRespuesta.BFEResultGet.Cae
                             strbRespuestaFch_cbte = varRespuesta.BFEResultGet.Fecha_cbte_orig
-                            ' Production takes this from Fecha_cbte_cae, while test mode takes it
-                            ' from Fch_venc_Cae.
-                            strbRespuestafch_venc_cae = varRespuesta.BFEResultGet.Fecha_cbte_cae 'CAEVencimiento
+                            strbRespuestafch_venc_cae = varRespuesta.BFEResultGet.Fch_venc_Cae 'CAEVencimiento
                             strbRespuestaObs = varRespuesta.BFEResultGet.Obs
                             strbRespuestaResultado = varRespuesta.BFEResultGet.Resultado
 
