@@ -123,10 +123,12 @@ Partial Public Class Factura
                         Me.strUltimoMensajeError = Me.f1ErrorMsg1
                         Me.iUltimoNumeroError = Me.f1ErrorCode1
 
-                        ' ResultGet is read without a Nothing check. A reply without results
-                        ' throws here and ends in error 516, after the error and event arrays have
-                        ' already been filled.
-                        Me.if1TiposCbteItemCantidad = serviceResponse.ResultGet.Length
+                        ' A reply with errors only has no ResultGet and gives a count of zero.
+                        If serviceResponse.ResultGet Is Nothing Then
+                            Me.if1TiposCbteItemCantidad = 0
+                        Else
+                            Me.if1TiposCbteItemCantidad = serviceResponse.ResultGet.Length
+                        End If
                         iItemCount = Me.f1TiposCbteItemCantidad
                         ReDim Me.af1TiposCbte(0 To iItemCount - 1)
                         For i = 0 To Me.f1TiposCbteItemCantidad - 1
@@ -209,7 +211,11 @@ Partial Public Class Factura
                         Me.strUltimoMensajeError = Me.f1ErrorMsg1
                         Me.iUltimoNumeroError = Me.f1ErrorCode1
 
-                        Me.if1TiposCbteItemCantidad = serviceResponse.ResultGet.Length
+                        If serviceResponse.ResultGet Is Nothing Then
+                            Me.if1TiposCbteItemCantidad = 0
+                        Else
+                            Me.if1TiposCbteItemCantidad = serviceResponse.ResultGet.Length
+                        End If
                         iItemCount = Me.f1TiposCbteItemCantidad
                         ReDim Me.af1TiposCbte(0 To iItemCount - 1)
                         For i = 0 To Me.f1TiposCbteItemCantidad - 1

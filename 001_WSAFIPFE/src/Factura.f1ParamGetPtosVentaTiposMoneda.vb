@@ -324,8 +324,7 @@ Partial Public Class Factura
 
     ''' <summary>
     ''' Reads the currency types into af1TiposMoneda. It uses the same reset, ticket check,
-    ''' credential step and error/event copying as f1ParamGetPtosVenta, but its result list has no
-    ''' Nothing guard.
+    ''' credential step and error/event copying as f1ParamGetPtosVenta.
     ''' </summary>
     Public Function f1ParamGetTiposMoneda() As Boolean
         Dim bRetorno As Boolean = True
@@ -396,10 +395,12 @@ Partial Public Class Factura
                     End If
                     Me.strUltimoMensajeError = Me.f1ErrorMsg1
                     Me.iUltimoNumeroError = Me.f1ErrorCode1
-                    ' ResultGet is read without a Nothing check. A reply with no currency list
-                    ' therefore throws here, and the method ends with error 516 and False, while
-                    ' the error and event lists copied above stay filled.
-                    Me.if1TiposMonedaItemCantidad = oRespuesta.ResultGet.Length
+                    ' A reply with no currency list (errors only) gives a count of zero.
+                    If oRespuesta.ResultGet Is Nothing Then
+                        Me.if1TiposMonedaItemCantidad = 0
+                    Else
+                        Me.if1TiposMonedaItemCantidad = oRespuesta.ResultGet.Length
+                    End If
                     iCantidad = Me.f1TiposMonedaItemCantidad
                     ReDim Me.af1TiposMoneda(iCantidad - 1)
                     For iIndice = 0 To Me.f1TiposMonedaItemCantidad - 1
@@ -472,9 +473,12 @@ Partial Public Class Factura
                     End If
                     Me.strUltimoMensajeError = Me.f1ErrorMsg1
                     Me.iUltimoNumeroError = Me.f1ErrorCode1
-                    ' Same Nothing handling as the Test branch: a missing ResultGet throws, giving
-                    ' 516 and False after the error and event lists are already set.
-                    Me.if1TiposMonedaItemCantidad = oRespuesta.ResultGet.Length
+                    ' Same Nothing handling as the Test branch.
+                    If oRespuesta.ResultGet Is Nothing Then
+                        Me.if1TiposMonedaItemCantidad = 0
+                    Else
+                        Me.if1TiposMonedaItemCantidad = oRespuesta.ResultGet.Length
+                    End If
                     iCantidad = Me.f1TiposMonedaItemCantidad
                     ReDim Me.af1TiposMoneda(iCantidad - 1)
                     For iIndice = 0 To Me.f1TiposMonedaItemCantidad - 1

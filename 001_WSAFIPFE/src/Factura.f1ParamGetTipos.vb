@@ -102,9 +102,12 @@ Partial Public Class Factura
                         ' earlier one.
                         Me.strUltimoMensajeError = Me.f1ErrorMsg1
                         Me.iUltimoNumeroError = Me.f1ErrorCode1
-                        ' If ResultGet is missing, this line throws. The catch then reports 516,
-                        ' but the error and event lists already stored from this reply are kept.
-                        Me.if1TiposTributoItemCantidad = xResponse.ResultGet.Length
+                        ' A reply with errors only has no ResultGet and gives a count of zero.
+                        If xResponse.ResultGet Is Nothing Then
+                            Me.if1TiposTributoItemCantidad = 0
+                        Else
+                            Me.if1TiposTributoItemCantidad = xResponse.ResultGet.Length
+                        End If
                         iItemCount = f1TiposTributoItemCantidad
                         ' For example, three returned types give a count of 3 and ReDim(2), which
                         ' makes indices 0 to 2.
@@ -192,7 +195,11 @@ Partial Public Class Factura
 
                         Me.strUltimoMensajeError = Me.f1ErrorMsg1
                         Me.iUltimoNumeroError = Me.f1ErrorCode1
-                        Me.if1TiposTributoItemCantidad = xResponse.ResultGet.Length
+                        If xResponse.ResultGet Is Nothing Then
+                            Me.if1TiposTributoItemCantidad = 0
+                        Else
+                            Me.if1TiposTributoItemCantidad = xResponse.ResultGet.Length
+                        End If
                         iItemCount = f1TiposTributoItemCantidad
                         ReDim Me.af1TiposTributo(iItemCount - 1)
 
@@ -298,7 +305,11 @@ Partial Public Class Factura
                         ' The optional types replace the contents of af1TiposOpcional entirely.
                         ' Any earlier list in that array, including a country list, is
                         ' overwritten.
-                        Me.if1TiposOpcionalItemCantidad = xResponse.ResultGet.Length
+                        If xResponse.ResultGet Is Nothing Then
+                            Me.if1TiposOpcionalItemCantidad = 0
+                        Else
+                            Me.if1TiposOpcionalItemCantidad = xResponse.ResultGet.Length
+                        End If
                         iItemCount = f1TiposOpcionalItemCantidad
                         ReDim Me.af1TiposOpcional(iItemCount - 1)
 
@@ -380,7 +391,11 @@ Partial Public Class Factura
 
                         Me.strUltimoMensajeError = Me.f1ErrorMsg1
                         Me.iUltimoNumeroError = Me.f1ErrorCode1
-                        Me.if1TiposOpcionalItemCantidad = xResponse.ResultGet.Length
+                        If xResponse.ResultGet Is Nothing Then
+                            Me.if1TiposOpcionalItemCantidad = 0
+                        Else
+                            Me.if1TiposOpcionalItemCantidad = xResponse.ResultGet.Length
+                        End If
                         iItemCount = f1TiposOpcionalItemCantidad
                         ReDim Me.af1TiposOpcional(iItemCount - 1)
 
@@ -486,7 +501,11 @@ Partial Public Class Factura
                         ' Countries are stored in af1TiposOpcional and counted in
                         ' if1TiposOpcionalItemCantidad. Each call to this function or
                         ' f1ParamGetTiposOpcional replaces what the other stored.
-                        Me.if1TiposOpcionalItemCantidad = xResponse.ResultGet.Length
+                        If xResponse.ResultGet Is Nothing Then
+                            Me.if1TiposOpcionalItemCantidad = 0
+                        Else
+                            Me.if1TiposOpcionalItemCantidad = xResponse.ResultGet.Length
+                        End If
                         iItemCount = f1TiposOpcionalItemCantidad
                         ReDim Me.af1TiposOpcional(iItemCount - 1)
 
@@ -558,7 +577,11 @@ Partial Public Class Factura
 
                         Me.strUltimoMensajeError = Me.f1ErrorMsg1
                         Me.iUltimoNumeroError = Me.f1ErrorCode1
-                        Me.if1TiposOpcionalItemCantidad = xResponse.ResultGet.Length
+                        If xResponse.ResultGet Is Nothing Then
+                            Me.if1TiposOpcionalItemCantidad = 0
+                        Else
+                            Me.if1TiposOpcionalItemCantidad = xResponse.ResultGet.Length
+                        End If
                         iItemCount = f1TiposOpcionalItemCantidad
                         ReDim Me.af1TiposOpcional(iItemCount - 1)
 

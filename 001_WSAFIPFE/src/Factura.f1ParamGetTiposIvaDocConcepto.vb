@@ -120,10 +120,12 @@ Partial Public Class Factura
                         'Reultado------------------------------------------------------------
                         strUltimoMensajeError = Me.f1ErrorMsg1
                         iUltimoNumeroError = Me.f1ErrorCode1
-                        ' If ResultGet is Nothing, reading Length throws and the Catch reports
-                        ' 516. By then Errors and Events have already been copied from this
-                        ' response.
-                        if1TiposIvaItemCantidad = wsFEParamGetTiposIva.ResultGet.Length
+                        ' A reply with errors only has no ResultGet and gives a count of zero.
+                        If wsFEParamGetTiposIva.ResultGet Is Nothing Then
+                            if1TiposIvaItemCantidad = 0
+                        Else
+                            if1TiposIvaItemCantidad = wsFEParamGetTiposIva.ResultGet.Length
+                        End If
                         iTotal = Me.f1TiposIvaItemCantidad
                         ' ReDim without Preserve replaces the whole list. An empty ResultGet gives
                         ' upper bound -1, which is an empty array.
@@ -222,7 +224,11 @@ Partial Public Class Factura
                         'Reultado------------------------------------------------------------
                         strUltimoMensajeError = Me.f1ErrorMsg1
                         iUltimoNumeroError = Me.f1ErrorCode1
-                        if1TiposIvaItemCantidad = wsFEParamGetTiposIva.ResultGet.Length
+                        If wsFEParamGetTiposIva.ResultGet Is Nothing Then
+                            if1TiposIvaItemCantidad = 0
+                        Else
+                            if1TiposIvaItemCantidad = wsFEParamGetTiposIva.ResultGet.Length
+                        End If
                         iTotal = Me.f1TiposIvaItemCantidad
                         ReDim af1TiposIva(iTotal - 1)
                         n = 0
@@ -342,9 +348,11 @@ Partial Public Class Factura
                         'Reultado------------------------------------------------------------
                         strUltimoMensajeError = Me.f1ErrorMsg1
                         iUltimoNumeroError = Me.f1ErrorCode1
-                        ' A Nothing ResultGet throws here, after Errors and Events are already
-                        ' filled, and is reported as 516.
-                        if1TiposDocItemCantidad = wsFEParamGetTiposDoc.ResultGet.Length
+                        If wsFEParamGetTiposDoc.ResultGet Is Nothing Then
+                            if1TiposDocItemCantidad = 0
+                        Else
+                            if1TiposDocItemCantidad = wsFEParamGetTiposDoc.ResultGet.Length
+                        End If
                         iTotal = Me.f1TiposDocItemCantidad
                         ReDim af1TiposDoc(iTotal - 1)
                         n = 0
@@ -445,7 +453,11 @@ Partial Public Class Factura
                         'Reultado------------------------------------------------------------
                         strUltimoMensajeError = Me.f1ErrorMsg1
                         iUltimoNumeroError = Me.f1ErrorCode1
-                        if1TiposDocItemCantidad = wsFEParamGetTiposDoc.ResultGet.Length
+                        If wsFEParamGetTiposDoc.ResultGet Is Nothing Then
+                            if1TiposDocItemCantidad = 0
+                        Else
+                            if1TiposDocItemCantidad = wsFEParamGetTiposDoc.ResultGet.Length
+                        End If
                         iTotal = Me.f1TiposDocItemCantidad
                         ReDim af1TiposDoc(iTotal - 1)
                         n = 0
@@ -564,9 +576,11 @@ Partial Public Class Factura
                         'Reultado------------------------------------------------------------
                         strUltimoMensajeError = Me.f1ErrorMsg1
                         iUltimoNumeroError = Me.f1ErrorCode1
-                        ' A Nothing ResultGet throws on Length and lands in the Catch as 516.
-                        ' Errors and Events from this response are already stored at that point.
-                        if1TiposConceptoItemCantidad = wsFEParamGetTiposConcepto.ResultGet.Length
+                        If wsFEParamGetTiposConcepto.ResultGet Is Nothing Then
+                            if1TiposConceptoItemCantidad = 0
+                        Else
+                            if1TiposConceptoItemCantidad = wsFEParamGetTiposConcepto.ResultGet.Length
+                        End If
                         iTotal = Me.f1TiposConceptoItemCantidad
                         ReDim af1TiposConcepto(iTotal - 1)
                         n = 0
@@ -660,7 +674,11 @@ Partial Public Class Factura
                         'Reultado------------------------------------------------------------
                         strUltimoMensajeError = Me.f1ErrorMsg1
                         iUltimoNumeroError = Me.f1ErrorCode1
-                        if1TiposConceptoItemCantidad = wsFEParamGetTiposConcepto.ResultGet.Length
+                        If wsFEParamGetTiposConcepto.ResultGet Is Nothing Then
+                            if1TiposConceptoItemCantidad = 0
+                        Else
+                            if1TiposConceptoItemCantidad = wsFEParamGetTiposConcepto.ResultGet.Length
+                        End If
                         iTotal = Me.f1TiposConceptoItemCantidad
                         ReDim af1TiposConcepto(iTotal - 1)
                         n = 0

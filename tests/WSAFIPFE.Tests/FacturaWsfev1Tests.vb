@@ -214,6 +214,25 @@ Public Class FacturaWsfev1Tests
     End Sub
 
     <Fact>
+    Public Sub f1ParamGet_FirmaAjena_DejaElErrorDelServicio()
+        Dim sign As String = fe.f1sign
+        Try
+            fe.f1sign = "x"
+            Assert.True(fe.f1ParamGetTiposCbte(), fe.UltimoMensajeError)
+            Assert.Equal(0, fe.f1TiposCbteItemCantidad)
+            Assert.Equal(600, fe.UltimoNumeroError)
+            For Each leer As Func(Of Boolean) In New Func(Of Boolean)() {AddressOf fe.f1ParamGetTiposMoneda, AddressOf fe.f1ParamGetTiposIva,
+                    AddressOf fe.f1ParamGetTiposDoc, AddressOf fe.f1ParamGetTiposConcepto, AddressOf fe.f1ParamGetTiposTributo,
+                    AddressOf fe.f1ParamGetTiposOpcional, AddressOf fe.f1ParamGetTiposPaises}
+                Assert.True(leer(), fe.UltimoMensajeError)
+                Assert.Equal(600, fe.UltimoNumeroError)
+            Next
+        Finally
+            fe.f1sign = sign
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub F1ParamGetCotizacion_DevuelveLaCotizacionDeLaMoneda()
         Assert.Equal(1050.5, fe.F1ParamGetCotizacion("DOL"))
         Assert.Equal("DOL", fe.f1RespuestaMonedaId)
