@@ -182,9 +182,8 @@ Partial Public Class Factura
                             ' so their format is the default numeric string with no separators.
                             Me.lpgcuitComprador = responseObject.liquidaciones(0).liquidacion.cuitComprador.ToString()
                             ' The broker CUIT and gross income number are only overwritten when
-                            ' the service marks them as present. These properties are not reset at
-                            ' the start, so without a broker they keep the value from an earlier
-                            ' query.
+                            ' the service marks them as present. They were zeroed with
+                            ' xlpgLiquidacion at the start, so without a broker they read 0.
                             If responseObject.liquidaciones(0).liquidacion.cuitCorredorSpecified Then
                                 Me.lpgcuitCorredor = responseObject.liquidaciones(0).liquidacion.cuitCorredor.ToString()
                             End If

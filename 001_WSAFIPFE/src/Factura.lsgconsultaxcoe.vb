@@ -166,9 +166,8 @@ Partial Public Class Factura
                         With lsgConsRet.liquidaciones(0).liquidacion
                             lpgcuitComprador = .cuitComprador.ToString
                             ' The corredor CUIT and gross-income number are copied only when
-                            ' specified. This method does not reset lpgcuitCorredor or
-                            ' lpgnroIngBrutoCorredor, so a settlement without them leaves the
-                            ' values from an earlier call.
+                            ' specified. They were zeroed with xlpgLiquidacion at the start, so a
+                            ' settlement without them reads 0.
                             If .cuitCorredorSpecified Then
                                 lpgcuitCorredor = .cuitCorredor.ToString
                             End If
