@@ -267,12 +267,12 @@ Partial Public Class valrolio
                         If xApiEnvio.parametros Is Nothing Then
                             xApiEnvio.parametros = New Dictionary(Of String, String)()
                         End If
-                        xApiEnvio.parametros.Add(GrupoPropiedad, cValor)
+                        xApiEnvio.parametros.Add(Propiedad, cValor)
                     Case "AUTORIZACION"
                         If xApiEnvio.autorizacion Is Nothing Then
                             xApiEnvio.autorizacion = New Dictionary(Of String, String)()
                         End If
-                        xApiEnvio.autorizacion.Add(GrupoPropiedad, cValor)
+                        xApiEnvio.autorizacion.Add(Propiedad, cValor)
 
                     Case "DATOS"
 

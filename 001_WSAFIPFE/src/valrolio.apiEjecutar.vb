@@ -1710,9 +1710,8 @@ Partial Public Class valrolio
                      Dim js1 As JavaScriptSerializer = New JavaScriptSerializer()
                      Dim json2 As String = js1.Serialize(xAremito)
 
-                     ' The whole xAremito, token included, is the body. ASCII encoding turns
-                     ' any non-ASCII text into "?".
-                     Dim byteDATA As Byte() = System.Text.Encoding.ASCII.GetBytes(json2)
+                     ' The whole xAremito, token included, is the body, in UTF-8 as JSON is.
+                     Dim byteDATA As Byte() = System.Text.Encoding.UTF8.GetBytes(json2)
                      httpWebRequest.ContentLength = byteDATA.Length
                      Try
                         Using stream As Stream = httpWebRequest.GetRequestStream()

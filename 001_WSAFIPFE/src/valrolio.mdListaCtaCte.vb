@@ -500,6 +500,9 @@ Partial Public Class valrolio
 
 
         If mdAbrirConexion() = True Then
+            ' The delete and the insert are one transaction: closing the connection without
+            ' the commit rolls the delete back, so a failed insert keeps the old lines.
+            Dim transaccion As MySqlTransaction = mdConexion.BeginTransaction()
             If mdListaCtaCteBorrar(cIdentificador, nUserId) Then
                 cConsulta = "INSERT listactacte (identificador, userid, fecha, fecha2, comprobante, referencia, detalle, total) values (@identificador,@userid,@fecha, @fecha2, @comprobante, @referencia,@detalle,@total)"
                 Try
@@ -514,6 +517,7 @@ Partial Public Class valrolio
                     command.Parameters.AddWithValue("@total", CDbl(mTotal))
 
                     command.ExecuteNonQuery()
+                    transaccion.Commit()
                     bExito = True
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message
@@ -549,6 +553,9 @@ Partial Public Class valrolio
 
 
         If mdAbrirConexion() = True Then
+            ' The delete and the insert are one transaction: closing the connection without
+            ' the commit rolls the delete back, so a failed insert keeps the old lines.
+            Dim transaccion As MySqlTransaction = mdConexion.BeginTransaction()
             If mdListaCtaCteBorrarv2(cIdentificador, nUserId, nEmpresa) Then
                 cConsulta = "INSERT listactacte (identificador, userid, fecha, fecha2, comprobante, referencia, detalle, total, empresa) values (@identificador,@userid,@fecha, @fecha2, @comprobante, @referencia,@detalle,@total,@empresa)"
                 Try
@@ -564,6 +571,7 @@ Partial Public Class valrolio
                     command.Parameters.AddWithValue("@empresa", CInt(nEmpresa))
 
                     command.ExecuteNonQuery()
+                    transaccion.Commit()
                     bExito = True
                 Catch ex As Exception
                     strUltimoMensajeError = ex.Message

@@ -178,6 +178,17 @@ Public Class ValrolioApiTests
         Assert.True(v.apiCargarPropiedad("valrolio.rutaarchivo", Temporal(".pdf"), 0, 0))
     End Sub
 
+    ' Each parameter and authorization entry of a remito goes under its own name.
+    <Fact>
+    Public Sub apiCargarPropiedad_RemitoConDosParametrosYDosAutorizaciones()
+        Dim v As New WSAFIPFE.valrolio()
+        Assert.True(v.apiCargarPropiedad("limpiar", "", 0, 0))
+        Assert.True(v.apiCargarPropiedad("aremito.parametros.a", "1", 0, 0))
+        Assert.True(v.apiCargarPropiedad("aremito.parametros.b", "2", 0, 0))
+        Assert.True(v.apiCargarPropiedad("aremito.autorizacion.authUser", "u", 0, 0))
+        Assert.True(v.apiCargarPropiedad("aremito.autorizacion.authPass", "p", 0, 0))
+    End Sub
+
     <Fact>
     Public Sub apiEjecutar_RemitoSinLicenciaDaError6()
         Dim v As New WSAFIPFE.valrolio()

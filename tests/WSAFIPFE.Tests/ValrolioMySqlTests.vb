@@ -159,6 +159,19 @@ Public Class ValrolioMySqlTests
         Assert.Equal(200D, CDec(Consultar(v, "SELECT total FROM listactacte WHERE identificador = @p0 AND empresa = 2", cliente)))
     End Sub
 
+    ' An update whose insert fails keeps the lines it would have replaced.
+    <Fact>
+    Public Sub mdListaCtaCteActualizar_TotalNoNumericoConservaLasLineas()
+        Dim v As WSAFIPFE.valrolio = Conectado()
+        Dim cliente As String = Guid.NewGuid().ToString("N")
+        Assert.True(v.mdListaCtaCteInsertarv2(cliente, "7", "", "", "FC A 1", "r1", "venta", "100", "1"), v.UltimoMensajeError)
+
+        Assert.False(v.mdListaCtaCteActualizarv2(cliente, "7", "", "", "FC A 2", "r2", "venta", "cien", "1"))
+        Assert.False(v.mdListaCtaCteActualizar(cliente, "7", "", "", "FC A 2", "r2", "venta", "cien"))
+        Assert.Equal("102", v.UltimoNumeroError)
+        Assert.Equal(100D, CDec(Consultar(v, "SELECT total FROM listactacte WHERE identificador = @p0", cliente)))
+    End Sub
+
     <Fact>
     Public Sub mdListaCtaCte_UsuarioNoNumericoDaError102()
         Dim v As WSAFIPFE.valrolio = Conectado()
