@@ -538,9 +538,8 @@ Partial Public Class valrolio
                   httpWebRequest.ContentType = xApiEnvio.tipocontenido
                End If
 
-               ' ASCII encoding turns any non-ASCII character in the JSON into "?".
-               ' ContentLength must equal the byte count written.
-               Dim byteDATA As Byte() = System.Text.Encoding.ASCII.GetBytes(parametrosjson)
+               ' The JSON goes in UTF-8. ContentLength must equal the byte count written.
+               Dim byteDATA As Byte() = System.Text.Encoding.UTF8.GetBytes(parametrosjson)
                httpWebRequest.ContentLength = byteDATA.Length
                Try
                   Using stream As Stream = httpWebRequest.GetRequestStream()
@@ -1509,7 +1508,7 @@ Partial Public Class valrolio
                   ' The body is the flat JSON of datos, with every value a string.
                   Dim json2 As String = js1.Serialize(xApiEnvio.datos)
 
-                  Dim byteDATA As Byte() = System.Text.Encoding.ASCII.GetBytes(json2)
+                  Dim byteDATA As Byte() = System.Text.Encoding.UTF8.GetBytes(json2)
                   httpWebRequest.ContentLength = byteDATA.Length
                   Try
                      Using stream As Stream = httpWebRequest.GetRequestStream()

@@ -30,7 +30,7 @@ Public Class ValrolioApiTests
     <Fact>
     Public Sub apiEjecutar_TiendaCreaBuscaYLeeUnProducto()
         Dim v As New WSAFIPFE.valrolio()
-        Dim nombre As String = "Yerba " & Guid.NewGuid().ToString("N")
+        Dim nombre As String = "Yerba Ñandú " & Guid.NewGuid().ToString("N")
 
         CargarTienda(v, "products", "POST", ClaveTienda)
         Assert.True(v.apiCargarPropiedad("woocommerce.datos.name", nombre, 0, 0))
